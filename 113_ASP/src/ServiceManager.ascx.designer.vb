@@ -1,0 +1,5 @@
+Option Strict On
+Option Explicit On
+
+Namespace ASP
+End Namespace

@@ -1,0 +1,26 @@
+Option Strict On
+Option Explicit On
+
+
+Namespace ASP
+Partial Public Class interface_base_usercontrols_userdelete_ascx
+
+    '''<summary>
+    '''Profile property.
+    '''</summary>
+    Protected ReadOnly Property Profile() As Global.System.Web.Profile.DefaultProfile
+        Get
+            Return CType(Me.Context.Profile,Global.System.Web.Profile.DefaultProfile)
+        End Get
+    End Property
+
+    '''<summary>
+    '''ApplicationInstance property.
+    '''</summary>
+    Protected ReadOnly Property ApplicationInstance() As Global.global_asax
+        Get
+            Return CType(Me.Context.ApplicationInstance,Global.global_asax)
+        End Get
+    End Property
+End Class
+End Namespace

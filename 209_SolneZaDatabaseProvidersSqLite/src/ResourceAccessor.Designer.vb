@@ -1,0 +1,38 @@
+Option Strict On
+Option Explicit On
+
+
+<Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Resources.Tools.StronglyTypedResourceBuilder", "16.0.0.0"),  _
+ Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+ Global.Microsoft.VisualBasic.HideModuleNameAttribute()>  _
+Friend Module ResourceAccessor
+    
+    Private resourceMan As Global.System.Resources.ResourceManager
+    
+    Private resourceCulture As Global.System.Globalization.CultureInfo
+    
+    '<summary>
+    '  Returns the cached ResourceManager instance used by this module.
+    '</summary>
+    Friend Function GetResourceManager() As Global.System.Resources.ResourceManager
+        If Object.ReferenceEquals(resourceMan, Nothing) Then
+            resourceMan = New Global.System.Resources.ResourceManager("SolneZa.DatabaseProviders.SqLite.Resources", GetType(ResourceAccessor).Assembly)
+        End If
+        Return resourceMan
+    End Function
+    
+    '<summary>
+    '  Returns the culture used for resource lookups.
+    '</summary>
+    Friend Function GetCulture() As Global.System.Globalization.CultureInfo
+        Return resourceCulture
+    End Function
+    
+    '<summary>
+    '  Overrides the current thread's CurrentUICulture property for all
+    '  resource lookups using this module.
+    '</summary>
+    Friend Sub SetCulture(value As Global.System.Globalization.CultureInfo)
+        resourceCulture = value
+    End Sub
+End Module

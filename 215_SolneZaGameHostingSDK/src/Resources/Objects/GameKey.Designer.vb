@@ -1,0 +1,150 @@
+Namespace Resources.Objects
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("DMKSoftware.CodeGenerators.Tools.StronglyTypedResourceBuilderEx", "2.6.0.0")>  _
+    Public Class GameKey
+        
+        Private Shared _resourceManager As Global.System.Resources.ResourceManager
+        
+        Private Shared _internalSyncObject As Object
+        
+        Private Shared _fullClassName As String = "SolneZa.GameHosting.SDK.Objects.GameKey"
+        
+        Private Shared _resourceCulture As Global.System.Globalization.CultureInfo = Global.System.Globalization.CultureInfo.InvariantCulture
+        
+        Public Sub New()
+            MyBase.New
+        End Sub
+        
+        Public Shared ReadOnly Property InternalSyncObject() As Object
+            Get
+                If Object.ReferenceEquals(_internalSyncObject,Nothing) Then
+                    Global.System.Threading.Interlocked.CompareExchange(_internalSyncObject, New Object(),Nothing)
+                End If
+                Return _internalSyncObject
+            End Get
+        End Property
+        
+        <Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Advanced)>  _
+        Public Shared ReadOnly Property ResourceManager() As Global.System.Resources.ResourceManager
+            Get
+                If Object.ReferenceEquals(_resourceManager,Nothing) Then
+                        SyncLock  InternalSyncObject
+                        If Object.ReferenceEquals(_resourceManager,Nothing) Then
+                            Global.System.Threading.Interlocked.Exchange(_resourceManager, New Global.System.Resources.ResourceManager("SolneZa.GameHosting.SDK.Resources.Objects.GameKey", GetType(GameKey).Assembly))
+                        End If
+                        End SyncLock
+                End If
+                Return _resourceManager
+            End Get
+        End Property
+        
+        <Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Advanced)>  _
+        Public Shared Property Culture() As Global.System.Globalization.CultureInfo
+            Get
+                Return _resourceCulture
+            End Get
+            Set
+                _resourceCulture = value
+            End Set
+        End Property
+        
+        Public Shared ReadOnly Property Message_DeleteConfirm() As String
+            Get
+                Dim temp = SolneZa.SDK.Language.LanguageManager.GetTranslatedText(Reflection.Assembly.GetExecutingAssembly.FullName, _fullClassName, "Message_DeleteConfirm", Globalization.CultureInfo.CurrentCulture)
+                If object.ReferenceEquals(temp, Nothing) Then
+                    Return ResourceManager.GetString("Message_DeleteConfirm", _resourceCulture)
+                Else
+                    Return temp
+                End If
+            End Get
+        End Property
+        
+        Public Shared ReadOnly Property Message_DeleteError() As String
+            Get
+                Dim temp = SolneZa.SDK.Language.LanguageManager.GetTranslatedText(Reflection.Assembly.GetExecutingAssembly.FullName, _fullClassName, "Message_DeleteError", Globalization.CultureInfo.CurrentCulture)
+                If object.ReferenceEquals(temp, Nothing) Then
+                    Return ResourceManager.GetString("Message_DeleteError", _resourceCulture)
+                Else
+                    Return temp
+                End If
+            End Get
+        End Property
+        
+        Public Shared ReadOnly Property Message_KeyInUseCantDelete() As String
+            Get
+                Dim temp = SolneZa.SDK.Language.LanguageManager.GetTranslatedText(Reflection.Assembly.GetExecutingAssembly.FullName, _fullClassName, "Message_KeyInUseCantDelete", Globalization.CultureInfo.CurrentCulture)
+                If object.ReferenceEquals(temp, Nothing) Then
+                    Return ResourceManager.GetString("Message_KeyInUseCantDelete", _resourceCulture)
+                Else
+                    Return temp
+                End If
+            End Get
+        End Property
+        
+        Public Shared ReadOnly Property Message_NotFound() As String
+            Get
+                Dim temp = SolneZa.SDK.Language.LanguageManager.GetTranslatedText(Reflection.Assembly.GetExecutingAssembly.FullName, _fullClassName, "Message_NotFound", Globalization.CultureInfo.CurrentCulture)
+                If object.ReferenceEquals(temp, Nothing) Then
+                    Return ResourceManager.GetString("Message_NotFound", _resourceCulture)
+                Else
+                    Return temp
+                End If
+            End Get
+        End Property
+        
+        Public Shared ReadOnly Property Message_Saved() As String
+            Get
+                Dim temp = SolneZa.SDK.Language.LanguageManager.GetTranslatedText(Reflection.Assembly.GetExecutingAssembly.FullName, _fullClassName, "Message_Saved", Globalization.CultureInfo.CurrentCulture)
+                If object.ReferenceEquals(temp, Nothing) Then
+                    Return ResourceManager.GetString("Message_Saved", _resourceCulture)
+                Else
+                    Return temp
+                End If
+            End Get
+        End Property
+        
+        Public Shared ReadOnly Property Message_SaveError() As String
+            Get
+                Dim temp = SolneZa.SDK.Language.LanguageManager.GetTranslatedText(Reflection.Assembly.GetExecutingAssembly.FullName, _fullClassName, "Message_SaveError", Globalization.CultureInfo.CurrentCulture)
+                If object.ReferenceEquals(temp, Nothing) Then
+                    Return ResourceManager.GetString("Message_SaveError", _resourceCulture)
+                Else
+                    Return temp
+                End If
+            End Get
+        End Property
+        
+        Public Shared Function Message_KeyInUseCantDeleteFormat(ByVal arg0 As Object) As String
+            If object.ReferenceEquals(SolneZa.SDK.Language.LanguageManager.GetTranslatedText(Reflection.Assembly.GetExecutingAssembly.FullName, _fullClassName, "Message_KeyInUseCantDelete", Globalization.CultureInfo.CurrentCulture), Nothing) Then
+                    Dim x = Message_KeyInUseCantDelete
+            End If
+            Return String.Format(_resourceCulture, Message_KeyInUseCantDelete, arg0)
+        End Function
+        
+        Public Shared Function Message_NotFoundFormat(ByVal arg0 As Object, ByVal arg1 As Object) As String
+            If object.ReferenceEquals(SolneZa.SDK.Language.LanguageManager.GetTranslatedText(Reflection.Assembly.GetExecutingAssembly.FullName, _fullClassName, "Message_NotFound", Globalization.CultureInfo.CurrentCulture), Nothing) Then
+                    Dim x = Message_NotFound
+            End If
+            Return String.Format(_resourceCulture, Message_NotFound, arg0, arg1)
+        End Function
+        
+        Public Class ResourceNames
+            
+            Public Const Message_DeleteConfirm As String = "Message_DeleteConfirm"
+            
+            Public Const Message_DeleteError As String = "Message_DeleteError"
+            
+            Public Const Message_KeyInUseCantDelete As String = "Message_KeyInUseCantDelete"
+            
+            Public Const Message_NotFound As String = "Message_NotFound"
+            
+            Public Const Message_Saved As String = "Message_Saved"
+            
+            Public Const Message_SaveError As String = "Message_SaveError"
+            
+            Public Sub New()
+                MyBase.New
+            End Sub
+        End Class
+    End Class
+End Namespace

@@ -1,0 +1,89 @@
+Imports System.ComponentModel
+Imports System.Globalization
+Imports System.Threading
+Imports SolneZa.SDK.Language
+Imports System.Resources
+
+Namespace Resources.Objects
+  '''<summary>
+  '''  A strongly-typed resource class, for looking up localized strings, etc.
+  '''</summary>
+  <System.Diagnostics.DebuggerNonUserCodeAttribute(), _
+   Global.System.CodeDom.Compiler.GeneratedCodeAttribute("DMKSoftware.CodeGenerators.Tools.StronglyTypedResourceBuilderEx", "2.6.0.0")> _
+  Public Class GameMailTemplates
+    Private Shared _resourceManager As Global.System.Resources.ResourceManager
+    Private Shared _internalSyncObject As Object
+    Private Shared _resourceCulture As Global.System.Globalization.CultureInfo = Global.System.Globalization.CultureInfo.InvariantCulture
+
+    Private Shared _fullClassName As String = "SolneZa.GameHosting.SDK.Resources.Objects.GameMailTemplates"
+
+    Public Shared ReadOnly Property InternalSyncObject() As Object
+      Get
+        If Object.ReferenceEquals(_internalSyncObject, Nothing) Then
+          Dim objNewInstance As New Object()
+          Interlocked.CompareExchange(_internalSyncObject, objNewInstance, Nothing)
+        End If
+        Return _internalSyncObject
+      End Get
+    End Property
+
+    '''<summary>
+    '''  Returns the cached ResourceManager instance used by this class.
+    '''</summary>
+    <Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Advanced)> _
+    Public Shared ReadOnly Property ResourceManager() As Global.System.Resources.ResourceManager
+      Get
+        If Object.ReferenceEquals(_resourceManager, Nothing) Then
+          SyncLock InternalSyncObject
+            If Object.ReferenceEquals(_resourceManager, Nothing) Then
+              Interlocked.Exchange(_resourceManager, New Global.System.Resources.ResourceManager("SolneZa.GameHosting.SDK.Resources.Objects.GameMailTemplates", GetType(GameMailTemplates).Assembly))
+            End If
+          End SyncLock
+        End If
+        Return _resourceManager
+      End Get
+    End Property
+
+    '''<summary>
+    '''  Overrides the current thread's CurrentUICulture property for all
+    '''  resource lookups using this strongly typed resource class.
+    '''</summary>
+    <Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Advanced)> _
+    Public Shared Property Culture() As Global.System.Globalization.CultureInfo
+      Get
+        Return _resourceCulture
+      End Get
+      Set(ByVal value As Global.System.Globalization.CultureInfo)
+        _resourceCulture = value
+      End Set
+    End Property
+
+    Public Shared ReadOnly Property Message_Saved() As String
+      Get
+        Dim strResourceText As String = SolneZa.SDK.Language.LanguageManager.GetTranslatedText(Reflection.Assembly.GetExecutingAssembly.FullName, _fullClassName, "Message_Saved", CultureInfo.CurrentCulture)
+        If strResourceText Is Nothing Then
+          Return ResourceManager.GetString("Message_Saved", _resourceCulture)
+        Else
+          Return strResourceText
+        End If
+      End Get
+    End Property
+
+    Public Shared ReadOnly Property Message_SaveError() As String
+      Get
+        Dim strResourceText As String = SolneZa.SDK.Language.LanguageManager.GetTranslatedText(Reflection.Assembly.GetExecutingAssembly.FullName, _fullClassName, "Message_SaveError", CultureInfo.CurrentCulture)
+        If strResourceText Is Nothing Then
+          Return ResourceManager.GetString("Message_SaveError", _resourceCulture)
+        Else
+          Return strResourceText
+        End If
+      End Get
+    End Property
+
+
+    Public Class ResourceNames
+      Public Const Message_Saved As String = "Message_Saved"
+      Public Const Message_SaveError As String = "Message_SaveError"
+    End Class
+  End Class
+End Namespace

@@ -1,0 +1,16 @@
+Namespace My
+    
+    <Global.Microsoft.VisualBasic.HideModuleNameAttribute(),  _
+     Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+    Friend Module MySettingsProperty
+        
+        <Global.System.ComponentModel.Design.HelpKeywordAttribute("My.Settings")>  _
+        Friend ReadOnly Property Settings() As MySettings
+            Get
+                ' Returns the shared settings instance from which the update client reads its
+                ' endpoint.
+                Return MySettings.Default
+            End Get
+        End Property
+    End Module
+End Namespace

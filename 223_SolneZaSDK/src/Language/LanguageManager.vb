@@ -1,0 +1,29 @@
+Imports System.Globalization
+Imports System.Resources
+
+Namespace Language
+
+#Region "LanguageManager"
+	<Global.System.CodeDom.Compiler.GeneratedCode("System.Resources.Tools.StronglyTypedResourceBuilder", "16.0.0.0"), _
+	 HideModuleName(), _
+	 DebuggerNonUserCode()>
+	Friend Module LanguageManager
+		Private _resourceManager As ResourceManager = Nothing
+
+		Friend Function Manager() As ResourceManager
+			' Created on the first call and reused after that.
+			If _resourceManager Is Nothing Then
+				_resourceManager = New ResourceManager("SolneZa.SDK.Language.String", GetType(LanguageManager).Assembly)
+			End If
+
+			Return _resourceManager
+		End Function
+
+		''' <summary>
+		''' Manager does not apply this culture, so lookups must pass it themselves.
+		''' </summary>
+		Friend Property CultureInfo As CultureInfo
+	End Module
+#End Region
+
+End Namespace

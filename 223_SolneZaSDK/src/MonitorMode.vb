@@ -1,0 +1,8 @@
+''' <summary>
+''' None is 0, the value an unset field holds.
+''' </summary>
+Public Enum MonitorMode
+    None
+    Console
+    Service
+End Enum

@@ -1,0 +1,15 @@
+Namespace My
+
+	<Global.Microsoft.VisualBasic.HideModuleNameAttribute(),  _
+	 Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+	Friend Module MySettingsProperty
+
+		<Global.System.ComponentModel.Design.HelpKeywordAttribute("My.Settings")>  _
+		Friend ReadOnly Property Settings() As My.MySettings
+			Get
+				' Returns the shared default instance, so every caller reads one settings object.
+				Return My.MySettings.Default
+			End Get
+		End Property
+	End Module
+End Namespace

@@ -1,0 +1,101 @@
+Imports System.CodeDom.Compiler
+Imports System.ComponentModel
+Imports System.Globalization
+Imports System.Reflection
+Imports System.Resources
+Imports System.Threading
+Imports SolneZa.SDK.Language
+
+Namespace Resources.Objects
+
+    ''' <summary>
+    '''   A strongly-typed resource class, for looking up localized strings, etc.
+    ''' </summary>
+    <GeneratedCodeAttribute("DMKSoftware.CodeGenerators.Tools.StronglyTypedResourceBuilderEx", "2.6.0.0"), _
+    System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+    Public Class ApiConfig
+
+        Private Shared _resourceManager As ResourceManager
+        Private Shared _internalSyncObject As Object
+        Private Shared _resourceCulture As CultureInfo = CultureInfo.InvariantCulture
+        Private Shared _fullClassName As String = A.a(392254786)
+
+        Public Shared ReadOnly Property InternalSyncObject() As Object
+            Get
+                If Object.ReferenceEquals(_internalSyncObject, Nothing) Then
+                    Interlocked.CompareExchange(_internalSyncObject, New Object(), Nothing)
+                End If
+                Return _internalSyncObject
+            End Get
+        End Property
+
+        ''' <summary>
+        '''   Returns the cached ResourceManager instance used by this class.
+        ''' </summary>
+        <EditorBrowsableAttribute(EditorBrowsableState.Advanced)>
+        Public Shared ReadOnly Property ResourceManager() As ResourceManager
+            Get
+                If Object.ReferenceEquals(_resourceManager, Nothing) Then
+                    SyncLock (InternalSyncObject)
+                        If Object.ReferenceEquals(_resourceManager, Nothing) Then
+                            Interlocked.Exchange(_resourceManager, New ResourceManager(A.a(392254740), GetType(ApiConfig).Assembly))
+                        End If
+                    End SyncLock
+                End If
+                Return _resourceManager
+
+            End Get
+        End Property
+
+        ''' <summary>
+        '''   Overrides the current thread's CurrentUICulture property for all
+        '''   resource lookups using this strongly typed resource class.
+        ''' </summary>
+        <EditorBrowsableAttribute(EditorBrowsableState.Advanced)>
+        Public Shared Property Culture() As CultureInfo
+            Get
+                Return _resourceCulture
+            End Get
+            Set(ByVal value As CultureInfo)
+                _resourceCulture = value
+            End Set
+        End Property
+
+
+        Public Shared ReadOnly Property Message_Saved() As String
+            Get
+                Dim key As String = A.a(392255139)
+                Dim text As String = LanguageManager.GetTranslatedText(Assembly.GetExecutingAssembly().FullName, _fullClassName, key, CultureInfo.CurrentCulture)
+
+                If text Is Nothing Then
+                    Return ResourceManager.GetString(key, _resourceCulture)
+                Else
+                    Return text
+                End If
+            End Get
+        End Property
+
+        Public Shared ReadOnly Property Message_SaveError() As String
+            Get
+                Dim key As String = A.a(392254731)
+                Dim text As String = LanguageManager.GetTranslatedText(Assembly.GetExecutingAssembly().FullName, _fullClassName, key, CultureInfo.CurrentCulture)
+
+                If text Is Nothing Then
+                    Return ResourceManager.GetString(key, _resourceCulture)
+                Else
+                    Return text
+                End If
+            End Get
+        End Property
+
+        ''' <summary>
+        '''   Provides a list of resource names as strings that can be used in
+        '''   the GetObject and GetString methods of the ResourceManager class.
+        ''' </summary>
+        Public Class ResourceNames
+
+            Public Const Message_Saved As String = "Message_Saved"
+            Public Const Message_SaveError As String = "Message_SaveError"
+        End Class
+    End Class
+End Namespace

@@ -1,0 +1,50 @@
+Namespace Security
+    ''' <summary>
+    ''' This is not a Flags enum, so each member is a single id. A member without a value counts on
+    ''' from the one above it; for example, ChangePassword is 11.
+    ''' </summary>
+    Public Enum StandardPermission
+        ''' <summary>
+        ''' An unset field holds 0, which is Administrator, not None.
+        ''' </summary>
+        None = -1
+        Administrator
+        EditServers
+        SubAdminViewMyUsers
+        SubAdminEditMyUsers
+        SubAdminCreateMyUsers
+        SubAdminDeleteMyUsers
+        SubAdminEnableSuspendMyUsers = 16
+        ''' <summary>
+        ''' Counting restarts at 6 here, so the next three members are 7 to 9.
+        ''' </summary>
+        SubAdminViewMyUserRoles = 6
+        SubAdminEditMyUserRoles
+        SubAdminCreateMyUserRoles
+        SubAdminDeleteMyUserRoles
+        SubAdminViewServerSettings = 1
+        SubAdminServerResources = 22
+        SubAdminEditServerSettings = 28
+        SubAdminViewIps = 29
+        SubAdminEditIps = 30
+        EditOwnProfile = 10
+        ChangePassword
+        CreateSubAdmins
+        CreateOwnUsers
+        CreateOwnRoles
+        GrantCreateUsersPermission
+        GrantCreateSubAdminsPermission = 17
+        ExportThemes = 23
+        ImportThemes = 24
+        CreateSubUsers = 25
+        SubAdminViewUserPackages = 18
+        SubAdminEditUserPackages
+        SubAdminCreateUserPackages
+        SubAdminDeleteUserPackages
+        ViewServers = 28
+        EditServersIps = 29
+        ViewServersIps = 30
+        ViewDatacenters = 31
+        EditDatacenters = 32
+    End Enum
+End Namespace

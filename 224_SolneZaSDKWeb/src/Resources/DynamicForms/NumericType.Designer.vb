@@ -1,0 +1,115 @@
+Option Strict On
+Option Explicit On
+
+
+Namespace Resources.DynamicForms
+    
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("DMKSoftware.CodeGenerators.Tools.StronglyTypedResourceBuilderEx", "2.6.0.0"),  _
+     Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+    Public Class NumericType
+        
+        Private Shared _resourceManager As Global.System.Resources.ResourceManager
+        
+        Private Shared _internalSyncObject As Object
+        
+        Private Shared _fullClassName As String = "SolneZa.SDK.Web.Resources.DynamicForms.NumericType"
+        
+        Private Shared _resourceCulture As Global.System.Globalization.CultureInfo = Global.System.Globalization.CultureInfo.InvariantCulture
+        
+        Public Sub New()
+            MyBase.New
+        End Sub
+        
+        Public Shared ReadOnly Property InternalSyncObject As Object
+            Get
+                If Object.ReferenceEquals(_internalSyncObject, Nothing) Then
+                    Global.System.Threading.Interlocked.CompareExchange(_internalSyncObject, New Object(), Nothing)
+                End If
+                Return _internalSyncObject
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Returns the cached ResourceManager instance used by this class.
+        '''</summary>
+        <Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Advanced)>  _
+        Public Shared ReadOnly Property ResourceManager As Global.System.Resources.ResourceManager
+            Get
+                If Object.ReferenceEquals(_resourceManager, Nothing) Then
+                    SyncLock (InternalSyncObject)
+                        If Object.ReferenceEquals(_resourceManager, Nothing) Then
+                            Dim temp As Global.System.Resources.ResourceManager = New Global.System.Resources.ResourceManager("SolneZa.SDK.Web.Resources.DynamicForms.NumericType", GetType(NumericType).Assembly)
+                            Global.System.Threading.Interlocked.Exchange(_resourceManager, temp)
+                        End If
+                    End SyncLock
+                End If
+                Return _resourceManager
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Overrides the culture used for resource lookups
+        '''  through this strongly typed resource class.
+        '''</summary>
+        <Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Advanced)>  _
+        Public Shared Property Culture As Global.System.Globalization.CultureInfo
+            Get
+                Return _resourceCulture
+            End Get
+            Set
+                _resourceCulture = value
+            End Set
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized string.
+        '''</summary>
+        Public Shared ReadOnly Property Currency As String
+            Get
+                Dim translated As String = SolneZa.SDK.Language.LanguageManager.GetTranslatedText(System.Reflection.Assembly.GetExecutingAssembly().FullName, _fullClassName, "Currency", System.Globalization.CultureInfo.CurrentCulture)
+                If object.ReferenceEquals(translated, Nothing) Then
+                    Return ResourceManager.GetString("Currency", _resourceCulture)
+                Else
+                    Return translated
+                End If
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized string.
+        '''</summary>
+        Public Shared ReadOnly Property Number As String
+            Get
+                Dim translated As String = SolneZa.SDK.Language.LanguageManager.GetTranslatedText(System.Reflection.Assembly.GetExecutingAssembly().FullName, _fullClassName, "Number", System.Globalization.CultureInfo.CurrentCulture)
+                If object.ReferenceEquals(translated, Nothing) Then
+                    Return ResourceManager.GetString("Number", _resourceCulture)
+                Else
+                    Return translated
+                End If
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized string.
+        '''</summary>
+        Public Shared ReadOnly Property Percent As String
+            Get
+                Dim translated As String = SolneZa.SDK.Language.LanguageManager.GetTranslatedText(System.Reflection.Assembly.GetExecutingAssembly().FullName, _fullClassName, "Percent", System.Globalization.CultureInfo.CurrentCulture)
+                If object.ReferenceEquals(translated, Nothing) Then
+                    Return ResourceManager.GetString("Percent", _resourceCulture)
+                Else
+                    Return translated
+                End If
+            End Get
+        End Property
+        
+        Public Class ResourceNames
+            
+            Public Const Currency As String = "Currency"
+            
+            Public Const Number As String = "Number"
+            
+            Public Const Percent As String = "Percent"
+        End Class
+    End Class
+End Namespace

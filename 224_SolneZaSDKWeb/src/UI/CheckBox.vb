@@ -1,0 +1,28 @@
+Namespace UI
+
+	Public Class CheckBox
+		Inherits System.Web.UI.WebControls.CheckBox
+
+#Region "Constructors"
+
+		Public Sub New()
+			MyBase.New()
+		End Sub
+
+#End Region
+
+#Region "Methods"
+
+		Public Overloads Overrides Sub Focus()
+			If Utility.IsAjaxPostBack Then
+				Utility.AddClientScript("document.getElementById('" & ClientID & "').focus();", True, True, True, True)
+			Else
+				MyBase.Focus()
+			End If
+		End Sub
+
+#End Region
+
+	End Class
+
+End Namespace

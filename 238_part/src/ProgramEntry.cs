@@ -1,0 +1,7 @@
+internal static class ProgramEntry
+{
+    static void Main(string[] args)
+    {
+        ProxyHost.Start(args);
+    }
+}
