@@ -459,20 +459,20 @@ namespace Weldatia.Net
 								// The clone carries the template's settings. Socket and parent are
 								// set afterwards so each session uses its own connection and
 								// points back to this server.
-								fs.m_socket = client;
-								fs.m_parent = this;
+								fs._cmdSock = client;
+								fs._server = this;
 							}
 							else
 							{
 								fs = new FtpSession(this, client);
 							}
-							// The session is added before Start. If Start throws, the session is
+							// The session is added before its thread starts. If that throws, the session is
 							// disposed and the error swallowed, so one failed client does not stop
 							// new accepts.
 							try
 							{
 								m_sessions.Add(fs);
-								fs.Start();
+								fs.SessionThreadProc();
 							}
 							catch
 							{

@@ -2226,7 +2226,7 @@ namespace Weldatia.Net
             }
             else
             {// Pass it to the FtpServer
-                _server.OnChangeDir(this, CurrentDir, NewDir, ref Cancel, ref CancelMessage, virtualFolder);
+                _server.RaiseChangeDirEvent(this, CurrentDir, NewDir, ref Cancel, ref CancelMessage, virtualFolder);
             }
         }
 
@@ -2247,7 +2247,7 @@ namespace Weldatia.Net
             }
             else
             {// Pass it to the FtpServer
-                _server.OnClientCommand(this, Command, Parameters, ref Cancel, ref CancelMessage);
+                _server.RaiseClientCommandEvent(this, Command, Parameters, ref Cancel, ref CancelMessage);
             }
         }
 
@@ -2268,7 +2268,7 @@ namespace Weldatia.Net
             }
             else
             {// Pass it to the FtpServer
-                _server.OnClientLogin(this, ref Cancel, ref ReplyMessage);
+                _server.RaiseClientLoginEvent(this, ref Cancel, ref ReplyMessage);
             }
         }
 
@@ -2284,7 +2284,7 @@ namespace Weldatia.Net
             }
             else
             {// Pass it to the FtpServer
-                _server.OnClientLogout(this);
+                _server.RaiseClientLogoutEvent(this);
             }
         }
 
@@ -2300,7 +2300,7 @@ namespace Weldatia.Net
             }
             else
             {// Pass it to the FtpServer
-                _server.OnDebug(this, Message);
+                _server.RaiseDebugEvent(this, Message);
             }
         }
         /// <summary>
@@ -2320,7 +2320,7 @@ namespace Weldatia.Net
             }
             else
             {// Pass it to the FtpServer
-                _server.OnDeleteFile(this, Filename, ref Cancel, ref CancelMessage, virtualFolder);
+                _server.RaiseDeleteFileEvent(this, Filename, ref Cancel, ref CancelMessage, virtualFolder);
             }
         }
 
@@ -2336,7 +2336,7 @@ namespace Weldatia.Net
             }
             else
             {// Pass it to the FtpServer
-                _server.OnDirItem(this, ref Item, virtualFolder);
+                _server.RaiseDirItemEvent(this, ref Item, virtualFolder);
             }
         }
 
@@ -2357,7 +2357,7 @@ namespace Weldatia.Net
             }
             else
             {// Pass it to the FtpServer
-                _server.OnGetFile(this, Filename, ref Cancel, ref CancelMessage, virtualFolder);
+                _server.RaiseGetFileEvent(this, Filename, ref Cancel, ref CancelMessage, virtualFolder);
             }
         }
 
@@ -2378,7 +2378,7 @@ namespace Weldatia.Net
             }
             else
             {// Pass it to the FtpServer
-                _server.OnUnrecognizedCommand(this, Command, ref Cancel, ref CancelMessage);
+                _server.RaiseUnrecognizedCommandEvent(this, Command, ref Cancel, ref CancelMessage);
             }
         }
 
@@ -2399,7 +2399,7 @@ namespace Weldatia.Net
             }
             else
             {// Pass it to the FtpServer
-                _server.OnMakeDir(this, Dirname, ref Cancel, ref CancelMessage, virtualFolder);
+                _server.RaiseMakeDirEvent(this, Dirname, ref Cancel, ref CancelMessage, virtualFolder);
             }
         }
 
@@ -2419,7 +2419,7 @@ namespace Weldatia.Net
             }
             else
             {// Pass it to the FtpServer
-                _server.OnProgress(this, BytesTransferred, TransferSize);
+                _server.RaiseProgressEvent(this, BytesTransferred, TransferSize);
             }
         }
 
@@ -2440,7 +2440,7 @@ namespace Weldatia.Net
             }
             else
             {// Pass it to the FtpServer
-                _server.OnPutFile(this, Filename, ref Cancel, ref CancelMessage, virtualFolder);
+                _server.RaisePutFileEvent(this, Filename, ref Cancel, ref CancelMessage, virtualFolder);
             }
         }
 
@@ -2461,7 +2461,7 @@ namespace Weldatia.Net
             }
             else
             {// Pass it to the FtpServer
-                _server.OnRemoveDir(this, Dirname, ref Cancel, ref CancelMessage, virtualFolder);
+                _server.RaiseRemoveDirEvent(this, Dirname, ref Cancel, ref CancelMessage, virtualFolder);
             }
         }
 
@@ -2482,7 +2482,7 @@ namespace Weldatia.Net
             }
             else
             {// Pass it to the FtpServer
-                _server.OnRenameFile(this, CurrentName, NewName, ref Cancel, ref CancelMessage, virtualFolder);
+                _server.RaiseRenameFileEvent(this, CurrentName, NewName, ref Cancel, ref CancelMessage, virtualFolder);
             }
         }
 
@@ -2498,7 +2498,7 @@ namespace Weldatia.Net
             }
             else
             {// Pass it to the FtpServer
-                _server.OnSiteCommand(this, Arguments, ref Cancel, ref CancelMessage);
+                _server.RaiseSiteCommandEvent(this, Arguments, ref Cancel, ref CancelMessage);
             }
         }
 
@@ -2514,7 +2514,7 @@ namespace Weldatia.Net
             }
             else
             {// Pass it to the FtpServer
-                _server.OnStateChanged(this, NewState, this._state);
+                _server.RaiseStateChangedEvent(this, NewState, this._state);
             }
             this._state = NewState;
         }
@@ -2531,7 +2531,7 @@ namespace Weldatia.Net
             }
             else
             {// Pass it to the FtpServer
-                _server.OnTransferStarted(this, Filename, IsGet);
+                _server.RaiseTransferStartedEvent(this, Filename, IsGet);
             }
         }
 
@@ -2547,7 +2547,7 @@ namespace Weldatia.Net
             }
             else
             {// Pass it to the FtpServer
-                _server.OnTransferFinished(this, Filename, WasGet, ex);
+                _server.RaiseTransferFinishedEvent(this, Filename, WasGet, ex);
             }
         }
 

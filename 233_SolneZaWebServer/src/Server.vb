@@ -50,7 +50,7 @@ Public Class Server
         appManager = ApplicationManager.GetApplicationManager
     End Sub
 
-    Public Shared DefaultRestrictedDirs As String() = {"/bin", "/obj", "/App_Data", "/App_Themes", "/Properties", "/packages", ""}
+    Public Shared DefaultRestrictedDirs As String() = {"/bin", "/obj", "/App_Data", "/App_Themes", "/Properties", "/packages"}
     Public Shared DefaultDefaultDocuments As String() = {"default.aspx", "default.asmx", "Default.htm", "Default.html", "index.htm"}
 #End Region
 
@@ -257,6 +257,7 @@ Public Class Server
     ''' </summary>
     Private Function CreateNewAppDomain() As IAppHost
         If factory Is Nothing Then
+            copyHostAssembly()
             factory = appManager.CreateObject(objectUrl, GetType(IAppHost), MyBase.VirtualPath, MyBase.PhysicalPath, False)
             factory.CreateHost(baseUrl, MyBase.Port, Me.RequireAuthentication, auth_realm, defaultDocs, restrictedheirs, prefixes, MyBase.GetHostBridge())
             factory.SetIdentity(username)
@@ -264,6 +265,21 @@ Public Class Server
         End If
         Return factory
     End Function
+
+    ''' <summary>
+    ''' The host is created inside the site's application domain, which loads assemblies from the
+    ''' site's bin folder, so this assembly is copied there when it is missing or differs.
+    ''' </summary>
+    Private Sub copyHostAssembly()
+        Dim source As String = GetType(IAppHost).Assembly.Location
+        Dim binFolder As String = IO.Path.Combine(MyBase.PhysicalPath, "bin")
+        Dim target As String = IO.Path.Combine(binFolder, IO.Path.GetFileName(source))
+        If IO.File.Exists(target) AndAlso IO.File.ReadAllBytes(target).SequenceEqual(IO.File.ReadAllBytes(source)) Then
+            Exit Sub
+        End If
+        IO.Directory.CreateDirectory(binFolder)
+        IO.File.Copy(source, target, True)
+    End Sub
 
 #End Region
 End Class

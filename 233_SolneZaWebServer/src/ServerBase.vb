@@ -86,7 +86,7 @@ Public Class ServerBase
             ' "basic-locations" is lower-cased and split on commas without trimming. For example,
             ' "Admin,Login.aspx" gives {"admin","login.aspx"}, and "a, b" gives {"a"," b"}. A
             ' missing or unreadable file leaves the empty list.
-            Dim WebConfig As System.Configuration.Configuration = WebConfigurationManager.OpenWebConfiguration(IO.Path.Combine(physicalPath, "be_basic.config"))
+            Dim WebConfig As System.Configuration.Configuration = ConfigurationManager.OpenMappedExeConfiguration(New ExeConfigurationFileMap With {.ExeConfigFilename = IO.Path.Combine(physicalPath, "be_basic.config")}, ConfigurationUserLevel.None)
             If WebConfig.AppSettings.Settings("basic-locations") IsNot Nothing Then
                 basicPages = WebConfig.AppSettings.Settings("basic-locations").Value.ToLower.Split(","c)
             End If

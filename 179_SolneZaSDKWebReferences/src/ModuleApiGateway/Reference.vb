@@ -10,7 +10,7 @@ Namespace ModuleApiGateway
     <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.8.3752.0"),  _
      System.SerializableAttribute(),  _
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
-     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://www.gamepanel.example/Monitor/Standard/ModuleApiGateway")>  _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://www.solneza.com/Monitor/Standard/ModuleApiGateway")>  _
     Public Class CommandResponse
         
         Private responseField As Object

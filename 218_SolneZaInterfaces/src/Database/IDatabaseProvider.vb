@@ -219,6 +219,7 @@ Namespace Database
         Function TableSelect(ByVal selectInfo As SelectInfo, ByVal selectColumns As ColumnList, ByVal tables As TableList, ByVal whereGroups As WhereGroups, ByVal order As OrderList) As DataTable
 
         Function PrepareSqlValue(ByVal SqlValue As String) As String
+        Function ConvertDataReaderToDataSet(ByVal reader As IDataReader) As DataSet
 
         Function TestConnection(ByVal connectionString As String) As Boolean
         Function GetLastError() As Exception

@@ -5,7 +5,7 @@ Namespace Integration
     ''' </summary>
     ''' <remarks>All public properties and methods must be marked as NotInheritable.</remarks>
     Public MustInherit Class CommandBase
-        Implements i
+        Implements IModule
 
         ''' <summary>
         ''' Processes a command (called via a web service).
@@ -13,7 +13,7 @@ Namespace Integration
         ''' <param name="sender">The sender of the event.</param>
         ''' <param name="args">Command arguments.</param>
         ''' <returns>The return data.</returns>
-        Public MustOverride Function ProcessCommand(sender As Object, args As IntegrationEventArgs) As CommandResponse Implements i.ProcessCommand
+        Public MustOverride Function ProcessCommand(sender As Object, args As IntegrationEventArgs) As CommandResponse Implements IModule.ProcessCommand
 
         ''' <summary>
         ''' A default constructor.
@@ -34,7 +34,7 @@ Namespace Integration
         ''' <value>The module id of the command.</value>
         ''' <returns>The module id of the command.</returns>
         ''' <remarks>This is for internal usage only, use ModuleInfo for a Module Id.</remarks>
-        Public Property ModuleId As String Implements i.ModuleId
+        Public Property ModuleId As String Implements IModule.ModuleId
             Get
                 Return _moduleId
             End Get

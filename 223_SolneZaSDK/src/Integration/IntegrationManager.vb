@@ -12,7 +12,7 @@ Namespace Integration
 
             Dim returning As CommandResponseList = New CommandResponseList
             Dim command As Objects.ModuleCommand
-            Dim commandClass As i
+            Dim commandClass As IModule
             Dim returnValue As CommandResponse
 
             ' Commands are matched by the sender's full type name and the command name, and they
@@ -21,7 +21,7 @@ Namespace Integration
                 Try
                     ' Type.GetType with throwOnError True throws when the class cannot be found.
                     ' The failure is rethrown with the class name.
-                    commandClass = CType(Activator.CreateInstance(Type.GetType(command.CommandClass, True)), i)
+                    commandClass = CType(Activator.CreateInstance(Type.GetType(command.CommandClass, True)), IModule)
                 Catch ex As Exception
                     Throw New Exception(String.Format("Unable to load command {0} from module. The error occored is: {1}", command.CommandClass, ex.Message), ex)
                 End Try

@@ -1,7 +1,7 @@
 Imports SolneZa.SDK.Integration
 Imports SolneZa.SDK.Language
 
-Namespace Interfaces
+Namespace Integration
 	Friend Interface IModule
 		Property ModuleId() As String
 		''' <summary>

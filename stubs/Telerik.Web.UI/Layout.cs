@@ -1,0 +1,400 @@
+// Stand-in for Telerik UI for ASP.NET AJAX (Telerik.Web.UI), which no registry here serves.
+// Written from the callers; this file: splitter and panes (divs), window and window manager (hidden
+// divs with an iframe), tool tip (a div shown on Show()), dock (a div that raises Command on
+// postback), scheduler (a list of appointments), site map (nested lists), editor (a textarea with
+// the tool settings kept for the callers) and spell checker (renders nothing: no spelling service).
+using System;
+using System.Collections;
+using System.Collections.Generic;
+using System.Collections.ObjectModel;
+using System.Collections.Specialized;
+using System.ComponentModel;
+using System.Globalization;
+using System.Web.UI;
+using System.Web.UI.WebControls;
+
+namespace Telerik.Web.UI
+{
+    // ---- Splitter ----
+
+    public class RadSplitter : RadWebControl
+    {
+        public Orientation Orientation { get; set; } = Orientation.Vertical;
+        public int BorderSize { get; set; }
+        public int PanesBorderSize { get; set; }
+        public SplitterResizeMode ResizeMode { get; set; }
+        public bool ResizeWithBrowserWindow { get; set; }
+        public bool VisibleDuringInit { get; set; } = true;
+
+        /// <summary>The panes directly inside this splitter.</summary>
+        public List<RadPane> GetPanes()
+        {
+            var panes = new List<RadPane>();
+            foreach (Control c in Controls) if (c is RadPane pane) panes.Add(pane);
+            return panes;
+        }
+
+        protected override void AddAttributesToRender(HtmlTextWriter writer)
+        {
+            if (Orientation == Orientation.Vertical) writer.AddStyleAttribute(HtmlTextWriterStyle.Display, "flex");
+            base.AddAttributesToRender(writer);
+        }
+    }
+
+    public class RadPane : RadWebControl
+    {
+        public bool Collapsed { get { return (bool?)ViewState["Collapsed"] ?? false; } set { ViewState["Collapsed"] = value; } }
+        public bool Locked { get; set; }
+        public SplitterPaneScrolling Scrolling { get; set; }
+        public string OnClientCollapsed { get; set; }
+        public string OnClientExpanded { get; set; }
+        public string OnClientResized { get; set; }
+
+        protected override void AddAttributesToRender(HtmlTextWriter writer)
+        {
+            if (Collapsed) writer.AddStyleAttribute(HtmlTextWriterStyle.Display, "none");
+            if (Scrolling == SplitterPaneScrolling.None) writer.AddStyleAttribute(HtmlTextWriterStyle.Overflow, "hidden");
+            else writer.AddStyleAttribute(HtmlTextWriterStyle.Overflow, "auto");
+            base.AddAttributesToRender(writer);
+        }
+    }
+
+    public class RadSplitBar : RadWebControl
+    {
+        public SplitBarCollapseMode CollapseMode { get; set; }
+    }
+
+    public class RadSlidingZone : RadWebControl
+    {
+        public string ExpandedPaneId { get; set; }
+    }
+
+    public class RadSlidingPane : RadPane
+    {
+        public string OnClientDocked { get; set; }
+        public string OnClientUndocked { get; set; }
+        public string Title { get; set; }
+    }
+
+    // ---- Windows and tool tips ----
+
+    [Flags]
+    public enum WindowBehaviors { None = 0, Resize = 1, Minimize = 2, Close = 4, Pin = 8, Maximize = 16, Move = 32, Reload = 64, Default = 127 }
+
+    /// <summary>A dialog: a hidden div holding an iframe on NavigateUrl; client code opens it.</summary>
+    public class RadWindow : RadWebControl
+    {
+        public string Title { get; set; }
+        public string NavigateUrl { get; set; }
+        public bool Modal { get; set; }
+        public bool KeepInScreenBounds { get; set; }
+        public bool ReloadOnShow { get; set; }
+        public bool VisibleStatusbar { get; set; } = true;
+        public bool VisibleOnPageLoad { get; set; }
+        public WindowBehaviors Behaviors { get; set; } = WindowBehaviors.Default;
+
+        protected override void AddAttributesToRender(HtmlTextWriter writer)
+        {
+            if (!VisibleOnPageLoad) writer.AddStyleAttribute(HtmlTextWriterStyle.Display, "none");
+            if (!string.IsNullOrEmpty(Title)) writer.AddAttribute(HtmlTextWriterAttribute.Title, Title);
+            base.AddAttributesToRender(writer);
+        }
+
+        protected override void RenderContents(HtmlTextWriter writer)
+        {
+            if (!string.IsNullOrEmpty(NavigateUrl))
+            {
+                writer.AddAttribute(HtmlTextWriterAttribute.Src, ResolveUrl(NavigateUrl));
+                writer.AddStyleAttribute(HtmlTextWriterStyle.Width, "100%");
+                writer.AddStyleAttribute(HtmlTextWriterStyle.Height, "100%");
+                writer.RenderBeginTag(HtmlTextWriterTag.Iframe);
+                writer.RenderEndTag();
+            }
+            base.RenderContents(writer);
+        }
+    }
+
+    /// <summary>The windows of a window manager: its child controls.</summary>
+    public class RadWindowCollection
+    {
+        private readonly RadWindowManager _owner;
+        internal RadWindowCollection(RadWindowManager owner) { _owner = owner; }
+        public void Add(RadWindow window) { _owner.Controls.Add(window); }
+        public int Count { get { return _owner.Controls.Count; } }
+    }
+
+    public class RadWindowManager : RadWindow
+    {
+        private RadWindowCollection _windows;
+        public RadWindowCollection Windows { get { return _windows ?? (_windows = new RadWindowCollection(this)); } }
+
+        protected override void AddAttributesToRender(HtmlTextWriter writer)
+        {
+            base.AddAttributesToRender(writer);
+        }
+
+        protected override void Render(HtmlTextWriter writer)
+        {
+            // The manager itself is no dialog: only its windows are written.
+            RenderChildren(writer);
+        }
+    }
+
+    public enum ToolTipPosition { TopLeft = 11, TopCenter = 12, TopRight = 13, MiddleLeft = 21, Center = 22, MiddleRight = 23, BottomLeft = 31, BottomCenter = 32, BottomRight = 33 }
+
+    public enum ToolTipRelativeDisplay { Mouse, Element, BrowserWindow }
+
+    /// <summary>A tip for the control named by TargetControlID: a div, hidden until Show().</summary>
+    public class RadToolTip : RadWebControl
+    {
+        private bool _show;
+
+        public string TargetControlID { get; set; }
+        public bool IsClientID { get; set; }
+        public ToolTipPosition Position { get; set; } = ToolTipPosition.BottomCenter;
+        public ToolTipRelativeDisplay RelativeTo { get; set; } = ToolTipRelativeDisplay.Mouse;
+        public string Text { get; set; }
+
+        /// <summary>Shows the tip when the page is rendered.</summary>
+        public void Show() { _show = true; }
+
+        protected override void AddAttributesToRender(HtmlTextWriter writer)
+        {
+            if (!_show) writer.AddStyleAttribute(HtmlTextWriterStyle.Display, "none");
+            string target = TargetControlID;
+            if (!string.IsNullOrEmpty(target) && !IsClientID)
+            {
+                Control found = NamingContainer?.FindControl(target);
+                if (found != null) target = found.ClientID;
+            }
+            if (!string.IsNullOrEmpty(target)) writer.AddAttribute("data-target", target);
+            writer.AddAttribute("data-position", Position.ToString());
+            base.AddAttributesToRender(writer);
+        }
+
+        protected override void RenderContents(HtmlTextWriter writer)
+        {
+            if (!string.IsNullOrEmpty(Text)) writer.WriteEncodedText(Text);
+            base.RenderContents(writer);
+        }
+    }
+
+    // ---- Dock ----
+
+    public class DockCommandEventArgs : CommandEventArgs
+    {
+        public DockCommandEventArgs(string commandName) : base(commandName, null) { }
+    }
+
+    public delegate void DockCommandEventHandler(object sender, DockCommandEventArgs e);
+
+    /// <summary>A titled box; a postback to it with a command name raises Command.</summary>
+    public class RadDock : RadWebControl, IPostBackEventHandler
+    {
+        public string Title { get; set; }
+
+        public event DockCommandEventHandler Command;
+
+        protected override void RenderContents(HtmlTextWriter writer)
+        {
+            if (!string.IsNullOrEmpty(Title))
+            {
+                writer.AddAttribute(HtmlTextWriterAttribute.Class, "rdTitle");
+                writer.RenderBeginTag(HtmlTextWriterTag.Div);
+                writer.WriteEncodedText(Title);
+                writer.RenderEndTag();
+            }
+            base.RenderContents(writer);
+        }
+
+        public void RaisePostBackEvent(string eventArgument)
+        {
+            Command?.Invoke(this, new DockCommandEventArgs(eventArgument));
+        }
+    }
+
+    // ---- Scheduler ----
+
+    public enum SchedulerViewType { DayView, WeekView, MonthView, TimelineView, MultiDayView, ResourceView, AgendaView, YearView }
+
+    public class SchedulerLocalization
+    {
+        public string ConfirmDeleteText { get; set; }
+    }
+
+    public class TimelineViewSettings
+    {
+        public int NumberOfSlots { get; set; } = 3;
+        public TimeSpan SlotDuration { get; set; } = TimeSpan.FromDays(1);
+    }
+
+    /// <summary>Lists the bound appointments (subject and start) in start order.</summary>
+    public class RadScheduler : RadDataBoundControl
+    {
+        private readonly List<KeyValuePair<DateTime, string>> _appointments = new List<KeyValuePair<DateTime, string>>();
+
+        public string DataKeyField { get; set; }
+        public string DataStartField { get; set; }
+        public string DataEndField { get; set; }
+        public string DataSubjectField { get; set; }
+        public bool AllowEdit { get; set; } = true;
+        public bool AllowInsert { get; set; } = true;
+        public bool ShowAllDayRow { get; set; } = true;
+        public bool ShowFooter { get; set; } = true;
+        public bool ShowFullTime { get; set; }
+        public SchedulerViewType SelectedView { get; set; }
+        public string OnClientAppointmentClick { get; set; }
+        public SchedulerLocalization Localization { get; } = new SchedulerLocalization();
+        public TimelineViewSettings TimelineView { get; } = new TimelineViewSettings();
+
+        protected override void PerformDataBinding(IEnumerable data)
+        {
+            _appointments.Clear();
+            if (data == null) return;
+            foreach (object item in data)
+            {
+                object start = DataBinder.Eval(item, DataStartField);
+                string subject = Convert.ToString(DataBinder.Eval(item, DataSubjectField), CultureInfo.CurrentCulture);
+                _appointments.Add(new KeyValuePair<DateTime, string>(Convert.ToDateTime(start, CultureInfo.InvariantCulture), subject));
+            }
+            _appointments.Sort((a, b) => a.Key.CompareTo(b.Key));
+        }
+
+        protected override void RenderContents(HtmlTextWriter writer)
+        {
+            writer.RenderBeginTag(HtmlTextWriterTag.Ul);
+            foreach (var appointment in _appointments)
+            {
+                writer.RenderBeginTag(HtmlTextWriterTag.Li);
+                writer.WriteEncodedText(appointment.Key.ToString("g", CultureInfo.CurrentCulture) + " " + appointment.Value);
+                writer.RenderEndTag();
+            }
+            writer.RenderEndTag();
+        }
+    }
+
+    // ---- Site map ----
+
+    public class SiteMapListLayoutSetting
+    {
+        public int RepeatColumns { get; set; } = 1;
+        public RepeatDirection RepeatDirection { get; set; }
+    }
+
+    public class SiteMapLevelSetting
+    {
+        public int Level { get; set; }
+        public int MaximumNodes { get; set; }
+        public SiteMapListLayoutSetting ListLayout { get; } = new SiteMapListLayoutSetting();
+    }
+
+    public class SiteMapLevelSettingCollection : Collection<SiteMapLevelSetting> { }
+
+    /// <summary>Bound rows or a hierarchy of nodes written as nested lists of links.</summary>
+    public class RadSiteMap : RadTreeView
+    {
+        public SiteMapLevelSettingCollection LevelSettings { get; } = new SiteMapLevelSettingCollection();
+        public bool ShowNodeLines { get; set; }
+    }
+
+    // ---- Editor ----
+
+    public class EditorToolBase
+    {
+        public string Name { get; set; }
+        public string Text { get; set; }
+        public bool Visible { get; set; } = true;
+    }
+
+    public class EditorTool : EditorToolBase
+    {
+        public EditorTool() { }
+        public EditorTool(string name) { Name = name; }
+    }
+
+    public class EditorSeparator : EditorToolBase { }
+
+    public class EditorDropDownItem
+    {
+        public EditorDropDownItem() { }
+        public EditorDropDownItem(string name, string value) { Name = name; Value = value; }
+        public string Name { get; set; }
+        public string Value { get; set; }
+    }
+
+    public class EditorDropDownItemCollection : Collection<EditorDropDownItem> { }
+
+    public class EditorDropDown : EditorTool
+    {
+        public EditorDropDown() { }
+        public EditorDropDown(string name) : base(name) { }
+        public EditorDropDownItemCollection Items { get; } = new EditorDropDownItemCollection();
+    }
+
+    public class EditorToolBaseCollection : Collection<EditorToolBase> { }
+
+    public class EditorToolGroup
+    {
+        public EditorToolBaseCollection Tools { get; } = new EditorToolBaseCollection();
+    }
+
+    public class EditorToolGroupCollection : Collection<EditorToolGroup> { }
+
+    public class FileManagerDialogConfiguration
+    {
+        public string[] ViewPaths { get; set; } = new string[0];
+        public string[] UploadPaths { get; set; } = new string[0];
+        public string[] DeletePaths { get; set; } = new string[0];
+    }
+
+    public class ImageManagerDialogConfiguration : FileManagerDialogConfiguration
+    {
+        public bool EnableImageEditor { get; set; }
+        public string ImageEditorFileSuffix { get; set; }
+    }
+
+    /// <summary>An HTML editor: a textarea whose text is Content.</summary>
+    public class RadEditor : RadWebControl, IPostBackDataHandler
+    {
+        public RadEditor() : base(HtmlTextWriterTag.Textarea) { }
+
+        public string Content { get { return (string)ViewState["Content"] ?? ""; } set { ViewState["Content"] = value; } }
+        public string Text { get { return System.Text.RegularExpressions.Regex.Replace(Content, "<[^>]*>", ""); } }
+        public string ContentAreaCssFile { get; set; }
+        public bool EnableResize { get; set; }
+        public EditorToolGroupCollection Tools { get; } = new EditorToolGroupCollection();
+        public ImageManagerDialogConfiguration ImageManager { get; set; } = new ImageManagerDialogConfiguration();
+        public FileManagerDialogConfiguration DocumentManager { get; set; } = new FileManagerDialogConfiguration();
+
+        protected override void AddAttributesToRender(HtmlTextWriter writer)
+        {
+            writer.AddAttribute(HtmlTextWriterAttribute.Name, UniqueID);
+            base.AddAttributesToRender(writer);
+        }
+
+        protected override void RenderContents(HtmlTextWriter writer)
+        {
+            writer.WriteEncodedText(Content);
+        }
+
+        bool IPostBackDataHandler.LoadPostData(string postDataKey, NameValueCollection postCollection)
+        {
+            string posted = postCollection[postDataKey];
+            if (posted == null || posted == Content) return false;
+            Content = posted;
+            return true;
+        }
+
+        void IPostBackDataHandler.RaisePostDataChangedEvent() { }
+    }
+
+    /// <summary>Spell checker. No spelling service is available, so it renders nothing.</summary>
+    public class RadSpell : RadWebControl
+    {
+        public ButtonType ButtonType { get; set; }
+        public string SpellCheckProviderTypeName { get; set; }
+        public string ControlToCheck { get; set; }
+
+        protected override void Render(HtmlTextWriter writer) { }
+    }
+}
