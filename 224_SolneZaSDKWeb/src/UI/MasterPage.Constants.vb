@@ -93,7 +93,7 @@ Namespace UI
         Private Const TCASDKKEY_DefaultCMSPageName As String = "Default.aspx"
         Private Const TCASDKLANG_True As String = "True"
         Private Const TCASDKLANG_False As String = "False"
-        Private Const TCASDKLANG_versionNumber As String = "PageHeading"
+        Private Const TCASDKLANG_versionNumber As String = PageVariables.PageTitle
         Private Const TCASDKLANG_LoadMailBox As String = "LoadMailBox"
         Private Const TCASDKLANG_LineBreakText As String = "&nbsp;"
         Private Const TCASDKLANG_MP_PageTitle As String = "{0} - {1}"
