@@ -208,9 +208,9 @@ namespace NPlot
     {
         public enum MarkerType { FlagUp, TriangleUp }
 
-        public MarkerType Type { get; }
-        public int Size { get; }
-        public Pen Pen { get; }
+        internal MarkerType Type { get; }
+        internal int Size { get; }
+        internal Pen Pen { get; }
 
         public Marker(MarkerType type, int size, Pen pen)
         {
@@ -412,7 +412,7 @@ namespace NPlot
             _drawables.Add(drawable);
         }
 
-        public void Draw(Graphics g, Rectangle bounds)
+        internal void Draw(Graphics g, Rectangle bounds)
         {
             g.SmoothingMode = SmoothingMode;
             using (var back = new SolidBrush(BackColor)) g.FillRectangle(back, bounds);

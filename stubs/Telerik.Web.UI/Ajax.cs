@@ -13,11 +13,7 @@ namespace Telerik.Web.UI
 {
     public class AjaxUpdatedControl
     {
-        public AjaxUpdatedControl() { }
-        public AjaxUpdatedControl(string controlId, string loadingPanelId) { ControlID = controlId; LoadingPanelID = loadingPanelId; }
-
         public string ControlID { get; set; }
-        public string LoadingPanelID { get; set; }
         public Unit UpdatePanelHeight { get; set; }
     }
 
@@ -25,9 +21,6 @@ namespace Telerik.Web.UI
 
     public class AjaxSetting
     {
-        public AjaxSetting() { }
-        public AjaxSetting(string ajaxControlId) { AjaxControlID = ajaxControlId; }
-
         public string AjaxControlID { get; set; }
         [PersistenceMode(PersistenceMode.InnerProperty)]
         public AjaxUpdatedControlsCollection UpdatedControls { get; } = new AjaxUpdatedControlsCollection();
@@ -39,8 +32,8 @@ namespace Telerik.Web.UI
         /// <paramref name="ajaxifiedControl"/> posts back.</summary>
         public void AddAjaxSetting(Control ajaxifiedControl, Control updatedControl)
         {
-            var setting = new AjaxSetting(ajaxifiedControl.ID);
-            setting.UpdatedControls.Add(new AjaxUpdatedControl(updatedControl.ID, null));
+            var setting = new AjaxSetting { AjaxControlID = ajaxifiedControl.ID };
+            setting.UpdatedControls.Add(new AjaxUpdatedControl { ControlID = updatedControl.ID });
             Add(setting);
         }
     }
@@ -59,15 +52,8 @@ namespace Telerik.Web.UI
 
     public class AjaxSettingCreatedEventArgs : EventArgs
     {
-        public AjaxSettingCreatedEventArgs(Control initiator, Control updated, UpdatePanel updatePanel)
-        {
-            Initiator = initiator;
-            Updated = updated;
-            UpdatePanel = updatePanel;
-        }
+        public AjaxSettingCreatedEventArgs(UpdatePanel updatePanel) { UpdatePanel = updatePanel; }
 
-        public Control Initiator { get; }
-        public Control Updated { get; }
         public UpdatePanel UpdatePanel { get; }
     }
 
@@ -87,7 +73,7 @@ namespace Telerik.Web.UI
         {
             base.OnPreRender(e);
             for (int i = 0; i < ResponseScripts.Count; i++)
-                ScriptManager.RegisterStartupScript(Page, GetType(), UniqueID + "_response" + i, ResponseScripts[i], true);
+                Page.ClientScript.RegisterStartupScript(GetType(), UniqueID + "_response" + i, ResponseScripts[i], true);
         }
 
         /// <summary>Client code posts back with <c>__doPostBack(uniqueId, argument)</c>.</summary>
@@ -124,10 +110,7 @@ namespace Telerik.Web.UI
     }
 
     /// <summary>A plain panel (a div) around its children.</summary>
-    public class RadAjaxPanel : RadAjaxControl
-    {
-        public string LoadingPanelID { get; set; }
-    }
+    public class RadAjaxPanel : RadAjaxControl { }
 
     /// <summary>The loading indicator; without partial rendering it stays hidden.</summary>
     public class RadAjaxLoadingPanel : RadWebControl
@@ -150,20 +133,16 @@ namespace Telerik.Web.UI
         public string Value { get; }
     }
 
-    public delegate void XmlHttpPanelEventHandler(object sender, RadXmlHttpPanelEventArgs e);
-
     /// <summary>A panel that raises ServiceRequest when the client posts back to it with a value.</summary>
     public class RadXmlHttpPanel : RadWebControl, IPostBackEventHandler
     {
         public bool EnableClientScriptEvaluation { get; set; }
         public string OnClientResponseEnded { get; set; }
-        public string Value { get; set; }
 
-        public event XmlHttpPanelEventHandler ServiceRequest;
+        public event EventHandler<RadXmlHttpPanelEventArgs> ServiceRequest;
 
         public void RaisePostBackEvent(string eventArgument)
         {
-            Value = eventArgument;
             ServiceRequest?.Invoke(this, new RadXmlHttpPanelEventArgs(eventArgument));
         }
     }

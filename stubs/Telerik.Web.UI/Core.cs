@@ -19,7 +19,6 @@ namespace Telerik.Web.UI
 
         public virtual string Skin { get { return (string)ViewState["Skin"] ?? ""; } set { ViewState["Skin"] = value; } }
         public bool EnableEmbeddedSkins { get; set; } = true;
-        public bool EnableEmbeddedScripts { get; set; } = true;
         public string OnClientLoad { get; set; }
 
         protected override void AddAttributesToRender(HtmlTextWriter writer)
@@ -48,7 +47,6 @@ namespace Telerik.Web.UI
     {
         public virtual string Skin { get { return (string)ViewState["Skin"] ?? ""; } set { ViewState["Skin"] = value; } }
         public bool EnableEmbeddedSkins { get; set; } = true;
-        public bool EnableEmbeddedScripts { get; set; } = true;
 
         protected override HtmlTextWriterTag TagKey { get { return HtmlTextWriterTag.Div; } }
 
@@ -60,7 +58,11 @@ namespace Telerik.Web.UI
             CssClass = css;
         }
 
-        protected override void PerformDataBinding(IEnumerable data) { }
+        /// <summary>Items are built by the callers; binding reaches the templates inside them.</summary>
+        protected override void PerformDataBinding(IEnumerable data)
+        {
+            DataBindChildren();
+        }
     }
 
     /// <summary>An item of a tab strip, panel bar, menu, tree or tool bar. Items are child controls
@@ -72,8 +74,12 @@ namespace Telerik.Web.UI
         public virtual string Text { get { return (string)ViewState["Text"] ?? ""; } set { ViewState["Text"] = value; } }
         public virtual string Value { get { return (string)ViewState["Value"] ?? ""; } set { ViewState["Value"] = value; } }
 
-        /// <summary>The control or item whose collection holds this item.</summary>
+        /// <summary>The control or item whose collection holds this item, and that collection.</summary>
         internal Control OwnerControl;
+        internal IList OwnerList;
+
+        /// <summary>Position of the item in its collection.</summary>
+        public int Index { get { return OwnerList == null ? -1 : OwnerList.IndexOf(this); } }
 
         /// <summary>Depth below the owning control: 0 for top-level items.</summary>
         public int Level
@@ -95,6 +101,7 @@ namespace Telerik.Web.UI
         {
             base.InsertItem(index, item);
             item.OwnerControl = _owner;
+            item.OwnerList = this;
             if (_owner != null && item.Parent != _owner) _owner.Controls.Add(item);
         }
 
@@ -108,12 +115,6 @@ namespace Telerik.Web.UI
         public T FindItemByValue(string value)
         {
             foreach (T item in this) if (item.Value == value) return item;
-            return null;
-        }
-
-        public T FindItemByText(string text)
-        {
-            foreach (T item in this) if (item.Text == text) return item;
             return null;
         }
 
@@ -162,6 +163,12 @@ namespace Telerik.Web.UI
 namespace Telerik.Web.UI.GridExcelBuilder
 {
     /// <summary>Keeps the namespace a page imports; nothing in it is called.</summary>
+    internal static class NamespaceHolder { }
+}
+
+namespace Telerik.Web.UI.Upload
+{
+    /// <summary>Keeps the namespace a C# page imports; nothing in it is called.</summary>
     internal static class NamespaceHolder { }
 }
 

@@ -2,8 +2,8 @@
 // Written from the callers; this file: the grid. RadGrid is a composite data-bound control that
 // writes an HTML table: a header row (sort links), an optional filter row, one row per data item of
 // the current page and a pager row. Sorting, paging and column filters are applied to the bound
-// data on the server; header and pager links post back to the grid. As in the vendor's grid, every
-// row starts with two cells (expand column and row indicator) before the column cells.
+// data on the server; header and pager links post back to the grid. Every row starts with two cells
+// (expand column and row indicator) before the column cells: the exporters read column i at cell i + 2.
 using System;
 using System.Collections;
 using System.Collections.Generic;
@@ -117,7 +117,7 @@ namespace Telerik.Web.UI
 
         protected StateBag ViewState { get { return _viewState; } }
 
-        public GridTableView Owner { get; internal set; }
+        internal GridTableView Owner;
         public string UniqueName { get; set; }
         public string HeaderText { get; set; } = "";
         public bool Visible { get; set; } = true;
@@ -169,15 +169,13 @@ namespace Telerik.Web.UI
 
     public class GridBoundColumn : GridColumn
     {
-        public string DataFormatString { get; set; }
         internal override string DefaultSortExpression { get { return DataField ?? ""; } }
 
         internal override void BindCell(GridTableCell cell, GridDataItem item)
         {
             if (string.IsNullOrEmpty(DataField) || item.DataItem == null) return;
             object value = DataBinder.Eval(item.DataItem, DataField);
-            string text = value == null || value is DBNull ? "" :
-                string.IsNullOrEmpty(DataFormatString) ? Convert.ToString(value, CultureInfo.CurrentCulture) : string.Format(CultureInfo.CurrentCulture, DataFormatString, value);
+            string text = value == null || value is DBNull ? "" : Convert.ToString(value, CultureInfo.CurrentCulture);
             cell.Text = text.Length == 0 ? "&nbsp;" : text;
         }
     }
@@ -231,22 +229,16 @@ namespace Telerik.Web.UI
             for (int i = 0; i < Count; i++) if (this[i].EffectiveUniqueName(i) == uniqueName) return this[i];
             return null;
         }
-
-        public GridColumn FindByDataField(string dataField)
-        {
-            foreach (GridColumn column in this) if (column.DataField == dataField) return column;
-            return null;
-        }
     }
 
     // ---- Rows and cells ----
 
     public class GridTableCell : TableCell
     {
-        public GridColumn Column { get; internal set; }
+        internal GridColumn Column { get; set; }
     }
 
-    public class GridTableHeaderCell : GridTableCell
+    internal class GridTableHeaderCell : GridTableCell
     {
         protected override HtmlTextWriterTag TagKey { get { return HtmlTextWriterTag.Th; } }
     }
@@ -255,40 +247,43 @@ namespace Telerik.Web.UI
     /// in its cells, so templates reach the row's data through Container.DataItem.</summary>
     public class GridItem : TableRow, INamingContainer, IDataItemContainer
     {
-        public GridItem(GridTableView ownerTableView, int itemIndex, int dataSetIndex)
+        internal GridItem(GridTableView ownerTableView, int itemIndex, int dataSetIndex)
         {
             OwnerTableView = ownerTableView;
             ItemIndex = itemIndex;
             DataSetIndex = dataSetIndex;
         }
 
-        public GridTableView OwnerTableView { get; }
-        public int ItemIndex { get; }
-        public int DataSetIndex { get; }
+        internal GridTableView OwnerTableView { get; }
+        internal int ItemIndex { get; }
+        internal int DataSetIndex { get; }
         public virtual object DataItem { get; set; }
+
+        /// <summary>Position of the row in the grid's table.</summary>
+        public int RowIndex { get { return Parent is Table table ? table.Rows.GetRowIndex(this) : -1; } }
 
         int IDataItemContainer.DataItemIndex { get { return DataSetIndex; } }
         int IDataItemContainer.DisplayIndex { get { return ItemIndex; } }
     }
 
-    public class GridHeaderItem : GridItem
+    internal class GridHeaderItem : GridItem
     {
         public GridHeaderItem(GridTableView owner) : base(owner, -1, -1) { }
     }
 
-    public class GridFilteringItem : GridItem
+    internal class GridFilteringItem : GridItem
     {
         public GridFilteringItem(GridTableView owner) : base(owner, -1, -1) { }
     }
 
-    public class GridPagerItem : GridItem
+    internal class GridPagerItem : GridItem
     {
         public GridPagerItem(GridTableView owner) : base(owner, -1, -1) { }
     }
 
     public class GridEditableItem : GridItem
     {
-        public GridEditableItem(GridTableView owner, int itemIndex, int dataSetIndex) : base(owner, itemIndex, dataSetIndex) { }
+        internal GridEditableItem(GridTableView owner, int itemIndex, int dataSetIndex) : base(owner, itemIndex, dataSetIndex) { }
 
         /// <summary>The value of one of the table view's DataKeyNames for this row; kept in view
         /// state, so it is there on postbacks too.</summary>
@@ -300,18 +295,7 @@ namespace Telerik.Web.UI
 
     public class GridDataItem : GridEditableItem
     {
-        public GridDataItem(GridTableView owner, int itemIndex, int dataSetIndex) : base(owner, itemIndex, dataSetIndex) { }
-
-        public TableCell this[string columnUniqueName]
-        {
-            get
-            {
-                GridColumnCollection columns = OwnerTableView.Columns;
-                for (int i = 0; i < columns.Count; i++)
-                    if (columns[i].EffectiveUniqueName(i) == columnUniqueName) return Cells[i + 2];
-                return null;
-            }
-        }
+        internal GridDataItem(GridTableView owner, int itemIndex, int dataSetIndex) : base(owner, itemIndex, dataSetIndex) { }
     }
 
     public class GridDataItemCollection : ReadOnlyCollection<GridDataItem>
@@ -331,28 +315,32 @@ namespace Telerik.Web.UI
 
         public GridTableView() : base(HtmlTextWriterTag.Div) { }
 
-        public RadGrid OwnerGrid { get; internal set; }
+        internal RadGrid OwnerGrid;
         public GridColumnCollection Columns { get { return _columns ?? (_columns = new GridColumnCollection(this)); } }
         public string[] DataKeyNames { get; set; } = new string[0];
-        public GridDataItemCollection Items { get { EnsureChildControls(); return new GridDataItemCollection(_items); } }
+        public GridDataItemCollection Items { get { OwnerGrid?.EnsureRows(); return new GridDataItemCollection(_items); } }
 
         public bool AllowPaging { get; set; }
         public int PageSize { get; set; } = 10;
         public bool AllowSorting { get; set; }
         public bool AllowFilteringByColumn { get; set; }
-        public int CurrentPageIndex { get { return (int?)ViewState["CurrentPageIndex"] ?? 0; } set { ViewState["CurrentPageIndex"] = value; } }
+        // Paging, sorting, keys and filters live in the grid's view state: the grid loads its own
+        // state before it recreates the rows on a postback, this control's state only after.
+        private StateBag State { get { return OwnerGrid != null ? OwnerGrid.State : ViewState; } }
+
+        internal int CurrentPageIndex { get { return (int?)State["CurrentPageIndex"] ?? 0; } set { State["CurrentPageIndex"] = value; } }
         /// <summary>Number of rows after filtering, before paging, at the last binding.</summary>
-        public int VirtualItemCount { get { return (int?)ViewState["VirtualItemCount"] ?? 0; } private set { ViewState["VirtualItemCount"] = value; } }
-        public int PageCount { get { return AllowPaging && PageSize > 0 ? Math.Max(1, (VirtualItemCount + PageSize - 1) / PageSize) : 1; } }
-        public string SortExpression { get { return (string)ViewState["SortExpression"] ?? ""; } set { ViewState["SortExpression"] = value; } }
-        public bool SortDescending { get { return (bool?)ViewState["SortDescending"] ?? false; } set { ViewState["SortDescending"] = value; } }
+        internal int VirtualItemCount { get { return (int?)State["VirtualItemCount"] ?? 0; } set { State["VirtualItemCount"] = value; } }
+        internal int PageCount { get { return AllowPaging && PageSize > 0 ? Math.Max(1, (VirtualItemCount + PageSize - 1) / PageSize) : 1; } }
+        internal string SortExpression { get { return (string)State["SortExpression"] ?? ""; } set { State["SortExpression"] = value; } }
+        internal bool SortDescending { get { return (bool?)State["SortDescending"] ?? false; } set { State["SortDescending"] = value; } }
         /// <summary>The filters in force, as text ("[Name] = 'x'"); empty clears every column filter.</summary>
         public string FilterExpression
         {
-            get { return (string)ViewState["FilterExpression"] ?? ""; }
+            get { return (string)State["FilterExpression"] ?? ""; }
             set
             {
-                ViewState["FilterExpression"] = value;
+                State["FilterExpression"] = value;
                 if (string.IsNullOrEmpty(value))
                     foreach (GridColumn column in Columns) { column.CurrentFilterValue = ""; column.CurrentFilterFunction = GridKnownFunction.NoFilter; }
             }
@@ -367,30 +355,26 @@ namespace Telerik.Web.UI
         public GridRowIndicatorColumn RowIndicatorColumn { get; set; } = new GridRowIndicatorColumn();
         public GridTableFrame Frame { get; set; }
         public GridTableLayout TableLayout { get; set; }
-        public string NoMasterRecordsText { get; set; } = "No records to display.";
 
         internal object GetDataKeyValue(int itemIndex, string keyName)
         {
-            var keys = ViewState["DataKeyValues"] as ArrayList;
+            var keys = State["DataKeyValues"] as ArrayList;
             int k = Array.IndexOf(DataKeyNames ?? new string[0], keyName);
             if (keys == null || k < 0 || itemIndex < 0 || itemIndex >= keys.Count) return null;
             return ((object[])keys[itemIndex])[k];
         }
 
-        protected override object SaveViewState()
+        /// <summary>Column filters live on the columns, which are no controls: the grid's view state keeps them.</summary>
+        internal object SaveFilters()
         {
-            // Column filters live on the columns, which are no controls: keep them here.
             var filters = new object[Columns.Count];
             for (int i = 0; i < filters.Length; i++) filters[i] = new Pair(Columns[i].CurrentFilterValue, (int)Columns[i].CurrentFilterFunction);
-            return new Pair(base.SaveViewState(), filters);
+            return filters;
         }
 
-        protected override void LoadViewState(object savedState)
+        internal void LoadFilters(object saved)
         {
-            var pair = savedState as Pair;
-            if (pair == null) { base.LoadViewState(savedState); return; }
-            base.LoadViewState(pair.First);
-            var filters = pair.Second as object[];
+            var filters = saved as object[];
             if (filters == null) return;
             for (int i = 0; i < filters.Length && i < Columns.Count; i++)
             {
@@ -419,7 +403,7 @@ namespace Telerik.Web.UI
                 foreach (GridColumn column in Columns)
                     if (column.CurrentFilterFunction == GridKnownFunction.EqualTo && !string.IsNullOrEmpty(column.DataField))
                         parts.Add("[" + column.DataField + "] = '" + column.CurrentFilterValue.Replace("'", "''") + "'");
-                ViewState["FilterExpression"] = string.Join(" AND ", parts);
+                State["FilterExpression"] = string.Join(" AND ", parts);
             }
             return changed;
         }
@@ -517,16 +501,26 @@ namespace Telerik.Web.UI
                     item.DataBind();
                 }
             }
-            if (dataBinding) ViewState["DataKeyValues"] = keys;
+            if (dataBinding) State["DataKeyValues"] = keys;
 
             if (rows.Count == 0)
             {
                 var empty = new GridItem(this, -1, -1);
-                empty.Cells.Add(new GridTableCell { Text = HttpUtility.HtmlEncode(NoMasterRecordsText), ColumnSpan = Math.Max(1, Columns.Count) });
+                empty.Cells.Add(new GridTableCell { Text = HttpUtility.HtmlEncode("No records to display."), ColumnSpan = Math.Max(1, Columns.Count) });
                 _table.Rows.Add(empty);
             }
             if (AllowPaging && PageCount > 1) _table.Rows.Add(CreatePager());
             return rows.Count;
+        }
+
+        /// <summary>Cells follow their column's Visible, also when it changes after binding.</summary>
+        protected override void RenderContents(HtmlTextWriter writer)
+        {
+            if (_table != null)
+                foreach (TableRow row in _table.Rows)
+                    foreach (TableCell cell in row.Cells)
+                        if (cell is GridTableCell gridCell && gridCell.Column != null) gridCell.Visible = gridCell.Column.Visible;
+            base.RenderContents(writer);
         }
 
         private void AddLeadingCells(GridItem item)
@@ -603,10 +597,8 @@ namespace Telerik.Web.UI
         public GridGroupingSettings GroupingSettings { get; } = new GridGroupingSettings();
 
         public bool AllowPaging { get { return _masterTableView.AllowPaging; } set { _masterTableView.AllowPaging = value; } }
-        public int PageSize { get { return _masterTableView.PageSize; } set { _masterTableView.PageSize = value; } }
         public bool AllowSorting { get { return _masterTableView.AllowSorting; } set { _masterTableView.AllowSorting = value; } }
         public bool AllowFilteringByColumn { get { return _masterTableView.AllowFilteringByColumn; } set { _masterTableView.AllowFilteringByColumn = value; } }
-        public int CurrentPageIndex { get { return _masterTableView.CurrentPageIndex; } set { _masterTableView.CurrentPageIndex = value; } }
 
         protected override HtmlTextWriterTag TagKey { get { return HtmlTextWriterTag.Div; } }
 
@@ -616,6 +608,23 @@ namespace Telerik.Web.UI
             DataBind();
         }
 
+        internal void EnsureRows() { EnsureChildControls(); }
+
+        internal StateBag State { get { return ViewState; } }
+
+        protected override object SaveViewState()
+        {
+            return new Pair(base.SaveViewState(), _masterTableView.SaveFilters());
+        }
+
+        protected override void LoadViewState(object savedState)
+        {
+            var pair = savedState as Pair;
+            if (pair == null) { base.LoadViewState(savedState); return; }
+            base.LoadViewState(pair.First);
+            _masterTableView.LoadFilters(pair.Second);
+        }
+
         internal string PostBackReference(string argument)
         {
             return Page == null ? "" : Page.ClientScript.GetPostBackEventReference(this, argument);
@@ -623,17 +632,20 @@ namespace Telerik.Web.UI
 
         protected override int CreateChildControls(IEnumerable dataSource, bool dataBinding)
         {
-            if (!Controls.Contains(_masterTableView)) Controls.Add(_masterTableView);
-            return _masterTableView.CreateRows(dataSource, dataBinding);
+            int count = _masterTableView.CreateRows(dataSource, dataBinding);
+            Controls.Clear();
+            Controls.Add(_masterTableView);
+            return count;
         }
 
         protected override void OnPreRender(EventArgs e)
         {
             // A changed filter input applies at once when the data source is at hand.
-            if (Page != null && Page.IsPostBack && _masterTableView.ReadFilterControls() && DataSource != null)
+            if (Page != null && Page.IsPostBack && _masterTableView.ReadFilterControls())
             {
                 _masterTableView.CurrentPageIndex = 0;
-                RequiresDataBinding = true;
+                if (DataSource != null) Rebind();
+                else if (!string.IsNullOrEmpty(DataSourceID)) RequiresDataBinding = true;
             }
             base.OnPreRender(e);
         }
@@ -665,7 +677,8 @@ namespace Telerik.Web.UI
                 _masterTableView.CurrentPageIndex = Math.Max(0, page);
             }
             else return;
-            if (DataSource != null || !string.IsNullOrEmpty(DataSourceID)) RequiresDataBinding = true;
+            if (DataSource != null) Rebind();
+            else if (!string.IsNullOrEmpty(DataSourceID)) RequiresDataBinding = true;
         }
     }
 }

@@ -15,16 +15,11 @@ namespace Telerik.Web.UI
     public class InputClientEvents
     {
         public string OnValueChanged { get; set; }
-        public string OnKeyPress { get; set; }
-        public string OnBlur { get; set; }
-        public string OnFocus { get; set; }
     }
 
     /// <summary>Base of the text inputs: a TextBox with hint text.</summary>
     public class RadInputControl : TextBox
     {
-        public string Skin { get; set; }
-        public bool EnableEmbeddedSkins { get; set; } = true;
         public bool EnableEmbeddedScripts { get; set; } = true;
         public string EmptyMessage { get { return (string)ViewState["EmptyMessage"] ?? ""; } set { ViewState["EmptyMessage"] = value; } }
         public SelectionOnFocus SelectionOnFocus { get; set; }
@@ -47,13 +42,10 @@ namespace Telerik.Web.UI
         public bool AllowRounding { get; set; } = true;
         public int DecimalDigits { get; set; } = 2;
         public string GroupSeparator { get; set; } = ",";
-        public string DecimalSeparator { get; set; } = ".";
-        public bool KeepNotRoundedValue { get; set; }
 
         internal NumberFormatInfo ToNumberFormatInfo()
         {
             var info = (NumberFormatInfo)CultureInfo.InvariantCulture.NumberFormat.Clone();
-            info.NumberDecimalSeparator = string.IsNullOrEmpty(DecimalSeparator) ? "." : DecimalSeparator;
             info.NumberGroupSeparator = GroupSeparator ?? "";
             return info;
         }
@@ -112,10 +104,9 @@ namespace Telerik.Web.UI
     public class RadTimeView : WebControl
     {
         public string HeaderText { get; set; }
-        public TimeSpan Interval { get; set; } = TimeSpan.FromHours(1);
     }
 
-    /// <summary>A date input (an HTML date field) holding SelectedDate.</summary>
+    /// <summary>A date input: an HTML date field.</summary>
     public class RadDatePicker : WebControl, INamingContainer
     {
         private RadDateInput _dateInput;
@@ -123,10 +114,6 @@ namespace Telerik.Web.UI
         public RadDatePicker() : base(HtmlTextWriterTag.Span) { }
 
         internal virtual TextBoxMode Mode { get { return TextBoxMode.Date; } }
-        internal virtual string Format { get { return "yyyy-MM-dd"; } }
-
-        public string Skin { get; set; }
-        public bool EnableEmbeddedSkins { get; set; } = true;
 
         public RadDateInput DateInput
         {
@@ -141,19 +128,6 @@ namespace Telerik.Web.UI
             }
         }
 
-        public DateTime? SelectedDate
-        {
-            get
-            {
-                DateTime value;
-                string text = DateInput.Text;
-                if (DateTime.TryParseExact(text, Format, CultureInfo.InvariantCulture, DateTimeStyles.None, out value)) return value;
-                if (!string.IsNullOrEmpty(text) && DateTime.TryParse(text, CultureInfo.CurrentCulture, DateTimeStyles.None, out value)) return value;
-                return null;
-            }
-            set { DateInput.Text = value == null ? "" : value.Value.ToString(Format, CultureInfo.InvariantCulture); }
-        }
-
         protected override void CreateChildControls()
         {
             base.CreateChildControls();
@@ -166,14 +140,11 @@ namespace Telerik.Web.UI
     public class RadTimePicker : RadDatePicker
     {
         internal override TextBoxMode Mode { get { return TextBoxMode.Time; } }
-        internal override string Format { get { return "HH:mm"; } }
-        public RadTimeView TimeView { get; } = new RadTimeView();
     }
 
     public class RadDateTimePicker : RadDatePicker
     {
         internal override TextBoxMode Mode { get { return TextBoxMode.DateTimeLocal; } }
-        internal override string Format { get { return "yyyy-MM-ddTHH:mm"; } }
         public RadTimeView TimeView { get; } = new RadTimeView();
     }
 
@@ -271,10 +242,8 @@ namespace Telerik.Web.UI
         public decimal MinimumValue { get { return (decimal?)ViewState["MinimumValue"] ?? 0m; } set { ViewState["MinimumValue"] = value; } }
         public decimal MaximumValue { get { return (decimal?)ViewState["MaximumValue"] ?? 100m; } set { ViewState["MaximumValue"] = value; } }
         public decimal SmallChange { get { return (decimal?)ViewState["SmallChange"] ?? 1m; } set { ViewState["SmallChange"] = value; } }
-        public decimal Value { get { return (decimal?)ViewState["Value"] ?? 0m; } set { ViewState["Value"] = value; } }
+        internal decimal Value { get { return (decimal?)ViewState["Value"] ?? 0m; } set { ViewState["Value"] = value; } }
         public string OnClientValueChanged { get; set; }
-
-        public event EventHandler ValueChanged;
 
         protected override void AddAttributesToRender(HtmlTextWriter writer)
         {
@@ -291,15 +260,11 @@ namespace Telerik.Web.UI
         bool IPostBackDataHandler.LoadPostData(string postDataKey, NameValueCollection postCollection)
         {
             decimal value;
-            if (decimal.TryParse(postCollection[postDataKey], NumberStyles.Number, CultureInfo.InvariantCulture, out value) && value != Value)
-            {
-                Value = value;
-                return true;
-            }
+            if (decimal.TryParse(postCollection[postDataKey], NumberStyles.Number, CultureInfo.InvariantCulture, out value)) Value = value;
             return false;
         }
 
-        void IPostBackDataHandler.RaisePostDataChangedEvent() { ValueChanged?.Invoke(this, EventArgs.Empty); }
+        void IPostBackDataHandler.RaisePostDataChangedEvent() { }
     }
 
     /// <summary>A colour input holding SelectedColor.</summary>

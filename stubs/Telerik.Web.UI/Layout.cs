@@ -43,7 +43,7 @@ namespace Telerik.Web.UI
 
     public class RadPane : RadWebControl
     {
-        public bool Collapsed { get { return (bool?)ViewState["Collapsed"] ?? false; } set { ViewState["Collapsed"] = value; } }
+        internal bool Collapsed { get { return (bool?)ViewState["Collapsed"] ?? false; } set { ViewState["Collapsed"] = value; } }
         public bool Locked { get; set; }
         public SplitterPaneScrolling Scrolling { get; set; }
         public string OnClientCollapsed { get; set; }
@@ -73,7 +73,6 @@ namespace Telerik.Web.UI
     {
         public string OnClientDocked { get; set; }
         public string OnClientUndocked { get; set; }
-        public string Title { get; set; }
     }
 
     // ---- Windows and tool tips ----
@@ -85,33 +84,19 @@ namespace Telerik.Web.UI
     public class RadWindow : RadWebControl
     {
         public string Title { get; set; }
-        public string NavigateUrl { get; set; }
         public bool Modal { get; set; }
         public bool KeepInScreenBounds { get; set; }
         public bool ReloadOnShow { get; set; }
         public bool VisibleStatusbar { get; set; } = true;
-        public bool VisibleOnPageLoad { get; set; }
         public WindowBehaviors Behaviors { get; set; } = WindowBehaviors.Default;
 
         protected override void AddAttributesToRender(HtmlTextWriter writer)
         {
-            if (!VisibleOnPageLoad) writer.AddStyleAttribute(HtmlTextWriterStyle.Display, "none");
+            writer.AddStyleAttribute(HtmlTextWriterStyle.Display, "none");
             if (!string.IsNullOrEmpty(Title)) writer.AddAttribute(HtmlTextWriterAttribute.Title, Title);
             base.AddAttributesToRender(writer);
         }
 
-        protected override void RenderContents(HtmlTextWriter writer)
-        {
-            if (!string.IsNullOrEmpty(NavigateUrl))
-            {
-                writer.AddAttribute(HtmlTextWriterAttribute.Src, ResolveUrl(NavigateUrl));
-                writer.AddStyleAttribute(HtmlTextWriterStyle.Width, "100%");
-                writer.AddStyleAttribute(HtmlTextWriterStyle.Height, "100%");
-                writer.RenderBeginTag(HtmlTextWriterTag.Iframe);
-                writer.RenderEndTag();
-            }
-            base.RenderContents(writer);
-        }
     }
 
     /// <summary>The windows of a window manager: its child controls.</summary>
@@ -120,18 +105,12 @@ namespace Telerik.Web.UI
         private readonly RadWindowManager _owner;
         internal RadWindowCollection(RadWindowManager owner) { _owner = owner; }
         public void Add(RadWindow window) { _owner.Controls.Add(window); }
-        public int Count { get { return _owner.Controls.Count; } }
     }
 
     public class RadWindowManager : RadWindow
     {
         private RadWindowCollection _windows;
         public RadWindowCollection Windows { get { return _windows ?? (_windows = new RadWindowCollection(this)); } }
-
-        protected override void AddAttributesToRender(HtmlTextWriter writer)
-        {
-            base.AddAttributesToRender(writer);
-        }
 
         protected override void Render(HtmlTextWriter writer)
         {
@@ -153,7 +132,6 @@ namespace Telerik.Web.UI
         public bool IsClientID { get; set; }
         public ToolTipPosition Position { get; set; } = ToolTipPosition.BottomCenter;
         public ToolTipRelativeDisplay RelativeTo { get; set; } = ToolTipRelativeDisplay.Mouse;
-        public string Text { get; set; }
 
         /// <summary>Shows the tip when the page is rendered.</summary>
         public void Show() { _show = true; }
@@ -171,12 +149,6 @@ namespace Telerik.Web.UI
             writer.AddAttribute("data-position", Position.ToString());
             base.AddAttributesToRender(writer);
         }
-
-        protected override void RenderContents(HtmlTextWriter writer)
-        {
-            if (!string.IsNullOrEmpty(Text)) writer.WriteEncodedText(Text);
-            base.RenderContents(writer);
-        }
     }
 
     // ---- Dock ----
@@ -186,26 +158,10 @@ namespace Telerik.Web.UI
         public DockCommandEventArgs(string commandName) : base(commandName, null) { }
     }
 
-    public delegate void DockCommandEventHandler(object sender, DockCommandEventArgs e);
-
-    /// <summary>A titled box; a postback to it with a command name raises Command.</summary>
+    /// <summary>A box around its children; a postback to it with a command name raises Command.</summary>
     public class RadDock : RadWebControl, IPostBackEventHandler
     {
-        public string Title { get; set; }
-
-        public event DockCommandEventHandler Command;
-
-        protected override void RenderContents(HtmlTextWriter writer)
-        {
-            if (!string.IsNullOrEmpty(Title))
-            {
-                writer.AddAttribute(HtmlTextWriterAttribute.Class, "rdTitle");
-                writer.RenderBeginTag(HtmlTextWriterTag.Div);
-                writer.WriteEncodedText(Title);
-                writer.RenderEndTag();
-            }
-            base.RenderContents(writer);
-        }
+        public event EventHandler<DockCommandEventArgs> Command;
 
         public void RaisePostBackEvent(string eventArgument)
         {
@@ -224,8 +180,7 @@ namespace Telerik.Web.UI
 
     public class TimelineViewSettings
     {
-        public int NumberOfSlots { get; set; } = 3;
-        public TimeSpan SlotDuration { get; set; } = TimeSpan.FromDays(1);
+        public bool UserSelectable { get; set; } = true;
     }
 
     /// <summary>Lists the bound appointments (subject and start) in start order.</summary>
@@ -278,13 +233,12 @@ namespace Telerik.Web.UI
     public class SiteMapListLayoutSetting
     {
         public int RepeatColumns { get; set; } = 1;
-        public RepeatDirection RepeatDirection { get; set; }
+        public bool AlignRows { get; set; }
     }
 
     public class SiteMapLevelSetting
     {
         public int Level { get; set; }
-        public int MaximumNodes { get; set; }
         public SiteMapListLayoutSetting ListLayout { get; } = new SiteMapListLayoutSetting();
     }
 
@@ -308,16 +262,12 @@ namespace Telerik.Web.UI
 
     public class EditorTool : EditorToolBase
     {
-        public EditorTool() { }
-        public EditorTool(string name) { Name = name; }
     }
 
     public class EditorSeparator : EditorToolBase { }
 
     public class EditorDropDownItem
     {
-        public EditorDropDownItem() { }
-        public EditorDropDownItem(string name, string value) { Name = name; Value = value; }
         public string Name { get; set; }
         public string Value { get; set; }
     }
@@ -326,8 +276,6 @@ namespace Telerik.Web.UI
 
     public class EditorDropDown : EditorTool
     {
-        public EditorDropDown() { }
-        public EditorDropDown(string name) : base(name) { }
         public EditorDropDownItemCollection Items { get; } = new EditorDropDownItemCollection();
     }
 
@@ -358,8 +306,7 @@ namespace Telerik.Web.UI
     {
         public RadEditor() : base(HtmlTextWriterTag.Textarea) { }
 
-        public string Content { get { return (string)ViewState["Content"] ?? ""; } set { ViewState["Content"] = value; } }
-        public string Text { get { return System.Text.RegularExpressions.Regex.Replace(Content, "<[^>]*>", ""); } }
+        internal string Content { get { return (string)ViewState["Content"] ?? ""; } set { ViewState["Content"] = value; } }
         public string ContentAreaCssFile { get; set; }
         public bool EnableResize { get; set; }
         public EditorToolGroupCollection Tools { get; } = new EditorToolGroupCollection();
@@ -393,7 +340,6 @@ namespace Telerik.Web.UI
     {
         public ButtonType ButtonType { get; set; }
         public string SpellCheckProviderTypeName { get; set; }
-        public string ControlToCheck { get; set; }
 
         protected override void Render(HtmlTextWriter writer) { }
     }

@@ -48,13 +48,14 @@ namespace Telerik.Web.UI
         public RadPanelItemCollection(Control owner) : base(owner) { }
     }
 
-    public class RadPanelItem : ControlItem
+    public class RadPanelItem : ControlItem, INamingContainer
     {
         private RadPanelItemCollection _items;
         private bool _templateDone;
 
         public RadPanelItem() { }
         public RadPanelItem(string text) { Text = text; }
+        public RadPanelItem(string text, string navigateUrl) { Text = text; NavigateUrl = navigateUrl; }
 
         public RadPanelItemCollection Items { get { return _items ?? (_items = new RadPanelItemCollection(this)); } }
         public string NavigateUrl { get { return (string)ViewState["NavigateUrl"] ?? ""; } set { ViewState["NavigateUrl"] = value; } }
@@ -115,12 +116,6 @@ namespace Telerik.Web.UI
             return null;
         }
 
-        public RadPanelItem FindItemByText(string text)
-        {
-            foreach (RadPanelItem item in Items.Deep(i => i.Items)) if (item.Text == text) return item;
-            return null;
-        }
-
         protected override void RenderContents(HtmlTextWriter writer)
         {
             ItemRenderer.Children(writer, Items, "rpRootGroup");
@@ -143,13 +138,8 @@ namespace Telerik.Web.UI
     {
         private RadMenuItemCollection _items;
 
-        public RadMenuItem() { }
-        public RadMenuItem(string text) { Text = text; }
-        public RadMenuItem(string text, string navigateUrl) { Text = text; NavigateUrl = navigateUrl; }
-
         public RadMenuItemCollection Items { get { return _items ?? (_items = new RadMenuItemCollection(this)); } }
         public string NavigateUrl { get { return (string)ViewState["NavigateUrl"] ?? ""; } set { ViewState["NavigateUrl"] = value; } }
-        public string ImageUrl { get { return (string)ViewState["ImageUrl"] ?? ""; } set { ViewState["ImageUrl"] = value; } }
         public bool PostBack { get { return (bool?)ViewState["PostBack"] ?? true; } set { ViewState["PostBack"] = value; } }
         public string OuterCssClass { get; set; }
         public MenuItemGroupSettings GroupSettings { get; } = new MenuItemGroupSettings();
@@ -170,8 +160,8 @@ namespace Telerik.Web.UI
             get
             {
                 var parent = OwnerControl as RadMenuItem;
-                int index = parent != null ? parent.Items.IndexOf(this) : Menu?.Items.IndexOf(this) ?? -1;
-                return parent != null ? parent.Path + ":" + index.ToString(CultureInfo.InvariantCulture) : index.ToString(CultureInfo.InvariantCulture);
+                string index = Index.ToString(CultureInfo.InvariantCulture);
+                return parent != null ? parent.Path + ":" + index : index;
             }
         }
 
@@ -183,7 +173,7 @@ namespace Telerik.Web.UI
             RadMenu menu = Menu;
             string click = NavigateUrl.Length == 0 && PostBack && Enabled && menu != null
                 ? menu.Page.ClientScript.GetPostBackEventReference(menu, Path) + ";return false;" : null;
-            ItemRenderer.Link(writer, this, Enabled ? NavigateUrl : null, ImageUrl, click, "rmLink");
+            ItemRenderer.Link(writer, this, Enabled ? NavigateUrl : null, null, click, "rmLink");
             ItemRenderer.Children(writer, _items, "rmGroup");
             writer.RenderEndTag();
         }
@@ -194,8 +184,6 @@ namespace Telerik.Web.UI
         public RadMenuEventArgs(RadMenuItem item) { Item = item; }
         public RadMenuItem Item { get; }
     }
-
-    public delegate void RadMenuEventHandler(object sender, RadMenuEventArgs e);
 
     public class RadMenu : RadDataBoundControl, IPostBackEventHandler
     {
@@ -214,17 +202,11 @@ namespace Telerik.Web.UI
         public string OnClientMouseOut { get; set; }
         public string OnClientMouseOver { get; set; }
 
-        public event RadMenuEventHandler ItemClick;
+        public event EventHandler<RadMenuEventArgs> ItemClick;
 
         public RadMenuItem FindItemByText(string text)
         {
             foreach (RadMenuItem item in Items.Deep(i => i.Items)) if (item.Text == text) return item;
-            return null;
-        }
-
-        public RadMenuItem FindItemByValue(string value)
-        {
-            foreach (RadMenuItem item in Items.Deep(i => i.Items)) if (item.Value == value) return item;
             return null;
         }
 
@@ -259,19 +241,12 @@ namespace Telerik.Web.UI
     {
         private RadTreeNodeCollection _nodes;
 
-        public RadTreeNode() { }
-        public RadTreeNode(string text) { Text = text; }
-        public RadTreeNode(string text, string value) { Text = text; Value = value; }
-
         public RadTreeNodeCollection Nodes { get { return _nodes ?? (_nodes = new RadTreeNodeCollection(this)); } }
         public bool Expanded { get { return (bool?)ViewState["Expanded"] ?? false; } set { ViewState["Expanded"] = value; } }
         public bool Selected { get { return (bool?)ViewState["Selected"] ?? false; } set { ViewState["Selected"] = value; } }
-        public bool Checked { get { return (bool?)ViewState["Checked"] ?? false; } set { ViewState["Checked"] = value; } }
-        public string NavigateUrl { get { return (string)ViewState["NavigateUrl"] ?? ""; } set { ViewState["NavigateUrl"] = value; } }
-        public string ImageUrl { get { return (string)ViewState["ImageUrl"] ?? ""; } set { ViewState["ImageUrl"] = value; } }
-        public RadTreeNode ParentNode { get { return OwnerControl as RadTreeNode; } }
+        internal bool Checked { get { return (bool?)ViewState["Checked"] ?? false; } set { ViewState["Checked"] = value; } }
 
-        public RadTreeView TreeView
+        internal RadTreeView TreeView
         {
             get
             {
@@ -296,7 +271,7 @@ namespace Telerik.Web.UI
                 writer.RenderBeginTag(HtmlTextWriterTag.Input);
                 writer.RenderEndTag();
             }
-            ItemRenderer.Link(writer, this, NavigateUrl, ImageUrl, null, "rtIn");
+            ItemRenderer.Link(writer, this, null, null, null, "rtIn");
             if (_nodes != null && _nodes.Count > 0)
             {
                 if (!Expanded) writer.AddStyleAttribute(HtmlTextWriterStyle.Display, "none");
@@ -318,20 +293,6 @@ namespace Telerik.Web.UI
         public string OnClientMouseOver { get; set; }
         public string OnClientNodeChecked { get; set; }
         public string OnClientNodeDropping { get; set; }
-
-        public IList<RadTreeNode> GetAllNodes() { return new List<RadTreeNode>(Nodes.Deep(n => n.Nodes)); }
-
-        public RadTreeNode FindNodeByValue(string value)
-        {
-            foreach (RadTreeNode node in Nodes.Deep(n => n.Nodes)) if (node.Value == value) return node;
-            return null;
-        }
-
-        public RadTreeNode FindNodeByText(string text)
-        {
-            foreach (RadTreeNode node in Nodes.Deep(n => n.Nodes)) if (node.Text == text) return node;
-            return null;
-        }
 
         protected override void OnPreRender(EventArgs e)
         {
@@ -364,17 +325,11 @@ namespace Telerik.Web.UI
 
     public class RadToolBarButton : ControlItem
     {
-        public RadToolBarButton() { }
-        public RadToolBarButton(string text) { Text = text; }
-
         public string NavigateUrl { get { return (string)ViewState["NavigateUrl"] ?? ""; } set { ViewState["NavigateUrl"] = value; } }
         public string ImageUrl { get { return (string)ViewState["ImageUrl"] ?? ""; } set { ViewState["ImageUrl"] = value; } }
         public bool PostBack { get { return (bool?)ViewState["PostBack"] ?? true; } set { ViewState["PostBack"] = value; } }
-        public string CommandName { get { return (string)ViewState["CommandName"] ?? ""; } set { ViewState["CommandName"] = value; } }
-        public string CommandArgument { get { return (string)ViewState["CommandArgument"] ?? ""; } set { ViewState["CommandArgument"] = value; } }
-        public string Target { get; set; }
 
-        public RadToolBar ToolBar { get { return OwnerControl as RadToolBar; } }
+        internal RadToolBar ToolBar { get { return OwnerControl as RadToolBar; } }
 
         protected override void Render(HtmlTextWriter writer)
         {
@@ -385,39 +340,22 @@ namespace Telerik.Web.UI
             string click = Attributes["OnClientClick"];
             if (NavigateUrl.Length == 0 && PostBack && Enabled && bar != null)
                 click = (click ?? "") + ";" + bar.Page.ClientScript.GetPostBackEventReference(bar, bar.Items.IndexOf(this).ToString(CultureInfo.InvariantCulture)) + ";return false;";
-            if (!string.IsNullOrEmpty(Target)) writer.AddAttribute(HtmlTextWriterAttribute.Target, Target);
             ItemRenderer.Link(writer, this, Enabled ? NavigateUrl : null, ImageUrl, click ?? "return false;", "rtbLink");
             writer.RenderEndTag();
         }
     }
 
-    public class RadToolBarEventArgs : EventArgs
-    {
-        public RadToolBarEventArgs(RadToolBarButton item) { Item = item; }
-        public RadToolBarButton Item { get; }
-    }
-
-    public class RadToolBar : RadDataBoundControl, IPostBackEventHandler
+    public class RadToolBar : RadDataBoundControl
     {
         private RadToolBarItemCollection _items;
 
         public RadToolBarItemCollection Items { get { return _items ?? (_items = new RadToolBarItemCollection(this)); } }
         public string OnClientButtonClicked { get; set; }
         public string OnClientButtonClicking { get; set; }
-        public bool UseCellCss { get; set; }
-
-        public event EventHandler<RadToolBarEventArgs> ButtonClick;
 
         protected override void RenderContents(HtmlTextWriter writer)
         {
             ItemRenderer.Children(writer, Items, "rtbUL");
-        }
-
-        public void RaisePostBackEvent(string eventArgument)
-        {
-            int index;
-            if (int.TryParse(eventArgument, NumberStyles.Integer, CultureInfo.InvariantCulture, out index) && index >= 0 && index < Items.Count)
-                ButtonClick?.Invoke(this, new RadToolBarEventArgs(Items[index]));
         }
     }
 }

@@ -16,50 +16,38 @@ namespace Telerik.Web.UI
     public class RadTabCollection : ControlItemCollection<RadTab>
     {
         public RadTabCollection(Control owner) : base(owner) { }
+
+        /// <summary>A tab marked Selected before it was added selects itself in its strip.</summary>
+        protected override void InsertItem(int index, RadTab item)
+        {
+            bool selected = item.Selected;
+            base.InsertItem(index, item);
+            if (selected && item.TabStrip != null) item.TabStrip.SelectedIndex = item.Index;
+        }
     }
 
     public class RadTab : ControlItem
     {
-        private RadTabCollection _tabs;
-
         public string PageViewID { get { return (string)ViewState["PageViewID"] ?? ""; } set { ViewState["PageViewID"] = value; } }
-        public string NavigateUrl { get { return (string)ViewState["NavigateUrl"] ?? ""; } set { ViewState["NavigateUrl"] = value; } }
         public bool PostBack { get { return (bool?)ViewState["PostBack"] ?? true; } set { ViewState["PostBack"] = value; } }
-        public RadTabCollection Tabs { get { return _tabs ?? (_tabs = new RadTabCollection(this)); } }
 
-        public RadTabStrip TabStrip
-        {
-            get
-            {
-                Control c = OwnerControl;
-                while (c is RadTab) c = ((RadTab)c).OwnerControl;
-                return c as RadTabStrip;
-            }
-        }
+        public RadTab() { }
+        public RadTab(string text) { Text = text; }
 
-        public int Index
-        {
-            get
-            {
-                var parent = OwnerControl as RadTab;
-                RadTabCollection list = parent != null ? parent.Tabs : TabStrip?.Tabs;
-                return list == null ? -1 : list.IndexOf(this);
-            }
-        }
+        public RadTabStrip TabStrip { get { return OwnerControl as RadTabStrip; } }
 
         public bool Selected
         {
             get
             {
                 RadTabStrip strip = TabStrip;
-                if (strip != null && OwnerControl == strip) return strip.SelectedIndex == Index;
-                return (bool?)ViewState["Selected"] ?? false;
+                return strip != null ? strip.SelectedIndex == Index : (bool?)ViewState["Selected"] ?? false;
             }
             set
             {
                 ViewState["Selected"] = value;
                 RadTabStrip strip = TabStrip;
-                if (strip != null && OwnerControl == strip)
+                if (strip != null)
                 {
                     if (value) strip.SelectedIndex = Index;
                     else if (strip.SelectedIndex == Index) strip.SelectedIndex = -1;
@@ -69,7 +57,7 @@ namespace Telerik.Web.UI
 
         /// <summary>The page view this tab shows: the one named by PageViewID, else the one at
         /// the tab's index.</summary>
-        public RadPageView PageView
+        internal RadPageView PageView
         {
             get
             {
@@ -89,12 +77,9 @@ namespace Telerik.Web.UI
             writer.AddAttribute(HtmlTextWriterAttribute.Class, "rtsLI" + (selected ? " rtsSelected" : "") + (Enabled ? "" : " rtsDisabled"));
             if (ID != null) writer.AddAttribute(HtmlTextWriterAttribute.Id, ClientID);
             writer.RenderBeginTag(HtmlTextWriterTag.Li);
-            if (NavigateUrl.Length > 0)
-                writer.AddAttribute(HtmlTextWriterAttribute.Href, ResolveUrl(NavigateUrl));
-            else
+            writer.AddAttribute(HtmlTextWriterAttribute.Href, "#");
             {
-                writer.AddAttribute(HtmlTextWriterAttribute.Href, "#");
-                if (Enabled && strip != null && OwnerControl == strip)
+                if (Enabled && strip != null)
                 {
                     RadMultiPage multiPage = strip.MultiPage;
                     RadPageView view = PageView;
@@ -111,12 +96,6 @@ namespace Telerik.Web.UI
             writer.RenderBeginTag(HtmlTextWriterTag.A);
             writer.Write(Encoded(Text));
             writer.RenderEndTag();
-            if (_tabs != null && _tabs.Count > 0)
-            {
-                writer.RenderBeginTag(HtmlTextWriterTag.Ul);
-                foreach (RadTab tab in _tabs) tab.RenderControl(writer);
-                writer.RenderEndTag();
-            }
             writer.RenderEndTag();
         }
     }
@@ -139,10 +118,7 @@ namespace Telerik.Web.UI
         public string MultiPageID { get { return (string)ViewState["MultiPageID"] ?? ""; } set { ViewState["MultiPageID"] = value; } }
         public int SelectedIndex { get { return (int?)ViewState["SelectedIndex"] ?? -1; } set { ViewState["SelectedIndex"] = value; } }
         public bool AutoPostBack { get; set; }
-        public bool CausesValidation { get; set; } = true;
         public string ValidationGroup { get; set; }
-
-        public RadTab SelectedTab { get { int i = SelectedIndex; return i >= 0 && i < Tabs.Count ? Tabs[i] : null; } }
 
         public RadMultiPage MultiPage
         {
@@ -160,14 +136,7 @@ namespace Telerik.Web.UI
 
         public RadTab FindTabByValue(string value)
         {
-            foreach (RadTab tab in Tabs.Deep(t => t.Tabs)) if (tab.Value == value) return tab;
-            return null;
-        }
-
-        public RadTab FindTabByText(string text)
-        {
-            foreach (RadTab tab in Tabs.Deep(t => t.Tabs)) if (tab.Text == text) return tab;
-            return null;
+            return Tabs.FindItemByValue(value);
         }
 
         protected override void OnPreRender(EventArgs e)
@@ -219,10 +188,11 @@ namespace Telerik.Web.UI
             return views;
         }
 
-        public int Count { get { return Views().Count; } }
-        public RadPageView this[int index] { get { return Views()[index]; } }
+        internal int Count { get { return Views().Count; } }
+        internal RadPageView this[int index] { get { return Views()[index]; } }
         public void Add(RadPageView pageView) { _owner.Controls.Add(pageView); }
-        public int IndexOf(RadPageView pageView) { return Views().IndexOf(pageView); }
+        internal int IndexOf(RadPageView pageView) { return Views().IndexOf(pageView); }
+        internal List<RadPageView> All { get { return Views(); } }
         public IEnumerator<RadPageView> GetEnumerator() { return Views().GetEnumerator(); }
         IEnumerator IEnumerable.GetEnumerator() { return GetEnumerator(); }
     }
@@ -236,11 +206,9 @@ namespace Telerik.Web.UI
         public bool RenderSelectedPageOnly { get; set; }
         public MultiPageScrollBars ScrollBars { get; set; }
 
-        public RadPageView SelectedPageView { get { int i = SelectedIndex; return i >= 0 && i < PageViews.Count ? PageViews[i] : null; } }
-
-        public RadPageView FindPageViewByID(string id)
+        internal RadPageView FindPageViewByID(string id)
         {
-            foreach (RadPageView view in PageViews) if (view.ID == id) return view;
+            foreach (RadPageView view in PageViews.All) if (view.ID == id) return view;
             return null;
         }
 
