@@ -8,7 +8,7 @@ runner="$(ls -d "${NUGET_PACKAGES:-$HOME/.nuget/packages}"/xunit.runner.console/
 export MONO_IOMAP=all
 total=0; failed=0; status=0
 for dll in tests/*/bin/Debug/*.Tests.dll; do
-  out=$(mono "$runner" "$dll" -noshadow -parallel none 2>&1); rc=$?
+  out=$(timeout 900 mono "$runner" "$dll" -noshadow -parallel none 2>&1); rc=$?
   echo "$out"
   line=$(echo "$out" | grep -E "Total: [0-9]+" | tail -1)
   if [ -z "$line" ]; then echo "!! $dll did not run"; status=1; continue; fi

@@ -1,10 +1,10 @@
 // Replacement for the dotConnect for MySQL command, written from its use through IDbCommand in
 // 223 DatabaseManager (commands that 201 MySqlManager's connection creates). It hands each call on to
-// a MySql.Data command and turns MySql.Data's errors into this library's MySqlException.
+// a MySqlConnector command and turns MySqlConnector's errors into this library's MySqlException.
 using System;
 using System.Data;
 using System.Data.Common;
-using Inner = MySql.Data.MySqlClient;
+using Inner = MySqlConnector;
 
 namespace Devart.Data.MySql
 {
@@ -62,6 +62,7 @@ namespace Devart.Data.MySql
 
         private T Run<T>(Func<T> call)
         {
+            if (_inner.Transaction?.Connection == null) _inner.Transaction = _connection?.ActiveTransaction;
             try
             {
                 return call();

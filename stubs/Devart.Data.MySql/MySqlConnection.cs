@@ -1,17 +1,17 @@
 // Replacement for the dotConnect for MySQL connection classes, written from their caller
-// (201 MySqlManager). The work is handed on to MySql.Data's MySqlConnection: this class wraps one,
-// translates the connection string and turns MySql.Data's errors into this library's MySqlException.
+// (201 MySqlManager). The work is handed on to MySqlConnector's MySqlConnection: this class wraps one,
+// translates the connection string and turns MySqlConnector's errors into this library's MySqlException.
 using System;
 using System.Data;
 using System.Data.Common;
-using Inner = MySql.Data.MySqlClient;
+using Inner = MySqlConnector;
 
 namespace Devart.Data.MySql
 {
     public class MySqlConnection : DbConnection
     {
         private string _connectionString = string.Empty;
-        private bool _unicode;
+        private Inner.MySqlTransaction _transaction;
 
         internal Inner.MySqlConnection InnerConnection { get; } = new Inner.MySqlConnection();
 
@@ -30,22 +30,14 @@ namespace Devart.Data.MySql
             set
             {
                 _connectionString = value ?? string.Empty;
-                InnerConnection.ConnectionString = Translate(_connectionString, _unicode);
+                InnerConnection.ConnectionString = Translate(_connectionString);
             }
         }
 
-        /// <summary>Sends and receives text as UTF-8 (utf8mb4 on the server).</summary>
-        public bool Unicode
-        {
-            get { return _unicode; }
-            set
-            {
-                _unicode = value;
-                InnerConnection.ConnectionString = Translate(_connectionString, _unicode);
-            }
-        }
+        /// <summary>Kept as set: MySqlConnector always sends and receives text as UTF-8 (utf8mb4).</summary>
+        public bool Unicode { get; set; }
 
-        /// <summary>Kept as set; MySql.Data has no such mode and reconnects are left to the caller.</summary>
+        /// <summary>Kept as set; MySqlConnector has no such mode and reconnects are left to the caller.</summary>
         public bool LocalFailover { get; set; }
 
         public string Host => new MySqlConnectionStringBuilder(_connectionString).Host;
@@ -77,8 +69,15 @@ namespace Devart.Data.MySql
 
         protected override DbTransaction BeginDbTransaction(IsolationLevel isolationLevel)
         {
-            return InnerConnection.BeginTransaction(isolationLevel);
+            _transaction = InnerConnection.BeginTransaction(isolationLevel);
+            return _transaction;
         }
+
+        /// <summary>
+        /// The transaction under way on this connection, or null. Commands run in it without being
+        /// given it (the callers never set a command's transaction; MySqlConnector needs it set).
+        /// </summary>
+        internal Inner.MySqlTransaction ActiveTransaction => _transaction?.Connection != null ? _transaction : null;
 
         protected override DbCommand CreateDbCommand() => new MySqlCommand(this);
 
@@ -88,8 +87,8 @@ namespace Devart.Data.MySql
             base.Dispose(disposing);
         }
 
-        // Keys that MySql.Data does not know (such as "Validate Connection") are left out.
-        private static string Translate(string connectionString, bool unicode)
+        // Keys that MySqlConnector does not know (such as "Validate Connection") are left out.
+        private static string Translate(string connectionString)
         {
             var source = new DbConnectionStringBuilder { ConnectionString = connectionString };
             var target = new Inner.MySqlConnectionStringBuilder();
@@ -103,7 +102,6 @@ namespace Devart.Data.MySql
                 {
                 }
             }
-            if (unicode) target.CharacterSet = "utf8mb4";
             return target.ConnectionString;
         }
     }
@@ -161,7 +159,7 @@ namespace Devart.Data.MySql
         internal MySqlException(Inner.MySqlException inner, Inner.MySqlConnection connection)
             : base(inner.Message, inner)
         {
-            // MySql.Data reports a connection that broke during a statement as a fatal error
+            // MySqlConnector reports a connection that broke during a statement as a fatal error
             // without a server number; it shows as a closed connection.
             Code = inner.Number == 0 && connection.State != ConnectionState.Open ? LostConnection : inner.Number;
         }

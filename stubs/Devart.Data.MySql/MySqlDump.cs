@@ -1,15 +1,15 @@
 // Replacement for the dotConnect for MySQL dump class, written from its caller (201 MySqlManager:
 // database backups, read back by MySqlScript). It writes an SQL script: for each table its
-// CREATE statement from SHOW CREATE TABLE (views likewise, without rows), then its rows as INSERT
+// CREATE statement from SHOW CREATE TABLE (views likewise, without rows, after the tables), then its rows as INSERT
 // statements, with DROP, LOCK and USE statements where the caller asks for them. Reading goes through
-// MySql.Data on the caller's connection.
+// MySqlConnector on the caller's connection.
 using System;
 using System.Collections.Generic;
 using System.Data;
 using System.Globalization;
 using System.IO;
 using System.Text;
-using Inner = MySql.Data.MySqlClient;
+using Inner = MySqlConnector;
 
 namespace Devart.Data.MySql
 {
@@ -50,22 +50,34 @@ namespace Devart.Data.MySql
             if (IncludeUse && !string.IsNullOrEmpty(connection.Database))
                 writer.WriteLine("USE {0};", Quote(connection.Database));
 
+            // Views come after all tables, since they may read tables that sort after them.
+            var views = new List<string>();
             foreach (string table in TableNames(connection))
             {
-                writer.WriteLine();
                 string create;
                 bool isView;
-                using (var command = new Inner.MySqlCommand("SHOW CREATE TABLE " + Quote(table), connection))
+                using (var command = new Inner.MySqlCommand("SHOW CREATE TABLE " + Quote(table), connection, _connection.ActiveTransaction))
                 using (var reader = command.ExecuteReader())
                 {
                     reader.Read();
                     isView = reader.GetName(1).IndexOf("View", StringComparison.OrdinalIgnoreCase) >= 0;
                     create = reader.GetString(1);
                 }
-                if (IncludeDrop)
-                    writer.WriteLine("DROP {0} IF EXISTS {1};", isView ? "VIEW" : "TABLE", Quote(table));
+                string drop = IncludeDrop ? string.Format("DROP {0} IF EXISTS {1};\n", isView ? "VIEW" : "TABLE", Quote(table)) : "";
+                if (isView)
+                {
+                    views.Add(drop + create + ";");
+                    continue;
+                }
+                writer.WriteLine();
+                writer.Write(drop);
                 writer.WriteLine(create + ";");
-                if (!isView) WriteRows(writer, connection, table);
+                WriteRows(writer, connection, table);
+            }
+            foreach (string view in views)
+            {
+                writer.WriteLine();
+                writer.WriteLine(view);
             }
 
             writer.WriteLine();
@@ -79,7 +91,7 @@ namespace Devart.Data.MySql
                 return Tables.Split(new[] { ';' }, StringSplitOptions.RemoveEmptyEntries);
 
             var names = new List<string>();
-            using (var command = new Inner.MySqlCommand("SHOW TABLES", connection))
+            using (var command = new Inner.MySqlCommand("SHOW TABLES", connection, _connection.ActiveTransaction))
             using (var reader = command.ExecuteReader())
             {
                 while (reader.Read()) names.Add(reader.GetString(0));
@@ -90,7 +102,7 @@ namespace Devart.Data.MySql
         private void WriteRows(TextWriter writer, Inner.MySqlConnection connection, string table)
         {
             if (IncludeLock) writer.WriteLine("LOCK TABLES {0} WRITE;", Quote(table));
-            using (var command = new Inner.MySqlCommand("SELECT * FROM " + Quote(table), connection))
+            using (var command = new Inner.MySqlCommand("SELECT * FROM " + Quote(table), connection, _connection.ActiveTransaction))
             using (var reader = command.ExecuteReader())
             {
                 var statement = new StringBuilder();
