@@ -105,7 +105,7 @@ internal sealed class ProxyHost
                     using (var process = new Process())
                     {
                         process.StartInfo.FileName = "/usr/bin/openssl";
-                        process.StartInfo.Arguments = string.Format("pkcs12 -export -out {0} -in ./.kestrel/https/SolneZaXsp.ReverseProxy.dll.pem -keyex -CSP \"Microsoft Enhanced Cryptographic Provider v1.0\" -passout pass:", certPath2);
+                        process.StartInfo.Arguments = string.Format("pkcs12 -export -out {0} -in ./.kestrel/https/SolneZaXsp.ReverseProxy.dll.pem -keyex -CSP \"Microsoft Enhanced Cryptographic Provider v1.0\" -certpbe PBE-SHA1-3DES -keypbe PBE-SHA1-3DES -macalg sha1 -passout pass:", certPath2);
 
                         process.Start();
                         process.WaitForExit();
