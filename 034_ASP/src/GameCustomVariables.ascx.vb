@@ -37,9 +37,9 @@ Public Class interface_gamehosting_usercontrols_gamecustomvariables_ascx
     '''<summary>
     '''Gets the Application object of the web application.
     '''</summary>
-    Protected Overloads ReadOnly Property ApplicationInstance() As Global.global_asax
+    Protected Overloads ReadOnly Property ApplicationInstance() As Global.ASP.global_asax
         Get
-            Return CType(Me.Context.ApplicationInstance, Global.global_asax)
+            Return CType(Me.Context.ApplicationInstance, Global.ASP.global_asax)
         End Get
     End Property
 

@@ -79,7 +79,7 @@ Namespace Global.ASP
             __ctrl = New System.Web.UI.HtmlControls.HtmlTableCell("td")
             ' The class is written as a raw attribute, so any CSS targeting these cells depends on
             ' this exact name.
-            __ctrl.SetAttribute("class", "FieldValue")
+            CType(__ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("class", "FieldValue")
 
             Dim __ctrl1 As System.Web.UI.LiteralControl = __BuildControl__control274()
 
@@ -210,7 +210,7 @@ Namespace Global.ASP
 
             __ctrl = New System.Web.UI.HtmlControls.HtmlTableCell("td")
             ' Raw class attribute; styles aimed at the label column rely on the name FieldName.
-            __ctrl.SetAttribute("class", "FieldName")
+            CType(__ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("class", "FieldName")
 
             Dim __ctrl1 As System.Web.UI.LiteralControl = __BuildControl__control281()
 
@@ -322,7 +322,7 @@ Namespace Global.ASP
             Dim __ctrl As System.Web.UI.HtmlControls.HtmlTableCell
 
             __ctrl = New System.Web.UI.HtmlControls.HtmlTableCell("td")
-            __ctrl.SetAttribute("class", "FieldValue")
+            CType(__ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("class", "FieldValue")
 
             Dim __ctrl1 As System.Web.UI.LiteralControl = __BuildControl__control284()
 
@@ -441,7 +441,7 @@ Namespace Global.ASP
             Dim __ctrl As System.Web.UI.HtmlControls.HtmlTableCell
 
             __ctrl = New System.Web.UI.HtmlControls.HtmlTableCell("td")
-            __ctrl.SetAttribute("class", "FieldName")
+            CType(__ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("class", "FieldName")
 
             Dim __ctrl1 As System.Web.UI.LiteralControl = __BuildControl__control291()
 
@@ -541,7 +541,7 @@ Namespace Global.ASP
             Dim __ctrl As System.Web.UI.HtmlControls.HtmlTableCell
 
             __ctrl = New System.Web.UI.HtmlControls.HtmlTableCell("td")
-            __ctrl.SetAttribute("class", "FieldValue")
+            CType(__ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("class", "FieldValue")
 
             Dim __ctrl1 As System.Web.UI.LiteralControl = __BuildControl__control294()
 
@@ -659,7 +659,7 @@ Namespace Global.ASP
             Dim __ctrl As System.Web.UI.HtmlControls.HtmlTableCell
 
             __ctrl = New System.Web.UI.HtmlControls.HtmlTableCell("td")
-            __ctrl.SetAttribute("class", "FieldName")
+            CType(__ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("class", "FieldName")
 
             Dim __ctrl1 As System.Web.UI.LiteralControl = __BuildControl__control301()
 

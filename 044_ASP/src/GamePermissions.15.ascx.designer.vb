@@ -46,8 +46,8 @@ Partial Public Class interface_gamehosting_usercontrols_gamepermissions_ascx
     Private Function __BuildControl__control633() As HtmlTableCell
         Dim result As HtmlTableCell
         Dim cell As New HtmlTableCell("td")
-        cell.SetAttribute("class", "Centered")
-        cell.SetAttribute("style", "text-align:center")
+        CType(cell, System.Web.UI.IAttributeAccessor).SetAttribute("class", "Centered")
+        CType(cell, System.Web.UI.IAttributeAccessor).SetAttribute("style", "text-align:center")
         Dim leadingLiteral As LiteralControl = __BuildControl__control634()
         Dim checkBox As SolneZa.SDK.Web.UI.CheckBox
         Dim trailingLiteral As LiteralControl
@@ -86,7 +86,7 @@ Partial Public Class interface_gamehosting_usercontrols_gamepermissions_ascx
     Private Function __BuildControl__control619() As HtmlTableRow
         Dim result As HtmlTableRow
         Dim row As New HtmlTableRow()
-        row.SetAttribute("PermissionKey", "BukGet")
+        CType(row, System.Web.UI.IAttributeAccessor).SetAttribute("PermissionKey", "BukGet")
         __BuildControl__control620(row.Cells)
         Dim traceData As Object() = New Object(4) {}
         traceData(0) = row
@@ -182,7 +182,7 @@ Partial Public Class interface_gamehosting_usercontrols_gamepermissions_ascx
         Dim result As HtmlTable
         Dim table As New HtmlTable()
         PermissionsTable = table
-        table.SetAttribute("class", "Table TableBorder")
+        CType(table, System.Web.UI.IAttributeAccessor).SetAttribute("class", "Table TableBorder")
         table.CellSpacing = 1
         table.CellPadding = 0
         table.Border = 0

@@ -15,8 +15,8 @@ Partial Public Class interface_gamehosting_usercontrols_gamepermissions_ascx
 
         __ctrl = New Global.System.Web.UI.HtmlControls.HtmlTableCell("td")
 
-        __ctrl.SetAttribute("class", "Centered")
-        __ctrl.SetAttribute("style", "text-align:center")
+        CType(__ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("class", "Centered")
+        CType(__ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("style", "text-align:center")
         Dim __parser As Global.System.Web.UI.IParserAccessor = CType(__ctrl,Global.System.Web.UI.IParserAccessor)
 
         Dim __ctrl1 As Global.System.Web.UI.LiteralControl
@@ -97,7 +97,7 @@ Partial Public Class interface_gamehosting_usercontrols_gamepermissions_ascx
 
         __ctrl = New Global.System.Web.UI.HtmlControls.HtmlTableRow()
 
-        __ctrl.SetAttribute("PermissionKey", "PunkbusterUpdate")
+        CType(__ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("PermissionKey", "PunkbusterUpdate")
         Me.__BuildControl__control331(__ctrl.Cells)
 
         Me.__PageInspector_SetTraceData(New Object() {__ctrl, Nothing, 19461, 1035, False})
@@ -188,7 +188,7 @@ Partial Public Class interface_gamehosting_usercontrols_gamepermissions_ascx
 
         __ctrl = New Global.System.Web.UI.HtmlControls.HtmlTableCell("td")
 
-        __ctrl.SetAttribute("class", "FieldValue")
+        CType(__ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("class", "FieldValue")
         Dim __parser As Global.System.Web.UI.IParserAccessor = CType(__ctrl,Global.System.Web.UI.IParserAccessor)
 
         Dim __ctrl1 As Global.System.Web.UI.LiteralControl
@@ -284,8 +284,8 @@ Partial Public Class interface_gamehosting_usercontrols_gamepermissions_ascx
 
         __ctrl = New Global.System.Web.UI.HtmlControls.HtmlTableCell("td")
 
-        __ctrl.SetAttribute("class", "Centered")
-        __ctrl.SetAttribute("style", "text-align:center")
+        CType(__ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("class", "Centered")
+        CType(__ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("style", "text-align:center")
         Dim __parser As Global.System.Web.UI.IParserAccessor = CType(__ctrl,Global.System.Web.UI.IParserAccessor)
 
         Dim __ctrl1 As Global.System.Web.UI.LiteralControl
@@ -387,8 +387,8 @@ Partial Public Class interface_gamehosting_usercontrols_gamepermissions_ascx
 
         __ctrl = New Global.System.Web.UI.HtmlControls.HtmlTableCell("td")
 
-        __ctrl.SetAttribute("class", "Centered")
-        __ctrl.SetAttribute("style", "text-align:center")
+        CType(__ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("class", "Centered")
+        CType(__ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("style", "text-align:center")
         Dim __parser As Global.System.Web.UI.IParserAccessor = CType(__ctrl,Global.System.Web.UI.IParserAccessor)
 
         Dim __ctrl1 As Global.System.Web.UI.LiteralControl
@@ -490,8 +490,8 @@ Partial Public Class interface_gamehosting_usercontrols_gamepermissions_ascx
 
         __ctrl = New Global.System.Web.UI.HtmlControls.HtmlTableCell("td")
 
-        __ctrl.SetAttribute("class", "Centered")
-        __ctrl.SetAttribute("style", "text-align:center;display:none;")
+        CType(__ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("class", "Centered")
+        CType(__ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("style", "text-align:center;display:none;")
         Dim __parser As Global.System.Web.UI.IParserAccessor = CType(__ctrl,Global.System.Web.UI.IParserAccessor)
 
         Dim __ctrl1 As Global.System.Web.UI.LiteralControl
@@ -593,8 +593,8 @@ Partial Public Class interface_gamehosting_usercontrols_gamepermissions_ascx
 
         __ctrl = New Global.System.Web.UI.HtmlControls.HtmlTableCell("td")
 
-        __ctrl.SetAttribute("class", "Centered")
-        __ctrl.SetAttribute("style", "text-align:center")
+        CType(__ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("class", "Centered")
+        CType(__ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("style", "text-align:center")
         Dim __parser As Global.System.Web.UI.IParserAccessor = CType(__ctrl,Global.System.Web.UI.IParserAccessor)
 
         Dim __ctrl1 As Global.System.Web.UI.LiteralControl
@@ -675,7 +675,7 @@ Partial Public Class interface_gamehosting_usercontrols_gamepermissions_ascx
 
         __ctrl = New Global.System.Web.UI.HtmlControls.HtmlTableRow()
 
-        __ctrl.SetAttribute("PermissionKey", "Reinstall")
+        CType(__ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("PermissionKey", "Reinstall")
         Me.__BuildControl__control348(__ctrl.Cells)
 
         Me.__PageInspector_SetTraceData(New Object() {__ctrl, Nothing, 20502, 972, False})
@@ -766,7 +766,7 @@ Partial Public Class interface_gamehosting_usercontrols_gamepermissions_ascx
 
         __ctrl = New Global.System.Web.UI.HtmlControls.HtmlTableCell("td")
 
-        __ctrl.SetAttribute("class", "FieldValue")
+        CType(__ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("class", "FieldValue")
         Dim __parser As Global.System.Web.UI.IParserAccessor = CType(__ctrl,Global.System.Web.UI.IParserAccessor)
 
         Dim __ctrl1 As Global.System.Web.UI.LiteralControl
@@ -862,8 +862,8 @@ Partial Public Class interface_gamehosting_usercontrols_gamepermissions_ascx
 
         __ctrl = New Global.System.Web.UI.HtmlControls.HtmlTableCell("td")
 
-        __ctrl.SetAttribute("class", "Centered")
-        __ctrl.SetAttribute("style", "text-align:center")
+        CType(__ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("class", "Centered")
+        CType(__ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("style", "text-align:center")
         Dim __parser As Global.System.Web.UI.IParserAccessor = CType(__ctrl,Global.System.Web.UI.IParserAccessor)
 
         Dim __ctrl1 As Global.System.Web.UI.LiteralControl
@@ -965,8 +965,8 @@ Partial Public Class interface_gamehosting_usercontrols_gamepermissions_ascx
 
         __ctrl = New Global.System.Web.UI.HtmlControls.HtmlTableCell("td")
 
-        __ctrl.SetAttribute("class", "Centered")
-        __ctrl.SetAttribute("style", "text-align:center")
+        CType(__ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("class", "Centered")
+        CType(__ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("style", "text-align:center")
         Dim __parser As Global.System.Web.UI.IParserAccessor = CType(__ctrl,Global.System.Web.UI.IParserAccessor)
 
         Dim __ctrl1 As Global.System.Web.UI.LiteralControl

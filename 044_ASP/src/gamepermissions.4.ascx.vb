@@ -14,7 +14,7 @@ Partial Public Class interface_gamehosting_usercontrols_gamepermissions_ascx
         ' The tag name td is passed explicitly. HtmlTableCell renders whatever tag it is given, so
         ' th would turn this into a header cell.
         Dim cell As HtmlTableCell = New HtmlTableCell("td")
-        cell.SetAttribute("class", "FieldValue")
+        CType(cell, System.Web.UI.IAttributeAccessor).SetAttribute("class", "FieldValue")
         ' The whitespace literal goes in first and the label second. AddParsedSubObject appends
         ' children in call order, so the HTML keeps the same layout as the markup.
         Dim literal As LiteralControl = __BuildControl__control231()
@@ -94,8 +94,8 @@ Partial Public Class interface_gamehosting_usercontrols_gamepermissions_ascx
         ' The cell carries both the Centered class and an inline text-align:center. The inline
         ' style wins over the class for alignment, so changing only the stylesheet will not move
         ' the checkbox.
-        cell.SetAttribute("class", "Centered")
-        cell.SetAttribute("style", "text-align:center")
+        CType(cell, System.Web.UI.IAttributeAccessor).SetAttribute("class", "Centered")
+        CType(cell, System.Web.UI.IAttributeAccessor).SetAttribute("style", "text-align:center")
         Dim leading As LiteralControl = __BuildControl__control234()
         Dim checkBox As Global.SolneZa.SDK.Web.UI.CheckBox
         Dim trailing As LiteralControl
@@ -166,8 +166,8 @@ Partial Public Class interface_gamehosting_usercontrols_gamepermissions_ascx
     <DebuggerNonUserCode()>
     Private Function __BuildControl__control236() As HtmlTableCell
         Dim cell As HtmlTableCell = New HtmlTableCell("td")
-        cell.SetAttribute("class", "Centered")
-        cell.SetAttribute("style", "text-align:center")
+        CType(cell, System.Web.UI.IAttributeAccessor).SetAttribute("class", "Centered")
+        CType(cell, System.Web.UI.IAttributeAccessor).SetAttribute("style", "text-align:center")
         Dim leading As LiteralControl = __BuildControl__control237()
         Dim checkBox As Global.SolneZa.SDK.Web.UI.CheckBox
         Dim trailing As LiteralControl
@@ -235,12 +235,12 @@ Partial Public Class interface_gamehosting_usercontrols_gamepermissions_ascx
     <DebuggerNonUserCode()>
     Private Function __BuildControl__control239() As HtmlTableCell
         Dim cell As HtmlTableCell = New HtmlTableCell("td")
-        cell.SetAttribute("class", "Centered")
+        CType(cell, System.Web.UI.IAttributeAccessor).SetAttribute("class", "Centered")
         ' This cell is hidden only by an inline display:none. The reseller override checkbox
         ' inside it is still created, stored in CheckBoxCmdLineBuilderResellerOverride and
         ' rendered into the HTML, so server code reading that field works whether or not the
         ' column is visible.
-        cell.SetAttribute("style", "text-align:center;display:none;")
+        CType(cell, System.Web.UI.IAttributeAccessor).SetAttribute("style", "text-align:center;display:none;")
         Dim leading As LiteralControl = __BuildControl__control240()
         Dim checkBox As Global.SolneZa.SDK.Web.UI.CheckBox
         Dim trailing As LiteralControl
@@ -308,8 +308,8 @@ Partial Public Class interface_gamehosting_usercontrols_gamepermissions_ascx
     <DebuggerNonUserCode()>
     Private Function __BuildControl__control242() As HtmlTableCell
         Dim cell As HtmlTableCell = New HtmlTableCell("td")
-        cell.SetAttribute("class", "Centered")
-        cell.SetAttribute("style", "text-align:center")
+        CType(cell, System.Web.UI.IAttributeAccessor).SetAttribute("class", "Centered")
+        CType(cell, System.Web.UI.IAttributeAccessor).SetAttribute("style", "text-align:center")
         Dim leading As LiteralControl = __BuildControl__control243()
         Dim checkBox As Global.SolneZa.SDK.Web.UI.CheckBox
         Dim trailing As LiteralControl
@@ -356,7 +356,7 @@ Partial Public Class interface_gamehosting_usercontrols_gamepermissions_ascx
         ' PermissionKey is not a standard table row attribute. HtmlTableRow renders it into the tr
         ' tag as written, so the value CmdLineBuilder appears in the page HTML. Renaming it
         ' changes what any markup or script keyed on that value will find.
-        row.SetAttribute("PermissionKey", "CmdLineBuilder")
+        CType(row, System.Web.UI.IAttributeAccessor).SetAttribute("PermissionKey", "CmdLineBuilder")
         __BuildControl__control229(row.Cells)
         Dim traceData(4) As Object
         traceData(0) = row
@@ -425,7 +425,7 @@ Partial Public Class interface_gamehosting_usercontrols_gamepermissions_ascx
     <DebuggerNonUserCode()>
     Private Function __BuildControl__control247() As HtmlTableCell
         Dim cell As HtmlTableCell = New HtmlTableCell("td")
-        cell.SetAttribute("class", "FieldValue")
+        CType(cell, System.Web.UI.IAttributeAccessor).SetAttribute("class", "FieldValue")
         Dim literal As LiteralControl = __BuildControl__control248()
         Dim label As Global.SolneZa.SDK.Web.UI.Label
         Dim parser As IParserAccessor = cell
@@ -491,8 +491,8 @@ Partial Public Class interface_gamehosting_usercontrols_gamepermissions_ascx
     <DebuggerNonUserCode()>
     Private Function __BuildControl__control250() As HtmlTableCell
         Dim cell As HtmlTableCell = New HtmlTableCell("td")
-        cell.SetAttribute("class", "Centered")
-        cell.SetAttribute("style", "text-align:center")
+        CType(cell, System.Web.UI.IAttributeAccessor).SetAttribute("class", "Centered")
+        CType(cell, System.Web.UI.IAttributeAccessor).SetAttribute("style", "text-align:center")
         Dim leading As LiteralControl = __BuildControl__control251()
         Dim checkBox As Global.SolneZa.SDK.Web.UI.CheckBox
         Dim trailing As LiteralControl
@@ -560,8 +560,8 @@ Partial Public Class interface_gamehosting_usercontrols_gamepermissions_ascx
     <DebuggerNonUserCode()>
     Private Function __BuildControl__control253() As HtmlTableCell
         Dim cell As HtmlTableCell = New HtmlTableCell("td")
-        cell.SetAttribute("class", "Centered")
-        cell.SetAttribute("style", "text-align:center")
+        CType(cell, System.Web.UI.IAttributeAccessor).SetAttribute("class", "Centered")
+        CType(cell, System.Web.UI.IAttributeAccessor).SetAttribute("style", "text-align:center")
         Dim leading As LiteralControl = __BuildControl__control254()
         Dim checkBox As Global.SolneZa.SDK.Web.UI.CheckBox
         Dim trailing As LiteralControl
@@ -629,11 +629,11 @@ Partial Public Class interface_gamehosting_usercontrols_gamepermissions_ascx
     <DebuggerNonUserCode()>
     Private Function __BuildControl__control256() As HtmlTableCell
         Dim cell As HtmlTableCell = New HtmlTableCell("td")
-        cell.SetAttribute("class", "Centered")
+        CType(cell, System.Web.UI.IAttributeAccessor).SetAttribute("class", "Centered")
         ' This is hidden the same way as the command line builder override cell. The
         ' CheckBoxUpdatesResellerOverride control still exists on the server and is still written
         ' to the page, just not displayed.
-        cell.SetAttribute("style", "text-align:center;display:none;")
+        CType(cell, System.Web.UI.IAttributeAccessor).SetAttribute("style", "text-align:center;display:none;")
         Dim leading As LiteralControl = __BuildControl__control257()
         Dim checkBox As Global.SolneZa.SDK.Web.UI.CheckBox
         Dim trailing As LiteralControl

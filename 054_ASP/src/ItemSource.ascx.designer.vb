@@ -27,9 +27,9 @@ Namespace ASP
             End Get
         End Property
 
-        Protected ReadOnly Property ApplicationInstance() As Global.global_asax
+        Protected ReadOnly Property ApplicationInstance() As Global.ASP.global_asax
             Get
-                Return CType(Me.Context.ApplicationInstance, Global.global_asax)
+                Return CType(Me.Context.ApplicationInstance, Global.ASP.global_asax)
             End Get
         End Property
 

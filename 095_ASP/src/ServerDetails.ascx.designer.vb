@@ -50,9 +50,9 @@ Public Class interface_solnezaftp_usercontrols_serverdetails_ascx
     '''<remarks>
     '''Auto-generated property.
     '''</remarks>
-    Protected ReadOnly Property ApplicationInstance() As Global.global_asax
+    Protected ReadOnly Property ApplicationInstance() As Global.ASP.global_asax
         Get
-            Return CType(Me.Context.ApplicationInstance,Global.global_asax)
+            Return CType(Me.Context.ApplicationInstance,Global.ASP.global_asax)
         End Get
     End Property
 

@@ -67,7 +67,7 @@ Partial Public Class interface_base_usercontrols_serverdetails_ascx
         Return helper
     End Function
 
-    Private Sub __PageInspector_SetTraceData(ByVal parameters As Object())
+    Private Sub __PageInspector_SetTraceData(ParamArray parameters As Object())
         If __PageInspector_SetTraceDataMethod IsNot Nothing Then
             __PageInspector_SetTraceDataMethod.Invoke(Nothing, parameters)
         End If

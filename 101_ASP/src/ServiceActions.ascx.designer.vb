@@ -56,19 +56,19 @@ Partial Public Class interface_gamehosting_usercontrols_serviceactions_ascx
         End If
     End Function
 
-    Private Sub __PageInspector_SetTraceData(parameters As Object())
+    Private Sub __PageInspector_SetTraceData(ParamArray parameters As Object())
         If __PageInspector_SetTraceDataMethod IsNot Nothing Then
             __PageInspector_SetTraceDataMethod.Invoke(Nothing, parameters)
         End If
     End Sub
 
-    Private Sub __PageInspector_BeginRenderTracing(parameters As Object())
+    Private Sub __PageInspector_BeginRenderTracing(ParamArray parameters As Object())
         If __PageInspector_BeginRenderTracingMethod IsNot Nothing Then
             __PageInspector_BeginRenderTracingMethod.Invoke(Nothing, parameters)
         End If
     End Sub
 
-    Private Sub __PageInspector_EndRenderTracing(parameters As Object())
+    Private Sub __PageInspector_EndRenderTracing(ParamArray parameters As Object())
         If __PageInspector_EndRenderTracingMethod IsNot Nothing Then
             __PageInspector_EndRenderTracingMethod.Invoke(Nothing, parameters)
         End If

@@ -11,7 +11,7 @@ Imports System.Web.Routing
 Imports SolneZa.SDK.Collections
 Imports SolneZa.SDK.Misc
 Partial Class ServiceInformation
-    Inherits System.Web.UI.UserControl
+    Inherits SolneZa.SDK.Web.UI.UserControl
 
 #Region "Properties"
 

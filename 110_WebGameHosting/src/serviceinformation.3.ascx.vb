@@ -12,7 +12,7 @@ Imports System.Web.UI
 #End Region 'Imports
 
 Partial Class ServiceInformation
-    Inherits System.Web.UI.UserControl
+    Inherits SolneZa.SDK.Web.UI.UserControl
 
 
 #Region "Declarations"

@@ -43,9 +43,9 @@ Public Class interface_base_usercontrols_viewnotificationpopup_ascx
     '''<remarks>
     '''Auto-generated property.
     '''</remarks>
-    Protected ReadOnly Property ApplicationInstance() As Global.global_asax
+    Protected ReadOnly Property ApplicationInstance() As Global.ASP.global_asax
         Get
-            Return CType(Me.Context.ApplicationInstance, Global.global_asax)
+            Return CType(Me.Context.ApplicationInstance, Global.ASP.global_asax)
         End Get
     End Property
 

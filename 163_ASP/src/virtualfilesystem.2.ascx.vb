@@ -19,7 +19,7 @@ Partial Class interface_base_usercontrols_virtualfilesystem_ascx
     ''' The advanced set has four file rights and four directory rights. Its skip option is a
     ''' separate box from CheckBoxSkipSecOnDirListBasic, so each set keeps its own value.
     ''' </summary>
-    Protected WithEvents CheckBoxSubDirectoryPathPermissionReadFiles, CheckBoxSubDirectoryPathPermissionWriteFiles, CheckBoxSubDirectoryPathPermissionRenameFiles, CheckBoxSubDirectoryPathPermissionDeleteFiles, CheckBoxSubDirectoryPathPermissionListDirectories, CheckBoxSubDirectoryPathPermissionCreateDirectories, CheckBoxSubDirectoryPathPermissionRenameDirectories, CheckBoxSubDirectoryPathPermissionDeleteDirectories, CheckBoxSkipSecOnDirListAdv As SolneZa.SDK.Web.UI.CheckBox
+    Protected WithEvents CheckBoxSubDirectoryPathPermissionReadFiles As SolneZa.SDK.Web.UI.CheckBox
 #End Region
 #End Region
 

@@ -27,207 +27,207 @@ Public Class MVC
         ' Every key here carries a SkinID. A control with no SkinID therefore gets nothing from
         ' this table. A skin applies only when both the control's runtime type and its SkinID
         ' match, so a subclass of a listed type is not skinned by the entry for its base type.
-        __controlSkins(__BuildControl__control2_skinKey) = New Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.CheckBox), New Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control2))
+        __controlSkins(__BuildControl__control2_skinKey) = New System.Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.CheckBox), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control2))
             
-        __controlSkins(__BuildControl__control3_skinKey) = New Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.RadioButton), New Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control3))
+        __controlSkins(__BuildControl__control3_skinKey) = New System.Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.RadioButton), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control3))
             
-        __controlSkins(__BuildControl__control4_skinKey) = New Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.Button), New Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control4))
+        __controlSkins(__BuildControl__control4_skinKey) = New System.Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.Button), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control4))
             
-        __controlSkins(__BuildControl__control5_skinKey) = New Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.Button), New Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control5))
+        __controlSkins(__BuildControl__control5_skinKey) = New System.Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.Button), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control5))
             
-        __controlSkins(__BuildControl__control6_skinKey) = New Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.Button), New Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control6))
+        __controlSkins(__BuildControl__control6_skinKey) = New System.Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.Button), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control6))
             
-        __controlSkins(__BuildControl__control7_skinKey) = New Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.Button), New Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control7))
+        __controlSkins(__BuildControl__control7_skinKey) = New System.Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.Button), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control7))
             
-        __controlSkins(__BuildControl__control8_skinKey) = New Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.Button), New Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control8))
+        __controlSkins(__BuildControl__control8_skinKey) = New System.Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.Button), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control8))
             
-        __controlSkins(__BuildControl__control9_skinKey) = New Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.Button), New Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control9))
+        __controlSkins(__BuildControl__control9_skinKey) = New System.Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.Button), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control9))
             
-        __controlSkins(__BuildControl__control10_skinKey) = New Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.Button), New Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control10))
+        __controlSkins(__BuildControl__control10_skinKey) = New System.Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.Button), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control10))
             
-        __controlSkins(__BuildControl__control11_skinKey) = New Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.Button), New Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control11))
+        __controlSkins(__BuildControl__control11_skinKey) = New System.Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.Button), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control11))
             
-        __controlSkins(__BuildControl__control12_skinKey) = New Web.UI.ControlSkin(GetType(Telerik.Web.UI.RadToolBarButton), New Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control12))
+        __controlSkins(__BuildControl__control12_skinKey) = New System.Web.UI.ControlSkin(GetType(Telerik.Web.UI.RadToolBarButton), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control12))
             
-        __controlSkins(__BuildControl__control13_skinKey) = New Web.UI.ControlSkin(GetType(Telerik.Web.UI.RadToolBarButton), New Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control13))
+        __controlSkins(__BuildControl__control13_skinKey) = New System.Web.UI.ControlSkin(GetType(Telerik.Web.UI.RadToolBarButton), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control13))
             
-        __controlSkins(__BuildControl__control14_skinKey) = New Web.UI.ControlSkin(GetType(Telerik.Web.UI.RadToolBarButton), New Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control14))
+        __controlSkins(__BuildControl__control14_skinKey) = New System.Web.UI.ControlSkin(GetType(Telerik.Web.UI.RadToolBarButton), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control14))
             
-        __controlSkins(__BuildControl__control15_skinKey) = New Web.UI.ControlSkin(GetType(Telerik.Web.UI.RadToolBarButton), New Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control15))
+        __controlSkins(__BuildControl__control15_skinKey) = New System.Web.UI.ControlSkin(GetType(Telerik.Web.UI.RadToolBarButton), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control15))
             
-        __controlSkins(__BuildControl__control16_skinKey) = New Web.UI.ControlSkin(GetType(Telerik.Web.UI.RadToolBarButton), New Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control16))
+        __controlSkins(__BuildControl__control16_skinKey) = New System.Web.UI.ControlSkin(GetType(Telerik.Web.UI.RadToolBarButton), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control16))
             
-        __controlSkins(__BuildControl__control17_skinKey) = New Web.UI.ControlSkin(GetType(Telerik.Web.UI.RadToolBarButton), New Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control17))
+        __controlSkins(__BuildControl__control17_skinKey) = New System.Web.UI.ControlSkin(GetType(Telerik.Web.UI.RadToolBarButton), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control17))
             
-        __controlSkins(__BuildControl__control18_skinKey) = New Web.UI.ControlSkin(GetType(Telerik.Web.UI.RadToolBarButton), New Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control18))
+        __controlSkins(__BuildControl__control18_skinKey) = New System.Web.UI.ControlSkin(GetType(Telerik.Web.UI.RadToolBarButton), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control18))
             
-        __controlSkins(__BuildControl__control19_skinKey) = New Web.UI.ControlSkin(GetType(Telerik.Web.UI.RadToolBarButton), New Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control19))
+        __controlSkins(__BuildControl__control19_skinKey) = New System.Web.UI.ControlSkin(GetType(Telerik.Web.UI.RadToolBarButton), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control19))
             
-        __controlSkins(__BuildControl__control20_skinKey) = New Web.UI.ControlSkin(GetType(Telerik.Web.UI.RadToolBarButton), New Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control20))
+        __controlSkins(__BuildControl__control20_skinKey) = New System.Web.UI.ControlSkin(GetType(Telerik.Web.UI.RadToolBarButton), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control20))
             
-        __controlSkins(__BuildControl__control21_skinKey) = New Web.UI.ControlSkin(GetType(Telerik.Web.UI.RadToolBarButton), New Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control21))
+        __controlSkins(__BuildControl__control21_skinKey) = New System.Web.UI.ControlSkin(GetType(Telerik.Web.UI.RadToolBarButton), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control21))
             
-        __controlSkins(__BuildControl__control22_skinKey) = New Web.UI.ControlSkin(GetType(Telerik.Web.UI.RadToolBarButton), New Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control22))
+        __controlSkins(__BuildControl__control22_skinKey) = New System.Web.UI.ControlSkin(GetType(Telerik.Web.UI.RadToolBarButton), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control22))
             
-        __controlSkins(__BuildControl__control23_skinKey) = New Web.UI.ControlSkin(GetType(Telerik.Web.UI.RadToolBarButton), New Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control23))
+        __controlSkins(__BuildControl__control23_skinKey) = New System.Web.UI.ControlSkin(GetType(Telerik.Web.UI.RadToolBarButton), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control23))
             
-        __controlSkins(__BuildControl__control24_skinKey) = New Web.UI.ControlSkin(GetType(Telerik.Web.UI.RadToolBarButton), New Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control24))
+        __controlSkins(__BuildControl__control24_skinKey) = New System.Web.UI.ControlSkin(GetType(Telerik.Web.UI.RadToolBarButton), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control24))
             
-        __controlSkins(__BuildControl__control25_skinKey) = New Web.UI.ControlSkin(GetType(Telerik.Web.UI.RadToolBarButton), New Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control25))
+        __controlSkins(__BuildControl__control25_skinKey) = New System.Web.UI.ControlSkin(GetType(Telerik.Web.UI.RadToolBarButton), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control25))
             
-        __controlSkins(__BuildControl__control26_skinKey) = New Web.UI.ControlSkin(GetType(Telerik.Web.UI.RadToolBarButton), New Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control26))
+        __controlSkins(__BuildControl__control26_skinKey) = New System.Web.UI.ControlSkin(GetType(Telerik.Web.UI.RadToolBarButton), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control26))
             
-        __controlSkins(__BuildControl__control27_skinKey) = New Web.UI.ControlSkin(GetType(Telerik.Web.UI.RadToolBarButton), New Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control27))
+        __controlSkins(__BuildControl__control27_skinKey) = New System.Web.UI.ControlSkin(GetType(Telerik.Web.UI.RadToolBarButton), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control27))
             
-        __controlSkins(__BuildControl__control28_skinKey) = New Web.UI.ControlSkin(GetType(Telerik.Web.UI.RadToolBarButton), New Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control28))
+        __controlSkins(__BuildControl__control28_skinKey) = New System.Web.UI.ControlSkin(GetType(Telerik.Web.UI.RadToolBarButton), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control28))
             
-        __controlSkins(__BuildControl__control29_skinKey) = New Web.UI.ControlSkin(GetType(Telerik.Web.UI.RadToolBarButton), New Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control29))
+        __controlSkins(__BuildControl__control29_skinKey) = New System.Web.UI.ControlSkin(GetType(Telerik.Web.UI.RadToolBarButton), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control29))
             
-        __controlSkins(__BuildControl__control30_skinKey) = New Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.ToolBarCancelButton), New Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control30))
+        __controlSkins(__BuildControl__control30_skinKey) = New System.Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.ToolBarCancelButton), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control30))
             
-        __controlSkins(__BuildControl__control31_skinKey) = New Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.Panel), New Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control31))
+        __controlSkins(__BuildControl__control31_skinKey) = New System.Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.Panel), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control31))
             
-        __controlSkins(__BuildControl__control32_skinKey) = New Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.Panel), New Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control32))
+        __controlSkins(__BuildControl__control32_skinKey) = New System.Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.Panel), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control32))
             
-        __controlSkins(__BuildControl__control33_skinKey) = New Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.Panel), New Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control33))
+        __controlSkins(__BuildControl__control33_skinKey) = New System.Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.Panel), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control33))
             
-        __controlSkins(__BuildControl__control34_skinKey) = New Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.NumericTextBox), New Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control34))
+        __controlSkins(__BuildControl__control34_skinKey) = New System.Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.NumericTextBox), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control34))
             
-        __controlSkins(__BuildControl__control35_skinKey) = New Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.NumericTextBox), New Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control35))
+        __controlSkins(__BuildControl__control35_skinKey) = New System.Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.NumericTextBox), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control35))
             
-        __controlSkins(__BuildControl__control36_skinKey) = New Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.NumericTextBox), New Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control36))
+        __controlSkins(__BuildControl__control36_skinKey) = New System.Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.NumericTextBox), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control36))
             
-        __controlSkins(__BuildControl__control37_skinKey) = New Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.NumericTextBox), New Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control37))
+        __controlSkins(__BuildControl__control37_skinKey) = New System.Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.NumericTextBox), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control37))
             
-        __controlSkins(__BuildControl__control38_skinKey) = New Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.NumericTextBox), New Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control38))
+        __controlSkins(__BuildControl__control38_skinKey) = New System.Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.NumericTextBox), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control38))
             
-        __controlSkins(__BuildControl__control39_skinKey) = New Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.NumericTextBox), New Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control39))
+        __controlSkins(__BuildControl__control39_skinKey) = New System.Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.NumericTextBox), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control39))
             
-        __controlSkins(__BuildControl__control40_skinKey) = New Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.NumericTextBox), New Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control40))
+        __controlSkins(__BuildControl__control40_skinKey) = New System.Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.NumericTextBox), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control40))
             
-        __controlSkins(__BuildControl__control41_skinKey) = New Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.MaskedTextBox), New Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control41))
+        __controlSkins(__BuildControl__control41_skinKey) = New System.Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.MaskedTextBox), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control41))
             
-        __controlSkins(__BuildControl__control42_skinKey) = New Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.Label), New Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control42))
+        __controlSkins(__BuildControl__control42_skinKey) = New System.Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.Label), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control42))
             
-        __controlSkins(__BuildControl__control43_skinKey) = New Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.Label), New Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control43))
+        __controlSkins(__BuildControl__control43_skinKey) = New System.Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.Label), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control43))
             
-        __controlSkins(__BuildControl__control44_skinKey) = New Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.Label), New Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control44))
+        __controlSkins(__BuildControl__control44_skinKey) = New System.Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.Label), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control44))
             
-        __controlSkins(__BuildControl__control45_skinKey) = New Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.Label), New Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control45))
+        __controlSkins(__BuildControl__control45_skinKey) = New System.Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.Label), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control45))
             
-        __controlSkins(__BuildControl__control46_skinKey) = New Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.Label), New Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control46))
+        __controlSkins(__BuildControl__control46_skinKey) = New System.Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.Label), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control46))
             
-        __controlSkins(__BuildControl__control47_skinKey) = New Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.Label), New Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control47))
+        __controlSkins(__BuildControl__control47_skinKey) = New System.Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.Label), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control47))
             
-        __controlSkins(__BuildControl__control48_skinKey) = New Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.Label), New Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control48))
+        __controlSkins(__BuildControl__control48_skinKey) = New System.Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.Label), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control48))
             
-        __controlSkins(__BuildControl__control49_skinKey) = New Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.Label), New Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control49))
+        __controlSkins(__BuildControl__control49_skinKey) = New System.Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.Label), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control49))
             
-        __controlSkins(__BuildControl__control50_skinKey) = New Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.AjaxPanel), New Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control50))
+        __controlSkins(__BuildControl__control50_skinKey) = New System.Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.AjaxPanel), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control50))
             
-        __controlSkins(__BuildControl__control51_skinKey) = New Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.HyperLink), New Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control51))
+        __controlSkins(__BuildControl__control51_skinKey) = New System.Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.HyperLink), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control51))
             
-        __controlSkins(__BuildControl__control52_skinKey) = New Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.HyperLink), New Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control52))
+        __controlSkins(__BuildControl__control52_skinKey) = New System.Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.HyperLink), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control52))
             
-        __controlSkins(__BuildControl__control53_skinKey) = New Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.LinkButton), New Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control53))
+        __controlSkins(__BuildControl__control53_skinKey) = New System.Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.LinkButton), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control53))
             
-        __controlSkins(__BuildControl__control54_skinKey) = New Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.DialogLinkButton), New Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control54))
+        __controlSkins(__BuildControl__control54_skinKey) = New System.Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.DialogLinkButton), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control54))
             
-        __controlSkins(__BuildControl__control55_skinKey) = New Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.TextBox), New Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control55))
+        __controlSkins(__BuildControl__control55_skinKey) = New System.Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.TextBox), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control55))
             
-        __controlSkins(__BuildControl__control56_skinKey) = New Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.TextBox), New Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control56))
+        __controlSkins(__BuildControl__control56_skinKey) = New System.Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.TextBox), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control56))
             
-        __controlSkins(__BuildControl__control57_skinKey) = New Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.TextBox), New Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control57))
+        __controlSkins(__BuildControl__control57_skinKey) = New System.Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.TextBox), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control57))
             
-        __controlSkins(__BuildControl__control58_skinKey) = New Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.TextBox), New Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control58))
+        __controlSkins(__BuildControl__control58_skinKey) = New System.Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.TextBox), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control58))
             
-        __controlSkins(__BuildControl__control59_skinKey) = New Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.TextBox), New Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control59))
+        __controlSkins(__BuildControl__control59_skinKey) = New System.Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.TextBox), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control59))
             
-        __controlSkins(__BuildControl__control60_skinKey) = New Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.ImageButton), New Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control60))
+        __controlSkins(__BuildControl__control60_skinKey) = New System.Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.ImageButton), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control60))
             
-        __controlSkins(__BuildControl__control61_skinKey) = New Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.ImageButton), New Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control61))
+        __controlSkins(__BuildControl__control61_skinKey) = New System.Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.ImageButton), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control61))
             
-        __controlSkins(__BuildControl__control62_skinKey) = New Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.ImageButton), New Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control62))
+        __controlSkins(__BuildControl__control62_skinKey) = New System.Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.ImageButton), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control62))
             
-        __controlSkins(__BuildControl__control63_skinKey) = New Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.ImageButton), New Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control63))
+        __controlSkins(__BuildControl__control63_skinKey) = New System.Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.ImageButton), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control63))
             
-        __controlSkins(__BuildControl__control64_skinKey) = New Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.ImageButton), New Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control64))
+        __controlSkins(__BuildControl__control64_skinKey) = New System.Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.ImageButton), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control64))
             
-        __controlSkins(__BuildControl__control65_skinKey) = New Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.ImageButton), New Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control65))
+        __controlSkins(__BuildControl__control65_skinKey) = New System.Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.ImageButton), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control65))
             
-        __controlSkins(__BuildControl__control66_skinKey) = New Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.ImageButton), New Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control66))
+        __controlSkins(__BuildControl__control66_skinKey) = New System.Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.ImageButton), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control66))
             
-        __controlSkins(__BuildControl__control67_skinKey) = New Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.Image), New Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control67))
+        __controlSkins(__BuildControl__control67_skinKey) = New System.Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.Image), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control67))
             
-        __controlSkins(__BuildControl__control68_skinKey) = New Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.Image), New Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control68))
+        __controlSkins(__BuildControl__control68_skinKey) = New System.Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.Image), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control68))
             
-        __controlSkins(__BuildControl__control69_skinKey) = New Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.ImageButton), New Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control69))
+        __controlSkins(__BuildControl__control69_skinKey) = New System.Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.ImageButton), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control69))
             
-        __controlSkins(__BuildControl__control70_skinKey) = New Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.ImageButton), New Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control70))
+        __controlSkins(__BuildControl__control70_skinKey) = New System.Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.ImageButton), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control70))
             
-        __controlSkins(__BuildControl__control71_skinKey) = New Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.ImageButton), New Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control71))
+        __controlSkins(__BuildControl__control71_skinKey) = New System.Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.ImageButton), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control71))
             
-        __controlSkins(__BuildControl__control72_skinKey) = New Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.ImageButton), New Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control72))
+        __controlSkins(__BuildControl__control72_skinKey) = New System.Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.ImageButton), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control72))
             
-        __controlSkins(__BuildControl__control73_skinKey) = New Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.Image), New Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control73))
+        __controlSkins(__BuildControl__control73_skinKey) = New System.Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.Image), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control73))
             
-        __controlSkins(__BuildControl__control74_skinKey) = New Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.Image), New Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control74))
+        __controlSkins(__BuildControl__control74_skinKey) = New System.Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.Image), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control74))
             
-        __controlSkins(__BuildControl__control75_skinKey) = New Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.Image), New Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control75))
+        __controlSkins(__BuildControl__control75_skinKey) = New System.Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.Image), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control75))
             
-        __controlSkins(__BuildControl__control76_skinKey) = New Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.Image), New Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control76))
+        __controlSkins(__BuildControl__control76_skinKey) = New System.Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.Image), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control76))
             
-        __controlSkins(__BuildControl__control77_skinKey) = New Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.Image), New Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control77))
+        __controlSkins(__BuildControl__control77_skinKey) = New System.Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.Image), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control77))
             
-        __controlSkins(__BuildControl__control78_skinKey) = New Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.TabPage), New Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control78))
+        __controlSkins(__BuildControl__control78_skinKey) = New System.Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.TabPage), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control78))
             
-        __controlSkins(__BuildControl__control79_skinKey) = New Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.TabPage), New Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control79))
+        __controlSkins(__BuildControl__control79_skinKey) = New System.Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.TabPage), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control79))
             
-        __controlSkins(__BuildControl__control80_skinKey) = New Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.Message), New Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control80))
+        __controlSkins(__BuildControl__control80_skinKey) = New System.Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.Message), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control80))
             
-        __controlSkins(__BuildControl__control81_skinKey) = New Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.Message), New Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control81))
+        __controlSkins(__BuildControl__control81_skinKey) = New System.Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.Message), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control81))
             
-        __controlSkins(__BuildControl__control82_skinKey) = New Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.Image), New Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control82))
+        __controlSkins(__BuildControl__control82_skinKey) = New System.Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.Image), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control82))
             
-        __controlSkins(__BuildControl__control83_skinKey) = New Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.Image), New Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control83))
+        __controlSkins(__BuildControl__control83_skinKey) = New System.Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.Image), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control83))
             
-        __controlSkins(__BuildControl__control84_skinKey) = New Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.Image), New Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control84))
+        __controlSkins(__BuildControl__control84_skinKey) = New System.Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.Image), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control84))
             
-        __controlSkins(__BuildControl__control85_skinKey) = New Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.CodeEditor), New Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control85))
+        __controlSkins(__BuildControl__control85_skinKey) = New System.Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.CodeEditor), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control85))
             
-        __controlSkins(__BuildControl__control86_skinKey) = New Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.DropDownList), New Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control86))
+        __controlSkins(__BuildControl__control86_skinKey) = New System.Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.DropDownList), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control86))
             
-        __controlSkins(__BuildControl__control87_skinKey) = New Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.AdvancedDropDownList), New Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control87))
+        __controlSkins(__BuildControl__control87_skinKey) = New System.Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.AdvancedDropDownList), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control87))
             
-        __controlSkins(__BuildControl__control88_skinKey) = New Web.UI.ControlSkin(GetType(Telerik.Web.UI.RadMultiPage), New Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control88))
+        __controlSkins(__BuildControl__control88_skinKey) = New System.Web.UI.ControlSkin(GetType(Telerik.Web.UI.RadMultiPage), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control88))
             
-        __controlSkins(__BuildControl__control89_skinKey) = New Web.UI.ControlSkin(GetType(Telerik.Web.UI.RadAjaxLoadingPanel), New Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control89))
+        __controlSkins(__BuildControl__control89_skinKey) = New System.Web.UI.ControlSkin(GetType(Telerik.Web.UI.RadAjaxLoadingPanel), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control89))
             
-        __controlSkins(__BuildControl__control90_skinKey) = New Web.UI.ControlSkin(GetType(Telerik.Web.UI.RadPageView), New Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control90))
+        __controlSkins(__BuildControl__control90_skinKey) = New System.Web.UI.ControlSkin(GetType(Telerik.Web.UI.RadPageView), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control90))
             
-        __controlSkins(__BuildControl__control91_skinKey) = New Web.UI.ControlSkin(GetType(Telerik.Web.UI.RadPageView), New Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control91))
+        __controlSkins(__BuildControl__control91_skinKey) = New System.Web.UI.ControlSkin(GetType(Telerik.Web.UI.RadPageView), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control91))
             
-        __controlSkins(__BuildControl__control92_skinKey) = New Web.UI.ControlSkin(GetType(Telerik.Web.UI.RadWindowManager), New Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control92))
+        __controlSkins(__BuildControl__control92_skinKey) = New System.Web.UI.ControlSkin(GetType(Telerik.Web.UI.RadWindowManager), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control92))
             
-        __controlSkins(__BuildControl__control93_skinKey) = New Web.UI.ControlSkin(GetType(Telerik.Web.UI.RadPanelBar), New Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control93))
+        __controlSkins(__BuildControl__control93_skinKey) = New System.Web.UI.ControlSkin(GetType(Telerik.Web.UI.RadPanelBar), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control93))
             
-        __controlSkins(__BuildControl__control94_skinKey) = New Web.UI.ControlSkin(GetType(Telerik.Web.UI.RadTabStrip), New Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control94))
+        __controlSkins(__BuildControl__control94_skinKey) = New System.Web.UI.ControlSkin(GetType(Telerik.Web.UI.RadTabStrip), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control94))
             
-        __controlSkins(__BuildControl__control95_skinKey) = New Web.UI.ControlSkin(GetType(Telerik.Web.UI.RadPane), New Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control95))
+        __controlSkins(__BuildControl__control95_skinKey) = New System.Web.UI.ControlSkin(GetType(Telerik.Web.UI.RadPane), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control95))
             
-        __controlSkins(__BuildControl__control96_skinKey) = New Web.UI.ControlSkin(GetType(Telerik.Web.UI.RadSplitter), New Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control96))
+        __controlSkins(__BuildControl__control96_skinKey) = New System.Web.UI.ControlSkin(GetType(Telerik.Web.UI.RadSplitter), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control96))
             
-        __controlSkins(__BuildControl__control97_skinKey) = New Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.RadGrid), New Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control97))
+        __controlSkins(__BuildControl__control97_skinKey) = New System.Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.RadGrid), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control97))
             
-        __controlSkins(__BuildControl__control98_skinKey) = New Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.RadGrid), New Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control98))
+        __controlSkins(__BuildControl__control98_skinKey) = New System.Web.UI.ControlSkin(GetType(SolneZa.SDK.Web.UI.RadGrid), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control98))
             
-        __controlSkins(__BuildControl__control99_skinKey) = New Web.UI.ControlSkin(GetType(Telerik.Web.UI.RadScheduler), New Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control99))
+        __controlSkins(__BuildControl__control99_skinKey) = New System.Web.UI.ControlSkin(GetType(Telerik.Web.UI.RadScheduler), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control99))
             
-        __controlSkins(__BuildControl__control100_skinKey) = New Web.UI.ControlSkin(GetType(Telerik.Web.UI.RadPanelBar), New Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control100))
+        __controlSkins(__BuildControl__control100_skinKey) = New System.Web.UI.ControlSkin(GetType(Telerik.Web.UI.RadPanelBar), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control100))
             
-        __controlSkins(__BuildControl__control101_skinKey) = New Web.UI.ControlSkin(GetType(Telerik.Web.UI.RadTreeView), New Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control101))
+        __controlSkins(__BuildControl__control101_skinKey) = New System.Web.UI.ControlSkin(GetType(Telerik.Web.UI.RadTreeView), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control101))
             
-        __controlSkins(__BuildControl__control102_skinKey) = New Web.UI.ControlSkin(GetType(Telerik.Web.UI.RadListBox), New Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control102))
+        __controlSkins(__BuildControl__control102_skinKey) = New System.Web.UI.ControlSkin(GetType(Telerik.Web.UI.RadListBox), New System.Web.UI.ControlSkinDelegate(AddressOf __BuildControl__control102))
             
         If Not __initialized Then
             __initialized = True

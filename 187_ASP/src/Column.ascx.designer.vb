@@ -35,9 +35,9 @@ Partial Public Class interface_base_usercontrols_dynamicforms_formviewer_column_
     '''<remarks>
     '''Auto-generated property.
     '''</remarks>
-    Protected ReadOnly Property ApplicationInstance() As Global.global_asax
+    Protected ReadOnly Property ApplicationInstance() As Global.ASP.global_asax
         Get
-            Return CType(Me.Context.ApplicationInstance,Global.global_asax)
+            Return CType(Me.Context.ApplicationInstance,Global.ASP.global_asax)
         End Get
     End Property
 

@@ -154,7 +154,7 @@ Public Class MySqlConnectorManager
             ' Index 6 is just past "SELECT", which the test above requires case-insensitively.
             ' With offset 20 and count 10, "SELECT a FROM t" becomes "SELECT
             ' SQL_CALC_FOUND_ROWS  a FROM t LIMIT 20, 10", returning rows 21 to 30.
-            sqlExt.Insert(6, "SQL_CALC_FOUND_ROWS ")
+            sqlExt.Insert(6, " SQL_CALC_FOUND_ROWS ")
             ' add the limit statement
             sqlExt.AppendFormat(" LIMIT {0}, {1}", VirtualRowOffset, VirtualRowCount)
 
@@ -461,11 +461,11 @@ Public Class MySqlConnectorManager
     Protected Overrides Function GetColumnDataType(ByVal dataType As ColumnDataType, ByVal length As Integer) _
         As String
         Select Case dataType
-            Case ColumnDataType.rtDateTime
+            Case ColumnDataType.Date
                 Return "DATETIME"
             Case ColumnDataType.rtLongBinary
                 Return "LONGBLOB"
-            Case ColumnDataType.rtText
+            Case ColumnDataType.String
                 ' A length of 0 means unbounded, giving TEXT. A length of 255 gives
                 ' VARCHAR(255).
                 If length = 0 Then
@@ -506,8 +506,11 @@ Public Class MySqlConnectorManager
     End Sub
 
 
+    ''' <summary>
+    ''' Loads Emulator.sql from the database path when the database has no tables.
+    ''' </summary>
     Public Overrides Sub ImportDatabaseIfEmpty()
-        Throw New NotImplementedException("ImportDatabaseIfEmpty is not supported in the MySql Devart data provider.")
+        If Tables.Rows.Count = 0 Then ExecuteScriptFile(Path.Combine(SolneZa.SDK.Utility.GetDatabasePath(), "Emulator.sql"))
     End Sub
 
     Private _disposed As Boolean = False
@@ -533,7 +536,18 @@ Public Class MySqlConnectorManager
         End If
     End Sub
 
+    ''' <summary>
+    ''' Runs the statements of a script file on this manager's connection; a missing file is
+    ''' ignored.
+    ''' </summary>
     Public Overrides Sub ExecuteScriptFile(ByVal file As String)
-        Throw New NotImplementedException()
+        If Not System.IO.File.Exists(file) Then Return
+        Dim disconnectAfterAction As Boolean = Not IsConnected()
+        If disconnectAfterAction Then Connect()
+        Try
+            Call New MySqlScript(CType(connection, MySqlConnection), System.IO.File.ReadAllText(file)).Execute()
+        Finally
+            If disconnectAfterAction Then Disconnect()
+        End Try
     End Sub
 End Class

@@ -586,9 +586,9 @@ Public Class MySqlManager
         Select Case dataType
             Case Interfaces.Database.ColumnDataType.Bool
                 Return "Bool"
-            Case Interfaces.Database.ColumnDataType.DateTime
+            Case Interfaces.Database.ColumnDataType.Date
                 Return "DateTime"
-            Case Interfaces.Database.ColumnDataType.Number
+            Case Interfaces.Database.ColumnDataType.Integer
                 Return If(length = 0, "Int", $"Int({length})")
             Case Interfaces.Database.ColumnDataType.String
                 Return If(length = 0, "LongText", $"VarChar({length})")

@@ -307,9 +307,9 @@ Public Class SqLiteManager
         Select Case dataType
             Case ColumnDataType.Bool
                 Return "Boolean"
-            Case ColumnDataType.DateTime
+            Case ColumnDataType.Date
                 Return "DateTime"
-            Case ColumnDataType.Int
+            Case ColumnDataType.Integer
                 If length = 0 Then
                     Return "Int"
                 Else
@@ -317,7 +317,7 @@ Public Class SqLiteManager
                     ' gives plain Int.
                     Return String.Format("BigInt({0})", length)
                 End If
-            Case ColumnDataType.VarChar
+            Case ColumnDataType.String
                 If length = 0 Then
                     Return "Text"
                 Else

@@ -19,7 +19,7 @@ Imports SolneZa.SDK.VirtualFileSystem
 #End Region
 
 Partial Class StreamFile
-    Inherits Page
+    Inherits System.Web.UI.Page
 
 #Region " Private Objects "
 

@@ -44,13 +44,13 @@ Public Class Upload
                 ShowInvalidUploadDescriptorError()
             End If
 
-            setting = New Database.XmlField(CType(uploadDescriptor, String))
+            setting = New SolneZa.SDK.Database.XmlField(CType(uploadDescriptor, String))
             ViewState("uploadDescriptor") = CType(uploadDescriptor, String)
 
             LabelUploadPath.Text = CType(setting.GetValue("path"), String)
 
         Else
-            setting = New Database.XmlField(CType(ViewState("uploadDescriptor"), String))
+            setting = New SolneZa.SDK.Database.XmlField(CType(ViewState("uploadDescriptor"), String))
         End If
 
         backgroundColor = CType(setting.GetValue("backcolor"), String)
@@ -275,7 +275,7 @@ Public Class Upload
                 Next
 
                 ' Raise Inspect Files event
-                Dim inspectEvent As New IntegrationEventArgs(New FileEventInfo(Me.GetType().ToString(), CType(setting.GetValue("username", String.Empty), String), CType(setting.GetValue("local", String.Empty), String), filesToInspect, FileAction.Create))
+                Dim inspectEvent As New IntegrationEventArgs(New FileEventInfo(Me.GetType().ToString(), CType(setting.GetValue("username", String.Empty), String), CType(setting.GetValue("local", String.Empty), String), filesToInspect, FileAction.Created))
                 inspectEvent.Command = "Inspect Files"
                 IntegrationManager.ExecuteCommand(Objects.Server.GetServerFromCache(MonitorConfiguration.ThisServerId), inspectEvent)
             End If

@@ -140,7 +140,7 @@ Public Class ServiceSftp
             LogManager.Write(My.Resources.Message_ServiceIsStarted1 & Me._monitorService.Name & My.Resources.Message_ServiceIsStarted2 & tcpPort & My.Resources.Message_ServiceIsStarted3, LogType.Information)
             Me._status = ServiceStatus.Running
         Catch ex As Exception
-            Me._status = ServiceStatus.Failed
+            Me._status = ServiceStatus.Error
             LogManager.WriteError(ex)
         Finally
             If createdDatabaseManager Then
@@ -181,7 +181,7 @@ Public Class ServiceSftp
             ConsoleUtilities.ClearLastLine()
             LogManager.Write(My.Resources.Message_ServiceIsStopped1 & Me._monitorService.Name & My.Resources.Message_ServiceIsStopped2, LogType.Information)
         Catch exception As Exception
-            Me._status = ServiceStatus.Failed
+            Me._status = ServiceStatus.Error
             LogManager.WriteError(exception)
         End Try
     End Sub
@@ -295,18 +295,18 @@ Public Class ServiceSftp
 
                     Misc.Network.RegisterValidLogin(e.ClientAddress.ToString)
 
-                    If obj.UserType <> UserType.Administrator Then
+                    If obj.UserType <> UserType.Admin Then
                         Cache.ClearCache("HasPermission_{obj.UserId}_11_2")
                         If Not SecurityManager.UserHasPermission(obj.UserId, "Ftp", 2) Then
                             e.Session.SendMessage(My.Resources.Message_ServiceAccessDenied)
-                            LogManager.WriteToLog("", $"User {obj.UserName} tried to login to 'Ftp' but doesn't have access to the service. Client IP: {e.ClientAddress}", True, LogType.UserAction, $"Login to service refused for {LogType.UserAction.ToString.ToLower}")
+                            LogManager.WriteToLog("", $"User {obj.UserName} tried to login to 'Ftp' but doesn't have access to the service. Client IP: {e.ClientAddress}", True, LogType.UserActivity, $"Login to service refused for {LogType.UserActivity.ToString.ToLower}")
                             Return
                         End If
                     End If
 
-                    If obj.Status = UserStatus.Disabled Then
+                    If obj.Status = UserStatus.Suspended Then
                         e.Session.SendMessage(My.Resources.Message_AccountIsDisabled)
-                        LogManager.WriteToLog("", $"User {obj.UserName} tried to login to 'Ftp' but the account is marked as disabled. Client IP: {e.ClientAddress}", True, LogType.UserAction, $"Login to service refused for {LogType.UserAction.ToString.ToLower}")
+                        LogManager.WriteToLog("", $"User {obj.UserName} tried to login to 'Ftp' but the account is marked as disabled. Client IP: {e.ClientAddress}", True, LogType.UserActivity, $"Login to service refused for {LogType.UserActivity.ToString.ToLower}")
                         Return
                     End If
 
@@ -314,14 +314,14 @@ Public Class ServiceSftp
                         obj.ExecuteModuleCommand("SetUserLastFileServerAccessTime", e.ClientAddress, True)
                     Catch ex As Exception
                         e.Session.SendMessage($"{My.Resources.Message_AuthenticationFailed} - {ex.Message}")
-                        LogManager.WriteToLog("", $"User {obj.UserName} received a login failure ({ex.Message}). Client IP: {e.ClientAddress}", True, LogType.UserAction, $"Login to service refused for {LogType.UserAction.ToString.ToLower}")
+                        LogManager.WriteToLog("", $"User {obj.UserName} received a login failure ({ex.Message}). Client IP: {e.ClientAddress}", True, LogType.UserActivity, $"Login to service refused for {LogType.UserActivity.ToString.ToLower}")
                         Return
                     End Try
 
                     Dim ret = obj.ExecuteModuleCommand("GetVirtualDirectories", e.ClientAddress)
 
                     session.IsFileServerAccount = SecurityManager.RoleHasPermission(obj.RoleId, "Service - File Server", 28)
-                    If (ApplySpeedLimitsAdmins And obj.UserType = UserType.Administrator) Or obj.UserType <> UserType.Administrator Then
+                    If (ApplySpeedLimitsAdmins And obj.UserType = UserType.Admin) Or obj.UserType <> UserType.Admin Then
                         session.DownloadLimit = MaxDownload
                         session.UploadLimit = MaxUpload
                     End If
@@ -330,11 +330,11 @@ Public Class ServiceSftp
                     AssignVirtualDirectoriesRebex(ret, e, session, username)
                     e.Accept(username, session)
 
-                    LogManager.WriteToLog("", $"User {obj.UserName} successfully logged in. Client IP: {e.ClientAddress}", True, LogType.UserAction, $"Login to service refused for {LogType.Success.ToString.ToLower}")
+                    LogManager.WriteToLog("", $"User {obj.UserName} successfully logged in. Client IP: {e.ClientAddress}", True, LogType.UserActivity, $"Login to service refused for {LogType.Login.ToString.ToLower}")
                 Else
                     Misc.Network.RegisterInvalidLogin(e.ClientAddress.ToString)
                     obj.ExecuteModuleCommand("SetUserLastFileServerAccessTime", e.ClientAddress, False)
-                    LogManager.WriteToLog("", $"User {obj.UserName} tried to login to 'Ftp' but the user sent an invalid username. Client IP: {e.ClientAddress}", True, LogType.UserAction, $"Login to service refused for {LogType.UserAction.ToString.ToLower}")
+                    LogManager.WriteToLog("", $"User {obj.UserName} tried to login to 'Ftp' but the user sent an invalid username. Client IP: {e.ClientAddress}", True, LogType.UserActivity, $"Login to service refused for {LogType.UserActivity.ToString.ToLower}")
                 End If
             Else
                 Misc.Network.RegisterInvalidLogin(e.ClientAddress.ToString)
@@ -344,7 +344,7 @@ Public Class ServiceSftp
                 Catch
                 End Try
                 obj.ExecuteModuleCommand("SetUserLastFileServerAccessTime", e.ClientAddress, False)
-                LogManager.WriteToLog("", $"User {e.UserName} tried to login to 'Ftp' but the user sent an invalid username. Client IP: {e.ClientAddress}", True, LogType.UserAction, $"Login to service refused for {LogType.UserAction.ToString.ToLower}")
+                LogManager.WriteToLog("", $"User {e.UserName} tried to login to 'Ftp' but the user sent an invalid username. Client IP: {e.ClientAddress}", True, LogType.UserActivity, $"Login to service refused for {LogType.UserActivity.ToString.ToLower}")
             End If
         Finally
             If databaseThreadWasCreated Then DatabaseManager.DisconnectThreadConnection()
@@ -367,23 +367,23 @@ Public Class ServiceSftp
             If System.IO.File.Exists("config\apacheWebServerModule.xml") And Not session.IsSystemAccount And Not session.IsFileServerAccount Then
             Dim fieldWebApacheConfig = New XmlField
             fieldWebApacheConfig.LoadFromFile("config\apacheWebServerModule.xml")
-            restrictLinuxExe = CType(fieldWebApacheConfig.GetValue("RestrictLinuxExe", False), Boolean) And Misc.Server.GetCurrentOperatingSystem = Objects.OperatingSystem.Linux
+            restrictLinuxExe = CType(fieldWebApacheConfig.GetValue("RestrictLinuxExe", False), Boolean) And Misc.Server.GetCurrentOperatingSystem = SolneZa.SDK.Objects.OperatingSystem.Linux
             restrictServiceExe = CType(fieldWebApacheConfig.GetValue("RestrictServiceExe", False), Boolean)
 
             Dim apacheConfigPath = CStr(fieldWebApacheConfig.GetValue("ConfigPath", String.Empty))
             If String.IsNullOrEmpty(apacheConfigPath) = False Then
                 hasWebapacheConf = True
                 webapachDirectorySecurity = New VirtualDirectorySecurity()
-                    webapachDirectorySecurity.PermissionMode = PermissionMode.FullControl
-                    webapachDirectorySecurity.Permissions = Permission.Read
-                    webapachDirectorySecurity.PermissionType = PermissionType.FilesInDirectoryOnly
+                    webapachDirectorySecurity.PermissionMode = PermissionMode.Advanced
+                    webapachDirectorySecurity.Permissions = SolneZa.SDK.VirtualFileSystem.Permission.Read
+                    webapachDirectorySecurity.PermissionType = SolneZa.SDK.VirtualFileSystem.PermissionType.File
                     webapachDirectorySecurity.Filters = apacheConfigPath
             End If
         End If
 
             For Each o In virtualDirectories
 
-                If o.ReturnStatus <> ReturnStatus.Successful Or o.ReturnData Is Nothing Then Continue For
+                If o.ReturnStatus <> ReturnStatus.Ok Or o.ReturnData Is Nothing Then Continue For
 
                 Dim dirs = DirectCast(o.ReturnData, VirtualDirectorySecurity())
                 For Each d In dirs
@@ -407,18 +407,18 @@ Public Class ServiceSftp
                         For Each a In d.AdditionalPermissions
                             If a.Filters Is Nothing = False AndAlso a.Filters.TrimEnd.Equals(String.Empty) = False Then
                                 Select Case a.PermissionType
-                                    Case PermissionType.FilesInDirectoryOnly, PermissionType.DirectoryAndFilters
+                                    Case SolneZa.SDK.VirtualFileSystem.PermissionType.File, SolneZa.SDK.VirtualFileSystem.PermissionType.FilePath
                                         For Each fn In a.Filters.Split(";"c)
                                             fn = fn.Trim()
                                             If fn <> String.Empty Then
-                                                If a.PermissionType = PermissionType.FilesInDirectoryOnly Then
+                                                If a.PermissionType = SolneZa.SDK.VirtualFileSystem.PermissionType.File Then
                                                     dir.SetFilePermissions(fn, a.Permissions)
                                                 Else
                                                     dir.SetFilePermissions(Path.Combine(dir.PhysicalPath, fn), a.Permissions)
                                                 End If
                                             End If
                                         Next
-                                    Case PermissionType.AllSubdirectories
+                                    Case SolneZa.SDK.VirtualFileSystem.PermissionType.SubDirectoryPath
                                         For Each fn In a.Filters.Split(";"c)
                                             fn = fn.Trim()
                                             If fn <> String.Empty Then
@@ -554,7 +554,7 @@ Public Class ServiceSftp
         Dim vdir = ResolveVirtualDirectoryRebex(e.Node)
         Dim physicalPath = vdir.CombineWithPhysicalPath(e.Node.Path.StringPath)
 
-        If vdir.FolderHasPermission(physicalPath, Permission.ReadAttributes) = False Then
+        If vdir.FolderHasPermission(physicalPath, SolneZa.SDK.VirtualFileSystem.Permission.SkipDirectoryListingSecurity) = False Then
             e.ResultChildren = e.ResultChildren.Where(Function(x)
                                                           Dim Result As Boolean
                                                           Dim physicalPathOfFile = vdir.CombineWithPhysicalPath(x.Path.StringPath)
@@ -616,12 +616,12 @@ Public Class ServiceSftp
             If e.ContentParameters.AccessType = NodeContentAccess.Write Or e.ContentParameters.AccessType = NodeContentAccess.ReadWrite Then
 
                 Select Case Misc.Server.GetCurrentOperatingSystem
-                    Case Objects.OperatingSystem.Windows
+                    Case SolneZa.SDK.Objects.OperatingSystem.Windows
                         Try
                             Misc.Windows.SetFileOwner(physicalPath, Misc.Windows.GetOwner(Path.GetDirectoryName(physicalPath)).ToString)
                         Catch
                         End Try
-                    Case Objects.OperatingSystem.Linux
+                    Case SolneZa.SDK.Objects.OperatingSystem.Linux
                         If Not Misc.Linux.IsRoot Then Exit Select
                         Try
                             Misc.Linux.SetFileOwnerAutoDetect(physicalPath)
@@ -634,7 +634,7 @@ Public Class ServiceSftp
                 Dim attributeField = vdir.DirectorySecurity.Attributes
                 If attributeField Is Nothing Then attributeField = New XmlField()
 
-                If Not _logEvent Then _threadPool.QueueWork(New FileEventInfo(Me.GetType().ToString(), CStr(attributeField.GetValue("ServerUserName", String.Empty)), CStr(attributeField.GetValue("ServerPassword", String.Empty)), physicalPath, FileAction.Create), AddressOf FileEventWorker.CallEvent)
+                If Not _logEvent Then _threadPool.QueueWork(New FileEventInfo(Me.GetType().ToString(), CStr(attributeField.GetValue("ServerUserName", String.Empty)), CStr(attributeField.GetValue("ServerPassword", String.Empty)), physicalPath, FileAction.Created), AddressOf FileEventWorker.CallEvent)
             ElseIf e.ContentParameters.AccessType = NodeContentAccess.Read Then
                 LogManager.WriteUserActivity("Rebex Server - SFTP", ResolveVirtualDirectoryUsernameRebex(e.Node), ResolveVirtualDirectoryClientIpRebex(e.Node), physicalPath, "Get/Read file")
             End If
@@ -672,7 +672,7 @@ Public Class ServiceSftp
             Dim attributeField = vdir.DirectorySecurity.Attributes
             If attributeField Is Nothing Then attributeField = New XmlField()
 
-            _threadPool.QueueWork(New FileEventInfo(Me.GetType().ToString(), CStr(attributeField.GetValue("ServerUserName", String.Empty)), CStr(attributeField.GetValue("ServerPassword", String.Empty)), physicalPath, FileAction.Delete), AddressOf FileEventWorker.CallEvent)
+            _threadPool.QueueWork(New FileEventInfo(Me.GetType().ToString(), CStr(attributeField.GetValue("ServerUserName", String.Empty)), CStr(attributeField.GetValue("ServerPassword", String.Empty)), physicalPath, FileAction.Deleted), AddressOf FileEventWorker.CallEvent)
         End If
 
     End Sub
@@ -697,12 +697,12 @@ Public Class ServiceSftp
         Dim physicalPath = vdir.CombineWithPhysicalPath(e.ResultNode.Path.StringPath)
 
         Select Case Misc.Server.GetCurrentOperatingSystem
-            Case Objects.OperatingSystem.Windows
+            Case SolneZa.SDK.Objects.OperatingSystem.Windows
                 Try
                     Misc.Windows.SetFileOwner(physicalPath, Misc.Windows.GetOwner(Path.GetDirectoryName(physicalPath)).ToString)
                 Catch
                 End Try
-            Case Objects.OperatingSystem.Linux
+            Case SolneZa.SDK.Objects.OperatingSystem.Linux
                 If Not Misc.Linux.IsRoot Then Exit Select
                 Try
                     Misc.Linux.SetFileOwnerAutoDetect(physicalPath)
@@ -715,7 +715,7 @@ Public Class ServiceSftp
         If e.ResultNode.IsFile Then
             Dim attributeField = vdir.DirectorySecurity.Attributes
             If attributeField Is Nothing Then attributeField = New XmlField()
-            If Not _logEvent Then _threadPool.QueueWork(New FileEventInfo(Me.GetType().ToString(), CStr(attributeField.GetValue("ServerUserName", String.Empty)), CStr(attributeField.GetValue("ServerPassword", String.Empty)), physicalPath, FileAction.Create), AddressOf FileEventWorker.CallEvent)
+            If Not _logEvent Then _threadPool.QueueWork(New FileEventInfo(Me.GetType().ToString(), CStr(attributeField.GetValue("ServerUserName", String.Empty)), CStr(attributeField.GetValue("ServerPassword", String.Empty)), physicalPath, FileAction.Created), AddressOf FileEventWorker.CallEvent)
         Else
             LogManager.WriteUserActivity("Rebex Server - SFTP", ResolveVirtualDirectoryUsernameRebex(e.ResultNode), ResolveVirtualDirectoryClientIpRebex(e.ResultNode), physicalPath, "Create directory")
         End If
@@ -771,12 +771,12 @@ Public Class ServiceSftp
         Dim newPhysicalPath = vdir.CombineWithPhysicalPath(e.ResultNode.Path.StringPath)
 
         Select Case Misc.Server.GetCurrentOperatingSystem
-            Case Objects.OperatingSystem.Windows
+            Case SolneZa.SDK.Objects.OperatingSystem.Windows
                 Try
                     Misc.Windows.SetFileOwner(newPhysicalPath, Misc.Windows.GetOwner(Path.GetDirectoryName(newPhysicalPath)).ToString)
                 Catch
                 End Try
-            Case Objects.OperatingSystem.Linux
+            Case SolneZa.SDK.Objects.OperatingSystem.Linux
                 If Not Misc.Linux.IsRoot Then Exit Select
                 Try
                     Misc.Linux.SetFileOwnerAutoDetect(newPhysicalPath)
@@ -808,7 +808,7 @@ Public Class ServiceSftp
             Try
                 Dim args As New IntegrationEventArgs(New Object() {CType(state, FileEventInfo)})
                 args.Command = "FileEvent"
-                IntegrationManager.ExecuteCommand(Objects.Server.GetServerFromCache(MonitorConfiguration.ThisServerId), args)
+                IntegrationManager.ExecuteCommand(SolneZa.SDK.Objects.Server.GetServerFromCache(MonitorConfiguration.ThisServerId), args)
             Catch ex As Exception
                 LogManager.WriteError(ex)
             End Try

@@ -97,11 +97,11 @@ Public Class ServiceV2
             End If
 
             If CBool(_databaseArgs.GetValue("disabled", False)) Then
-                _status = ServiceStatus.Enabled
-                LogManager.Write("The " & _serviceInfo.Name & " service is disabled on this server.", LogType.Info)
+                _status = ServiceStatus.Running
+                LogManager.Write("The " & _serviceInfo.Name & " service is disabled on this server.", LogType.Information)
                 Return
             Else
-                LogManager.Write("Initializing the " & _serviceInfo.Name & " service...", LogType.Info)
+                LogManager.Write("Initializing the " & _serviceInfo.Name & " service...", LogType.Information)
             End If
 
             _status = ServiceStatus.Initializing
@@ -205,7 +205,7 @@ Public Class ServiceV2
 
             ' Only a non-IPv6 instance creates the companion, so this never recurses. The
             ' companion shares the same monitor and database arguments and is started before
-            ' this instance reports Enabled.
+            ' this instance reports Running.
             If CBool(_databaseArgs.GetValue("enable_ipv6", False)) And IpV6Instance = False Then
                 ParentInstance = New ServiceV2()
                 ParentInstance.IpV6Instance = True
@@ -214,11 +214,11 @@ Public Class ServiceV2
             End If
 
             If IpV6Instance = False Then
-                LogManager.Write("The " & _serviceInfo.Name & " service is listening on port " & CStr(_ftpServer.Port) & " " & currentmode, LogType.Info)
+                LogManager.Write("The " & _serviceInfo.Name & " service is listening on port " & CStr(_ftpServer.Port) & " " & currentmode, LogType.Information)
             End If
-            _status = ServiceStatus.Enabled
+            _status = ServiceStatus.Running
         Catch ex As Exception
-            _status = ServiceStatus.Failed
+            _status = ServiceStatus.Error
             LogManager.WriteError(ex)
         Finally
             If createdDatabaseManager Then
@@ -242,7 +242,7 @@ Public Class ServiceV2
     Public Sub [Stop]() Implements IMonitorService.Stop
         Try
             If IpV6Instance = False Then
-                LogManager.Write("Shutting down the " & _serviceInfo.Name & " service...", LogType.Info)
+                LogManager.Write("Shutting down the " & _serviceInfo.Name & " service...", LogType.Information)
             End If
             _status = ServiceStatus.Stopping
             If MonitorConfiguration.ThisServer.uPnPPortForwardingEnabled Then
@@ -284,30 +284,30 @@ Public Class ServiceV2
 
                 _status = ServiceStatus.Disabled
                 ConsoleUtilities.ClearLastLine()
-                LogManager.Write("The " & _serviceInfo.Name & " service has shut down.", LogType.Info)
+                LogManager.Write("The " & _serviceInfo.Name & " service has shut down.", LogType.Information)
             End If
         Catch ex As Exception
-            _status = ServiceStatus.Failed
+            _status = ServiceStatus.Error
             LogManager.WriteError(ex)
         End Try
     End Sub
 
     Public Sub Pause() Implements IMonitorService.Pause
         _status = ServiceStatus.Paused
-        LogManager.Write("The " & _serviceInfo.Name & " service is no longer accepting connections.", LogType.Info)
+        LogManager.Write("The " & _serviceInfo.Name & " service is no longer accepting connections.", LogType.Information)
     End Sub
 
     Public Sub [Resume]() Implements IMonitorService.Resume
         ' Only a paused service can resume. Other states are left unchanged.
         If _status = ServiceStatus.Paused Then
-            _status = ServiceStatus.Enabled
-            LogManager.Write("The " & _serviceInfo.Name & " service is now accepting connections.", LogType.Info)
+            _status = ServiceStatus.Running
+            LogManager.Write("The " & _serviceInfo.Name & " service is now accepting connections.", LogType.Information)
         End If
     End Sub
 
     Public Sub Restart() Implements IMonitorService.Restart
-        ' Stop runs only from Enabled. Start runs in every case.
-        If _status = ServiceStatus.Enabled Then
+        ' Stop runs only from Running. Start runs in every case.
+        If _status = ServiceStatus.Running Then
             [Stop]()
         End If
         Start()
@@ -360,7 +360,7 @@ Public Class ServiceV2
                         e.IsAuthorized = True
                         Dim cultem As FtpUserAccountItem = New FtpUserAccountItem(e.UserName, password, e.UserName, _virtualFileHandler.VirtualRoot, FtpServerPermissions.All)
                         e.Account = cultem
-                        Dim response As CommandResponseList = New User().ExecuteModuleCommand("user_login_ok", e.Connection.IP.ToString())
+                        Dim response As CommandResponseList = New User().ExecuteModuleCommand("GetVirtualDirectories", e.Connection.IP.ToString())
                         HandlevaluePermissions(response, e)
                         If ApplySpeedLimitsInternal = True Then
                             SessionInfos(e.Connection.GetHashCode()).DownloadLimit = MaxDownload
@@ -431,7 +431,7 @@ Public Class ServiceV2
                     e.Account = New FtpUserAccountItem(CStr(lu.UserId), lu.Password, lu.FullName, _virtualFileHandler.VirtualRoot, FtpServerPermissions.All)
 
                     ' Root users skip the FTPServerV2 permission check.
-                    If lu.UserType <> UserType.Root Then
+                    If lu.UserType <> UserType.Admin Then
                         Cache.ClearCache("AutoLogin")
 
                         If Not SecurityManager.UserHasPermission(lu.UserId, "FTPServerV2", 2) Then
@@ -448,7 +448,7 @@ Public Class ServiceV2
                         End If
                     End If
 
-                    If lu.Status = UserStatus.AccountSuspended Then
+                    If lu.Status = UserStatus.Suspended Then
                         e.IsAuthorized = False
                         SendMessage("Your account has been suspended.", e.Connection)
                         LogManager.WriteToLog(String.Empty,
@@ -473,7 +473,7 @@ Public Class ServiceV2
                         Return
                     End Try
 
-                    Dim virtualDirectories As CommandResponseList = lu.ExecuteModuleCommand("get_virtual_server_list", e.Connection.PeerIP)
+                    Dim virtualDirectories As CommandResponseList = lu.ExecuteModuleCommand("GetVirtualDirectories", e.Connection.PeerIP)
                     ' Must be set before HandlevaluePermissions, which reads
                     ' IsFileServerAccount to decide whether the override file applies to this
                     ' session.
@@ -483,7 +483,7 @@ Public Class ServiceV2
 
                     ' Non-root users always get the speed limits. Root users get them only
                     ' when ApplySpeedLimitsAdmins is set.
-                    If (ApplySpeedLimitsAdmins = True And lu.UserType = UserType.Root) Or (lu.UserType <> UserType.Root) Then
+                    If (ApplySpeedLimitsAdmins = True And lu.UserType = UserType.Admin) Or (lu.UserType <> UserType.Admin) Then
                         SessionInfos(e.Connection.GetHashCode()).DownloadLimit = MaxDownload
                         SessionInfos(e.Connection.GetHashCode()).UploadLimit = MaxUpload
                     End If
@@ -567,9 +567,9 @@ Public Class ServiceV2
                 ' One shared deny rule blocks FileRead for every pattern in the blacklist. It
                 ' is appended to every mapped directory.
                 vDenyPermSet = New VirtualDirectorySecurity()
-                vDenyPermSet.PermissionMode = PermissionMode.Deny
-                vDenyPermSet.Permissions = Permission.FileRead
-                vDenyPermSet.PermissionType = SolneZa.SDK.VirtualFileSystem.PermissionType.Filter
+                vDenyPermSet.PermissionMode = PermissionMode.None
+                vDenyPermSet.Permissions = SolneZa.SDK.VirtualFileSystem.Permission.ReadFile
+                vDenyPermSet.PermissionType = SolneZa.SDK.VirtualFileSystem.PermissionType.File
                 vDenyPermSet.Filters = vdenyfor
             End If
         End If
@@ -606,23 +606,23 @@ Public Class ServiceV2
                                 If additionalVirtualDir.Filters IsNot Nothing AndAlso
                     Not additionalVirtualDir.Filters.TrimEnd(New Char() {}).Equals(String.Empty) Then
                                     Select Case additionalVirtualDir.PermissionType
-                                        Case SolneZa.SDK.VirtualFileSystem.PermissionType.Filter, SolneZa.SDK.VirtualFileSystem.PermissionType.File
-                                            ' Filters are separated by semicolons. Filter-type
-                                            ' entries pass the pattern as given. File-type
+                                        Case SolneZa.SDK.VirtualFileSystem.PermissionType.File, SolneZa.SDK.VirtualFileSystem.PermissionType.FilePath
+                                            ' Filters are separated by semicolons. File-type
+                                            ' entries pass the pattern as given. FilePath-type
                                             ' entries are combined with the directory's physical
                                             ' path.
                                             For Each filter As [String] In additionalVirtualDir.Filters.Split(";"c)
                                                 filter = filter.Trim()
                                                 If filter <> [String].Empty Then
-                                                    If additionalVirtualDir.PermissionType = SolneZa.SDK.VirtualFileSystem.PermissionType.Filter Then
+                                                    If additionalVirtualDir.PermissionType = SolneZa.SDK.VirtualFileSystem.PermissionType.File Then
                                                         vdirObj.SetFilePermissions(filter, additionalVirtualDir.Permissions)
                                                     Else
                                                         vdirObj.SetFilePermissions(Path.Combine(vdirObj.PhysicalPath, filter), additionalVirtualDir.Permissions)
                                                     End If
                                                 End If
                                             Next
-                                        Case SolneZa.SDK.VirtualFileSystem.PermissionType.Directory
-                                            ' Directory entries are likewise semicolon separated
+                                        Case SolneZa.SDK.VirtualFileSystem.PermissionType.SubDirectoryPath
+                                            ' SubDirectoryPath entries are likewise semicolon separated
                                             ' and resolved against the physical path.
                                             For Each subDirectory As [String] In additionalVirtualDir.Filters.Split(";"c)
                                                 subDirectory = subDirectory.Trim()

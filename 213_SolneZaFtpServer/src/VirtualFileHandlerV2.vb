@@ -357,7 +357,7 @@ Public Class VirtualFileHandlerV2
 
                 If Not DisableLogging Then
                     ' New and overwritten uploads are both reported as Updated.
-                    Pool.QueueWork(New FileEventInfo(Me.GetType().ToString, fileModel.GetValue("Sendpath", String.Empty), fileModel.GetValue("Sendkey", String.Empty), realPath, FileAction.Updated), AddressOf FileEventWorker.Entry)
+                    Pool.QueueWork(New FileEventInfo(Me.GetType().ToString, fileModel.GetValue("Sendpath", String.Empty), fileModel.GetValue("Sendkey", String.Empty), realPath, FileAction.Created), AddressOf FileEventWorker.Entry)
                 End If
             End If
         Catch ex As Exception
@@ -498,8 +498,8 @@ Public Class VirtualFileHandlerV2
             End If
 
             If virtualDir.CanListDirectory(dir.FullName) Then
-                ' ListFolderWithoutPermissions skips the per-item read and view checks below.
-                Dim hasAdvancedPermission As Boolean = virtualDir.FolderHasPermission(dir.FullName, Permission.ListFolderWithoutPermissions)
+                ' SkipDirectoryListingSecurity skips the per-item read and view checks below.
+                Dim hasAdvancedPermission As Boolean = virtualDir.FolderHasPermission(dir.FullName, SolneZa.SDK.VirtualFileSystem.Permission.SkipDirectoryListingSecurity)
                 For Each info As System.IO.FileSystemInfo In dir.GetFileSystemInfos
                     Dim fileSys As FtpFileInfo = CreateFileInfo(info, virtualDir)
 

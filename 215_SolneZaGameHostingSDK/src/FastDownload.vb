@@ -14,6 +14,14 @@ Public Class FastDownload
     ''' Shared across instances; serialises property upserts.
     ''' </summary>
     Private Shared syncObjQueue As New Object
+    ''' <summary>
+    ''' Statements on the Files table of the index, filled with String.Format from values already
+    ''' passed through PrepareSqlValue (name; name, size, date quotes; name, compressed name, size,
+    ''' date quotes), as StartSync writes them.
+    ''' </summary>
+    Friend Const DeleteFileQuery As String = "DELETE FROM Files WHERE FileName={0}"
+    Friend Const InsertFileESQuery As String = "INSERT INTO Files (FileName, FileSize, DateModified) VALUES ({0}, {1}, {2}{3}{4})"
+    Friend Const InsertFileCompressedQuery As String = "INSERT INTO Files (FileName, FileCompressName, FileSize, DateModified) VALUES ({0},{1}, {2}, {3}{4}{5})"
     Private _currentFiles As System.Collections.Generic.List(Of String)
     Private _service As Service
     Private _server As Objects.Server

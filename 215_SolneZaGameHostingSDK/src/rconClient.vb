@@ -708,7 +708,7 @@ Public Class rconClient
         ''' </summary>
         Function Login(ByVal password As String) As Boolean
             'get the md5 string
-            Dim passmd5 As String = Misc.MD5.GetMD5HashString(_banner & password)
+            Dim passmd5 As String = Misc.Hash.GetHashString(Misc.Algorithm.MD5, _banner & password)
 
             'send the password
             _tcpClient.WriteLine("A" & passmd5)
@@ -1022,7 +1022,7 @@ Public Class rconClient
 
     Private Class RconPacket
         Private textEncoding As Encoding = Encoding.ASCII
-        Private randomGenerator As New Random(DateTime.Now.Millisecond)
+        Private randomGenerator As New System.Random(DateTime.Now.Millisecond)
         Private packetSize As Integer
         Private requestId As Integer
         Private requestType As Integer
@@ -1079,7 +1079,7 @@ Public Class rconClient
             Dim challenge As String = SendRequest(request, "challenge")
             ' The second request proves the password by hashing "challenge:password". For example
             ' "abc" and "pw" hash "abc:pw".
-            Dim authCommand As String = String.Format("authenticate {0}", Misc.Hash.GetHashString(Misc.Algorithm.Algo_MD5, String.Format("{0}:{1}", challenge, password)))
+            Dim authCommand As String = String.Format("authenticate {0}", Misc.Hash.GetHashString(Misc.Algorithm.MD5, String.Format("{0}:{1}", challenge, password)))
             request = CreateRequest(server, port)
             authResult = SendRequest(request, authCommand)
             ' The command is sent only after an exact "authorized" reply. Otherwise the

@@ -5,7 +5,7 @@ Imports SolneZa.GameHosting.SDK.Objects
 ''' icons on the selected TeamSpeak service, and page 3 icons on role feature flags.
 ''' </summary>
 Public Class IconManager
-    Inherits SolneZa.Interfaces.Web.IconManager
+    Implements SolneZa.Interfaces.Web.IconManager
 
     Public Sub New()
     End Sub
@@ -14,7 +14,7 @@ Public Class IconManager
     ''' Any module, page or icon id not matched below reaches the end without a Return, so the
     ''' function returns False and the icon stays hidden.
     ''' </summary>
-    Public Overrides Function CanDisplayIcon(ByVal moduleId As String, ByVal pageId As Integer, ByVal iconId As Integer) As Boolean
+    Public Function CanDisplayIcon(ByVal moduleId As String, ByVal pageId As Integer, ByVal iconId As Integer) As Boolean Implements SolneZa.Interfaces.Web.IconManager.CanDisplayIcon
         If moduleId = ModuleIdConstants.GameHosting And pageId = 23 Then
             ' All three selections are read once for every icon. Each case checks only the
             ' ones it uses, so a missing game does not hide icons that need only the service.
@@ -185,7 +185,7 @@ Public Class IconManager
         Dim currentGame As Game = Game.GetSelectedGame()
         If currentGame Is Nothing Then Return False
         ' Admins skip the role lookup entirely, so role flags never hide anything from them.
-        If SolneZa.SDK.Web.Session.GetCurrentUser().UserType = SolneZa.SDK.Objects.UserType.Admin Then Return True
+        If SolneZa.SDK.Session.GetCurrentUser().UserType = SolneZa.SDK.Objects.UserType.Admin Then Return True
         ' Each role keeps one bitmask per game; for example, GameId 7 uses the key
         ' "GameImportFeatures_7".
         Dim appDataKey = String.Format("GameImportFeatures_{0}", currentGame.GameId)

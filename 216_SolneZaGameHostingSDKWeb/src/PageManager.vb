@@ -1,17 +1,18 @@
 Imports SolneZa.GameHosting.SDK.Objects
+Imports ParentPageInfo = SolneZa.Interfaces.Web.PageManager.ParentPageInfo
 
 ''' <summary>
 ''' Gives the back-link target of each game hosting page as a page id with an optional action
 ''' name. Nothing means the page has no parent.
 ''' </summary>
 Public Class PageManager
-    Inherits SolneZa.Interfaces.Web.PageManager
+    Implements SolneZa.Interfaces.Web.PageManager
 
     ''' <summary>
     ''' Unlisted pages, and listed pages whose required selection is absent, return Nothing.
     ''' Branches that end without a Return also yield Nothing.
     ''' </summary>
-    Public Overrides Function GetParentPage(ByVal moduleId As String, ByVal pageId As Integer) As ParentPageInfo
+    Public Function GetParentPage(ByVal moduleId As String, ByVal pageId As Integer) As ParentPageInfo Implements SolneZa.Interfaces.Web.PageManager.GetParentPage
         If moduleId Is Nothing Then
             Return Nothing
         ElseIf moduleId = ModuleIdConstants.GameHosting And (pageId = 23 Or pageId = 84) Then
@@ -24,7 +25,7 @@ Public Class PageManager
                 If Service.GetSelectedService().IsVoiceServer Then
                     ' AndAlso binds tighter than OrElse. The owner, a sub user of the owner,
                     ' or a client lacking SupportManage goes to 13; any other user goes to 21.
-                    If currentService.UserId = SolneZa.SDK.Web.Session.GetCurrentUser.UserId OrElse currentService.UserId = SolneZa.SDK.Web.Session.GetCurrentUser.SubUserOwnerId OrElse SolneZa.SDK.Web.Session.GetCurrentUser.UserType = SolneZa.SDK.Objects.UserType.Client AndAlso Not SolneZa.SDK.Security.SecurityManager.CurrentUserHasPermission(SolneZa.SDK.Security.StandardPermission.SupportManage) Then
+                    If currentService.UserId = SolneZa.SDK.Session.GetCurrentUser.UserId OrElse currentService.UserId = SolneZa.SDK.Session.GetCurrentUser.SubUserOwnerId OrElse SolneZa.SDK.Session.GetCurrentUser.UserType = SolneZa.SDK.Objects.UserType.User AndAlso Not SolneZa.SDK.Security.SecurityManager.CurrentUserHasPermission(SolneZa.SDK.Security.StandardPermission.SupportManage) Then
                         Return New ParentPageInfo(moduleId, 13)
                     Else
                         Return New ParentPageInfo(moduleId, 21)
@@ -32,7 +33,7 @@ Public Class PageManager
                 Else
                     ' Same ownership rule as the voice branch, with 12 for the owner side and
                     ' 22 for everyone else.
-                    If currentService.UserId = SolneZa.SDK.Web.Session.GetCurrentUser.UserId OrElse currentService.UserId = SolneZa.SDK.Web.Session.GetCurrentUser.SubUserOwnerId OrElse SolneZa.SDK.Web.Session.GetCurrentUser.UserType = SolneZa.SDK.Objects.UserType.Client AndAlso Not SolneZa.SDK.Security.SecurityManager.CurrentUserHasPermission(SolneZa.SDK.Security.StandardPermission.SupportManage) Then
+                    If currentService.UserId = SolneZa.SDK.Session.GetCurrentUser.UserId OrElse currentService.UserId = SolneZa.SDK.Session.GetCurrentUser.SubUserOwnerId OrElse SolneZa.SDK.Session.GetCurrentUser.UserType = SolneZa.SDK.Objects.UserType.User AndAlso Not SolneZa.SDK.Security.SecurityManager.CurrentUserHasPermission(SolneZa.SDK.Security.StandardPermission.SupportManage) Then
                         Return New ParentPageInfo(moduleId, 12)
                     Else
                         Return New ParentPageInfo(moduleId, 22)
@@ -51,7 +52,7 @@ Public Class PageManager
             Dim currentService As TeamSpeakService = TeamSpeakService.GetSelectedTeamSpeakService()
             If currentService Is Nothing Then
                 Return Nothing
-            ElseIf currentService.UserId = SolneZa.SDK.Web.Session.GetCurrentUser.UserId OrElse currentService.UserId = SolneZa.SDK.Web.Session.GetCurrentUser.SubUserOwnerId OrElse SolneZa.SDK.Web.Session.GetCurrentUser.UserType = SolneZa.SDK.Objects.UserType.Client AndAlso Not SolneZa.SDK.Security.SecurityManager.CurrentUserHasPermission(SolneZa.SDK.Security.StandardPermission.SupportManage) Then
+            ElseIf currentService.UserId = SolneZa.SDK.Session.GetCurrentUser.UserId OrElse currentService.UserId = SolneZa.SDK.Session.GetCurrentUser.SubUserOwnerId OrElse SolneZa.SDK.Session.GetCurrentUser.UserType = SolneZa.SDK.Objects.UserType.User AndAlso Not SolneZa.SDK.Security.SecurityManager.CurrentUserHasPermission(SolneZa.SDK.Security.StandardPermission.SupportManage) Then
                 Return New ParentPageInfo(moduleId, 13)
             Else
                 Return New ParentPageInfo(moduleId, 21)

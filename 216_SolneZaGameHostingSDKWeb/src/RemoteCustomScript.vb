@@ -28,7 +28,7 @@ Public Class RemoteCustomScript
         Dim currentUser As User = Session.GetCurrentUser
         ' For admin users, disabled-type users and holders of ViewRemoteAdminIps, "localhost" is
         ' stored instead of the client IP.
-        If currentUser.UserType = UserType.AdminUser OrElse currentUser.UserType = UserType.DisabledUser OrElse SolneZa.SDK.Security.SecurityManager.UserHasPermission(currentUser, "SpecialPermissions", SolneZa.SDK.Security.SpecialPermissionType.ViewRemoteAdminIps) Then remoteIp = "localhost"
+        If currentUser.UserType = UserType.Admin OrElse currentUser.UserType = UserType.SubAdmin OrElse SolneZa.SDK.Security.SecurityManager.UserHasPermission(currentUser, "SpecialPermissions", SolneZa.SDK.Security.SpecialPermissionType.ViewRemoteAdminIps) Then remoteIp = "localhost"
         _db.SetValue("UserName", currentUser.UserName)
         _db.SetValue("UserId", currentUser.UserId)
         _db.SetValue("RemoteIpAddress", remoteIp)

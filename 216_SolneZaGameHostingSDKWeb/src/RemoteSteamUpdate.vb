@@ -29,7 +29,7 @@ Public Class RemoteSteamUpdate
 
         ' For admin users, disabled-type users and holders of ViewRemoteAdminIps, "localhost" is
         ' stored instead of the client IP.
-        If currentUser.UserType = UserType.AdminUser OrElse currentUser.UserType = UserType.DisabledUser OrElse SolneZa.SDK.Security.SecurityManager.UserHasPermission(currentUser, "SpecialPermissions", SolneZa.SDK.Security.SpecialPermissionType.ViewRemoteAdminIps) Then remoteIp = "localhost"
+        If currentUser.UserType = UserType.Admin OrElse currentUser.UserType = UserType.SubAdmin OrElse SolneZa.SDK.Security.SecurityManager.UserHasPermission(currentUser, "SpecialPermissions", SolneZa.SDK.Security.SpecialPermissionType.ViewRemoteAdminIps) Then remoteIp = "localhost"
 
         _db.SetValue("UserName", currentUser.UserName)
         _db.SetValue("RemoteIpAddress", remoteIp)

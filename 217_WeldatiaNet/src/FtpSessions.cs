@@ -1,3 +1,5 @@
+// Missing classes of part 217 (declared nowhere in the source): FtpServer's session list and the
+// command-line reader FtpSession uses, written from their callers.
 using System.Collections.Generic;
 using System.Text;
 

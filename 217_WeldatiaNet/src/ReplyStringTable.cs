@@ -1,3 +1,5 @@
+// Missing class of part 217 (declared nowhere in the source): the reply table FtpServer.ServerName
+// builds, written from FtpSession's Reply calls.
 using System.Collections;
 using Weldatia.Net;
 
@@ -27,6 +29,7 @@ internal static class ReplyStringTable
         replies[451] = "451 Requested action aborted: local error in processing.";
         replies[500] = "500 Syntax error, command unrecognized.";
         replies[501] = "501 Syntax error in parameters or arguments.";
+        // 520 is what FtpSession sends when ClientLogin refuses; on the wire that is a 530.
         replies[520] = "530 Login incorrect.";
         replies[530] = "530 Not logged in.";
         replies[550] = "550 Requested action not taken: file unavailable.";

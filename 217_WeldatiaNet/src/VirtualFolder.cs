@@ -1,3 +1,5 @@
+// Missing classes of part 217 (declared nowhere in the source): the virtual folders, virtual files
+// and folder listing FtpSession uses, written from its calls.
 using System;
 using System.Collections;
 using System.Collections.Generic;

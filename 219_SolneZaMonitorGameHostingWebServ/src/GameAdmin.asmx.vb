@@ -164,7 +164,7 @@ Public Class GameAdmin
 
 
                         ' The tool is given execute permission before its first start on Unix.
-                        If SolneZa.SDK.Misc.Server.GetCurrentOperatingSystem() = SolneZa.SDK.Objects.OperatingSystem.Unix AndAlso Not SolneZa.SDK.Misc.Linux.IsExecutable(proc.StartInfo.FileName) Then
+                        If SolneZa.SDK.Misc.Server.GetCurrentOperatingSystem() = SolneZa.SDK.Objects.OperatingSystem.Linux AndAlso Not SolneZa.SDK.Misc.Linux.IsExecutable(proc.StartInfo.FileName) Then
                             SolneZa.SDK.Misc.Linux.MakeExecutable(proc.StartInfo.FileName)
                         End If
                         proc.Start()

@@ -27,7 +27,7 @@ Public Class ModuleApiGateway
         VerifyWebServer()
 
         Try
-            Dim messageArgs As New ModuleApiMessageArgs(ModuleApiMessageType.ExecuteCommand, commandName, arguments, waitForResponse)
+            Dim messageArgs As New ModuleApiMessageArgs(ModuleApiMessageType.Command, commandName, arguments, waitForResponse)
             IModuleApiGateway.GetInstance().SendMessage(messageArgs)
             commandResponse.Response = messageArgs.Response
 

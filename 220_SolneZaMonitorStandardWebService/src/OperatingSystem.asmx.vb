@@ -50,7 +50,7 @@ Public Class OperatingSystem
 				' If cpuCount is equal to 1, then the average percentage will be the same as the utilization of that processor
 				' and we don't have to do anything else other than return that processor's utilization.
 				If (cpuCount = 1) Then
-					Return {CInt(ServiceManager.GetInstance().GetVirtualServerCpuUsage(VirtualServerId))}
+					Return {CInt(SDK.Remote.ServiceManager.GetInstance().GetVirtualServerCpuUsage(VirtualServerId))}
 				End If
 
 				' The array of processor percentages will be the size of the cpu list plus one. This because the average percentage using all processors must be included as the last element.
@@ -133,9 +133,9 @@ Public Class OperatingSystem
 			Dim currServer As SolneZa.SDK.Objects.Server = SolneZa.SDK.Objects.Server.GetServerFromCache(VirtualServerId)
 			If (Utility.IsServiceManagerRunning()) Then
 				If (currServer.Memory > 0) Then
-					Return currServer.Memory - ServiceManager.GetInstance().GetVirtualServerMemoryUsage(VirtualServerId)
+					Return currServer.Memory - SDK.Remote.ServiceManager.GetInstance().GetVirtualServerMemoryUsage(VirtualServerId)
 				Else
-					Return GetTotalSystemMemory() - ServiceManager.GetInstance().GetVirtualServerMemoryUsage(VirtualServerId)
+					Return GetTotalSystemMemory() - SDK.Remote.ServiceManager.GetInstance().GetVirtualServerMemoryUsage(VirtualServerId)
 				End If
 			Else
 				Return currServer.Memory
@@ -225,7 +225,7 @@ Public Class OperatingSystem
 				End If
 
 				For Each response As CommandResponse In DirectCast(pServer.ExecuteModuleCommand("IsPortAvailable", dbProvider, ipAddress, port), List(Of CommandResponse))
-					If (response.ReturnStatus = ReturnStatus.ModuleError) Then
+					If (response.ReturnStatus = ReturnStatus.SafeError) Then
 						Return False
 					End If
 				Next
@@ -351,7 +351,7 @@ Public Class OperatingSystem
 				End If
 
 				For Each response As CommandResponse In DirectCast(pServer.ExecuteModuleCommand("IsPortAvailable", dbProvider, ipAddress, ports), List(Of CommandResponse))
-					If (response.ReturnStatus = ReturnStatus.ModuleError) Then
+					If (response.ReturnStatus = ReturnStatus.SafeError) Then
 						Return False
 					End If
 				Next

@@ -51,7 +51,7 @@ Public Class ServerUtilities
 
 
     Private Function CallModuleApi(ByVal action As String, ByVal data As Object) As Object
-        Dim modMsgArgs As New ModuleApiMessageArgs(ModuleApiMessageType.Request, action, data, True)
+        Dim modMsgArgs As New ModuleApiMessageArgs(ModuleApiMessageType.Command, action, data, True)
         IModuleApiGateway.GetInstance().SendMessage(modMsgArgs)
         If modMsgArgs.Exception IsNot Nothing Then
             Throw modMsgArgs.Exception
@@ -1191,7 +1191,7 @@ Public Class ServerUtilities
                     End If
 
                     If Utility.IsServiceManagerRunning() Then
-                        ServiceManager.GetInstance().SetServiceManagerAffinityAndPriority(affinity, thisPriority, numaNode)
+                        SDK.Remote.ServiceManager.GetInstance().SetServiceManagerAffinityAndPriority(affinity, thisPriority, numaNode)
                     End If
 
                 Case SDK.Objects.OperatingSystem.Linux
@@ -1231,7 +1231,7 @@ Public Class ServerUtilities
                     End If
 
                     If Utility.IsServiceManagerRunning() Then
-                        ServiceManager.GetInstance().SetServiceManagerAffinityAndPriority(affinity, thisPriority)
+                        SDK.Remote.ServiceManager.GetInstance().SetServiceManagerAffinityAndPriority(affinity, thisPriority)
                     End If
 
                 Case Else

@@ -10,11 +10,13 @@ Imports SolneZa.SDK.Miscellaneous
 Imports SolneZa.SDK.Objects
 Imports SolneZa.SDK.Remote
 Imports SolneZa.SDK.Security
-Imports SolneZa.SDK.Web
 
 <System.Web.Services.WebService([Namespace]:="http://www.vendor.example/Monitor/Standard/ServiceManager")> _
 Public Class ServiceManager
     Inherits WebServiceBase
+
+    ''' <summary>Text of a database deadlock error; a call that fails with it is retried.</summary>
+    Private Const DeadlockText As String = "Deadlock"
 
 #Region "Service Manager Web Methods"
 

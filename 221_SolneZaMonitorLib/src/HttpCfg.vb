@@ -36,7 +36,7 @@ Friend NotInheritable Class HttpCfg
     Private Function GetSolneZaCertificateThumbPrint(ByRef thumbPrint As String) As Boolean
         Dim solnezaKey As System.Security.Cryptography.X509Certificates.X509Certificate2 = SecurityManager.GetSolneZaCertificate()
         If solnezaKey Is Nothing Then
-            LogManager.Write("Unable to load SSL certificate for SolneZa.exe on " & Environment.MachineName & ", attempting to install it now...", New Object() {thumbPrint}, LogType.Info)
+            LogManager.Write("Unable to load SSL certificate for SolneZa.exe on " & Environment.MachineName & ", attempting to install it now...", New Object() {thumbPrint}, LogType.Information)
 
             Dim installKeyProcess As New Process
             ' SCPM_USE_OLD_BINDING_SCRIPT set to "true" in any case selects httpcfg.cmd. Any other
@@ -57,7 +57,7 @@ Friend NotInheritable Class HttpCfg
             installKeyProcess.WaitForExit()
 
             If installKeyProcess.ExitCode = 0 Then
-                LogManager.Write("Successfully installed SSL Certificate!", New Object() {thumbPrint}, LogType.Info)
+                LogManager.Write("Successfully installed SSL Certificate!", New Object() {thumbPrint}, LogType.Information)
                 ' The certificate is looked up again after install, because exit code 0 alone does
                 ' not prove it can be loaded.
                 solnezaKey = SecurityManager.GetSolneZaCertificate()
@@ -163,7 +163,7 @@ Friend NotInheritable Class HttpCfg
         Next
 
         If Not blnBind Then
-            LogManager.Write(String.Format("Binding IP Server {0}", iPServerId), New Object() {iPServerId, thumbPrint}, LogType.Info)
+            LogManager.Write(String.Format("Binding IP Server {0}", iPServerId), New Object() {iPServerId, thumbPrint}, LogType.Information)
             LogManager.Write(String.Format("Binding IP Server {0}", iPServerId), New Object() {iPServerId, thumbPrint}, LogType.Console)
 
             ' Adds a binding only when no token matched.
@@ -174,7 +174,7 @@ Friend NotInheritable Class HttpCfg
             httpCfgList.WaitForExit()
 
             If httpCfgList.ExitCode = 0 Then
-                LogManager.Write("Successfully bound IP!", New Object() {iPServerId, thumbPrint}, LogType.Info)
+                LogManager.Write("Successfully bound IP!", New Object() {iPServerId, thumbPrint}, LogType.Information)
                 LogManager.Write("Successfully bound IP!", New Object() {iPServerId, thumbPrint}, LogType.Console)
                 blnBind = True
             Else

@@ -236,7 +236,7 @@ Friend NotInheritable Class LinuxHttpCfg
             End Using
         End If
 
-        LogManager.Write(String.Format("Binding IP Server {0}", iPServerId), New Object() {iPServerId}, LogType.Info)
+        LogManager.Write(String.Format("Binding IP Server {0}", iPServerId), New Object() {iPServerId}, LogType.Information)
 
         'Proxy to TCAHelper on Linux.
         Using bind As Process = New Process
@@ -264,7 +264,7 @@ Friend NotInheritable Class LinuxHttpCfg
             ' Only exit code 0 counts as success. Otherwise the full argument string and stderr
             ' are logged, and the method returns False.
             If bind.ExitCode = 0 Then
-                LogManager.Write("Successfully bound IP!", New Object() {iPServerId}, LogType.Info)
+                LogManager.Write("Successfully bound IP!", New Object() {iPServerId}, LogType.Information)
                 Return True
             Else
                 LogManager.WriteError(New Exception(String.Format("Failed binding  {0}  Err:{1}", bind.StartInfo.Arguments, err)), New Object() {iPServerId})

@@ -16,9 +16,9 @@ Public Class ModuleApiGatewayProxy
     ''' Sends a message to the provider
     ''' </summary>
     Public Sub SendMessage(ByRef e As SDK.Remote.ModuleApiMessageArgs) Implements SDK.Remote.IModuleApiGatewayProxy.SendMessage
-        ' Only Control messages are handled; other types return with Success unchanged.
+        ' Only command messages are handled; other types return with Success unchanged.
         Select Case e.MessageType
-            Case SDK.Remote.ModuleApiMessageType.Control
+            Case SDK.Remote.ModuleApiMessageType.Command
                 ' Three reserved names go to Monitor hooks before the command lookup, so a command
                 ' with one of these names is never reached.
                 If e.Message = "get_CachedService" Then

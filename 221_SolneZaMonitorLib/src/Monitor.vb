@@ -229,7 +229,7 @@ Public Class Monitor
 
             For i As Integer = CType(MonitorConfiguration.ServerComponents, ArrayList).Count - 1 To 0 Step -1
                 Dim c As ServerEnabledComponent = DirectCast(CType(MonitorConfiguration.ServerComponents, ArrayList)(i), ServerEnabledComponent)
-                If (c.Status = ServiceStatus.Started Or c.SeparateProcess) AndAlso (Not (c.ComponentType = ServerComponentType.MonitorService) Or Misc.Server.GetCurrentOperatingSystem() = Objects.OperatingSystem.LinuxOperatingSystem) Then
+                If (c.Status = ServiceStatus.Started Or c.SeparateProcess) AndAlso (Not (c.ComponentType = ServerComponentType.MonitorService) Or Misc.Server.GetCurrentOperatingSystem() = Objects.OperatingSystem.Linux) Then
                     Try
                         c.Stop()
                     Catch
@@ -237,12 +237,12 @@ Public Class Monitor
                 End If
             Next
 
-            If Misc.Server.GetCurrentOperatingSystem() = Objects.OperatingSystem.WindowsOperatingSystem Then
+            If Misc.Server.GetCurrentOperatingSystem() = Objects.OperatingSystem.Windows Then
                 Misc.Windows.KillProcessTree()
             End If
 
             If Not updating Then
-                If Misc.Server.GetCurrentOperatingSystem() = Objects.OperatingSystem.WindowsOperatingSystem Then File.Delete("TCServer.lock")
+                If Misc.Server.GetCurrentOperatingSystem() = Objects.OperatingSystem.Windows Then File.Delete("TCServer.lock")
             End If
 
         Catch ex As Exception
@@ -254,7 +254,7 @@ Public Class Monitor
     End Sub
 
     Public Sub AcceptConsoleCommands()
-        If Misc.Server.GetCurrentOperatingSystem() = Objects.OperatingSystem.LinuxOperatingSystem AndAlso Not String.IsNullOrEmpty(Environment.GetEnvironmentVariable("TCA_DOCKER")) _
+        If Misc.Server.GetCurrentOperatingSystem() = Objects.OperatingSystem.Linux AndAlso Not String.IsNullOrEmpty(Environment.GetEnvironmentVariable("TCA_DOCKER")) _
             AndAlso Environment.GetEnvironmentVariable("TCA_DOCKER").ToLower() = "true" Then
             ' No CommandManager.AcceptConsoleCommands() in docker as we will interact only with the
             ' container IO not with the host OS
@@ -275,9 +275,9 @@ Public Class Monitor
                 Dim CmdParam As String = command.Substring(command.LastIndexOf(" ") + 1)
                 Dim currentOS = Misc.Server.GetCurrentOperatingSystem()
                 Select Case currentOS
-                    Case Objects.OperatingSystem.WindowsOperatingSystem
+                    Case Objects.OperatingSystem.Windows
                         ImportSelfSignedCertificate(CmdParam)
-                    Case Objects.OperatingSystem.LinuxOperatingSystem
+                    Case Objects.OperatingSystem.Linux
                         ImportSelfSignedCertificateLinux(CmdParam)
                     Case Else
                         Throw New NotImplementedException
@@ -294,7 +294,7 @@ Public Class Monitor
 
     Private Shared Sub ImportSelfSignedCertificate(ByVal hostname As String)
 
-        LogManager.Write(String.Format("Refreshing self-signed certificate for {0}", hostname), LogType.Important)
+        LogManager.Write(String.Format("Refreshing self-signed certificate for {0}", hostname), LogType.Information)
 
         ' If we get here, then we will have a local certificate so find it and create a binding.
         Dim store As X509Store = New X509Store(StoreName.My, StoreLocation.LocalMachine)
@@ -340,12 +340,12 @@ Public Class Monitor
             MonitorConfiguration.ThisServer.SupportsDirectFileTransfer = True
             MonitorConfiguration.ThisServer.Save()
 
-            LogManager.Write(String.Format("Self-signed certificate with Subject Name '{0}' imported into TCA Certificate Store ", hostname), LogType.Important)
+            LogManager.Write(String.Format("Self-signed certificate with Subject Name '{0}' imported into TCA Certificate Store ", hostname), LogType.Information)
 
             Dim objHttpCfg = New HttpCfg
             objHttpCfg.AddSslCertificate(MonitorConfiguration.ThisServer.SecurePort, sGuid)
 
-            LogManager.Write(String.Format("Bound certificate {0} to port https://*:{1}/", hostname, MonitorConfiguration.ThisServer.SecurePort), LogType.Important)
+            LogManager.Write(String.Format("Bound certificate {0} to port https://*:{1}/", hostname, MonitorConfiguration.ThisServer.SecurePort), LogType.Information)
 
             ' Reset remote console with new certificate!
             CommandManager.ProcessCommand("remoteconsole stop")
@@ -358,7 +358,7 @@ Public Class Monitor
 
     Private Shared Sub ImportSelfSignedCertificateLinux(ByVal hostname As String)
 
-        LogManager.Write(String.Format("Refreshing self-signed certificate for {0}", hostname), LogType.Important)
+        LogManager.Write(String.Format("Refreshing self-signed certificate for {0}", hostname), LogType.Information)
 
         Dim owner = Misc.Linux.GetOwner("ipfw.sh")
         Dim sh As String = File.ReadAllText("ipfw.sh")
@@ -422,14 +422,14 @@ Public Class Monitor
 
             If Not user.ComparePassword(CType(data(LocalStrings.GetString(159432491)), String)) Then Throw New Exception("Invalid username and/or password.")
 
-            If user.UserType <> UserType.SharedHostingUser Then Throw New Exception("Invalid user.")
+            If user.UserType <> UserType.Admin Then Throw New Exception("Invalid user.")
 
             Dim currentServer As Objects.Server = New Objects.Server
 
             currentServer.CreatedBy = user.UserId
             currentServer.Enabled = True
             currentServer.IsMaster = False
-            currentServer.OperatingSystem = Objects.OperatingSystem.WindowsOperatingSystem
+            currentServer.OperatingSystem = Objects.OperatingSystem.Windows
             currentServer.MonitorVirtualDirectory = "SolneZa-Monitor"
             currentServer.PublicVirtualDirectory = "shared"
             currentServer.PrimaryIp = CType(data(LocalStrings.GetString(159432634)), String)
@@ -639,7 +639,7 @@ Public Class Monitor
 
             Dim connectionField = New XmlField()
 
-            If currentServer.OperatingSystem = Objects.OperatingSystem.WindowsOperatingSystem Then
+            If currentServer.OperatingSystem = Objects.OperatingSystem.Windows Then
                 connectionField.LoadXml(Resources.Objects.Server.Xml_WindowsConfigFileFormat(currentServer.ServerId, engineId, securityToken, encryptedConnectionString, remoteConnectionEnabled, encryptedPassword))
             Else
                 connectionField.LoadXml(Resources.Objects.Server.Xml_LinuxConfigFileFormat(currentServer.ServerId, engineId, securityToken, encryptedConnectionString, remoteConnectionEnabled, encryptedPassword))
@@ -687,7 +687,7 @@ Public Class Monitor
 
             If Not user.ComparePassword(CType(data(LocalStrings.GetString(159429653)), String)) Then Throw New Exception("Invalid username and/or password.")
 
-            If user.UserType <> UserType.SharedHostingUser Then Throw New Exception("Invalid user.")
+            If user.UserType <> UserType.Admin Then Throw New Exception("Invalid user.")
 
             Dim s As Objects.Server
             For Each s In Objects.Server.GetServers()

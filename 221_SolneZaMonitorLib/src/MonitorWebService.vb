@@ -112,7 +112,7 @@ Friend Class MonitorWebService : Inherits WebHostServiceBase
                     Utility.AppSettings(String.Format(LocalStrings.amm(159423098), connectionDatabase)))
                 config.AppSettings.Settings.Add(LocalStrings.amm(159423024), Utility.AppSettings.Get(LocalStrings.amm(159423024)))
             Else
-                Dim dbProvider = Database.DatabaseManager.CreateDatabaseManager()
+                Dim dbProvider = SDK.Database.DatabaseManager.CreateDatabaseManager()
                 connectionDatabase = dbProvider.DatabaseEngineId
                 ' The connection is needed only for the engine id, so it is dropped at once.
                 dbProvider.Disconnect()
@@ -208,7 +208,7 @@ CheckLicense:
                             End If
                         End If
                     ElseIf MonitorConfiguration.Status = Interfaces.Server.ServiceStatus.Unresponsive Then
-                        Dim masterServer As Server =
+                        Dim masterServer As Objects.Server =
                                 Objects.Server.GetServerFromCache(MonitorConfiguration.MasterServerId)
                         checkUrl = masterServer.ServerUtilitiesService.Url
                         Dim licenseInfo As LicenseInfo = masterServer.ServerUtilitiesService.GetLicenseInfo

@@ -9,7 +9,7 @@ Imports SolneZa.SDK.Security
 Imports SolneZa.WebServer
 
 Partial Friend NotInheritable Class PublicWebService
-  Inherits SolneZa.WebServer.WebHostServiceBase
+  Inherits WebHostServiceBase
 
   Private _useOwnServer As Boolean = False
   Private WithEvents serverProcess As Process
@@ -188,7 +188,7 @@ Partial Friend NotInheritable Class PublicWebService
 
               addUser = True
             Else
-              LogManager.Write(String.Format(LocalStrings.amm(159425390), userName), SolneZa.Interfaces.Logging.LogType.Failure)
+              LogManager.Write(String.Format(LocalStrings.amm(159425390), userName), SolneZa.Interfaces.Logging.LogType.Error)
             End If
           Else
             addUser = True

@@ -183,7 +183,7 @@ Public Class WebHostServiceBase
 
         ' On Unix without authentication, the port is 8080 unless SOLNEZA_PORT holds a number.
         ' With authentication it is the configured standard port.
-        If Misc.Server.GetCurrentOperatingSystem = Objects.OperatingSystem.Unix Then
+        If Misc.Server.GetCurrentOperatingSystem = Objects.OperatingSystem.Linux Then
             If _requireAuthentication Then
                 standardPort = MonitorConfiguration.ThisServer.StandardPort
             Else
@@ -209,7 +209,7 @@ Public Class WebHostServiceBase
                 If MonitorConfiguration.ThisServer.SecurePort > 0 Then
                     _myServer.AddPrefix("https://" & bindAddress, MonitorConfiguration.ThisServer.SecurePort, _virtualDir)
                 End If
-            ElseIf (Misc.Server.GetCurrentOperatingSystem = Objects.OperatingSystem.Unix And Not String.IsNullOrEmpty(Environment.GetEnvironmentVariable("SOLNEZA_SECURE_PORT"))) Then
+            ElseIf (Misc.Server.GetCurrentOperatingSystem = Objects.OperatingSystem.Linux And Not String.IsNullOrEmpty(Environment.GetEnvironmentVariable("SOLNEZA_SECURE_PORT"))) Then
 
                 Dim secureport As Integer = CInt(Environment.GetEnvironmentVariable("SOLNEZA_SECURE_PORT"))
 

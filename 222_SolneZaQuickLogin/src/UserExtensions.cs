@@ -48,7 +48,7 @@ namespace SolneZa.QuickLogin
                 {
                     // Load our authentication cookies
                     var authCookie = FormsAuthentication.GetAuthCookie(tokenSearch.User.UserId.ToString(), true);
-                    var userData = new FormsAuthenticationCookieData { ["lastlogdate"] = tokenSearch.User.LastLoginUtc.ToString(CultureInfo.InvariantCulture), ["lastlogip"] = tokenSearch.User.LastLoginIp, ["userkey"] = tokenSearch.User.CustomFields["__TCA:COOKIE_KEY"].ToString(), ["userid"] = tokenSearch.User.UserId.ToString() };
+                    var userData = new SDK.Session.FormsAuthenticationCookieData { ["lastlogdate"] = tokenSearch.User.LastLoginUtc.ToString(CultureInfo.InvariantCulture), ["lastlogip"] = tokenSearch.User.LastLoginIp, ["userkey"] = tokenSearch.User.CustomFields["__TCA:COOKIE_KEY"].ToString(), ["userid"] = tokenSearch.User.UserId.ToString() };
                     var decryptedData = FormsAuthentication.Decrypt(authCookie.Value);
                     if (decryptedData != null)
                     {

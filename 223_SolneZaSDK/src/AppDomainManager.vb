@@ -274,7 +274,7 @@ Public Class AppDomainManager
                     Try
                         internalCommand.Status = CommandStatus.Executing
                         internalCommand.ReturnValue = internalCommand.Command.Invoke(args)
-                        internalCommand.Status = CommandStatus.Complete
+                        internalCommand.Status = CommandStatus.Completed
                     Catch ex As Exception
                         If Utility.IsDebugEnabled() Then
                             Console.WriteLine(ex.ToString)

@@ -108,7 +108,7 @@ Public Class LogManager
 		' Log name example: logPrefix "User" and userName "admin" give "User\activityadmin".
 		' The backslash puts each prefix in its own subfolder once the name is combined with
 		' the log path.
-		WriteToLog(String.Empty, String.Format("[User: {0}] [IP: {1}] [Path: {2}] [Action: {3}]", "", clientIP, path, action), True, LogType.Activity, String.Format("{0}\{1}{2}", logPrefix, LogType.Activity.ToString.ToLower, userName))
+		WriteToLog(String.Empty, String.Format("[User: {0}] [IP: {1}] [Path: {2}] [Action: {3}]", "", clientIP, path, action), True, LogType.UserActivity, String.Format("{0}\{1}{2}", logPrefix, LogType.UserActivity.ToString.ToLower, userName))
 
 	End Sub
 
@@ -222,7 +222,7 @@ Public Class LogManager
 	''' </summary>
 	''' <param name="ex">The exception which contains the message and the source.</param>
 	''' <param name="args">The arguments which need to be added to the message.</param>
-	Public Shared Sub WriteError(ByVal ex As Exception, ByVal args() As Object)
+	Public Shared Sub WriteError(ByVal ex As Exception, ByVal ParamArray args() As Object)
 
 		If (ex.Message <> "Thread was being aborted") Then
 
@@ -364,7 +364,7 @@ Public Class LogManager
 	''' </summary>
 	''' <param name="message">The message to write to the log.</param>
 	''' <param name="logType">The type of log to use.</param>
-	Public Shared Sub Write(ByVal message As String, ByVal logType As LogType)
+	Public Shared Sub Write(ByVal message As String, Optional ByVal logType As LogType = LogType.Information)
 
 		WriteToLog(String.Empty, message, True, logType)
 
@@ -566,7 +566,7 @@ Public Class LogManager
 					' Others go to the handler only when it has an solneza_write method, and
 					' any failure there is ignored.
 					Select Case logType
-						Case LogType.Database, LogType.Remote, LogType.Activity
+						Case LogType.Database, LogType.Remote, LogType.UserActivity
 						Case Else
 							Try
 								Dim handler As IHttpHandler = HttpContext.Current.CurrentHandler
@@ -656,7 +656,7 @@ Public Class LogManager
 			' Every other type is appended to console.log in the logFile directory, whatever
 			' its logName.
 			Select Case logType
-				Case LogType.Database, LogType.Remote, LogType.Activity
+				Case LogType.Database, LogType.Remote, LogType.UserActivity
 				Case Else
 					SyncLock logFileLock
 						' Open or create the log file

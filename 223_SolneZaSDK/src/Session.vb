@@ -23,7 +23,7 @@ Public Class Session
         If Not SolneZa.SDK.Session.GetCurrentUser() Is Nothing Then
             ' The sign-out is logged before the cookies are cleared, while the current user can
             ' still be read.
-            Logging.LogManager.Write(String.Format(My.Resources.UserLogout, SolneZa.SDK.Session.GetCurrentUser().UserName, My.Resources.From, SolneZa.SDK.Utility.GetWebClientIp()), LogType.Security)
+            LogManager.Write(String.Format(My.Resources.UserLogout, SolneZa.SDK.Session.GetCurrentUser().UserName, My.Resources.From, SolneZa.SDK.Utility.GetWebClientIp()), LogType.Security)
         End If
 
         If IsAuthenticated() Then
@@ -111,10 +111,10 @@ Public Class Session
 
             'Check if the user is disabled or the site is in maintenance mode
 
-            If currentUser.Status = UserStatus.Disabled Then
+            If currentUser.Status = UserStatus.Suspended Then
                 LogOut()
                 ' Security Log
-                Logging.LogManager.Write(String.Format(My.Resources.UserDisabledFailLogin, currentUser.UserName, My.Resources.From, SolneZa.SDK.Utility.GetWebClientIp()), LogType.Failed)
+                LogManager.Write(String.Format(My.Resources.UserDisabledFailLogin, currentUser.UserName, My.Resources.From, SolneZa.SDK.Utility.GetWebClientIp()), LogType.InvalidLogin)
                 ' Register the invalid login
                 Network.RegisterInvalidLogin(SolneZa.SDK.Utility.GetWebClientIp)
                 Return LoginResponse.DisabledUser
@@ -124,7 +124,7 @@ Public Class Session
 
                 ' During maintenance, Administrator users and Account users whose OwnerId is not 2
                 ' are turned away. All other users may still sign in.
-                If currentUser.UserType = UserType.Administrator OrElse (currentUser.UserType = UserType.Account And Not currentUser.OwnerId = 2) Then
+                If currentUser.UserType = UserType.Admin OrElse (currentUser.UserType = UserType.SubAdmin And Not currentUser.OwnerId = 2) Then
                     LogOut()
                     Return LoginResponse.MaintenanceMode
                 End If
@@ -162,7 +162,7 @@ Public Class Session
             If Not currentUser.SetLastLogin(GetUserIP, Now) Then
                 LogOut()
                 ' Security Log
-                Logging.LogManager.Write(String.Format(My.Resources.LoginSaveFailed, currentUser.UserName, My.Resources.From, SolneZa.SDK.Utility.GetWebClientIp()), LogType.Failed)
+                LogManager.Write(String.Format(My.Resources.LoginSaveFailed, currentUser.UserName, My.Resources.From, SolneZa.SDK.Utility.GetWebClientIp()), LogType.InvalidLogin)
                 ' Register the invalid login
                 Network.RegisterInvalidLogin(SolneZa.SDK.Utility.GetWebClientIp)
                 Return LoginResponse.WrongPassword
@@ -225,7 +225,7 @@ Public Class Session
             System.Web.HttpContext.Current.User = New System.Security.Principal.GenericPrincipal(New FormsIdentity(newTicket), Nothing)
 
             ' Security Log
-            Logging.LogManager.Write(String.Format(My.Resources.UserSuccessLogin, currentUser.UserName, My.Resources.From, SolneZa.SDK.Utility.GetWebClientIp()), LogType.Security)
+            LogManager.Write(String.Format(My.Resources.UserSuccessLogin, currentUser.UserName, My.Resources.From, SolneZa.SDK.Utility.GetWebClientIp()), LogType.Security)
 
             ' The value is the Base64 of the UserId digits, so UserId 42 is stored as "NDI=".
             Utility.SetCookieValue(My.Resources.SessionCookieName, Convert.ToBase64String(Text.Encoding.Default.GetBytes(CStr(currentUser.UserId))), False)
@@ -262,10 +262,10 @@ Public Class Session
                 currentUser = New User
                 Try : currentUser.UserName = userName : Catch : End Try
                 currentUser.ExecuteModuleCommand("AccountLogin", Net.IPAddress.Parse(SolneZa.SDK.Utility.GetWebClientIp), False)
-                Logging.LogManager.Write(String.Format(My.Resources.UserNotFoundFailLogin, userName, My.Resources.From, SolneZa.SDK.Utility.GetWebClientIp()), LogType.Failed)
+                LogManager.Write(String.Format(My.Resources.UserNotFoundFailLogin, userName, My.Resources.From, SolneZa.SDK.Utility.GetWebClientIp()), LogType.InvalidLogin)
             Else
                 currentUser.ExecuteModuleCommand("AccountLogin", Net.IPAddress.Parse(SolneZa.SDK.Utility.GetWebClientIp), False)
-                Logging.LogManager.Write(String.Format(My.Resources.WrongPass, currentUser.UserName, My.Resources.From, SolneZa.SDK.Utility.GetWebClientIp()), LogType.Failed)
+                LogManager.Write(String.Format(My.Resources.WrongPass, currentUser.UserName, My.Resources.From, SolneZa.SDK.Utility.GetWebClientIp()), LogType.InvalidLogin)
             End If
 
             ' Register the invalid login
@@ -459,7 +459,7 @@ Public Class Session
 
             If SolneZa.SDK.Utility.IsWebMaintenanceMode Then
 
-                If currentUser.UserType = UserType.Administrator OrElse (currentUser.UserType = UserType.Account And Not currentUser.OwnerId = 2) Then
+                If currentUser.UserType = UserType.Admin OrElse (currentUser.UserType = UserType.SubAdmin And Not currentUser.OwnerId = 2) Then
                     LogOut()
 
                     If System.Web.HttpContext.Current.Request.QueryString("returnUrl") Is Nothing Then
@@ -491,7 +491,7 @@ Public Class Session
 
             'Security Log
             If currentUser.SetLastLogin(GetUserIP, Now) Then
-                Logging.LogManager.Write(String.Format(My.Resources.UserSuccessLogin, currentUser.UserName, My.Resources.From, SolneZa.SDK.Utility.GetWebClientIp()), LogType.Security)
+                LogManager.Write(String.Format(My.Resources.UserSuccessLogin, currentUser.UserName, My.Resources.From, SolneZa.SDK.Utility.GetWebClientIp()), LogType.Security)
                 ' On the Logout page, a returnUrl is followed only if IsLocalUrl accepts it;
                 ' otherwise the user goes to the home page.
                 If Utility.GetCurrentPageName(True).Equals("Logout", StringComparison.OrdinalIgnoreCase) Then

@@ -12,7 +12,7 @@ Imports SolneZa.SDK.Misc.Compression
 ''' Handles one archive path per instance. Progress is raised through the ExtractFile and
 ''' CreateArchiveFile events, and AbortOnException chooses between rethrowing and logging.
 ''' </summary>
-Friend NotInheritable Class TarManager
+Partial Friend NotInheritable Class TarManager
     Implements k, j, IDisposable
 
     Private _abortOnException As Boolean
@@ -162,7 +162,7 @@ Friend NotInheritable Class TarManager
                     Select Case extensionText
                         Case ".tar"
                             '' Just unarchive
-                            Using tar As New TarInputStream(throttled)
+                            Using tar As New TarInputStream(throttled) With {.IsStreamOwner = False}
                                 _hasTotalUncompressedSize = True
                                 _totalUncompressedSize = tar.Length
                                 tar.Close()
@@ -185,7 +185,7 @@ Friend NotInheritable Class TarManager
                                 ' The decompressed copy gets its own throttle. The outer throttle
                                 ' only governs reading the compressed file.
                                 decompressedStream = New ThrottledStream(New FileStream(tempFile, FileMode.Open, FileAccess.Read, FileShare.ReadWrite), 0)
-                                Using tar As New TarInputStream(decompressedStream)
+                                Using tar As New TarInputStream(decompressedStream) With {.IsStreamOwner = False}
                                     _hasTotalUncompressedSize = True
                                     _totalUncompressedSize = tar.Length
                                     tar.Close()
@@ -599,7 +599,7 @@ Friend NotInheritable Class TarManager
                     Select Case extensionText
                         Case ".tar"
                             '' Just unarchive
-                            Using tar As New TarInputStream(throttled)
+                            Using tar As New TarInputStream(throttled) With {.IsStreamOwner = False}
                                 _hasTotalUncompressedSize = True
                                 _totalUncompressedSize = tar.Length
                                 tar.Close()
@@ -620,7 +620,7 @@ Friend NotInheritable Class TarManager
                                 writeStream.Close()
 
                                 decompressedStream = New ThrottledStream(New FileStream(tempFile, FileMode.Open, FileAccess.Read, FileShare.ReadWrite), 0)
-                                Using tar As New TarInputStream(decompressedStream)
+                                Using tar As New TarInputStream(decompressedStream) With {.IsStreamOwner = False}
                                     _hasTotalUncompressedSize = True
                                     _totalUncompressedSize = tar.Length
                                     tar.Close()

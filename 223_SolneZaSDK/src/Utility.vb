@@ -8,9 +8,8 @@ Imports System.Net.Sockets
 Imports System.Text.RegularExpressions
 Imports System.Text
 Imports System.Web
-Imports LukeSkywalker.IPNetwork
 
-Public Class Utility
+Partial Public Class Utility
     Public Const SolneZaVersion As String = "2.0.191.0"
 
     ''' <summary>
@@ -542,7 +541,7 @@ Public Class Utility
             For Each cloudFlareRange As String In cloudFlareIps
                 If (Not String.IsNullOrEmpty(cloudFlareRange)) Then
                     Try
-                        If (IPNetwork.Contains(IPNetwork.Parse(cloudFlareRange), ip)) Then
+                        If (IPNetwork2.Parse(cloudFlareRange).Contains(ip)) Then
                             Return True
                         End If
                     Catch ex As Exception

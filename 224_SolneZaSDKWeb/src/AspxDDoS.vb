@@ -29,13 +29,13 @@ Public Class AspxDDoS
                 If theReqUnderAttack And Not Network.GetIsWebUnderAttack() Then
                     Network.SetIsWebUnderAttack(theReqUnderAttack)
                     cpsLastPulse = Date.Now.ToUniversalTime()
-                    LogManager.Write(String.Format("The webserver is now under a DoS attack. " & "{0} Cps were reached.", cps), Interfaces.Logging.LogType.Informational)
+                    LogManager.Write(String.Format("The webserver is now under a DoS attack. " & "{0} Cps were reached.", cps), Interfaces.Logging.LogType.Information)
                 ElseIf Not theReqUnderAttack And Network.GetIsWebUnderAttack() AndAlso _
                         cpsLastPulse.AddMinutes(5) < Date.Now.ToUniversalTime() Then
                     Dim bannedIps = Network.GetBannedAnonymousIps()
                     Network.SetIsWebUnderAttack(theReqUnderAttack)
                     LogManager.Write(String.Format("The webserver is no longer under a DoS attack. " & "{0} Cps were reached with {1} unique anonymous IPs banned.", cps, _
-                                                   String.Join(",", bannedIps.ToArray())), Interfaces.Logging.LogType.Informational)
+                                                   String.Join(",", bannedIps.ToArray())), Interfaces.Logging.LogType.Information)
                 End If
             End If
 
@@ -60,11 +60,11 @@ Public Class AspxDDoS
         If Not request.IsAuthenticated AndAlso (request.Url.PathAndQuery = "/" Or _
             request.Url.PathAndQuery.Equals("/Account/Login", StringComparison.InvariantCultureIgnoreCase) Or _
             request.Url.PathAndQuery.IndexOf("resource.axd", StringComparison.InvariantCultureIgnoreCase) <> -1 Or _
-            request.Url.PathAndQuery.IndexOf("tcaserver.asmx", StringComparison.InvariantCultureIgnoreCase) <> -1) AndAlso Network.IsBannedAnonymousIp(Utility.GetWebClientIp()) Then
-            Network.RegisterAnonymousRequest(Utility.GetWebClientIp())
+            request.Url.PathAndQuery.IndexOf("tcaserver.asmx", StringComparison.InvariantCultureIgnoreCase) <> -1) AndAlso Network.IsBannedAnonymousIp(SDK.Utility.GetWebClientIp()) Then
+            Network.RegisterAnonymousRequest(SDK.Utility.GetWebClientIp())
             response.Clear()
             response.StatusCode = 403
-            response.Write(Resources.GlobalMessages.Message_IpBanned)
+            response.Write(SDK.Resources.GlobalMessages.Message_IpBanned)
             response.End()
         End If
     End Sub
@@ -79,7 +79,7 @@ Public Class AspxDDoS
            request.Url.PathAndQuery.Equals("/Account/Login", StringComparison.InvariantCultureIgnoreCase) Or _
            request.Url.PathAndQuery.IndexOf("resource.axd", StringComparison.InvariantCultureIgnoreCase) <> -1 Or _
            request.Url.PathAndQuery.IndexOf("tcaserver.asmx", StringComparison.InvariantCultureIgnoreCase) <> -1) Then
-            Network.RegisterAnonymousRequest(Utility.GetWebClientIp())
+            Network.RegisterAnonymousRequest(SDK.Utility.GetWebClientIp())
         End If
 
         If request.IsAuthenticated AndAlso attackActivationAnonRequests > 0 Then
@@ -90,7 +90,7 @@ Public Class AspxDDoS
                 Dim bannedIps = Network.GetBannedAnonymousIps()
                 Network.SetIsWebUnderAttack(theReqUnderAttack)
                 LogManager.Write(String.Format("The webserver is no longer under a DoS attack. " & "{0} Cps were reached with {1} unique anonymous IPs banned.", cps, _
-                                               String.Join(",", bannedIps.ToArray())), Interfaces.Logging.LogType.Informational)
+                                               String.Join(",", bannedIps.ToArray())), Interfaces.Logging.LogType.Information)
             End If
         End If
     End Sub
@@ -106,14 +106,14 @@ Public Class AspxDDoS
                request.Url.PathAndQuery.IndexOf("resource.axd", StringComparison.InvariantCultureIgnoreCase) <> -1 Or _
                request.Url.PathAndQuery.IndexOf("tcaserver.asmx", StringComparison.InvariantCultureIgnoreCase) <> -1) Then
             CheckCps()
-            Network.RegisterAnonymousRequest(Utility.GetWebClientIp())
+            Network.RegisterAnonymousRequest(SDK.Utility.GetWebClientIp())
         End If
 
-        If Not request.IsAuthenticated AndAlso Network.IsBannedAnonymousIp(Utility.GetWebClientIp()) Then
-            Network.RegisterAnonymousRequest(Utility.GetWebClientIp())
+        If Not request.IsAuthenticated AndAlso Network.IsBannedAnonymousIp(SDK.Utility.GetWebClientIp()) Then
+            Network.RegisterAnonymousRequest(SDK.Utility.GetWebClientIp())
             response.Clear()
             response.StatusCode = 403
-            response.Write(Resources.GlobalMessages.Message_IpBanned)
+            response.Write(SDK.Resources.GlobalMessages.Message_IpBanned)
             response.End()
         End If
     End Sub

@@ -5,7 +5,7 @@ Namespace Global
     Friend NotInheritable Class EncodedStrings
 
         Friend Shared Function Decode(ByVal id As Integer) As String
-            Return id.ToString(Globalization.CultureInfo.InvariantCulture)
+            Return id.ToString(System.Globalization.CultureInfo.InvariantCulture)
         End Function
 
     End Class

@@ -1,10 +1,11 @@
 Imports SolneZa.Interfaces.Web
 Imports SolneZa.SDK.Security
+Imports ParentPageInfo = SolneZa.Interfaces.Web.PageManager.ParentPageInfo
 
 Public Class PageManager
-    Inherits SolneZa.Interfaces.Web.PageManager
+    Implements SolneZa.Interfaces.Web.PageManager
 
-    Public Overloads Function GetParentPage(moduleId As String, pageId As Integer) As ParentPageInfo
+    Public Function GetParentPage(moduleId As String, pageId As Integer) As ParentPageInfo Implements SolneZa.Interfaces.Web.PageManager.GetParentPage
         If moduleId Is Nothing Then
             Return New ParentPageInfo
         End If

@@ -5,6 +5,8 @@ Imports SolneZa.Interfaces.Database
 Imports SolneZa.SDK.Language
 Imports SolneZa.SDK.Objects
 Imports SolneZa.SDK.Web.UI.Page
+Imports User = SolneZa.SDK.Objects.User
+Imports Server = SolneZa.SDK.Objects.Server
 
 ''' <summary>
 ''' Search provider for the Core module's list pages. It maps the calling page to one query and
@@ -156,7 +158,7 @@ Public Class PageSearchProvider
             If Not User.GetSelectedUser Is Nothing Then
                 query = Objects.Role.GetRoles(context.Text, Objects.User.GetSelectedUser.UserId)
                 showServerRole = True
-            ElseIf Session.GetCurrentUser.UserType = UserType.Reseller Then
+            ElseIf Session.GetCurrentUser.UserType = UserType.SubAdmin Then
                 query = Objects.Role.GetMyUserRoles(context.Text)
             Else
                 query = Objects.Role.GetMyRoles(context.Text)

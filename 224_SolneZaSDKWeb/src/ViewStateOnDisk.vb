@@ -21,7 +21,7 @@ Public Class ViewStateOnDisk
         Dim stateGuid As Guid = New Guid(Me.Page.Request.Form("__VIEWSTATE_Guid"))
         Dim sessionID As String = Me.Page.Session.SessionID
         If Not Session.IsAuthenticated() Then sessionID = "guest"
-        Dim fileName As String = String.Format(System.IO.Path.Combine(SolneZa.SDK.Utility.GetTempPath(), "{0}_{1}.dat"), sessionID, stateGuid)
+        Dim fileName As String = String.Format(System.IO.Path.Combine(SolneZa.SDK.Utility.GetTempPath(), "PageState", "{0}_{1}.dat"), sessionID, stateGuid)
         If IO.File.Exists(fileName) Then
             Dim info As String = SolneZa.SDK.Misc.FileSystem.ReadAllText(fileName)
             Dim statePair As System.Web.UI.Pair = DirectCast(Me.StateFormatter.Deserialize(info), System.Web.UI.Pair)

@@ -3,7 +3,7 @@
 Friend NotInheritable Class r
 
     Friend Shared Function a(ByVal id As Integer) As String
-        Return id.ToString(Globalization.CultureInfo.InvariantCulture)
+        Return id.ToString(System.Globalization.CultureInfo.InvariantCulture)
     End Function
 
 End Class

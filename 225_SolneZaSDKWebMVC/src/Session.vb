@@ -92,7 +92,7 @@ Public Class Session
         If Not IsNothing(tmpUser) AndAlso tmpUser.ComparePassword(password) Then
             ' Status is checked only after the password matches, so a wrong password on a
             ' disabled account still reads as WrongPassword.
-            If tmpUser.Status = UserStatus.Inactive Then
+            If tmpUser.Status = UserStatus.Suspended Then
                 LogOut()
                 LogManager.Write(String.Format(n.a(1787477041), tmpUser.UserName, n.a(1787478000), HttpContext.Current.Request.UserHostAddress), LogType.Warning)
                 Return LoginResponse.DisabledUser
@@ -101,7 +101,7 @@ Public Class Session
             If SDK.Utility.IsWebMaintenanceMode Then
                 ' During maintenance, plain users and resellers whose OwnerId is not 2 are
                 ' refused. Other account types continue.
-                If tmpUser.UserType = UserType.User OrElse (tmpUser.UserType = UserType.Reseller And Not tmpUser.OwnerId = 2) Then
+                If tmpUser.UserType = UserType.User OrElse (tmpUser.UserType = UserType.SubAdmin And Not tmpUser.OwnerId = 2) Then
                     LogOut()
                     Return LoginResponse.MaintenanceMode
                 End If
@@ -127,7 +127,7 @@ Public Class Session
                 tmpUser.SaveAppDataColumn()
             End If
 
-            Dim cookieData As New FormsAuthenticationCookieData()
+            Dim cookieData As New SDK.Session.FormsAuthenticationCookieData()
             ' These are read before SetLastLogin below, so the ticket carries the previous
             ' login that GetLastLogin and GetLastLoginIp report.
             cookieData(n.a(1787477119)) = tmpUser.LastLoginUtc.ToString()
@@ -144,7 +144,7 @@ Public Class Session
 
             ' If the login cannot be recorded, the session is dropped and the caller sees
             ' WrongPassword.
-            If Not tmpUser.SetLastLogin(Utility.GetUserIP, Now) Then
+            If Not tmpUser.SetLastLogin(SDK.Session.GetUserIP, Now) Then
                 LogOut()
                 LogManager.Write(String.Format(n.a(1787477180), tmpUser.UserName, n.a(1787478000), HttpContext.Current.Request.UserHostAddress), LogType.Warning)
                 Return LoginResponse.WrongPassword
@@ -232,7 +232,7 @@ Public Class Session
             Return New DateTime(1900, 1, 1)
         End If
 
-        Dim cookie As FormsAuthenticationCookieData = GetFormsAuthenticationCookieValues()
+        Dim cookie As SDK.Session.FormsAuthenticationCookieData = GetFormsAuthenticationCookieValues()
         If cookie Is Nothing Then
             Return New DateTime(1900, 1, 1)
         End If
@@ -256,7 +256,7 @@ Public Class Session
             Return String.Empty
         End If
 
-        Dim cookie As FormsAuthenticationCookieData = GetFormsAuthenticationCookieValues()
+        Dim cookie As SDK.Session.FormsAuthenticationCookieData = GetFormsAuthenticationCookieValues()
         If cookie Is Nothing Then
             Return String.Empty
         End If
@@ -269,7 +269,7 @@ Public Class Session
         Return lastLoginIp
     End Function
 
-    Public Shared Function GetFormsAuthenticationCookieValues() As FormsAuthenticationCookieData
+    Public Shared Function GetFormsAuthenticationCookieValues() As SDK.Session.FormsAuthenticationCookieData
         Try
             Dim authCookie As HttpCookie
             ' Falls back to the response so values are readable in the same request that
@@ -289,7 +289,7 @@ Public Class Session
             End If
 
             Dim formAuthTicket As FormsAuthenticationTicket = FormsAuthentication.Decrypt(authCookie.Value)
-            Return New FormsAuthenticationCookieData(formAuthTicket.UserData)
+            Return New SDK.Session.FormsAuthenticationCookieData(formAuthTicket.UserData)
 
         Catch ex As HttpException
             Return Nothing
@@ -310,7 +310,7 @@ Public Class Session
     Public Shared Sub UpdateUserKey()
         Dim authCookie As HttpCookie = HttpContext.Current.Request.Cookies.Get(FormsAuthentication.FormsCookieName)
         Dim tmpTicket As FormsAuthenticationTicket = FormsAuthentication.Decrypt(authCookie.Value)
-        Dim cookieData As New FormsAuthenticationCookieData(tmpTicket.UserData)
+        Dim cookieData As New SDK.Session.FormsAuthenticationCookieData(tmpTicket.UserData)
 
         ' Copies the user's stored key into the ticket so VerifyUserKey keeps matching after
         ' the key changes.

@@ -412,7 +412,7 @@ Public Class LinuxProcessController
 				System.IO.File.Delete(pidFile)
 			End If
 
-			ExecuteScripts(0, ServiceManagerEvent.Starting, ServiceManager.GetServiceLauncherProxy(Me, userConfigPath, Me.ServiceId, False))
+			ExecuteScripts(0, ServiceManagerEvent.BeforeStart, ServiceManager.GetServiceLauncherProxy(Me, userConfigPath, Me.ServiceId, False))
 
 			doCleanup = False
 
@@ -474,7 +474,7 @@ Public Class LinuxProcessController
 				RaiseProcessStarted(Me, New EventArgs)
 				Me.CreatePortMaps()
 				Me.ServiceConfig("ServiceManRunAs") = userConfigPath
-				ExecuteScripts(spid, ServiceManagerEvent.Started, ServiceManager.GetServiceLauncherProxy(Me, userConfigPath, Me.ServiceId, False))
+				ExecuteScripts(spid, ServiceManagerEvent.AfterStart, ServiceManager.GetServiceLauncherProxy(Me, userConfigPath, Me.ServiceId, False))
 				Return True
 			Else
 				Throw New Exception("The service launched failed to start, unknown reason.")
@@ -624,7 +624,7 @@ Public Class LinuxProcessController
 				doCleanup = True
 				Me.ServiceConfig("ServiceManRunAs") = userConfigPath
 				Dim serviceLauncher As ServiceLauncherInterface.ServiceLauncher = ServiceManager.GetServiceLauncherProxy(Me, userConfigPath, Me.ServiceId, False)
-				ExecuteScripts(pid, ServiceManagerEvent.Stopping, serviceLauncher)
+				ExecuteScripts(pid, ServiceManagerEvent.BeforeStop, serviceLauncher)
 				' If the stopping scripts throw, doCleanup leaves the status at Running in the
 				' catch below.
 				doCleanup = False
@@ -676,7 +676,7 @@ Public Class LinuxProcessController
 							Me.RemoveVirtualServerController()
 							Me.DeletePortMaps()
 							Me.ServiceConfig("ServiceManRunAs") = userConfigPath
-							ExecuteScripts(pid, ServiceManagerEvent.Stopped, serviceLauncher)
+							ExecuteScripts(pid, ServiceManagerEvent.AfterStop, serviceLauncher)
 
 							If Me.ServiceConfig.HasValue("ServicePath") And noLock Then
 								Linux.KillProcessByFolder(CType(Me.ServiceConfig("ServicePath"), String), userConfigPath)
@@ -728,7 +728,7 @@ Public Class LinuxProcessController
 						Me.RemoveVirtualServerController()
 						Me.DeletePortMaps()
 						Me.ServiceConfig("ServiceManRunAs") = userConfigPath
-						ExecuteScripts(pid, ServiceManagerEvent.Stopped, serviceLauncher)
+						ExecuteScripts(pid, ServiceManagerEvent.AfterStop, serviceLauncher)
 
 						If Me.ServiceConfig.HasValue("ServicePath") And noLock Then
 							Linux.KillProcessByFolder(CType(Me.ServiceConfig("ServicePath"), String), userConfigPath)
@@ -761,7 +761,7 @@ Public Class LinuxProcessController
 					LogManager.WriteDebug("Killing all processes in ServerPath {0} controller: {1}.", Me.ServiceId, Me.ServiceConfig("ServicePath"))
 					Linux.KillProcessByFolder(CType(Me.ServiceConfig("ServicePath"), String), userConfigPath)
 				End If
-				ExecuteScripts(pid, ServiceManagerEvent.Stopped, serviceLauncher)
+				ExecuteScripts(pid, ServiceManagerEvent.AfterStop, serviceLauncher)
 				LogManager.WriteDebug("Controller: {0} has been stopped.", Me.ServiceId)
 				Return True
 			Else
@@ -1349,7 +1349,7 @@ Public Class LinuxProcessController
 				Return New List(Of Integer)
 			End If
 
-			Dim rnd As New Random
+			Dim rnd As New System.Random
 			' A fresh tree is built on every call that is not for resource usage. Calls for
 			' resource usage reuse the cache until it is older than the interval.
 			If Me._processesCache Is Nothing OrElse Not forResourceUsage OrElse (forResourceUsage And DateDiff(DateInterval.Second, Me._processesCacheDate, Now) >= Me._processesCacheRefreshIntervalSeconds) Then
@@ -1591,14 +1591,14 @@ Public Class LinuxProcessController
 		' With ExecuteLimit1ScriptsAsServiceUser set and RunAsHourlyScripts above 0, a "sleep N"
 		' batch runs as the service user on Started, before the base scripts.
 		If accountAsRoot Then
-			If serviceEvent = ServiceManagerEvent.Started Then
+			If serviceEvent = ServiceManagerEvent.AfterStart Then
 				Dim runAsOneTime As Integer = CInt(Me.ServiceConfig.GetValue("RunAsHourlyScripts", 0))
 
 				If runAsOneTime > 0 Then
 					Dim t As Type = GetType(SolneZa.SDK.Scripting.Engines.BatchEngine)
 
 					Dim script As New ServiceManagerScript
-					script.ServiceEvent = ServiceManagerEvent.Started
+					script.ServiceEvent = ServiceManagerEvent.AfterStart
 					script.Script = String.Format("sleep {0}" & vbLf, runAsOneTime)
 					script.TypeName = t.FullName.ToString
 					script.IgnoreErrors = True

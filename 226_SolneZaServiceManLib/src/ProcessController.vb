@@ -126,19 +126,19 @@ Public MustInherit Class ProcessController
         Dim configField As New XmlField
         configField.LoadFromFile(Path.Combine(servicePath, "ServiceConfig.xml"))
 
-        ' The multi-process variants are created by type name from the SolneZa.Service
+        ' The multi-process variants are created by type name from the SolneZa.ServiceManLib
         ' assembly. Type.GetType is told to throw if the type cannot be loaded, so that
         ' failure reaches the caller.
         If configField.HasValue("ForceAllProcessesAnd") AndAlso configField("ForceAllProcessesAnd") Then
-            Select Case Server.GetCurrentOperatingSystem()
+            Select Case Misc.Server.GetCurrentOperatingSystem()
                 Case OperatingSystem.Windows
-                    Return Activator.CreateInstance(Type.GetType("SolneZa.ServiceManLib.WindowsProcessControllerMultiProcess, SolneZa.Service", True), servicePath)
+                    Return Activator.CreateInstance(Type.GetType("SolneZa.ServiceManLib.WindowsProcessControllerMultiProcess, SolneZa.ServiceManLib", True), servicePath)
                 Case OperatingSystem.Linux
-                    Return Activator.CreateInstance(Type.GetType("SolneZa.ServiceManLib.MultiProcessLinuxProcessController, SolneZa.Service", True), servicePath)
+                    Return Activator.CreateInstance(Type.GetType("SolneZa.ServiceManLib.MultiProcessLinuxProcessController, SolneZa.ServiceManLib", True), servicePath)
             End Select
         End If
 
-        Select Case Server.GetCurrentOperatingSystem()
+        Select Case Misc.Server.GetCurrentOperatingSystem()
             Case OperatingSystem.Windows
                 Return New WindowsProcessController(servicePath)
             Case OperatingSystem.Linux
@@ -623,11 +623,11 @@ Public MustInherit Class ProcessController
                             ' this event do not run, and the exception reaches the caller.
                             If Not script.IgnoreErrors Then
                                 Select Case serviceEvent
-                                    Case ServiceManagerEvent.ServiceStarted
+                                    Case ServiceManagerEvent.AfterStart
                                         LogManager.WriteDebug("Start failed for service {0}", Me.ServiceId)
-                                    Case ServiceManagerEvent.ServiceCrashed
+                                    Case ServiceManagerEvent.ProcessCrashed
                                         LogManager.WriteDebug("Service Crashed for service {0}", Me.ServiceId)
-                                    Case ServiceManagerEvent.ServiceStopped
+                                    Case ServiceManagerEvent.AfterStop
                                         LogManager.WriteDebug("Service Stopped for service {0}", Me.ServiceId)
                                     Case ServiceManagerEvent.ServiceCrashedMessage
                                         LogManager.WriteDebug("Crash message Failed for service {0}", Me.ServiceId)
@@ -806,7 +806,7 @@ Public MustInherit Class ProcessController
             Dim processAffinityFlag As Long = 0
             If (processAffinityFlag = 0) Then
                 Dim runV As Long = 0
-                Dim cpuCount = Server.GetProcessorCount()
+                Dim cpuCount = Misc.Server.GetProcessorCount()
                 ' Sets the lowest cpuCount bits, e.g. 4 CPUs give 1 + 2 + 4 + 8 = 15. Long
                 ' arithmetic is overflow-checked, so from 64 CPUs on the result is
                 ' Long.MaxValue.

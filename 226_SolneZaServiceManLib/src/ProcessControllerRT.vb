@@ -32,6 +32,13 @@ Partial Public MustInherit Class ProcessController
 
 #Region "Protected"
 
+    ''' <summary>
+    ''' Ends the handling of a crash: the port maps are released unless the process runs again.
+    ''' </summary>
+    Protected Sub HandleProcessExit()
+        If HasExited() Then DeletePortMaps()
+    End Sub
+
 #End Region
 
 #Region "Friend"

@@ -272,7 +272,7 @@ Public Class WindowsProcessController
             End If
 
             ' Execute starting scripts
-            Me.ExecuteScripts(0, ServiceManagerEvent.OnPreStart, ServiceManager.GetServiceLauncherProxy(Me, tokenName, Me.ServiceId, False))
+            Me.ExecuteScripts(0, ServiceManagerEvent.BeforeStart, ServiceManager.GetServiceLauncherProxy(Me, tokenName, Me.ServiceId, False))
             ' From here on, failures become status Error instead of exceptions to the caller.
             didDeleteServerCache = False
 
@@ -463,7 +463,7 @@ Public Class WindowsProcessController
                 Me.ServiceConfig("ProcessStarter") = tokenName
 
                 ' execute post start scripts
-                Me.ExecuteScripts(retPID, ServiceManagerEvent.OnPostStart, ServiceManager.GetServiceLauncherProxy(Me, tokenName, Me.ServiceId, False))
+                Me.ExecuteScripts(retPID, ServiceManagerEvent.AfterStart, ServiceManager.GetServiceLauncherProxy(Me, tokenName, Me.ServiceId, False))
 
                 ' A positive LastWebControlWrapperId is sent to the service as console command
                 ' "C;{id};0" after each start.
@@ -1000,7 +1000,7 @@ Public Class WindowsProcessController
             Else
                 ' With auto-restart disabled, port maps are released and the crash is only
                 ' reported.
-                MyBase.KillRegisteredPortMaps()
+                MyBase.DeletePortMaps()
 
                 Me.RaiseProcessCrashed(Me, e)
                 Me.WritePID(0)
@@ -1061,7 +1061,7 @@ Public Class WindowsProcessController
                 LogManager.WriteDebug(String.Format("Recovery: The service `{0}` had crashed `{1}` time and will not be restarted as it has exceeded the restart limit.", Me.ServiceId, Me._maxRestartsAfterExit), LogType.Debug)
             End If
 
-            MyBase.KillRegisteredPortMaps()
+            MyBase.DeletePortMaps()
         Catch
             ' ignored
         End Try
@@ -1147,7 +1147,7 @@ Public Class WindowsProcessController
 
                 Dim launcher As ServiceLauncher = ServiceManager.GetServiceLauncherProxy(Me, tokenName, Me.ServiceId, False)
                 Me.ServiceConfig("ProcessStarter") = tokenName
-                Me.ExecuteScripts(pid, ServiceManagerEvent.OnPreStop, launcher)
+                Me.ExecuteScripts(pid, ServiceManagerEvent.BeforeStop, launcher)
 
                 didRestartProcess = False
 
@@ -1184,7 +1184,7 @@ Public Class WindowsProcessController
                             Me.RemoveFromJobObject()
                             Me.RemoveJobProcesses()
                             Me.ServiceConfig("ProcessStarter") = tokenName
-                            Me.ExecuteScripts(pid, ServiceManagerEvent.OnPostStop, launcher)
+                            Me.ExecuteScripts(pid, ServiceManagerEvent.AfterStop, launcher)
 
                             Return True
                         Else
@@ -1235,7 +1235,7 @@ Public Class WindowsProcessController
                             Me.DeletePortMaps()
                             Me.RemoveFromJobObject()
                             Me.RemoveJobProcesses()
-                            Me.ExecuteScripts(pid, ServiceManagerEvent.OnPostStop, launcher)
+                            Me.ExecuteScripts(pid, ServiceManagerEvent.AfterStop, launcher)
 
                             Return True
                         Else
@@ -1271,7 +1271,7 @@ Public Class WindowsProcessController
                     Me.DeletePortMaps()
                     Me.RemoveFromJobObject()
                     Me.RemoveJobProcesses()
-                    Me.ExecuteScripts(pid, ServiceManagerEvent.OnPostStop, launcher)
+                    Me.ExecuteScripts(pid, ServiceManagerEvent.AfterStop, launcher)
 
                     Return True
                 End If

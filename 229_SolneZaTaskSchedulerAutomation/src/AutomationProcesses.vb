@@ -30,7 +30,7 @@ Public Class AutomationProcesses
         Try
             NewDbManager = DatabaseManager.CreateDatabaseManagerForThread()
             If Utility.IsDebugEnabled Then LogManager.Write($"[{RequestId}] Task {Arguments.TaskId}: {Arguments.Command} - starting, RAM used: {Misc.FileSystem.GetFileSizeFromBytes(Process.GetCurrentProcess.WorkingSet64)}", LogType.Information)
-            Me.Status = TaskScheduler.ModuleApi.StepStatus.Started
+            Me.Status = TaskScheduler.ModuleApi.StepStatus.Executing
 
 
             Select Case Arguments.Command
@@ -47,11 +47,11 @@ Public Class AutomationProcesses
                 Case "RunScript" : RunScript()
                 Case "UpdateSolneZa" : UpdateSolneZa()
                 Case Else
-                    Me.Status = TaskScheduler.ModuleApi.StepStatus.Failed
+                    Me.Status = TaskScheduler.ModuleApi.StepStatus.[Error]
                     Throw New NotImplementedException(Arguments.Command)
             End Select
 
-            Me.Status = TaskScheduler.ModuleApi.StepStatus.Complete
+            Me.Status = TaskScheduler.ModuleApi.StepStatus.Completed
 
         Finally
 
@@ -62,12 +62,22 @@ Public Class AutomationProcesses
 
     End Sub
 
+    ''' <summary>
+    ''' Stops a task that can be unsafe (database backup or restore, compressing files, FTP
+    ''' upload) while the panel's setting DisableUnsafeTasks is on.
+    ''' </summary>
+    Private Sub UnsafeTasksCheck()
+        If CBool(Utility.GetDatabaseValue("DisableUnsafeTasks", CStr(False))) Then
+            Throw New Exception($"Task {Arguments.Command} is disabled: unsafe tasks are turned off in the configuration.")
+        End If
+    End Sub
+
     Private Sub CreateUser()
 
         Dim UserData As DataTable = ObjectXml.XmlToObject(Arguments.Arguments, GetType(DataTable))
         Dim NewUser As New User
         NewUser.ObjectData = UserData
-        NewUser.RowStatus = RowStatus.NewRow
+        NewUser.RowStatus = RowStatus.[New]
         NewUser.GenerateKey()
         NewUser.Save()
 
@@ -116,7 +126,7 @@ Public Class AutomationProcesses
                 RequestedBy = TaskOwner.UserName
             End If
         End If
-        LogManager.Write(String.Format("Deleting user {0} ({1}), requested by {2}", DeletedUser.UserId, DeletedUser.UserName, RequestedBy), LogType.Audit)
+        LogManager.Write(String.Format("Deleting user {0} ({1}), requested by {2}", DeletedUser.UserId, DeletedUser.UserName, RequestedBy), LogType.Security)
 
         If String.IsNullOrEmpty(UserNamespace) Then
             UserNamespace = "Namespace=Deleted"
@@ -170,7 +180,7 @@ Public Class AutomationProcesses
         Dim NewUserPackage As New UserPackage
         NewUserPackage.UserId = CurrentUser.UserId
         NewUserPackage.PackageId = CurrentPackage.PackageId
-        NewUserPackage.Status = PackageStatus.Approved
+        NewUserPackage.Status = PackageStatus.Active
         NewUserPackage.BillingStatus = BillingStatus.Active
         If Fields("BillingId") IsNot Nothing Then
             NewUserPackage.BillingId = Fields("BillingId")
@@ -236,7 +246,7 @@ Public Class AutomationProcesses
             Dim deleteFiles As Boolean = Fields("DeleteFilesAfterArchive")
             Dim deleted As Boolean = False
             For Each response2 As CommandResponse In CType(CurrentUser.ExecuteModuleCommand("DeleteWebsiteFiles"), List(Of CommandResponse))
-                If response2.ReturnStatus = ReturnStatus.Success Then
+                If response2.ReturnStatus = ReturnStatus.Ok Then
                     If deleteFiles Then
                         deleted = True
                         Exit For
@@ -393,7 +403,7 @@ Public Class AutomationProcesses
         Dim connectionString As String = String.Format("Database={0};Initial Catalog={0};User Id={1};Password={2};Server={3};Port={4}",
              Fields("Database"), Fields("Username"), Encryption.DecryptString128Bit(Fields("Password")), Fields("Server"), String.Empty)
 
-        DbTemp = CType(Activator.CreateInstance(Type.GetType("SolneZa.Database.SolneZaMySql.SolneZaDatabase, SolneZaMysql", True), BindingFlags.Default, Nothing, New Object() {True}, Nothing), IDatabaseProvider)
+        DbTemp = CType(Activator.CreateInstance(Type.GetType("SolneZa.DatabaseProviders.MySql.MySqlConnectorManager, SolneZa.DatabaseProviders.MySql", True), BindingFlags.Default, Nothing, New Object() {True}, Nothing), IDatabaseProvider)
         DbTemp.AutoDisconnect = False
 
         DbTemp.Connect(connectionString)

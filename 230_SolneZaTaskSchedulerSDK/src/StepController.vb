@@ -44,7 +44,7 @@ Public Class StepController
     Private Sub _CurrentStepProcess_StepStatusChanged(ByVal sender As Object, ByVal e As StepStatusChangedEventArgs)
         _stepStatus = e.CurrentStatus
         Select Case e.CurrentStatus
-            Case StepStatus.Cancelled, StepStatus.Completed, StepStatus.Failed
+            Case StepStatus.Canceled, StepStatus.Completed, StepStatus.[Error]
                 ' Any final status stops lease renewal. Completion is then reported once for
                 ' that status.
                 _cancelCalled = True
@@ -54,8 +54,8 @@ Public Class StepController
 
 #End Region
 
-    Public Sub Cancel()
-        If _currentStepProcess IsNot Nothing AndAlso _currentStepProcess.Status = StepStatus.Started Then
+    Public Sub Cancel() Implements Interfaces.IStepRemoteControl.Cancel
+        If _currentStepProcess IsNot Nothing AndAlso _currentStepProcess.Status = StepStatus.Executing Then
             _currentStepProcess.Cancel()
         ElseIf _currentStepProcess Is Nothing Then
             ' With no step process yet, the flag alone stops lease renewal. A process that
@@ -97,7 +97,7 @@ Public Class StepController
             ' Setting this flag lets the lease lapse once the failure has been reported.
             _cancelCalled = True
             SolneZa.SDK.LogManager.WriteError(ex)
-            OnStepComplete(New StepCompletedEventArgs(StepStatus.Failed, Nothing, ex))
+            OnStepComplete(New StepCompletedEventArgs(StepStatus.[Error], Nothing, ex))
         Finally
             ' The thread connection is closed only if this call opened it.
             If createdLocalThreadConnection Then SolneZa.SDK.Database.DatabaseManager.DisconnectThreadConnection()

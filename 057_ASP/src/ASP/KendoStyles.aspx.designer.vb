@@ -49,9 +49,9 @@ Public Class interface_base_kendostyles_aspx
     '''<summary>
     '''ApplicationInstance property.
     '''</summary>
-    Protected ReadOnly Property ApplicationInstance() As Global.global_asax
+    Protected ReadOnly Property ApplicationInstance() As Global.ASP.global_asax
         Get
-            Return CType(Me.Context.ApplicationInstance, Global.global_asax)
+            Return CType(Me.Context.ApplicationInstance, Global.ASP.global_asax)
         End Get
     End Property
 

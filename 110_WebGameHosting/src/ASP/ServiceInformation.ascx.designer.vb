@@ -50,9 +50,9 @@ Namespace Global.ASP
         '''<summary>
         '''ApplicationInstance property.
         '''</summary>
-        Protected ReadOnly Property ApplicationInstance() As Global.global_asax
+        Protected ReadOnly Property ApplicationInstance() As Global.ASP.global_asax
             Get
-                Return CType(Me.Context.ApplicationInstance,Global.global_asax)
+                Return CType(Me.Context.ApplicationInstance,Global.ASP.global_asax)
             End Get
         End Property
 

@@ -1,7 +1,7 @@
 namespace ASP
 {
     [global::System.Runtime.CompilerServices.CompilerGlobalScopeAttribute()]
-    public class interface_gamehosting_usercontrols_teamspeakserverbrowser_ascx : Web.GameHosting.TeamSpeakServerBrowser1
+    public partial class interface_gamehosting_usercontrols_teamspeakserverbrowser_ascx : Web.GameHosting.TeamSpeakServerBrowser1
     {
         
         [global::System.Diagnostics.DebuggerNonUserCodeAttribute()]

@@ -41,9 +41,9 @@ Public Class interface_gamehosting_usercontrols_userpackagesummary_ascx
     '''<summary>
     '''ApplicationInstance property.
     '''</summary>
-    Protected Shadows ReadOnly Property ApplicationInstance() As Global.global_asax
+    Protected Shadows ReadOnly Property ApplicationInstance() As Global.ASP.global_asax
         Get
-            Return CType(Me.Context.ApplicationInstance, Global.global_asax)
+            Return CType(Me.Context.ApplicationInstance, Global.ASP.global_asax)
         End Get
     End Property
 

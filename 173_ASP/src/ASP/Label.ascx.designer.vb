@@ -39,9 +39,9 @@ Public Class interface_base_usercontrols_dynamicforms_formviewer_label_ascx
     '''<remarks>
     '''Auto-generated property.
     '''</remarks>
-    Protected ReadOnly Property ApplicationInstance() As Global.global_asax
+    Protected ReadOnly Property ApplicationInstance() As Global.ASP.global_asax
         Get
-            Return CType(MyBase.Context.ApplicationInstance, Global.global_asax)
+            Return CType(MyBase.Context.ApplicationInstance, Global.ASP.global_asax)
         End Get
     End Property
 

@@ -68,7 +68,7 @@ Namespace Objects
             SetValue("ServiceId", -1)
             SetValue("CmdLineId", -1)
             DefaultSortColumn = "Description"
-            RowStatus = RowStatus.Global
+            RowStatus = RowStatus.[New]
         End Sub
 
         ''' <summary>

@@ -15,6 +15,9 @@ Namespace Objects
         Inherits SolneZa.SDK.Objects.ObjectBase
 
         Public Const V1IdCustomField = "__TCA:V1_GAME_ID"
+        Private Const PageLoadVarGame As String = "SelectedGame"
+        Private Const PageLoadVarGameCustomVariable As String = "SelectedGameCustomVariable"
+        Private Const PermissionKeyName As String = ModuleInfo.ModuleId
 
         Private _gameTemplate As SolneZa.SDK.Objects.ObjectList
         Private _paths As GamePaths
@@ -53,7 +56,7 @@ Namespace Objects
             Me.KeyColumns = {"GameId"}
             Me.SetValue("GameId", -1)
             Me.DefaultSortColumn = "Name"
-            Me.RowStatus = SolneZa.SDK.Objects.RowStatus.AlwaysSave
+            Me.RowStatus = SolneZa.SDK.Objects.RowStatus.[New]
             Me.ExcludeReplaceProperties = String.Empty.Split(vbNullChar)
         End Sub
 
@@ -1075,7 +1078,7 @@ Namespace Objects
                             ' set to the default and the credentials are blanked when
                             ' includeSteamAccount is False. The parameterless Export passes True,
                             ' which leaves them as stored.
-                            ob.ObjectData.Rows(0)("SteamAccount") = GameSteamConfig.STEAM_DEFAULT_ACCOUNT
+                            ob.ObjectData.Rows(0)("SteamAcount") = GameSteamConfig.STEAM_DEFAULT_ACCOUNT
                             ob.ObjectData.Rows(0)("SteamUsername") = String.Empty
                             ob.ObjectData.Rows(0)("SteamPassword") = String.Empty
                             ob.ObjectData.Rows(0)("SteamGuardCode") = String.Empty
@@ -2154,7 +2157,7 @@ Namespace Objects
                                     ' HR and Checkbox items clear VariableSource, so they are not
                                     ' bound to a game variable.
                                     Case "HR"
-                                        item.ItemType = SolneZa.SDK.Objects.DynamicFormItemType.HorizontalRule
+                                        item.ItemType = SolneZa.SDK.Objects.DynamicFormItemType.BlankRow
                                         item.VariableSource = String.Empty
                                         item.VariableSourceId = String.Empty
                                     Case "Checkbox"
@@ -2171,9 +2174,9 @@ Namespace Objects
                                     Case "DropDownList", "ComboBoxList"
                                         Select Case varNode.SelectSingleNode("VariableType").InnerText
                                             Case "DropDownList"
-                                                item.ItemType = SolneZa.SDK.Objects.DynamicFormItemType.Dropdownlist
+                                                item.ItemType = SolneZa.SDK.Objects.DynamicFormItemType.ComboBox
                                             Case "ComboBoxList"
-                                                item.ItemType = SolneZa.SDK.Objects.DynamicFormItemType.ComboBoxList
+                                                item.ItemType = SolneZa.SDK.Objects.DynamicFormItemType.ComboBox
                                                 cfg("AllowUserValues") = True
                                         End Select
                                         cfg("ListItems") = String.Empty
@@ -2346,7 +2349,7 @@ Namespace Objects
 
                             cvv.CustomCmdLineTemplate = argument
                         Else
-                            cvv.ItemType = SolneZa.SDK.Objects.DynamicFormItemType.Hidden
+                            cvv.ItemType = SolneZa.SDK.Objects.DynamicFormItemType.Label
                             Dim cfg As New SolneZa.SDK.Database.XmlField()
                             cfg.SetValue("DefaultValue", String.Format("%%{0}%%", varName))
                             cfg.SetValue("NameLabel", v1VarName)
@@ -2993,7 +2996,7 @@ Namespace Objects
                     ' rewritten. Rows that were exported from a template therefore become the
                     ' imported game's own rows. A section whose flag is off, or whose table is
                     ' absent from the XML, is left as it is.
-                    If SolneZa.SDK.Misc.Flags.ContainsFlag(options.ImportFeatures, GameImportFeatures.Paths) AndAlso ds.Tables.Contains(tn) Then
+                    If SolneZa.SDK.Misc.Flags.ContainsFlag(options.ImportFeatures, GameImportFeatures.FileSystem) AndAlso ds.Tables.Contains(tn) Then
                         dbman.Delete(tn, gameWhere)
                         For Each obRow As DataRow In ds.Tables(tn).Rows
                             obRow("GameId") = gameId
@@ -3006,7 +3009,7 @@ Namespace Objects
 
                     ' General Config
                     tn = GameGeneralConfig.DataTableName
-                    If SolneZa.SDK.Misc.Flags.ContainsFlag(options.ImportFeatures, GameImportFeatures.GeneralConfig) AndAlso ds.Tables.Contains(tn) Then
+                    If SolneZa.SDK.Misc.Flags.ContainsFlag(options.ImportFeatures, GameImportFeatures.GeneralSettings) AndAlso ds.Tables.Contains(tn) Then
                         dbman.Delete(tn, gameWhere)
                         For Each obRow As DataRow In ds.Tables(tn).Rows
                             obRow("GameId") = gameId
@@ -3024,7 +3027,7 @@ Namespace Objects
 
                     ' Ports
                     tn = GamePorts.DataTableName
-                    If SolneZa.SDK.Misc.Flags.ContainsFlag(options.ImportFeatures, GameImportFeatures.Ports) AndAlso ds.Tables.Contains(tn) Then
+                    If SolneZa.SDK.Misc.Flags.ContainsFlag(options.ImportFeatures, GameImportFeatures.IpAndPorts) AndAlso ds.Tables.Contains(tn) Then
                         dbman.Delete(tn, gameWhere)
                         For Each obRow As DataRow In ds.Tables(tn).Rows
                             obRow("GameId") = gameId
@@ -3050,7 +3053,7 @@ Namespace Objects
 
                     ' Steam
                     tn = GameSteamConfig.DataTableName
-                    If SolneZa.SDK.Misc.Flags.ContainsFlag(options.ImportFeatures, GameImportFeatures.Steam) AndAlso ds.Tables.Contains(tn) Then
+                    If SolneZa.SDK.Misc.Flags.ContainsFlag(options.ImportFeatures, GameImportFeatures.SteamSettings) AndAlso ds.Tables.Contains(tn) Then
                         dbman.Delete(tn, gameWhere)
                         For Each obRow As DataRow In ds.Tables(tn).Rows
                             obRow("GameId") = gameId
@@ -3063,7 +3066,7 @@ Namespace Objects
 
                     ' Punkbuster
                     tn = GamePunkbusterConfig.DataTableName
-                    If SolneZa.SDK.Misc.Flags.ContainsFlag(options.ImportFeatures, GameImportFeatures.Punkbuster) AndAlso ds.Tables.Contains(tn) Then
+                    If SolneZa.SDK.Misc.Flags.ContainsFlag(options.ImportFeatures, GameImportFeatures.PunkbusterSettings) AndAlso ds.Tables.Contains(tn) Then
                         dbman.Delete(tn, gameWhere)
                         For Each obRow As DataRow In ds.Tables(tn).Rows
                             obRow("GameId") = gameId
@@ -3076,7 +3079,7 @@ Namespace Objects
 
                     ' V2
                     tn = "GameHosting_Games_Identity"
-                    If SolneZa.SDK.Misc.Flags.ContainsFlag(options.ImportFeatures, GameImportFeatures.Identity) AndAlso ds.Tables.Contains(tn) Then
+                    If SolneZa.SDK.Misc.Flags.ContainsFlag(options.ImportFeatures, GameImportFeatures.RunAs) AndAlso ds.Tables.Contains(tn) Then
                         dbman.Delete(tn, gameWhere)
                         For Each obRow As DataRow In ds.Tables(tn).Rows
                             obRow("GameId") = gameId
@@ -3112,7 +3115,7 @@ Namespace Objects
                     End If
 
                     tn = "GameHosting_Games_GameTrackerDotCom"
-                    If SolneZa.SDK.Misc.Flags.ContainsFlag(options.ImportFeatures, GameImportFeatures.GameTrackerDotCom) AndAlso ds.Tables.Contains(tn) Then
+                    If SolneZa.SDK.Misc.Flags.ContainsFlag(options.ImportFeatures, GameImportFeatures.GameTracker) AndAlso ds.Tables.Contains(tn) Then
                         dbman.Delete(tn, gameWhere)
                         For Each obRow As DataRow In ds.Tables(tn).Rows
                             obRow("GameId") = gameId
@@ -3192,7 +3195,7 @@ Namespace Objects
 
                     ' Variables
                     tn = "SDK_CustomVariables"
-                    If SolneZa.SDK.Misc.Flags.ContainsFlag(options.ImportFeatures, GameImportFeatures.CustomVariables) AndAlso ds.Tables.Contains(tn) Then
+                    If SolneZa.SDK.Misc.Flags.ContainsFlag(options.ImportFeatures, GameImportFeatures.Variables) AndAlso ds.Tables.Contains(tn) Then
                         dbman.Delete(tn, gameWhere)
                         For Each obRow As DataRow In ds.Tables(tn).Rows
                             obRow("GameId") = gameId
@@ -3225,7 +3228,7 @@ Namespace Objects
                     ' CustomVariables the second. Older exports without a ServiceId column are
                     ' treated as all game-level.
                     Dim importVariableConfig As Boolean = SolneZa.SDK.Misc.Flags.ContainsFlag(options.ImportFeatures, GameImportFeatures.CustomVariablesViews)
-                    Dim importMappedVariableConfigs As Boolean = SolneZa.SDK.Misc.Flags.ContainsFlag(options.ImportFeatures, GameImportFeatures.CustomVariables)
+                    Dim importMappedVariableConfigs As Boolean = SolneZa.SDK.Misc.Flags.ContainsFlag(options.ImportFeatures, GameImportFeatures.Variables)
                     If (importVariableConfig OrElse importMappedVariableConfigs) AndAlso ds.Tables.Contains(tn) Then
                         Dim configIds As New List(Of Integer)()
                         If importVariableConfig Then
@@ -3278,8 +3281,8 @@ Namespace Objects
                             ' V1 AppData for Configs (var config, config files)
                             Dim wlFields As New SolneZa.Interfaces.Database.WhereList
                             wlFields.Add("SourceKey", GetType(GameConfigFile).ToString())
-                            wlFields.Add("SourceId", SolneZa.Interfaces.Database.ColumnOperator.Contains, String.Format("{0}_", gameId))
-                            wlFields.Add("ItemId", SolneZa.Interfaces.Database.ColumnOperator.ExactMatchOneOf, configIds.ToArray())
+                            wlFields.Add("SourceId", SolneZa.Interfaces.Database.ColumnOperator.[Like], String.Format("{0}_", gameId))
+                            wlFields.Add("ItemId", SolneZa.Interfaces.Database.ColumnOperator.[In], configIds.ToArray())
                             dbman.Delete(tn, wlFields)
                             For Each r As DataRow In ds.Tables(tn).Rows
                                 If configIds.Contains(CInt(r("ItemId"))) Then
@@ -3297,7 +3300,7 @@ Namespace Objects
                     End If
 
                     ' V2 Variable Config
-                    Dim importAllVariableConfigs As Boolean = SolneZa.SDK.Misc.Flags.ContainsFlag(options.ImportFeatures, GameImportFeatures.CustomVariables) OrElse SolneZa.SDK.Misc.Flags.ContainsFlag(options.ImportFeatures, GameImportFeatures.CustomVariablesViews)
+                    Dim importAllVariableConfigs As Boolean = SolneZa.SDK.Misc.Flags.ContainsFlag(options.ImportFeatures, GameImportFeatures.Variables) OrElse SolneZa.SDK.Misc.Flags.ContainsFlag(options.ImportFeatures, GameImportFeatures.CustomVariablesViews)
                     Dim importVariableFormData As Boolean = SolneZa.SDK.Misc.Flags.ContainsFlag(options.ImportFeatures, GameImportFeatures.CustomVariablesViews)
                     ' This switch is always True. Game-to-game mapped rows (GameId1 above 0) are
                     ' therefore always deleted, and always imported when the XML carries them,
@@ -3403,7 +3406,7 @@ Namespace Objects
                     tn = "TC_ExtraData"
                     ' TC_ExtraData needs both the ExtraData and CustomVariables flags. The cache
                     ' is cleared so readers do not keep the replaced rows.
-                    If SolneZa.SDK.Misc.Flags.ContainsFlag(options.ImportFeatures, GameImportFeatures.ExtraData) AndAlso ds.Tables.Contains(tn) AndAlso SolneZa.SDK.Misc.Flags.ContainsFlag(options.ImportFeatures, GameImportFeatures.CustomVariables) Then
+                    If SolneZa.SDK.Misc.Flags.ContainsFlag(options.ImportFeatures, GameImportFeatures.ExtraData) AndAlso ds.Tables.Contains(tn) AndAlso SolneZa.SDK.Misc.Flags.ContainsFlag(options.ImportFeatures, GameImportFeatures.Variables) Then
                         dbman.Delete(tn, gameWhere)
                         For Each r As DataRow In ds.Tables(tn).Rows
                             ' Add to cache data set
@@ -3419,7 +3422,7 @@ Namespace Objects
                     ' Config Files
                     tn = "TC_Variables_Array_XML_Struct"
 
-                    Dim importStdCf As Boolean = SolneZa.SDK.Misc.Flags.ContainsFlag(options.ImportFeatures, GameImportFeatures.ConfigFiles)
+                    Dim importStdCf As Boolean = SolneZa.SDK.Misc.Flags.ContainsFlag(options.ImportFeatures, GameImportFeatures.ConfigurationFiles)
                     Dim importModCf As Boolean = SolneZa.SDK.Misc.Flags.ContainsFlag(options.ImportFeatures, GameImportFeatures.ModConfigFiles)
                     If (importModCf OrElse importStdCf) AndAlso ds.Tables.Contains(tn) Then
                         If importModCf Then
@@ -3434,7 +3437,7 @@ Namespace Objects
                             ' Updating V1 ones only
                             Dim delWl As New SolneZa.Interfaces.Database.WhereList
                             delWl.Add("GameId", gameId)
-                            delWl.Add("UseGeneralConfig", SolneZa.Interfaces.Database.ColumnOperator.NotEquals, 0)
+                            delWl.Add("UseGeneralConfig", SolneZa.Interfaces.Database.ColumnOperator.Different, 0)
                             delWl.Add("IsModConfig", 0)
                             dbman.Delete(tn, delWl)
                         End If
@@ -3465,9 +3468,9 @@ Namespace Objects
                     End If
 
                     ' Scripts
-                    tn = Misc.Local.Constants.DataTables.Objects.Scripts
+                    tn = Constants.DataTables.Objects.Scripts
 
-                    Dim importStdScripts As Boolean = SolneZa.SDK.Misc.Flags.ContainsFlag(options.ImportFeatures, GameImportFeatures.Scripts)
+                    Dim importStdScripts As Boolean = SolneZa.SDK.Misc.Flags.ContainsFlag(options.ImportFeatures, GameImportFeatures.CustomScripts)
                     Dim importModScripts As Boolean = SolneZa.SDK.Misc.Flags.ContainsFlag(options.ImportFeatures, GameImportFeatures.ModScripts)
                     ' This flag is always True. Whenever either script flag is set and the table
                     ' exists, rows with ScriptType 0 and IsDeleted above 0 are deleted and then
@@ -3526,7 +3529,7 @@ Namespace Objects
                         Next
                     End If
 
-                    tn = Misc.Local.Constants.DataTables.Objects.GameFiles
+                    tn = Constants.DataTables.Objects.GameFiles
                     If SolneZa.SDK.Misc.Flags.ContainsFlag(options.ImportFeatures, GameImportFeatures.Updates) AndAlso ds.Tables.Contains(tn) Then
                         Dim delWl As New SolneZa.Interfaces.Database.WhereList
                         delWl.Add("GameId", gameId)
@@ -3550,7 +3553,7 @@ Namespace Objects
                     End If
 
                     ' Import DbCommands
-                    tn = Misc.Local.Constants.DataTables.Objects.DatabaseCommands
+                    tn = Constants.DataTables.Objects.DatabaseCommands
                     If SolneZa.SDK.Misc.Flags.ContainsFlag(options.ImportFeatures, GameImportFeatures.DbCommands) AndAlso ds.Tables.Contains(tn) Then
                         Dim wl As New SolneZa.Interfaces.Database.WhereList
                         wl.Add("GameId", gameId)
@@ -3570,7 +3573,7 @@ Namespace Objects
                     End If
 
                     ' Import TaskScheduler Tasks
-                    tn = Misc.Local.Constants.DataTables.Objects.TaskSchedulerTasks
+                    tn = Constants.DataTables.Objects.TaskSchedulerTasks
                     If SolneZa.SDK.Misc.Flags.ContainsFlag(options.ImportFeatures, GameImportFeatures.TaskSchedulerTasks) AndAlso ds.Tables.Contains(tn) Then
                         Dim wl As New SolneZa.Interfaces.Database.WhereList
                         wl.Add("GameId", gameId)
@@ -3586,7 +3589,7 @@ Namespace Objects
                         SolneZa.SDK.Cache.ClearCache(Constants.CacheNames.TaskSchedulerTasks)
                     End If
 
-                    tn = Misc.Local.Constants.DataTables.Objects.GameKeys
+                    tn = Constants.DataTables.Objects.GameKeys
                     If SolneZa.SDK.Misc.Flags.ContainsFlag(options.ImportFeatures, GameImportFeatures.Keys) AndAlso ds.Tables.Contains(tn) Then
                         Dim wl As New SolneZa.Interfaces.Database.WhereList
                         wl.Add("GameId", gameId)
@@ -3599,11 +3602,11 @@ Namespace Objects
                                 Throw dbman.GetLastError()
                             End If
                         Next
-                        SolneZa.SDK.Cache.ClearCache(Misc.Local.Constants.CacheNames.GameKeys)
+                        SolneZa.SDK.Cache.ClearCache(Constants.CacheNames.GameKeys)
                     End If
 
-                    tn = Misc.Local.Constants.DataTables.Objects.Links
-                    If SolneZa.SDK.Misc.Flags.ContainsFlag(options.ImportFeatures, GameImportFeatures.ModLinks) AndAlso ds.Tables.Contains(tn) Then
+                    tn = Constants.DataTables.Objects.Links
+                    If SolneZa.SDK.Misc.Flags.ContainsFlag(options.ImportFeatures, GameImportFeatures.CustomLinks) AndAlso ds.Tables.Contains(tn) Then
                         Dim wl As New SolneZa.Interfaces.Database.WhereList
                         wl.Add("GameId", gameId)
                         dbman.Delete(tn, wl)
@@ -3660,9 +3663,9 @@ Namespace Objects
             Dim wl As New SolneZa.Interfaces.Database.WhereList
             If Not String.IsNullOrEmpty(nameSearch) Then
                 If nameSearch.EndsWith("%") Or nameSearch.StartsWith("%") Then
-                    wl.Add("Name", SolneZa.Interfaces.Database.ColumnOperator.Contains, nameSearch)
+                    wl.Add("Name", SolneZa.Interfaces.Database.ColumnOperator.[Like], nameSearch)
                 Else
-                    wl.Add("Name", SolneZa.Interfaces.Database.ColumnOperator.Contains, String.Format("%{0}%", nameSearch))
+                    wl.Add("Name", SolneZa.Interfaces.Database.ColumnOperator.[Like], String.Format("%{0}%", nameSearch))
                 End If
             End If
 
@@ -3758,7 +3761,7 @@ Namespace Objects
         ''' AlwaysSave, so the check applies only after RowStatus is changed.
         ''' </summary>
         Protected Overrides Sub ValidateDataFields()
-            If Me.RowStatus = SolneZa.SDK.Objects.RowStatus.InsertOnly And Not Me.IsTemplate Then
+            If Me.RowStatus = SolneZa.SDK.Objects.RowStatus.DataModified And Not Me.IsTemplate Then
                 ' Make sure this isn't being used by a service
                 Dim dbman As SolneZa.Interfaces.Database.IDatabaseProvider = Me.GetDatabaseManager()
                 If dbman Is Nothing Then dbman = SolneZa.SDK.Database.DatabaseManager.CreateDatabaseManager()
@@ -4014,7 +4017,7 @@ Namespace Objects
         Protected Overrides Function PreSave() As Boolean
             ' Only new rows without stored permissions get the defaults. Rows that already carry
             ' FileSystemPermissions in AppData keep them.
-            If Me.RowStatus = SolneZa.SDK.Objects.RowStatus.NewRow AndAlso Not Me.AppData.HasValue("FileSystemPermissions") Then
+            If Me.RowStatus = SolneZa.SDK.Objects.RowStatus.[New] AndAlso Not Me.AppData.HasValue("FileSystemPermissions") Then
                 SetFileSystemPermissions(Me)
             End If
             Return MyBase.PreSave()
@@ -4041,14 +4044,14 @@ Namespace Objects
             Dim perms(2) As SolneZa.SDK.VirtualFileSystem.VirtualDirectorySecurity
             Dim subPerms(0) As SolneZa.SDK.VirtualFileSystem.VirtualDirectorySecurity
             Dim subPerm As New SolneZa.SDK.VirtualFileSystem.VirtualDirectorySecurity()
-            basePerm.PermissionMode = SolneZa.SDK.VirtualFileSystem.PermissionMode.Allow
-            basePerm.PermissionType = SolneZa.SDK.VirtualFileSystem.PermissionType.All
-            basePerm.Permissions = SolneZa.SDK.VirtualFileSystem.Permission.RootDefault
+            basePerm.PermissionMode = SolneZa.SDK.VirtualFileSystem.PermissionMode.Basic
+            basePerm.PermissionType = SolneZa.SDK.VirtualFileSystem.PermissionType.Root
+            basePerm.Permissions = SolneZa.SDK.VirtualFileSystem.Permission.Read
 
 
-            subPerm.PermissionMode = SolneZa.SDK.VirtualFileSystem.PermissionMode.Override
-            subPerm.Permissions = SolneZa.SDK.VirtualFileSystem.Permission.FullControl
-            subPerm.PermissionType = SolneZa.SDK.VirtualFileSystem.PermissionType.FullControl
+            subPerm.PermissionMode = SolneZa.SDK.VirtualFileSystem.PermissionMode.Advanced
+            subPerm.Permissions = (SolneZa.SDK.VirtualFileSystem.Permission.Read Or SolneZa.SDK.VirtualFileSystem.Permission.Write Or SolneZa.SDK.VirtualFileSystem.Permission.Delete)
+            subPerm.PermissionType = SolneZa.SDK.VirtualFileSystem.PermissionType.SubDirectoryPath
             subPerm.ServerId = 0
 
             perms(0) = basePerm

@@ -21,7 +21,7 @@ Namespace Objects
             KeyColumns = "GameId".Split(","c)
             SetValue("GameId", 0)
             DefaultSortColumn = "GameId"
-            RowStatus = RowStatus.Active
+            RowStatus = RowStatus.[New]
         End Sub
 
         ''' <summary>
@@ -110,6 +110,8 @@ Namespace Objects
 
     Public Class GameCmdLines
         Inherits SolneZa.SDK.Objects.ObjectBase
+        ''' <summary>Name of this object's table in the game export data set.</summary>
+        Public Const DataTableName As String = "FileOptions"
 
         Public Sub New()
             UseApplicationDataField = False
@@ -120,7 +122,7 @@ Namespace Objects
             ' -1 makes an unset key fail ValidateKeys.
             SetValue("GameId", -1)
             DefaultSortColumn = "GameId"
-            RowStatus = RowStatus.Active
+            RowStatus = RowStatus.[New]
         End Sub
 
         Public Sub New(gameId As Integer)
@@ -282,7 +284,7 @@ Namespace Objects
             SelectTables.Add("GameFiles")
             SelectWhere.Add("GameFiles.FileId", ColumnOperator.Equal, "DynamicForms.DynamicFormId")
 
-            RowStatus = RowStatus.Active
+            RowStatus = RowStatus.[New]
         End Sub
 
         Public Sub New(gameId As Integer, fileId As Integer)
@@ -580,7 +582,7 @@ Namespace Objects
             KeyColumns = "GameId".Split(","c)
             SetValue("GameId", 0)
             DefaultSortColumn = "GameId"
-            RowStatus = RowStatus.Active
+            RowStatus = RowStatus.[New]
         End Sub
 
         Public Sub New(gameId As Integer)

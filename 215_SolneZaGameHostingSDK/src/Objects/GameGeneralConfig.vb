@@ -7,6 +7,8 @@ Namespace Objects
     ''' </summary>
     Public Class GameGeneralConfig
         Inherits SolneZa.SDK.Objects.ObjectBase
+        ''' <summary>Name of this object's table in the game export data set.</summary>
+        Public Const DataTableName As String = "GameGeneralConfig"
 
         ''' <summary>
         ''' Represents the game general configuration object.
@@ -18,7 +20,7 @@ Namespace Objects
             SetValue("GameId", 0)
             SetValue("ServiceId", 0)
             DefaultSortColumn = "GameId"
-            RowStatus = RowStatus.Active
+            RowStatus = RowStatus.[New]
         End Sub
 
         ''' <summary>

@@ -30,7 +30,7 @@ Namespace Objects
             MyBase.SetValue("ServiceId", 0)
             MyBase.DefaultSortColumn = "GameId"
 
-            Me.RowStatus = RowStatus.NewRow
+            Me.RowStatus = RowStatus.[New]
         End Sub
 
         ''' <summary>
@@ -149,7 +149,7 @@ Namespace Objects
                     Return String.Empty
                 End If
 
-                Return Security.Encryption.DecryptString128Bit(MyBase.GetStringValue("Password"))
+                Return SolneZa.SDK.Security.Encryption.DecryptString128Bit(MyBase.GetStringValue("Password"))
             End Get
             Set(ByVal value As String)
                 ' Null and empty both store an empty string without encrypting it, which keeps the
@@ -157,7 +157,7 @@ Namespace Objects
                 If String.IsNullOrEmpty(value) Then
                     MyBase.SetValue("Password", String.Empty)
                 Else
-                    MyBase.SetValue("Password", Security.Encryption.EncryptString128Bit(value))
+                    MyBase.SetValue("Password", SolneZa.SDK.Security.Encryption.EncryptString128Bit(value))
                 End If
             End Set
         End Property

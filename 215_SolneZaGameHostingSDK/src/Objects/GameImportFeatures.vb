@@ -5,7 +5,7 @@ Namespace Objects
 ''' Flags to specify which features should be imported using the ImportGame automation function
 ''' </summary>
 <Flags()>
-Public Enum GameImportFeatures
+Public Enum GameImportFeatures As Long
 
     ''' <summary>
     ''' Import file manager restrictions and specific game file restrictions
@@ -136,6 +136,29 @@ Public Enum GameImportFeatures
     ''' Import Spiget settings
     ''' </summary>
     SpigetSettings = 33554432
+    ' Import parts and role feature flags the import and the icon manager name beyond the above.
+    DcSettings = 67108864L
+    DcGameExport = 134217728L
+    CustomVariablesViews = 268435456L
+    CustomFields = 536870912L
+    ExtraData = 1073741824L
+    ModConfigFiles = 2147483648L
+    ModScripts = 4294967296L
+    DbCommands = 8589934592L
+    TaskSchedulerTasks = 17179869184L
+    Configuration = 34359738368L
+    SwitchGames = 68719476736L
+    ModDownload = 137438953472L
+    LogViewers = 274877906944L
+    BackupVaults = 549755813888L
+    UpdateTool = 1099511627776L
+    AutoWorkshopPublishing = 2199023255552L
+    ServerMapPacks = 4398046511104L
+    ModScriptScheduler = 8796093022208L
+    GameUpdateScheduler = 17592186044416L
+    MapPackScheduler = 35184372088832L
+    CustomFastDownloads = 70368744177664L
+    GameTrackerMonitors = 140737488355328L
 End Enum
 
 ''' <summary>

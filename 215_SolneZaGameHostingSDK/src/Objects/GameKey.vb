@@ -24,7 +24,7 @@ Namespace Objects
             MyBase.SetValue("GameId", -1)
             MyBase.SetValue("KeyId", -1)
 
-            Me.RowStatus = RowStatus.NewRow
+            Me.RowStatus = RowStatus.[New]
         End Sub
 
         ''' <summary>

@@ -1,5 +1,4 @@
 Imports System.Web
-Imports SolneZa.GameHosting.SDK.Web
 Imports SolneZa.SDK
 Imports SolneZa.SDK.Objects
 Imports SolneZa.SDK.Web
@@ -32,7 +31,7 @@ Namespace Objects
             ' order.
             MyBase.AdvancedSort.Add("ViewOrder")
 
-            Me.RowStatus = RowStatus.NewRow
+            Me.RowStatus = RowStatus.[New]
         End Sub
 
         ''' <summary>
@@ -268,7 +267,7 @@ Namespace Objects
             ' Outside a web request, and on any path that contains none of "clientgames",
             ' "clientquery" or "feeds", shared links are added. On those three paths only the
             ' game's own links are returned. IndexOf here is case-sensitive.
-            If Not Utility.IsWebEnvironment OrElse (HttpContext.Current.Request.Path.IndexOf("clientgames") = -1 AndAlso HttpContext.Current.Request.Path.IndexOf("clientquery") = -1 AndAlso HttpContext.Current.Request.Path.IndexOf("feeds") = -1) Then
+            If Not SolneZa.SDK.Utility.IsWebEnvironment OrElse (HttpContext.Current.Request.Path.IndexOf("clientgames") = -1 AndAlso HttpContext.Current.Request.Path.IndexOf("clientquery") = -1 AndAlso HttpContext.Current.Request.Path.IndexOf("feeds") = -1) Then
                 Dim w As New WhereList()
                 ' Rows with GameId 0 are shared links that can apply to any game.
                 w.Add("GameId", ColumnOperator.[In], New Integer() {gameId, 0})
@@ -335,7 +334,7 @@ Namespace Objects
             Dim w As New WhereList()
             w.Add("GameId", gameId)
             ' Returns every mod-level link of the game, that is every ModId other than 0.
-            w.Add("ModId", ColumnOperator.NotEqual, 0)
+            w.Add("ModId", ColumnOperator.Different, 0)
 
             Dim list As New ObjectList()
             list = New GameLink().GetObjectList(w)
@@ -350,7 +349,7 @@ Namespace Objects
         Public Shared Shadows Function GetSelectedLink() As GameLink
             ' The link is cached for the page load under "GameLink". A Nothing result is not
             ' cached, so later calls in the request read the query string again.
-            With Utility.PageLoadVariables
+            With SolneZa.SDK.Utility.PageLoadVariables
                 If .Item("GameLink") Is Nothing Then
                     Dim cgid As String = HttpContext.Current.Request.QueryString("cgid")
                     Dim linkid As String = HttpContext.Current.Request.QueryString("linkid")

@@ -23,7 +23,7 @@ Namespace Objects
             MyBase.SetValue("GameId", -1)
             MyBase.DefaultSortColumn = "GameId"
 
-            Me.RowStatus = RowStatus.NewRow
+            Me.RowStatus = RowStatus.[New]
         End Sub
 
         ''' <summary>

@@ -26,7 +26,7 @@ Namespace Objects
             MyBase.SetValue("GameId", -1)
             MyBase.SetValue("MapPackId", -1)
 
-            Me.RowStatus = RowStatus.NewRow
+            Me.RowStatus = RowStatus.[New]
         End Sub
 
         ''' <summary>

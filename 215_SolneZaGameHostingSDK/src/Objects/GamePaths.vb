@@ -14,6 +14,8 @@ Namespace Objects
     ''' </summary>
     Public Class GamePaths
         Inherits ObjectBase
+        ''' <summary>Name of this object's table in the game export data set.</summary>
+        Public Const DataTableName As String = "xgspaths"
 
         '''<summary>
         ''' Constructors
@@ -33,7 +35,7 @@ Namespace Objects
             ' against it.
             _operatingSystem = operatingSystem
 
-            MyBase.RowStatus = RowStatus.NewRecord
+            MyBase.RowStatus = RowStatus.[New]
         End Sub
 
         Sub New(ByVal gameId As Integer, ByVal operatingSystem As OperatingSystem)

@@ -27,7 +27,7 @@ Namespace Objects
 
             DefaultSortColumn = "key"
 
-            MyBase.RowStatus = RowStatus.NewRecord
+            MyBase.RowStatus = RowStatus.[New]
         End Sub
 
         Sub New(ByVal gameId As Integer, ByVal permissionKey As String)
@@ -304,9 +304,9 @@ Namespace Objects
         Public Function UserHasPermission(ByVal user As SolneZa.SDK.Objects.User) As Boolean
             ' User types with no Case fall out of the Select, and the function returns False.
             Select Case user.UserType
-                Case UserType.CoreAdmin
+                Case UserType.Admin
                     Return True
-                Case UserType.ResellerAdmin
+                Case UserType.SubAdmin
                     ' OwnerId 2 is judged by the subadmin flag. Any other owner is judged by the
                     ' user flag.
                     If user.OwnerId = 2 Then
@@ -315,7 +315,7 @@ Namespace Objects
                     Else
                         Return Me.UserAccess
                     End If
-                Case UserType.HostingUser
+                Case UserType.User
                     ' Requires both security permissions at the levels shown. Otherwise the user
                     ' is treated as an ordinary user or a subuser.
                     If SecurityManager.UserHasPermission(user, "services", 3) AndAlso SecurityManager.UserHasPermission(user, "services.command.edit", 12) Then

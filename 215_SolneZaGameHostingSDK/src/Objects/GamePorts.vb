@@ -6,6 +6,8 @@ Namespace Objects
     ''' </summary>
     Public Class GamePorts
         Inherits SolneZa.SDK.Objects.ObjectBase
+        ''' <summary>Name of this object's table in the game export data set.</summary>
+        Public Const DataTableName As String = "ta_GamePorts"
 
         Public Sub New()
             Me.UseApplicationDataField = True

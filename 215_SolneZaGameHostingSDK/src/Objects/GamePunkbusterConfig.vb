@@ -5,6 +5,8 @@ Namespace Objects
     ''' </summary>
     Public Class GamePunkbusterConfig
         Inherits SolneZa.SDK.Objects.ObjectBase
+        ''' <summary>Name of this object's table in the game export data set.</summary>
+        Public Const DataTableName As String = "ta_GamePunkbusterConfig"
 
         Private _operatingSystem As SolneZa.SDK.Objects.OperatingSystem
 

@@ -24,7 +24,7 @@ Namespace Objects
             SetValue("GameId", 0)
 
             DefaultSortColumn = "GameId"
-            RowStatus = SolneZa.SDK.Objects.RowStatus.ReadOnly
+            RowStatus = SolneZa.SDK.Objects.RowStatus.[New]
         End Sub
 
         ''' <summary>

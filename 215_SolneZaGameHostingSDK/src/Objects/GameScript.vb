@@ -33,7 +33,7 @@ Namespace Objects
             MyBase.AdvancedSort.Add("execution_order")
             MyBase.AdvancedSort.Add("description")
 
-            Me.RowStatus = SolneZa.SDK.Objects.RowStatus.Optional
+            Me.RowStatus = SolneZa.SDK.Objects.RowStatus.[New]
             ' The cache is used only in a web request whose query string has no reloadCache value;
             ' any non-empty reloadCache bypasses it. IsWebEnvironment is tested first, so
             ' HttpContext.Current is not read outside the web.
@@ -342,13 +342,13 @@ Namespace Objects
 
         Protected Overrides Sub PostSave()
             MyBase.PostSave()
-            ' Any saved or deleted script drops the cached GameWebConfiguration entries.
-            SolneZa.SDK.Cache.ClearCache(Of GameWebConfiguration)()
+            ' Any saved or deleted script drops the cached web console entries of the game.
+            SolneZa.SDK.Cache.ClearCache(GetType(GameWebConsole).ToString())
         End Sub
 
         Protected Overrides Sub PostDelete()
             MyBase.PostDelete()
-            SolneZa.SDK.Cache.ClearCache(Of GameWebConfiguration)()
+            SolneZa.SDK.Cache.ClearCache(GetType(GameWebConsole).ToString())
         End Sub
 
         Public Shared Function GetStandardScripts(gameId As Integer) As ObjectList
@@ -406,7 +406,7 @@ Namespace Objects
         Public Shared Function GetAllModScripts(gameId As Integer) As ObjectList
             Dim whereList As New WhereList
             whereList.Add("game_id", gameId)
-            whereList.Add("mod_id", ColumnOperator.NotEqualTo, 0)
+            whereList.Add("mod_id", ColumnOperator.Different, 0)
 
             Return New GameScript().GetObjectList(whereList)
         End Function
@@ -417,7 +417,7 @@ Namespace Objects
         Public Shared Function GetAllUpdateScripts(gameId As Integer) As ObjectList
             Dim whereList As New WhereList
             whereList.Add("game_id", gameId)
-            whereList.Add("update_id", ColumnOperator.NotEqualTo, 0)
+            whereList.Add("update_id", ColumnOperator.Different, 0)
 
             Return New GameScript().GetObjectList(whereList)
         End Function
@@ -496,7 +496,7 @@ Namespace Objects
                 ' For these events only the module commands are skipped; matching scripts still
                 ' run below.
                 Select Case eventScript
-                    Case ServiceEvent.QueryMonitoring, ServiceEvent.QueryProcess, ServiceEvent.QueryBackupVolume, ServiceEvent.QueryVolume, ServiceEvent.SetQueryQueryProcess, ServiceEvent.SignUpRequest
+                    Case ServiceEvent.QueryMonitoring, ServiceEvent.CustomQuery, ServiceEvent.CustomQuery, ServiceEvent.CustomQuery, ServiceEvent.CustomQuery, ServiceEvent.CustomRCon
                         ' Do Nothing
 
                     Case Else
@@ -505,12 +505,12 @@ Namespace Objects
                         ' The first failing response throws its exception. Later commands and all
                         ' scripts are then skipped.
                         For Each commandResponse As SolneZa.SDK.Integration.CommandResponse In commandResponseList
-                            If commandResponse.ReturnStatus = SolneZa.SDK.Integration.ReturnStatus.Failure Then Throw commandResponse.Exception
+                            If commandResponse.ReturnStatus = SolneZa.SDK.Integration.ReturnStatus.SafeError Then Throw commandResponse.Exception
                         Next
 
                         commandResponseList = service.ExecuteModuleCommand("All", eventScript, scriptEngineManager.Variables)
                         For Each commandResponse As SolneZa.SDK.Integration.CommandResponse In commandResponseList
-                            If commandResponse.ReturnStatus = SolneZa.SDK.Integration.ReturnStatus.Failure Then Throw commandResponse.Exception
+                            If commandResponse.ReturnStatus = SolneZa.SDK.Integration.ReturnStatus.SafeError Then Throw commandResponse.Exception
                         Next
                 End Select
 
@@ -521,7 +521,7 @@ Namespace Objects
                 For Each script As GameScript In scripts
                     ' The list may hold scripts for other events and systems; only those matching
                     ' this event and either All or the current system run.
-                    If (script.ServiceEvent = eventScript) And (script.OperatingSystem = SolneZa.SDK.Objects.OperatingSystem.All Or script.OperatingSystem = SolneZa.SDK.Misc.Server.GetCurrentOperatingSystem) Then
+                    If (script.ServiceEvent = eventScript) And (script.OperatingSystem = SolneZa.SDK.Objects.OperatingSystem.Any Or script.OperatingSystem = SolneZa.SDK.Misc.Server.GetCurrentOperatingSystem) Then
                         Try
                             SolneZa.SDK.LogManager.WriteDebug("ExecuteScripts: Starting script execution {0}", script.Description)
                             ' Counted before execution, so a script that fails still counts.
@@ -577,7 +577,7 @@ Namespace Objects
             If canRunUserScripts Then
                 Dim service As Service = scriptEngineManager.GetVariable("Service")
                 For Each script As GameScript In scripts
-                    If (Not Array.IndexOf(scriptIds, script.ScriptId) = -1) And (script.OperatingSystem = SolneZa.SDK.Objects.OperatingSystem.All Or script.OperatingSystem = SolneZa.SDK.Misc.Server.GetCurrentOperatingSystem) Then
+                    If (Not Array.IndexOf(scriptIds, script.ScriptId) = -1) And (script.OperatingSystem = SolneZa.SDK.Objects.OperatingSystem.Any Or script.OperatingSystem = SolneZa.SDK.Misc.Server.GetCurrentOperatingSystem) Then
                         Try
                             SolneZa.SDK.LogManager.WriteDebug("ExecuteScripts: Starting script execution {0}", script.Description)
                             Dim credentials As SolneZa.SDK.Security.Credentials = Nothing
@@ -610,7 +610,7 @@ Namespace Objects
             Dim user = SolneZa.SDK.Session.GetCurrentUser
 
             ' Root admins can always do their job :-)
-            If user.UserType = SolneZa.SDK.Objects.UserType.akRootAdmin Then
+            If user.UserType = SolneZa.SDK.Objects.UserType.Admin Then
                 Return True
 
                 ' Server owner

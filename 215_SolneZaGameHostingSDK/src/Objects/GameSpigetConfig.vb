@@ -20,7 +20,7 @@ Namespace Objects
             ' default sort
             MyBase.DefaultSortColumn = "game_id"
 
-            RowStatus = SolneZa.SDK.Objects.RowStatus.Optional
+            RowStatus = SolneZa.SDK.Objects.RowStatus.[New]
         End Sub
 
         Public Sub New(gameId As Integer)

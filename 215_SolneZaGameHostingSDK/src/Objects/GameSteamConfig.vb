@@ -9,8 +9,12 @@ Namespace Objects
 ''' <inheritdocs />
 Public Class GameSteamConfig
     Inherits SolneZa.SDK.Objects.ObjectBase
+    ''' <summary>Name of this object's table in the game export data set.</summary>
+    Public Const DataTableName As String = "GameSteamConfigs"
 
     Public Const GlobalSteamAccountKey As String = "SolneZa.Steam.User"
+    ''' <summary>Account an export carries instead of the game's own: steamcmd's anonymous login.</summary>
+    Public Const STEAM_DEFAULT_ACCOUNT As String = "anonymous"
 
     Public Const GlobalSteamPasswordKey As String = "SolneZa.Steam.Password"
 
@@ -29,7 +33,7 @@ Public Class GameSteamConfig
         SetValue(NameOf(ServiceId), 0)
         DefaultSortColumn = NameOf(GameId)
 
-        RowStatus = RowStatus.DeleteEnabled
+        RowStatus = RowStatus.[New]
     End Sub
 
     Public Sub New(gameId As Integer)

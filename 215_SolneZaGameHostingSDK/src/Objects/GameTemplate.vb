@@ -27,7 +27,7 @@ Public Class GameTemplate
         SetValue(NameOf(TemplateKey), String.Empty)
         DefaultSortColumn = NameOf(TemplateKey)
 
-        RowStatus = RowStatus.DeleteEnabled
+        RowStatus = RowStatus.[New]
     End Sub
 
     Public Sub New(gameId As Integer, templateKey As String)

@@ -22,7 +22,7 @@ Public Class GameTextConsole
         DefaultSortColumn = NameOf(GameId)
         UseApplicationDataField = False
 
-        RowStatus = RowStatus.DeleteEnabled
+        RowStatus = RowStatus.[New]
     End Sub
 
     Public Sub New(gameId As Integer)

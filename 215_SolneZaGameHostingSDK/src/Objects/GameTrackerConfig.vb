@@ -24,7 +24,7 @@ Public Class GameTrackerConfig
         SetValue(NameOf(TeamSpeakId), 0)
         DefaultSortColumn = NameOf(GameId)
 
-        RowStatus = RowStatus.DeleteEnabled
+        RowStatus = RowStatus.[New]
     End Sub
 
     ''' <summary>

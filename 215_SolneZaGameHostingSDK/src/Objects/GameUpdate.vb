@@ -24,7 +24,7 @@ Namespace Objects
             AdvancedSort.Add("GroupName")
             AdvancedSort.Add("ViewOrder")
             AdvancedSort.Add("UpdateName")
-            RowStatus = RowStatus.ReadOnly
+            RowStatus = RowStatus.[New]
         End Sub
 
         ''' <summary>
@@ -330,8 +330,8 @@ Namespace Objects
                 ' A reseller with full control of UserPackages gets ResellerAccess. The exception
                 ' is in a web request with a selected service: there, a service whose
                 ' UserPackageId is 0 is checked against UserAccess.
-                Case UserType.Reseller
-                    If SecurityManager.UserHasPermission(user, "UserPackages", PermissionLevel.FullControl) Then
+                Case UserType.SubAdmin
+                    If SecurityManager.UserHasPermission(user, "UserPackages", SolneZa.Interfaces.Security.AccessRight.FullControl) Then
                         If Utility.IsWebEnvironment() Then
                             Dim selectedService = Service.GetSelectedService()
                             If Not selectedService Is Nothing Then

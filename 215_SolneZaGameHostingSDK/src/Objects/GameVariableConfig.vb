@@ -28,7 +28,7 @@ Namespace Objects
             AdvancedSort.Add("Source")
             AdvancedSort.Add("SourceId")
             AdvancedSort.Add("VariableId")
-            RowStatus = RowStatus.ReadOnly
+            RowStatus = RowStatus.[New]
 
             ' The list cache is always on outside the web. In a web request, any non-empty
             ' SkipGameVarsCache query value turns it off. This is decided once, when the object is
@@ -494,11 +494,11 @@ Namespace Objects
                     Else
                         Return UserAccess
                     End If
-                Case UserType.Reseller
+                Case UserType.SubAdmin
                     ' A reseller with full control of UserPackages gets ResellerAccess. The
                     ' exception is in a web request with a selected service and a service whose
                     ' UserPackageId is 0, which falls back to UserAccess.
-                    If SecurityManager.UserHasPermission(currentUser, "UserPackages", PermissionLevel.FullControl) Then
+                    If SecurityManager.UserHasPermission(currentUser, "UserPackages", SolneZa.Interfaces.Security.AccessRight.FullControl) Then
                         If Utility.IsWebEnvironment() AndAlso
                            Not Service.GetSelectedService() Is Nothing _
                            AndAlso

@@ -19,7 +19,7 @@ Namespace Objects
             SetValue("GameId", -1)
             DefaultSortColumn = "GameId"
             UseApplicationDataField = False
-            RowStatus = RowStatus.ReadOnly
+            RowStatus = RowStatus.[New]
         End Sub
 
         ''' <summary>

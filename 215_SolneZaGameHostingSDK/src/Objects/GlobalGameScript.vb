@@ -16,7 +16,7 @@ Public Class GlobalGameScript
         Me.AdvancedSort.Add("ServiceEvent")
         Me.AdvancedSort.Add("ExecutionOrder")
         Me.AdvancedSort.Add("Description")
-        Me.RowStatus = RowStatus.Active
+        Me.RowStatus = RowStatus.[New]
         ' Short-circuit AndAlso keeps HttpContext.Current from being read outside a web request.
         ' List caching is off whenever the query string carries SearchFor.
         Me.EnableCacheForObjectList = SolneZa.SDK.Utility.IsWebEnvironment() AndAlso String.IsNullOrEmpty(HttpContext.Current.Request.QueryString("SearchFor"))
@@ -393,13 +393,13 @@ Public Class GlobalGameScript
         End If
 
         Dim user = SolneZa.SDK.Session.GetCurrentUser()
-        If user.UserType = UserType.SolneZa Then
+        If user.UserType = UserType.Admin Then
             Return True
         ElseIf user.UserId = server.OwnerId And Me.ServerOwnerAccess Then
             Return Me.ServerOwnerAccess
         ElseIf user.UserType = UserType.SubAdmin And user.OwnerId = 2 Then
             Return Me.SubAdminAccess
-        ElseIf user.UserType = UserType.Reseller And SolneZa.SDK.Security.SecurityManager.UserHasPermission(user, SDK.Security.SecurityActions.ManageChildUserServices, 13) And service.UserPackageId <> 0 Then
+        ElseIf user.UserType = UserType.SubAdmin And SolneZa.SDK.Security.SecurityManager.UserHasPermission(user, SDK.Security.SecurityActions.ManageChildUserServices, 13) And service.UserPackageId <> 0 Then
             Return Me.ResellerAccess
         ElseIf user.IsSubUser Then
             ' Sub-users need both the script-wide UserAccess flag and the per-service permission

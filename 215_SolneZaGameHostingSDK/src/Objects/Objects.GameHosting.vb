@@ -42,7 +42,7 @@ Namespace Objects
             Me.AdvancedSort.Add("GroupName")
             Me.AdvancedSort.Add("Name")
 
-            Me.RowStatus = RowStatus.ReadWrite
+            Me.RowStatus = RowStatus.[New]
         End Sub
 
         ''' <summary>
@@ -550,7 +550,7 @@ Namespace Objects
         ''' </summary>
         Public Function UserHasPermission(ByVal user As SolneZa.SDK.Objects.User, ByVal service As Service) As Boolean
             Select Case user.UserType
-                Case UserType.SysAdmin
+                Case UserType.Admin
                     Return True
                 Case UserType.SubAdmin
                     ' Only sub-admins whose OwnerId is 2 are checked against SubAdminAccess. Every
@@ -560,10 +560,10 @@ Namespace Objects
                     Else
                         Return UserAccess
                     End If
-                Case UserType.Reseller
+                Case UserType.SubAdmin
                     ' Resellers without write permission on Client.Packages are treated as plain
                     ' users and get UserAccess.
-                    If (SecurityManager.UserHasPermission(user, "Client.Packages", Permission.Write)) Then
+                    If (SecurityManager.UserHasPermission(user, "Client.Packages", SolneZa.Interfaces.Security.AccessRight.Write)) Then
                         ' In a web request with a selected service, a passed service whose
                         ' UserPackageId is 0 uses the user rule instead of the reseller rule.
                         ' Outside the web, or with no selected service, ResellerAccess applies.
@@ -849,7 +849,7 @@ Namespace Objects
             SetValue("PackageId", -1)
             Me.DefaultSortColumn = "PackageId"
             Me.UseApplicationDataField = True
-            Me.RowStatus = RowStatus.ReadWrite
+            Me.RowStatus = RowStatus.[New]
         End Sub
 
         ''' <summary>

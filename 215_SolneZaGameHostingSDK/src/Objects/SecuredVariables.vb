@@ -49,7 +49,7 @@ Public Class SecuredVariables
                 ' only the system admin will see all of the variables...
                 ' for web and tcpost.exe console or other methods that don't
                 ' have explicit server/service updates
-                If GetCurrentUser().UserType = UserType.SolneZa Then
+                If GetCurrentUser().UserType = UserType.Admin Then
                     Return MyBase.Values
                 End If
                 Dim allowedKeys As List(Of String) = GetAllowedKeys()
@@ -76,7 +76,7 @@ Public Class SecuredVariables
                 ' only the system admin will see all of the variables...
                 ' for web and tcpost.exe console or other methods that don't
                 ' have explicit server/service updates
-                If GetCurrentUser().UserType = UserType.SolneZa Then
+                If GetCurrentUser().UserType = UserType.Admin Then
                     Return MyBase.Keys
                 End If
                 Return GetAllowedKeys()

@@ -437,8 +437,8 @@ Namespace Objects
                             ' The comparisons group as (Startup <> Suspended) = True. A service
                             ' therefore counts when it is not suspended, or when it is suspended
                             ' and SkipSuspendedServices is off.
-                            If s.Startup <> ServiceStartup.Suspended = True Or
-                                    (s.Startup = ServiceStartup.Suspended = True And SkipSuspendedServices = False) Then
+                            If s.Startup <> ServiceStartup.Disabled = True Or
+                                    (s.Startup = ServiceStartup.Disabled = True And SkipSuspendedServices = False) Then
                                 If s.IsVoiceServer Then
                                     _numberOfVoiceServices += 1
                                 Else
@@ -449,7 +449,7 @@ Namespace Objects
                     ElseIf SkipSuspendedServices Then
                         _numberOfServices = 0
                         For Each s As Service In CType(services, IEnumerable)
-                            If s.Startup <> ServiceStartup.Suspended Then _numberOfServices += 1
+                            If s.Startup <> ServiceStartup.Disabled Then _numberOfServices += 1
                         Next
                     Else
                         _numberOfServices = services.Count
@@ -463,8 +463,8 @@ Namespace Objects
                         ' 20 and 5 slots, with the 5-slot one suspended and SkipSuspendedServices
                         ' on, give 30.
                         If SeparateVoiceSots Then
-                            If svc.Startup <> ServiceStartup.Suspended = True Or
-                                    (svc.Startup = ServiceStartup.Suspended = True And SkipSuspendedServices = False) Then
+                            If svc.Startup <> ServiceStartup.Disabled = True Or
+                                    (svc.Startup = ServiceStartup.Disabled = True And SkipSuspendedServices = False) Then
                                 If svc.IsVoiceServer Then
                                     voicePlayerCount += svc.Slots
                                 Else
@@ -473,7 +473,7 @@ Namespace Objects
                             End If
                         Else
                             If SkipSuspendedServices Then
-                                If svc.Startup <> ServiceStartup.Suspended Then playerCount += svc.Slots
+                                If svc.Startup <> ServiceStartup.Disabled Then playerCount += svc.Slots
 
                                 Continue For
                             End If
@@ -630,7 +630,7 @@ Namespace Objects
                     steamGameConfig.ObjectData = steamConfig
                     If allowCreateDockerPathForNatives Then gameCleanIdentity.ObjectData = gameIdentity
 
-                    Dim iRow = gameOptions.Rows.Find(New Object() {gameItem.GameId, OperatingSystemType.Linux})
+                    Dim iRow = gameOptions.Rows.Find(New Object() {gameItem.GameId, SolneZa.SDK.Objects.OperatingSystem.Linux})
                     Dim row As DataRow = Nothing
 
                     ' The gamePaths row is found through the Linux options row, but the steam row
@@ -648,7 +648,7 @@ Namespace Objects
                         gamePath.RowId = gamePaths.Rows.IndexOf(row)
                     End If
 
-                    iRow = gameOptions.Rows.Find(New Object() {gameItem.GameId, OperatingSystemType.Windows})
+                    iRow = gameOptions.Rows.Find(New Object() {gameItem.GameId, SolneZa.SDK.Objects.OperatingSystem.Windows})
                     If iRow Is Nothing OrElse CInt(iRow("@GameIdentityAlias")) = 0 Then
                         row = steamConfig.Rows.Find(New Object() {gameItem.GameId, 0})
                     Else

@@ -27,7 +27,7 @@ Public Class ServiceWorkshopFile : Inherits ObjectBase
 		' 0UL types the default as an unsigned 64-bit value, matching the UInt64 FileId property.
 		SetValue("FileId", 0UL)
 		DefaultSortColumn = "InstallDate"
-		RowStatus = RowStatus.Active
+		RowStatus = RowStatus.[New]
 		EnableCacheForObjectList = False
 	End Sub
 
@@ -185,7 +185,7 @@ Public Class ServiceWorkshopFile : Inherits ObjectBase
 	''' <returns>Boolean value that will be used to determine if the ServiceWorkshopFile should be saved.</returns>
 	Protected Overrides Function PreSave() As Boolean
 		' The date is stored in UTC, so readers of InstallDate must convert it for local display.
-		If RowStatus = RowStatus.Deleted Then SetValue("InstallDate", DateTime.Now.ToUniversalTime)
+		If RowStatus = RowStatus.[New] Then SetValue("InstallDate", DateTime.Now.ToUniversalTime)
 		Return MyBase.PreSave()
 	End Function
 

@@ -34,8 +34,8 @@ Public Class TeamSpeakServer : Inherits ObjectBase
 		' and their values are cached in backing fields first.
 		SelectColumns.Add("Slots", SqlFunction.Aggregate, "NumberOfSlots")
 		SelectColumns.Add("TS_Id", SqlFunction.Aggregate, "NumberOfServices")
-		SelectColumns.Add("DC_Name", SqlFunction.Value, "DatacenterName")
-		RowStatus = RowStatus.Active
+		SelectColumns.Add("DC_Name", SqlFunction.None, "DatacenterName")
+		RowStatus = RowStatus.[New]
 		ExcludeReplaceProperties = "TS_Id,NumberOfSlots,NumberOfServices,DatacenterName".Split(","c)
 	End Sub
 

@@ -73,23 +73,23 @@ Namespace Objects
             SelectColumns.Add("gblTeamSpeaks.intUserPackageID")
             SelectColumns.Add("gblTeamSpeaks.intSavedSlots", Interfaces.Database.SqlFunction.None,
                               "SavedSlots")
-            SelectWhere.Add("gblTeamSpeaks.intTeamSpeakServerID", Interfaces.Database.ColumnOperator.EqualColumn,
+            SelectWhere.Add("gblTeamSpeaks.intTeamSpeakServerID", Interfaces.Database.ColumnOperator.TableEqual,
                             "gblTeamSpeakServers.intTeamSpeakServerID")
-            SelectWhere.Add("gblUserPackages.intUserID", Interfaces.Database.ColumnOperator.EqualColumn, "gblServerIPs.intServerIPID")
+            SelectWhere.Add("gblUserPackages.intUserID", Interfaces.Database.ColumnOperator.TableEqual, "gblServerIPs.intServerIPID")
             KeyColumns = "intTeamSpeakID,sintPort".Split(","c)
             ' -1 keys make ValidateKeys reject a blank object until both keys are set.
             SetValue("intTeamSpeakID", -1)
             SetValue("sintPort", -1)
             DefaultSortColumn = "sintPort"
-            RowStatus = RowStatus.ExistingRow
+            RowStatus = RowStatus.[New]
             ExcludeReplaceProperties = "UserID|UserPackageID|SavedSlots|SavedPassword".Split("|".ToCharArray())
 
             ' Extra package conditions apply only to web sub-users. Other callers get no user
             ' restriction from the constructor.
             If Utility.IsWebEnvironment() AndAlso Session.GetCurrentUser() IsNot Nothing AndAlso Session.GetCurrentUser().IsSubUser Then
                 SelectTables.Add("gblUserPackages")
-                SelectWhere.Add("gblTeamSpeaks.intUserPackageID", Interfaces.Database.ColumnOperator.EqualColumn, "gblTeamSpeaks.intTeamSpeakServerID")
-                SelectWhere.Add("gblUserPackages.intParentUserID", Interfaces.Database.ColumnOperator.EqualColumn,
+                SelectWhere.Add("gblTeamSpeaks.intUserPackageID", Interfaces.Database.ColumnOperator.TableEqual, "gblTeamSpeaks.intTeamSpeakServerID")
+                SelectWhere.Add("gblUserPackages.intParentUserID", Interfaces.Database.ColumnOperator.TableEqual,
                                 "gblServerIPs.strConnectionIP")
                 SelectWhere.Add("gblUserPackages.intUserID", Interfaces.Database.ColumnOperator.Equal,
                                 Session.GetCurrentUser().UserId)
@@ -482,7 +482,7 @@ Namespace Objects
                 ' A started service is reported as Stopped while billing is canceled or the
                 ' service is disabled. This only changes what is reported; the server itself is
                 ' not touched.
-                If ((cacheStatus = Interfaces.Server.ServiceStatus.Started) And ((BillingStatus = BillingStatus.Canceled) Or (Not Enabled))) Then
+                If ((cacheStatus = Interfaces.Server.ServiceStatus.Running) And ((BillingStatus = BillingStatus.Suspended) Or (Not Enabled))) Then
                     Return Interfaces.Server.ServiceStatus.Stopped
                 Else
                     Return cacheStatus
@@ -514,7 +514,7 @@ Namespace Objects
                     GetSlotsStatusAndUniqueId(True, True)
                 End If
 
-                If ((cacheStatus = Interfaces.Server.ServiceStatus.Started) And ((BillingStatus = BillingStatus.Canceled) Or (Not Enabled))) Then
+                If ((cacheStatus = Interfaces.Server.ServiceStatus.Running) And ((BillingStatus = BillingStatus.Suspended) Or (Not Enabled))) Then
                     Return Interfaces.Server.ServiceStatus.Stopped
                 Else
                     Return cacheStatus
@@ -730,7 +730,7 @@ Namespace Objects
 
                 ' In the web this reseller rule is added whatever user or recursive value is
                 ' passed in.
-                If currentUser.UserType = UserType.Reseller AndAlso currentUser.OwnerId = 2 AndAlso
+                If currentUser.UserType = UserType.SubAdmin AndAlso currentUser.OwnerId = 2 AndAlso
                    Not SecurityManager.CurrentUserHasPermission("Game Control Panel", 10) Then _
                     teamSpeakWhereList.Add("gblUserPackages.intUserID", currentUser.UserId)
             End If
@@ -738,19 +738,19 @@ Namespace Objects
             If Not user Is Nothing Then
                 If recursive Then
                     ' Recursive lookups for administrators add no user condition.
-                    If Not user.UserType = UserType.Administrator Then
-                        If user.UserType = UserType.Reseller And user.OwnerId = 2 Then
-                            teamSpeakWhereList.Add("gblUserPackages.intSubID", Interfaces.Database.ColumnOperator.NotEqual, 1)
+                    If Not user.UserType = UserType.Admin Then
+                        If user.UserType = UserType.SubAdmin And user.OwnerId = 2 Then
+                            teamSpeakWhereList.Add("gblUserPackages.intSubID", Interfaces.Database.ColumnOperator.Different, 1)
                         ElseIf SecurityManager.UserHasPermission(user.UserId, StandardPermission.ManageRecursiveGames) Then
                             ' LikeUnescaped keeps the % as wildcards. For user 42 the pattern is
                             ' "%;42;%".
-                            teamSpeakWhereList.Add("gblUserPackages.intUserID", Interfaces.Database.ColumnOperator.LikeUnescaped,
+                            teamSpeakWhereList.Add("gblUserPackages.intUserID", Interfaces.Database.ColumnOperator.[Like],
                                                    String.Format("%;{0};%", user.UserId))
                         Else
-                            If user.UserType = UserType.Reseller And Not user.OwnerId = 2 Then
+                            If user.UserType = UserType.SubAdmin And Not user.OwnerId = 2 Then
                                 ' The owner id must appear before the user id. For owner 7 and
                                 ' user 42 the pattern is "%;7;%;42;%".
-                                teamSpeakWhereList.Add("gblUserPackages.intUserID", Interfaces.Database.ColumnOperator.LikeUnescaped,
+                                teamSpeakWhereList.Add("gblUserPackages.intUserID", Interfaces.Database.ColumnOperator.[Like],
                                                        String.Format("%;{0};%;{1};%", user.OwnerId, user.UserId))
                             Else
                                 teamSpeakWhereList.Add("gblUserPackages.intUserID", user.UserId)
@@ -815,7 +815,7 @@ Namespace Objects
                 Dim package = New GamePackage(userPackage.PackageId)
 
                 Dim availableSlots As Integer
-                If package.SlotsType = IntegerNumericalValueType.Shared Then
+                If package.SlotsType = PackageSlotsType.Shared Then
                     ' The service's current slots are added back so they count as available to
                     ' itself. For example, with 4 free slots and 10 already assigned, asking for
                     ' 12 passes (14 ≥ 12) but asking for 15 throws.
@@ -988,7 +988,7 @@ Namespace Objects
             ' Status is loaded with the connection kept open, so the following command runs on the
             ' same login.
             GetSlotsStatusAndUniqueId(False, False)
-            If (BillingStatus = BillingStatus.Canceled) Or (Not Enabled) Then _
+            If (BillingStatus = BillingStatus.Suspended) Or (Not Enabled) Then _
                 Throw New Exception(Resources.Objects.Service.Message_ServiceIsSuspended)
 
             If tsService.Start() Then
@@ -1022,7 +1022,7 @@ Namespace Objects
         ''' <returns>Status of service</returns>
         Public Function Restart() As Boolean
             GetSlotsStatusAndUniqueId(False, False)
-            If (BillingStatus = BillingStatus.Canceled) Or (Not Enabled) Then _
+            If (BillingStatus = BillingStatus.Suspended) Or (Not Enabled) Then _
                 Throw New Exception(Resources.Objects.Service.Message_ServiceIsSuspended)
 
             If tsService.Restart() Then
@@ -1057,18 +1057,18 @@ Namespace Objects
                     Dim service As New SolneZa.GameHosting.SDK.TeamSpeak.TeamSpeakService(connection, Port)
                     Select Case connection.TeamspeakVersion
                         Case 2
-                            If service.Status = Interfaces.Server.ServiceStatus.Restarted Then
+                            If service.Status = Interfaces.Server.ServiceStatus.Running Then
                                 service.Stop()
                             End If
                         Case 3
-                            If service.Status <> Interfaces.Server.ServiceStatus.Restarted Then
+                            If service.Status <> Interfaces.Server.ServiceStatus.Running Then
                                 service.Start()
                             End If
 
                             ' The current name is kept unless the service is already canceled and
                             ' a name is stored. A second suspension therefore does not overwrite
                             ' the saved name with "_NS".
-                            If BillingStatus <> BillingStatus.Canceled Or CustomFields("TeamSpeak_SerNickVirtualServerName") Is Nothing Then
+                            If BillingStatus <> BillingStatus.Suspended Or CustomFields("TeamSpeak_SerNickVirtualServerName") Is Nothing Then
                                 CustomFields("TeamSpeak_SerNickVirtualServerName") = service.GetSetting("virtualserver_name")
                             End If
 
@@ -1086,7 +1086,7 @@ Namespace Objects
                 If fromPackageSuspend Then _
                     CustomFields("TeamSpeak_SuspendedFromPackageSuspend") = True
 
-                If updateBillingStatus Then BillingStatus = BillingStatus.Canceled
+                If updateBillingStatus Then BillingStatus = BillingStatus.Suspended
                 ' The local record is updated and saved only after the server-side work and the
                 ' disconnect. Save runs PreSave, including the slot check.
                 Enabled = False
@@ -1115,7 +1115,7 @@ Namespace Objects
                 ' administrator. Outside the web it always blocks. If the package row is not
                 ' found, no check is made.
                 If userPackage.Find() AndAlso userPackage.Status <> PackageStatus.Active Then
-                    If Not Utility.IsWebEnvironment() OrElse Session.GetCurrentUser().UserType <> UserType.Administrator Then
+                    If Not Utility.IsWebEnvironment() OrElse Session.GetCurrentUser().UserType <> UserType.Admin Then
                         Throw New Exception("Package is suspended and cannot be unsuspended.")
                     End If
                 End If
@@ -1128,11 +1128,11 @@ Namespace Objects
                     Dim service As New SolneZa.GameHosting.SDK.TeamSpeak.TeamSpeakService(connection, Port)
                     Select Case connection.TeamspeakVersion
                         Case 2
-                            If service.Status = Interfaces.Server.ServiceStatus.Started Then
+                            If service.Status = Interfaces.Server.ServiceStatus.Running Then
                                 service.Start()
                             End If
                         Case 3
-                            If service.Status <> Interfaces.Server.ServiceStatus.Restarted Then
+                            If service.Status <> Interfaces.Server.ServiceStatus.Running Then
                                 service.Start()
                             End If
 
@@ -1310,7 +1310,7 @@ Namespace Objects
             ' directly by key is refused unless it belongs to the current user.
             If Utility.IsWebEnvironment() Then
                 Dim currentUser As User = Session.GetCurrentUser()
-                If currentUser.UserType = UserType.Reseller AndAlso currentUser.OwnerId = 2 AndAlso
+                If currentUser.UserType = UserType.SubAdmin AndAlso currentUser.OwnerId = 2 AndAlso
                 Not SecurityManager.CurrentUserHasPermission("Game Control Panel", 10) AndAlso
                 Not Me.UserId = currentUser.UserId Then _
                     Throw New SolneZa.SDK.Security.SecurityException(SolneZa.SDK.Resources.GlobalMessages.Message_AccessDenied)

@@ -17,7 +17,7 @@ Namespace Objects
             KeyColumns = "serviceid,port".Split(","c)
             SetValue("serviceid", -1)
             SetValue("port", -1)
-            RowStatus = RowStatus.Active
+            RowStatus = RowStatus.[New]
         End Sub
 #End Region
 
@@ -59,7 +59,7 @@ Namespace Objects
         End Property
 
         Protected Overrides Function PreSave() As Boolean
-            If RowStatus = RowStatus.NewRow Then
+            If RowStatus = RowStatus.[New] Then
                 SetValue("snapshotdate", Now.ToUniversalTime)
             End If
             Return MyBase.PreSave()

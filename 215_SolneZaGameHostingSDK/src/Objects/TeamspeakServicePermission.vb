@@ -15,7 +15,7 @@ Namespace Objects
             SetValue("userid", 0)
             SetValue("permissionkey", String.Empty)
             DefaultSortColumn = "permissionkey"
-            RowStatus = RowStatus.Active
+            RowStatus = RowStatus.[New]
         End Sub
 
         Public Sub New(teamSpeakId As Integer, port As Integer, userId As Integer, permissionKey As String)
@@ -96,9 +96,9 @@ Namespace Objects
 
         Public Function UserHasPermission(user As User) As Boolean
             Select Case user.UserType
-                Case UserType.Administrator
+                Case UserType.Admin
                     Return True
-                Case UserType.Reseller
+                Case UserType.SubAdmin
                     Dim ownerId = user.OwnerId
                     Return True
                 Case UserType.User

@@ -42,7 +42,7 @@ Namespace TeamSpeak
                     Dim universalDate As New Date(1970, 1, 1, 0, 0, 0, 0)
                     universalDate = DateTime.SpecifyKind(universalDate, DateTimeKind.Utc)
                     universalDate = Dates.UniversalTimeToCurrentTimeZone(universalDate)
-                    Dim groupInfo As Hashtable = _service.Connection.ec(banInfo)
+                    Dim groupInfo As Hashtable = _service.Connection.ParseSingleHashtable(banInfo)
                     _id = CInt(groupInfo("banid"))
                     _ipAddress = CStr(groupInfo("ip"))
                     If String.IsNullOrEmpty(_ipAddress) Then

@@ -27,7 +27,7 @@ Namespace TeamSpeak
                     _flags = CInt(s(6))
                     _topic = s(7).Trim(Chr(34))
                 Case 3
-                    Dim groupInfo As Hashtable = VirtualServer.Connection.ec(channelInfo)
+                    Dim groupInfo As Hashtable = VirtualServer.Connection.ParseSingleHashtable(channelInfo)
                     _id = CInt(groupInfo("cid"))
                     _codec = 0
                     _parent = CInt(groupInfo("pid"))

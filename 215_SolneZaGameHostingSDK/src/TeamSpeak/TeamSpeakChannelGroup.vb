@@ -14,7 +14,7 @@ Namespace TeamSpeak
         ''' <param name="channelGroupInfo">Information retrieved via the server query</param>
         Public Sub New(service As TeamSpeakService, channelGroupInfo As String)
             _service = service
-            Dim groupInfo As Hashtable = _service.Connection.ec(channelGroupInfo)
+            Dim groupInfo As Hashtable = _service.Connection.ParseSingleHashtable(channelGroupInfo)
             _id = CInt(groupInfo("cgid"))
             _name = CStr(groupInfo("name"))
             _groupType = CInt(groupInfo("type"))

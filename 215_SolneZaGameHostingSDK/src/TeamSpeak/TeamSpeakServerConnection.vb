@@ -201,7 +201,7 @@ Public Class TeamSpeakServerConnection
     ''' </summary>
     Private Function UnEscape(text As String) As String
         Return _
-            text.Replace("\v", ControlChars.VerticalTab).Replace("\t", ControlChars.Tab).Replace("\r", ControlChars.CarriageReturn).Replace( _
+            text.Replace("\v", ControlChars.VerticalTab).Replace("\t", ControlChars.Tab).Replace("\r", ControlChars.Cr).Replace( _
                 "\n", ControlChars.Lf).Replace("\f", ControlChars.FormFeed).Replace("\b", ControlChars.Back).Replace("\a", _
                 ChrW(7)).Replace("\p", "|").Replace("\s", " ").Replace("\/", "/").Replace("\\", "\")
     End Function

@@ -13,7 +13,7 @@ Public Class TeamSpeakService
             Case TeamSpeakVersion.Teamspeak2
                 Connection.ExecuteCommand(String.Format(n.a(788187923), port))
                 If connection.LastCommandSuccess Then
-                    Connection.a(port)
+                    Connection.SetQueryUniqueId(port)
                     _info = New Hashtable
                     _settings = New Hashtable
                     Dim lines As String()
@@ -28,7 +28,7 @@ Public Class TeamSpeakService
                             _settings.Add(line.Substring(0, line.IndexOf(n.a(788187914))), line.Substring(line.IndexOf(n.a(788187914)) + 1))
                         Next
                     End If
-                    _status = SolneZa.Interfaces.Server.ServiceStatus.Started
+                    _status = SolneZa.Interfaces.Server.ServiceStatus.Running
                 Else
                     'Didn't find the port in the server manager, the service is likely unused/has been removed
                     _info = New Hashtable
@@ -46,19 +46,19 @@ Public Class TeamSpeakService
                     Dim lines As String()
                     lines = _connection.ExecuteCommand(n.a(788187871))
                     If Connection.LastCommandSuccess Then
-                        _settings = _connection.ec(lines(0))
+                        _settings = _connection.ParseSingleHashtable(lines(0))
                     End If
                     ' _info is empty at this point, so GetSetting answers from _settings. If the
                     ' settings command failed, _settings is an empty table, the lookup returns
                     ' String.Empty and the status becomes Stopped.
                     If GetSetting(n.a(788187848)) = n.a(788187875) Then
-                        _status = SolneZa.Interfaces.Server.ServiceStatus.Started
+                        _status = SolneZa.Interfaces.Server.ServiceStatus.Running
                     Else
                         _status = SolneZa.Interfaces.Server.ServiceStatus.Stopped
                     End If
                     ' This runs after _settings is loaded on purpose. _info is still empty here,
                     ' so Id can only be resolved from _settings.
-                    Connection.a(Id)
+                    Connection.SetQueryUniqueId(Id)
                 Else
                     Dim serverId As Integer = Connection.GetServerIdByPort(port)
                     If Connection.LastCommandSuccess Then
@@ -92,14 +92,14 @@ Public Class TeamSpeakService
                 ' Equals is an exact, case-sensitive match. Any other value in the fourth field
                 ' counts as Stopped.
                 If parts(3).Equals(n.a(788146397)) Then
-                    _status = SolneZa.Interfaces.Server.ServiceStatus.Started
+                    _status = SolneZa.Interfaces.Server.ServiceStatus.Running
                 Else
                     _status = SolneZa.Interfaces.Server.ServiceStatus.Stopped
                 End If
             Case TeamSpeakVersion.Teamspeak3
-                _info = _connection.ec(serviceInfo)
+                _info = _connection.ParseSingleHashtable(serviceInfo)
                 If GetSetting(n.a(788187848)) = n.a(788187875) Then
-                    _status = SolneZa.Interfaces.Server.ServiceStatus.Started
+                    _status = SolneZa.Interfaces.Server.ServiceStatus.Running
                 Else
                     _status = SolneZa.Interfaces.Server.ServiceStatus.Stopped
                 End If
@@ -462,11 +462,11 @@ Public Class TeamSpeakService
             Case TeamSpeakVersion.Teamspeak2
                 ' A stopped Teamspeak2 instance can never be selected. Every Teamspeak2 operation
                 ' that needs selection returns False or does nothing until Start succeeds.
-                If Me.Port = _connection.a() Then
+                If Me.Port = _connection.GetQueryUniqueId() Then
                     Return True
-                ElseIf Me.Status = SolneZa.Interfaces.Server.ServiceStatus.Started Then
+                ElseIf Me.Status = SolneZa.Interfaces.Server.ServiceStatus.Running Then
                     Me.Connection.ExecuteCommand(String.Format(n.a(788187923), Me.Port))
-                    If Me.Connection.LastCommandSuccess Then Me.Connection.a(Me.Port)
+                    If Me.Connection.LastCommandSuccess Then Me.Connection.SetQueryUniqueId(Me.Port)
                     Return Me.Connection.LastCommandSuccess
                 Else
                     Return False
@@ -474,11 +474,11 @@ Public Class TeamSpeakService
             Case TeamSpeakVersion.Teamspeak3
                 ' Teamspeak3 selection does not depend on Status, so a stopped Teamspeak3 instance
                 ' is still selected.
-                If Me.Id = Me.Connection.a() Then
+                If Me.Id = Me.Connection.GetQueryUniqueId() Then
                     Return True
                 Else
                     Me.Connection.ExecuteCommand(String.Format(n.a(788187430), Me.Id))
-                    If Me.Connection.LastCommandSuccess Then Me.Connection.a(Me.Id)
+                    If Me.Connection.LastCommandSuccess Then Me.Connection.SetQueryUniqueId(Me.Id)
                     Return Me.Connection.LastCommandSuccess
                 End If
             Case Else
@@ -729,7 +729,7 @@ Public Class TeamSpeakService
                     End If
                 Case TeamSpeakVersion.Teamspeak3
                     If SelectServer() Then
-                        Connection.ExecuteCommand(String.Format(n.a(788186967), Id, key, Connection.a(value)))
+                        Connection.ExecuteCommand(String.Format(n.a(788186967), Id, key, Connection.Escape(value)))
                         If Not Connection.LastCommandSuccess Then
                             Connection.ThrowTS3Exception()
                         End If
@@ -770,7 +770,7 @@ Public Class TeamSpeakService
                 Case TeamSpeakVersion.Teamspeak3
                     If Not SelectServer() Then Exit Sub
                     Dim result As String() = _connection.ExecuteCommand(n.a(788187871))
-                    If _connection.LastCommandSuccess Then _settings = _connection.ec(result(0))
+                    If _connection.LastCommandSuccess Then _settings = _connection.ParseSingleHashtable(result(0))
             End Select
         End If
     End Sub
@@ -811,12 +811,12 @@ Public Class TeamSpeakService
     ''' Starts the TeamSpeak Server Instance
     ''' </summary>
     Public Function Start() As Boolean
-        _connection.a(-1)
+        _connection.SetQueryUniqueId(-1)
         Select Case Connection.TeamspeakVersion
             Case TeamSpeakVersion.Teamspeak2
                 _connection.ExecuteCommand(String.Format(n.a(788186869), Id))
                 If _connection.LastCommandSuccess Then
-                    _status = SolneZa.Interfaces.Server.ServiceStatus.Started
+                    _status = SolneZa.Interfaces.Server.ServiceStatus.Running
                     'Reload the hashtable so we get the new information
                     _settings = Nothing
                     ' The settings are reloaded so values that change when the server starts are
@@ -828,7 +828,7 @@ Public Class TeamSpeakService
                 Dim serverId As Integer = Me.Id()
                 _connection.ExecuteCommand(String.Format(n.a(788186851), serverId))
                 If _connection.LastCommandSuccess Then
-                    _status = SolneZa.Interfaces.Server.ServiceStatus.Started
+                    _status = SolneZa.Interfaces.Server.ServiceStatus.Running
                     ' _info is rebuilt with only the server id, so values cached from the
                     ' constructor are dropped. Port, Name and status keys are then answered from
                     ' the reloaded _settings.
@@ -864,7 +864,7 @@ Public Class TeamSpeakService
     ''' </summary>
     ''' <returns>Whether the stop was successful</returns>
     Public Function [Stop]() As Boolean
-        _connection.a(-1)
+        _connection.SetQueryUniqueId(-1)
         Select Case Me.Connection.TeamspeakVersion
             Case TeamSpeakVersion.Teamspeak2
                 If SelectServer() Then
@@ -883,7 +883,7 @@ Public Class TeamSpeakService
                 _connection.ExecuteCommand(String.Format(n.a(788186732), Id))
                 If _connection.LastCommandSuccess Then 'Stopcode worked
                     _status = SolneZa.Interfaces.Server.ServiceStatus.Stopped
-                    _connection.a(-1)
+                    _connection.SetQueryUniqueId(-1)
                     Return True
                 Else
                     Return False
@@ -942,7 +942,7 @@ Public Class TeamSpeakService
                 End If
             Case TeamSpeakVersion.Teamspeak3
                 If SelectServer() Then
-                    Connection.ExecuteCommand(String.Format(n.a(788186611), Id, Connection.a(message)))
+                    Connection.ExecuteCommand(String.Format(n.a(788186611), Id, Connection.Escape(message)))
                     If Not Connection.LastCommandSuccess Then Connection.ThrowTS3Exception()
                 End If
                 ' A failed Teamspeak3 send throws, so this returns True after a sent message and

@@ -124,7 +124,7 @@ Public Class TeamSpeakToken
         _virtualserver = service
         Dim startdate As DateTime = New DateTime(1970, 1, 1, 0, 0, 0, 0)
 
-        Dim s As Hashtable = _virtualserver.Connection.ec(tokenInfo)
+        Dim s As Hashtable = _virtualserver.Connection.ParseSingleHashtable(tokenInfo)
         _token = s.Item("token")
 
         _tokentype = s.Item("token_type")
@@ -153,10 +153,10 @@ Public Class TeamSpeakToken
                         Case TeamSpeakTokenType.ServerGroup
                             ' Server-group keys are not bound to a channel, so tokenid2 is sent as
                             ' 0.
-                            res = VirtualServer.Connection.ExecuteCommand(String.Format("tokenadd tokentype={0} tokenid1={1} tokenid2=0 tokendescription={2}", _tokentype, Me.GroupId, VirtualServer.Connection.a(Me.Description)))
+                            res = VirtualServer.Connection.ExecuteCommand(String.Format("tokenadd tokentype={0} tokenid1={1} tokenid2=0 tokendescription={2}", _tokentype, Me.GroupId, VirtualServer.Connection.Escape(Me.Description)))
 
                         Case TeamSpeakTokenType.ChannelGroup
-                            res = VirtualServer.Connection.ExecuteCommand(String.Format("tokenadd tokentype={0} tokenid1={1} tokenid2={2} tokendescription={3}", _tokentype, Me.GroupId, Me.ChannelId, VirtualServer.Connection.a(Me.Description)))
+                            res = VirtualServer.Connection.ExecuteCommand(String.Format("tokenadd tokentype={0} tokenid1={1} tokenid2={2} tokendescription={3}", _tokentype, Me.GroupId, Me.ChannelId, VirtualServer.Connection.Escape(Me.Description)))
                         Case Else
                             Throw New NotImplementedException(SolneZa.Language.Strings.UnsupportedFeature)
 
@@ -164,7 +164,7 @@ Public Class TeamSpeakToken
                     End Select
 
                     If VirtualServer.Connection.LastCommandSuccess = True Then
-                        Dim properties As Hashtable = VirtualServer.Connection.ec(res(0))
+                        Dim properties As Hashtable = VirtualServer.Connection.ParseSingleHashtable(res(0))
 
                         _token = properties.Item("token")
                         _createdon = DateTime.Now.ToUniversalTime
@@ -192,7 +192,7 @@ Public Class TeamSpeakToken
             Case 3
                 If VirtualServer.SelectServer = True Then
 
-                    Call VirtualServer.Connection.ExecuteCommand(String.Format("tokendelete token={0}", VirtualServer.Connection.a(Me.Token)))
+                    Call VirtualServer.Connection.ExecuteCommand(String.Format("tokendelete token={0}", VirtualServer.Connection.Escape(Me.Token)))
 
                     If VirtualServer.Connection.LastCommandSuccess = False Then
                         VirtualServer.Connection.ThrowTS3Exception()

@@ -110,7 +110,7 @@ Public Class TeamSpeakUser
                 startDate = DateTime.SpecifyKind(startDate, DateTimeKind.Utc)
                 startDate = SolneZa.SDK.Misc.Dates.UniversalTimeToCurrentTimeZone(startDate)
 
-                Dim props As Hashtable = _virtualserver.Connection.ec(userInfo)
+                Dim props As Hashtable = _virtualserver.Connection.ParseSingleHashtable(userInfo)
 
                 _id = props.Item("cldbid")
                 ' Version 3 replies carry no admin flag here, so this is always False.
@@ -216,7 +216,7 @@ Public Class TeamSpeakUser
                 ' Version 3 sends only the description. Name, Password and ServerAdmin are not
                 ' written, and this branch never creates a user.
                 If VirtualServer.SelectServer = True Then
-                    Call VirtualServer.Connection.ExecuteCommand(String.Format("clientdbedit cldbid={0} client_description={1}", Me.Id, VirtualServer.Connection.a(Me.Description)))
+                    Call VirtualServer.Connection.ExecuteCommand(String.Format("clientdbedit cldbid={0} client_description={1}", Me.Id, VirtualServer.Connection.Escape(Me.Description)))
                     If VirtualServer.Connection.LastCommandSuccess = False Then
                         VirtualServer.Connection.ThrowTS3Exception()
                     End If

@@ -29,7 +29,7 @@ Namespace PostBackIconEventHandlers
                 Dim selectedService As Service = Service.GetSelectedService()
                 ' Checked before anything else is loaded, so a failed install never reaches the
                 ' script lookup.
-                If selectedService.StatusFromDb.ServiceStatus = ServiceStatus.InstallFailed Then
+                If selectedService.StatusFromDb.ServiceStatus = SolneZa.Interfaces.Server.ServiceStatus.Unknown Then
                     ' Installation failed, scripts are not available.
                     Throw New Exception(Resources.PostBackIconEventHandlers.PunkbusterHandler.Message_NotAvailable)
                 End If
@@ -123,7 +123,7 @@ Namespace PostBackIconEventHandlers
             Dim textColor As String = "c0c0c0"
 
             ' Check if the mvc theme in dashboard. If yes, then provide color codes.
-            If SolneZa.SDK.Utility.IsWebEnvironment() AndAlso SolneZa.SDK.Web.Session.IsAuthenticated() AndAlso SolneZa.SDK.Web.Theme.SelectedThemeIsMVC() Then
+            If SolneZa.SDK.Utility.IsWebEnvironment() AndAlso SolneZa.SDK.Session.IsAuthenticated() AndAlso SolneZa.SDK.Web.Theme.SelectedThemeIsMVC() Then
                 Dim themeInfo As SolneZa.SDK.Web.Theme.CustomThemeInfo = SolneZa.SDK.Web.Theme.GetSelectedCustomThemeInfo()
                 backgroundColor = CStr(themeInfo.Configuration.GetValue("BackgroundColor", backgroundColor))
                 textColor = CStr(themeInfo.Configuration.GetValue("TextColor", textColor))

@@ -28,7 +28,7 @@ Namespace PostBackIconEventHandlers
                 If Not selectedService.GetPermission("FastDownloadSync").CurrentUserHasPermission() Then Throw New SolneZa.SDK.Security.SecurityException(SolneZa.SDK.Resources.GlobalMessages.Message_AccessDenied)
 
                 ' Check if service is installed or not.
-                If selectedService.StatusFromDb.ServiceStatus = ServiceStatus.InstallFailed Then
+                If selectedService.StatusFromDb.ServiceStatus = SolneZa.Interfaces.Server.ServiceStatus.Unknown Then
                     ' Installation failed, sync is not available.
                     Throw New Exception(Resources.PostBackIconEventHandlers.FastDownloadSyncHandler.Message_NotAvailable)
                 End If
@@ -104,7 +104,7 @@ Namespace PostBackIconEventHandlers
                 If Not selectedService.GetPermission("FastDownloadSync").CurrentUserHasPermission() Then Throw New SolneZa.SDK.Security.SecurityException(SolneZa.SDK.Resources.GlobalMessages.Message_AccessDenied)
 
                 ' Check if service is installed or not.
-                If selectedService.StatusFromDb.ServiceStatus = ServiceStatus.InstallFailed Then
+                If selectedService.StatusFromDb.ServiceStatus = SolneZa.Interfaces.Server.ServiceStatus.Unknown Then
                     ' Installation failed, sync is not available.
                     Throw New Exception(Resources.PostBackIconEventHandlers.FastDownloadSyncHandler.Message_NotAvailable)
                 End If

@@ -18,7 +18,7 @@ Public Class PunkbusterHandler
     ''' </summary>
     Public Sub ClickHandler(sender As Object, e As EventArgs) Implements IPostBackMenuIconEventHandler.ClickHandler
         Try
-            Dim selectedService As Service = Service.GetSelectedService()
+            Dim selectedService As SolneZa.GameHosting.SDK.Objects.Service = SolneZa.GameHosting.SDK.Objects.Service.GetSelectedService()
 
             ' This check must come before the URL is built, because GetUrl stores the parameters
             ' on the remote server.
@@ -26,7 +26,7 @@ Public Class PunkbusterHandler
                 Throw New SecurityException(SolneZa.SDK.Resources.GlobalMessages.Message_AccessDenied)
             End If
 
-            If selectedService.StatusFromDb.ServiceStatus = ServiceStatusType.NotInstalled Then
+            If selectedService.StatusFromDb.ServiceStatus = SolneZa.Interfaces.Server.ServiceStatus.Unknown Then
                 Throw New Exception(Resources.PostBackIconEventHandlers.PunkbusterHandler.Message_NotAvailable)
             End If
 
@@ -76,7 +76,7 @@ Public Class PunkbusterHandler
         End Try
     End Sub
 
-    Public Function GetUrl() As String Implements IPostBackMenuIconEventHandler.GetUrl
+    Public Function GetUrl() As String
         Return GetUrl("Red", "Green")
     End Function
 
@@ -84,15 +84,15 @@ Public Class PunkbusterHandler
     ''' Runs the same checks as ClickHandler. On failure it returns a javascript: alert URL with
     ''' single quotes escaped, so callers always get a string.
     ''' </summary>
-    Public Function GetUrl(backgroundColor As String, textColor As String) As String Implements IPostBackMenuIconEventHandler.GetUrl
+    Public Function GetUrl(backgroundColor As String, textColor As String) As String
         Try
-            Dim selectedService As Service = Service.GetSelectedService()
+            Dim selectedService As SolneZa.GameHosting.SDK.Objects.Service = SolneZa.GameHosting.SDK.Objects.Service.GetSelectedService()
 
             If selectedService.GetPermission("PunkBuster").CurrentUserHasPermission = False Then
                 Throw New SecurityException(SolneZa.SDK.Resources.GlobalMessages.Message_AccessDenied)
             End If
 
-            If selectedService.StatusFromDb.ServiceStatus = ServiceStatusType.NotInstalled Then
+            If selectedService.StatusFromDb.ServiceStatus = SolneZa.Interfaces.Server.ServiceStatus.Unknown Then
                 Throw New Exception(Resources.PostBackIconEventHandlers.PunkbusterHandler.Message_NotAvailable)
             End If
 

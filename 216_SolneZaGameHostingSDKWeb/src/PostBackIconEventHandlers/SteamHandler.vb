@@ -28,14 +28,14 @@ Namespace PostBackIconEventHandlers
                 Dim game = SolneZa.GameHosting.SDK.Objects.Game.GetSelectedGame()
                 ' CreateFiles is required because the action writes script files onto the game
                 ' server.
-                Dim changeSettingsPermission = service.GetPermission(Permission.CreateFiles)
+                Dim changeSettingsPermission = service.GetPermission("CreateFiles")
 
                 If Not changeSettingsPermission.CurrentUserHasPermission() Then
                     Throw New SolneZa.SDK.Security.SecurityException(SolneZa.SDK.Resources.GlobalMessages.Message_AccessDenied)
                 End If
 
                 ' Stops before anything is written when the service is marked not available.
-                If service.StatusFromDb.ServiceStatus = ServiceStatus.NotAvailable Then
+                If service.StatusFromDb.ServiceStatus = SolneZa.Interfaces.Server.ServiceStatus.Unknown Then
                     Throw New Exception(Resources.PostBackIconEventHandlers.SteamHandler.Message_NotAvailable)
                 End If
 
@@ -395,12 +395,12 @@ Namespace PostBackIconEventHandlers
                 Dim scriptBlock As String = String.Format(onclickScript, steamDownloadUrl, ajaxUpdate.PageTitle.Replace("<pre>", String.Empty).Replace(ControlChars.CrLf, "<br/>"), WebUtility.Page.ResolveUrl($"~/Services/ViewService.aspx?ServiceId={service.ServiceId}"))
                 ' On an AJAX postback the script goes out with the AJAX response. On a full
                 ' postback it runs as a startup script after 1000 ms. That startup script is
-                ' registered under the key Permission.CreateFiles, so only one registration per
+                ' registered under the key "CreateFiles", so only one registration per
                 ' key takes effect on a page.
                 If WebUtility.IsAjaxPostBack() Then
                     page.DefaultAjaxManager.ResponseScripts.Add(scriptBlock)
                 Else
-                    page.ClientScript.RegisterStartupScript(page.[GetType](), Permission.CreateFiles,
+                    page.ClientScript.RegisterStartupScript(page.[GetType](), "CreateFiles",
                                                        String.Format("setTimeout(function () {{ {0} }}, 1000);",
                                                                      scriptBlock), True)
                 End If
@@ -410,7 +410,7 @@ Namespace PostBackIconEventHandlers
             End Try
         End Sub
 
-        Public Function GetUrl() As String Implements IPostBackMenuIconEventHandler.GetUrl
+        Public Function GetUrl() As String
             ' Uses a black background with white text.
             Return GetUrl("#000", "#fff")
         End Function
@@ -427,13 +427,13 @@ Namespace PostBackIconEventHandlers
             Try
                 Dim service = SolneZa.GameHosting.SDK.Objects.Service.GetSelectedService()
                 Dim game = SolneZa.GameHosting.SDK.Objects.Game.GetSelectedGame()
-                Dim changeSettingsPermission = service.GetPermission(Permission.CreateFiles)
+                Dim changeSettingsPermission = service.GetPermission("CreateFiles")
 
                 If Not changeSettingsPermission.CurrentUserHasPermission() Then
                     Throw New SolneZa.SDK.Security.SecurityException(SolneZa.SDK.Resources.GlobalMessages.Message_AccessDenied)
                 End If
 
-                If service.StatusFromDb.ServiceStatus = ServiceStatus.NotAvailable Then
+                If service.StatusFromDb.ServiceStatus = SolneZa.Interfaces.Server.ServiceStatus.Unknown Then
                     Throw New Exception(Resources.PostBackIconEventHandlers.SteamHandler.Message_NotAvailable)
                 End If
 
@@ -732,7 +732,7 @@ Namespace PostBackIconEventHandlers
             Else
                 ' Any sender other than a RadToolBarButton must be a Page.PageIconInfo, otherwise
                 ' the cast throws.
-                Dim iconInfo = CType(sender, Page.PageIconInfo)
+                Dim iconInfo = CType(sender, SolneZa.SDK.Web.UI.Page.PageIconInfo)
                 iconInfo.Attributes("rel") = Resources.PostBackIconEventHandlers.SteamHandler.Message_Confirm
             End If
         End Sub

@@ -25,6 +25,7 @@ Namespace Database
         '''     Do a sub query based on the provided arguments.
         ''' </summary>
         SubQuery = 3
+        Avg = 4
     End Enum
 
     ''' <summary>
@@ -38,6 +39,10 @@ Namespace Database
         [Integer] = 2
         [Double] = 3
         [Date] = 4
+        ' Used by the providers' column types (201, 209) and declared nowhere else.
+        Bool = 5
+        rtLongBinary = 6
+        rtVarBinary = 7
     End Enum
 
     ''' <summary>
@@ -100,6 +105,8 @@ Namespace Database
         TableNotIn = 11
         TableDifferent = 12
         NotLike = 13
+        ''' <summary>Used by 209 SqLiteManager.AppendRightWhere; declared nowhere else.</summary>
+        NOTNULL = 14
     End Enum
 
     ''' <summary>

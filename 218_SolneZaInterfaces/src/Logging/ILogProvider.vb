@@ -76,6 +76,11 @@ Namespace Logging
         Delete = 11
         Detach = 12
         UnhandledException = 13
+        Warning = 14
+        Remote = 15
+        Database = 16
+        System = 17
+        SDK = 18
     End Enum
 
 End Namespace

@@ -60,6 +60,8 @@ Namespace Server
         '''     A command is in the process of executing.
         ''' </summary>
         Processing = -3
+
+        Uninstalled = -4
     End Enum
 
     ''' <summary>

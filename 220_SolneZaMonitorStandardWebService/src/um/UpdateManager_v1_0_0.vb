@@ -36,7 +36,7 @@ Namespace um
             MyBase.New
             ' The endpoint comes from application settings and goes through the shadowed Url
             ' setter below.
-            Me.Url = My.MySettings.Default.SolneZa_Monitor_Standard_WebServices_um_UpdateManager_v1_0_0_UpdateManager_v1_0_0
+            Me.Url = My.MySettings.Default.SolneZa_Monitor_Standard_WebServices_um_UpdateManager_v1_0_0
             If (Me.IsLocalFileSystemWebService(Me.Url) = true) Then
                 ' A local development service gets the current Windows credentials automatically.
                 Me.UseDefaultCredentials = true

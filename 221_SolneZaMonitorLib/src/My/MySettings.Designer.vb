@@ -43,5 +43,15 @@ Namespace My
                 Return defaultInstance
             End Get
         End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.WebServiceUrl),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("https://master.vendor.example:443/Server/UpdateManager.v1.0.0.asmx")>  _
+        Public ReadOnly Property SolneZaMonitor_net_solneza_master_UpdateManager_v1_0_0() As String
+            Get
+                Return CType(Me("SolneZaMonitor_net_solneza_master_UpdateManager_v1_0_0"),String)
+            End Get
+        End Property
     End Class
 End Namespace

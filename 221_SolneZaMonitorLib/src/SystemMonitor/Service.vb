@@ -66,7 +66,7 @@ Namespace SystemMonitor
                 SDK.LogManager.Write(SolneZa.MonitorLib.SystemMonitor.Constants.SERVICE_NAME & ": " & Me.monitorService.Name & " service started", Interfaces.Logging.LogType.Information)
                 _ServiceStatus = ServiceStatus.Running
             Catch ex As Exception
-                _ServiceStatus = ServiceStatus.Failed
+                _ServiceStatus = ServiceStatus.Error
                 SDK.LogManager.WriteError(ex)
             Finally
                 If disconnectConnection = True Then SDK.Database.DatabaseManager.DisconnectThreadConnection()
@@ -82,13 +82,13 @@ Namespace SystemMonitor
         Public Sub [Stop]() Implements IMonitorService.Stop
             Try
                 SDK.LogManager.Write(SolneZa.MonitorLib.SystemMonitor.Constants.SERVICE_NAME & ": " & Me.monitorService.Name & " stopping...", Interfaces.Logging.LogType.Information)
-                _ServiceStatus = ServiceStatus.StopPending
+                _ServiceStatus = ServiceStatus.Stopping
                 Timer.Stop()
                 _ServiceStatus = ServiceStatus.Stopped
                 SDK.Misc.ConsoleUtilities.ClearLastLine()
                 SDK.LogManager.Write(SolneZa.MonitorLib.SystemMonitor.Constants.SERVICE_NAME & ": " & Me.monitorService.Name & " service stopped", Interfaces.Logging.LogType.Information)
             Catch ex As Exception
-                _ServiceStatus = ServiceStatus.Failed
+                _ServiceStatus = ServiceStatus.Error
                 SDK.LogManager.WriteError(ex)
             End Try
         End Sub
@@ -445,7 +445,7 @@ Namespace SystemMonitor
 
                         Try
                             If Utility.IsDebugEnabled Then LogManager.Write(String.Format("Attempting SDK File Access {0}", Date.Now), Interfaces.Logging.LogType.Debug)
-                            SDK.MonitorConfiguration.ThisServer.OperatingSystemService.IsPortAvailable("0.0.0.0", New Random().[Next](1000, 1100))
+                            SDK.MonitorConfiguration.ThisServer.OperatingSystemService.IsPortAvailable("0.0.0.0", New System.Random().[Next](1000, 1100))
                             If Utility.IsDebugEnabled Then LogManager.Write(String.Format("Attempting SDK File Access {0}", Date.Now), Interfaces.Logging.LogType.Debug)
                             SDK.MonitorConfiguration.ThisServer.FileSystemService.FileExists("web.config")
                             If Utility.IsDebugEnabled Then LogManager.Write(String.Format("Testing access to file write to: {0}", Date.Now), Interfaces.Logging.LogType.Debug)
@@ -765,11 +765,11 @@ Namespace SystemMonitor
                 val("ReducedMemoryBy") = 0
                 val("MemoryUsageAfterReduce") = Math.Round(memoryUsage / 1024 / 1024, 2)
 
-                If SDK.Misc.Flags.ContainsFlag(monitorActions, VirtualServerMemoryActions.ReduceMemory) Then
+                If SDK.Misc.Flags.ContainsFlag(monitorActions, VirtualServerMemoryActions.StopServicesUntilMemoryIsWithingLimits) Then
                     val("ReducedMemoryBy") = SDK.Remote.ServiceManager.GetInstance().ReduceVirtualServerMemoryUsage(server.ServerId, server.Memory)
                     val("MemoryUsageAfterReduce") = Math.Round(SDK.Remote.ServiceManager.GetInstance().GetVirtualServerMemoryUsage(server.ServerId) / 1024 / 1024, 2)
                     _MemoryExceededCount(server.ServerId) = 0
-                ElseIf SDK.Misc.Flags.ContainsFlag(monitorActions, VirtualServerMemoryActions.ReduceMemoryWithRestart) Then
+                ElseIf SDK.Misc.Flags.ContainsFlag(monitorActions, VirtualServerMemoryActions.RestartServicesUntilMemoryIsWithingLimits) Then
                     val("ReducedMemoryBy") = SDK.Remote.ServiceManager.GetInstance().ReduceVirtualServerMemoryUsageWithRestart(server.ServerId, server.Memory)
                     val("MemoryUsageAfterReduce") = Math.Round(SDK.Remote.ServiceManager.GetInstance().GetVirtualServerMemoryUsage(server.ServerId) / 1024 / 1024, 2)
                     _MemoryExceededCount(server.ServerId) = 0
@@ -788,9 +788,9 @@ Namespace SystemMonitor
                 End If
 
                 If sendDetectionEmails Then
-                    SendMailTemplates(scriptUtility, owner, 6, VirtualServerMonitoringOptions.MemoryLimitMaxDetectionsUserTemplateId, VirtualServerMonitoringOptions.MemoryLimitMaxDetectionsAdminTemplateId, SDK.Misc.Flags.ContainsFlag(monitorActions, VirtualServerMemoryActions.SendEmailToOwner))
+                    SendMailTemplates(scriptUtility, owner, 6, VirtualServerMonitoringOptions.MemoryLimitMaxDetectionsUserTemplateId, VirtualServerMonitoringOptions.MemoryLimitMaxDetectionsAdminTemplateId, SDK.Misc.Flags.ContainsFlag(monitorActions, VirtualServerMemoryActions.EmailUser))
                 Else
-                    SendMailTemplates(scriptUtility, owner, 5, VirtualServerMonitoringOptions.MemoryLimitMailUserTemplateId, VirtualServerMonitoringOptions.MemoryLimitMailAdminTemplateId, SDK.Misc.Flags.ContainsFlag(monitorActions, VirtualServerMemoryActions.SendEmailToOwner))
+                    SendMailTemplates(scriptUtility, owner, 5, VirtualServerMonitoringOptions.MemoryLimitMailUserTemplateId, VirtualServerMonitoringOptions.MemoryLimitMailAdminTemplateId, SDK.Misc.Flags.ContainsFlag(monitorActions, VirtualServerMemoryActions.EmailUser))
                 End If
 
             Catch

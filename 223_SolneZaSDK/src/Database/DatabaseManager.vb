@@ -380,17 +380,17 @@ Namespace Database
                             Dim whereInfo As New WhereInfo
                             Select Case whereOperator
                                 Case ">"
-                                    whereInfo.ColumnOperator = ColumnOperator.GreatherThan
+                                    whereInfo.ColumnOperator = ColumnOperator.GreaterThan
                                 Case ">="
-                                    whereInfo.ColumnOperator = ColumnOperator.GreaterEqual
+                                    whereInfo.ColumnOperator = ColumnOperator.GreaterOrEqualTo
                                 Case "="
                                     whereInfo.ColumnOperator = ColumnOperator.Equal
                                 Case "!="
-                                    whereInfo.ColumnOperator = ColumnOperator.NotEqual
+                                    whereInfo.ColumnOperator = ColumnOperator.Different
                                 Case "<"
-                                    whereInfo.ColumnOperator = ColumnOperator.LessThan
+                                    whereInfo.ColumnOperator = ColumnOperator.LowerThan
                                 Case "<="
-                                    whereInfo.ColumnOperator = ColumnOperator.LessEqual
+                                    whereInfo.ColumnOperator = ColumnOperator.LowerOrEqualTo
                                 Case "LIKE"
                                     whereInfo.ColumnOperator = ColumnOperator.Like
                                 Case "NOT LIKE"
@@ -616,7 +616,7 @@ Namespace Database
             End Try
         End Function
 
-        Private Function GetSoap() As ServerUtilities
+        Private Function GetSoap() As SolneZa.SDK.Web.References.ServerUtilities.ServerUtilities
             Dim server = New OfflineServerUtilities
             server.Url = String.Format("{0}", MasterWebServiceUrl.ToString()).Replace(
                                             String.Format("{0}@", MasterWebServiceUrl.UserInfo), String.Empty)
@@ -1223,35 +1223,35 @@ Namespace Database
                     Select Case whereInfo.ColumnOperator
                         Case ColumnOperator.Equal
                             If whereInfo.ColumnValue.ColumnName Is Nothing And
-                               whereInfo.ColumnValue.Command = SqlFunction.Normal Then
+                               whereInfo.ColumnValue.Command = SqlFunction.None Then
                                 operatorValue = " is "
                             Else
                                 operatorValue = "="
                             End If
-                        Case ColumnOperator.GreatherThan
+                        Case ColumnOperator.GreaterThan
                             operatorValue = ">"
-                        Case ColumnOperator.GreaterEqual
+                        Case ColumnOperator.GreaterOrEqualTo
                             operatorValue = ">="
                         Case ColumnOperator.In _
-                            , ColumnOperator.InRaw
+                            , ColumnOperator.TableIn
                             operatorValue = " IN"
                         Case ColumnOperator.NotIn _
-                            , ColumnOperator.NotInRaw
+                            , ColumnOperator.TableNotIn
                             operatorValue = " NOT IN"
-                        Case ColumnOperator.EqualRaw
+                        Case ColumnOperator.TableEqual
                             operatorValue = "="
-                        Case ColumnOperator.IsNot
+                        Case ColumnOperator.TableDifferent
                             operatorValue = "<>"
-                        Case ColumnOperator.NotEqual
+                        Case ColumnOperator.Different
                             If whereInfo.ColumnValue.ColumnName Is Nothing And
-                               whereInfo.ColumnValue.Command = SqlFunction.Normal Then
+                               whereInfo.ColumnValue.Command = SqlFunction.None Then
                                 operatorValue = " is not "
                             Else
                                 operatorValue = "<>"
                             End If
-                        Case ColumnOperator.LessThan
+                        Case ColumnOperator.LowerThan
                             operatorValue = "<"
-                        Case ColumnOperator.LessEqual
+                        Case ColumnOperator.LowerOrEqualTo
                             operatorValue = "<="
                         Case ColumnOperator.Like
                             operatorValue = " LIKE "
@@ -1262,7 +1262,7 @@ Namespace Database
                                                               whereInfo.ColumnOperator.ToString)
                     End Select
 
-                    If whereInfo.Column.Command = SqlFunction.Normal _
+                    If whereInfo.Column.Command = SqlFunction.None _
                         And Not whereInfo.Column.FormatDateTime _
                         And Not whereInfo.Column.FormatNumeric _
                         And Not whereInfo.Column.FormatString Then
@@ -1275,9 +1275,9 @@ Namespace Database
                         ColumnInfoToString(builder, whereInfo.Column, ColumnOperator.Equal).Append(operatorValue)
                     End If
 
-                    If whereInfo.ColumnOperator = ColumnOperator.EqualRaw Or
-                       whereInfo.ColumnOperator = ColumnOperator.InRaw Or
-                       whereInfo.ColumnOperator = ColumnOperator.NotInRaw Then
+                    If whereInfo.ColumnOperator = ColumnOperator.TableEqual Or
+                       whereInfo.ColumnOperator = ColumnOperator.TableIn Or
+                       whereInfo.ColumnOperator = ColumnOperator.TableNotIn Then
                         If whereInfo.ColumnValue.ColumnName IsNot Nothing Then
                             builder.Append(whereInfo.ColumnValue.ColumnName.ToString)
                         Else
@@ -1330,7 +1330,7 @@ Namespace Database
                     If count > 0 Then builder.Append(",")
 
                     currentStep = 6
-                    If column.Command = SqlFunction.Normal And
+                    If column.Command = SqlFunction.None And
                        Not column.FormatDateTime _
                         And Not column.FormatDateTime _
                         And Not column.FormatNumeric _
@@ -1366,7 +1366,7 @@ Namespace Database
                                                           ByVal columnOperator As ColumnOperator) As StringBuilder
             Dim builder As StringBuilder = sqlbuilder
             Select Case columnInfo.Command
-                Case SqlFunction.Normal
+                Case SqlFunction.None
                     If columnInfo.ColumnName Is Nothing Then
                         Select Case columnOperator
                             Case ColumnOperator.In, ColumnOperator.NotIn
@@ -1462,7 +1462,7 @@ Namespace Database
                 Dim orderInfo As OrderInfo = CType(currentItem, OrderInfo)
                 If builder.Length > length Then builder.Append(",")
 
-                If orderInfo.Column.Command = SqlFunction.Normal _
+                If orderInfo.Column.Command = SqlFunction.None _
                     And Not orderInfo.Column.FormatDateTime _
                     And Not orderInfo.Column.FormatNumeric _
                     And Not orderInfo.Column.FormatString Then
@@ -1522,7 +1522,7 @@ Namespace Database
 
             Dim database As IDatabaseProvider =
                     CType(Activator.CreateInstance(Type.GetType(Utility.AppSettings.Get("DatabaseClass"), True),
-                                                   Reflection.BindingFlags.Default, Nothing, New Object() {autoDisconnect},
+                                                   System.Reflection.BindingFlags.Default, Nothing, New Object() {autoDisconnect},
                                                    Nothing), IDatabaseProvider)
 
             If Not String.IsNullOrEmpty(Utility.AppSettings.Get("MasterWebService")) Then
@@ -1544,7 +1544,7 @@ Namespace Database
                                                             ByVal autoDisconnect As Boolean) As IDatabaseProvider
             Dim result As IDatabaseProvider =
                     CType(Activator.CreateInstance(Type.GetType("SolneZa.SDK.Database.SqliteDatabase", True),
-                                                   Reflection.BindingFlags.Default, Nothing, New Object() {autoDisconnect},
+                                                   System.Reflection.BindingFlags.Default, Nothing, New Object() {autoDisconnect},
                                                    Nothing), IDatabaseProvider)
             result.Connect(String.Format("UseUTF16Encoding=True;{1}DataSource={0};", dbFile, additionalParameters))
             Return result

@@ -15,5 +15,6 @@ Namespace DynamicForms
         None = 0
         DoubleSlash = 1
         Xml = 2
+        [Rem] = 4
     End Enum
 End Namespace

@@ -7,7 +7,7 @@ Namespace Language
 	<Global.System.CodeDom.Compiler.GeneratedCode("System.Resources.Tools.StronglyTypedResourceBuilder", "16.0.0.0"), _
 	 HideModuleName(), _
 	 DebuggerNonUserCode()>
-	Friend Module LanguageManager
+	Public Module LanguageManager
 		Private _resourceManager As ResourceManager = Nothing
 
 		Friend Function Manager() As ResourceManager
@@ -23,6 +23,18 @@ Namespace Language
 		''' Manager does not apply this culture, so lookups must pass it themselves.
 		''' </summary>
 		Friend Property CultureInfo As CultureInfo
+
+		''' <summary>
+		''' Translated text of a resource designer entry ("Class_Key" in this module's resources for the
+		''' culture), or Nothing when none is held, so the designer falls back to its own resources.
+		''' </summary>
+		Public Function GetTranslatedText(assemblyName As String, className As String, key As String, culture As CultureInfo) As String
+			Try
+				Return Manager().GetString(className & "_" & key, culture)
+			Catch ex As MissingManifestResourceException
+				Return Nothing
+			End Try
+		End Function
 	End Module
 #End Region
 

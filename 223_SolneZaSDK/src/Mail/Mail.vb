@@ -322,18 +322,18 @@ Namespace Mail
 					Dim msg As MimeKit.MimeMessage = New MimeKit.MimeMessage()
 
 					msg.From.Add(New MimeKit.MailboxAddress(Me.FromName, Me.FromEmail))
-					msg.Sender = New MimeKit.MailboxAddress(Me.FromEmail)
-					msg.ReplyTo.Add(New MimeKit.MailboxAddress(Me.FromEmail))
+					msg.Sender = MimeKit.MailboxAddress.Parse(Me.FromEmail)
+					msg.ReplyTo.Add(MimeKit.MailboxAddress.Parse(Me.FromEmail))
 					msg.Headers.Add("X-Priority-Sender", Me.FromEmail)
 
 					For Each addr In Me._toList.ToArray()
-						msg.To.Add(New MimeKit.MailboxAddress(addr))
+						msg.To.Add(MimeKit.MailboxAddress.Parse(addr))
 					Next
 					For Each addr In Me._ccList.ToArray()
-						msg.Cc.Add(New MimeKit.MailboxAddress(addr))
+						msg.Cc.Add(MimeKit.MailboxAddress.Parse(addr))
 					Next
 					For Each addr In Me._bccList.ToArray()
-						msg.Bcc.Add(New MimeKit.MailboxAddress(addr))
+						msg.Bcc.Add(MimeKit.MailboxAddress.Parse(addr))
 					Next
 
 					msg.Subject = Me._subject

@@ -218,7 +218,7 @@ Namespace Mail
 		Public Property SecureMode() As SecureSmtpMode
 			Get
 				' A missing value reads as AttemptTLS, while the built-in defaults store None.
-				Return System.Enum.Parse(GetType(SecureSmtpMode), GetIntegerValue("SecureMode", SecureSmtpMode.AttemptTLS).ToString)
+				Return System.Enum.Parse(GetType(SecureSmtpMode), GetIntegerValue("SecureMode", SecureSmtpMode.Explicit).ToString)
 			End Get
 			Set(ByVal value As SecureSmtpMode)
 				Dim _realValue As Integer = value

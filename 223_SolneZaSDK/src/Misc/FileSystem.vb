@@ -10,7 +10,7 @@ Namespace Misc
 	''' Path helpers for the file manager. Every method takes the target OperatingSystem, so results
 	''' follow that server's separator and case rules rather than the host running this code.
 	''' </summary>
-	Public Class FileSystem
+	Partial Public Class FileSystem
 
 		Public Shared ReadOnly InvalidPathChars As Char() = System.IO.Path.GetInvalidPathChars()
 		Public Shared ReadOnly InvalidFileNameChars As Char() = System.IO.Path.GetInvalidFileNameChars()

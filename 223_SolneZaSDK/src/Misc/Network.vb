@@ -177,7 +177,7 @@ Public Class Network
 
                 ' Exit Sub inside SyncLock still releases the lock. Trusted and client IPs are
                 ' never counted, although an existing entry for them is still found above.
-                If SolneZa.SDK.Server.IsTrustedIp(ip) Then Exit Sub
+                If SolneZa.SDK.Misc.Server.IsTrustedIp(ip) Then Exit Sub
                 If Server.IsClientIp(ip) Then Exit Sub ' never add client ips into the ban list (As banning an IP would also block access to the servers where the client is linked)
 
                 ' Entries are only added after a lookup under the same lock returns Nothing. This
@@ -223,7 +223,7 @@ Public Class Network
                 ' Not banning Cloudflare IPs
                 If Utility.IsCloudFlareIP(System.Net.IPAddress.Parse(ip)) Then Exit Sub
 
-                If SolneZa.SDK.Server.IsTrustedIp(ip) Then Exit Sub
+                If SolneZa.SDK.Misc.Server.IsTrustedIp(ip) Then Exit Sub
                 If Server.IsClientIp(ip) Then Exit Sub ' never add client ips into the ban list (As banning an IP would also block access to the servers where the client is linked)
 
 
@@ -340,7 +340,7 @@ Public Class Network
 
             Dim db As Interfaces.Database.IDatabaseProvider = Nothing
             If m_bannedIPDataTable IsNot Nothing Then Return
-            db = Database.DatabaseManager.CreateDatabaseManager(False)
+            db = SDK.Database.DatabaseManager.CreateDatabaseManager(False)
             db.Connect()
             Try
                 m_bannedIPDataTable = db.Execute("SELECT * FROM TCA_SECURITY_BANNED_IPS")

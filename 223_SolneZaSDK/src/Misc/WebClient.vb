@@ -79,14 +79,14 @@ Public Class WebClient
 
         ' Each call replaces the previous client, and WithEvents moves the handlers to the new
         ' instance.
-        client = New SolneZa.SDK.Web.WebClient()
+        client = New WebClientTimeout()
         client.Headers("User-Agent") = "SolneZa"
 
         Return client.DownloadString(Uri)
     End Function
 
     Public Sub DownloadFile(ByVal url As String, ByVal saveFileName As String)
-        If Utility.IsDebugEnabled Then LogManager.Write(String.Format("{0} - Downloading {1}", logGuid, url), LogType.Info)
+        If Utility.IsDebugEnabled Then LogManager.Write(String.Format("{0} - Downloading {1}", logGuid, url), LogType.Information)
         m_DownloadError = Nothing
 
         ' The old file is removed first, so a failed download cannot leave earlier content looking
@@ -99,9 +99,9 @@ Public Class WebClient
         m_FileNameFromResponseHeaders = Nothing
         Dim Uri As New System.Uri(url)
 
-        client = New SolneZa.SDK.Web.WebClient()
+        client = New WebClientTimeout()
         client.Headers("User-Agent") = "SolneZa"
-        If Utility.IsDebugEnabled Then LogManager.Write(String.Format("{0} - Downloading to {1} initial {2}", logGuid, saveFileName, FileSystem.GetFileSizeFromBytes(System.Diagnostics.Process.GetCurrentProcess.WorkingSet64)), LogType.Info)
+        If Utility.IsDebugEnabled Then LogManager.Write(String.Format("{0} - Downloading to {1} initial {2}", logGuid, saveFileName, FileSystem.GetFileSizeFromBytes(System.Diagnostics.Process.GetCurrentProcess.WorkingSet64)), LogType.Information)
 
         Try
             If Environment.OSVersion.Platform = PlatformID.Unix AndAlso Not String.IsNullOrEmpty(Environment.GetEnvironmentVariable("TEMP")) AndAlso Environment.GetEnvironmentVariable("TEMP").ToLower = "/" Then
@@ -144,7 +144,7 @@ Public Class WebClient
             End If
         End Try
 
-        If Utility.IsDebugEnabled Then LogManager.Write(String.Format("{0} - Completed file download complete initial {1}", logGuid, FileSystem.GetFileSizeFromBytes(System.Diagnostics.Process.GetCurrentProcess.WorkingSet64)), LogType.Info)
+        If Utility.IsDebugEnabled Then LogManager.Write(String.Format("{0} - Completed file download complete initial {1}", logGuid, FileSystem.GetFileSizeFromBytes(System.Diagnostics.Process.GetCurrentProcess.WorkingSet64)), LogType.Information)
         logGuid = Random.RandomNumber(5)
     End Sub
 
@@ -162,9 +162,9 @@ Public Class WebClient
         Me.url = url
         Dim Uri As New System.Uri(url)
 
-        client = New SolneZa.SDK.Web.WebClient()
+        client = New WebClientTimeout()
         client.Headers("User-Agent") = "SolneZa"
-        If Utility.IsDebugEnabled Then LogManager.Write(String.Format("{0} - Downloading (asyn) {1} to {2} initial {3}", logGuid, url, saveFileName, FileSystem.GetFileSizeFromBytes(System.Diagnostics.Process.GetCurrentProcess.WorkingSet64)), LogType.Info)
+        If Utility.IsDebugEnabled Then LogManager.Write(String.Format("{0} - Downloading (asyn) {1} to {2} initial {3}", logGuid, url, saveFileName, FileSystem.GetFileSizeFromBytes(System.Diagnostics.Process.GetCurrentProcess.WorkingSet64)), LogType.Information)
 
         client.DownloadFileAsync(Uri, saveFileName)
     End Sub
@@ -223,7 +223,7 @@ Public Class WebClient
                 End If
             End If
 
-            If Utility.IsDebugEnabled Then LogManager.Write(String.Format("{0} - Completed file download complete initial {1}", logGuid, FileSystem.GetFileSizeFromBytes(System.Diagnostics.Process.GetCurrentProcess.WorkingSet64)), LogType.Info)
+            If Utility.IsDebugEnabled Then LogManager.Write(String.Format("{0} - Completed file download complete initial {1}", logGuid, FileSystem.GetFileSizeFromBytes(System.Diagnostics.Process.GetCurrentProcess.WorkingSet64)), LogType.Information)
             logGuid = Random.RandomNumber(5)
 
             ' After disposal IsBusy returns False and Abort does nothing until the next download.

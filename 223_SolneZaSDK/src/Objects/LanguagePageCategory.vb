@@ -1,4 +1,5 @@
 Imports SolneZa.Interfaces.Database
+Imports SolneZa.SDK.Misc
 
 Namespace Objects
 ''' <summary>

@@ -15,7 +15,7 @@ Namespace Objects
     ''' between insert and update in Save, and stamps plus custom fields are XML inside the app_data
     ''' column.
     ''' </summary>
-    Public MustInherit Class ObjectBase
+    Partial Public MustInherit Class ObjectBase
         Inherits SDKBase
 
 #Region "Definitions"
@@ -103,7 +103,7 @@ Namespace Objects
         ''' Gets the security type used to validate object permissions.
         ''' </summary>
         ''' <returns>The security type as .NET type.</returns>
-        Public Overridable Function GetSecurityClassName(ByVal permission As ObjectPermission) As String
+        Public Overridable Function GetSecurityClassName(ByVal permission As Security.ObjectPermission) As String
             ' Permission checks use the full type name whatever permission is asked. Subclasses
             ' can override this to share another type's rules.
             Return [GetType]().ToString()
@@ -922,7 +922,7 @@ Namespace Objects
                 ' user outside the context of the control panel, always grant permission.
                 If TypeOf Me Is User AndAlso CType(Me, User).UserId = Session.GetCurrentUser().UserId Then Return True
 
-                If SolneZa.SDK.Security.SecurityManager.UserHasObjectPermissions(Session.GetCurrentUser(), Me, ObjectPermission.Read) Then
+                If SolneZa.SDK.Security.SecurityManager.UserHasObjectPermissions(Session.GetCurrentUser(), Me, Security.ObjectPermission.Read) Then
                     Return True
                 Else
                     Throw New SecurityException(Resources.GlobalMessages.Message_AccessDenied)
@@ -951,12 +951,12 @@ Namespace Objects
             End If
 
             If Utility.IsWebEnvironment AndAlso Session.IsAuthenticated() Then
-                Dim permission As ObjectPermission = 0
+                Dim permission As Security.ObjectPermission = 0
                 ' Rows not yet inserted need Create permission, and inserted rows need Edit.
                 If RowStatus = Objects.RowStatus.NewModified Or RowStatus = Objects.RowStatus.New Then
-                    permission = ObjectPermission.Create
+                    permission = Security.ObjectPermission.Create
                 Else
-                    permission = ObjectPermission.Edit
+                    permission = Security.ObjectPermission.Edit
                 End If
 
                 If SolneZa.SDK.Security.SecurityManager.UserHasObjectPermissions(Session.GetCurrentUser(), Me, permission) Then
@@ -989,7 +989,7 @@ Namespace Objects
             If Utility.IsWebEnvironment AndAlso Session.IsAuthenticated() Then
                 ' Same outcome rules as CanRead: True, or SecurityException when the permission is
                 ' missing.
-                If SolneZa.SDK.Security.SecurityManager.UserHasObjectPermissions(Session.GetCurrentUser(), Me, ObjectPermission.Delete) Then
+                If SolneZa.SDK.Security.SecurityManager.UserHasObjectPermissions(Session.GetCurrentUser(), Me, Security.ObjectPermission.Delete) Then
                     Return True
                 Else
                     Throw New SecurityException(Resources.GlobalMessages.Message_AccessDenied)
@@ -1832,7 +1832,7 @@ Namespace Objects
                     ' for availability in the DB
                     If Utility.GetDatabaseValue("GeneratingKeyType", "CreatedOnKey") Then
                         ' Create random numbers and test it against the database until we find a number that isn't currently in the database
-                        Dim r As New Random
+                        Dim r As New System.Random
                         Dim iRandomNumber As Integer = 0
                         Do
                             ' Retries until no row has the drawn number, with one query per draw.

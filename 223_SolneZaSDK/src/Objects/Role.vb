@@ -210,9 +210,9 @@ Namespace Objects
 
             If Not String.IsNullOrEmpty([search]) Then
                 If [search].EndsWith("%") Or [search].StartsWith("%") Then
-                    whereList.Add(Resources.Objects.Script.Column_Name, Interfaces.Database.ColumnOperator.[Like], [search])
+                    whereList.Add(Resources.Objects.Role.Column_Name, Interfaces.Database.ColumnOperator.[Like], [search])
                 Else
-                    whereList.Add(Resources.Objects.Script.Column_Name, Interfaces.Database.ColumnOperator.[Like], $"%{[search]}%")
+                    whereList.Add(Resources.Objects.Role.Column_Name, Interfaces.Database.ColumnOperator.[Like], $"%{[search]}%")
                 End If
             End If
 
@@ -276,9 +276,9 @@ Namespace Objects
 
                 If Not String.IsNullOrEmpty([search]) Then
                     If [search].EndsWith("%") Or [search].StartsWith("%") Then
-                        whereList.Add(Resources.Objects.Script.Column_Name, Interfaces.Database.ColumnOperator.[Like], [search])
+                        whereList.Add(Resources.Objects.Role.Column_Name, Interfaces.Database.ColumnOperator.[Like], [search])
                     Else
-                        whereList.Add(Resources.Objects.Script.Column_Name, Interfaces.Database.ColumnOperator.[Like], $"%{[search]}%")
+                        whereList.Add(Resources.Objects.Role.Column_Name, Interfaces.Database.ColumnOperator.[Like], $"%{[search]}%")
                     End If
                 End If
 

@@ -19,7 +19,7 @@ Namespace Objects
             TableName = Resources.Objects.ScriptEngine.ClassName
             KeyColumns = Resources.Objects.ScriptEngine.Column_ScriptEngineId.Split
             SetValue(Resources.Objects.ScriptEngine.Column_ScriptEngineId, -1)
-            DefaultSortColumn = Resources.Objects.Script.Column_Name
+            DefaultSortColumn = Resources.Objects.ScriptEngine.Column_Name
 
             RowStatus = RowStatus.[New]
             EnableCacheForObjectList = True
@@ -60,14 +60,14 @@ Namespace Objects
         ''' <remarks>Required</remarks>
         Public Property Name As String
             Get
-                Return GetStringValue(Resources.Objects.Section.Column_Name)
+                Return GetStringValue(Resources.Objects.ScriptEngine.Column_Name)
             End Get
             Set(ByVal value As String)
                 If String.IsNullOrEmpty(value) Then
                     Throw New ArgumentNullException(GetResourceString("Objects.Section.Name"))
                 End If
 
-                SetValue(Resources.Objects.Section.Column_Name, value)
+                SetValue(Resources.Objects.ScriptEngine.Column_Name, value)
             End Set
         End Property
 

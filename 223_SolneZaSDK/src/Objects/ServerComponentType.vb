@@ -6,5 +6,6 @@ Namespace Objects
         Standard = 0
         WebSite = 1
         Service = 2
+        InvalidComponent = -1
     End Enum
 End Namespace

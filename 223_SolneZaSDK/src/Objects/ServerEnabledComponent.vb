@@ -215,9 +215,9 @@ Namespace Objects
             SelectTables.Add("MonitorComponentEnabled")
 
             'select where
-            SelectWhere.Add("MonitorComponent.ModuleId", ColumnOperator.EqualTo, "MonitorModule.ModuleId")
-            SelectWhere.Add("MonitorComponentEnabled.ComponentId", ColumnOperator.EqualTo, "MonitorComponent.ComponentId")
-            SelectWhere.Add("MonitorComponentEnabled.ModuleId", ColumnOperator.EqualTo, "MonitorComponent.ModuleId")
+            SelectWhere.Add("MonitorComponent.ModuleId", ColumnOperator.Equal, "MonitorModule.ModuleId")
+            SelectWhere.Add("MonitorComponentEnabled.ComponentId", ColumnOperator.Equal, "MonitorComponent.ComponentId")
+            SelectWhere.Add("MonitorComponentEnabled.ModuleId", ColumnOperator.Equal, "MonitorComponent.ModuleId")
 
             'default sort
             DefaultSortColumn = "MonitorComponentEnabled.ServerId"
@@ -353,7 +353,7 @@ Namespace Objects
         ''' </summary>
         Public Sub Start() Implements IMonitorService.Start
             Try
-                If ComponentType = ServerComponentType.None Then Throw New Exception("Error starting service. Service type was not set or invalid configuration.")
+                If ComponentType = ServerComponentType.InvalidComponent Then Throw New Exception("Error starting service. Service type was not set or invalid configuration.")
                 If ComponentClass = String.Empty Then Throw New Exception("Service class cannot be empty")
                 If MonitorConfiguration.Status = ServiceStatus.Running Then MonitorConfiguration.ThisServer.Find()
                 ' Any module other than this fixed id, and any Service-type component, runs
@@ -376,7 +376,7 @@ Namespace Objects
                     'wait for thread to start
                     Do
                         Threading.Thread.Sleep(1)
-                    Loop Until mMonitorService.Status = ServiceStatus.Running Or mMonitorService.Status = ServiceStatus.Error
+                    Loop Until mMonitorService.Status = ServiceStatus.Running Or mMonitorService.Status = ServiceStatus.StartError
                     If mMonitorService.Status = ServiceStatus.Running Then mStartTime = Now.ToUniversalTime
                 End If
             Catch ex As Exception

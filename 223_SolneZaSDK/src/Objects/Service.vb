@@ -727,7 +727,6 @@ Public Structure ServiceStatusInfo
     Public Sub New(ByVal serviceId As Integer, startTime As DateTime, status As SolneZa.Interfaces.Server.ServiceStatus, ByVal processId As Integer, ByVal owner As String, ByVal friendlyName As String, ByVal description As String,
                    ByVal interactWithDesktop As Boolean, cpuLastSecond As Double, memoryLastSecond As Long,
                    memoryPercentageLastSecond As Double)
-        Me = New ServiceStatusInfo()
 
         Me.Initialized = True
         Me.StartTime = startTime
@@ -744,7 +743,6 @@ Public Structure ServiceStatusInfo
     End Sub
 
     Public Sub New(ByVal serviceStatusInfo As SDK.Web.References.ServiceManager.ServiceStatusInfo)
-        Me = New ServiceStatusInfo()
 
         Me.Initialized = True
         Me.StartTime = serviceStatusInfo.StartTime

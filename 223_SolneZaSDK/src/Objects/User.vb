@@ -50,7 +50,7 @@ Namespace Objects
             Me.SelectColumns = Misc.Database.GetSelectColumnsFromArray(__(392258152).Split(__(392295308).ToCharArray()))
             Me.SelectTables.Add(__(392265558))
             Me.SelectTables.Add(__(392269797))
-            Me.SelectWhere.Add(__(392257887), ColumnOperator.EqualsColumn, __(392257862))
+            Me.SelectWhere.Add(__(392257887), ColumnOperator.TableEqual, __(392257862))
             Me.SetValue(__(392278191), __(392257905))
             Me.SetValue(__(392257891), New DateTime(1900, 1, 1, 0, 0, 0, DateTimeKind.Utc))
             Me.RowStatus = Objects.RowStatus.New
@@ -1047,35 +1047,35 @@ Namespace Objects
 
             If recursive AndAlso Session.GetCurrentUser().UserType = Objects.UserType.Admin Then
                 'Admin users and recursive: get all users who do not have an admin role.
-                queryInfo.WhereGroups.Add(New WhereGroup(New WhereList("tc_roles.is_admin_role", ColumnOperator.Equals, 0)))
+                queryInfo.WhereGroups.Add(New WhereGroup(New WhereList("tc_roles.is_admin_role", ColumnOperator.Equal, 0)))
                 objReturn = user.GetObjectList(queryInfo)
 
             ElseIf recursive AndAlso (SecurityManager.GetCurrentUserObjectOwner() = 2 And Session.GetCurrentUser().UserType = Objects.UserType.SubAdmin) Then
                 'Top sub-admin users and recursive
-                queryInfo.WhereGroups.Add(New WhereGroup(New WhereList("tc_roles.is_admin_role", ColumnOperator.Equals, 0)))
-                queryInfo.WhereGroups.Add(New WhereGroup(New WhereList("tc_users.owner_id", ColumnOperator.IsLessThanOrEqualTo, 2)))
+                queryInfo.WhereGroups.Add(New WhereGroup(New WhereList("tc_roles.is_admin_role", ColumnOperator.Equal, 0)))
+                queryInfo.WhereGroups.Add(New WhereGroup(New WhereList("tc_users.owner_id", ColumnOperator.LowerOrEqualTo, 2)))
 
                 objReturn = user.GetObjectList(queryInfo)
             ElseIf Session.GetCurrentUser().UserType = Objects.UserType.Admin Then
                 'Admin users: get all users who are not admins (sysadmin and system).
-                queryInfo.WhereGroups.Add(New WhereGroup(New WhereList("tc_roles.is_admin_role", ColumnOperator.Equals, 0)))
-                queryInfo.WhereGroups.Add(New WhereGroup(New WhereList("tc_users.owner_id", ColumnOperator.IsGreaterThanOrEqualTo, SecurityManager.GetCurrentUserObjectOwner())))
+                queryInfo.WhereGroups.Add(New WhereGroup(New WhereList("tc_roles.is_admin_role", ColumnOperator.Equal, 0)))
+                queryInfo.WhereGroups.Add(New WhereGroup(New WhereList("tc_users.owner_id", ColumnOperator.GreaterOrEqualTo, SecurityManager.GetCurrentUserObjectOwner())))
 
                 objReturn = user.GetObjectList(queryInfo)
             ElseIf Session.GetCurrentUser().UserType = Objects.UserType.SubAdmin Then
                 'Get all users owned by the subadmin that are not sub users.
-                queryInfo.WhereGroups.Add(New WhereGroup(New WhereList("tc_users.subuser_owner_id", ColumnOperator.Equals, 0)))
-                queryInfo.WhereGroups.Add(New WhereGroup(New WhereList("tc_users.owner_id", ColumnOperator.Equals, SecurityManager.GetCurrentUserObjectOwner())))
-                queryInfo.WhereGroups.Add(New WhereGroup(New WhereList("tc_roles.is_admin_role", ColumnOperator.Equals, 0)))
+                queryInfo.WhereGroups.Add(New WhereGroup(New WhereList("tc_users.subuser_owner_id", ColumnOperator.Equal, 0)))
+                queryInfo.WhereGroups.Add(New WhereGroup(New WhereList("tc_users.owner_id", ColumnOperator.Equal, SecurityManager.GetCurrentUserObjectOwner())))
+                queryInfo.WhereGroups.Add(New WhereGroup(New WhereList("tc_roles.is_admin_role", ColumnOperator.Equal, 0)))
 
                 objReturn = user.GetObjectList(queryInfo)
             ElseIf Session.GetCurrentUser().UserType = Objects.UserType.User AndAlso SecurityManager.CurrentUserHasPermission(StandardPermission.CreateOwnUsers) Then
                 'If a current user can create other users
-                queryInfo.WhereGroups.Add(New WhereGroup(New WhereList("tc_users.owner_id", ColumnOperator.Equals, SecurityManager.GetCurrentUserObjectOwner)))
-                queryInfo.WhereGroups.Add(New WhereGroup(New WhereList("tc_roles.is_admin_role", ColumnOperator.Equals, 0)))
+                queryInfo.WhereGroups.Add(New WhereGroup(New WhereList("tc_users.owner_id", ColumnOperator.Equal, SecurityManager.GetCurrentUserObjectOwner)))
+                queryInfo.WhereGroups.Add(New WhereGroup(New WhereList("tc_roles.is_admin_role", ColumnOperator.Equal, 0)))
                 objReturn = user.GetObjectList(queryInfo)
             Else
-                queryInfo.WhereGroups.Add(New WhereGroup(New WhereList("tc_roles.is_admin_role", ColumnOperator.Equals, Session.GetCurrentUser().UserId)))
+                queryInfo.WhereGroups.Add(New WhereGroup(New WhereList("tc_roles.is_admin_role", ColumnOperator.Equal, Session.GetCurrentUser().UserId)))
                 objReturn = user.GetObjectList(queryInfo)
             End If
 
@@ -1096,7 +1096,7 @@ Namespace Objects
 
                     Dim whereList As New WhereList
 
-                    whereList.Add("tc_roles.is_admin_role", ColumnOperator.Equals, 0)
+                    whereList.Add("tc_roles.is_admin_role", ColumnOperator.Equal, 0)
 
                     objReturn = user.GetObjectList(whereList)
                     Return objReturn
@@ -1186,17 +1186,17 @@ Namespace Objects
                 Dim whereGroups As WhereGroups
                 Dim whereList As New WhereList()
                 If recursive Then
-                    whereList.Add("tc_roles.is_admin_role", ColumnOperator.Equals, 0)
+                    whereList.Add("tc_roles.is_admin_role", ColumnOperator.Equal, 0)
                 End If
 
                 Select Case userType
                     Case Objects.UserType.Admin
-                        whereList.Add("tc_users.owner_id", ColumnOperator.Equals, 1)
+                        whereList.Add("tc_users.owner_id", ColumnOperator.Equal, 1)
                     Case Objects.UserType.SubAdmin
-                        whereList.Add("tc_users.subuser_owner_id", ColumnOperator.Equals, 1)
+                        whereList.Add("tc_users.subuser_owner_id", ColumnOperator.Equal, 1)
                     Case Objects.UserType.User
-                        whereList.Add("tc_users.subuser_owner_id", ColumnOperator.Equals, 0)
-                        whereList.Add("tc_users.owner_id", ColumnOperator.NotEquals, 1)
+                        whereList.Add("tc_users.subuser_owner_id", ColumnOperator.Equal, 0)
+                        whereList.Add("tc_users.owner_id", ColumnOperator.Different, 1)
                 End Select
 
                 whereGroups = New WhereGroups()
@@ -1246,7 +1246,7 @@ Namespace Objects
                 'All other situations require a users table dataTable
                 Dim whereList As New WhereList()
                 If recursive Then
-                    whereList.Add("tc_roles.is_admin_role", ColumnOperator.Equals, 0)
+                    whereList.Add("tc_roles.is_admin_role", ColumnOperator.Equal, 0)
                 End If
 
                 Dim whereGroups As WhereGroups
@@ -1296,16 +1296,16 @@ Namespace Objects
             Else
                 Dim whereList As New WhereList
                 If recursive Then
-                    whereList.Add("tc_roles.is_admin_role", ColumnOperator.Equals, 0)
+                    whereList.Add("tc_roles.is_admin_role", ColumnOperator.Equal, 0)
                 End If
                 Select Case userType
                     Case Objects.UserType.Admin
-                        whereList.Add("tc_users.owner_id", ColumnOperator.Equals, 1)
+                        whereList.Add("tc_users.owner_id", ColumnOperator.Equal, 1)
                     Case Objects.UserType.SubAdmin
-                        whereList.Add("tc_users.subuser_owner_id", ColumnOperator.Equals, 1)
+                        whereList.Add("tc_users.subuser_owner_id", ColumnOperator.Equal, 1)
                     Case Objects.UserType.User
-                        whereList.Add("tc_users.subuser_owner_id", ColumnOperator.Equals, 0)
-                        whereList.Add("tc_users.owner_id", ColumnOperator.NotEquals, 1)
+                        whereList.Add("tc_users.subuser_owner_id", ColumnOperator.Equal, 0)
+                        whereList.Add("tc_users.owner_id", ColumnOperator.Different, 1)
                 End Select
 
                 If Not String.IsNullOrEmpty(search) Then
@@ -1722,20 +1722,20 @@ Namespace Objects
             If userHasAccess Then 'means if the user has admin access to users of the owner
 
                 If Utility.IsApiRequest() = True Then
-                    Dim whereList As New WhereList(Me.TableName + __(392260506), ColumnOperator.Equals, ownerId)
+                    Dim whereList As New WhereList(Me.TableName + __(392260506), ColumnOperator.Equal, ownerId)
                     whereList.Operator = WhereOperator.Or
-                    whereList.Add(Me.TableName + __(392260482), ColumnOperator.Equals, ownerId)
+                    whereList.Add(Me.TableName + __(392260482), ColumnOperator.Equal, ownerId)
                     ownerDependentWhereGroups.Add(New WhereGroup(whereList))
                 Else
 
                     ownerDependentWhereGroups.Add(
                             New WhereGroup(
-                                    New WhereList(Me.TableName + __(392260506), ColumnOperator.Equals, ownerId)))
+                                    New WhereList(Me.TableName + __(392260506), ColumnOperator.Equal, ownerId)))
                 End If
             Else
                 ownerDependentWhereGroups.Add(
                         New WhereGroup(
-                                New WhereList(Me.TableName + __(392260506), ColumnOperator.Equals, 0)))
+                                New WhereList(Me.TableName + __(392260506), ColumnOperator.Equal, 0)))
                 If ownerId.Equals(2) Then
 
                     ownerDependentWhereGroups.Add(
@@ -1747,7 +1747,7 @@ Namespace Objects
 
                     ownerDependentWhereGroups.Add(
                             New WhereGroup(
-                                    New WhereList(Me.TableName + __(392260482), ColumnOperator.Equals, ownerId)))
+                                    New WhereList(Me.TableName + __(392260482), ColumnOperator.Equal, ownerId)))
 
 
                 End If 'End of Else Statement of Checking Ownerid's value 

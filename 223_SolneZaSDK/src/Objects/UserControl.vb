@@ -25,10 +25,10 @@ Public Class UserControl
 
 		SelectColumns.Add(ColumnName(UserControloption.NAME))
 
-		SelectTables.Add(db.GetTableName(CommonObjectTable.ModuleComponents))
+		SelectTables.Add(GetTableName(CommonObjectTable.ModuleComponents))
 		SelectTables.Add(TableName)
 
-		SelectWhere.Add(db.GetColumnName(CommonObjectTable.ModuleComponents, CommonObjectColumn.UniqueId), WhereOperator.Equals, ColumnName(UserControloption.MODULEID))
+		SelectWhere.Add(GetTableName(CommonObjectTable.ModuleComponents).ColumnName(CommonObjectColumn.UniqueId), ColumnOperator.TableEqual, ColumnName(UserControloption.MODULEID))
 		SelectWhere.Add(ColumnName(UserControloption.MODULECOMPID), 1)
 
 

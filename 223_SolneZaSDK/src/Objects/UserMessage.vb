@@ -117,7 +117,7 @@ Public Class UserMessage
 	''' <summary>Gets the current user's messages.</summary>
 	''' <returns>An <see cref="ObjectList"/> that contains the user's messages.</returns>
 	Public Shared Function GetMyMessages() As ObjectList
-		If Not Utility.IsWebEnvironment Then Throw New NotSupportedException(Resources.Shared.WebOnly)
+		If Not Utility.IsWebEnvironment Then Throw New NotSupportedException(My.Resources.OnlySupportWeb)
 
 		Dim where As New WhereList
 		Dim db As New UserMessage
@@ -129,7 +129,7 @@ Public Class UserMessage
 	''' <param name="userId">The user identifier.</param>
 	''' <returns>An <see cref="ObjectList" /> that contains the user's messages.</returns>
 	Public Shared Function GetMessages(userId As Integer) As ObjectList
-		If Not Utility.IsWebEnvironment Then Throw New NotSupportedException(Resources.Shared.WebOnly)
+		If Not Utility.IsWebEnvironment Then Throw New NotSupportedException(My.Resources.OnlySupportWeb)
 
 		Dim db As New UserMessage
 		Dim where As New WhereList
@@ -141,12 +141,12 @@ Public Class UserMessage
 	''' <param name="after">The after date.</param>
 	''' <returns>An <see cref="ObjectList" /> that contains the user's messages.</returns>
 	Public Shared Function GetMyMessages(after As DateTime) As ObjectList
-		If Not Utility.IsWebEnvironment Then Throw New NotSupportedException(Resources.Shared.WebOnly)
+		If Not Utility.IsWebEnvironment Then Throw New NotSupportedException(My.Resources.OnlySupportWeb)
 
 		Dim db As New UserMessage
 		Dim where As New WhereList
 		where.Add(db.ColumnName(UserMessageOption.USERID), Session.GetCurrentUser().UserId)
-		where.Add(db.ColumnName(UserMessageOption.SENTDATE), ColumnOperator.IsGreaterThan, after)
+		where.Add(db.ColumnName(UserMessageOption.SENTDATE), ColumnOperator.GreaterThan, after)
 		Return db.GetObjectList(where)
 	End Function
 
@@ -155,12 +155,12 @@ Public Class UserMessage
 	''' <param name="after">The after date.</param>
 	''' <returns>An <see cref="ObjectList" /> that contains the user's messages sent after a specified date.</returns>
 	Public Shared Function GetMessages(userId As Integer, after As DateTime) As ObjectList
-		If Not Utility.IsWebEnvironment Then Throw New NotSupportedException(Resources.Shared.WebOnly)
+		If Not Utility.IsWebEnvironment Then Throw New NotSupportedException(My.Resources.OnlySupportWeb)
 
 		Dim db As New UserMessage
 		Dim where As New WhereList
 		where.Add(db.ColumnName(UserMessageOption.USERID), userId)
-		where.Add(db.ColumnName(UserMessageOption.SENTDATE), ColumnOperator.IsGreaterThan, after)
+		where.Add(db.ColumnName(UserMessageOption.SENTDATE), ColumnOperator.GreaterThan, after)
 		Return db.GetObjectList(where)
 	End Function
 

@@ -20,11 +20,11 @@ Public Class UserPackage
 		SelectTables.Add(GetTableName(CommonObjectTable.Users))
 
 		SelectColumns.Add(ColumnName(UserPackageOption.PACKAGEID))
-		SelectColumns.Add(TableName(CommonObjectTable.Users).ColumnName(CommonObjectColumn.UserName), SqlFunction.None, A.a(392265498))
-		SelectColumns.Add(TableName(CommonObjectTable.Packages).ColumnName(PackageOption.NAME), SqlFunction.None, A.a(392259743))
+		SelectColumns.Add(GetTableName(CommonObjectTable.Users).ColumnName(CommonObjectColumn.UserName), SqlFunction.None, A.a(392265498))
+		SelectColumns.Add(GetTableName(CommonObjectTable.Packages).ColumnName(PackageOption.NAME), SqlFunction.None, A.a(392259743))
 
-		SelectWhere.Add(ColumnName(UserPackageOption.USERID), WhereOperator.Equals, TableName(CommonObjectTable.Users).ColumnName(CommonObjectColumn.UserId))
-		SelectWhere.Add(ColumnName(UserPackageOption.PACKAGEID), WhereOperator.Equals, TableName(CommonObjectTable.Packages).ColumnName(PackageOption.PACKAGEID))
+		SelectWhere.Add(ColumnName(UserPackageOption.USERID), ColumnOperator.TableEqual, GetTableName(CommonObjectTable.Users).ColumnName(CommonObjectColumn.UserId))
+		SelectWhere.Add(ColumnName(UserPackageOption.PACKAGEID), ColumnOperator.TableEqual, GetTableName(CommonObjectTable.Packages).ColumnName(PackageOption.PACKAGEID))
 
 		KeyColumns = GetKeyColumns(CommonObjectTable.UserPackages).Split
 		SetValue(ColumnName(UserPackageOption.USERPACKAGEID), -1)
@@ -313,8 +313,8 @@ Public Class UserWidget
 		SelectTables.Add(GetTableName(CommonObjectTable.UserWidgets))
 		SelectTables.Add(GetTableName(CommonObjectTable.UserControls))
 
-		SelectWhere.Add(GetTableName(CommonObjectTable.UserControls).ColumnName(UserControloption.MODULEID), WhereOperator.Equals, TableName.ColumnName(UserControloption.MODULEID))
-		SelectWhere.Add(GetTableName(CommonObjectTable.UserControls).ColumnName(UserControloption.ID), WhereOperator.Equals, TableName.ColumnName(UserControloption.USERCONTROLID))
+		SelectWhere.Add(GetTableName(CommonObjectTable.UserControls).ColumnName(UserControloption.MODULEID), ColumnOperator.TableEqual, TableName.ColumnName(UserControloption.MODULEID))
+		SelectWhere.Add(GetTableName(CommonObjectTable.UserControls).ColumnName(UserControloption.ID), ColumnOperator.TableEqual, TableName.ColumnName(UserControloption.USERCONTROLID))
 
 		RowStatus = RowStatus.New
 	End Sub

@@ -15,7 +15,7 @@ Public NotInheritable Class CommandProxy
 
 	Private m_name As String = String.Empty
 	Private m_exception As Exception
-	Private m_status As CommandStatus = CommandStatus.Pending
+	Private m_status As CommandStatus = CommandStatus.NotExecuted
 	Private m_arguments As Object
 	Private m_returnValue As Object
 	Private m_command As CommandDelegate
@@ -27,7 +27,7 @@ Public NotInheritable Class CommandProxy
 	End Sub
 
 	''' <summary>Pings this instance.</summary>
-	Public Sub Ping() Implements ICommand.Ping
+	Public Sub Ping()
 	End Sub
 
 	Public Property KeepAlive() As Boolean
@@ -82,13 +82,13 @@ Public NotInheritable Class CommandProxy
 			Dim delegates As [Delegate]() = m_command.GetInvocationList()
 			m_command = CType(delegates(0), CommandDelegate)
 
-			Status = CommandStatus.Active
+			Status = CommandStatus.Executing
 			m_arguments = args
 			ReturnValue = m_command(m_arguments)
 			Status = CommandStatus.Completed
 		Catch ex As Exception
 			If TypeOf ex Is Database.DatabaseException OrElse ex.GetType().FullName.IndexOf(A.a(392261139)) <> -1 OrElse ex.GetType().FullName.IndexOf(A.a(392261180)) <> -1 Then
-				ErrorLogger.WriteError(ex)
+				LogManager.WriteError(ex)
 				[Exception] = New Exception(ex.Message)
 			Else
 				[Exception] = ex

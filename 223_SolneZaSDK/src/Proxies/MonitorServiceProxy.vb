@@ -43,7 +43,7 @@ Namespace Proxies
         ''' <remarks>
         ''' </remarks>
         ''' -----------------------------------------------------------------------------
-        Public Property Name As String Implements Interfaces.Server.IMonitorService.Name
+        Public Property Name As String
             Get
                 Return _name
             End Get
@@ -60,8 +60,7 @@ Namespace Proxies
         ''' <remarks>
         ''' </remarks>
         ''' -----------------------------------------------------------------------------
-        Public Property ComponentType() As Objects.ServerComponentType _
-            Implements Interfaces.Server.IMonitorService.ComponentType
+        Public Property ComponentType() As Objects.ServerComponentType
             Get
                 Return _componentType
             End Get
@@ -78,7 +77,7 @@ Namespace Proxies
         '''     <remarks>
         '''     </remarks>
         ''' -----------------------------------------------------------------------------
-        Public Property ComponentClass() As String Implements Interfaces.Server.IMonitorService.ComponentClass
+        Public Property ComponentClass() As String
             Get
                 Return _compoentClass
             End Get
@@ -184,8 +183,8 @@ Namespace Proxies
             ' while the service isn't started (or crashed), idle
             Do
                 Threading.Thread.Sleep(1)
-            Loop Until _monitorService.Status = Interfaces.Server.ServiceStatus.Started Or _
-                       _monitorService.Status = Interfaces.Server.ServiceStatus.Crashed
+            Loop Until _monitorService.Status = Interfaces.Server.ServiceStatus.Running Or _
+                       _monitorService.Status = Interfaces.Server.ServiceStatus.StartError
         End Sub
 
         ''' -----------------------------------------------------------------------------
@@ -198,7 +197,7 @@ Namespace Proxies
         Public ReadOnly Property Status() As Interfaces.Server.ServiceStatus _
             Implements Interfaces.Server.IMonitorService.Status
             Get
-                If _monitorService Is Nothing Then Return Interfaces.Server.ServiceStatus.Crashed
+                If _monitorService Is Nothing Then Return Interfaces.Server.ServiceStatus.StartError
                 Return _monitorService.Status
             End Get
         End Property

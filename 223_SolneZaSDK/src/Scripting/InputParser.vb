@@ -128,7 +128,7 @@ Public Class InputParser
     Public Sub New(ByVal input As String, ByVal htmlEncode As Boolean)
         ' Culture is forced to invariant while parsing and restored in Finally, even when a nested
         ' script block causes a throw.
-        Dim thread As Globalization.CultureInfo = System.Threading.Thread.CurrentThread.CurrentCulture
+        Dim thread As System.Globalization.CultureInfo = System.Threading.Thread.CurrentThread.CurrentCulture
         Try
             System.Threading.Thread.CurrentThread.CurrentCulture = System.Globalization.CultureInfo.InvariantCulture
             ' Apply formatting
@@ -136,7 +136,7 @@ Public Class InputParser
             Me._encode = htmlEncode
 
             ' format $[VariableName]
-            Dim r As New Regex("\$\[([a-z0-9_]+)\]", RegexOptions.IgnoreCase Or RegexOptions.CultureInvariant)
+            Dim r As New Regex("\$\[(?<VariableName>[a-z0-9_]+)\]", RegexOptions.IgnoreCase Or RegexOptions.CultureInvariant)
             _variableMatches = r.Matches(Me._input)
 
             For Each m As Match In _variableMatches
@@ -159,7 +159,7 @@ Public Class InputParser
             Next m
 
             ' format ![VariableName]
-            r = New Regex("\!\[([a-z0-9_]+)\]", RegexOptions.IgnoreCase Or RegexOptions.CultureInvariant)
+            r = New Regex("\!\[(?<VariableName>[a-z0-9_]+)\]", RegexOptions.IgnoreCase Or RegexOptions.CultureInvariant)
             _customVariableMatches = r.Matches(Me._input)
 
             For Each m As Match In _customVariableMatches
@@ -178,7 +178,7 @@ Public Class InputParser
             Next m
 
             ' format $[Object.Property]
-            r = New Regex("\$\[([a-z0-9_]+)\.([a-z0-9_]+)\]", RegexOptions.IgnoreCase Or RegexOptions.CultureInvariant)
+            r = New Regex("\$\[(?<ObjectName>[a-z0-9_]+)\.(?<PropertyName>[a-z0-9_]+)\]", RegexOptions.IgnoreCase Or RegexOptions.CultureInvariant)
             _objectPropertyMatches = r.Matches(Me._input)
 
             For Each m As Match In _objectPropertyMatches
@@ -197,7 +197,7 @@ Public Class InputParser
             Next m
 
             ' format ${ScriptName}<%Script%>
-            r = New Regex("\$\{([a-z0-9_]+)\}(<|&lt;)\%(.*?)\%(>|&gt;)", RegexOptions.Singleline)
+            r = New Regex("\$\{(?<ScriptName>[a-z0-9_]+)\}(<|&lt;)\%(?<Script>.*?)\%(>|&gt;)", RegexOptions.Singleline)
             _objectPropertyMatches = r.Matches(Me._input)
 
             For Each m As Match In _objectPropertyMatches
@@ -214,7 +214,7 @@ Public Class InputParser
                     ' it is rejected.
                     Dim ip As New InputParser(Script)
                     If (ip.CustomVariables.Length > 0) Or (ip.Variables.Length > 0) Or (ip.Scripts.Length > 0) Then
-                        Throw New Exception(Languages.Strings.ScriptCreation_NestedScriptFound)
+                        Throw New Exception(My.Resources.ScriptCreation_NestedScriptFound)
                     End If
                     _scripts.Add(Script, Nothing)
                     If _scriptList Is Nothing Then
@@ -297,7 +297,7 @@ Public Class InputParser
     End Sub
 
     Public Function GetOutput() As String
-        Dim thread As Globalization.CultureInfo = System.Threading.Thread.CurrentThread.CurrentCulture
+        Dim thread As System.Globalization.CultureInfo = System.Threading.Thread.CurrentThread.CurrentCulture
         Dim value As String
         Try
             System.Threading.Thread.CurrentThread.CurrentCulture = System.Globalization.CultureInfo.InvariantCulture
@@ -305,7 +305,7 @@ Public Class InputParser
             Dim matches As MatchCollection
 
             ' Insert variables
-            Dim r As New Regex("\$\[([a-z0-9_]+)\]", RegexOptions.IgnoreCase Or RegexOptions.CultureInvariant)
+            Dim r As New Regex("\$\[(?<VariableName>[a-z0-9_]+)\]", RegexOptions.IgnoreCase Or RegexOptions.CultureInvariant)
             matches = r.Matches(_input)
 
             ' Replacements run from the last match backwards, so the indexes of earlier matches
@@ -318,7 +318,7 @@ Public Class InputParser
                 If _variables.ContainsKey(variable.Value) Then
                     value = _variables(variable.Value)
                     If Not (value Is Nothing) Then
-                        Dim capacity As Integer = group.Length + variable.Length + defaultValue.Length
+                        Dim capacity As Integer = group.Length
                         sb.Remove(group.Index, capacity)
                         sb.Insert(group.Index, value)
                     End If
@@ -327,7 +327,7 @@ Public Class InputParser
 
 
             ' Insert custom variables
-            r = New Regex("\!\[([a-z0-9_]+)\]", RegexOptions.IgnoreCase Or RegexOptions.CultureInvariant)
+            r = New Regex("\!\[(?<VariableName>[a-z0-9_]+)\]", RegexOptions.IgnoreCase Or RegexOptions.CultureInvariant)
             ' This and later passes match against text that earlier passes already substituted, so
             ' an inserted value that looks like a placeholder can itself be replaced.
             matches = r.Matches(sb.ToString())
@@ -340,7 +340,7 @@ Public Class InputParser
                 If _customVariables.ContainsKey(variable.Value) Then
                     value = _customVariables(variable.Value)
                     If Not (value Is Nothing) Then
-                        Dim capacity As Integer = group.Length + variable.Length + defaultValue.Length
+                        Dim capacity As Integer = group.Length
                         sb.Remove(group.Index, capacity)
                         sb.Insert(group.Index, value)
                     End If
@@ -348,7 +348,7 @@ Public Class InputParser
             Next j
 
             ' Insert object properties
-            r = New Regex("\$\[([a-z0-9_]+)\.([a-z0-9_]+)\]", RegexOptions.IgnoreCase Or RegexOptions.CultureInvariant)
+            r = New Regex("\$\[(?<ObjectName>[a-z0-9_]+)\.(?<PropertyName>[a-z0-9_]+)\]", RegexOptions.IgnoreCase Or RegexOptions.CultureInvariant)
             matches = r.Matches(sb.ToString())
 
             For k As Integer = matches.Count - 1 To 0 Step -1
@@ -360,7 +360,7 @@ Public Class InputParser
                 If _objectProperties.ContainsKey(String.Format("{0}.{1}", objectHash.Value, propertyName.Value)) Then
                     value = _objectProperties(String.Format("{0}.{1}", objectHash.Value, propertyName.Value))
                     If Not (value Is Nothing) Then
-                        Dim capacity As Integer = group.Length + objectHash.Length + 1 + propertyName.Length + defaultValue.Length
+                        Dim capacity As Integer = group.Length
                         sb.Remove(group.Index, capacity)
                         sb.Insert(group.Index, value)
                     End If
@@ -368,7 +368,7 @@ Public Class InputParser
             Next k
 
             ' Insert scripts
-            r = New Regex("\$\{([a-z0-9_]+)\}(<|&lt;)\%(.*?)\%(>|&gt;)", RegexOptions.Singleline)
+            r = New Regex("\$\{(?<ScriptName>[a-z0-9_]+)\}(<|&lt;)\%(?<Script>.*?)\%(>|&gt;)", RegexOptions.Singleline)
             matches = r.Matches(sb.ToString())
 
             For l As Integer = matches.Count - 1 To 0 Step -1
@@ -379,7 +379,7 @@ Public Class InputParser
                 If _scripts.ContainsKey(Script.Value) Then
                     value = _scripts(Script.Value)
                     If Not (value Is Nothing) Then
-                        Dim capacity As Integer = group.Length + Script.Length + defaultValue.Length
+                        Dim capacity As Integer = group.Length
                         sb.Remove(group.Index, capacity)
                         sb.Insert(group.Index, value)
                     End If

@@ -333,7 +333,7 @@ Public Class SecurityConfig
 		Dim wasSkipped As Boolean = GlobalSkipSecurityCheck
 		GlobalSkipSecurityCheck = True
 		Try
-			Dim masterServer = Server.GetServerFromCache(MonitorConfiguration.MasterServerId)
+			Dim masterServer = Objects.Server.GetServerFromCache(MonitorConfiguration.MasterServerId)
 			If masterServer.PrimaryIp = ip Or masterServer.FirewallIp = ip Then Return True
 		Finally
 			GlobalSkipSecurityCheck = wasSkipped

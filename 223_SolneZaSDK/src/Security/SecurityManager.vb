@@ -434,21 +434,21 @@ Namespace Security
                             ' The role-kind flags limit who may hold the permission. When several
                             ' are set, matching any one of them is enough. A permission carrying
                             ' none of these four flags skips the role test entirely.
-                            If (Flags.ContainsFlag(perm.Flags, PermissionFlags.AdminsOnly) Or Flags.ContainsFlag(perm.Flags, PermissionFlags.SubadminOwnerOnly) Or Flags.ContainsFlag(perm.Flags, PermissionFlags.SubadminNotOwnerOnly) Or Flags.ContainsFlag(perm.Flags, PermissionFlags.UserOnly)) Then
+                            If (Flags.ContainsFlag(perm.Flags, PermissionFlags.Administrators) Or Flags.ContainsFlag(perm.Flags, PermissionFlags.SystemSubAdministrators) Or Flags.ContainsFlag(perm.Flags, PermissionFlags.UserSubAdministrators) Or Flags.ContainsFlag(perm.Flags, PermissionFlags.Users)) Then
                                 Dim checkOk = False
-                                If (Flags.ContainsFlag(perm.Flags, PermissionFlags.AdminsOnly) AndAlso user.UserType = UserType.Admin) Then
+                                If (Flags.ContainsFlag(perm.Flags, PermissionFlags.Administrators) AndAlso user.UserType = UserType.Admin) Then
                                     checkOk = True
                                 End If
-                                If (Flags.ContainsFlag(perm.Flags, PermissionFlags.SubadminOwnerOnly) AndAlso user.UserType = UserType.SubAdmin AndAlso user.OwnerId = SystemAdminUserId) Then
+                                If (Flags.ContainsFlag(perm.Flags, PermissionFlags.SystemSubAdministrators) AndAlso user.UserType = UserType.SubAdmin AndAlso user.OwnerId = SystemAdminUserId) Then
                                     checkOk = True
                                 End If
-                                If (Flags.ContainsFlag(perm.Flags, PermissionFlags.SubadminNotOwnerOnly) AndAlso user.UserType = UserType.SubAdmin AndAlso user.OwnerId <> SystemAdminUserId) Then
+                                If (Flags.ContainsFlag(perm.Flags, PermissionFlags.UserSubAdministrators) AndAlso user.UserType = UserType.SubAdmin AndAlso user.OwnerId <> SystemAdminUserId) Then
                                     checkOk = True
                                 End If
-                                If (Flags.ContainsFlag(perm.Flags, PermissionFlags.UserOnly) AndAlso (user.UserType = UserType.User And Not user.IsSubUser)) Then
+                                If (Flags.ContainsFlag(perm.Flags, PermissionFlags.Users) AndAlso (user.UserType = UserType.User And Not user.IsSubUser)) Then
                                     checkOk = True
                                 End If
-                                If (Flags.ContainsFlag(perm.Flags, PermissionFlags.NormalUserOnly) AndAlso (user.UserType = UserType.User And user.IsSubUser)) Then
+                                If (Flags.ContainsFlag(perm.Flags, PermissionFlags.SubUsers) AndAlso (user.UserType = UserType.User And user.IsSubUser)) Then
                                     checkOk = True
                                 End If
                                 If (Not checkOk) Then
@@ -461,9 +461,9 @@ Namespace Security
                             ' ImplicitAdmin tests the user's owner, and otherwise the user itself
                             ' is tested. An owner of 1 or 2 leaves no user to test, so the
                             ' permission fails at the userProperty check.
-                            If (Flags.ContainsFlag(perm.Flags, PermissionFlags.ImplicitUser)) Then
+                            If (Flags.ContainsFlag(perm.Flags, PermissionFlags.SelectedUser)) Then
                                 userProperty = selectedUser
-                            ElseIf (Flags.ContainsFlag(perm.Flags, PermissionFlags.ImplicitAdmin)) Then
+                            ElseIf (Flags.ContainsFlag(perm.Flags, PermissionFlags.ParentUser)) Then
                                 If (user.OwnerId = SystemAdminUserId Or user.OwnerId = SystemUserId) Then
                                     userProperty = Nothing
                                 Else
@@ -473,14 +473,14 @@ Namespace Security
                                 userProperty = user
                             End If
                             ' AdminViewOnly fails while a different user is selected.
-                            If (Flags.ContainsFlag(perm.Flags, PermissionFlags.AdminViewOnly)) AndAlso selectedUser IsNot Nothing AndAlso Not selectedUser.UserId.Equals(user.UserId) Then
+                            If (Flags.ContainsFlag(perm.Flags, PermissionFlags.ViewingOwnProfile)) AndAlso selectedUser IsNot Nothing AndAlso Not selectedUser.UserId.Equals(user.UserId) Then
                                 hasInGroup = False
                                 Exit Do
                             End If
                             ' RequiresNotAdminView passes only while viewing a different user who
                             ' is not a sub user. RequiresCustomerView below is the same but needs
                             ' the selected user to be a sub user.
-                            If (Flags.ContainsFlag(perm.Flags, PermissionFlags.RequiresNotAdminView)) Then
+                            If (Flags.ContainsFlag(perm.Flags, PermissionFlags.SelectedUserRequired)) Then
                                 If (selectedUser Is Nothing OrElse (selectedUser IsNot Nothing AndAlso selectedUser.UserId.Equals(user.UserId))) Then
                                     hasInGroup = False
                                     Exit Do
@@ -490,7 +490,7 @@ Namespace Security
                                     Exit Do
                                 End If
                             End If
-                            If (Flags.ContainsFlag(perm.Flags, PermissionFlags.RequiresCustomerView)) Then
+                            If (Flags.ContainsFlag(perm.Flags, PermissionFlags.SelectedSubUserRequired)) Then
                                 If (selectedUser Is Nothing OrElse (selectedUser IsNot Nothing AndAlso selectedUser.UserId.Equals(user.UserId))) Then
                                     hasInGroup = False
                                     Exit Do
@@ -503,7 +503,7 @@ Namespace Security
                             ' RequiresNotImpersonating passes only with no selected user and an
                             ' HTTP request whose path ends with IpInfo.htm, compared without case.
                             ' Outside a request it always fails.
-                            If (Flags.ContainsFlag(perm.Flags, PermissionFlags.RequiresNotImpersonating)) Then
+                            If (Flags.ContainsFlag(perm.Flags, PermissionFlags.NoSelectedUser)) Then
                                 If (selectedUser IsNot Nothing) Then
                                     hasInGroup = False
                                     Exit Do
@@ -532,7 +532,7 @@ Namespace Security
                             End If
                             ' With CheckIsNegated, a user without enabled servers fails this
                             ' permission even though the role check passed.
-                            If (Flags.ContainsFlag(perm.Flags, PermissionFlags.CheckIsNegated) AndAlso Server.GetEnabledServers(user.UserId).Count = 0) Then
+                            If (Flags.ContainsFlag(perm.Flags, PermissionFlags.UserHasEnabledServerAssigned) AndAlso Objects.Server.GetEnabledServers(user.UserId).Count = 0) Then
                                 hasInGroup = False
                             Else
                                 ' Custom flags are judged by the module's own security class,
@@ -562,11 +562,11 @@ Namespace Security
                                 ' inverted, so for it every failed check above becomes a pass. For
                                 ' example, a negated ImplicitUser permission with no selected user
                                 ' passes.
-                                If Not Flags.ContainsFlag(perm.Flags, PermissionFlags.PermissionIsNegated) Then Continue For
+                                If Not Flags.ContainsFlag(perm.Flags, PermissionFlags.Negation) Then Continue For
                             End If
                         Loop While False
                         'if the permission is negated...
-                        If (Flags.ContainsFlag(perm.Flags, PermissionFlags.PermissionIsNegated)) Then
+                        If (Flags.ContainsFlag(perm.Flags, PermissionFlags.Negation)) Then
                             'invert the permission group check, the next loop goes through which is fine 
                             hasInGroup = Not hasInGroup
                         End If

@@ -6,5 +6,9 @@ Namespace VirtualFileSystem
         Basic
         Advanced
         None
+        AllowOnly
+        Deny
+        DenyAll
+        FullControl
     End Enum
 End Namespace

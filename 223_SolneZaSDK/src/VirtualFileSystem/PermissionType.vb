@@ -7,5 +7,13 @@ Namespace VirtualFileSystem
         File
         FilePath
         SubDirectoryPath
+        Directory
+        Filter
+        FilesInDirectoryOnly
+        DirectoryAndFilters
+        AllSubdirectories
+        AllowedExtensions
+        RelativeDirectory
+        RegularExpression
     End Enum
 End Namespace

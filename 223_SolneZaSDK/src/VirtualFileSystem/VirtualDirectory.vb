@@ -167,6 +167,7 @@ Namespace VirtualFileSystem
         Private _stringComparison As StringComparison
         Private _dirSeparatorChar As Char
         Friend _virtualDirectorySecurityAvailable As Boolean
+        Friend _virtualDirectorySecurity As New VirtualDirectorySecurity
 
         Public ReadOnly Property HasDirectorySecurity() As Boolean
             Get
@@ -222,13 +223,13 @@ Namespace VirtualFileSystem
                 Return True
             End If
 
-            If Server.GetCurrentOperatingSystem = OperatingSystem.Linux Then
+            If Misc.Server.GetCurrentOperatingSystem = OperatingSystem.Linux Then
                 If Not Me.CheckLinuxSymLink(physicalPath) Then
                     Return False
                 End If
             End If
 
-            If Server.GetCurrentOperatingSystem = OperatingSystem.Windows Then
+            If Misc.Server.GetCurrentOperatingSystem = OperatingSystem.Windows Then
                 If Not Me.CheckWindowsFixSymLinks(physicalPath) Then
                     Return False
                 End If
@@ -260,13 +261,13 @@ Namespace VirtualFileSystem
                 Return True
             End If
 
-            If Server.GetCurrentOperatingSystem = OperatingSystem.Linux Then
+            If Misc.Server.GetCurrentOperatingSystem = OperatingSystem.Linux Then
                 If Not Me.CheckLinuxSymLink(physicalPath) Then
                     Return False
                 End If
             End If
 
-            If Server.GetCurrentOperatingSystem = OperatingSystem.Windows Then
+            If Misc.Server.GetCurrentOperatingSystem = OperatingSystem.Windows Then
                 If Not Me.CheckWindowsFixSymLinks(physicalPath) Then
                     Return False
                 End If
@@ -327,7 +328,7 @@ Namespace VirtualFileSystem
                 Return True
             End If
 
-            If Server.GetCurrentOperatingSystem = OperatingSystem.Linux Then
+            If Misc.Server.GetCurrentOperatingSystem = OperatingSystem.Linux Then
                 If Not Me.CheckLinuxSymLink(physicalPath) Then
                     Return False
                 End If
@@ -336,7 +337,7 @@ Namespace VirtualFileSystem
                 End If
             End If
 
-            If Server.GetCurrentOperatingSystem = OperatingSystem.Windows Then
+            If Misc.Server.GetCurrentOperatingSystem = OperatingSystem.Windows Then
                 If Not Me.CheckWindowsFixSymLinks(physicalPath) Then
                     Return False
                 End If
@@ -400,13 +401,13 @@ Namespace VirtualFileSystem
 
             Dim parentPath As String
             parentPath = FileSystem.FixAbsoluteFilePath(FileSystem.GetDirectoryName(physicalPath, Me.OperatingSystem), Me.OperatingSystem)
-            If Server.GetCurrentOperatingSystem = OperatingSystem.Linux Then
+            If Misc.Server.GetCurrentOperatingSystem = OperatingSystem.Linux Then
                 If Not Me.CheckLinuxSymLink(parentPath) Then
                     Return False
                 End If
             End If
 
-            If Server.GetCurrentOperatingSystem = OperatingSystem.Windows Then
+            If Misc.Server.GetCurrentOperatingSystem = OperatingSystem.Windows Then
                 If Not Me.CheckWindowsFixSymLinks(parentPath) Then
                     Return False
                 End If
@@ -488,13 +489,13 @@ Namespace VirtualFileSystem
                 Return True
             End If
 
-            If Server.GetCurrentOperatingSystem = OperatingSystem.Linux Then
+            If Misc.Server.GetCurrentOperatingSystem = OperatingSystem.Linux Then
                 If Not Me.CheckLinuxSymLink(physicalPath) Then
                     Return False
                 End If
             End If
 
-            If Server.GetCurrentOperatingSystem = OperatingSystem.Windows Then
+            If Misc.Server.GetCurrentOperatingSystem = OperatingSystem.Windows Then
                 If Not Me.CheckWindowsFixSymLinks(physicalPath) Then
                     Return False
                 End If
@@ -506,13 +507,13 @@ Namespace VirtualFileSystem
         Public Function FolderHasPermission(ByVal physicalPath As String, ByVal permission As Permission) As Boolean
             physicalPath = Windows.RemoveSupportForLongPath(physicalPath) 'Required for ::ToString when called from CommandParameters
 
-            If Server.GetCurrentOperatingSystem = OperatingSystem.Linux Then
+            If Misc.Server.GetCurrentOperatingSystem = OperatingSystem.Linux Then
                 If Not Me.CheckLinuxSymLink(physicalPath) Then
                     Return False
                 End If
             End If
 
-            If Server.GetCurrentOperatingSystem = OperatingSystem.Windows Then
+            If Misc.Server.GetCurrentOperatingSystem = OperatingSystem.Windows Then
                 If Not Me.CheckWindowsFixSymLinks(physicalPath) Then
                     Return False
                 End If
@@ -591,13 +592,13 @@ Namespace VirtualFileSystem
 
             filePhysicalPath = FileSystem.FixAbsoluteFilePath(filePhysicalPath, Me.OperatingSystem)
 
-            If Server.GetCurrentOperatingSystem = OperatingSystem.Linux Then
+            If Misc.Server.GetCurrentOperatingSystem = OperatingSystem.Linux Then
                 If Not Me.CheckLinuxSymLink(filePhysicalPath) Then
                     Return Permission.None
                 End If
             End If
 
-            If Server.GetCurrentOperatingSystem = OperatingSystem.Windows Then
+            If Misc.Server.GetCurrentOperatingSystem = OperatingSystem.Windows Then
                 If Not Me.CheckWindowsFixSymLinks(filePhysicalPath) Then
                     Return Permission.None
                 End If

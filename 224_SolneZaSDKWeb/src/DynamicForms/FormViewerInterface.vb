@@ -17,7 +17,7 @@ Namespace DynamicForms
         ''' <summary>
         ''' The parent user control the form is in
         ''' </summary>
-        Property ParentUserControl As UserControl
+        Property ParentUserControl As UI.UserControl
 
         Property Message As Message
 

@@ -80,9 +80,9 @@ Namespace UI
             Dim blah(2) As ListValues
             blah(0).DataText = String.Empty
             blah(0).DataValue = String.Empty
-            blah(1).DataText = Resources.GlobalMessages.Message_Yes
+            blah(1).DataText = SDK.Resources.GlobalMessages.Message_Yes
             blah(1).DataValue = "True"
-            blah(2).DataText = Resources.GlobalMessages.Message_No
+            blah(2).DataText = SDK.Resources.GlobalMessages.Message_No
             blah(2).DataValue = "False"
 
             DropDownListFilter.DataSource = blah

@@ -27,7 +27,7 @@ Namespace UI
             End If
 
             If AvailableInDemoMode Then
-                Values(0).DataText = Resources.GlobalMessages.Message_NotAvailable
+                Values(0).DataText = SDK.Resources.GlobalMessages.Message_NotAvailable
                 DropDownListFilter.DataValueField = "DataValueField0"
                 DropDownListFilter.Enabled = False
             Else
@@ -38,7 +38,7 @@ Namespace UI
                 Dim SkipSecurityCheck As Boolean = ObjectBase.GlobalSkipSecurityCheck
                 Try
                     ObjectBase.GlobalSkipSecurityCheck = True
-                    If Session.GetCurrentUser().UserType = UserType.Reseller Then
+                    If Session.GetCurrentUser().UserType = UserType.SubAdmin Then
                         Roles = Role.GetMyUserRoles()
                     Else
                         Roles = Role.GetMyRoles()
@@ -66,7 +66,7 @@ Namespace UI
                         ReDim Preserve Values(Values.Length)
                     End If
                     Values(Values.Length - 1).DataValue = "-1"
-                    Values(Values.Length - 1).DataText = Resources.GlobalMessages.__SYSADMIN
+                    Values(Values.Length - 1).DataText = SDK.Resources.GlobalMessages.__SYSADMIN
                 End If
 
                 DropDownListFilter.DataValueField = "DataValueFieldDefault"

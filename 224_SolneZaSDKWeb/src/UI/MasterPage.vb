@@ -58,7 +58,7 @@ Public Class MasterPage
     Private Sub MasterPage_Load(sender As Object, e As System.EventArgs) Handles Me.Load
         Dim logo = CType(Me.FindControl("imgLogo"), Image)
         If Not logo Is Nothing Then
-            logo.ImageUrl = SDK.Web.UI.Theme.GetCustomLogoUrl()
+            logo.ImageUrl = SDK.Web.Theme.GetCustomLogoUrl()
         End If
 
         'find the scroll container and add the commandpanel
@@ -208,7 +208,7 @@ Public Class MasterPage
             Dim siteMap = Utility.GetSiteMap()
             Dim languagePagesObjectList = LanguagePage.GetSiteMap
 
-            Dim elem As RadPanelItem = sideBar.Items.FindItemByValue(TCASDKJS_MP_MyProfile).Items.FindItemByValue("myprofile")
+            Dim elem As RadPanelItem = sideBar.Items.FindItemByValue(TCASDKJS_MP_MyProfile).Items.FindItemByValue("MyProfile")
             elem.ImageUrl = Theme.GetThemeFileUrl(elem.ImageUrl)
             elem.Text = Resources.UI.MasterPage.MyProfile
             elem.Visible = SecurityManager.CurrentUserHasPermission(StandardPermission.ModifySelfAccount) Or SecurityManager.CurrentUserHasPermission(StandardPermission.AccessControlPanel)
@@ -217,7 +217,7 @@ Public Class MasterPage
             '*************************************************
             ' Add account security
             '*************************************************
-            elem = sideBar.Items.FindItemByValue(TCASDKJS_MP_MyProfile).Items.FindItemByValue("accountsecurity")
+            elem = sideBar.Items.FindItemByValue(TCASDKJS_MP_MyProfile).Items.FindItemByValue("ChangePassword")
             elem.ImageUrl = Theme.GetThemeFileUrl(elem.ImageUrl)
             elem.Text = Resources.UI.MasterPage.AccountSecurity
             elem.Visible = SecurityManager.CurrentUserHasPermission(StandardPermission.ModifySelfSecurity) Or SecurityManager.CurrentUserHasPermission(StandardPermission.AccessControlPanel)
@@ -227,7 +227,7 @@ Public Class MasterPage
             '*************************************************
             ' Add email notifications
             '*************************************************
-            elem = sideBar.Items.FindItemByValue(TCASDKJS_MP_MyProfile).Items.FindItemByValue("emailnotifications")
+            elem = sideBar.Items.FindItemByValue(TCASDKJS_MP_MyProfile).Items.FindItemByValue("EmailNotifications")
             elem.ImageUrl = Theme.GetThemeFileUrl(elem.ImageUrl)
             elem.Text = Resources.UI.MasterPage.EmailNotifications
             Try
@@ -242,10 +242,10 @@ Public Class MasterPage
                         selectUnreadSql = String.Format("select count(*) from usersmailbox WHERE userid={{0}} and messageid <> {0} ANd readdate is null", UserMessage.GetSelectedMessage().MessageId)
                     End If
 
-                    Dim dtUserMessage As System.Data.DataTable = Utility.Page.DatabaseConnection.Execute(String.Format(selectQueryUserMessage, SDK.Web.Session.GetCurrentUser.UserId))
+                    Dim dtUserMessage As System.Data.DataTable = Utility.Page.DatabaseConnection.Execute(String.Format(selectQueryUserMessage, SDK.Session.GetCurrentUser.UserId))
                     Dim unreadMessagesCount As Integer = 0
                     If Not hasForwardingOptions Then
-                        unreadMessagesCount = CInt(Utility.Page.DatabaseConnection.Execute(String.Format(selectUnreadSql, SDK.Web.Session.GetCurrentUser.UserId)).Rows(0).Item(0))
+                        unreadMessagesCount = CInt(Utility.Page.DatabaseConnection.Execute(String.Format(selectUnreadSql, SDK.Session.GetCurrentUser.UserId)).Rows(0).Item(0))
                     End If
 
                     If unreadMessagesCount > 0 Then
@@ -348,9 +348,9 @@ Public Class MasterPage
                 Dim columns = SDK.Misc.Database.GetSelectColumnsFromArray(TCASDKCOLUMN_MP_MenuItemDataTable.Split(",".ToCharArray()))
                 pageSelectList.Distinct = True
 
-                pageWhereList.Add(TCASDKTABLE_Pages_Tcasdk_Modules & "." & TCASDKCOLUMN_Modules_ModuleName, ColumnOperator.NotEqual, TCASDKTABLENAME_MP_systemModulesTable)
-                pageWhereList.Add(TCASDKCOLUMN_MP_MenuFilterColumn, ColumnOperator.NotEqual, TCASDKVALUE_MP_MenuFilterValue1)
-                pageWhereList.Add(TCASDKCOLUMN_MP_MenuFilterColumn, ColumnOperator.NotEqual, TCASDKVALUE_MP_MenuFilterValue2)
+                pageWhereList.Add(TCASDKTABLE_Pages_Tcasdk_Modules & "." & TCASDKCOLUMN_Modules_ModuleName, ColumnOperator.Different, TCASDKTABLENAME_MP_systemModulesTable)
+                pageWhereList.Add(TCASDKCOLUMN_MP_MenuFilterColumn, ColumnOperator.Different, TCASDKVALUE_MP_MenuFilterValue1)
+                pageWhereList.Add(TCASDKCOLUMN_MP_MenuFilterColumn, ColumnOperator.Different, TCASDKVALUE_MP_MenuFilterValue2)
                 pageWhereList.Add(TCASDKTABLE_Pages & "." & TCASDKCOLUMN_Pages_ShowOnMenu, 1)
                 pageWhereList.Add(TCASDKTABLE_Modules & "." & TCASDKCOLUMN_Modules_ShowOnMenu, 1)
 
@@ -490,7 +490,7 @@ Public Class MasterPage
             End If
 
             'expand the first visible menu item if admin
-            If SDK.Web.Session.GetCurrentUser().UserType = UserType.Administrator Then
+            If SDK.Session.GetCurrentUser().UserType = UserType.Admin Then
                 For i = 1 To sideBar.Items.Count - 1
                     If sideBar.Items.Item(i).Visible Then
                         sideBar.Items.Item(i).Expanded = True

@@ -534,7 +534,7 @@ Namespace UI
                         ' checking the selected server again. For example, page "Overview", user
                         ' 12, module "server" and component 3 give
                         ' "DynamicTabPermissionCheck_Overview_12_server_3".
-                        Dim cacheName As String = "DynamicTabPermissionCheck_" & Utility.GetCurrentPageName() & "_" & Web.Session.GetCurrentUser().UserId & "_" & userControlInfo.ModuleId & "_" & userControlInfo.ComponentId
+                        Dim cacheName As String = "DynamicTabPermissionCheck_" & Utility.GetCurrentPageName() & "_" & SDK.Session.GetCurrentUser().UserId & "_" & userControlInfo.ModuleId & "_" & userControlInfo.ComponentId
 
                         ' Only a missing entry comes back as Nothing, so a cached False also skips
                         ' the checks below and keeps the tab hidden.

@@ -47,7 +47,7 @@ Namespace Objects
 
             SetValue("UserId", ownerId)
 
-            RowStatus = RowStatus.Read
+            RowStatus = RowStatus.[New]
         End Sub
 
         Public Sub New(supportCategoryId As Integer)

@@ -55,7 +55,7 @@ Namespace Objects
             ' Split with no arguments splits on whitespace, giving the single key UserId.
             KeyColumns = "UserId".Split
             UseApplicationDataField = True
-            RowStatus = RowStatus.Read
+            RowStatus = RowStatus.[New]
 
             ' User 2 reads and writes the system config of user 1.
             Select Case ownerId

@@ -381,7 +381,7 @@ Public Class SupportTicket
         End If
 
         If String.IsNullOrEmpty(UniqueId) Then SetValue("UniqueId", SolneZa.SDK.Misc.Random.RandomString(8, True, True).ToUpper())
-        If Me.RowStatus = RowStatus.Insert Then
+        If Me.RowStatus = RowStatus.[New] Then
             CreatedOn = Now.ToUniversalTime
             LastResponse = Now.ToUniversalTime
             If Utility.IsWebEnvironment() Then

@@ -91,7 +91,7 @@ Public Class SupportSecurity
                         returnValue = False
                         Exit Function
 
-                    Case UserType.Reseller
+                    Case UserType.SubAdmin
 
 
                         If containingUser.OwnerId = 2 Then
@@ -116,7 +116,7 @@ Public Class SupportSecurity
 
                         End If
 
-                    Case UserType.AccountUser
+                    Case UserType.User
 
                         If containingUser.IsSubUser Then
 

@@ -15,7 +15,7 @@ Public Class ModuleProcess
         KeyColumns = "ModuleId,ProcessId".Split(","c)
         SetValue("ModuleId", String.Empty)
         SetValue("ProcessId", -1)
-        RowStatus = Global.SolneZa.SDK.Objects.RowStatus.Cached
+        RowStatus = Global.SolneZa.SDK.Objects.RowStatus.[New]
     End Sub
 
     ''' <summary>

@@ -19,7 +19,7 @@ Namespace Objects
             MyBase.KeyColumns = "recurringTaskId".Split(","c)
             MyBase.SetValue("recurringTaskId", -1)
             MyBase.DefaultSortColumn = "name"
-            MyBase.RowStatus = RowStatus.Active
+            MyBase.RowStatus = RowStatus.[New]
         End Sub
 
         ''' <summary>
@@ -258,8 +258,8 @@ Namespace Objects
         ''' </summary>
         Public Shared Function GetRecurringTasksForSource(source As String, sourceId As String) As ObjectList
             If Utility.IsWebEnvironment() AndAlso
-                Session.GetCurrentUser.UserType <> UserType.CustomerOwnerAdministrator Then
-                If Session.GetCurrentUser.UserType = UserType.Administrator AndAlso Session.GetCurrentUser.OwnerId = 2 Then
+                Session.GetCurrentUser.UserType <> UserType.SubAdmin Then
+                If Session.GetCurrentUser.UserType = UserType.Admin AndAlso Session.GetCurrentUser.OwnerId = 2 Then
                     Return GetRecurringTasksForSource(source, sourceId, 0)
                 ElseIf Session.GetCurrentUser.IsSubUser Then
                     Return GetRecurringTasksForSource(source, sourceId, SecurityManager.GetUserObjectOwner(Session.GetCurrentUser.SubUserOwnerId))
@@ -311,7 +311,7 @@ Namespace Objects
                     currentTask.TaskId = TaskId
                     If currentTask.Find Then
                         If RecurringTaskGuid IsNot Nothing AndAlso currentTask.RecurringTaskGuid IsNot Nothing AndAlso currentTask.RecurringTaskGuid = RecurringTaskGuid Then
-                            If currentTask.Status = TaskStatus.Pending Then
+                            If currentTask.Status = TaskStatus.Scheduled Then
                                 currentTask.Delete()
                             End If
                         End If
@@ -350,12 +350,12 @@ Namespace Objects
                     currentTask.TaskId = TaskId
                     'Ensures the old task isn't still sitting active in the database.
                     If Not currentTask.Find OrElse currentTask.RecurringTaskGuid Is Nothing _
-                            OrElse RecurringTaskGuid Is Nothing OrElse Not currentTask.RecurringTaskGuid = RecurringTaskGuid OrElse currentTask.Status <> TaskStatus.Pending Then
+                            OrElse RecurringTaskGuid Is Nothing OrElse Not currentTask.RecurringTaskGuid = RecurringTaskGuid OrElse currentTask.Status <> TaskStatus.Scheduled Then
                         'If the attempt to find the old task fails, or the task found was not created with this recurring task config
                         'then make sure a new task is created.
                         currentTask = New Task
                         currentTask.GenerateKey()
-                        currentTask.Status = TaskStatus.Pending
+                        currentTask.Status = TaskStatus.Scheduled
                         createTask = True
                     End If
                 Else
@@ -368,7 +368,7 @@ Namespace Objects
                     currentTask.ServerId = Steps(0).ServerId
                     currentTask.UserId = Me.UserId
                     currentTask.Name = Me.Name
-                    currentTask.Status = TaskStatus.Pending
+                    currentTask.Status = TaskStatus.Scheduled
                     currentTask.Enabled = True
                     currentTask.Source = Me.Source
                     currentTask.SourceId = Me.SourceId
@@ -412,7 +412,7 @@ Namespace Objects
                     End If
                     LogManager.WriteDebug("RecurringTask {0} has been scheduled to run on {1}, or {2}.", Me.Name, currentTask.ScheduledTime, currentTask.ScheduledTimeUtc)
                 Else
-                    If currentTask.Status <> TaskStatus.Running Then
+                    If currentTask.Status <> TaskStatus.Executing Then
                         currentTask.ServerId = Steps(0).ServerId
                         currentTask.UserId = Me.UserId
                         currentTask.Name = Me.Name
@@ -440,7 +440,7 @@ Namespace Objects
                     currentTask.TaskId = TaskId
                     'Ensures the old task isn't still sitting active in the database.
                     If currentTask.Find AndAlso Not currentTask.RecurringTaskGuid Is Nothing AndAlso Not RecurringTaskGuid Is Nothing AndAlso currentTask.RecurringTaskGuid = RecurringTaskGuid _
-                            AndAlso currentTask.Status = TaskStatus.Pending Then
+                            AndAlso currentTask.Status = TaskStatus.Scheduled Then
                         'Only deletes the task if it was found and if it was created with this recurring task config
                         LogManager.WriteDebug("RecurringTask {0} is no longer enabled. It's associated task will be deleted.", currentTask.Name)
                         currentTask.Delete()
@@ -452,7 +452,7 @@ Namespace Objects
             ' in debug mode, and does not undo the saves above.
             Try
                 Dim result As New CommandResponse
-                Server.GetServerFromCache(Steps(0).ServerId).ModuleApiGateway.ExecuteModuleCommand("ProcessQueuedTasks", Nothing, result, False)
+                SolneZa.SDK.Objects.Server.GetServerFromCache(Steps(0).ServerId).ModuleApiGateway.ExecuteModuleCommand("ProcessQueuedTasks", Nothing, result, False)
             Catch ex As Exception
                 If Utility.IsDebugEnabled() Then
                     LogManager.WriteError(ex)

@@ -19,7 +19,7 @@ Namespace Objects
             ' or less.
             Me.SetValue("TaskId", -1)
             Me.DefaultSortColumn = "TaskId"
-            Me.RowStatus = SolneZa.SDK.Objects.RowStatus.NewRow
+            Me.RowStatus = SolneZa.SDK.Objects.RowStatus.[New]
         End Sub
 
         ''' <summary>
@@ -339,15 +339,15 @@ Namespace Objects
             Dim obj As New Task()
 
             Dim li As New WhereList()
-            li.Add("ServerId", ColumnOperator.Equals, serverId)
+            li.Add("ServerId", ColumnOperator.Equal, serverId)
             li.Add("Status", ColumnOperator.In, New Integer() {0, 2})
 
             ' API callers who are neither a top-level user nor a top-level sub-admin only see
             ' tasks belonging to their object owner.
             If Utility.IsApiRequest() Then
                 Dim currentUser As SolneZa.SDK.Objects.User = Session.GetCurrentUser()
-                If currentUser.UserType <> UserType.TopLevelUser AndAlso Not currentUser.IsTopLevelSubAdmin() Then
-                    li.Add("UserId", ColumnOperator.Equals, SecurityManager.GetCurrentUserObjectOwner())
+                If currentUser.UserType <> UserType.SubAdmin AndAlso Not currentUser.IsTopLevelSubAdmin() Then
+                    li.Add("UserId", ColumnOperator.Equal, SecurityManager.GetCurrentUserObjectOwner())
                 End If
             End If
 
@@ -397,8 +397,8 @@ Namespace Objects
             End If
 
             ' Both ends of the range are inclusive.
-            li.Add("FilterTime", ColumnOperator.GreaterThanOrEquals, startDate)
-            li.Add("FilterTime", ColumnOperator.LessThanOrEquals, endDate)
+            li.Add("FilterTime", ColumnOperator.GreaterOrEqualTo, startDate)
+            li.Add("FilterTime", ColumnOperator.LowerOrEqualTo, endDate)
 
             ' A serverId of zero or less applies no server filter.
             If serverId > 0 Then
@@ -465,8 +465,8 @@ Namespace Objects
             ' This can add a second UserId condition on top of the web-environment one.
             If Utility.IsApiRequest() Then
                 Dim currentUser As SolneZa.SDK.Objects.User = Session.GetCurrentUser()
-                If currentUser.UserType <> UserType.TopLevelUser AndAlso Not currentUser.IsTopLevelSubAdmin() Then
-                    li.Add("UserId", ColumnOperator.Equals, SecurityManager.GetCurrentUserObjectOwner())
+                If currentUser.UserType <> UserType.SubAdmin AndAlso Not currentUser.IsTopLevelSubAdmin() Then
+                    li.Add("UserId", ColumnOperator.Equal, SecurityManager.GetCurrentUserObjectOwner())
                 End If
             End If
 
@@ -518,7 +518,7 @@ Namespace Objects
         Public Sub Start()
             ' A task already Executing or Queued is left alone, so a second Start call sends no
             ' command and resets no steps.
-            If Not (Me.Status = TaskStatus.Executing Or Me.Status = TaskStatus.Queued) Then
+            If Not (Me.Status = TaskStatus.Executing Or Me.Status = TaskStatus.Scheduled) Then
                 ' Update all the task steps, setting them to NotExecuted
                 For Each currentStep As TaskStep In TaskStep.GetTaskSteps(Me.TaskId)
                     currentStep.Status = StepStatus.NotExecuted

@@ -36,7 +36,7 @@ Namespace Objects
             AdvancedSort.Add("TaskId", OrderDirection.Ascending)
             AdvancedSort.Add("StepId", OrderDirection.Ascending)
 
-            RowStatus = RowStatus.Active
+            RowStatus = RowStatus.[New]
         End Sub
 
         ''' <summary>
@@ -117,7 +117,7 @@ Namespace Objects
                 SetValue("Status", statusInt)
 
                 ' Moving into Processing or CompletedWithWarnings sets Progress back to 0.
-                If value = StepStatus.Processing Or value = StepStatus.CompletedWithWarnings Then
+                If value = StepStatus.Executing Or value = StepStatus.Completed Then
                     Progress = 0
                 End If
             End Set
@@ -237,7 +237,7 @@ Namespace Objects
 
                     ' While the step is processing, the newest entry is shown in bold as the live
                     ' status line.
-                    If itemKey = LastLogKey And Me.Status = StepStatus.Processing Then
+                    If itemKey = LastLogKey And Me.Status = StepStatus.Executing Then
                         html.AppendFormat("<b>{0}</b>", HttpUtility.HtmlEncode(logEntries.Item(itemKey)))
                     Else
                         html.Append(HttpUtility.HtmlEncode(logEntries.Item(itemKey)))
@@ -258,7 +258,7 @@ Namespace Objects
                 html.Append("<table width=""100%"" border=""0"" cellpadding=""2"" cellspacing=""0"" style=""border-style: solid; border-width: 1px; border-color: gray;"">")
 
                 For Each itemKey As Date In logEntries.Keys
-                    If itemKey = LastLogKey And Me.Status = StepStatus.Processing Then
+                    If itemKey = LastLogKey And Me.Status = StepStatus.Executing Then
                         ' Only the message is HTML-encoded. The first and third cells both show
                         ' the message, and the middle cell shows the UTC key converted to the
                         ' current time zone.
@@ -292,7 +292,7 @@ Namespace Objects
 
                 For Each itemKey As Date In logEntries.Keys
                     ' The live-status row is picked by the newest key of Log, not DebugLog.
-                    If itemKey = LastLogKey And Me.Status = StepStatus.Processing Then
+                    If itemKey = LastLogKey And Me.Status = StepStatus.Executing Then
                         html.AppendFormat("<tr><td width=""1%"" style=""{2}"">{0}</td><td width=""1%"" style=""{2}"">{1}</td><td>Current Status: <b><i>{0}</i></b></td></tr>", HttpUtility.HtmlEncode(logEntries.Item(itemKey)), Dates.UniversalTimeToCurrentTimeZone(itemKey), loopStyle)
                     Else
                         html.AppendFormat("<tr><td width=""1%"" style=""{2}"">{0}</td><td width=""1%"" style=""{2}"">{1}</td><td width=""98%"">{0}</td></tr>", HttpUtility.HtmlEncode(logEntries.Item(itemKey)), Dates.UniversalTimeToCurrentTimeZone(itemKey), loopStyle)

@@ -25,7 +25,7 @@ Namespace Objects.Commands
                     If count > 0 Then
                         ' Returning an Exception status instead of OK is what refuses the delete.
                         ' The message text comes from resources.
-                        Dim StatusResponse As New CommandResponse(ModuleId, ReturnStatus.Exception)
+                        Dim StatusResponse As New CommandResponse(ModuleId, ReturnStatus.AbortError)
                         StatusResponse.Exception = New Exception(Resources.Objects.TeamSpeakServer.Message_DatacenterDelete)
                         Return StatusResponse
                     End If
@@ -33,7 +33,7 @@ Namespace Objects.Commands
                     Return New CommandResponse(ModuleId, ReturnStatus.OK)
             End Select
 
-            Return New CommandResponse(ModuleId, ReturnStatus.NotSupported)
+            Return New CommandResponse(ModuleId, ReturnStatus.NotImplemented)
         End Function
 
     End Class

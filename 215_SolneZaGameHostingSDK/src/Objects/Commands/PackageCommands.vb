@@ -30,7 +30,7 @@ Namespace Objects.Commands
                     Return New CommandResponse(ModuleId, ReturnStatus.OK)
             End Select
 
-            Return New CommandResponse(ModuleId, ReturnStatus.NotSupported)
+            Return New CommandResponse(ModuleId, ReturnStatus.NotImplemented)
         End Function
 
     End Class

@@ -54,14 +54,14 @@ Namespace Objects.Commands
             For Each srv As Service In Service.GetServicesByServerId(targetServer.ServerId)
                 ' The status is read before Stop, so the saved value is the state before pausing.
                 Dim status = srv.Status.ServiceStatus
-                If status = SolneZa.Interfaces.Server.ServiceStatus.Online Then srv.Stop()
+                If status = SolneZa.Interfaces.Server.ServiceStatus.Running Then srv.Stop()
 
                 ' This must come before Startup is overwritten below; otherwise the original
                 ' startup type is lost.
                 srv.CustomFields("SystemStartupType") = srv.Startup
                 srv.CustomFields("SystemServiceStatus") = status
 
-                srv.Startup = ServiceStartup.StartupDisabledAndStopped
+                srv.Startup = ServiceStartup.Disabled
 
                 ' Save comes before Configure, so Configure works from the disabled startup type
                 ' just stored.
@@ -95,7 +95,7 @@ Namespace Objects.Commands
                 ' The key is the type name, "_" and the service id, for example "...Service_42"
                 ' for id 42. The last argument is True for services whose startup is disabled and
                 ' stopped.
-                ownedServices.Add(New UserServiceInfo(String.Format("{0}_{1}", srv.GetType().ToString(), srv.ServiceId), srv.GameShortNameAndConnectionInfo, String.Format("e=Service&id={0}", srv.ServiceId), srv.BillingStatus, srv.Startup = ServiceStartup.StartupDisabledAndStopped))
+                ownedServices.Add(New UserServiceInfo(String.Format("{0}_{1}", srv.GetType().ToString(), srv.ServiceId), srv.GameShortNameAndConnectionInfo, String.Format("e=Service&id={0}", srv.ServiceId), srv.BillingStatus, srv.Startup = ServiceStartup.Disabled))
             Next
 
             Return ownedServices.ToArray
@@ -185,7 +185,7 @@ Namespace Objects.Commands
                                 Dim serverDirectorySeparator As String = SolneZa.SDK.Misc.FileSystem.GetOperatingSystemDirectorySeparator(SolneZa.SDK.Misc.Server.GetCurrentOperatingSystem())
                                 Dim dir As String
 
-                                If SolneZa.SDK.Misc.Server.GetCurrentOperatingSystem() = SolneZa.SDK.Objects.OperatingSystem.Unix Then
+                                If SolneZa.SDK.Misc.Server.GetCurrentOperatingSystem() = SolneZa.SDK.Objects.OperatingSystem.Linux Then
                                     dir = "/"
                                 Else
                                     dir = "\"
@@ -308,7 +308,7 @@ Namespace Objects.Commands
 
                                         '' First check the INI cache
                                         If File.Exists(downloadFastDownloadTxTFileName) Then
-                                            database = FastDownload.CreateDatabaseProvider(downloadFastDownloadTxTFileName)
+                                            database = FastDownload.CreateOrFillDbFromXml(downloadFastDownloadTxTFileName)
                                         Else
                                             '' Second check the DB cache
                                             Dim appDataXML As New XmlField()
@@ -340,16 +340,16 @@ Namespace Objects.Commands
                                                     appDataXML = New XmlField()
                                                 End Try
 
-                                                database = FastDownload.CreateDatabaseProvider(downloadFastDownloadTxTFileName, appDataXML, appDataXMLDisk, appDataXMLFile, writeProvider, localFileSystemDriverType)
+                                                database = FastDownload.CreateOrFillDbFromXml(downloadFastDownloadTxTFileName, appDataXML, appDataXMLDisk, appDataXMLFile, writeProvider, localFileSystemDriverType)
                                             Else
                                                 '' Dont use cache
-                                                database = FastDownload.CreateDatabaseProvider(downloadFastDownloadTxTFileName)
+                                                database = FastDownload.CreateOrFillDbFromXml(downloadFastDownloadTxTFileName)
                                             End If
 
                                         End If
 
                                         Dim files2 As DataTable = database.Execute(HD2Objects.FdlDownloadTable)
-                                        Dim newFileRow As DataRow = FastDownload.GetFileFromTable(database, files2, originalFileName, True)
+                                        Dim newFileRow As DataRow = FastDownload.CheckIfFileExistsInDB(database, files2, originalFileName, True)
                                         '' File info may be null if the server's database was restored... we'll fall back to creating a new entry as no database info was preserved and the files may no-longer be up-to-date anyways.
                                         Dim tempFileInfo As New FileInfo(_eventInfo.NewFileName)
 
@@ -378,7 +378,7 @@ Namespace Objects.Commands
                                             newRow2(HD2Objects.CompressColumnName) = newFileRow(HD2Objects.CompressColumnName)
 
                                             '' Remove original entry
-                                            Dim oldRow2 As DataRow = FastDownload.GetFileFromTable(database, files2, CStr(newFileRow(HD2Objects.FileColumnName)), False)
+                                            Dim oldRow2 As DataRow = FastDownload.CheckIfFileExistsInDB(database, files2, CStr(newFileRow(HD2Objects.FileColumnName)), False)
                                             If oldRow2 IsNot Nothing Then files2.Rows.Remove(oldRow2)
                                             newFileRow = newRow2
 
@@ -461,8 +461,8 @@ Namespace Objects.Commands
                                                 database.ExecuteNonQuery(String.Format(FastDownload.InsertFileCompressedQuery, database.PrepareSqlValue(CStr(newFileRow(HD2Objects.FileColumnName))), database.PrepareSqlValue(CStr(newFileRow(HD2Objects.CompressFileNameColumnName))), newFileRow(HD2Objects.SizeColumnName), database.DateTimeStartQuote, CDate(newFileRow(HD2Objects.ModificationDateColumnName)).ToString(database.DateTimeFormat), database.DateTimeEndQuote))
                                             End If
 
-                                            Dim fastDownloadSize = FastDownload.GetDiskUsage(database, files2, True)
-                                            FastDownload.UpdateInfoTable(database, HD2Objects.FileSizeKey, CStr(fastDownloadSize))
+                                            Dim fastDownloadSize = FastDownload.GetTotalUsage(database, files2, True)
+                                            FastDownload.UpdateDbProperty(database, HD2Objects.FileSizeKey, CStr(fastDownloadSize))
 
                                             ' Find reloads the service before the usage fields are
                                             ' set, so SaveAppDataColumn writes them over current
@@ -480,8 +480,8 @@ Namespace Objects.Commands
                                                 If Utility.IsDebugEnabled() Then LogManager.WriteError(ex)
                                             End Try
 
-                                            Dim fastDownloadSize = FastDownload.GetDiskUsage(database, files2, True)
-                                            FastDownload.UpdateInfoTable(database, HD2Objects.FileSizeKey, CStr(fastDownloadSize))
+                                            Dim fastDownloadSize = FastDownload.GetTotalUsage(database, files2, True)
+                                            FastDownload.UpdateDbProperty(database, HD2Objects.FileSizeKey, CStr(fastDownloadSize))
 
                                             srv.Find()
                                             srv.FastDownloadUsage = fastDownloadSize
@@ -531,7 +531,7 @@ Namespace Objects.Commands
 
                                                 '' First check the INI cache
                                                 If File.Exists(appDataXmlPath) Then
-                                                    database = FastDownload.CreateDatabaseProvider(appDataXmlPath)
+                                                    database = FastDownload.CreateOrFillDbFromXml(appDataXmlPath)
                                                 Else
                                                     Dim appDataXML As New XmlField()
                                                     Dim appDataXMLFile As String = root & HD2Objects.AppDataXmlFileName
@@ -558,15 +558,15 @@ Namespace Objects.Commands
                                                             appDataXML = New XmlField()
                                                         End Try
 
-                                                        database = FastDownload.CreateDatabaseProvider(appDataXmlPath, appDataXML, appDataXMLDisk, appDataXMLFile, writeProvider, localFileSystemDriverType)
+                                                        database = FastDownload.CreateOrFillDbFromXml(appDataXmlPath, appDataXML, appDataXMLDisk, appDataXMLFile, writeProvider, localFileSystemDriverType)
                                                     Else
                                                         '' Dont use cache
-                                                        database = FastDownload.CreateDatabaseProvider(appDataXmlPath)
+                                                        database = FastDownload.CreateOrFillDbFromXml(appDataXmlPath)
                                                     End If
                                                 End If
 
                                                 Dim files2 As DataTable = database.Execute(HD2Objects.FdlDownloadTable)
-                                                Dim newFileRow As DataRow = FastDownload.GetFileFromTable(database, files2, newFileName, True)
+                                                Dim newFileRow As DataRow = FastDownload.CheckIfFileExistsInDB(database, files2, newFileName, True)
 
                                                 ' This placeholder is used when the table has no
                                                 ' entry. Size 0 makes the quota check count the
@@ -593,7 +593,7 @@ Namespace Objects.Commands
                                                     newRow2(HD2Objects.CompressColumnName) = newFileRow(HD2Objects.CompressColumnName)
 
                                                     '' Remove original entry
-                                                    Dim oldRow2 As DataRow = FastDownload.GetFileFromTable(database, files2, CStr(newFileRow(HD2Objects.FileColumnName)), False)
+                                                    Dim oldRow2 As DataRow = FastDownload.CheckIfFileExistsInDB(database, files2, CStr(newFileRow(HD2Objects.FileColumnName)), False)
                                                     If oldRow2 IsNot Nothing Then files2.Rows.Remove(oldRow2)
                                                     newFileRow = newRow2
 
@@ -602,8 +602,8 @@ Namespace Objects.Commands
                                                 End If
 
                                                 'If the action is writing a file then check the disk quota (max size) if set, if it is not set to 0 (unlimited)
-                                                If _eventInfo.Action = FileAction.Write And objGame.FastDownload.DiskQuotaMB > 0 Then
-                                                    Dim fastDownloadSize As Long = FastDownload.GetDiskUsage(database, files2, True)
+                                                If _eventInfo.Action = FileAction.Created And objGame.FastDownload.DiskQuotaMB > 0 Then
+                                                    Dim fastDownloadSize As Long = FastDownload.GetTotalUsage(database, files2, True)
 
                                                     'If the current FastDownload usage is over the max (quota) then we'll skip the file
                                                     If fastDownloadSize > objGame.FastDownload.DiskQuotaMB * 1024L * 1024L Then Continue For
@@ -617,7 +617,7 @@ Namespace Objects.Commands
                                                 End If
 
                                                 Select Case _eventInfo.Action
-                                                    Case FileAction.Write
+                                                    Case FileAction.Created
 
                                                         ' The provider may have dropped the connection
                                                         ' during earlier work, so it is reconnected right
@@ -655,8 +655,8 @@ Namespace Objects.Commands
                                                             database.ExecuteNonQuery(String.Format(FastDownload.InsertFileCompressedQuery, database.PrepareSqlValue(CStr(newFileRow(HD2Objects.FileColumnName))), database.PrepareSqlValue(CStr(newFileRow(HD2Objects.CompressFileNameColumnName))), newFileRow(HD2Objects.SizeColumnName), database.DateTimeStartQuote, CDate(newFileRow(HD2Objects.ModificationDateColumnName)).ToString(database.DateTimeFormat), database.DateTimeEndQuote))
                                                         End If
 
-                                                        Dim fastDownloadSize As Long = FastDownload.GetDiskUsage(database, files2, True)
-                                                        FastDownload.UpdateInfoTable(database, HD2Objects.FileSizeKey, CStr(fastDownloadSize))
+                                                        Dim fastDownloadSize As Long = FastDownload.GetTotalUsage(database, files2, True)
+                                                        FastDownload.UpdateDbProperty(database, HD2Objects.FileSizeKey, CStr(fastDownloadSize))
 
                                                         srv.Find()
                                                         srv.FastDownloadUsage = fastDownloadSize
@@ -665,7 +665,7 @@ Namespace Objects.Commands
                                                     ' The plain and compressed names are each deleted in
                                                     ' their own Try, so a missing copy does not stop the
                                                     ' rest of the cleanup.
-                                                    Case FileAction.Delete
+                                                    Case FileAction.Deleted
                                                         Try
                                                             writeProvider.DeleteFile(newFileName)
                                                         Catch ex As Exception
@@ -686,8 +686,8 @@ Namespace Objects.Commands
                                                             If Utility.IsDebugEnabled() Then LogManager.WriteError(ex)
                                                         End Try
 
-                                                        Dim fastDownloadSize As Long = FastDownload.GetDiskUsage(database, files2, True)
-                                                        FastDownload.UpdateInfoTable(database, HD2Objects.FileSizeKey, CStr(fastDownloadSize))
+                                                        Dim fastDownloadSize As Long = FastDownload.GetTotalUsage(database, files2, True)
+                                                        FastDownload.UpdateDbProperty(database, HD2Objects.FileSizeKey, CStr(fastDownloadSize))
 
                                                         Dim fdltxtPath As String = Path.Combine(Utility.GetTempPath(), String.Format(HD2Objects.FtpAppDataTempFileNameFormat, SolneZa.SDK.Misc.Random.RandomString(8)))
 
@@ -783,13 +783,13 @@ Namespace Objects.Commands
 
                         ' A total of 0 returns NotFound without a query, for example a list of {0,
                         ' -1} that filters down to empty, or a single 0.
-                        If providerIds.Sum() = 0 Then Return New CommandResponse(ModuleId, ReturnStatus.NotFound)
+                        If providerIds.Sum() = 0 Then Return New CommandResponse(ModuleId, ReturnStatus.ReturnFalse)
 
                         Dim serverIDs As List(Of Integer)
                         Dim queryClause As New WhereList
-                        queryClause.Add("UserName", ColumnOperator.EqualTo, username)
+                        queryClause.Add("UserName", ColumnOperator.Equal, username)
                         ' Accounts whose cancelled column is "1" are not counted.
-                        queryClause.Add("cancelled", ColumnOperator.NotEqualTo, "1")
+                        queryClause.Add("cancelled", ColumnOperator.Different, "1")
 
                         ' A virtual server is checked through its real server. The enabled virtual
                         ' servers under it are added below, so the name is searched across the
@@ -802,7 +802,7 @@ Namespace Objects.Commands
                         For Each child As SolneZa.SDK.Objects.Server In enabledVirts
                             serverIDs.Add(child.ServerId)
                         Next
-                        queryClause.Add("ServerID", ColumnOperator.EqualToOrInList, serverIDs.ToArray())
+                        queryClause.Add("ServerID", ColumnOperator.[In], serverIDs.ToArray())
 
                         ' The name, not-cancelled and server conditions are ANDed with a group
                         ' that matches if any provider column holds one of the ids.
@@ -810,29 +810,29 @@ Namespace Objects.Commands
                         whereClause.Operator = WhereOperator.And
                         Dim qClause As New WhereList
                         qClause.Operator = WhereOperator.Or
-                        qClause.Add("uploadgatewayid", ColumnOperator.EqualToOrInList, providerIds.ToArray())
-                        qClause.Add("uploadproviderid", ColumnOperator.EqualToOrInList, providerIds.ToArray())
-                        qClause.Add("ftpproviderid", ColumnOperator.EqualToOrInList, providerIds.ToArray())
-                        qClause.Add("webproviderid", ColumnOperator.EqualToOrInList, providerIds.ToArray())
-                        qClause.Add("gatewayid", ColumnOperator.EqualToOrInList, providerIds.ToArray())
-                        qClause.Add("nodeid", ColumnOperator.EqualToOrInList, providerIds.ToArray())
-                        qClause.Add("switchprovider1", ColumnOperator.EqualToOrInList, providerIds.ToArray())
-                        qClause.Add("switchprovider2", ColumnOperator.EqualToOrInList, providerIds.ToArray())
-                        qClause.Add("switchprovider3", ColumnOperator.EqualToOrInList, providerIds.ToArray())
-                        qClause.Add("switchprovider4", ColumnOperator.EqualToOrInList, providerIds.ToArray())
-                        qClause.Add("switchprovider", ColumnOperator.EqualToOrInList, providerIds.ToArray())
-                        qClause.Add("fpprimaryproviderid", ColumnOperator.EqualToOrInList, providerIds.ToArray())
-                        qClause.Add("fpsecondaryproviderid", ColumnOperator.EqualToOrInList, providerIds.ToArray())
-                        qClause.Add("loginproviderid", ColumnOperator.EqualToOrInList, providerIds.ToArray())
-                        qClause.Add("dnsprovider", ColumnOperator.EqualToOrInList, providerIds.ToArray())
-                        qClause.Add("nsproviderid", ColumnOperator.EqualToOrInList, providerIds.ToArray())
-                        qClause.Add("controlpanelgatewayid", ColumnOperator.EqualToOrInList, providerIds.ToArray())
-                        qClause.Add("querygatewayid", ColumnOperator.EqualToOrInList, providerIds.ToArray())
-                        qClause.Add("dnsproviderid", ColumnOperator.EqualToOrInList, providerIds.ToArray())
-                        qClause.Add("mapdownloadproviderid", ColumnOperator.EqualToOrInList, providerIds.ToArray())
-                        qClause.Add("spawnproviderid", ColumnOperator.EqualToOrInList, providerIds.ToArray())
-                        qClause.Add("workshopproviderid", ColumnOperator.EqualToOrInList, providerIds.ToArray())
-                        qClause.Add("backupproviderid", ColumnOperator.EqualToOrInList, providerIds.ToArray())
+                        qClause.Add("uploadgatewayid", ColumnOperator.[In], providerIds.ToArray())
+                        qClause.Add("uploadproviderid", ColumnOperator.[In], providerIds.ToArray())
+                        qClause.Add("ftpproviderid", ColumnOperator.[In], providerIds.ToArray())
+                        qClause.Add("webproviderid", ColumnOperator.[In], providerIds.ToArray())
+                        qClause.Add("gatewayid", ColumnOperator.[In], providerIds.ToArray())
+                        qClause.Add("nodeid", ColumnOperator.[In], providerIds.ToArray())
+                        qClause.Add("switchprovider1", ColumnOperator.[In], providerIds.ToArray())
+                        qClause.Add("switchprovider2", ColumnOperator.[In], providerIds.ToArray())
+                        qClause.Add("switchprovider3", ColumnOperator.[In], providerIds.ToArray())
+                        qClause.Add("switchprovider4", ColumnOperator.[In], providerIds.ToArray())
+                        qClause.Add("switchprovider", ColumnOperator.[In], providerIds.ToArray())
+                        qClause.Add("fpprimaryproviderid", ColumnOperator.[In], providerIds.ToArray())
+                        qClause.Add("fpsecondaryproviderid", ColumnOperator.[In], providerIds.ToArray())
+                        qClause.Add("loginproviderid", ColumnOperator.[In], providerIds.ToArray())
+                        qClause.Add("dnsprovider", ColumnOperator.[In], providerIds.ToArray())
+                        qClause.Add("nsproviderid", ColumnOperator.[In], providerIds.ToArray())
+                        qClause.Add("controlpanelgatewayid", ColumnOperator.[In], providerIds.ToArray())
+                        qClause.Add("querygatewayid", ColumnOperator.[In], providerIds.ToArray())
+                        qClause.Add("dnsproviderid", ColumnOperator.[In], providerIds.ToArray())
+                        qClause.Add("mapdownloadproviderid", ColumnOperator.[In], providerIds.ToArray())
+                        qClause.Add("spawnproviderid", ColumnOperator.[In], providerIds.ToArray())
+                        qClause.Add("workshopproviderid", ColumnOperator.[In], providerIds.ToArray())
+                        qClause.Add("backupproviderid", ColumnOperator.[In], providerIds.ToArray())
                         whereClause.Add(queryClause)
                         whereClause.Add(qClause)
 
@@ -841,11 +841,11 @@ Namespace Objects.Commands
 
                         Dim dt As DataTable = args.Connection.TableSelect(colOps, New TableList("cc_accounts") From {{"cc_serviceaccounts"}}, New WhereGroups(whereClause))
                         ' A count above 0 returns ErrorInvalidData; no match returns NotFound.
-                        Return New CommandResponse(ModuleId, CType(IIf(dt.Rows.Count > 0 AndAlso CInt(dt.Rows(0)(0)) > 0, ReturnStatus.ErrorInvalidData, ReturnStatus.NotFound), ReturnStatus))
+                        Return New CommandResponse(ModuleId, CType(IIf(dt.Rows.Count > 0 AndAlso CInt(dt.Rows(0)(0)) > 0, ReturnStatus.ReturnTrue, ReturnStatus.ReturnFalse), ReturnStatus))
                 End Select
             Catch ex As Exception
                 LogManager.WriteError(ex)
-                Return New CommandResponse(ModuleId, ReturnStatus.GeneralError) With {.Exception = ex}
+                Return New CommandResponse(ModuleId, ReturnStatus.SafeError) With {.Exception = ex}
             End Try
 
             ' Unknown commands, and FileAction after queuing its work, end here.

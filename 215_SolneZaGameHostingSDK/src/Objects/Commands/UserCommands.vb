@@ -7,6 +7,7 @@ Imports SolneZa.SDK.Database
 Imports SolneZa.SDK.Integration
 Imports SolneZa.SDK.Objects
 Imports SolneZa.SDK.VirtualFileSystem
+Imports Permission = SolneZa.SDK.VirtualFileSystem.Permission
 Imports Newtonsoft.Json
 
 Namespace Objects.Commands
@@ -35,7 +36,7 @@ Namespace Objects.Commands
                     ' The answer is carried only by the status: ProcessSuccess when the user owns
                     ' a game or voice service, ProcessFailure otherwise.
                     Return New CommandResponse(Me.ModuleId,
-                                               IIf(UserHasServices(currentUser, args), ReturnStatus.ProcessSuccess, ReturnStatus.ProcessFailure))
+                                               IIf(UserHasServices(currentUser, args), ReturnStatus.ReturnTrue, ReturnStatus.ReturnFalse))
                 Case "SuspendUser"
                     ' Arguments must be an Object array of at least two items. Item 1 is converted
                     ' by CBool and decides whether services are touched.
@@ -55,7 +56,7 @@ Namespace Objects.Commands
                     Return New CommandResponse(Me.ModuleId, GetUserServiceInfo(currentUser), ReturnStatus.Ok)
             End Select
 
-            Return New CommandResponse(ModuleId, ReturnStatus.CommandNotFound)
+            Return New CommandResponse(ModuleId, ReturnStatus.NotImplemented)
         End Function
 
         ''' <summary>
@@ -72,10 +73,10 @@ Namespace Objects.Commands
 
             'Configs
             Dim configsDir As New VirtualDirectorySecurity()
-            configsDir.PermissionType = PermissionType.Everyone
-            configsDir.PermissionMode = PermissionMode.Allow
+            configsDir.PermissionType = PermissionType.Root
+            configsDir.PermissionMode = PermissionMode.Basic
             configsDir.Permissions = Permission.Read Or
-                                     Permission.View
+                                     Permission.ListDirectory
             configsDir.DisableSymlinkCheck = True
             configsDir.DisableOwnerCheck = True
             configsDir.VirtualDirectoryName = "Configs"
@@ -101,16 +102,16 @@ Namespace Objects.Commands
             If serverCopy.EnableFastDownload Then
                 'DefaultSteamFiles
                 Dim steamFiles As New VirtualDirectorySecurity()
-                steamFiles.PermissionType = PermissionType.Everyone
-                steamFiles.PermissionMode = PermissionMode.Allow
-                steamFiles.Permissions = Permission.Create Or
+                steamFiles.PermissionType = PermissionType.Root
+                steamFiles.PermissionMode = PermissionMode.Basic
+                steamFiles.Permissions = Permission.CreateDirectory Or
                                          Permission.Read Or
                                          Permission.Write Or
                                          Permission.Delete Or
-                                         Permission.Copy Or
-                                         Permission.Move Or
-                                         Permission.Rename Or
-                                         Permission.View
+                                         Permission.ReadFile Or
+                                         Permission.RenameFile Or
+                                         Permission.RenameDirectory Or
+                                         Permission.ListDirectory
                 steamFiles.DisableSymlinkCheck = True
                 configsDir.DisableOwnerCheck = True
                 steamFiles.VirtualDirectoryName = "InstallationFiles"
@@ -180,10 +181,10 @@ Namespace Objects.Commands
                 ' need game permission 5 for games and 6 for voice. Any other user type keeps both
                 ' flags False, so none of its services qualify and only the fallback below can
                 ' yield directories.
-                Case UserType.Reseller, UserType.Administrator
+                Case UserType.SubAdmin, UserType.Admin
                     canControlGames = True
                     canControlVoice = True
-                Case UserType.SubAdministrator
+                Case UserType.SubAdmin
                     canControlGames = SolneZa.SDK.Security.SecurityManager.UserHasPermission(currentUser, "game", 5)
                     canControlVoice = SolneZa.SDK.Security.SecurityManager.UserHasPermission(currentUser, "game", 6)
             End Select
@@ -209,7 +210,7 @@ Namespace Objects.Commands
                 userCanControlGame = False
 
                 ' Administrators get full control, everyone else needs the service permission.
-                If currentUser.UserType = UserType.Administrator Then
+                If currentUser.UserType = UserType.Admin Then
                     userCanControlGame = True
                 Else
                     ' Non-administrators need the service's subadmin permission and the type flag
@@ -237,21 +238,21 @@ Namespace Objects.Commands
                     ' the service root with every right including Compress; the others get a
                     ' subfolder below it.
                     Select Case currentUser.UserType
-                        Case UserType.Administrator
+                        Case UserType.Admin
                             gameDirectory = SolneZa.SDK.Misc.FileSystem.FixAbsolutePath(svc.RootDirectory,
                                                                        MonitorConfiguration.ThisServer.OperatingSystem)
-                            newVirtualDirectory.Permissions = Permission.Create Or
+                            newVirtualDirectory.Permissions = Permission.CreateDirectory Or
                                                               Permission.Read Or
                                                               Permission.Write Or
                                                               Permission.Delete Or
-                                                              Permission.Copy Or
-                                                              Permission.Move Or
-                                                              Permission.Rename Or
-                                                              Permission.View Or
-                                                              Permission.Compress
-                            newVirtualDirectory.PermissionType = PermissionType.Everyone
+                                                              Permission.ReadFile Or
+                                                              Permission.RenameFile Or
+                                                              Permission.RenameDirectory Or
+                                                              Permission.ListDirectory Or
+                                                              Permission.WriteFile
+                            newVirtualDirectory.PermissionType = PermissionType.Root
 
-                        Case UserType.SubAdministrator
+                        Case UserType.SubAdmin
                             ' SubAdministrators get access to Files_Administrators if the permission type is set to Administrators
                             If currentUser.OwnerId = 2 Then
                                 ' OwnerId 2 selects RelativeSubAdminFiles and slot 0; any other
@@ -262,15 +263,15 @@ Namespace Objects.Commands
                                 If permissions.Count >= 1 Then
                                     newVirtualDirectory = permissions(0)
                                 Else
-                                    newVirtualDirectory.Permissions = Permission.Create Or
+                                    newVirtualDirectory.Permissions = Permission.CreateDirectory Or
                                                                       Permission.Read Or
                                                                       Permission.Write Or
                                                                       Permission.Delete Or
-                                                                      Permission.Copy Or
-                                                                      Permission.Move Or
-                                                                      Permission.Rename Or
-                                                                      Permission.View
-                                    newVirtualDirectory.PermissionType = PermissionType.Everyone
+                                                                      Permission.ReadFile Or
+                                                                      Permission.RenameFile Or
+                                                                      Permission.RenameDirectory Or
+                                                                      Permission.ListDirectory
+                                    newVirtualDirectory.PermissionType = PermissionType.Root
                                 End If
                             Else
                                 ' Subadministrators who are not admin-owned get Files_Users
@@ -280,20 +281,20 @@ Namespace Objects.Commands
                                 If permissions.Count >= 3 Then
                                     newVirtualDirectory = permissions(2)
                                 Else
-                                    newVirtualDirectory.Permissions = Permission.Create Or
+                                    newVirtualDirectory.Permissions = Permission.CreateDirectory Or
                                                                       Permission.Read Or
                                                                       Permission.Write Or
                                                                       Permission.Delete Or
-                                                                      Permission.Copy Or
-                                                                      Permission.Move Or
-                                                                      Permission.Rename Or
-                                                                      Permission.View
-                                    newVirtualDirectory.PermissionType = PermissionType.Everyone
+                                                                      Permission.ReadFile Or
+                                                                      Permission.RenameFile Or
+                                                                      Permission.RenameDirectory Or
+                                                                      Permission.ListDirectory
+                                    newVirtualDirectory.PermissionType = PermissionType.Root
                                 End If
                             End If
 
 
-                        Case UserType.Reseller
+                        Case UserType.SubAdmin
                             ' Resellers get reseller files if they have full control over users AND their package is specified
                             ' If not, get users files
                             If currentUser.OwnerId = 2 AndAlso svc.UserPackageId <> 0 AndAlso
@@ -307,15 +308,15 @@ Namespace Objects.Commands
                                 If permissions.Count >= 2 Then
                                     newVirtualDirectory = permissions(1)
                                 Else
-                                    newVirtualDirectory.Permissions = Permission.Create Or
+                                    newVirtualDirectory.Permissions = Permission.CreateDirectory Or
                                                                       Permission.Read Or
                                                                       Permission.Write Or
                                                                       Permission.Delete Or
-                                                                      Permission.Copy Or
-                                                                      Permission.Move Or
-                                                                      Permission.Rename Or
-                                                                      Permission.View
-                                    newVirtualDirectory.PermissionType = PermissionType.Everyone
+                                                                      Permission.ReadFile Or
+                                                                      Permission.RenameFile Or
+                                                                      Permission.RenameDirectory Or
+                                                                      Permission.ListDirectory
+                                    newVirtualDirectory.PermissionType = PermissionType.Root
                                 End If
                             Else
                                 gameDirectory = SolneZa.SDK.Misc.FileSystem.FixAbsolutePath(
@@ -324,15 +325,15 @@ Namespace Objects.Commands
                                 If permissions.Count >= 3 Then
                                     newVirtualDirectory = permissions(2)
                                 Else
-                                    newVirtualDirectory.Permissions = Permission.Create Or
+                                    newVirtualDirectory.Permissions = Permission.CreateDirectory Or
                                                                       Permission.Read Or
                                                                       Permission.Write Or
                                                                       Permission.Delete Or
-                                                                      Permission.Copy Or
-                                                                      Permission.Move Or
-                                                                      Permission.Rename Or
-                                                                      Permission.View
-                                    newVirtualDirectory.PermissionType = PermissionType.Everyone
+                                                                      Permission.ReadFile Or
+                                                                      Permission.RenameFile Or
+                                                                      Permission.RenameDirectory Or
+                                                                      Permission.ListDirectory
+                                    newVirtualDirectory.PermissionType = PermissionType.Root
                                 End If
                             End If
 
@@ -365,11 +366,11 @@ Namespace Objects.Commands
                     End If
                     ' Non-administrators get a Group Deny List rule on "Configs". It is appended
                     ' after any rules the game's slot already carried.
-                    If currentUser.UserType <> UserType.Administrator Then
+                    If currentUser.UserType <> UserType.Admin Then
                         Dim additionalSecurity As New VirtualDirectorySecurity()
-                        additionalSecurity.PermissionType = PermissionType.Group
-                        additionalSecurity.PermissionMode = PermissionMode.Deny
-                        additionalSecurity.Permissions = Permission.List
+                        additionalSecurity.PermissionType = PermissionType.SubDirectoryPath
+                        additionalSecurity.PermissionMode = PermissionMode.None
+                        additionalSecurity.Permissions = Permission.ListDirectory
                         additionalSecurity.Filters = "Configs"
                         If newVirtualDirectory.AdditionalPermissions Is Nothing Then
                             ReDim newVirtualDirectory.AdditionalPermissions(0)
@@ -414,9 +415,9 @@ Namespace Objects.Commands
                     fastDownloadVirtualDirectory = New VirtualDirectorySecurity()
                     ' Everyone gets only View on the root; read and list rights come from the
                     ' per-game rules.
-                    fastDownloadVirtualDirectory.PermissionType = PermissionType.Everyone
-                    fastDownloadVirtualDirectory.PermissionMode = PermissionMode.Allow
-                    fastDownloadVirtualDirectory.Permissions = Permission.View
+                    fastDownloadVirtualDirectory.PermissionType = PermissionType.Root
+                    fastDownloadVirtualDirectory.PermissionMode = PermissionMode.Basic
+                    fastDownloadVirtualDirectory.Permissions = Permission.ListDirectory
                     fastDownloadVirtualDirectory.DisableSymlinkCheck = True
                     fastDownloadVirtualDirectory.DisableOwnerCheck = True
                     fastDownloadVirtualDirectory.VirtualDirectoryName = "Configs"
@@ -443,10 +444,10 @@ Namespace Objects.Commands
                         If dcSyncGames.Contains(gameInstance) Then
                             Dim newSecurity As VirtualDirectorySecurity
                             newSecurity = New VirtualDirectorySecurity()
-                            newSecurity.PermissionType = PermissionType.Others
-                            newSecurity.PermissionMode = PermissionMode.Allow
+                            newSecurity.PermissionType = PermissionType.FilePath
+                            newSecurity.PermissionMode = PermissionMode.Basic
                             newSecurity.Permissions = Permission.Read Or
-                                                      Permission.View
+                                                      Permission.ListDirectory
                             newSecurity.Filters = String.Format("*\{0}", gameInstance.Paths.FilesFolderName)
 
                             If fastDownloadVirtualDirectory.AdditionalPermissions IsNot Nothing Then
@@ -468,10 +469,10 @@ Namespace Objects.Commands
 
                             Dim newSecurity2 As VirtualDirectorySecurity
                             newSecurity2 = New VirtualDirectorySecurity()
-                            newSecurity2.PermissionType = PermissionType.Owner
-                            newSecurity2.PermissionMode = PermissionMode.Allow
+                            newSecurity2.PermissionType = PermissionType.SubDirectoryPath
+                            newSecurity2.PermissionMode = PermissionMode.Basic
                             newSecurity2.Permissions = Permission.Read Or
-                                                       Permission.View
+                                                       Permission.ListDirectory
                             newSecurity2.Filters = gameInstance.Paths.FilesFolderName
 
                             Dim newPermissions2 = From perm As VirtualDirectorySecurity In
@@ -487,9 +488,9 @@ Namespace Objects.Commands
                         Else
                             Dim newSecurity As VirtualDirectorySecurity
                             newSecurity = New VirtualDirectorySecurity()
-                            newSecurity.PermissionType = PermissionType.Group
-                            newSecurity.PermissionMode = PermissionMode.Allow
-                            newSecurity.Permissions = Permission.List
+                            newSecurity.PermissionType = PermissionType.FilePath
+                            newSecurity.PermissionMode = PermissionMode.Basic
+                            newSecurity.Permissions = Permission.ListDirectory
                             newSecurity.Filters = String.Format("*\{0}", gameInstance.Paths.FilesFolderName)
                             If fastDownloadVirtualDirectory.AdditionalPermissions Is Nothing OrElse
                                fastDownloadVirtualDirectory.AdditionalPermissions.Where(
@@ -507,9 +508,9 @@ Namespace Objects.Commands
                             End If
                             Dim newSecurity2 As VirtualDirectorySecurity
                             newSecurity2 = New VirtualDirectorySecurity()
-                            newSecurity2.PermissionType = PermissionType.Owner
-                            newSecurity2.PermissionMode = PermissionMode.Allow
-                            newSecurity2.Permissions = Permission.List
+                            newSecurity2.PermissionType = PermissionType.SubDirectoryPath
+                            newSecurity2.PermissionMode = PermissionMode.Basic
+                            newSecurity2.Permissions = Permission.ListDirectory
                             newSecurity2.Filters = gameInstance.Paths.FilesFolderName
                             If fastDownloadVirtualDirectory.AdditionalPermissions.Where(
                                    Function(perm As VirtualDirectorySecurity) perm.Filters = newSecurity2.Filters) Is Nothing OrElse
@@ -599,7 +600,7 @@ Namespace Objects.Commands
                 ' stops after that one administrator. With no other administrator nothing is
                 ' reassigned.
                 If currentUser.RoleId = 1 Then
-                    For Each admin As User In User.GetUsersByRole(RolesEnum.Administrator)
+                    For Each admin As User In User.GetUsersByRole(1)
                         If admin.UserId <> currentUser.UserId Then
                             For Each tsServer As TeamSpeakServer In TeamSpeakServer.GetTeamSpeakServers()
                                 If tsServer.ServiceId > 0 Then
@@ -659,7 +660,7 @@ Namespace Objects.Commands
             Dim userPackageIds As Integer() = Nothing
             ' Collects the reseller's package ids; stays Nothing when the reseller has no
             ' packages.
-            If currentUser.UserType = UserType.Reseller Then
+            If currentUser.UserType = UserType.SubAdmin Then
                 Dim userPackages = UserPackage.GetUserPackages(currentUser.UserId)
                 For Each package As UserPackage In userPackages
                     If userPackageIds Is Nothing Then
@@ -672,7 +673,7 @@ Namespace Objects.Commands
             End If
             services = New ObjectList()
 
-            If currentUser.UserType = UserType.Reseller Then
+            If currentUser.UserType = UserType.SubAdmin Then
                 ' A reseller without packages searches only their own services and keeps the first
                 ' match. With packages the lookup uses the package ids plus the billing id. Other
                 ' user types match on billing id alone.
@@ -707,7 +708,7 @@ Namespace Objects.Commands
 
             Dim tsServices As New ObjectList()
 
-            If currentUser.UserType = UserType.Reseller Then
+            If currentUser.UserType = UserType.SubAdmin Then
                 If userPackageIds Is Nothing Then
                     For Each tsService As TeamSpeakService In TeamSpeakService.GetTeamSpeakServices(currentUser, False)
                         If tsService.BillingId = billingId Then

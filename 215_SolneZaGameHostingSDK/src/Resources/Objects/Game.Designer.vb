@@ -179,6 +179,28 @@ Namespace Resources.Objects
             Return String.Format(_resourceCulture, Message_NotFound, arg0)
         End Function
         
+        Public Shared ReadOnly Property Validator_GameId() As String
+            Get
+                Dim temp = SolneZa.SDK.Language.LanguageManager.GetTranslatedText(Reflection.Assembly.GetExecutingAssembly.FullName, _fullClassName, "Validator_GameId", Globalization.CultureInfo.CurrentCulture)
+                If object.ReferenceEquals(temp, Nothing) Then
+                    Return ResourceManager.GetString("Validator_GameId", _resourceCulture)
+                Else
+                    Return temp
+                End If
+            End Get
+        End Property
+
+        Public Shared ReadOnly Property Validator_ServiceId() As String
+            Get
+                Dim temp = SolneZa.SDK.Language.LanguageManager.GetTranslatedText(Reflection.Assembly.GetExecutingAssembly.FullName, _fullClassName, "Validator_ServiceId", Globalization.CultureInfo.CurrentCulture)
+                If object.ReferenceEquals(temp, Nothing) Then
+                    Return ResourceManager.GetString("Validator_ServiceId", _resourceCulture)
+                Else
+                    Return temp
+                End If
+            End Get
+        End Property
+
         Public Class ResourceNames
             
             Public Const Message_DeleteConfirm As String = "Message_DeleteConfirm"

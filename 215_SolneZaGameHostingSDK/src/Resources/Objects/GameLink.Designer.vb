@@ -122,6 +122,50 @@ Namespace Resources.Objects
       Return String.Format(_resourceCulture, Message_NotFound, arg0, arg1)
     End Function
 
+    Public Shared ReadOnly Property Message_LinkId() As String
+        Get
+            Dim temp = SolneZa.SDK.Language.LanguageManager.GetTranslatedText(Reflection.Assembly.GetExecutingAssembly.FullName, _fullClassName, "Message_LinkId", Globalization.CultureInfo.CurrentCulture)
+            If object.ReferenceEquals(temp, Nothing) Then
+                Return ResourceManager.GetString("Message_LinkId", _resourceCulture)
+            Else
+                Return temp
+            End If
+        End Get
+    End Property
+
+    Public Shared ReadOnly Property Message_ModId() As String
+        Get
+            Dim temp = SolneZa.SDK.Language.LanguageManager.GetTranslatedText(Reflection.Assembly.GetExecutingAssembly.FullName, _fullClassName, "Message_ModId", Globalization.CultureInfo.CurrentCulture)
+            If object.ReferenceEquals(temp, Nothing) Then
+                Return ResourceManager.GetString("Message_ModId", _resourceCulture)
+            Else
+                Return temp
+            End If
+        End Get
+    End Property
+
+    Public Shared ReadOnly Property Validator_CategoryId() As String
+        Get
+            Dim temp = SolneZa.SDK.Language.LanguageManager.GetTranslatedText(Reflection.Assembly.GetExecutingAssembly.FullName, _fullClassName, "Validator_CategoryId", Globalization.CultureInfo.CurrentCulture)
+            If object.ReferenceEquals(temp, Nothing) Then
+                Return ResourceManager.GetString("Validator_CategoryId", _resourceCulture)
+            Else
+                Return temp
+            End If
+        End Get
+    End Property
+
+    Public Shared ReadOnly Property Validator_URL() As String
+        Get
+            Dim temp = SolneZa.SDK.Language.LanguageManager.GetTranslatedText(Reflection.Assembly.GetExecutingAssembly.FullName, _fullClassName, "Validator_URL", Globalization.CultureInfo.CurrentCulture)
+            If object.ReferenceEquals(temp, Nothing) Then
+                Return ResourceManager.GetString("Validator_URL", _resourceCulture)
+            Else
+                Return temp
+            End If
+        End Get
+    End Property
+
     Public Class ResourceNames
       Public Const Message_DeleteConfirm As String = "Message_DeleteConfirm"
       Public Const Message_DeleteError As String = "Message_DeleteError"

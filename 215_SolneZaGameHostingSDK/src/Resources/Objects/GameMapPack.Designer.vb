@@ -121,6 +121,39 @@ Namespace Resources.Objects
       Return String.Format(_resourceCulture, Message_NotFound, arg0, arg1)
     End Function
 
+    Public Shared ReadOnly Property Validator_File() As String
+        Get
+            Dim temp = SolneZa.SDK.Language.LanguageManager.GetTranslatedText(Reflection.Assembly.GetExecutingAssembly.FullName, _fullClassName, "Validator_File", Globalization.CultureInfo.CurrentCulture)
+            If object.ReferenceEquals(temp, Nothing) Then
+                Return ResourceManager.GetString("Validator_File", _resourceCulture)
+            Else
+                Return temp
+            End If
+        End Get
+    End Property
+
+    Public Shared ReadOnly Property Validator_MapPackId() As String
+        Get
+            Dim temp = SolneZa.SDK.Language.LanguageManager.GetTranslatedText(Reflection.Assembly.GetExecutingAssembly.FullName, _fullClassName, "Validator_MapPackId", Globalization.CultureInfo.CurrentCulture)
+            If object.ReferenceEquals(temp, Nothing) Then
+                Return ResourceManager.GetString("Validator_MapPackId", _resourceCulture)
+            Else
+                Return temp
+            End If
+        End Get
+    End Property
+
+    Public Shared ReadOnly Property Validator_Name() As String
+        Get
+            Dim temp = SolneZa.SDK.Language.LanguageManager.GetTranslatedText(Reflection.Assembly.GetExecutingAssembly.FullName, _fullClassName, "Validator_Name", Globalization.CultureInfo.CurrentCulture)
+            If object.ReferenceEquals(temp, Nothing) Then
+                Return ResourceManager.GetString("Validator_Name", _resourceCulture)
+            Else
+                Return temp
+            End If
+        End Get
+    End Property
+
     Public Class ResourceNames
       Public Const Message_DeleteConfirm As String = "Message_DeleteConfirm"
       Public Const Message_DeleteError As String = "Message_DeleteError"

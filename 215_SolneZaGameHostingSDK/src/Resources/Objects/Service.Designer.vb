@@ -405,6 +405,17 @@ Namespace Resources.Objects
             Return String.Format(_resourceCulture, Message_ServiceNotFound, arg0)
         End Function
         
+        Public Shared ReadOnly Property Message_VariableNameDoesNotExistFormat() As String
+            Get
+                Dim temp = SolneZa.SDK.Language.LanguageManager.GetTranslatedText(Reflection.Assembly.GetExecutingAssembly.FullName, _fullClassName, "Message_VariableNameDoesNotExistFormat", Globalization.CultureInfo.CurrentCulture)
+                If object.ReferenceEquals(temp, Nothing) Then
+                    Return ResourceManager.GetString("Message_VariableNameDoesNotExistFormat", _resourceCulture)
+                Else
+                    Return temp
+                End If
+            End Get
+        End Property
+
         Public Class ResourceNames
             
             Public Const Message_GraphDateRange As String = "Message_GraphDateRange"

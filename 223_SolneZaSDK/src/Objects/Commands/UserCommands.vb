@@ -61,7 +61,7 @@ Namespace Objects.Commands
             UserWidget.GetUserWidgets(currentUser.UserId).DeleteAll()
 
             ' Remove the user's automatic IP blacklist files
-            If Security.SecurityManager.UserHasPermission(currentUser, User.ModuleId, 13) Then
+            If Security.SecurityManager.UserHasPermission(currentUser, BaseModuleDef.ModuleId, 13) Then
 
                 Dim s As IO.DirectoryInfo = Nothing
                 ' Web mode needs HttpContext.Current to map the path. Otherwise the path is
@@ -205,7 +205,7 @@ Namespace Objects.Commands
         ''' permission 13. The "Sub-Admin Permissions" role also needs permission 12.
         ''' </summary>
         Private Sub AddUserPermissions(currentUser As User, con As IDatabaseProvider)
-            If Security.SecurityManager.UserHasPermission(currentUser, User.ModuleId, 13) Then
+            If Security.SecurityManager.UserHasPermission(currentUser, BaseModuleDef.ModuleId, 13) Then
                 ' Prepare the user's PHP session folder
                 Dim d As IO.DirectoryInfo = Nothing
                 If Utility.IsWebEnvironment() Then
@@ -318,7 +318,7 @@ Namespace Objects.Commands
                 AddUserPermissionsFromDefaults(con, currentUser, userRole.RoleId, Security.PermissionType.User)
 
                 ' Sub-admin permissions
-                If Security.SecurityManager.UserHasPermission(currentUser, User.ModuleId, 12) Then
+                If Security.SecurityManager.UserHasPermission(currentUser, BaseModuleDef.ModuleId, 12) Then
                     userRole = New Objects.Role()
                     userRole.SetDatabaseManager(con)
                     userRole.Name = "Sub-Admin Permissions"
@@ -446,10 +446,10 @@ Namespace Objects.Commands
                     Return New Integration.CommandResponse(ModuleId, Integration.ReturnStatus.Ok)
                 Case Is = "SuspendUserPackages"
                     ' Arguments.Item(1) must hold a value convertible to Boolean.
-                    SuspendUserPackages(currentUser, args.Connection, CType(args.Arguments.Item(1), Boolean))
+                    SuspendUserPackages(currentUser, args.Connection, CType(args.Arguments(1), Boolean))
                     Return New Integration.CommandResponse(ModuleId, Integration.ReturnStatus.Ok)
                 Case Is = "UnsuspendUserPackages"
-                    UnsuspendUserPackages(currentUser, args.Connection, CType(args.Arguments.Item(1), Boolean))
+                    UnsuspendUserPackages(currentUser, args.Connection, CType(args.Arguments(1), Boolean))
                     Return New Integration.CommandResponse(ModuleId, Integration.ReturnStatus.Ok)
                 Case Is = "GetUserServiceInfo"
                     Return New Integration.CommandResponse(ModuleId, GetUserServiceInfo(currentUser), Integration.ReturnStatus.Ok)

@@ -22,7 +22,7 @@ Namespace Remote.WebServices
 
                 If (serverId > 0) Then
                     Dim cachedServer As SolneZa.SDK.Objects.Server = SolneZa.SDK.Objects.Server.GetServerFromCache(serverId)
-                    If (cachedServer IsNot Nothing AndAlso cachedServer.KeepAlive <> KeepAlive.NotSet) Then
+                    If (cachedServer IsNot Nothing AndAlso cachedServer.KeepAlive <> KeepAlive.UseGlobal) Then
                         keepAliveStr = CBool(IIf(cachedServer.KeepAlive = KeepAlive.Enabled, True, False)).ToString()
                     End If
                 End If
@@ -128,7 +128,7 @@ Namespace Remote.WebServices
             serverUri.Port = port
             serverUri.Path = serverUri.Path.Replace("/SolneZa", virtDir)
             If (Utility.IsWebEnvironment()) Then
-                serverUri.Query = String.Format("?lang={0}", LanguageManager.GetSelectedLanguage().ToString())
+                serverUri.Query = String.Format("?lang={0}", SDK.Objects.Language.GetSelectedLanguage().ToString())
             ElseIf (Utility.IsWebServiceEnvironment() AndAlso System.Web.HttpContext.Current.Request.QueryString("lang") IsNot Nothing) Then
                 serverUri.Query = String.Format("?lang={0}", System.Web.HttpContext.Current.Request.QueryString("lang"))
             End If

@@ -10,7 +10,7 @@ Namespace Resources.Objects
     '''</summary>
     <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("DMKSoftware.CodeGenerators.Tools.StronglyTypedResourceBuilderEx", "2.6.0.0"),  _
      Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
-    Public Class Role
+    Partial Public Class Role
         
         Private Shared _resourceManager As Global.System.Resources.ResourceManager
         

@@ -4,7 +4,7 @@ Option Explicit On
 Namespace Resources.Objects
 <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("DMKSoftware.CodeGenerators.Tools.StronglyTypedResourceBuilderEx", "2.6.0.0"),  _
  Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
-Public Class ScriptEngine
+Partial Public Class ScriptEngine
     
     Private Shared _resourceManager As Global.System.Resources.ResourceManager
     

@@ -63,7 +63,7 @@ Namespace Resources.Objects
         
         Public Shared ReadOnly Property Disabled() As String
             Get
-                Dim translatedResource as String = Language.LanguageManager.GetTranslatedText(System.Reflection.Assembly.GetExecutingAssembly.FullName, _fullClassName, A.a(392249779), Globalization.CultureInfo.CurrentCulture)
+                Dim translatedResource as String = SDK.Language.LanguageManager.GetTranslatedText(System.Reflection.Assembly.GetExecutingAssembly.FullName, _fullClassName, A.a(392249779), Globalization.CultureInfo.CurrentCulture)
                 If (translatedResource Is Nothing) then
                     Return ResourceManager.GetString(A.a(392249779), _resourceCulture)
                 Else
@@ -74,7 +74,7 @@ Namespace Resources.Objects
         
         Public Shared ReadOnly Property Processing() As String
             Get
-                Dim translatedResource as String = Language.LanguageManager.GetTranslatedText(System.Reflection.Assembly.GetExecutingAssembly.FullName, _fullClassName, A.a(392249624), Globalization.CultureInfo.CurrentCulture)
+                Dim translatedResource as String = SDK.Language.LanguageManager.GetTranslatedText(System.Reflection.Assembly.GetExecutingAssembly.FullName, _fullClassName, A.a(392249624), Globalization.CultureInfo.CurrentCulture)
                 If (translatedResource Is Nothing) then
                     Return ResourceManager.GetString(A.a(392249624), _resourceCulture)
                 Else
@@ -85,7 +85,7 @@ Namespace Resources.Objects
         
         Public Shared ReadOnly Property Running() As String
             Get
-                Dim translatedResource as String = Language.LanguageManager.GetTranslatedText(System.Reflection.Assembly.GetExecutingAssembly.FullName, _fullClassName, A.a(392249609), Globalization.CultureInfo.CurrentCulture)
+                Dim translatedResource as String = SDK.Language.LanguageManager.GetTranslatedText(System.Reflection.Assembly.GetExecutingAssembly.FullName, _fullClassName, A.a(392249609), Globalization.CultureInfo.CurrentCulture)
                 If (translatedResource Is Nothing) then
                     Return ResourceManager.GetString(A.a(392249609), _resourceCulture)
                 Else
@@ -96,7 +96,7 @@ Namespace Resources.Objects
         
         Public Shared ReadOnly Property StartError() As String
             Get
-                Dim translatedResource as String = Language.LanguageManager.GetTranslatedText(System.Reflection.Assembly.GetExecutingAssembly.FullName, _fullClassName, A.a(392249659), Globalization.CultureInfo.CurrentCulture)
+                Dim translatedResource as String = SDK.Language.LanguageManager.GetTranslatedText(System.Reflection.Assembly.GetExecutingAssembly.FullName, _fullClassName, A.a(392249659), Globalization.CultureInfo.CurrentCulture)
                 If (translatedResource Is Nothing) then
                     Return ResourceManager.GetString(A.a(392249659), _resourceCulture)
                 Else
@@ -107,7 +107,7 @@ Namespace Resources.Objects
         
         Public Shared ReadOnly Property Starting() As String
             Get
-                Dim translatedResource as String = Language.LanguageManager.GetTranslatedText(System.Reflection.Assembly.GetExecutingAssembly.FullName, _fullClassName, A.a(392249640), Globalization.CultureInfo.CurrentCulture)
+                Dim translatedResource as String = SDK.Language.LanguageManager.GetTranslatedText(System.Reflection.Assembly.GetExecutingAssembly.FullName, _fullClassName, A.a(392249640), Globalization.CultureInfo.CurrentCulture)
                 If (translatedResource Is Nothing) then
                     Return ResourceManager.GetString(A.a(392249640), _resourceCulture)
                 Else
@@ -118,7 +118,7 @@ Namespace Resources.Objects
         
         Public Shared ReadOnly Property Stopped() As String
             Get
-                Dim translatedResource as String = Language.LanguageManager.GetTranslatedText(System.Reflection.Assembly.GetExecutingAssembly.FullName, _fullClassName, A.a(392249563), Globalization.CultureInfo.CurrentCulture)
+                Dim translatedResource as String = SDK.Language.LanguageManager.GetTranslatedText(System.Reflection.Assembly.GetExecutingAssembly.FullName, _fullClassName, A.a(392249563), Globalization.CultureInfo.CurrentCulture)
                 If (translatedResource Is Nothing) then
                     Return ResourceManager.GetString(A.a(392249563), _resourceCulture)
                 Else
@@ -129,7 +129,7 @@ Namespace Resources.Objects
         
         Public Shared ReadOnly Property Stopping() As String
             Get
-                Dim translatedResource as String = Language.LanguageManager.GetTranslatedText(System.Reflection.Assembly.GetExecutingAssembly.FullName, _fullClassName, A.a(392249549), Globalization.CultureInfo.CurrentCulture)
+                Dim translatedResource as String = SDK.Language.LanguageManager.GetTranslatedText(System.Reflection.Assembly.GetExecutingAssembly.FullName, _fullClassName, A.a(392249549), Globalization.CultureInfo.CurrentCulture)
                 If (translatedResource Is Nothing) then
                     Return ResourceManager.GetString(A.a(392249549), _resourceCulture)
                 Else
@@ -140,7 +140,7 @@ Namespace Resources.Objects
         
         Public Shared ReadOnly Property Unknown() As String
             Get
-                Dim translatedResource as String = Language.LanguageManager.GetTranslatedText(System.Reflection.Assembly.GetExecutingAssembly.FullName, _fullClassName, A.a(392249596), Globalization.CultureInfo.CurrentCulture)
+                Dim translatedResource as String = SDK.Language.LanguageManager.GetTranslatedText(System.Reflection.Assembly.GetExecutingAssembly.FullName, _fullClassName, A.a(392249596), Globalization.CultureInfo.CurrentCulture)
                 If (translatedResource Is Nothing) then
                     Return ResourceManager.GetString(A.a(392249596), _resourceCulture)
                 Else

@@ -60,7 +60,7 @@ Public Class UserPackage
     
     Public Shared ReadOnly Property Message_DeleteConfirm() As String
         Get
-            Dim by As String = Language.LanguageManager.GetTranslatedText(Reflection.Assembly.GetExecutingAssembly.FullName, Global.SolneZa.SDK.Resources.Objects.UserPackage._fullClassName, A.a(392254551), System.Globalization.CultureInfo.CurrentCulture)
+            Dim by As String = SDK.Language.LanguageManager.GetTranslatedText(Reflection.Assembly.GetExecutingAssembly.FullName, Global.SolneZa.SDK.Resources.Objects.UserPackage._fullClassName, A.a(392254551), System.Globalization.CultureInfo.CurrentCulture)
             If Object.ReferenceEquals(by, Nothing) Then
                 Return ResourceManager.GetString(A.a(392254551), _resourceCulture)
             Else
@@ -71,7 +71,7 @@ Public Class UserPackage
     
     Public Shared ReadOnly Property Message_DeleteError() As String
         Get
-            Dim by As String = Language.LanguageManager.GetTranslatedText(Reflection.Assembly.GetExecutingAssembly.FullName, Global.SolneZa.SDK.Resources.Objects.UserPackage._fullClassName, A.a(392254587), System.Globalization.CultureInfo.CurrentCulture)
+            Dim by As String = SDK.Language.LanguageManager.GetTranslatedText(Reflection.Assembly.GetExecutingAssembly.FullName, Global.SolneZa.SDK.Resources.Objects.UserPackage._fullClassName, A.a(392254587), System.Globalization.CultureInfo.CurrentCulture)
             If Object.ReferenceEquals(by, Nothing) Then
                 Return ResourceManager.GetString(A.a(392254587), _resourceCulture)
             Else
@@ -82,7 +82,7 @@ Public Class UserPackage
     
     Public Shared ReadOnly Property Message_Enabled() As String
         Get
-            Dim by As String = Language.LanguageManager.GetTranslatedText(Reflection.Assembly.GetExecutingAssembly.FullName, Global.SolneZa.SDK.Resources.Objects.UserPackage._fullClassName, A.a(392251291), System.Globalization.CultureInfo.CurrentCulture)
+            Dim by As String = SDK.Language.LanguageManager.GetTranslatedText(Reflection.Assembly.GetExecutingAssembly.FullName, Global.SolneZa.SDK.Resources.Objects.UserPackage._fullClassName, A.a(392251291), System.Globalization.CultureInfo.CurrentCulture)
             If Object.ReferenceEquals(by, Nothing) Then
                 Return ResourceManager.GetString(A.a(392251291), _resourceCulture)
             Else
@@ -93,7 +93,7 @@ Public Class UserPackage
     
     Public Shared ReadOnly Property Message_EnabledAll() As String
         Get
-            Dim by As String = Language.LanguageManager.GetTranslatedText(Reflection.Assembly.GetExecutingAssembly.FullName, Global.SolneZa.SDK.Resources.Objects.UserPackage._fullClassName, A.a(392250189), System.Globalization.CultureInfo.CurrentCulture)
+            Dim by As String = SDK.Language.LanguageManager.GetTranslatedText(Reflection.Assembly.GetExecutingAssembly.FullName, Global.SolneZa.SDK.Resources.Objects.UserPackage._fullClassName, A.a(392250189), System.Globalization.CultureInfo.CurrentCulture)
             If Object.ReferenceEquals(by, Nothing) Then
                 Return ResourceManager.GetString(A.a(392250189), _resourceCulture)
             Else
@@ -104,7 +104,7 @@ Public Class UserPackage
     
     Public Shared ReadOnly Property Message_NotFound() As String
         Get
-            Dim by As String = Language.LanguageManager.GetTranslatedText(Reflection.Assembly.GetExecutingAssembly.FullName, Global.SolneZa.SDK.Resources.Objects.UserPackage._fullClassName, A.a(392256454), System.Globalization.CultureInfo.CurrentCulture)
+            Dim by As String = SDK.Language.LanguageManager.GetTranslatedText(Reflection.Assembly.GetExecutingAssembly.FullName, Global.SolneZa.SDK.Resources.Objects.UserPackage._fullClassName, A.a(392256454), System.Globalization.CultureInfo.CurrentCulture)
             If Object.ReferenceEquals(by, Nothing) Then
                 Return ResourceManager.GetString(A.a(392256454), _resourceCulture)
             Else
@@ -115,7 +115,7 @@ Public Class UserPackage
     
     Public Shared ReadOnly Property Message_Saved() As String
         Get
-            Dim by As String = Language.LanguageManager.GetTranslatedText(Reflection.Assembly.GetExecutingAssembly.FullName, Global.SolneZa.SDK.Resources.Objects.UserPackage._fullClassName, A.a(392255139), System.Globalization.CultureInfo.CurrentCulture)
+            Dim by As String = SDK.Language.LanguageManager.GetTranslatedText(Reflection.Assembly.GetExecutingAssembly.FullName, Global.SolneZa.SDK.Resources.Objects.UserPackage._fullClassName, A.a(392255139), System.Globalization.CultureInfo.CurrentCulture)
             If Object.ReferenceEquals(by, Nothing) Then
                 Return ResourceManager.GetString(A.a(392255139), _resourceCulture)
             Else
@@ -126,7 +126,7 @@ Public Class UserPackage
     
     Public Shared ReadOnly Property Message_SaveError() As String
         Get
-            Dim by As String = Language.LanguageManager.GetTranslatedText(Reflection.Assembly.GetExecutingAssembly.FullName, Global.SolneZa.SDK.Resources.Objects.UserPackage._fullClassName, A.a(392254731), System.Globalization.CultureInfo.CurrentCulture)
+            Dim by As String = SDK.Language.LanguageManager.GetTranslatedText(Reflection.Assembly.GetExecutingAssembly.FullName, Global.SolneZa.SDK.Resources.Objects.UserPackage._fullClassName, A.a(392254731), System.Globalization.CultureInfo.CurrentCulture)
             If Object.ReferenceEquals(by, Nothing) Then
                 Return ResourceManager.GetString(A.a(392254731), _resourceCulture)
             Else
@@ -137,7 +137,7 @@ Public Class UserPackage
     
     Public Shared ReadOnly Property Message_Suspended() As String
         Get
-            Dim by As String = Language.LanguageManager.GetTranslatedText(Reflection.Assembly.GetExecutingAssembly.FullName, Global.SolneZa.SDK.Resources.Objects.UserPackage._fullClassName, A.a(392250827), System.Globalization.CultureInfo.CurrentCulture)
+            Dim by As String = SDK.Language.LanguageManager.GetTranslatedText(Reflection.Assembly.GetExecutingAssembly.FullName, Global.SolneZa.SDK.Resources.Objects.UserPackage._fullClassName, A.a(392250827), System.Globalization.CultureInfo.CurrentCulture)
             If Object.ReferenceEquals(by, Nothing) Then
                 Return ResourceManager.GetString(A.a(392250827), _resourceCulture)
             Else
@@ -148,7 +148,7 @@ Public Class UserPackage
     
     Public Shared ReadOnly Property Message_SuspendedAll() As String
         Get
-            Dim by As String = Language.LanguageManager.GetTranslatedText(Reflection.Assembly.GetExecutingAssembly.FullName, Global.SolneZa.SDK.Resources.Objects.UserPackage._fullClassName, A.a(392250226), System.Globalization.CultureInfo.CurrentCulture)
+            Dim by As String = SDK.Language.LanguageManager.GetTranslatedText(Reflection.Assembly.GetExecutingAssembly.FullName, Global.SolneZa.SDK.Resources.Objects.UserPackage._fullClassName, A.a(392250226), System.Globalization.CultureInfo.CurrentCulture)
             If Object.ReferenceEquals(by, Nothing) Then
                 Return ResourceManager.GetString(A.a(392250226), _resourceCulture)
             Else
@@ -158,7 +158,7 @@ Public Class UserPackage
     End Property
     
     Public Shared Function Message_NotFoundFormat(arg0 As Object) As String
-        If Object.ReferenceEquals(Language.LanguageManager.GetTranslatedText(Reflection.Assembly.GetExecutingAssembly.FullName, Global.SolneZa.SDK.Resources.Objects.UserPackage._fullClassName, A.a(392256454), System.Globalization.CultureInfo.CurrentCulture), Nothing) Then
+        If Object.ReferenceEquals(SDK.Language.LanguageManager.GetTranslatedText(Reflection.Assembly.GetExecutingAssembly.FullName, Global.SolneZa.SDK.Resources.Objects.UserPackage._fullClassName, A.a(392256454), System.Globalization.CultureInfo.CurrentCulture), Nothing) Then
             Dim dont_care = Message_NotFound
         End If
         Return String.Format(_resourceCulture, Message_NotFound, arg0)

@@ -60,7 +60,7 @@ Public Class UserStatus
     
     Public Shared ReadOnly Property Active() As String
         Get
-            Dim by As String = Language.LanguageManager.GetTranslatedText(Reflection.Assembly.GetExecutingAssembly.FullName, Global.SolneZa.SDK.Resources.Objects.UserStatus._fullClassName, A.a(392254708), System.Globalization.CultureInfo.CurrentCulture)
+            Dim by As String = SDK.Language.LanguageManager.GetTranslatedText(Reflection.Assembly.GetExecutingAssembly.FullName, Global.SolneZa.SDK.Resources.Objects.UserStatus._fullClassName, A.a(392254708), System.Globalization.CultureInfo.CurrentCulture)
             If Object.ReferenceEquals(by, Nothing) Then
                 Return ResourceManager.GetString(A.a(392254708), _resourceCulture)
             Else
@@ -71,7 +71,7 @@ Public Class UserStatus
     
     Public Shared ReadOnly Property Suspended() As String
         Get
-            Dim by As String = Language.LanguageManager.GetTranslatedText(Reflection.Assembly.GetExecutingAssembly.FullName, Global.SolneZa.SDK.Resources.Objects.UserStatus._fullClassName, A.a(392254697), System.Globalization.CultureInfo.CurrentCulture)
+            Dim by As String = SDK.Language.LanguageManager.GetTranslatedText(Reflection.Assembly.GetExecutingAssembly.FullName, Global.SolneZa.SDK.Resources.Objects.UserStatus._fullClassName, A.a(392254697), System.Globalization.CultureInfo.CurrentCulture)
             If Object.ReferenceEquals(by, Nothing) Then
                 Return ResourceManager.GetString(A.a(392254697), _resourceCulture)
             Else

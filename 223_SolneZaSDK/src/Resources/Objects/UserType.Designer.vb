@@ -60,7 +60,7 @@ Public Class UserType
     
     Public Shared ReadOnly Property Admin() As String
         Get
-            Dim by As String = Language.LanguageManager.GetTranslatedText(Reflection.Assembly.GetExecutingAssembly.FullName, Global.SolneZa.SDK.Resources.Objects.UserType._fullClassName, A.a(392250443), System.Globalization.CultureInfo.CurrentCulture)
+            Dim by As String = SDK.Language.LanguageManager.GetTranslatedText(Reflection.Assembly.GetExecutingAssembly.FullName, Global.SolneZa.SDK.Resources.Objects.UserType._fullClassName, A.a(392250443), System.Globalization.CultureInfo.CurrentCulture)
             If Object.ReferenceEquals(by, Nothing) Then
                 Return ResourceManager.GetString(A.a(392250443), _resourceCulture)
             Else
@@ -71,7 +71,7 @@ Public Class UserType
     
     Public Shared ReadOnly Property SubAdmin() As String
         Get
-            Dim by As String = Language.LanguageManager.GetTranslatedText(Reflection.Assembly.GetExecutingAssembly.FullName, Global.SolneZa.SDK.Resources.Objects.UserType._fullClassName, A.a(392250495), System.Globalization.CultureInfo.CurrentCulture)
+            Dim by As String = SDK.Language.LanguageManager.GetTranslatedText(Reflection.Assembly.GetExecutingAssembly.FullName, Global.SolneZa.SDK.Resources.Objects.UserType._fullClassName, A.a(392250495), System.Globalization.CultureInfo.CurrentCulture)
             If Object.ReferenceEquals(by, Nothing) Then
                 Return ResourceManager.GetString(A.a(392250495), _resourceCulture)
             Else
@@ -82,7 +82,7 @@ Public Class UserType
     
     Public Shared ReadOnly Property User() As String
         Get
-            Dim by As String = Language.LanguageManager.GetTranslatedText(Reflection.Assembly.GetExecutingAssembly.FullName, Global.SolneZa.SDK.Resources.Objects.UserType._fullClassName, A.a(392250478), System.Globalization.CultureInfo.CurrentCulture)
+            Dim by As String = SDK.Language.LanguageManager.GetTranslatedText(Reflection.Assembly.GetExecutingAssembly.FullName, Global.SolneZa.SDK.Resources.Objects.UserType._fullClassName, A.a(392250478), System.Globalization.CultureInfo.CurrentCulture)
             If Object.ReferenceEquals(by, Nothing) Then
                 Return ResourceManager.GetString(A.a(392250478), _resourceCulture)
             Else

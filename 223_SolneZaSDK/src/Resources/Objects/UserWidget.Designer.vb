@@ -60,7 +60,7 @@ Public Class UserWidget
     
     Public Shared ReadOnly Property Message_ModuleRequired() As String
         Get
-            Dim by As String = Language.LanguageManager.GetTranslatedText(Reflection.Assembly.GetExecutingAssembly.FullName, Global.SolneZa.SDK.Resources.Objects.UserWidget._fullClassName, A.a(392250411), System.Globalization.CultureInfo.CurrentCulture)
+            Dim by As String = SDK.Language.LanguageManager.GetTranslatedText(Reflection.Assembly.GetExecutingAssembly.FullName, Global.SolneZa.SDK.Resources.Objects.UserWidget._fullClassName, A.a(392250411), System.Globalization.CultureInfo.CurrentCulture)
             If Object.ReferenceEquals(by, Nothing) Then
                 Return ResourceManager.GetString(A.a(392250411), _resourceCulture)
             Else
@@ -71,7 +71,7 @@ Public Class UserWidget
     
     Public Shared ReadOnly Property Message_Saved() As String
         Get
-            Dim by As String = Language.LanguageManager.GetTranslatedText(Reflection.Assembly.GetExecutingAssembly.FullName, Global.SolneZa.SDK.Resources.Objects.UserWidget._fullClassName, A.a(392255139), System.Globalization.CultureInfo.CurrentCulture)
+            Dim by As String = SDK.Language.LanguageManager.GetTranslatedText(Reflection.Assembly.GetExecutingAssembly.FullName, Global.SolneZa.SDK.Resources.Objects.UserWidget._fullClassName, A.a(392255139), System.Globalization.CultureInfo.CurrentCulture)
             If Object.ReferenceEquals(by, Nothing) Then
                 Return ResourceManager.GetString(A.a(392255139), _resourceCulture)
             Else
@@ -82,7 +82,7 @@ Public Class UserWidget
     
     Public Shared ReadOnly Property Message_SaveError() As String
         Get
-            Dim by As String = Language.LanguageManager.GetTranslatedText(Reflection.Assembly.GetExecutingAssembly.FullName, Global.SolneZa.SDK.Resources.Objects.UserWidget._fullClassName, A.a(392254731), System.Globalization.CultureInfo.CurrentCulture)
+            Dim by As String = SDK.Language.LanguageManager.GetTranslatedText(Reflection.Assembly.GetExecutingAssembly.FullName, Global.SolneZa.SDK.Resources.Objects.UserWidget._fullClassName, A.a(392254731), System.Globalization.CultureInfo.CurrentCulture)
             If Object.ReferenceEquals(by, Nothing) Then
                 Return ResourceManager.GetString(A.a(392254731), _resourceCulture)
             Else
@@ -93,7 +93,7 @@ Public Class UserWidget
     
     Public Shared ReadOnly Property Message_WidgetRequired() As String
         Get
-            Dim by As String = Language.LanguageManager.GetTranslatedText(Reflection.Assembly.GetExecutingAssembly.FullName, Global.SolneZa.SDK.Resources.Objects.UserWidget._fullClassName, A.a(392252364), System.Globalization.CultureInfo.CurrentCulture)
+            Dim by As String = SDK.Language.LanguageManager.GetTranslatedText(Reflection.Assembly.GetExecutingAssembly.FullName, Global.SolneZa.SDK.Resources.Objects.UserWidget._fullClassName, A.a(392252364), System.Globalization.CultureInfo.CurrentCulture)
             If Object.ReferenceEquals(by, Nothing) Then
                 Return ResourceManager.GetString(A.a(392252364), _resourceCulture)
             Else

@@ -1,7 +1,7 @@
 Imports System.IO
 Imports System.Reflection
 Imports System.Text.RegularExpressions
-Imports IronPython2.Hosting
+Imports IronPython.Hosting
 Imports Microsoft.Scripting.Hosting
 Imports SolneZa.Interfaces.Database
 Imports SolneZa.Interfaces.Logging

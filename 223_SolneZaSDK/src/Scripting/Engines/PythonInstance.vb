@@ -1,5 +1,5 @@
 Imports System.IO
-Imports IronPython2.Hosting
+Imports IronPython.Hosting
 Imports Microsoft.Scripting.Hosting
 
 Namespace Scripting.Engines
@@ -25,7 +25,7 @@ Public Class PythonInstance
         Dim options As New Dictionary(Of String, Object) From {
             {"Frames", True}
         }
-        _engine = IronPython2.Hosting.Python.CreateEngine(options)
+        _engine = IronPython.Hosting.Python.CreateEngine(options)
 
         ' Add search paths
         Dim paths As New List(Of String)

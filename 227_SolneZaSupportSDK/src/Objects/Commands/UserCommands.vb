@@ -17,7 +17,7 @@ Namespace Objects.Commands
                     DeleteUser(user, args.Connection)
                     Return New CommandResponse(ModuleId, ReturnStatus.OK)
             End Select
-            Return New CommandResponse(ModuleId, ReturnStatus.UnknownCommand)
+            Return New CommandResponse(ModuleId, ReturnStatus.NotImplemented)
         End Function
 
         Private Sub DeleteUser(user As User, connection As IDatabaseProvider)

@@ -9,7 +9,7 @@ Public Class ServerCommands
     ''' Rebuilds the step list of every recurring task without the steps for this server. Only tasks
     ''' that lost a step are written back.
     ''' </summary>
-    Private Sub RemoveStepsWithServer(targetServer As Server, db As Interfaces.Database.IDatabaseProvider)
+    Private Sub RemoveStepsWithServer(targetServer As Server, db As SolneZa.Interfaces.Database.IDatabaseProvider)
         Dim modified As Boolean
         For Each rTask As RecurringTask In RecurringTask.GetRecurringTasks()
             modified = False
@@ -44,7 +44,7 @@ Public Class ServerCommands
         Select Case args.Command
             Case IntegrationCommand.PostDelete
                 RemoveStepsWithServer(srv, args.Connection)
-                Return New CommandResponse(ModuleId, ReturnStatus.Success)
+                Return New CommandResponse(ModuleId, ReturnStatus.Ok)
             Case IntegrationCommand.PostInstall
                 Dim component As New ServerEnabledComponent()
                 component.SetDatabaseManager(args.Connection)
@@ -57,10 +57,10 @@ Public Class ServerCommands
                     component.Save()
                 End If
                 component.DestroyDbReference()
-                Return New CommandResponse(ModuleId, ReturnStatus.Success)
+                Return New CommandResponse(ModuleId, ReturnStatus.Ok)
             Case Else
                 ' not handled, let SolneZa handle it instead
-                Return New CommandResponse(ModuleId, ReturnStatus.Unhandled)
+                Return New CommandResponse(ModuleId, ReturnStatus.NotImplemented)
         End Select
 
     End Function

@@ -1,0 +1,38 @@
+''' <summary>
+''' Code-behind of ~/Interface/GameHosting/UserControls/GameTools.ascx (ASP.interface_gamehosting_usercontrols_gametools_ascx): the controls its compiled class assigns.
+''' </summary>
+Public Class GameTools1
+    Inherits SolneZa.SDK.Web.UI.UserControl
+
+    Protected WithEvents TabTools As Telerik.Web.UI.RadTab
+    Protected WithEvents RadTabStripTools As Telerik.Web.UI.RadTabStrip
+    Protected WithEvents TabToolBar1 As SolneZa.SDK.Web.UI.UserControl
+    Protected WithEvents LabelSchedule As SolneZa.SDK.Web.UI.Label
+    Protected WithEvents RadioButtonExecuteNow As SolneZa.SDK.Web.UI.RadioButton
+    Protected WithEvents RadioButtonExecuteTime As SolneZa.SDK.Web.UI.RadioButton
+    Protected WithEvents LabelExecuteTime As SolneZa.SDK.Web.UI.Label
+    Protected WithEvents DateTimeExecuteTime As SolneZa.SDK.Web.UI.UserControl
+    Protected WithEvents TRExecuteTime As System.Web.UI.HtmlControls.HtmlTableRow
+    Protected WithEvents LabelTool As SolneZa.SDK.Web.UI.Label
+    Protected WithEvents DropDownListTool As SolneZa.SDK.Web.UI.DropDownList
+    Protected WithEvents PlaceHolderDynamic As SolneZa.SDK.Web.UI.PlaceHolder
+    Protected WithEvents ProcessRestartServices1 As SolneZa.SDK.Web.UI.UserControl
+    Protected WithEvents PlaceHolder1 As SolneZa.SDK.Web.UI.PlaceHolder
+    Protected WithEvents ProcessBatchUpdate1 As SolneZa.SDK.Web.UI.UserControl
+    Protected WithEvents PlaceHolder2 As SolneZa.SDK.Web.UI.PlaceHolder
+    Protected WithEvents ProcessBatchCreate1 As SolneZa.SDK.Web.UI.UserControl
+    Protected WithEvents PlaceHolder3 As SolneZa.SDK.Web.UI.PlaceHolder
+    Protected WithEvents ProcessBatchDelete1 As Web.GameHosting.ProcessBatchDelete
+    Protected WithEvents PlaceHolder5 As SolneZa.SDK.Web.UI.PlaceHolder
+    Protected WithEvents ProcessBatchSteamUpdate1 As SolneZa.SDK.Web.UI.UserControl
+    Protected WithEvents PlaceHolder6 As SolneZa.SDK.Web.UI.PlaceHolder
+    Protected WithEvents ProcessSteamGameDownloader1 As Web.GameHosting.ProcessSteamGameDownloader
+    Protected WithEvents PlaceHolder7 As SolneZa.SDK.Web.UI.PlaceHolder
+    Protected WithEvents ProcessBatchModInstall1 As SolneZa.SDK.Web.UI.UserControl
+    Protected WithEvents PlaceHolder8 As SolneZa.SDK.Web.UI.PlaceHolder
+    Protected WithEvents PanelToolsContainer As SolneZa.SDK.Web.UI.Panel
+    Protected WithEvents PageViewTools As Telerik.Web.UI.RadPageView
+    Protected WithEvents RadMultiPageTools As Telerik.Web.UI.RadMultiPage
+    Protected WithEvents PanelContainer As SolneZa.SDK.Web.UI.Panel
+
+End Class

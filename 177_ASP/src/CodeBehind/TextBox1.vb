@@ -1,0 +1,19 @@
+Namespace Web.Base
+
+    ''' <summary>
+    ''' Code-behind of ~/Interface/Base/UserControls/DynamicForms/FormViewer/TextBox.ascx (ASP.interface_base_usercontrols_dynamicforms_formviewer_textbox_ascx): the controls its compiled class assigns.
+    ''' </summary>
+    Public Class TextBox1
+        Inherits SolneZa.SDK.Web.UI.UserControl
+
+        Protected WithEvents CheckBoxSelected As SolneZa.SDK.Web.UI.CheckBox
+        Protected WithEvents TDSelected As System.Web.UI.HtmlControls.HtmlTableCell
+        Protected WithEvents LabelTextBox As SolneZa.SDK.Web.UI.Label
+        Protected WithEvents TDLabel As System.Web.UI.HtmlControls.HtmlTableCell
+        Protected WithEvents TextBox1 As SolneZa.SDK.Web.UI.TextBox
+
+        Public Property CanDisplay As Boolean
+        Public Property EnableSelection As Boolean
+
+    End Class
+End Namespace

@@ -1,0 +1,20 @@
+Namespace Web.Base
+
+    ''' <summary>
+    ''' Code-behind of ~/Interface/Base/UserControls/ObjectSelection/DateTime.ascx (ASP.interface_base_usercontrols_objectselection_datetime_ascx): the controls its compiled class assigns.
+    ''' </summary>
+    Public Class DateTimePicker
+        Inherits SolneZa.SDK.Web.UI.UserControl
+
+        Protected WithEvents DateTimePicker1 As SolneZa.SDK.Web.UI.DateTimePicker
+
+        Public ReadOnly Property DateTimePicker As SolneZa.SDK.Web.UI.DateTimePicker
+            Get
+                Return DateTimePicker1
+            End Get
+        End Property
+
+        Public Property AllowOldDates As Boolean
+
+    End Class
+End Namespace

@@ -1,0 +1,59 @@
+Imports SolneZa.Interfaces.Database
+Imports SolneZa.SDK.Database
+Imports SolneZa.DatabaseProviders.MySql
+
+''' <summary>201 against the MariaDB of deploy/db.sh.</summary>
+<Collection("SDK settings")>
+Public Class MySqlProviderTests
+
+    Private Const ConnectorClass As String = "SolneZa.DatabaseProviders.MySql.MySqlConnectorManager, SolneZa.DatabaseProviders.MySql"
+
+    <MariaDbFact>
+    Public Sub ConfiguredManager_RoundTrip()
+        Dim cs = StartMariaDb("solneza_tests")
+        UseSettings("DatabaseClass", ConnectorClass, "ConnectionString", cs, "IsEncrypted", "false")
+        Dim db = DatabaseManager.CreateDatabaseManager(False)
+        Assert.IsType(Of MySqlConnectorManager)(db)
+        Try
+            ProviderRoundTrip.Run(db, "provider_roundtrip", rowsFound:=3)
+        Finally
+            db.Disconnect()
+        End Try
+    End Sub
+
+    <MariaDbFact>
+    Public Sub DevartManager_RoundTrip()
+        Dim cs = StartMariaDb("solneza_tests")
+        UseSettings()
+        Dim db As New MySqlManager(False)
+        db.Connect(cs)
+        Try
+            ProviderRoundTrip.Run(db, "provider_roundtrip_devart", rowsFound:=3)
+        Finally
+            db.Disconnect()
+        End Try
+    End Sub
+
+    ''' <summary>The start's import: an empty database gets Emulator.sql, a filled one is left alone.</summary>
+    <MariaDbFact>
+    Public Sub ImportDatabaseIfEmpty_LoadsEmulatorSqlOnce()
+        Dim cs = StartMariaDb("solneza_import")
+        UseSettings("DatabaseClass", ConnectorClass, "ConnectionString", cs, "IsEncrypted", "false",
+                    "DatabasePath", Path.Combine(RepoRoot, "deploy", "Database"))
+        Dim db = DatabaseManager.CreateDatabaseManager(False)
+        Try
+            db.ExecuteNonQuery("DROP DATABASE solneza_import")
+            db.ExecuteNonQuery("CREATE DATABASE solneza_import")
+            db.ExecuteNonQuery("USE solneza_import")
+            db.ImportDatabaseIfEmpty()
+            Dim tables = db.Tables.Rows.Count
+            Assert.True(tables > 50, $"{tables} tables after the import")
+            db.ExecuteNonQuery("DELETE FROM Settings WHERE SettingName = 'ModuleVersion_SolneZa'")
+            db.ImportDatabaseIfEmpty()
+            Assert.Equal(0, db.TableSelect(New TableList("Settings"), New WhereList("SettingName", "ModuleVersion_SolneZa")).Rows.Count)
+        Finally
+            db.Disconnect()
+        End Try
+    End Sub
+
+End Class

@@ -1,0 +1,107 @@
+Imports System.IO
+Imports SolneZa.GameHosting.SDK
+
+''' <summary>rconClient against responders on this machine: Source RCON over TCP, GoldSrc over UDP.</summary>
+Public Class RconTests
+
+    <Fact>
+    Public Sub SourceRcon_CommandOutputComesBack()
+        Dim listener As New TcpListener(IPAddress.Loopback, 0)
+        listener.Start()
+        Dim port As Integer = CType(listener.LocalEndpoint, IPEndPoint).Port
+        Dim received As New List(Of String)
+        ' Responder: accepts "secret", answers the command with its own text.
+        Dim responder As New Thread(
+            Sub()
+                Using client As TcpClient = listener.AcceptTcpClient()
+                    Dim stream As NetworkStream = client.GetStream()
+                    Try
+                        Do
+                            Dim packet = ReadPacket(stream)
+                            received.Add(packet.Item3)
+                            If packet.Item2 = 3 Then
+                                WritePacket(stream, If(packet.Item3 = "secret", packet.Item1, -1), 2, String.Empty)
+                            Else
+                                WritePacket(stream, packet.Item1, 0, "ran " & packet.Item3)
+                            End If
+                        Loop
+                    Catch ex As IOException
+                    End Try
+                End Using
+            End Sub) With {.IsBackground = True}
+        responder.Start()
+
+        Dim rcon As New rconClient() With {.Server = "127.0.0.1", .Port = port, .GameType = RCONGameType.CounterStrikeSource}
+        Assert.Equal(0, rcon.Send(Nothing, Nothing, "secret", "status"))
+        Assert.Equal("ran status", rcon.ReadResponse())
+        Assert.Equal({"secret", "status"}, received.ToArray())
+        listener.Stop()
+    End Sub
+
+    <Fact>
+    Public Sub GoldSrcRcon_UsesChallengeFromServer()
+        Using server As New UdpClient(New IPEndPoint(IPAddress.Loopback, 0))
+            Dim port As Integer = CType(server.Client.LocalEndPoint, IPEndPoint).Port
+            Dim commandLine As String = Nothing
+            ' Responder: hands out challenge 4711, then answers the rcon line.
+            Dim responder As New Thread(
+                Sub()
+                    Dim remote As New IPEndPoint(IPAddress.Any, 0)
+                    Dim request As String = Encoding.ASCII.GetString(server.Receive(remote))
+                    Dim reply As Byte() = Encoding.ASCII.GetBytes(If(request = "challenge rcon", "challenge rcon 4711" & vbLf, "?"))
+                    server.Send(reply, reply.Length, remote)
+                    commandLine = Encoding.ASCII.GetString(server.Receive(remote))
+                    reply = Encoding.ASCII.GetBytes("map de_dust2")
+                    server.Send(reply, reply.Length, remote)
+                End Sub) With {.IsBackground = True}
+            responder.Start()
+
+            Dim rcon As New rconClient() With {.Server = "127.0.0.1", .Port = port, .GameType = RCONGameType.HalfLife}
+            Assert.Equal(0, rcon.Send(Nothing, Nothing, "secret", "status"))
+            Assert.Equal("map de_dust2", rcon.ReadResponse())
+            Assert.Equal(0, rcon.ResponseStatus)
+            Assert.Matches("^rcon 4711 +secret status$", commandLine)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub NoReply_IsReportedAsWrongPassword()
+        Using server As New UdpClient(New IPEndPoint(IPAddress.Loopback, 0))
+            Dim port As Integer = CType(server.Client.LocalEndPoint, IPEndPoint).Port
+            Dim rcon As New rconClient() With {.Server = "127.0.0.1", .Port = port, .GameType = RCONGameType.MOHAA, .TimeOut = 300}
+            Assert.Equal(0, rcon.Send(Nothing, Nothing, "wrong", "status"))
+            Assert.Equal("Invalid RCON Password.", rcon.ReadResponse())
+            Assert.Equal(-1, rcon.ResponseStatus)
+        End Using
+    End Sub
+
+    ''' <summary>Source RCON packet: size, id, type, body, two NULs (little-endian).</summary>
+    Private Shared Function ReadPacket(stream As Stream) As Tuple(Of Integer, Integer, String)
+        Dim size As Integer = BitConverter.ToInt32(ReadExactly(stream, 4), 0)
+        Dim data As Byte() = ReadExactly(stream, size)
+        Return Tuple.Create(BitConverter.ToInt32(data, 0), BitConverter.ToInt32(data, 4), Encoding.UTF8.GetString(data, 8, size - 10))
+    End Function
+
+    Private Shared Sub WritePacket(stream As Stream, id As Integer, type As Integer, body As String)
+        Dim bodyBytes As Byte() = Encoding.UTF8.GetBytes(body)
+        Dim data As New List(Of Byte)
+        data.AddRange(BitConverter.GetBytes(bodyBytes.Length + 10))
+        data.AddRange(BitConverter.GetBytes(id))
+        data.AddRange(BitConverter.GetBytes(type))
+        data.AddRange(bodyBytes)
+        data.AddRange(New Byte() {0, 0})
+        stream.Write(data.ToArray(), 0, data.Count)
+    End Sub
+
+    Private Shared Function ReadExactly(stream As Stream, count As Integer) As Byte()
+        Dim buffer(count - 1) As Byte
+        Dim total As Integer = 0
+        While total < count
+            Dim read As Integer = stream.Read(buffer, total, count - total)
+            If read <= 0 Then Throw New IOException("closed")
+            total += read
+        End While
+        Return buffer
+    End Function
+
+End Class

@@ -1,0 +1,148 @@
+Imports System.Text
+Imports SolneZa.Interfaces.Database
+Imports SolneZa.SDK
+Imports SolneZa.SDK.Misc
+Imports SolneZa.SDK.Security
+Imports SolneZa.SDK.Scripting
+Imports SolneZa.SDK.DynamicForms
+Imports SolneZa.SDK.VirtualFileSystem
+
+Public Class SecurityTests
+
+    <Fact>
+    Public Sub EncryptionRoundTripsAndNeedsTheKey()
+        Dim secret As String = Encryption.EncryptString128Bit("p@ss word/1", "key-one")
+        Assert.NotEqual("p@ss word/1", secret)
+        Assert.Equal("p@ss word/1", Encryption.DecryptString128Bit(secret, "key-one"))
+        Assert.NotEqual("p@ss word/1", Encryption.DecryptString128Bit(secret, "key-two"))
+    End Sub
+
+    <Fact>
+    Public Sub PasswordRulesCheckLengthUpperCaseDigitsAndSymbolsInTurn()
+        RecordingDatabase.Install()
+        Dim config As New SecurityConfig()
+        config.EnforcePasswordRulesUsers = True
+        config.MinPasswordLength = 8
+        config.UpperCaseCharacters = 1
+        config.NumericCharacters = 1
+        config.NonAlphaNumericCharacters = 1
+
+        Dim tooShort = config.CheckPasswordRules(5, Objects.UserType.User, "Ab1!")
+        Assert.False(tooShort.PassedLength)
+        Dim noDigit = config.CheckPasswordRules(5, Objects.UserType.User, "Abcdefgh!")
+        Assert.True(noDigit.PassedUpperCaseChars)
+        Assert.False(noDigit.PassedNumericChars)
+        Dim good = config.CheckPasswordRules(5, Objects.UserType.User, "Abcdefg1!")
+        Assert.True(good.PassedNonAlphaNumericChars)
+        ' Admins are only held to the rules when EnforcePasswordRulesAdmins is set.
+        Assert.True(config.CheckPasswordRules(2, Objects.UserType.Admin, "a").PassedLength)
+    End Sub
+
+    <Fact>
+    Public Sub PermissionStringsParseIntoGroupsOfPermissions()
+        Dim parser As New PermissionsParser("({core,-1,8})({core,2,16})({core,13,4}{games,2,32,260})")
+        Assert.Equal(3, parser.Groups.Length)
+        Dim last = parser.Groups(2).Permissions
+        Assert.Equal(2, last.Length)
+        Assert.Equal("games", last(1).ModuleId)
+        Assert.Equal(2, last(1).PermissionId)
+        Assert.Equal(PermissionFlags.UserSubAdministrators, last(1).Flags)
+        Assert.Equal(CType(260, PermissionFlags), last(1).CustomFlags)
+        Assert.Equal(-1, parser.Groups(0).Permissions(0).PermissionId)
+        ' Without parentheses the permissions form one group; an empty string gives none.
+        Assert.Equal(2, New PermissionsParser("{core,-1,12}{core,-1,13}").Groups(0).Permissions.Length)
+        Assert.Empty(New PermissionsParser(String.Empty).Groups)
+    End Sub
+
+End Class
+
+Public Class DatabaseManagerTests
+
+    <Fact>
+    Public Sub WhereValuesArePreparedAndQuoted()
+        RecordingDatabase.Statements.Clear()
+        Using db As New RecordingDatabase(True)
+            db.Delete("users", New WhereList("name", "O'Brien"))
+        End Using
+        Dim sql As String = RecordingDatabase.Statements.Single()
+        Assert.StartsWith("DELETE FROM users WHERE ", sql)
+        Assert.Contains("name='O''Brien'", sql)
+    End Sub
+
+End Class
+
+Public Class TextTests
+
+    <Fact>
+    Public Sub InputParserReplacesVariablesPropertiesAndCustomVariables()
+        Dim parser As New InputParser("Hi $[Name], $[Server.Ip] ![Slots] $[Unset]")
+        Assert.Equal({"Name", "Unset"}, parser.Variables)
+        parser.SetVariableValue("Name", "Ann")
+        parser.SetPropertyValue("Server.Ip", "10.0.0.1")
+        parser.SetCustomVariableValue("Slots", "12")
+        Assert.Equal("Hi Ann, 10.0.0.1 12 $[Unset]", parser.GetOutput())
+    End Sub
+
+    <Fact>
+    Public Sub FormParserStripsTheChosenCommentStyle()
+        Assert.Equal("a = 1", FormParser.StripComments("a = 1" & vbTab & "REM note", CommentTypes.[Rem]))
+        Assert.Equal("a = 1" & vbTab & "REM note", FormParser.StripComments("a = 1" & vbTab & "REM note", CommentTypes.None))
+    End Sub
+
+    <Fact>
+    Public Sub DatesConvertBetweenUtcAndServerTime()
+        Dim utc As New Date(2024, 3, 1, 12, 0, 0, DateTimeKind.Utc)
+        Dim local As Date = Dates.UniversalTimeToCurrentTimeZone(utc)
+        Assert.Equal(utc.ToLocalTime(), local)
+        Assert.Equal(utc, Dates.CurrentTimeZoneToUniversalTime(local))
+        Assert.Throws(Of Exception)(Function() Dates.UniversalTimeToCurrentTimeZone(New Date(2024, 3, 1, 12, 0, 0, DateTimeKind.Local)))
+        Assert.Equal(New Date(2024, 2, 29), Dates.ParseDateTime("29/02/2024", "dd/MM/yyyy"))
+    End Sub
+
+End Class
+
+Public Class CompressionTests
+
+    Private Shared Function MakeSource() As String
+        Dim root As String = Path.Combine(Path.GetTempPath(), "solneza-sdk-zip-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(Path.Combine(root, "cfg"))
+        File.WriteAllText(Path.Combine(root, "server.txt"), "hello")
+        File.WriteAllText(Path.Combine(root, "cfg", "game.ini"), "port=27015")
+        Return root
+    End Function
+
+    <Fact>
+    Public Sub TarArchivesRoundTripThroughCompressionTools()
+        RecordingDatabase.Install()
+        Dim source As String = MakeSource()
+        Dim archive As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".tar")
+        Dim target As String = Path.Combine(Path.GetTempPath(), "solneza-sdk-out-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(target)
+        Dim tools As New CompressionTools() With {.ThrowException = True}
+        tools.Compress(source, {"server.txt", Path.Combine("cfg", "game.ini")}, archive)
+        tools.Decompress(archive, target)
+        Assert.Equal("hello", File.ReadAllText(Path.Combine(target, "server.txt")))
+        Assert.Equal("port=27015", File.ReadAllText(Path.Combine(target, "cfg", "game.ini")))
+    End Sub
+
+    <Fact>
+    Public Sub ZipArchivesRoundTripAndUnsafeEntriesAreRefused()
+        RecordingDatabase.Install()
+        Dim source As String = MakeSource()
+        Dim archive As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".zip")
+        Dim target As String = Path.Combine(Path.GetTempPath(), "solneza-sdk-out-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(target)
+        Dim tools As New CompressionTools() With {.ThrowException = True, .KeepListOfExtractedFiles = True}
+        File.WriteAllBytes(archive, tools.CreateZipInMemory(source, {"server.txt", "cfg/game.ini"}, 6, String.Empty).ToArray())
+        tools.Decompress(archive, target)
+        Assert.Equal("port=27015", File.ReadAllText(Path.Combine(target, "cfg", "game.ini")))
+
+        ' A read-only virtual directory refuses to create files.
+        Dim other As String = Path.Combine(Path.GetTempPath(), "solneza-sdk-ro-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(other)
+        Dim readOnlyRoot As New VirtualDirectory(SolneZa.SDK.Misc.Server.GetCurrentOperatingSystem(), other, Permission.ListDirectory Or Permission.ReadFile, "ro")
+        Assert.ThrowsAny(Of Exception)(Sub() tools.Decompress(archive, other, readOnlyRoot))
+        Assert.False(File.Exists(Path.Combine(other, "server.txt")))
+    End Sub
+
+End Class

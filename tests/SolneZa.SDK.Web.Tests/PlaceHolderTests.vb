@@ -1,0 +1,57 @@
+Imports System.Web.UI
+Imports Xunit
+
+Public Class PlaceHolderTests
+
+    <Flags>
+    Public Enum Access
+        None = 0
+        Read = 1
+        Write = 2
+        Delete = 4
+    End Enum
+
+    Private NotInheritable Class NamingContainer
+        Inherits Control
+        Implements INamingContainer
+    End Class
+
+    Private Shared Function CreateFlagHolder() As SolneZa.SDK.Web.UI.PlaceHolder
+        Dim container As New NamingContainer()
+        Dim holder As New SolneZa.SDK.Web.UI.PlaceHolder()
+        holder.ID = "access"
+        container.Controls.Add(holder)
+        holder.FlagType = GetType(Access).AssemblyQualifiedName
+        Return holder
+    End Function
+
+    ''' <summary>
+    ''' A flags value becomes one check box per member, and the checked boxes add up to it again.
+    ''' </summary>
+    <Fact>
+    Public Sub FlagsRoundTripThroughTheCheckBoxes()
+        Dim holder = CreateFlagHolder()
+
+        holder.Flags = Access.Read Or Access.Delete
+
+        Assert.Equal(CLng(Access.Read Or Access.Delete), holder.Flags)
+        Assert.False(CType(holder.FindControl("access_chk_2"), SolneZa.SDK.Web.UI.CheckBox).Checked)
+        Assert.Equal(4, holder.Controls.OfType(Of SolneZa.SDK.Web.UI.CheckBox)().Count())
+    End Sub
+
+    ''' <summary>
+    ''' The zero member is checked only for the value 0.
+    ''' </summary>
+    <Fact>
+    Public Sub ZeroMemberIsCheckedOnlyForZero()
+        Dim holder = CreateFlagHolder()
+
+        holder.Flags = 0
+        Assert.True(CType(holder.FindControl("access_chk_0"), SolneZa.SDK.Web.UI.CheckBox).Checked)
+
+        holder.Flags = Access.Write
+        Assert.False(CType(holder.FindControl("access_chk_0"), SolneZa.SDK.Web.UI.CheckBox).Checked)
+        Assert.Equal(CLng(Access.Write), holder.Flags)
+    End Sub
+
+End Class
