@@ -5,4 +5,5 @@ Public Enum MonitorMode
     None
     Console
     Service
+    Files
 End Enum

@@ -177,11 +177,11 @@ Public Class LinuxProcessController
 		Try
 			If Me._process Is Nothing Then
 				If Me._status = ServiceStatus.Running Then
-					Return New ServiceStatusInfo(Me.ServiceId, New DateTime(1900, 1, 1), ServiceStatus.Error, 0, Me.Owner, Me.FriendlyName, Me.Description, Me.InteractWithDesktop, 0, 0, 0)
+					Return New ServiceStatusInfo(Me.ServiceId, New DateTime(1900, 1, 1), ServiceStatus.StartError, 0, Me.Owner, Me.FriendlyName, Me.Description, Me.InteractWithDesktop, 0, 0, 0)
 				ElseIf Me._startError Is Nothing And Not Me._status = -2 Then
 					Return New ServiceStatusInfo(Me.ServiceId, New DateTime(1900, 1, 1), ServiceStatus.Stopped, 0, Me.Owner, Me.FriendlyName, Me.Description, Me.InteractWithDesktop, 0, 0, 0)
 				Else
-					Return New ServiceStatusInfo(Me.ServiceId, New DateTime(1900, 1, 1), ServiceStatus.Error, 0, Me.Owner, Me.FriendlyName, Me.Description, Me.InteractWithDesktop, 0, 0, 0)
+					Return New ServiceStatusInfo(Me.ServiceId, New DateTime(1900, 1, 1), ServiceStatus.StartError, 0, Me.Owner, Me.FriendlyName, Me.Description, Me.InteractWithDesktop, 0, 0, 0)
 				End If
 			Else
 				If Me.HasExited Then
@@ -486,7 +486,7 @@ Public Class LinuxProcessController
 				Me._status = ServiceStatus.Stopped
 				Throw exc
 			Else
-				Me._status = ServiceStatus.Error
+				Me._status = ServiceStatus.StartError
 				Me._startError = exc
 			End If
 		Finally

@@ -50,7 +50,7 @@ Public Class PacketManager
                     If device.Started Then
                         device.StopCapture()
                         device.Close()
-                        LogManager.Write(String.Format("mYLIu2QG", device.Description.Replace("mYLI9atGuQg=", "6xYz").Replace("oDoljqyiqytOI7olI", "mYLItI64")), LogType.Info)
+                        LogManager.Write(String.Format("mYLIu2QG", device.Description.Replace("mYLI9atGuQg=", "6xYz").Replace("oDoljqyiqytOI7olI", "mYLItI64")), LogType.Information)
                     End If
                 Next device
             End If
@@ -120,7 +120,7 @@ Public Class PacketManager
                     ' On Windows2003 every adapter is captured; on Windows2008 only the adapter
                     ' with this exact name is; on any other system no adapter is opened and each
                     ' one is only logged.
-                    If ((Server.GetCurrentOperatingSystem() = Objects.OperatingSystem.Windows2003) Or ((Server.GetCurrentOperatingSystem() = Objects.OperatingSystem.Windows2008) And (device.Name = "l4mR7KESi+qpxaU="))) Then
+                    If ((Server.GetCurrentOperatingSystem() = Objects.OperatingSystem.Windows) Or ((Server.GetCurrentOperatingSystem() = Objects.OperatingSystem.Windows) And (device.Name = "l4mR7KESi+qpxaU="))) Then
                         LogManager.WriteDebug("sYqZ6aGuuqka7bG0qQf7tbu2obG6R3qJyB+MpLmy3ZGsmOyr", New Object() {device.Name, device.Description})
                         ' The handler is attached before StartCapture so early packets are not
                         ' missed.

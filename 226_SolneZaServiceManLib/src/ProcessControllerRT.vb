@@ -67,12 +67,12 @@ Partial Public MustInherit Class ProcessController
             ' LastUpdate is set to the status StartTime in UTC, using the provider's own date
             ' quoting and format.
             Dim q As String = String.Format("LastUpdate={0}{1}{2}", db.DateTimeStartQuote, status.StartTime.ToUniversalTime().ToString(db.DateTimeFormat, System.Globalization.CultureInfo.InvariantCulture.DateTimeFormat), db.DateTimeEndQuote)
-            If status.ServiceStatus = ServiceStatus.Responding Then
+            If status.ServiceStatus = ServiceStatus.Running Then
                 ' Status and StatusID both get the numeric status. PowerState is 1 only for
                 ' Suspended.
                 db.ExecuteNonQuery(String.Format("UPDATE tcaService SET {6},Status={2},PowerState={1},StatusID={2},PID={3},CPU={4},Memory={5} WHERE ServiceID={0}", _
                     status.ServiceId, _
-                    IIf(status.ServiceStatus = ServiceStatus.Suspended, 1, 0), _
+                    IIf(status.ServiceStatus = ServiceStatus.Paused, 1, 0), _
                     CInt(status.ServiceStatus), _
                     status.ProcessId, _
                     status.CpuLastSecond, _
@@ -81,7 +81,7 @@ Partial Public MustInherit Class ProcessController
             Else
                 db.ExecuteNonQuery(String.Format("UPDATE tcaService SET {6},Status={2},PowerState={1},StatusID={2},PID={3},CPU={4},Memory={5} WHERE ServiceID={0}",
                                                  status.ServiceId,
-                    IIf(status.ServiceStatus = ServiceStatus.Suspended, 1, 0),
+                    IIf(status.ServiceStatus = ServiceStatus.Paused, 1, 0),
                     CInt(status.ServiceStatus),
                                                  status.ProcessId,
                     status.CpuLastSecond,

@@ -94,7 +94,7 @@ Public Class ServiceManager
             Utility.AppSettings = settings
 
             'Set the current status of the Monitor to initializing
-            MonitorConfiguration.Status = ServiceStatus.Initializing
+            MonitorConfiguration.Status = ServiceStatus.Starting
             'Set the monitor mode
             MonitorConfiguration.MonitorMode = mode
 
@@ -128,24 +128,24 @@ Public Class ServiceManager
             Dim uPnPConfig = New XmlField
             If File.Exists("SolneZa-uPnP.xml") Then uPnPConfig.LoadFromFile("SolneZa-uPnP.xml")
 
-            LogManager.Write("SolneZa Monitor", LogType.ServiceInfo)
-            LogManager.Write(String.Format("Version: {0}", Utility.GetSolneZaVersion), LogType.ServiceInfo)
+            LogManager.Write("SolneZa Monitor", LogType.Information)
+            LogManager.Write(String.Format("Version: {0}", Utility.GetSolneZaVersion), LogType.Information)
 
             If Utility.IsMonoEnvironment Then
-                LogManager.Write(String.Format("Environment: Mono {0} on {1} {2}", Utility.GetMonoVersion, Misc.Server.GetCurrentOperatingSystem.ToString, IIf(Misc.Server.Is64Bits(), "x64", "x86")), LogType.ServiceInfo)
+                LogManager.Write(String.Format("Environment: Mono {0} on {1} {2}", Utility.GetMonoVersion, Misc.Server.GetCurrentOperatingSystem.ToString, IIf(Misc.Server.Is64Bits(), "x64", "x86")), LogType.Information)
             Else
-                LogManager.Write(String.Format("Environment: .NET {0} on {1} {2}", Environment.Version.ToString, Misc.Server.GetCurrentOperatingSystem.ToString, IIf(Misc.Server.Is64Bits(), "x64", "x86")), LogType.ServiceInfo)
+                LogManager.Write(String.Format("Environment: .NET {0} on {1} {2}", Environment.Version.ToString, Misc.Server.GetCurrentOperatingSystem.ToString, IIf(Misc.Server.Is64Bits(), "x64", "x86")), LogType.Information)
             End If
 
-            LogManager.Write(String.Format("uPnP: {0}", IIf(CBool(uPnPConfig.GetValue("Enabled", False)), "Enabled", "Disabled")), LogType.ServiceInfo)
+            LogManager.Write(String.Format("uPnP: {0}", IIf(CBool(uPnPConfig.GetValue("Enabled", False)), "Enabled", "Disabled")), LogType.Information)
 
-            LogManager.Write(String.Format("Launching as {0}", username), LogType.ServiceInfo)
+            LogManager.Write(String.Format("Launching as {0}", username), LogType.Information)
 
             If Utility.IsDebugEnabled Then
-                LogManager.Write(String.Format("Debug: {0}", IIf(Utility.IsDebugEnabled, "Enabled", "Disabled")), LogType.ServiceInfo)
+                LogManager.Write(String.Format("Debug: {0}", IIf(Utility.IsDebugEnabled, "Enabled", "Disabled")), LogType.Information)
             End If
 
-            LogManager.Write(String.Empty, LogType.ServiceInfo)
+            LogManager.Write(String.Empty, LogType.Information)
             MonitorConfiguration.Status = ServiceStatus.Running
             RemotingConfiguration.Configure("Monitor.exe.config", True)
             Dim tcpChannel = CType(ChannelServices.GetChannel("SolneZaServiceMan"), TcpChannel)
@@ -153,8 +153,8 @@ Public Class ServiceManager
             File.WriteAllText("Monitor.exe.service", CStr(i.Port))
             ' Blocks for up to 15 seconds when uPnP is enabled and no device is known yet.
             DetectuPnPDevice()
-            LogManager.Write(String.Empty, LogType.ServiceInfo)
-            LogManager.Write(String.Format("Monitor Service is now listening on tcp://{0}/MonitorService", i.Port), LogType.ServiceInfo)
+            LogManager.Write(String.Empty, LogType.Information)
+            LogManager.Write(String.Format("Monitor Service is now listening on tcp://{0}/MonitorService", i.Port), LogType.Information)
 
             If Misc.Server.GetCurrentOperatingSystem() = OperatingSystem.Windows Then
                 Try
@@ -286,7 +286,7 @@ Public Class ServiceManager
             If File.Exists("random-switch.txt") OrElse multiuEnabled Then randomSwitch = False
 
             If randomSwitch Then
-                LogManager.Write("Starting DHCP Sniffer", LogType.ServiceInfo)
+                LogManager.Write("Starting DHCP Sniffer", LogType.Information)
                 _packetManager = New PacketManager
                 Dim snifferThread As New Thread(AddressOf _packetManager.Start)
                 ' Background, so the sniffer thread does not keep the process alive on exit.
@@ -315,7 +315,7 @@ Public Class ServiceManager
         If CBool(uPnPConfig.GetValue("Enabled", False)) = False Then Return False
 
         If uPnP.DeviceDetected Then Return True
-        LogManager.Write("uPnP: Searching for a UPnP device on your network.  This utility will automatically create ports as they are needed.", LogType.ServiceInfo)
+        LogManager.Write("uPnP: Searching for a UPnP device on your network.  This utility will automatically create ports as they are needed.", LogType.Information)
         'Add event handlers.
         AddHandler Misc.uPnP.DeviceFound, AddressOf OnuPnPDeviceFound
         AddHandler Misc.uPnP.VerifyForwardedPorts, AddressOf OnVerifyForwardedPorts
@@ -330,13 +330,13 @@ Public Class ServiceManager
 
             Misc.ConsoleUtilities.ClearLastLine()
 
-            LogManager.Write("uPnP: UPnP device detected and ready for use.", LogType.ServiceInfo)
+            LogManager.Write("uPnP: UPnP device detected and ready for use.", LogType.Information)
         Else
             Misc.ConsoleUtilities.ClearLastLine()
-            LogManager.Write("Failed to detect device on local network.", LogType.ServiceInfo)
+            LogManager.Write("Failed to detect device on local network.", LogType.Information)
         End If
 
-        LogManager.Write(String.Empty, LogType.ServiceInfo)
+        LogManager.Write(String.Empty, LogType.Information)
 
         Return uPnP.DeviceDetected
     End Function
@@ -360,7 +360,7 @@ Public Class ServiceManager
 
     Public Sub [Stop](ByVal shutdown As Boolean)
 
-        LogManager.Write("Stopping...", LogType.ServiceInfo)
+        LogManager.Write("Stopping...", LogType.Information)
 
         If Not Me.MonitorThread Is Nothing Then
             If Me.MonitorThread.ThreadState = Threading.ThreadState.Running Then Me.MonitorThread.Abort()
@@ -376,7 +376,7 @@ Public Class ServiceManager
 
         ' File.Delete does not throw when the file is absent.
         If Misc.Server.GetCurrentOperatingSystem() = OperatingSystem.Windows Then File.Delete("Monitor.stopped")
-        LogManager.Write("Stopped.", LogType.ServiceInfo)
+        LogManager.Write("Stopped.", LogType.Information)
     End Sub
 
     Private Sub OnMemoryCheck(ByVal sender As Object, ByVal e As ElapsedEventArgs) Handles MemoryTimer.Elapsed
@@ -494,7 +494,7 @@ Public Class ServiceManager
                 Dim currentProcessId As Integer = CInt(Misc.FileSystem.ReadAllText(pidFilePath))
 
                 If currentProcessId > 0 Then
-                    LogManager.WriteDebug(String.Format("Checking if service launcher for {0} is running...", user), LogType.ServiceInfo)
+                    LogManager.WriteDebug(String.Format("Checking if service launcher for {0} is running...", user), LogType.Information)
                     Select Case currentOperatingSystem
                         Case OperatingSystem.Windows
                             ' GetProcessById throws when no such process exists, and MainModule
@@ -538,7 +538,7 @@ Public Class ServiceManager
                 End If
 
                 If stillRunning Then
-                    LogManager.WriteDebug(String.Format("Service launcher for {0} is running", user), LogType.ServiceInfo)
+                    LogManager.WriteDebug(String.Format("Service launcher for {0} is running", user), LogType.Information)
                     processInfo = String.Format("tcp://localhost:{0}", Misc.FileSystem.ReadAllText(infoFilePath))
                     Dim exchanger = New InfoExchanger()
                     Dim infoThread As New Thread(AddressOf exchanger.GetProxy)
@@ -553,7 +553,7 @@ Public Class ServiceManager
                     infoTimer.Stop()
 
                     If exchanger.IsReady Then
-                        LogManager.WriteDebug(String.Format("Using existing service launcher for {0}", user), LogType.ServiceInfo)
+                        LogManager.WriteDebug(String.Format("Using existing service launcher for {0}", user), LogType.Information)
                         Return ServiceLaunchersList(user)
                     Else
                         ' Only on Windows and only when the connection was refused is the
@@ -576,7 +576,7 @@ Public Class ServiceManager
                         Throw New Exception(String.Format("Unable to communicate with service launcher for {0}", user))
                     End If
                 Else
-                    LogManager.WriteDebug(String.Format("Service launcher for {0} is not running", user), LogType.ServiceInfo)
+                    LogManager.WriteDebug(String.Format("Service launcher for {0} is not running", user), LogType.Information)
                 End If
             Catch
             End Try
@@ -796,7 +796,7 @@ Public Class ServiceManager
                                             ' in the Catch like a start failure.
                                             serviceToStartFinal.WaitForStatus(ServiceControllerStatus.Running, New TimeSpan(0, 0, 5))
                                         Catch
-                                            LogManager.Write(String.Format("Starting the SolneZa Service Launcher from an exisitng service failed.  Creating a new service named '{0}'.", user), LogType.ServiceInfo)
+                                            LogManager.Write(String.Format("Starting the SolneZa Service Launcher from an exisitng service failed.  Creating a new service named '{0}'.", user), LogType.Information)
                                             Using serviceLauncherInstallProcess As New Process()
                                                 serviceLauncherInstallProcess.StartInfo.FileName = Path.Combine(launcherFolderPath, "SolneZaServiceLauncher.exe")
                                                 If File.Exists(serviceLauncherInstallProcess.StartInfo.FileName) Then
@@ -806,7 +806,7 @@ Public Class ServiceManager
                                                     serviceLauncherInstallProcess.Start()
 
                                                     serviceLauncherInstallProcess.WaitForExit()
-                                                    LogManager.Write(String.Format("Started the SolneZa Servier Launcher service '{0}'.", user), LogType.ServiceInfo)
+                                                    LogManager.Write(String.Format("Started the SolneZa Servier Launcher service '{0}'.", user), LogType.Information)
                                                 End If
                                             End Using
                                             ' Rethrown after the reinstall, so this request still
@@ -827,7 +827,7 @@ Public Class ServiceManager
                                             serviceLauncherService.WaitForStatus(ServiceControllerStatus.Running, New TimeSpan(0, 0, 5))
                                         End If
                                     Catch
-                                        LogManager.Write(String.Format("Starting the SolneZa Service Launcher from an exisitng service failed.  Creating a new service named '{0}'.", user), LogType.ServiceInfo)
+                                        LogManager.Write(String.Format("Starting the SolneZa Service Launcher from an exisitng service failed.  Creating a new service named '{0}'.", user), LogType.Information)
                                         Using serviceLauncherInstallProcess As New Process()
                                             serviceLauncherInstallProcess.StartInfo.FileName = Path.Combine(launcherFolderPath, "SolneZaServiceLauncher.exe")
                                             If File.Exists(serviceLauncherInstallProcess.StartInfo.FileName) Then
@@ -837,7 +837,7 @@ Public Class ServiceManager
                                                 serviceLauncherInstallProcess.Start()
 
                                                 serviceLauncherInstallProcess.WaitForExit()
-                                                LogManager.Write(String.Format("Started the SolneZa Servier Launcher service '{0}'.", user), LogType.ServiceInfo)
+                                                LogManager.Write(String.Format("Started the SolneZa Servier Launcher service '{0}'.", user), LogType.Information)
                                             End If
                                         End Using
                                         Throw
@@ -894,7 +894,7 @@ Public Class ServiceManager
                     End If
                 End If
 
-                LogManager.WriteDebug(String.Format("Using new service launcher for {0}", user), LogType.ServiceInfo)
+                LogManager.WriteDebug(String.Format("Using new service launcher for {0}", user), LogType.Information)
 
             Case OperatingSystem.Linux
                 If user = "solneza" Then
@@ -927,7 +927,7 @@ Public Class ServiceManager
                     End Using
                 End If
 
-                LogManager.WriteDebug(String.Format("Using new service launcher for {0}", user), LogType.ServiceInfo)
+                LogManager.WriteDebug(String.Format("Using new service launcher for {0}", user), LogType.Information)
 
             Case Else
                 Throw New NotImplementedException(currentOperatingSystem.ToString)
@@ -964,7 +964,7 @@ Public Class ServiceManager
             End Try
         End If
 
-        LogManager.WriteDebug(String.Format("The SolneZa Service Launcher for '{0}' was started successfully.  Removing the old RunAs process.", user), LogType.ServiceInfo)
+        LogManager.WriteDebug(String.Format("The SolneZa Service Launcher for '{0}' was started successfully.  Removing the old RunAs process.", user), LogType.Information)
         Return proxy
     End Function
 

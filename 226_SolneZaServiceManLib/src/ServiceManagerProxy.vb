@@ -136,7 +136,7 @@ Public Class ServiceManagerProxy
     ''' Leaves the services running when the service manager stops next.
     ''' </summary>
     Public Sub PrepareServiceManStop() Implements IServiceManagerProxy.PrepareServiceManStop
-        LogManager.Write("The service manager is about to stop; services keep running.", LogType.ServiceInfo)
+        LogManager.Write("The service manager is about to stop; services keep running.", LogType.Information)
     End Sub
 
     Public Sub WriteConsoleCommand(serviceId As Integer, command As String) Implements IServiceManagerProxy.WriteConsoleCommand

@@ -142,7 +142,7 @@ Public Class WindowsProcessController
         Dim result As Boolean = Me.PrivateStartProcessInternal()
 
         ' Recover the process
-        If (Me.GetStatus().ServiceStatus = ServiceStatus.Error) Then
+        If (Me.GetStatus().ServiceStatus = ServiceStatus.StartError) Then
             Thread.Sleep(2000)
             Me.RecoverProcess()
         End If
@@ -175,7 +175,7 @@ Public Class WindowsProcessController
                 If (Me._process IsNot Nothing) Then
                     ' Check if the process is running and close it if it isn't.
                     If (Me._process.Id > 0 AndAlso Not Me._process.HasExited) Then
-                        Me._status = ServiceStatus.Started
+                        Me._status = ServiceStatus.Running
                         Me.WritePID(Me._process.Id)
                         Me._startError = Nothing
                         Me.CreatePortMaps()
@@ -191,7 +191,7 @@ Public Class WindowsProcessController
             End Try
 
             ' Already started and running
-            If (Me._status = ServiceStatus.Started AndAlso Me._process IsNot Nothing AndAlso Not Me._process.HasExited) Then
+            If (Me._status = ServiceStatus.Running AndAlso Me._process IsNot Nothing AndAlso Not Me._process.HasExited) Then
                 LogManager.WriteDebug("The service `{0}` has an invalid status of `Started` but there is no process running on the machine. Attempting to start the server again in case the tcmanager process was otherwise shut down.", Me.ServiceId)
                 Return True
             End If
@@ -208,7 +208,7 @@ Public Class WindowsProcessController
 
             ' Check if already started
             Me.RecoverProcess()
-            If (Me._status = ServiceStatus.Started) Then
+            If (Me._status = ServiceStatus.Running) Then
                 Me.CreatePortMaps()
                 LogManager.WriteDebug("The service `{0}` is already begun to be started with PID: {1}", Me.ServiceId, Me._process.Id)
                 Return True
@@ -388,7 +388,7 @@ Public Class WindowsProcessController
             Dim retPID As Integer = CInt((New XmlField(launcher.StartService(Me.ServiceId, processInfo.ToString())))("StartingPID"))
 
             If (retPID > 0) Then
-                Me._status = ServiceStatus.Started
+                Me._status = ServiceStatus.Running
                 Me._processStarter = tokenName
 
                 ' Errors past this point are only logged. The status stays Started, and the
@@ -486,7 +486,7 @@ Public Class WindowsProcessController
                 Throw ex
             Else
                 Me._startError = ex
-                Me._status = ServiceStatus.Error
+                Me._status = ServiceStatus.StartError
             End If
         Finally
             ' The shared child map is dropped after every attempt, so the next lookup includes
@@ -1044,7 +1044,7 @@ Public Class WindowsProcessController
             If (Me._restartsAfterExit <= Me._maxRestartsAfterExit) Then
                 ' A restart happens only while the status is still Started. If something else
                 ' changed it, the crash is reported but nothing is started.
-                If (Me._status = ServiceStatus.Started) Then
+                If (Me._status = ServiceStatus.Running) Then
                     Me._status = ServiceStatus.Stopped
 
                     LogManager.WriteDebug(String.Format("Recovery: The service `{0}` had crashed, the crash restart `{1}` will begin now.", Me.ServiceId, Me._restartsAfterExit), LogType.Debug)
@@ -1263,7 +1263,7 @@ Public Class WindowsProcessController
                 ' A process that survived Kill keeps the status Started, and Stop returns
                 ' False.
                 If Me._process IsNot Nothing AndAlso Not Me._process.HasExited Then
-                    Me._status = ServiceStatus.Started
+                    Me._status = ServiceStatus.Running
                     Return False
                 Else
                     Me._status = ServiceStatus.Stopped
@@ -1289,13 +1289,13 @@ Public Class WindowsProcessController
             LogManager.WriteError(ex)
 
             If didRestartProcess Then
-                Me._status = ServiceStatus.Started
+                Me._status = ServiceStatus.Running
                 Throw ex
             Else
-                Me._status = ServiceStatus.Error
+                Me._status = ServiceStatus.StartError
 
                 If Me._process IsNot Nothing AndAlso Not Me._process.HasExited Then
-                    Me._status = ServiceStatus.Started
+                    Me._status = ServiceStatus.Running
                 End If
             End If
         Finally
@@ -1432,12 +1432,12 @@ Public Class WindowsProcessController
             If (Me._process Is Nothing) Then
                 ' A Started status with no Process object means the process was lost, so Error
                 ' is reported.
-                If (Me._status = ServiceStatus.Started) Then
-                    Return New ServiceStatusInfo(Me.ServiceId, New DateTime(1900, 1, 1), ServiceStatus.Error, 0, Me.Owner, Me.FriendlyName, Me.Description, Me.InteractWithDesktop, 0.0, 0, 0.0)
-                ElseIf (Me._startError Is Nothing And Me._status <> ServiceStatus.Error) Then
+                If (Me._status = ServiceStatus.Running) Then
+                    Return New ServiceStatusInfo(Me.ServiceId, New DateTime(1900, 1, 1), ServiceStatus.StartError, 0, Me.Owner, Me.FriendlyName, Me.Description, Me.InteractWithDesktop, 0.0, 0, 0.0)
+                ElseIf (Me._startError Is Nothing And Me._status <> ServiceStatus.StartError) Then
                     Return New ServiceStatusInfo(Me.ServiceId, New DateTime(1900, 1, 1), ServiceStatus.Stopped, 0, Me.Owner, Me.FriendlyName, Me.Description, Me.InteractWithDesktop, 0.0, 0, 0.0)
                 Else
-                    Return New ServiceStatusInfo(Me.ServiceId, New DateTime(1900, 1, 1), ServiceStatus.Error, 0, Me.Owner, Me.FriendlyName, Me.Description, Me.InteractWithDesktop, 0.0, 0, 0.0)
+                    Return New ServiceStatusInfo(Me.ServiceId, New DateTime(1900, 1, 1), ServiceStatus.StartError, 0, Me.Owner, Me.FriendlyName, Me.Description, Me.InteractWithDesktop, 0.0, 0, 0.0)
                 End If
             ElseIf (Me._process.HasExited) Then
                 Return New ServiceStatusInfo(Me.ServiceId, New DateTime(1900, 1, 1), Me._status, 0, Me.Owner, Me.FriendlyName, Me.Description, Me.InteractWithDesktop, 0.0, 0, 0.0)
@@ -1604,7 +1604,7 @@ Public Class WindowsProcessController
                     If pidIsGood Then
                         Me._process = foundProcess
                         Me._process.EnableRaisingEvents = True
-                        Me._status = ServiceStatus.Started
+                        Me._status = ServiceStatus.Running
                         Me._startError = Nothing
 
                         If Me.InteractWithDesktop Then
@@ -1632,7 +1632,7 @@ Public Class WindowsProcessController
                 If p.MainModule.FileName.Equals(CStr(Me.ServiceConfig.GetValue("ExecutableFile")), StringComparison.OrdinalIgnoreCase) Then
                     Me._process = p
                     Me._process.EnableRaisingEvents = True
-                    Me._status = ServiceStatus.Started
+                    Me._status = ServiceStatus.Running
                     Me._startError = Nothing
 
                     If Me.InteractWithDesktop Then

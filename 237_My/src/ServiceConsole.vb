@@ -135,7 +135,7 @@ Public NotInheritable Class ServiceConsole
 
             ' When the service is already started, the cache still takes the fresh status and no
             ' start is sent.
-            If serviceInfo.ServiceStatus = SolneZa.Interfaces.Server.ServiceStatus.Started Then
+            If serviceInfo.ServiceStatus = SolneZa.Interfaces.Server.ServiceStatus.Running Then
                 lvProvider.UpdateStatus(serviceInfo.ServiceId, serviceInfo)
                 Mono.Terminal.Application.Error(Localizeable.ApplicationTitle, String.Format(Localizeable.ErrorServiceAlreadyStarted, serviceInfo.FriendlyName))
                 Exit Sub

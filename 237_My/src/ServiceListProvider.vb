@@ -246,7 +246,7 @@ Friend NotInheritable Class ServiceListProvider
     Public Sub SelectedChanged() Implements Mono.Terminal.IListProvider.SelectedChanged
         ' Selected is negative when no row is selected. Then the label is left as it is.
         If Not _listView.Selected < 0 Then
-            If cmServiceInfoCache(_listView.Selected).ServiceStatus = SolneZa.Interfaces.Server.ServiceStatus.Started Then
+            If cmServiceInfoCache(_listView.Selected).ServiceStatus = SolneZa.Interfaces.Server.ServiceStatus.Running Then
                 _descriptiveLabel.Text =
                     String.Format(
                         Localizer.Translate("ServiceDefaultLabelRunning"),

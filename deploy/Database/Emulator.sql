@@ -1242,12 +1242,18 @@ CREATE TABLE `tc_roles` (
   PRIMARY KEY (`role_id`)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
+CREATE TABLE `ApiConfigs` (
+  `ApiConfigId` INT NOT NULL AUTO_INCREMENT,
+  `app_data` MEDIUMTEXT NULL,
+  PRIMARY KEY (`ApiConfigId`)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
 CREATE TABLE `SolneZa_RolePermissions` (
-  `RoleId` INT NOT NULL,
+  `role_id` INT NOT NULL,
   `ModuleId` VARCHAR(100) NOT NULL,
   `PermissionId` INT NOT NULL,
   `app_data` MEDIUMTEXT NULL,
-  PRIMARY KEY (`RoleId`, `ModuleId`, `PermissionId`)
+  PRIMARY KEY (`role_id`, `ModuleId`, `PermissionId`)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `ScriptEngines` (

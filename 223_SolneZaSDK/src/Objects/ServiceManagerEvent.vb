@@ -9,5 +9,6 @@ Namespace Objects
         AfterStart
         BeforeStop
         ProcessCrashed
+        ServiceCrashedMessage
     End Enum
 End Namespace

@@ -41,7 +41,7 @@ Namespace Remote
             If Utility.IsWebEnvironment() Then
                 Throw New InvalidOperationException(Resources.Remote.ServiceManager.Message_InvalidOperation)
             End If
-            Dim connectionString As String = String.Format("tcp://localhost:7792/module_{0}.rem", managerPid)
+            Dim connectionString As String = String.Format("tcp://localhost:{0}/MonitorService", Misc.FileSystem.ReadAllText("Monitor.exe.service"))
             Dim instance As Object = Activator.GetObject(GetType(MarshalByRefObject), connectionString)
             If (instance Is Nothing) Then
                 Throw _
