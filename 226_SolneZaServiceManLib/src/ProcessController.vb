@@ -487,8 +487,7 @@ Public MustInherit Class ProcessController
     Public ReadOnly Property ProcessStarter() As String
         Get
             ' This text is passed to GetServiceLauncherProxy when stopping with console
-            ' commands.
-            If String.IsNullOrEmpty(_processStarter) Then Return "Unknown"
+            ' commands; empty means the default (solneza) launcher.
             Return _processStarter
         End Get
     End Property

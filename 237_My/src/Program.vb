@@ -126,7 +126,7 @@ Friend Module ServiceCommandLine
                 ' "*all" takes every numeric subfolder name under the services folder as a service
                 ' id. Non-numeric folders are skipped.
                 If serviceGiven = "*all" Then
-                    For Each serviceDir As DirectoryInfo In New DirectoryInfo("{SolneZa}\services").GetDirectories()
+                    For Each serviceDir As DirectoryInfo In New DirectoryInfo(Path.GetFullPath("{SolneZa}\services")).GetDirectories()
                         If IsNumeric(serviceDir.Name) Then
                             servicesList.Add(serviceDir.Name)
                         End If
@@ -186,7 +186,7 @@ Friend Module ServiceCommandLine
                         Dim serviceConfig As New XmlField()
                         ' The config is loaded before the action runs. It supplies the name used
                         ' in messages, and a missing file fails only this service.
-                        serviceConfig.LoadFromFile($"{{SolneZa}}\services\{service}\conf.config")
+                        serviceConfig.LoadFromFile(Path.GetFullPath($"{{SolneZa}}\services\{service}\conf.config"))
 
                         Select Case action.ToLower()
                             Case "stop"
@@ -282,7 +282,7 @@ Friend Module ServiceCommandLine
             Throw New Exception("Argument ""servicegiven"" is required.")
         ElseIf Not IsNumeric(service) Then
             Throw New Exception($"Service ""{service}"" must be a numeric id.")
-        ElseIf Not File.Exists($"{{SolneZa}}\services\{service}\conf.config") Then
+        ElseIf Not File.Exists(Path.GetFullPath($"{{SolneZa}}\services\{service}\conf.config")) Then
             Throw New Exception($"Service ""{service}"" doesn't seem to exist as a service in SolneZa.")
         End If
     End Sub

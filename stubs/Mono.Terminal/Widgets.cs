@@ -31,10 +31,13 @@ namespace Mono.Terminal
         public int w { get => _w; set { _w = value; Place(); } }
         public int h { get => _h; set { _h = value; Place(); } }
 
+        // Terminal.Gui cannot lay out a frame narrower than its border: frames are at least 2 by 2.
+        internal virtual int MinSize => 0;
+
         // Views keep absolute positions, set as a whole.
         internal void Place()
         {
-            View.Frame = new Gui.Rect(_x - Offset, _y - Offset, Math.Max(0, _w), Math.Max(0, _h));
+            View.Frame = new Gui.Rect(_x - Offset, _y - Offset, Math.Max(MinSize, _w), Math.Max(MinSize, _h));
         }
 
         public virtual void Redraw() => View.SetNeedsDisplay();
@@ -94,9 +97,11 @@ namespace Mono.Terminal
     public class Frame : Container
     {
         public Frame(int x, int y, int w, int h, string title)
-            : base(x, y, w, h, new Gui.FrameView(new Gui.Rect(x, y, Math.Max(0, w), Math.Max(0, h)), title))
+            : base(x, y, w, h, new Gui.FrameView(new Gui.Rect(x, y, Math.Max(2, w), Math.Max(2, h)), title))
         {
         }
+
+        internal override int MinSize => 2;
     }
 
     public class Label : Widget

@@ -5,7 +5,7 @@ Imports SolneZa.Interfaces.Server
 Imports SolneZa.SDK
 Imports SolneZa.SDK.Database
 Imports SolneZa.SDK.Objects
-Imports SolneZa.SDK.Remote
+Imports IServiceManagerProxy = SolneZa.SDK.Remote.IServiceManagerProxy
 Imports SolneZa.ServiceLauncherInterface
 Imports SolneZa.ServiceManLib
 
@@ -17,7 +17,7 @@ Imports SolneZa.ServiceManLib
 Public NotInheritable Class ServiceManagerFixture
     Implements IDisposable
 
-    Public ReadOnly Root As String = Path.Combine(Path.GetTempPath(), "h226-" & Guid.NewGuid().ToString("N"))
+    Public ReadOnly Root As String = Path.Combine(Path.GetTempPath(), "solneza-servicemanager-" & Guid.NewGuid().ToString("N"))
     Private ReadOnly _manager As New ServiceManager()
 
     Public Sub New()
@@ -26,7 +26,7 @@ Public NotInheritable Class ServiceManagerFixture
         File.WriteAllText(Path.Combine(Root, "Monitor.exe"), String.Empty)
         File.WriteAllText(Path.Combine(Root, "ServiceLauncher.exe"), String.Empty)
         File.WriteAllText(Path.Combine(Root, "Monitor.exe.config"),
-            "<configuration><appSettings><add key=""Sys_thisServer"" value=""1"" /></appSettings>" &
+            "<configuration><appSettings><add key=""Sys_thisServer"" value=""1"" /><add key=""LogPath"" value=""Logs"" /></appSettings>" &
             "<system.runtime.remoting><application><service>" &
             "<wellknown mode=""Singleton"" type=""SolneZa.ServiceManLib.ServiceManagerProxy, SolneZa.ServiceManLib"" objectUri=""MonitorService"" />" &
             "</service><channels><channel ref=""tcp"" name=""SolneZaServiceMan"" port=""0"" bindTo=""127.0.0.1"">" &
@@ -69,6 +69,10 @@ Public NotInheritable Class ServiceManagerFixture
         Dim monitorThread = CType(GetType(ServiceManager).GetField("MonitorThread", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(_manager), Threading.Thread)
         _manager.Stop(True)
         monitorThread?.Abort()
+        Try
+            Directory.Delete(Root, True)
+        Catch
+        End Try
     End Sub
 End Class
 
@@ -104,9 +108,10 @@ Public Class ServiceManagerTests
         Dim proxy As IServiceManagerProxy = SolneZa.SDK.Remote.ServiceManager.GetInstance()
         Assert.True(RemotingServices.IsTransparentProxy(proxy))
 
-        Assert.Equal(ServiceStatus.Running, proxy.Start(902, "test", "tester", "127.0.0.1").ServiceStatus)
+        Assert.Equal(ServiceStatus.Running, proxy.Start(902, "test", "tester", String.Empty).ServiceStatus)
         Assert.Equal(ServiceStatus.Running, proxy.GetStatus(902).ServiceStatus)
-        Assert.Equal(ServiceStatus.Stopped, proxy.Stop(902, "test", "tester", "127.0.0.1").ServiceStatus)
+        proxy.WriteConsoleCommand(902, "status")
+        Assert.Equal(ServiceStatus.Stopped, proxy.Stop(902, "test", "tester", String.Empty).ServiceStatus)
         Dim unknown = Assert.ThrowsAny(Of Exception)(Function() proxy.GetStatus(999))
         Assert.Contains("999", unknown.Message)
     End Sub

@@ -26,6 +26,8 @@ Namespace Database
         ''' </summary>
         SubQuery = 3
         Avg = 4
+        ''' <summary>Indicates a SUM SQL function.</summary>
+        Sum = 5
     End Enum
 
     ''' <summary>

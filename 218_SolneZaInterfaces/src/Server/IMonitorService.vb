@@ -62,6 +62,8 @@ Namespace Server
         Processing = -3
 
         Uninstalled = -4
+        Unresponsive = -5
+        [ReadOnly] = -6
     End Enum
 
     ''' <summary>

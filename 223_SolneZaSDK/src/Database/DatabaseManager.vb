@@ -1437,6 +1437,8 @@ Namespace Database
                     builder.AppendFormat("MAX({0})", columnInfo.ColumnName.ToString())
                 Case SqlFunction.Avg
                     builder.AppendFormat("AVG({0})", columnInfo.ColumnName.ToString())
+                Case SqlFunction.Sum
+                    builder.AppendFormat("SUM({0})", columnInfo.ColumnName.ToString())
                 Case SqlFunction.Count
                     builder.AppendFormat(" IS {0}", columnInfo.ColumnName)
                 Case Else

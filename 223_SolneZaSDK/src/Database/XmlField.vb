@@ -145,9 +145,7 @@ Namespace Database
 
             ' Make sure we have a document
             If (docData.Trim().Equals(String.Empty)) OrElse
-               (Not docData.StartsWith(Encoding.Unicode.GetString(
-                    Convert.FromBase64String(
-                        "PAA/AHgAbQBsACAAdgBlAHIAcwBpAG8AbgA9ACIAMQAuADAAIgAgAEUAbgBjAG8AZABpAG4AZwA9ACIAdQB0AGYALQAxADYAIgA/AD4A")))) Then
+               (Not docData.StartsWith("<?xml version=""1.0"" encoding=""utf-16""", StringComparison.OrdinalIgnoreCase)) Then
                 _xmlDoc.LoadXml(CreateDocument())
             Else
                 Try
@@ -208,7 +206,7 @@ Namespace Database
                 valueNode.SetAttribute(
                     Encoding.Unicode.GetString(Convert.FromBase64String("dAB5AHAAZQBBAHMAcwBlAG0AYgBsAHkATgBhAG0AZQA=")),
                     String.Format(Encoding.Unicode.GetString(
-                        Convert.FromBase64String("JwB7ADAAfQAsACAAewAxAH0AJwA=")), value.[GetType]().FullName,
+                        Convert.FromBase64String("ewAwAH0ALAAgAHsAMQB9AA==")), value.[GetType]().FullName,
                         tpAssemblyName))
             Else
                 Dim node As XmlElement = _xmlDoc.CreateElement(_key_element)
@@ -217,7 +215,7 @@ Namespace Database
                 node.SetAttribute(
                     Encoding.Unicode.GetString(Convert.FromBase64String("dAB5AHAAZQBBAHMAcwBlAG0AYgBsAHkATgBhAG0AZQA=")),
                     String.Format(Encoding.Unicode.GetString(
-                        Convert.FromBase64String("JwB7ADAAfQAsACAAewAxAH0AJwA=")), value.[GetType]().FullName,
+                        Convert.FromBase64String("ewAwAH0ALAAgAHsAMQB9AA==")), value.[GetType]().FullName,
                         tpAssemblyName))
                 _node.AppendChild(node)
             End If
@@ -278,7 +276,7 @@ Namespace Database
                 valueNode.SetAttribute(
                     Encoding.Unicode.GetString(Convert.FromBase64String("dAB5AHAAZQBBAHMAcwBlAG0AYgBsAHkATgBhAG0AZQA=")),
                     String.Format(Encoding.Unicode.GetString(
-                        Convert.FromBase64String("JwB7ADAAfQAsACAAewAxAH0AJwA=")), value.[GetType]().FullName,
+                        Convert.FromBase64String("ewAwAH0ALAAgAHsAMQB9AA==")), value.[GetType]().FullName,
                         tpAssemblyName))
             Else
                 Dim node As XmlElement = _xmlDoc.CreateElement(_key_element)
@@ -287,7 +285,7 @@ Namespace Database
                 node.SetAttribute(
                     Encoding.Unicode.GetString(Convert.FromBase64String("dAB5AHAAZQBBAHMAcwBlAG0AYgBsAHkATgBhAG0AZQA=")),
                     String.Format(Encoding.Unicode.GetString(
-                        Convert.FromBase64String("JwB7ADAAfQAsACAAewAxAH0AJwA=")), value.[GetType]().FullName,
+                        Convert.FromBase64String("ewAwAH0ALAAgAHsAMQB9AA==")), value.[GetType]().FullName,
                         tpAssemblyName))
                 _node.AppendChild(node)
             End If
@@ -337,7 +335,7 @@ Namespace Database
             Dim element As XmlElement = Nothing
 
             Try
-                element = DirectCast(_node.SelectSingleNode(Encoding.Unicode.GetString(Convert.FromBase64String("LwAv")) + _key_element + "/" + _key_attribute + Encoding.Unicode.GetString(Convert.FromBase64String("PQA=")) + key + Encoding.Unicode.GetString(Convert.FromBase64String("Ig=="))), XmlElement)
+                element = DirectCast(_node.SelectSingleNode("//" + _key_element + "[@" + _key_attribute + "=""" + key + """]"), XmlElement)
             Catch
             End Try
 
@@ -398,7 +396,7 @@ Namespace Database
                 valueNode.SetAttribute(
                     Encoding.Unicode.GetString(Convert.FromBase64String("dAB5AHAAZQBBAHMAcwBlAG0AYgBsAHkATgBhAG0AZQA=")),
                     String.Format(Encoding.Unicode.GetString(
-                        Convert.FromBase64String("JwB7ADAAfQAsACAAewAxAH0AJwA=")), valueType.FullName,
+                        Convert.FromBase64String("ewAwAH0ALAAgAHsAMQB9AA==")), valueType.FullName,
                         tpAssemblyName))
             Else
                 node = _xmlDoc.CreateElement(_key_element)
@@ -407,7 +405,7 @@ Namespace Database
                 node.SetAttribute(
                     Encoding.Unicode.GetString(Convert.FromBase64String("dAB5AHAAZQBBAHMAcwBlAG0AYgBsAHkATgBhAG0AZQA=")),
                     String.Format(Encoding.Unicode.GetString(
-                        Convert.FromBase64String("JwB7ADAAfQAsACAAewAxAH0AJwA=")), valueType.FullName,
+                        Convert.FromBase64String("ewAwAH0ALAAgAHsAMQB9AA==")), valueType.FullName,
                         tpAssemblyName))
                 _node.AppendChild(node)
             End If

@@ -19,7 +19,7 @@ Namespace FileProviders
         Implements IFileProviderClientWriteExtension
         Implements IDisposable
 
-        Public ReadOnly Property Attributes As Database.XmlField = New Database.XmlField()
+        Public ReadOnly Property Attributes As Database.XmlField = New Database.XmlField() Implements IFileProviderClient.Attributes
         Protected _ftpServerUri As New Uri(Crypto.Decrypt("TOfQPEJ7HbCverJ2BouCHQBI"))
         Private _localRoot As String = String.Empty
         ''' <summary>

@@ -7,6 +7,11 @@ Namespace FileProviders
     Public Interface IFileProviderClient
         Property FileSource As Object
 
+        ''' <summary>
+        ''' The provider's settings (e.g. DownloadRoot, SupportsFastDownload, FileListDirectory).
+        ''' </summary>
+        ReadOnly Property Attributes As Database.XmlField
+
         Function GetDirectories(parentDirectory As String) As Web.References.FileSystem.DirectoryInfo()
 
         Function GetDirectories() As Web.References.FileSystem.DirectoryInfo()

@@ -42,7 +42,7 @@ Namespace FileProviders
             End If
         End Sub
 
-        Public ReadOnly Property Attributes As XmlField
+        Public ReadOnly Property Attributes As XmlField Implements IFileProviderClient.Attributes
             Get
                 Return _attributes
             End Get

@@ -1830,7 +1830,7 @@ Namespace Objects
 
                     ' If specified in Config(GeneratingKeyType), random numbers will be created and tested
                     ' for availability in the DB
-                    If Utility.GetDatabaseValue("GeneratingKeyType", "CreatedOnKey") Then
+                    If Utility.GetDatabaseValue("GeneratingKeyType", "False") Then
                         ' Create random numbers and test it against the database until we find a number that isn't currently in the database
                         Dim r As New System.Random
                         Dim iRandomNumber As Integer = 0

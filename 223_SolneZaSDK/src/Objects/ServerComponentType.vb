@@ -7,5 +7,6 @@ Namespace Objects
         WebSite = 1
         Service = 2
         InvalidComponent = -1
+        MonitorService = 3
     End Enum
 End Namespace

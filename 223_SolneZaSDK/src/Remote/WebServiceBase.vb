@@ -13,7 +13,7 @@ Namespace Remote
     ''' <remarks>
     ''' </remarks>
     ''' -----------------------------------------------------------------------------
-    <WebService(Namespace:="http://www.vendor.example/"), WebServiceBinding(
+    <WebService(Namespace:="http://www.solneza.com/"), WebServiceBinding(
              ConformsTo:=WsiProfiles.BasicProfile1_1),
         Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
     Public Class WebServiceBase

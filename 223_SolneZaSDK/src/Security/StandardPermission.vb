@@ -46,5 +46,11 @@ Namespace Security
         ViewServersIps = 30
         ViewDatacenters = 31
         EditDatacenters = 32
+        ''' <summary>Game hosting: lists take in the services of the user's sub users.</summary>
+        ManageRecursiveGames = 33
+        ''' <summary>Task scheduler: the role's users see only their own tasks.</summary>
+        NonAdminUsers = 34
+        ''' <summary>Support staff: may open services of other users.</summary>
+        SupportManage = 35
     End Enum
 End Namespace
