@@ -140,7 +140,7 @@ Public Class ServiceSftp
             LogManager.Write(My.Resources.Message_ServiceIsStarted1 & Me._monitorService.Name & My.Resources.Message_ServiceIsStarted2 & tcpPort & My.Resources.Message_ServiceIsStarted3, LogType.Information)
             Me._status = ServiceStatus.Running
         Catch ex As Exception
-            Me._status = ServiceStatus.Error
+            Me._status = ServiceStatus.StartError
             LogManager.WriteError(ex)
         Finally
             If createdDatabaseManager Then
@@ -181,7 +181,7 @@ Public Class ServiceSftp
             ConsoleUtilities.ClearLastLine()
             LogManager.Write(My.Resources.Message_ServiceIsStopped1 & Me._monitorService.Name & My.Resources.Message_ServiceIsStopped2, LogType.Information)
         Catch exception As Exception
-            Me._status = ServiceStatus.Error
+            Me._status = ServiceStatus.StartError
             LogManager.WriteError(exception)
         End Try
     End Sub

@@ -104,7 +104,7 @@ Public Class ServiceV2
                 LogManager.Write("Initializing the " & _serviceInfo.Name & " service...", LogType.Information)
             End If
 
-            _status = ServiceStatus.Initializing
+            _status = ServiceStatus.Starting
 
             If Not String.IsNullOrEmpty(Utility.AppSettings("FtpServerDebug")) Then
                 _isDebugEnabled = Utility.AppSettings("FtpServerDebug").ToLower().Equals("true")
@@ -218,7 +218,7 @@ Public Class ServiceV2
             End If
             _status = ServiceStatus.Running
         Catch ex As Exception
-            _status = ServiceStatus.Error
+            _status = ServiceStatus.StartError
             LogManager.WriteError(ex)
         Finally
             If createdDatabaseManager Then
@@ -287,7 +287,7 @@ Public Class ServiceV2
                 LogManager.Write("The " & _serviceInfo.Name & " service has shut down.", LogType.Information)
             End If
         Catch ex As Exception
-            _status = ServiceStatus.Error
+            _status = ServiceStatus.StartError
             LogManager.WriteError(ex)
         End Try
     End Sub

@@ -26,7 +26,7 @@ Public Class VirtualFileHandlerV2
         ' against it.
         VirtualRoot = Misc.FileSystem.FixAbsoluteFilePath(String.Format(IIf(Environment.OSVersion.Platform = PlatformID.Unix, "/.b43vDjhppWuvqr8p8ApdP8XWqqYNFvOUVPy99s8AEtQSZ6kgvxDJstDAKURym2SJ/{0}.b43vDjhppWuvqr8p8ApdP8XWqqYNFvOUVPy99s8AEtQSZ6kgvxDJstDAKURym2SJ{0}", ".b43vDjhppWuvqr8p8ApdP8XWqqYNFvOUVPy99s8AEtQSZ6kgvxDJstDAKURym2SJ{0}.b43vDjhppWuvqr8p8ApdP8XWqqYNFvOUVPy99s8AEtQSZ6kgvxDJstDAKURym2SJ{0}").ToString, IO.Path.DirectorySeparatorChar), SolneZa.SDK.Misc.Server.GetCurrentOperatingSystem)
         ReadOnlyMsg = "b43vDjhppWuvqr8p8ApdP8XWqqYNFvOUVPy99s8AEtQSZ6kgvxDJstDAKURym2SJ"
-        FtpService = ftpService
+        Me.FtpService = ftpService
 
         AddHandler ftpService.FtpServer.CreateDir, AddressOf OnCreateDir
         AddHandler ftpService.FtpServer.Delete, AddressOf OnDelete

@@ -362,7 +362,7 @@ Partial Public Class AutomationProcesses
                         Dim nPreviousTaskId As Integer = CInt(PreviousStep.GetValue("deletetaskid", 0))
                         If nPreviousTaskId > 0 Then
                             Dim PreviousTask As New SolneZa.TaskScheduler.SDK.Objects.Task(nPreviousTaskId)
-                            If PreviousTask.Status = SolneZa.TaskScheduler.ModuleApi.TaskStatus.Pending Or PreviousTask.Status = SolneZa.TaskScheduler.ModuleApi.TaskStatus.Paused Then
+                            If PreviousTask.Status = SolneZa.TaskScheduler.ModuleApi.TaskStatus.NotExecuted Or PreviousTask.Status = SolneZa.TaskScheduler.ModuleApi.TaskStatus.Scheduled Then
                                 Dim PrevoiusSteps As SolneZa.SDK.Objects.ObjectList = TaskStep.GetTaskSteps(nPreviousTaskId)
                                 For Each PreviousTaskStep As TaskStep In PrevoiusSteps
                                     If PreviousTaskStep.ModuleId = Arguments.ModuleId And PreviousTaskStep.ProcessId.Equals(2) Then
@@ -483,7 +483,7 @@ Partial Public Class AutomationProcesses
                     ' Every global script bound to VoicePortAssigned runs on that server.
                     ' VoicePort is passed as JSON, so port 9987 arrives as "9987".
                     For Each Script As SolneZa.GameHosting.SDK.Objects.GlobalGameScript In SolneZa.GameHosting.SDK.Objects.GlobalGameScript.GetGlobalGameScripts()
-                        If Script.ServiceEvent = SolneZa.GameHosting.SDK.Objects.ServiceEvent.VoicePortAssigned Then
+                        If Script.ServiceEvent = SolneZa.GameHosting.SDK.Objects.ServiceEvent.AfterTeamSpeakCreate Then
                             Dim variables As New SolneZa.SDK.Web.References.ServerUtilities.JsonSerializedScriptVariable() With {
                                 .Name = "VoicePort",
                                 .Value = Newtonsoft.Json.JsonConvert.SerializeObject(Service.Port)
@@ -519,7 +519,7 @@ Partial Public Class AutomationProcesses
                     Service.Delete()
                 End If
 
-                If gameService IsNot Nothing AndAlso (gameService.RowStatus = SolneZa.SDK.Objects.RowStatus.Pending Or gameService.RowStatus = SolneZa.SDK.Objects.RowStatus.FailedValidation) Then
+                If gameService IsNot Nothing AndAlso (gameService.RowStatus = SolneZa.SDK.Objects.RowStatus.[New] Or gameService.RowStatus = SolneZa.SDK.Objects.RowStatus.NewModified) Then
                     gameService.Delete(False)
                 End If
             End If

@@ -472,26 +472,26 @@ Partial Public Class AutomationProcesses
                         Case ServerSelectionMethod.RoundRobin
                             servers.Sort(Arrays.SortArray("TotalInstances", Helper.Sorting.SortDirection.Ascending))
                             WriteDebugLog($"After sorting by 'TotalInstances' field ascending:")
-                        Case ServerSelectionMethod.SlotsFillThenNumberOfServices
+                        Case ServerSelectionMethod.MostSlots
                             servers.Sort(Arrays.SortArray("TotalInstances", Helper.Sorting.SortDirection.Ascending))
                             servers.Sort(Arrays.SortArray("PeakCpuUsed", Helper.Sorting.SortDirection.Ascending))
                             WriteDebugLog($"After sorting by 'TotalInstances' and then 'AllocatedSlots' fields ascending:")
-                        Case ServerSelectionMethod.SlotsFillThenPeakMemory
+                        Case ServerSelectionMethod.MostServices
                             servers.Sort(Arrays.SortArray("TotalInstances", Helper.Sorting.SortDirection.Ascending))
                             servers.Sort(Arrays.SortArray("PeakMemoryMbUsed", Helper.Sorting.SortDirection.Ascending))
                             WriteDebugLog($"After sorting by 'TotalInstances' and then 'PeakMemoryMbUsed' fields ascending:")
-                        Case ServerSelectionMethod.PeakCPU
+                        Case ServerSelectionMethod.CPULoadBalancing
                             servers.Sort(Arrays.SortArray("TotalInstances", Helper.Sorting.SortDirection.Ascending))
                             servers.Sort(Arrays.SortArray("PeakCpuUsed", Helper.Sorting.SortDirection.Descending))
                             WriteDebugLog($"After sorting by 'TotalInstances' and then 'PeakCpuUsed' fields descending:")
-                        Case ServerSelectionMethod.PeakMemory
+                        Case ServerSelectionMethod.MemoryLoadBalancing
                             servers.Sort(Arrays.SortArray("TotalInstances", Helper.Sorting.SortDirection.Ascending))
                             servers.Sort(Arrays.SortArray("PeakMemoryMbUsed", Helper.Sorting.SortDirection.Descending))
                             WriteDebugLog($"After sorting by 'TotalInstances' and then 'PeakMemoryMbUsed' fields descending:")
-                        Case ServerSelectionMethod.NumberOfSlots
+                        Case ServerSelectionMethod.LessSlots
                             servers.Sort(Arrays.SortArray("TotalInstances", Helper.Sorting.SortDirection.Ascending))
                             servers.Sort(Arrays.SortArray("AllocatedSlots", Helper.Sorting.SortDirection.Ascending))
-                        Case ServerSelectionMethod.NumberOfServices
+                        Case ServerSelectionMethod.LessServices
                             servers.Sort(Arrays.SortArray("TotalInstances", Helper.Sorting.SortDirection.Ascending))
                             servers.Sort(Arrays.SortArray("TotalServers", Helper.Sorting.SortDirection.Ascending))
                         ' Ranking runs only with more than one candidate, so an unknown selection

@@ -75,17 +75,17 @@ Partial Public Class AutomationProcesses
             ' An unrecognised selection method throws before any server is picked, so the
             ' create step is left unchanged.
             Select Case gamePkg.TeamSpeakSelectionMethod
-                Case ServerSelectionMethod.NewestFreeServer
+                Case ServerSelectionMethod.LessSlots
                     teamSpeakServers.Sort(Arrays.SortArray("[Date_Created]"))
-                Case ServerSelectionMethod.OldestFreeServer
+                Case ServerSelectionMethod.RoundRobin
                     teamSpeakServers.Sort(Arrays.SortArray("[Date_Created]"))
-                Case ServerSelectionMethod.FewestOwnerSlotsUsed
+                Case ServerSelectionMethod.CPULoadBalancing
                     teamSpeakServers.Sort(Arrays.SortArray("[Owner_Slots]"))
-                Case ServerSelectionMethod.FewestUsedSlotsFewestOwnerSlotsNewestFreeServer
+                Case ServerSelectionMethod.LessServices
                     teamSpeakServers.Sort(Arrays.SortArray("[Date_Created]", Helper.Sorting.SortDirection.Descending))
-                Case ServerSelectionMethod.FewestUsedSlotsFewestOwnerSlotsOldestFreeServer
+                Case ServerSelectionMethod.MostSlots
                     teamSpeakServers.Sort(Arrays.SortArray("[Date_Created]"))
-                Case ServerSelectionMethod.FewestUsedSlots_FewestOwnerSlots
+                Case ServerSelectionMethod.MostServices
                     teamSpeakServers.Sort(Arrays.SortArray("[Owner_Slots]"))
                 Case Else
                     Throw New NotImplementedException(gamePkg.TeamSpeakSelectionMethod.ToString())

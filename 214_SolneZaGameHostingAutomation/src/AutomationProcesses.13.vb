@@ -222,7 +222,7 @@ Partial Public Class AutomationProcesses
                                         service.Stop("Steam update. " & response)
                                     End If
                                 End If
-                                GameScript.ExecuteEventScripts(Me.CurrentScriptUtility.ScriptEngineManager, ServiceEvent.BeforeSteamUpdateStop, gameObj.Scripts)
+                                GameScript.ExecuteEventScripts(Me.CurrentScriptUtility.ScriptEngineManager, ServiceEvent.BeforeSteamAutoUpdate, gameObj.Scripts)
                                 GameScript.ExecuteEventScripts(Me.CurrentScriptUtility.ScriptEngineManager, ServiceEvent.BeforeSteamUpdate, gameObj.Scripts)
                                 ' Event scripts may already have stopped the service, so Stop
                                 ' is called again only if it is still running.
@@ -333,7 +333,7 @@ Partial Public Class AutomationProcesses
                             ' queued, not once per file.
                             Dim eventScriptUtility As ScriptUtility = service.GetScriptUtility()
                             eventScriptUtility.AddObject("ThisTaskStep", Me)
-                            GameScript.ExecuteEventScripts(eventScriptUtility.ScriptEngineManager, ServiceEvent.WorkshopUpdatesQueued, gameObj.Scripts)
+                            GameScript.ExecuteEventScripts(eventScriptUtility.ScriptEngineManager, ServiceEvent.BeforeWorkshopAutoUpdate, gameObj.Scripts)
                         End If
                     Case "ConsoleCommand"
                         ' Commands are sent only to a running service. Otherwise nothing is
@@ -342,10 +342,10 @@ Partial Public Class AutomationProcesses
                             ' Standard-input web console input is preferred. RCON is used only
                             ' when that is unavailable, with UpdateAppPassword as the RCON
                             ' password.
-                            If gameObj.WebConsole.EnableWebConsole And gameObj.WebConsole.InputSource = WebConsoleInputSource.StandardInput Then
+                            If gameObj.WebConsole.EnableWebConsole And gameObj.WebConsole.InputSource = WebConsoleInputSource.ConsoleCommands Then
                                 Me.WriteLog(String.Format("Executing command: {0}", commandLine))
                                 _server.ServiceManagerService.WriteConsoleCommand(service.ServiceId, commandLine)
-                            ElseIf gameObj.RConProtocol <> GameHosting.SDK.RCONGameType.None Then
+                            ElseIf gameObj.RConProtocol <> GameHosting.SDK.RCONGameType.Disabled Then
                                 Dim rconResponse As String = _server.GameAdminService.ExecuteRConCommand(service.ServiceId, updateAppPassword, commandLine)
                                 If Not String.IsNullOrEmpty(rconResponse) Then
                                     Me.WriteLog(rconResponse)

@@ -259,7 +259,7 @@ Partial Public Class AutomationProcesses
             ' Get the initial service status
             initialServiceStatus = currentService.Status.ServiceStatus
 
-            If selectedGame.Steam.WorkshopStopService AndAlso initialServiceStatus = SolneZa.Interfaces.Server.ServiceStatus.Started Then
+            If selectedGame.Steam.WorkshopStopService AndAlso initialServiceStatus = SolneZa.Interfaces.Server.ServiceStatus.Running Then
                 If isUpdate Then
                     currentService.Stop("Updating steam workshop content")
                 Else
@@ -582,7 +582,7 @@ Partial Public Class AutomationProcesses
                 If isAfterUpdateScriptAvailable Then
                     GameScript.ExecuteEventScripts(scriptUtility.ScriptEngineManager, ServiceEvent.AfterWorkshopUpdate, selectedGame.Scripts)
                 Else
-                    GameScript.ExecuteEventScripts(scriptUtility.ScriptEngineManager, ServiceEvent.AfterWorkshopDownload, selectedGame.Scripts)
+                    GameScript.ExecuteEventScripts(scriptUtility.ScriptEngineManager, ServiceEvent.AfterWorkshopInstall, selectedGame.Scripts)
                     GameScript.ExecuteEventScripts(scriptUtility.ScriptEngineManager, ServiceEvent.AfterWorkshopInstall, selectedGame.Scripts)
                     GameScript.ExecuteEventScripts(scriptUtility.ScriptEngineManager, ServiceEvent.AfterWorkshopUpdate, selectedGame.Scripts)
                 End If
@@ -673,7 +673,7 @@ Partial Public Class AutomationProcesses
 
         Finally
             ' Restart the service if the task completes
-            If selectedGame IsNot Nothing And currentService IsNot Nothing AndAlso (selectedGame.Steam.WorkshopStopService And initialServiceStatus = SolneZa.Interfaces.Server.ServiceStatus.Started) Then
+            If selectedGame IsNot Nothing And currentService IsNot Nothing AndAlso (selectedGame.Steam.WorkshopStopService And initialServiceStatus = SolneZa.Interfaces.Server.ServiceStatus.Running) Then
                 If isUpdate Then
                     currentService.Start("Updating steam workshop content")
                 Else

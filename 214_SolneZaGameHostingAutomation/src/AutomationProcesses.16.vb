@@ -5,6 +5,7 @@ Imports SolneZa.SDK.Mail
 Imports SolneZa.SDK.Objects
 Imports SolneZa.SDK.Scripting
 Imports SolneZa.TaskScheduler.ModuleApi
+Imports Service = SolneZa.GameHosting.SDK.Objects.Service
 
 Partial Public Class AutomationProcesses
     Inherits StepBase
@@ -56,7 +57,7 @@ Partial Public Class AutomationProcesses
 
             ' A service is skipped only when a query reports it running. Services without a
             ' query protocol, and queries that throw, fall through to the reinstall.
-            If CBool(xField.GetValue("OnlyRestoreIfOffline", False)) AndAlso svc.ServiceStatus = SolneZa.Interfaces.Server.ServiceStatus.Online Then
+            If CBool(xField.GetValue("OnlyRestoreIfOffline", False)) AndAlso svc.ServiceStatus = SolneZa.Interfaces.Server.ServiceStatus.Running Then
                 Dim queryGame As New Game(svc.GameId)
                 Try
                     If Not String.IsNullOrEmpty(queryGame.QueryProtocol) Then
@@ -237,7 +238,7 @@ Partial Public Class AutomationProcesses
                 End If
 
                 ' The service may be running, so we will need to take note and start it later
-                Dim stopped As Boolean = (svc.Status.ServiceStatus = SolneZa.Interfaces.Server.ServiceStatus.Online)
+                Dim stopped As Boolean = (svc.Status.ServiceStatus = SolneZa.Interfaces.Server.ServiceStatus.Running)
 
                 If stopped Then
                     svc.Stop("Reinstall.")
@@ -430,7 +431,7 @@ Partial Public Class AutomationProcesses
     ''' and 2 are install, 11 and 12 are reinstall, 13 and 14 have no template keys, and any
     ''' other value throws. Only customer messages get a recipient here.
     ''' </summary>
-    Private Function GetEmailMessages(targetGame As Game, targetService As Service, customer As SolneZa.SDK.Objects.User, eventType As Integer) As List(Of SolneZa.SDK.Mail.MailMessage)
+    Private Function GetEmailMessages(targetGame As Game, targetService As SolneZa.GameHosting.SDK.Objects.Service, customer As SolneZa.SDK.Objects.User, eventType As Integer) As List(Of SolneZa.SDK.Mail.MailMessage)
         Dim emailCollection As New List(Of SolneZa.SDK.Mail.MailMessage)
         Dim emailTemplateSent As Boolean = False
         Dim userPackage As SolneZa.SDK.Objects.UserPackage = Nothing

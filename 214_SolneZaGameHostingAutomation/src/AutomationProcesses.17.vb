@@ -15,7 +15,7 @@ Partial Public Class AutomationProcesses
 
 			File.WriteAllText(IO.Path.Combine(Me.a, scriptFileName), Me.c.a)
 
-			Select Case DirectCast(Me.c.d.an, SolneZa.SDK.Objects.Server).OperatingSystem
+			Select Case DirectCast(Me.c.d._server, SolneZa.SDK.Objects.Server).OperatingSystem
 				Case SolneZa.SDK.Objects.OperatingSystem.Windows
 					' The script path is quoted inside the command, and the whole command is
 					' quoted again in Arguments, so a path with spaces stays one argument.
@@ -23,7 +23,7 @@ Partial Public Class AutomationProcesses
 				Case SolneZa.SDK.Objects.OperatingSystem.Linux
 					Me.c.b.ScriptEngineManager.SetScript("RunCommand", String.Format("<UseShellExecute>true</UseShellExecute>" & vbCrLf & "       							<Path>{0}</Path>" & vbCrLf & "       							<Arguments>""{1}""</Arguments>" & vbCrLf & "       							<WorkingDirectory>{2}</WorkingDirectory>", Me.b, String.Format("/bin/bash ""{0}""", IO.Path.Combine(Me.a, scriptFileName)), IO.Path.Combine(Me.a, scriptFileName)), Me.c.c)
 				Case Else
-					Throw New NotImplementedException(DirectCast(Me.c.d.an, SolneZa.SDK.Objects.Server).OperatingSystem.ToString)
+					Throw New NotImplementedException(DirectCast(Me.c.d._server, SolneZa.SDK.Objects.Server).OperatingSystem.ToString)
 			End Select
 
 
@@ -60,7 +60,7 @@ Partial Public Class AutomationProcesses
 		Friend Sub bn()
 			Try
 				If Not String.IsNullOrEmpty(Me.a) AndAlso Me.a <> "" Then
-					Me.c.b.e.an.GameHostingUtilitiesService.ConfigureGameAccountPermissions(Me.a, Me.c.a.RootDirectory)
+					Me.c.b.e._server.GameHostingUtilitiesService.ConfigureGameAccountPermissions(Me.a, Me.c.a.RootDirectory)
 				End If
 				If Me.b Then
 					Me.c.a.Start("")

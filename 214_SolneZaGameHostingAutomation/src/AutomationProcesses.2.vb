@@ -14,6 +14,7 @@ Imports SolneZa.SDK.Security
 Imports SolneZa.SDK.VirtualFileSystem
 Imports SolneZa.TaskScheduler.SDK.Objects
 Imports User = SolneZa.SDK.Objects.User
+Imports Service = SolneZa.GameHosting.SDK.Objects.Service
 
 Partial Public Class AutomationProcesses
     Inherits SolneZa.TaskScheduler.ModuleApi.StepBase
@@ -229,7 +230,7 @@ Partial Public Class AutomationProcesses
 
                 ' With server-level unique ports, the used IPs are loaded before choosing and
                 ' the new ones recorded after the insert.
-                If gameInfo.Ports.UniquePorts = UniquePorts.ServerLevel Then
+                If gameInfo.Ports.UniquePorts = UniquePorts.Server Then
                     GetUsedIPs()
                 End If
 
@@ -271,7 +272,7 @@ Partial Public Class AutomationProcesses
                 ' Insert runs only for a new row. Up to 5 attempts, 1 second apart, each with
                 ' a fresh key; ServiceId is reset to -1 before a retry. The fifth failure is
                 ' rethrown.
-                If gameService.RowStatus = RowStatus.Pending Then
+                If gameService.RowStatus = RowStatus.[New] Then
                     ' Insert
                     For i As Integer = 1 To 5
                         Try
@@ -302,7 +303,7 @@ Partial Public Class AutomationProcesses
                 taskObj.CustomFields("ParentUserId") = gameService.UserId
                 taskObj.Save()
 
-                If gameInfo.Ports.UniquePorts = UniquePorts.ServerLevel Then
+                If gameInfo.Ports.UniquePorts = UniquePorts.Server Then
                     AddNewIPs()
                 End If
 
@@ -335,15 +336,15 @@ Partial Public Class AutomationProcesses
                             myuser = String.Format("user_vsid{0}", Server.ServerId)
                         Else
                             Select Case gameInfo.Identity.RunAs
-                                Case RunAs.GlobalAccount
+                                Case RunAs.LocalSystem
                                     myuser = Utility.GetDatabaseValue("Game.Servers.LinuxUsername")
-                                Case RunAs.UserCustomAccount
+                                Case RunAs.GameUser
                                     myuser = gameInfo.Identity.UserName
-                                Case RunAs.ServiceUser
+                                Case RunAs.UserPerService
                                     ' Uses the just-inserted ServiceId: a configured name "gs"
                                     ' and ServiceId 42 give "gs42".
                                     myuser = String.Format("{0}{1}", Utility.GetDatabaseValue("Game.Servers.LinuxUsername"), gameService.ServiceId)
-                                Case RunAs.AccountAssociatedWithUser
+                                Case RunAs.UserPerUser
                                     ' The owner's user name is lowercased: "gs" and "Alice"
                                     ' give "gsualice".
                                     myuser = String.Format("{0}u{1}", Utility.GetDatabaseValue("Game.Servers.LinuxUsername"), owner.UserName.ToLower())
@@ -387,8 +388,8 @@ Partial Public Class AutomationProcesses
             End SyncLock
 
             ' Execute create service event script
-            WriteDebugLog(Resources.AutomationProcesses.Message_ExecutingEventScriptsFormat(ServiceEvent.CreateService) & $"New Service: ServiceId = {gameService.ServiceId}")
-            GameScript.ExecuteEventScripts(DynamicServiceLanguageService.ScriptEngineManager, ServiceEvent.CreateService, gameInfo.Scripts)
+            WriteDebugLog(Resources.AutomationProcesses.Message_ExecutingEventScriptsFormat(ServiceEvent.BeforeCreate) & $"New Service: ServiceId = {gameService.ServiceId}")
+            GameScript.ExecuteEventScripts(DynamicServiceLanguageService.ScriptEngineManager, ServiceEvent.BeforeCreate, gameInfo.Scripts)
 
             ' Update Progress
             UpdateProgress(7)
@@ -418,7 +419,7 @@ Partial Public Class AutomationProcesses
                         assignedKey.ServiceId = gameService.ServiceId
                         assignedKey.KeyId = -1 * gameService.ServiceId
                         assignedKey.Reusable = False
-                        assignedKey.RowStatus = RowStatus.Pending
+                        assignedKey.RowStatus = RowStatus.[New]
                         assignedKey.Save()
                     End If
                 End If
@@ -467,7 +468,7 @@ Partial Public Class AutomationProcesses
             End If
 
             ' Perform the installation
-            If gameInfo.Identity.RunAs = RunAs.DockerContainer Then
+            If gameInfo.Identity.RunAs = RunAs.Docker Then
                 ' The Docker type is resolved by name with throwOnError True, so if it cannot
                 ' be loaded the creation fails and rolls back.
                 CType(Activator.CreateInstance(Type.GetType("SolneZa.GameHosting.Automation.DockerAutomationTasks", True)), IDockerAutomation).Create(gameService, createInfo, Me)
@@ -499,7 +500,7 @@ Partial Public Class AutomationProcesses
                             ' Load the task
                             If taskid > 0 Then
                                 Dim deleteTask As New TaskScheduler.SDK.Objects.Task(taskid)
-                                If deleteTask.Status = TaskScheduler.ModuleApi.TaskStatus.Scheduled Or deleteTask.Status = TaskScheduler.ModuleApi.TaskStatus.Pending Then
+                                If deleteTask.Status = TaskScheduler.ModuleApi.TaskStatus.Scheduled Or deleteTask.Status = TaskScheduler.ModuleApi.TaskStatus.NotExecuted Then
                                     Dim steps As ObjectList = TaskScheduler.SDK.Objects.TaskStep.GetTaskSteps(taskid)
                                     For Each dts As TaskScheduler.SDK.Objects.TaskStep In steps
                                         ' ProcessId 2 is the deletion step, the same id used
@@ -548,7 +549,7 @@ Partial Public Class AutomationProcesses
                     deleteTask.CreatedBy = createInfo.CreatedBy
                     deleteTask.RunOnceAt = createInfo.DeleteTimeUtc
                     deleteTask.AddStep(New TaskScheduler.ModuleApi.StepInfo() With {.ModuleId = Arguments.ModuleId, .ProcessId = 2, .ServerId = Server.ServerId, .Arguments = ObjectXml.ObjectToXml(da)})
-                    Dim context As New TaskScheduler.ModuleApi.ModuleCommands()
+                    Dim context As New TaskScheduler.SDK.Objects.ModuleCommands()
                     deleteTask = deleteTask.CreateTask(Server)
                     gameService.CustomFields("CreatedByTaskId") = deleteTask.TaskId
                     ' The deletion task built here has one step, so its step id is 1.
@@ -596,8 +597,8 @@ Partial Public Class AutomationProcesses
                             Throw New Exception(Resources.AutomationProcesses.Message_SteamAccountRequired)
                         End If
 
-                        WriteDebugLog(Resources.AutomationProcesses.Message_ExecutingEventScriptsFormat(ServiceEvent.BeforeInstallGameUpdate) & $"New Service: ServiceId = {gameService.ServiceId}")
-                        GameScript.ExecuteEventScripts(DynamicServiceLanguageService.ScriptEngineManager, ServiceEvent.BeforeInstallGameUpdate, gameInfo.Scripts)
+                        WriteDebugLog(Resources.AutomationProcesses.Message_ExecutingEventScriptsFormat(ServiceEvent.BeforeUpdateInstall) & $"New Service: ServiceId = {gameService.ServiceId}")
+                        GameScript.ExecuteEventScripts(DynamicServiceLanguageService.ScriptEngineManager, ServiceEvent.BeforeUpdateInstall, gameInfo.Scripts)
 
                         ' At least one attempt is made even when retries is 0 or negative.
                         ' Attempts stop as soon as the executable exists.
@@ -645,14 +646,14 @@ Partial Public Class AutomationProcesses
                             End If
                         End If
 
-                        WriteDebugLog(Resources.AutomationProcesses.Message_ExecutingEventScriptsFormat(ServiceEvent.AfterInstallGameUpdate) & $"New Service: ServiceId = {gameService.ServiceId}")
-                        GameScript.ExecuteEventScripts(DynamicServiceLanguageService.ScriptEngineManager, ServiceEvent.AfterInstallGameUpdate, gameInfo.Scripts)
+                        WriteDebugLog(Resources.AutomationProcesses.Message_ExecutingEventScriptsFormat(ServiceEvent.AfterUpdateInstall) & $"New Service: ServiceId = {gameService.ServiceId}")
+                        GameScript.ExecuteEventScripts(DynamicServiceLanguageService.ScriptEngineManager, ServiceEvent.AfterUpdateInstall, gameInfo.Scripts)
                     ElseIf gameInfo.Steam.EnableSteamUpdateTool Then
-                        WriteDebugLog(Resources.AutomationProcesses.Message_ExecutingEventScriptsFormat(ServiceEvent.BeforeInstallGameUpdate) & $"New Service: ServiceId = {gameService.ServiceId}")
-                        GameScript.ExecuteEventScripts(DynamicServiceLanguageService.ScriptEngineManager, ServiceEvent.BeforeInstallGameUpdate, gameInfo.Scripts)
+                        WriteDebugLog(Resources.AutomationProcesses.Message_ExecutingEventScriptsFormat(ServiceEvent.BeforeUpdateInstall) & $"New Service: ServiceId = {gameService.ServiceId}")
+                        GameScript.ExecuteEventScripts(DynamicServiceLanguageService.ScriptEngineManager, ServiceEvent.BeforeUpdateInstall, gameInfo.Scripts)
                         ExecuteSteamUpdate(gameInfo, tempDirectories, ChildProcesses, 94, True, gameService.RootDirectory)
-                        WriteDebugLog(Resources.AutomationProcesses.Message_ExecutingEventScriptsFormat(ServiceEvent.AfterInstallGameUpdate) & $"New Service: ServiceId = {gameService.ServiceId}")
-                        GameScript.ExecuteEventScripts(DynamicServiceLanguageService.ScriptEngineManager, ServiceEvent.AfterInstallGameUpdate, gameInfo.Scripts)
+                        WriteDebugLog(Resources.AutomationProcesses.Message_ExecutingEventScriptsFormat(ServiceEvent.AfterUpdateInstall) & $"New Service: ServiceId = {gameService.ServiceId}")
+                        GameScript.ExecuteEventScripts(DynamicServiceLanguageService.ScriptEngineManager, ServiceEvent.AfterUpdateInstall, gameInfo.Scripts)
                     End If
                 End If
             Catch ex As Exception
@@ -672,8 +673,8 @@ Partial Public Class AutomationProcesses
             End If
 
             ' Execute after install event script
-            WriteDebugLog(Resources.AutomationProcesses.Message_ExecutingEventScriptsFormat(ServiceEvent.AfterInstall) & $"New Service: ServiceId = {gameService.ServiceId}")
-            GameScript.ExecuteEventScripts(DynamicServiceLanguageService.ScriptEngineManager, ServiceEvent.AfterInstall, gameInfo.Scripts)
+            WriteDebugLog(Resources.AutomationProcesses.Message_ExecutingEventScriptsFormat(ServiceEvent.AfterCreate) & $"New Service: ServiceId = {gameService.ServiceId}")
+            GameScript.ExecuteEventScripts(DynamicServiceLanguageService.ScriptEngineManager, ServiceEvent.AfterCreate, gameInfo.Scripts)
 
             UpdateProgress(95)
             CurrentProcessId = 95
@@ -682,7 +683,7 @@ Partial Public Class AutomationProcesses
             WriteLog(Resources.AutomationProcesses.Message_ConfiguringService & $"New Service: ServiceId = {gameService.ServiceId}")
             ' A missing executable fails the creation, except for Docker games or games set to
             ' skip this error.
-            If gameInfo.Identity.RunAs <> RunAs.DockerContainer AndAlso Not gameInfo.Paths.SkipExeError AndAlso Not File.Exists(gameService.Executable) Then
+            If gameInfo.Identity.RunAs <> RunAs.Docker AndAlso Not gameInfo.Paths.SkipExeError AndAlso Not File.Exists(gameService.Executable) Then
                 Throw New FileNotFoundException(Resources.AutomationProcesses.Message_FileNotFoundFormat(gameService.Executable), gameService.Executable)
             End If
 

@@ -148,7 +148,7 @@ Partial Public Class AutomationProcesses
                 ' Only scripts that prompt for variables and run on Reinstall or
                 ' AfterReinstall decide which fields go into the service variables here.
                 ' SwitchGames scripts do not.
-                If (script.PromptVariables And (script.ServiceEvent = ServiceEvent.AfterReinstall Or script.ServiceEvent = ServiceEvent.Reinstall)) Then
+                If (script.PromptVariables And (script.ServiceEvent = ServiceEvent.AfterReinstall Or script.ServiceEvent = ServiceEvent.BeforeReinstall)) Then
                     Dim parser As New ScriptParser(script.ScriptContents, game.GameId)
 
                     ' Add default variables.
@@ -309,7 +309,7 @@ Partial Public Class AutomationProcesses
                     ' concurrent steps that lock the same object from choosing the same free
                     ' port between the search and the allocation.
                     SyncLock LockReinstallObject
-                        If (game.Ports.UniquePorts = UniquePorts.PerGameService) Then
+                        If (game.Ports.UniquePorts = UniquePorts.Universal) Then
                             ' Ports are freed and reallocated only when the target game uses
                             ' per-service unique ports. The condition reads the new game's
                             ' setting, not the old one's.
@@ -334,7 +334,7 @@ Partial Public Class AutomationProcesses
                         ' current IP.
                         FindIpAndPorts(service, game, args_, False, CShort(Me.PercentComplete + 1), 20)
 
-                        If (game.Ports.UniquePorts = UniquePorts.PerGameService) Then
+                        If (game.Ports.UniquePorts = UniquePorts.Universal) Then
                             ' The new ports are reserved inside the same lock that chose them.
                             AllocatePorts()
                         End If
@@ -354,7 +354,7 @@ Partial Public Class AutomationProcesses
             Me.UpdateProgress(Me.PercentComplete)
 
             ' Stop the service if it is currently running.
-            If (service.Status.ServiceStatus = ServiceStatus.Started) Then
+            If (service.Status.ServiceStatus = ServiceStatus.Running) Then
                 ' The server is stopped before scripts and file deletion. Its status from
                 ' before the stop decides whether it is restarted at the end.
                 service.[Stop]("Reinstalling service.")
@@ -362,11 +362,11 @@ Partial Public Class AutomationProcesses
 
             ' Execute event scripts for reinstalling
             If (arguments.SwitchGameTo > 0) Then
-                Me.WriteDebugLog(Resources.AutomationProcesses.Message_ExecutingEventScriptsFormat(ServiceEvent.SwitchGames))
-                GameScript.ExecuteEventScripts(Me.ProcessEngine.ScriptEngineManager, ServiceEvent.SwitchGames, game.Scripts)
+                Me.WriteDebugLog(Resources.AutomationProcesses.Message_ExecutingEventScriptsFormat(ServiceEvent.BeforeGameSwitch))
+                GameScript.ExecuteEventScripts(Me.ProcessEngine.ScriptEngineManager, ServiceEvent.BeforeGameSwitch, game.Scripts)
             Else
-                Me.WriteDebugLog(Resources.AutomationProcesses.Message_ExecutingEventScriptsFormat(ServiceEvent.Reinstall))
-                GameScript.ExecuteEventScripts(Me.ProcessEngine.ScriptEngineManager, ServiceEvent.Reinstall, game.Scripts)
+                Me.WriteDebugLog(Resources.AutomationProcesses.Message_ExecutingEventScriptsFormat(ServiceEvent.BeforeReinstall))
+                GameScript.ExecuteEventScripts(Me.ProcessEngine.ScriptEngineManager, ServiceEvent.BeforeReinstall, game.Scripts)
             End If
 
             ' Iterate over any custom variables in the game that need to be preserved.
@@ -492,17 +492,17 @@ Partial Public Class AutomationProcesses
                     username = $"{Server.ServerId}"
                 Else
                     Select Case game.Identity.RunAs
-                        Case RunAs.Administrator
+                        Case RunAs.LocalSystem
                             username = SolneZa.SDK.Utility.GetDatabaseValue("Server.RootUser")
 
-                        Case RunAs.Custom
+                        Case RunAs.GameUser
                             username = game.Identity.UserName
 
-                        Case RunAs.Service
+                        Case RunAs.UserPerService
                             ' With root user "gs" and ServiceId 42, the account is "gs.42".
                             username = $"{SolneZa.SDK.Utility.GetDatabaseValue("Server.RootUser")}.{service.ServiceId}"
 
-                        Case RunAs.User
+                        Case RunAs.UserPerUser
                             ' The user name is lowercased, so "Player1" gives "gs.player1" for
                             ' root user "gs".
                             username = $"{SolneZa.SDK.Utility.GetDatabaseValue("Server.RootUser")}.{user.UserName.ToLower()}"
@@ -591,8 +591,8 @@ Partial Public Class AutomationProcesses
                         End If
 
                         ' Check for Steam install scripts.
-                        Me.WriteDebugLog(Resources.AutomationProcesses.Message_ExecutingEventScriptsFormat(ServiceEvent.SteamInstall))
-                        GameScript.ExecuteEventScripts(Me.ProcessEngine.ScriptEngineManager, ServiceEvent.SteamInstall, game.Scripts)
+                        Me.WriteDebugLog(Resources.AutomationProcesses.Message_ExecutingEventScriptsFormat(ServiceEvent.BeforeSteamUpdate))
+                        GameScript.ExecuteEventScripts(Me.ProcessEngine.ScriptEngineManager, ServiceEvent.BeforeSteamUpdate, game.Scripts)
 
                         ' Install via Steam
                         For i As Integer = 1 To CInt(IIf(game.Steam.SteamDownloadRetries <= 0, 1, game.Steam.SteamDownloadRetries))
@@ -642,19 +642,19 @@ Partial Public Class AutomationProcesses
                         End If
 
                         ' Check for Steam install scripts.
-                        Me.WriteDebugLog(Resources.AutomationProcesses.Message_ExecutingEventScriptsFormat(ServiceEvent.SteamInstalled))
-                        GameScript.ExecuteEventScripts(Me.ProcessEngine.ScriptEngineManager, ServiceEvent.SteamInstalled, game.Scripts)
+                        Me.WriteDebugLog(Resources.AutomationProcesses.Message_ExecutingEventScriptsFormat(ServiceEvent.AfterSteamUpdate))
+                        GameScript.ExecuteEventScripts(Me.ProcessEngine.ScriptEngineManager, ServiceEvent.AfterSteamUpdate, game.Scripts)
                     ElseIf (game.Steam.EnableSteamUpdateTool) Then
                         ' Check for Steam install scripts.
-                        Me.WriteDebugLog(Resources.AutomationProcesses.Message_ExecutingEventScriptsFormat(ServiceEvent.SteamInstall))
-                        GameScript.ExecuteEventScripts(Me.ProcessEngine.ScriptEngineManager, ServiceEvent.SteamInstall, game.Scripts)
+                        Me.WriteDebugLog(Resources.AutomationProcesses.Message_ExecutingEventScriptsFormat(ServiceEvent.BeforeSteamUpdate))
+                        GameScript.ExecuteEventScripts(Me.ProcessEngine.ScriptEngineManager, ServiceEvent.BeforeSteamUpdate, game.Scripts)
 
                         ' Install via Steam
                         Me.ExecuteSteamCmdUpdate(game, serviceDirectories, Me.ChildProcesses, 94, True, service.RootDirectory)
 
                         ' Check for Steam install scripts.
-                        Me.WriteDebugLog(Resources.AutomationProcesses.Message_ExecutingEventScriptsFormat(ServiceEvent.SteamInstalled))
-                        GameScript.ExecuteEventScripts(Me.ProcessEngine.ScriptEngineManager, ServiceEvent.SteamInstalled, game.Scripts)
+                        Me.WriteDebugLog(Resources.AutomationProcesses.Message_ExecutingEventScriptsFormat(ServiceEvent.AfterSteamUpdate))
+                        GameScript.ExecuteEventScripts(Me.ProcessEngine.ScriptEngineManager, ServiceEvent.AfterSteamUpdate, game.Scripts)
                     End If
                 End If
             Catch ex As Exception
@@ -674,8 +674,8 @@ Partial Public Class AutomationProcesses
             End If
 
             If (arguments.SwitchGameTo > 0) Then
-                Me.WriteDebugLog(Resources.AutomationProcesses.Message_ExecutingEventScriptsFormat(ServiceEvent.AfterSwitchGames))
-                GameScript.ExecuteEventScripts(Me.ProcessEngine.ScriptEngineManager, ServiceEvent.AfterSwitchGames, game.Scripts)
+                Me.WriteDebugLog(Resources.AutomationProcesses.Message_ExecutingEventScriptsFormat(ServiceEvent.AfterGameSwitch))
+                GameScript.ExecuteEventScripts(Me.ProcessEngine.ScriptEngineManager, ServiceEvent.AfterGameSwitch, game.Scripts)
             Else
                 Me.WriteDebugLog(Resources.AutomationProcesses.Message_ExecutingEventScriptsFormat(ServiceEvent.AfterReinstall))
                 GameScript.ExecuteEventScripts(Me.ProcessEngine.ScriptEngineManager, ServiceEvent.AfterReinstall, game.Scripts)
@@ -715,7 +715,7 @@ Partial Public Class AutomationProcesses
             Me.UpdateProgress(Me.PercentComplete)
 
             ' Start the service if it was previously running.
-            If (status.ServiceStatus = ServiceStatus.Started) Then
+            If (status.ServiceStatus = ServiceStatus.Running) Then
                 ' Start the service.
                 Try
                     ' A failed start is swallowed, so the reinstall still counts as successful
@@ -821,7 +821,7 @@ Partial Public Class AutomationProcesses
                 End If
 
                 ' Mark it as finished
-                If (Not service Is Nothing AndAlso service.RowStatus <> RowStatus.Deleted AndAlso service.RowStatus <> RowStatus.Virtual) Then
+                If (Not service Is Nothing AndAlso service.RowStatus <> RowStatus.[New] AndAlso service.RowStatus <> RowStatus.NewModified) Then
                     ' The flag is cleared only when the service was loaded and its row is
                     ' neither deleted nor virtual. Find runs before the flag is set and saved.
                     service.Find()

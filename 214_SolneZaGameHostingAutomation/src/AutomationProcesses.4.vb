@@ -40,18 +40,18 @@ Partial Public Class AutomationProcesses
             ' restarted, and it is returned in the response.
             Dim oldSvcStatus = svc.Status
             'Create script engine
-            ScriptUtility = New SolneZa.SDK.Scripting.ScriptUtility(New ObjectList(_SourceServer, game, user, _DestinationDatacenter))
+            ScriptUtil = New SolneZa.SDK.Scripting.ScriptUtility(New ObjectList(_SourceServer, game, user, _DestinationDatacenter))
             ' The variable name is built from the type name, e.g. "ParentGameHostingMoveInfo".
-            ScriptUtility.ScriptEngineManager.AddVariable($"Parent{moveInfo.[GetType]().Name}", moveInfo)
-            ScriptUtility.ScriptEngineManager.AddVariable(NameOf(AutomationProcesses), Me)
-            ScriptUtility.ScriptEngineManager.AddVariable(NameOf(svc.RootDirectory), svc.RootDirectory)
-            ScriptUtility.AddObject(svc)
+            ScriptUtil.ScriptEngineManager.AddVariable($"Parent{moveInfo.[GetType]().Name}", moveInfo)
+            ScriptUtil.ScriptEngineManager.AddVariable(NameOf(AutomationProcesses), Me)
+            ScriptUtil.ScriptEngineManager.AddVariable(NameOf(svc.RootDirectory), svc.RootDirectory)
+            ScriptUtil.AddObject(svc)
             _CurrentProgress = 10
             UpdateProgress(_CurrentProgress)
-            WriteDebugLog(Resources.AutomationProcesses.Message_ExecutingEventScriptsFormat(ServiceEvent.Move))
+            WriteDebugLog(Resources.AutomationProcesses.Message_ExecutingEventScriptsFormat(ServiceEvent.BeforeMove))
             ' Move event scripts run while the service is still in its pre-move state, before it
             ' is stopped and uninstalled.
-            GameScript.ExecuteEventScripts(ScriptUtility.ScriptEngineManager, ServiceEvent.Move, game.Scripts)
+            GameScript.ExecuteEventScripts(ScriptUtil.ScriptEngineManager, ServiceEvent.BeforeMove, game.Scripts)
             svc.[Stop]("Moving")
             ' The Moving flag and task id are saved before uninstalling. If a later step fails,
             ' Finally clears the flag again.
@@ -77,7 +77,7 @@ Partial Public Class AutomationProcesses
             ' deleted in Finally.
             tempArchiveFilenames.Add(tempArchive)
             WriteLog(Resources.AutomationProcesses.Message_CompressingFilesToFormat(tempArchive))
-            ScriptUtility.Compress(SolneZa.SDK.Misc.Windows.AddSupportForLongPath(svc.RootDirectory), Nothing, tempArchive)
+            _compressor.Compress(SolneZa.SDK.Misc.Windows.AddSupportForLongPath(svc.RootDirectory), Nothing, tempArchive)
             _CurrentProgress = 60
             UpdateProgress(_CurrentProgress)
             ' When the original is kept, it is reconfigured and restarted before the upload. Its
@@ -89,7 +89,7 @@ Partial Public Class AutomationProcesses
                 svc.CustomFields(CommonDatabaseFields.SvcDatabaseFieldNameMoving) = False
                 svc.Save()
                 WriteDebugLog("Service data saved")
-                If oldSvcStatus.ServiceStatus = SolneZa.Interfaces.Server.ServiceStatus.Online Then
+                If oldSvcStatus.ServiceStatus = SolneZa.Interfaces.Server.ServiceStatus.Running Then
                     svc.Start("Moving")
                 End If
             End If

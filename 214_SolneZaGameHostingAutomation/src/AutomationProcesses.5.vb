@@ -7,7 +7,6 @@ Imports SolneZa.TaskScheduler.SDK.Objects
 Partial Public Class AutomationProcesses
 	Inherits SolneZa.TaskScheduler.ModuleApi.StepBase
 
-	Private _server As SolneZa.GameHosting.SDK.Objects.Server
 	Private _datacenter As SolneZa.SDK.Objects.Datacenter
 	Private _percentDecompressed As Double
 	Private _progress As Short
@@ -125,13 +124,13 @@ Partial Public Class AutomationProcesses
 					userName = String.Format("vps{0}", _server.ServerId)
 				Else
 					Select Case game.Identity.RunAs
-						Case RunAs.Administrator
+						Case RunAs.LocalSystem
 							userName = SolneZa.SDK.Utility.GetDatabaseValue("LinuxAdmin")
-						Case RunAs.GameServerOwner
+						Case RunAs.GameUser
 							userName = game.Identity.UserName
-						Case RunAs.MainService
+						Case RunAs.UserPerService
 							userName = String.Format("{0}{1}", SolneZa.SDK.Utility.GetDatabaseValue("LinuxAdmin"), service.ServiceId)
-						Case RunAs.Nobody
+						Case RunAs.UserPerUser
 							userName = String.Format("{0}{1}", SolneZa.SDK.Utility.GetDatabaseValue("LinuxAdmin"), user.UserName.ToLower())
 					End Select
 				End If
@@ -240,9 +239,9 @@ Partial Public Class AutomationProcesses
 			ConfigureUserAccess(service.Identity, service, True)
 
 			' Execute the create scripts
-			WriteDebugLog(Resources.AutomationProcesses.Message_ExecutingEventScriptsFormat(ServiceEvent.Create))
+			WriteDebugLog(Resources.AutomationProcesses.Message_ExecutingEventScriptsFormat(ServiceEvent.BeforeCreate))
 			GameScript.ExecuteEventScripts(ScriptUtil.ScriptEngineManager,
-				ServiceEvent.Create, game.Scripts)
+				ServiceEvent.BeforeCreate, game.Scripts)
 
 			' Runs only on Linux, and only when the file exists and lacks the execute bit.
 			If ((SolneZa.SDK.Misc.Server.GetCurrentOperatingSystem() = SolneZa.SDK.Objects.OperatingSystem.Linux) AndAlso (File.Exists(service.Executable) AndAlso (Not SolneZa.SDK.Misc.Linux.IsExecutable(service.Executable)))) Then

@@ -7,6 +7,7 @@ Imports SolneZa.SDK.Misc
 Imports SolneZa.SDK.Objects
 Imports SolneZa.SDK.Scripting
 Imports SolneZa.TaskScheduler.ModuleApi
+Imports Service = SolneZa.GameHosting.SDK.Objects.Service
 
 Partial Public Class AutomationProcesses
     Inherits StepBase
@@ -133,13 +134,13 @@ Partial Public Class AutomationProcesses
 
             ' execute event scripts (Update / Install)
             If installData.Update Then
-                Me.WriteDebugLog(Resources.AutomationProcesses.Message_ExecutingEventScriptsFormat(ServiceEvent.MODUPDATE))
+                Me.WriteDebugLog(Resources.AutomationProcesses.Message_ExecutingEventScriptsFormat(ServiceEvent.BeforeModUpdate))
                 ' result starts at 0 and each script batch's return value is added to it; a
                 ' non-zero total changes the permissions rule further down.
-                result = GameScript.ExecuteEventScripts(ScriptManager.ScriptEngineManager, ServiceEvent.MODUPDATE, gameMod.Scripts)
+                result = GameScript.ExecuteEventScripts(ScriptManager.ScriptEngineManager, ServiceEvent.BeforeModUpdate, gameMod.Scripts)
             Else
-                Me.WriteDebugLog(Resources.AutomationProcesses.Message_ExecutingEventScriptsFormat(ServiceEvent.MODINSTALL))
-                result = GameScript.ExecuteEventScripts(ScriptManager.ScriptEngineManager, ServiceEvent.MODINSTALL, gameMod.Scripts)
+                Me.WriteDebugLog(Resources.AutomationProcesses.Message_ExecutingEventScriptsFormat(ServiceEvent.BeforeModInstall))
+                result = GameScript.ExecuteEventScripts(ScriptManager.ScriptEngineManager, ServiceEvent.BeforeModInstall, gameMod.Scripts)
             End If
 
             ' Fills filesToDelete and directoriesToDelete with what it writes and adds the
@@ -147,8 +148,8 @@ Partial Public Class AutomationProcesses
             ' undo a failed install.
             DownloadAndExtractFilesToFolder(templateInfo, gameMod, service, tempDirectory, directoriesToDelete, filesToDelete, ChildProcesses, 70S)
 
-            Me.WriteDebugLog(Resources.AutomationProcesses.Message_ExecutingEventScriptsFormat(ServiceEvent.MODAFTERINSTALL))
-            result += GameScript.ExecuteEventScripts(ScriptManager.ScriptEngineManager, ServiceEvent.MODAFTERINSTALL, gameMod.Scripts)
+            Me.WriteDebugLog(Resources.AutomationProcesses.Message_ExecutingEventScriptsFormat(ServiceEvent.AfterModExtractFiles))
+            result += GameScript.ExecuteEventScripts(ScriptManager.ScriptEngineManager, ServiceEvent.AfterModExtractFiles, gameMod.Scripts)
 
             If Not requireScripting Then
                 ' update progress flag (70%)
@@ -167,11 +168,11 @@ Partial Public Class AutomationProcesses
             ' The after-install and after-update scripts run only when the mod has scripts.
             If gameMod.Scripts.Count > 0 Then
                 If installData.Update Then
-                    Me.WriteDebugLog(Resources.AutomationProcesses.Message_ExecutingEventScriptsFormat(ServiceEvent.MODSAFTERUPDATE))
-                    result += GameScript.ExecuteEventScripts(ScriptManager.ScriptEngineManager, ServiceEvent.MODSAFTERUPDATE, gameMod.Scripts)
+                    Me.WriteDebugLog(Resources.AutomationProcesses.Message_ExecutingEventScriptsFormat(ServiceEvent.AfterModUpdate))
+                    result += GameScript.ExecuteEventScripts(ScriptManager.ScriptEngineManager, ServiceEvent.AfterModUpdate, gameMod.Scripts)
                 Else
-                    Me.WriteDebugLog(Resources.AutomationProcesses.Message_ExecutingEventScriptsFormat(ServiceEvent.MODSAFTERINSTALL))
-                    result += GameScript.ExecuteEventScripts(ScriptManager.ScriptEngineManager, ServiceEvent.MODSAFTERINSTALL, gameMod.Scripts)
+                    Me.WriteDebugLog(Resources.AutomationProcesses.Message_ExecutingEventScriptsFormat(ServiceEvent.AfterModInstall))
+                    result += GameScript.ExecuteEventScripts(ScriptManager.ScriptEngineManager, ServiceEvent.AfterModInstall, gameMod.Scripts)
                 End If
             End If
 
@@ -416,8 +417,8 @@ ObjectXml.XmlToObject(Arguments.Arguments, GetType(GameHostingModInstallInfo))
             UpdateProgress(_progress)
 
             ' execute event scripts
-            Me.WriteDebugLog(Resources.AutomationProcesses.Message_ExecutingEventScriptsFormat(ServiceEvent.MODUNINSTALL))
-            result = GameScript.ExecuteEventScripts(ScriptManager.ScriptEngineManager, ServiceEvent.MODUNINSTALL, gameMod.Scripts)
+            Me.WriteDebugLog(Resources.AutomationProcesses.Message_ExecutingEventScriptsFormat(ServiceEvent.BeforeModUninstall))
+            result = GameScript.ExecuteEventScripts(ScriptManager.ScriptEngineManager, ServiceEvent.BeforeModUninstall, gameMod.Scripts)
 
             If gameMod.AddLines.Length > 0 Or gameMod.RemoveLines.Length > 0 Then
                 ProcessAddLines(gameMod, service, gameInfo.CustomVariables, AddLineEvent.Uninstall)
@@ -442,8 +443,8 @@ ObjectXml.XmlToObject(Arguments.Arguments, GetType(GameHostingModInstallInfo))
             service.RemoveFromInstallMods(gameMod)
 
             If gameMod.Scripts.Count > 0 Then
-                Me.WriteDebugLog(Resources.AutomationProcesses.Message_ExecutingEventScriptsFormat(ServiceEvent.MODAFTERUNINSTALL))
-                result += GameScript.ExecuteEventScripts(ScriptManager.ScriptEngineManager, ServiceEvent.MODAFTERUNINSTALL, gameMod.Scripts)
+                Me.WriteDebugLog(Resources.AutomationProcesses.Message_ExecutingEventScriptsFormat(ServiceEvent.AfterModUninstall))
+                result += GameScript.ExecuteEventScripts(ScriptManager.ScriptEngineManager, ServiceEvent.AfterModUninstall, gameMod.Scripts)
             End If
 
             ' Same execute-bit check as install, against the machine running this step.

@@ -8,6 +8,7 @@ Imports SolneZa.GameHosting.SDK
 Imports SolneZa.GameHosting.SDK.Objects
 Imports SolneZa.GameHosting.SDK.Automation
 Imports System.IO
+Imports Service = SolneZa.GameHosting.SDK.Objects.Service
 
 Partial Public Class AutomationProcesses
     Inherits SolneZa.TaskScheduler.ModuleApi.StepBase
@@ -113,8 +114,8 @@ Partial Public Class AutomationProcesses
             End If
 
             ' Execute the update before begin scripts
-            WriteDebugLog(Resources.AutomationProcesses.Message_ExecutingEventScriptsFormat(ServiceEvent.InstallBegin))
-            GameScript.ExecuteEventScripts(ScriptHelper.ScriptEngineManager, ServiceEvent.InstallBegin, update.Scripts)
+            WriteDebugLog(Resources.AutomationProcesses.Message_ExecutingEventScriptsFormat(ServiceEvent.BeforeUpdateInstall))
+            GameScript.ExecuteEventScripts(ScriptHelper.ScriptEngineManager, ServiceEvent.BeforeUpdateInstall, update.Scripts)
 
             ' Install the update
             InstallTemplate(targetGame, update, gameService, extractDirectory, foldersToDelete, filesToDelete, ChildProcesses, CShort(IIf(templateInstall And Not templateMember, -1, 70)))
@@ -130,8 +131,8 @@ Partial Public Class AutomationProcesses
             gameService.InstalledUpdate = update.UniqueUpdateId
 
             ' Execute the update install complete scripts
-            WriteDebugLog(Resources.AutomationProcesses.Message_ExecutingEventScriptsFormat(ServiceEvent.InstallComplete))
-            GameScript.ExecuteEventScripts(ScriptHelper.ScriptEngineManager, ServiceEvent.InstallComplete, update.Scripts)
+            WriteDebugLog(Resources.AutomationProcesses.Message_ExecutingEventScriptsFormat(ServiceEvent.AfterUpdateInstall))
+            GameScript.ExecuteEventScripts(ScriptHelper.ScriptEngineManager, ServiceEvent.AfterUpdateInstall, update.Scripts)
 
             ' Checked after the complete scripts have run. The execute bit is added only when the
             ' file exists and lacks it.
@@ -201,7 +202,7 @@ Partial Public Class AutomationProcesses
             End If
 
             ' Start the server if it was originally started
-            If statusInfo.ServiceStatus = ServiceStatus.Running And Not gameService.Startup = ServiceStartup.Off Then
+            If statusInfo.ServiceStatus = ServiceStatus.Running And Not gameService.Startup = ServiceStartup.Disabled Then
 
                 ' Uses the status read before the stop, and skips the restart when the service's
                 ' startup is Off.
@@ -399,7 +400,7 @@ Partial Public Class AutomationProcesses
 
                 ' Startup is applied through Configure before any files are written. The original
                 ' value saved above is put back after the install.
-                gameService.Startup = ServiceStartup.Off
+                gameService.Startup = ServiceStartup.Disabled
                 gameService.Save()
                 gameService.Configure()
 
@@ -409,7 +410,7 @@ Partial Public Class AutomationProcesses
             UpdateProgress(_progress)
 
             ' Install the map pack
-            If mapPack.MapPackType = MapPackType.Archive Then
+            If mapPack.MapPackType = MapPackType.CompressedMapFiles Then
 
                 ' Archive packs pass Nothing for the file list. Other types pass the selected
                 ' MapFiles.

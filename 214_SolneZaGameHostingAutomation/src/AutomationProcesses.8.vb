@@ -48,7 +48,7 @@ Partial Public Class AutomationProcesses
 
         For Each addLine As GameModAddLine In [Mod].AddLines
             ' An entry with OperatingSystem Unknown applies on every server OS.
-            If addLine.Event = lineEvent AndAlso (addLine.OperatingSystem = SolneZa.SDK.Objects.OperatingSystem.Unknown Or addLine.OperatingSystem = currentServer.OperatingSystem) Then
+            If addLine.Event = lineEvent AndAlso (addLine.OperatingSystem = SolneZa.SDK.Objects.OperatingSystem.Any Or addLine.OperatingSystem = currentServer.OperatingSystem) Then
                 ' Auto-fix relative paths
                 addLine.File = SolneZa.SDK.Misc.FileSystem.FixRelativeFilePath(addLine.File, currentServer.OperatingSystem)
                 ' The file path may contain service properties and custom variables. They are
@@ -60,7 +60,7 @@ Partial Public Class AutomationProcesses
                 Dim fp As String = IO.Path.Combine(gameService.RootDirectory, addLine.File)
                 ' The file must resolve inside the service root. A missing file is allowed only
                 ' for AddToTop and AddToBottom, which create it from an empty line list.
-                If IsPathInsideFolder(gameService.RootDirectory, fp) AndAlso (File.Exists(fp) Or (addLine.AddLineType = AddLineType.AddToTop Or addLine.AddLineType = AddLineType.AddToBottom)) Then
+                If IsPathInsideFolder(gameService.RootDirectory, fp) AndAlso (File.Exists(fp) Or (addLine.AddLineType = AddLineType.StartOfFile Or addLine.AddLineType = AddLineType.EndOfFile)) Then
                     Try
                         Dim lines() As String
                         If File.Exists(fp) Then
@@ -76,7 +76,7 @@ Partial Public Class AutomationProcesses
                             Continue For
                         End If
                         Select Case addLine.AddLineType
-                            Case SolneZa.GameHosting.SDK.Objects.AddLineType.AddToTop
+                            Case SolneZa.GameHosting.SDK.Objects.AddLineType.StartOfFile
                                 ' A VB upper bound of lines.Length gives one extra slot for the
                                 ' new line. For example, 3 lines become 4 slots.
                                 nLinesT = New String(lines.Length) {}
@@ -89,7 +89,7 @@ Partial Public Class AutomationProcesses
                                 Next
                                 File.WriteAllLines(fp, nLinesT)
                                 Continue For
-                            Case SolneZa.GameHosting.SDK.Objects.AddLineType.AddToBottom
+                            Case SolneZa.GameHosting.SDK.Objects.AddLineType.EndOfFile
                                 nLinesT = New String(lines.Length) {}
                                 Dim index2 As Integer = 0
                                 Dim num As Integer = lines.Length - 1
@@ -133,7 +133,7 @@ Partial Public Class AutomationProcesses
                                 End If
                                 If found Then
                                     Select Case addLine.AddLineType
-                                        Case SolneZa.GameHosting.SDK.Objects.AddLineType.AddBefore
+                                        Case SolneZa.GameHosting.SDK.Objects.AddLineType.BeforeFindLine
                                             nLinesT = New String(lines.Length) {}
                                             If loc = 0 Then
                                                 nLinesT(0) = line
@@ -161,7 +161,7 @@ Partial Public Class AutomationProcesses
                                                 File.WriteAllLines(fp, nLinesT)
                                                 Continue For
                                             End If
-                                        Case SolneZa.GameHosting.SDK.Objects.AddLineType.AddAfter
+                                        Case SolneZa.GameHosting.SDK.Objects.AddLineType.AfterFindLine
                                             nLinesT = New String(lines.Length) {}
                                             If loc = lines.Length Then
                                                 Dim index2 As Integer = 0
@@ -191,7 +191,7 @@ Partial Public Class AutomationProcesses
                                                 File.WriteAllLines(fp, nLinesT)
                                                 Continue For
                                             End If
-                                        Case SolneZa.GameHosting.SDK.Objects.AddLineType.Replace
+                                        Case SolneZa.GameHosting.SDK.Objects.AddLineType.ReplaceLine
                                             ' Only the first matching line is replaced. Execution
                                             ' then reaches the Continue For after this Select.
                                             lines(loc) = line
@@ -218,7 +218,7 @@ Partial Public Class AutomationProcesses
             End If
         Next
         For Each removeLine As GameModRemoveLine In [Mod].RemoveLines
-            If removeLine.Event = lineEvent AndAlso (removeLine.OperatingSystem = SolneZa.SDK.Objects.OperatingSystem.Unknown Or removeLine.OperatingSystem = currentServer.OperatingSystem) Then
+            If removeLine.Event = lineEvent AndAlso (removeLine.OperatingSystem = SolneZa.SDK.Objects.OperatingSystem.Any Or removeLine.OperatingSystem = currentServer.OperatingSystem) Then
                 ' Auto-fix relative paths
                 removeLine.File = SolneZa.SDK.Misc.FileSystem.FixRelativeFilePath(removeLine.File, currentServer.OperatingSystem)
                 Dim iParser As New InputParser(removeLine.File, False)
@@ -519,13 +519,13 @@ Partial Public Class AutomationProcesses
                                 ' A Zip archive is extracted into the game files path itself. A
                                 ' TarGZ archive goes into the game's files folder. For any other
                                 ' option, the archive is kept.
-                                Case ExternalDownloadExtractOptions.Zip, ExternalDownloadExtractOptions.TarGZ
+                                Case ExternalDownloadExtractOptions.ExtractToGameInstalls, ExternalDownloadExtractOptions.ExtractToSubFolder
                                     Dim tool As New SolneZa.SDK.Misc.CompressionTools()
                                     tool.ThrowException = True
 
                                     Dim tool_extractTo As String = currentServer.GameFilesPath
 
-                                    If Game.Paths.ExternalDownloadExtractOption = ExternalDownloadExtractOptions.TarGZ Then _
+                                    If Game.Paths.ExternalDownloadExtractOption = ExternalDownloadExtractOptions.ExtractToSubFolder Then _
                                         tool_extractTo = Path.Combine(currentServer.GameFilesPath, Game.Paths.FilesFolderName)
 
                                     If Not Directory.Exists(tool_extractTo) Then Directory.CreateDirectory(tool_extractTo)

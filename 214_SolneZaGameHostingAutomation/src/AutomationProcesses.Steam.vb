@@ -373,7 +373,7 @@ Partial Public Class AutomationProcesses
             ' The csize values are joined with "&", for example "100&200".
             scriptUtil.AddObject("downloadModInfoFromFolder", String.Join("&", pathPlaceholderFileCdn.ToArray()))
             GameScript.ExecuteEventScripts(scriptUtil.ScriptEngineManager,
-                                           ServiceEvent.SteamWorkshopDirectoryInstall, serviceGame.Scripts)
+                                           ServiceEvent.BeforeWorkshopInstall, serviceGame.Scripts)
 
 
             ' The downloaded content folder is deleted right after the install scripts return,
@@ -396,7 +396,7 @@ Partial Public Class AutomationProcesses
             SetResponse(responseXml.ToString())
 
             'get file details and update workflow
-            If workshopFile.RowStatus = SolneZa.SDK.Objects.RowStatus.Active Or workshopFile.RowStatus = SolneZa.SDK.Objects.RowStatus.Deleted Then
+            If workshopFile.RowStatus = SolneZa.SDK.Objects.RowStatus.NotModified Or workshopFile.RowStatus = SolneZa.SDK.Objects.RowStatus.DataModified Then
                 workshopFile.Delete()
             End If
 

@@ -44,7 +44,7 @@ Partial Public Class AutomationProcesses
 
             ' A ClientUser account can be shared by the same user's other ClientUser services, so
             ' it is kept while any of them runs on the same physical server.
-            If serviceGame.Identity.RunAs = RunAs.ClientUser Then
+            If serviceGame.Identity.RunAs = RunAs.UserPerUser Then
                 Dim userServices As SolneZa.SDK.Objects.ObjectList = Service.GetServices(New SolneZa.SDK.Objects.User(removedService.UserId), False)
                 Dim realServer As GameHosting.SDK.Objects.Server = _server
                 ' Virtual servers are mapped to their RealServerId so services on different
@@ -55,7 +55,7 @@ Partial Public Class AutomationProcesses
 
                 For Each userService As Service In userServices
                     ' The removed service is skipped so it cannot keep its own account alive.
-                    If userService.ServiceId <> removedService.ServiceId AndAlso New Game(userService.GameId).Identity.RunAs = RunAs.ClientUser Then
+                    If userService.ServiceId <> removedService.ServiceId AndAlso New Game(userService.GameId).Identity.RunAs = RunAs.UserPerUser Then
                         Dim otherServer As GameHosting.SDK.Objects.Server = GameHosting.SDK.Objects.Server.GetServerFromCache(userService.ServerId)
                         If otherServer.IsVirtual Then
                             otherServer = GameHosting.SDK.Objects.Server.GetServerFromCache(otherServer.RealServerId)

@@ -20,7 +20,7 @@ Imports System.Text.Json
 Imports System.Net.Http
 Imports System.Text
 Imports Newtonsoft.Json
-<WebService(Namespace:="http://www.solneza.example/Monitor/GameHosting/GameAdmin")>
+<WebService(Namespace:="http://www.solneza.com/Monitor/GameHosting/GameAdmin")>
 Public Class GameAdmin
     Inherits Remote.WebServiceBase
     ''' <summary>

@@ -3,7 +3,7 @@ Imports SolneZa.SDK.Remote
 Imports SolneZa.SDK.Misc
 Imports SolneZa.SDK
 
-<WebService(Namespace:="http://www.vendor.example/Monitor/Standard/ModuleApiGateway")>
+<WebService(Namespace:="http://www.solneza.com/Monitor/Standard/ModuleApiGateway")>
 Public Class ModuleApiGateway
     Inherits WebServiceBase
 

@@ -16,7 +16,7 @@ Imports System.Management
 Imports System.Net
 Imports System.Web.Services
 
-<System.Web.Services.WebService(Namespace:="http://www.vendor.example/Monitor/Standard/ServerUtilities")> _
+<System.Web.Services.WebService(Namespace:="http://www.solneza.com/Monitor/Standard/ServerUtilities")> _
 Public Class ServerUtilities
     Inherits SolneZa.SDK.Remote.WebServiceBase
 

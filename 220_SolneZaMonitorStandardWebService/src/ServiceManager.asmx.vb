@@ -11,7 +11,7 @@ Imports SolneZa.SDK.Objects
 Imports SolneZa.SDK.Remote
 Imports SolneZa.SDK.Security
 
-<System.Web.Services.WebService([Namespace]:="http://www.vendor.example/Monitor/Standard/ServiceManager")> _
+<System.Web.Services.WebService([Namespace]:="http://www.solneza.com/Monitor/Standard/ServiceManager")> _
 Public Class ServiceManager
     Inherits WebServiceBase
 
@@ -331,7 +331,7 @@ Public Class ServiceManager
                     db.DateTimeStartQuote, _
                     status.StartTime.ToUniversalTime.ToString(db.DateTimeFormat, CultureInfo.InvariantCulture.DateTimeFormat), _
                     db.DateTimeEndQuote)
-                If status.ServiceStatus = ServiceStatus.Started Then
+                If status.ServiceStatus = ServiceStatus.Running Then
                     db.ExecuteNonQuery(String.Format( _
                         "prc_MonitorUpdateStatus2 {0}, {1}, {2}, {3}, {4}, {5}, {6}", _
                         status.ServiceId, _
@@ -366,7 +366,7 @@ Public Class ServiceManager
         serviceStatusInfo.ServiceStatusTranslated = LanguageManager.GetTranslatedText( _
             Me.[GetType]().Assembly.FullName.Split(","c)(0), _
             GetType(SolneZa.SDK.Resources.Objects.ServiceStatus).ToString(), _
-            serviceStatusInfo.ServiceStatus.ToString(), ClientCulture, Me)
+            serviceStatusInfo.ServiceStatus.ToString(), ClientCulture)
         If String.IsNullOrEmpty(serviceStatusInfo.ServiceStatusTranslated) Then
             serviceStatusInfo.ServiceStatusTranslated = serviceStatusInfo.ServiceStatus.ToString()
         End If

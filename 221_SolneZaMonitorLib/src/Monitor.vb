@@ -33,7 +33,7 @@ Public Class Monitor
 
     Public ReadOnly Property Started As Boolean
         Get
-            Return MonitorConfiguration.Status = ServiceStatus.Started
+            Return MonitorConfiguration.Status = ServiceStatus.Running
         End Get
     End Property
 
@@ -229,7 +229,7 @@ Public Class Monitor
 
             For i As Integer = CType(MonitorConfiguration.ServerComponents, ArrayList).Count - 1 To 0 Step -1
                 Dim c As ServerEnabledComponent = DirectCast(CType(MonitorConfiguration.ServerComponents, ArrayList)(i), ServerEnabledComponent)
-                If (c.Status = ServiceStatus.Started Or c.SeparateProcess) AndAlso (Not (c.ComponentType = ServerComponentType.MonitorService) Or Misc.Server.GetCurrentOperatingSystem() = Objects.OperatingSystem.Linux) Then
+                If (c.Status = ServiceStatus.Running Or c.SeparateProcess) AndAlso (Not (c.ComponentType = ServerComponentType.MonitorService) Or Misc.Server.GetCurrentOperatingSystem() = Objects.OperatingSystem.Linux) Then
                     Try
                         c.Stop()
                     Catch

@@ -149,13 +149,13 @@ Public Class WebHostServiceBase
     End Sub
 
     ''' <summary>
-    ''' An empty web root reports Started without running any server. A Nothing web root throws
-    ''' on Equals and ends in the Catch with Error status.
+    ''' An empty web root reports Running without running any server. A Nothing web root throws
+    ''' on Equals and ends in the Catch with StartError status.
     ''' </summary>
     Public Overridable Sub Start() Implements Interfaces.Server.IMonitorService.Start
         Try
             If _webRoot.Equals(String.Empty) Then
-                _status = Interfaces.Server.ServiceStatus.Started
+                _status = Interfaces.Server.ServiceStatus.Running
                 Exit Sub
             End If
 
@@ -171,7 +171,7 @@ Public Class WebHostServiceBase
             End If
 
         Catch ex As Exception
-            _status = Interfaces.Server.ServiceStatus.Error
+            _status = Interfaces.Server.ServiceStatus.StartError
             LogManager.WriteError(ex)
         End Try
     End Sub
@@ -249,7 +249,7 @@ Public Class WebHostServiceBase
             If Not _setStatusManually Then
                 ConsoleUtilities.ClearLastLine()
                 LogManager.Write(String.Format(_startedMessage, _thisComponent.Name), Interfaces.Logging.LogType.Information)
-                _status = Interfaces.Server.ServiceStatus.Started
+                _status = Interfaces.Server.ServiceStatus.Running
             End If
         Else
             ' The server's own exception is rethrown so Start's Catch records Error and logs
@@ -396,7 +396,7 @@ Public Class WebHostServiceBase
                 If isNotMonoUser Then
                     fastcgiPath = "sudo"
                     ' SOLNEZA_MONO_PATH must be set. TrimEnd on Nothing throws, and Start's
-                    ' Catch turns that into Error status.
+                    ' Catch turns that into StartError status.
                     fastcgiArgs = String.Format("-u {0} {1} {2} {3} -app-dir={4} -lockfile={5}",
                              nobody,
                              Environment.GetEnvironmentVariable("SOLNEZA_MONO_PATH").TrimEnd("/"c),
@@ -433,7 +433,7 @@ Public Class WebHostServiceBase
                 If Not _setStatusManually Then
                     ConsoleUtilities.ClearLastLine()
                     LogManager.Write(String.Format(_startedMessage, _thisComponent.Name), Interfaces.Logging.LogType.Information)
-                    _status = Interfaces.Server.ServiceStatus.Started
+                    _status = Interfaces.Server.ServiceStatus.Running
                 End If
 
                 ' poll pid files, make sure they are running.
@@ -478,7 +478,7 @@ Public Class WebHostServiceBase
                     _webProcess.BeginErrorReadLine()
                     _webProcess.BeginOutputReadLine()
 
-                    ' Started is reported after a fixed 500 ms without waiting for the worker
+                    ' Running is reported after a fixed 500 ms without waiting for the worker
                     ' to listen. _haveStarted is set separately once "Listening on port: "
                     ' appears on stdout.
                     Thread.Sleep(500)
@@ -486,7 +486,7 @@ Public Class WebHostServiceBase
                     If Not _setStatusManually Then
                         ConsoleUtilities.ClearLastLine()
                         LogManager.Write(String.Format(_startedMessage, _thisComponent.Name), Interfaces.Logging.LogType.Information)
-                        _status = Interfaces.Server.ServiceStatus.Started
+                        _status = Interfaces.Server.ServiceStatus.Running
                     End If
 
                     If (Not String.IsNullOrEmpty(Environment.GetEnvironmentVariable("SOLNEZA_RUN_ONCE"))) Then
@@ -513,7 +513,7 @@ Public Class WebHostServiceBase
                     If Not _setStatusManually Then
                         ConsoleUtilities.ClearLastLine()
                         LogManager.Write(String.Format(_startedErrorMessage, _thisComponent.Name), Interfaces.Logging.LogType.Information)
-                        _status = Interfaces.Server.ServiceStatus.Error
+                        _status = Interfaces.Server.ServiceStatus.StartError
                     End If
                 End If
             End If
@@ -661,16 +661,16 @@ Public Class WebHostServiceBase
             LogManager.Write("Stopped " & _thisComponent.Name & ".", Interfaces.Logging.LogType.Information)
             _status = Interfaces.Server.ServiceStatus.Stopped
         Catch ex As Exception
-            _status = Interfaces.Server.ServiceStatus.Error
+            _status = Interfaces.Server.ServiceStatus.StartError
             LogManager.WriteError(ex)
         End Try
     End Sub
 
     ''' <summary>
-    ''' Stop runs only from Started. From any other status, Start is called directly.
+    ''' Stop runs only from Running. From any other status, Start is called directly.
     ''' </summary>
     Public Sub Restart() Implements Interfaces.Server.IMonitorService.Restart
-        If _status = Interfaces.Server.ServiceStatus.Started Then
+        If _status = Interfaces.Server.ServiceStatus.Running Then
             Me.Stop()
         End If
 
@@ -720,9 +720,9 @@ Public Class WebHostServiceBase
         ' into this class.
         mono.EnableRaisingEvents = False
         mono.Dispose()
-        ' A restart happens only while both this service and the monitor report Started. A
+        ' A restart happens only while both this service and the monitor report Running. A
         ' deliberate Stop sets Stopping first, so a worker killed there is not brought back.
-        If Me.Status = Interfaces.Server.ServiceStatus.Started And MonitorConfiguration.Status = Interfaces.Server.ServiceStatus.Started Then
+        If Me.Status = Interfaces.Server.ServiceStatus.Running And MonitorConfiguration.Status = Interfaces.Server.ServiceStatus.Running Then
             Dim i As Integer
             Dim writeLogAndRestart As Boolean
 

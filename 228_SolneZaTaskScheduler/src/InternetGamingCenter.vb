@@ -2,7 +2,7 @@ Imports SolneZa.Interfaces
 Imports SolneZa.SDK.Web.UI
 
 Partial Public Class InternetGamingCenter
-    Inherits InternetModuleBase
+    Inherits Page
 
 #Region " Web Form Designer Generated Code "
 

@@ -2,7 +2,7 @@ Imports SolneZa.Interfaces
 Imports SolneZa.SDK.Web.UI
 
 Partial Public Class ModuleSettings
-    Inherits ControlPanelPage
+    Inherits Page
 
 #Region " Web Form Designer Generated Code "
 

@@ -58,7 +58,7 @@ Partial Friend NotInheritable Class TaskExecutor
         currentStep.Status = status
         currentStep.ReturnValue = response.ReturnValue
         'Retries
-        If currentStep.Status = StepStatus.Cancelled AndAlso currentStep.MaxRetries > currentStep.RetryCount Then
+        If currentStep.Status = StepStatus.Canceled AndAlso currentStep.MaxRetries > currentStep.RetryCount Then
             currentStep.RetryCount = currentStep.RetryCount + 1
             currentStep.Status = StepStatus.Retry 'set back to queue to try again
         End If
@@ -77,7 +77,7 @@ Partial Friend NotInheritable Class TaskExecutor
 
         ' A failure on a step before the final one, whose process says Continue, only marks the
         ' task as not OK and leaves the task status unchanged.
-        If status = StepStatus.Failure AndAlso Me._parentStepID <> currentStep.StepId AndAlso stepProcess.OnFailureAction = StepActions.Continue Then
+        If status = StepStatus.[Error] AndAlso Me._parentStepID <> currentStep.StepId AndAlso stepProcess.OnFailureAction = StepActions.NextStep Then
             Me._bTaskOK = False
         Else
             Select Case currentStep.StepId
@@ -89,13 +89,13 @@ Partial Friend NotInheritable Class TaskExecutor
                         'Update the task status
                         Dim parentTask As New SolneZa.TaskScheduler.SDK.Objects.Task(Me._taskID)
                         Select Case currentStep.Status
-                            Case StepStatus.Success
-                                UpdateTaskWithStatus(parentTask, SolneZa.TaskScheduler.ModuleApi.TaskStatus.Success)
-                            Case StepStatus.Cancelled
-                                UpdateTaskWithStatus(parentTask, SolneZa.TaskScheduler.ModuleApi.TaskStatus.Cancelled)
+                            Case StepStatus.Completed
+                                UpdateTaskWithStatus(parentTask, SolneZa.TaskScheduler.ModuleApi.TaskStatus.Completed)
+                            Case StepStatus.Canceled
+                                UpdateTaskWithStatus(parentTask, SolneZa.TaskScheduler.ModuleApi.TaskStatus.Canceled)
 
                             Case Else
-                                UpdateTaskWithStatus(parentTask, SolneZa.TaskScheduler.ModuleApi.TaskStatus.Failure)
+                                UpdateTaskWithStatus(parentTask, SolneZa.TaskScheduler.ModuleApi.TaskStatus.TaskError)
                         End Select
                     End If
             End Select
@@ -139,9 +139,9 @@ Partial Friend NotInheritable Class TaskExecutor
             Me._userID = currentTask.UserId
 
             Dim processStepsResponses = currentTask.ExecuteModuleCommand("CanProcessTaskStep", currentTask.Source, currentTask.SourceId, currentTask.TaskId)
-            ' If any module answers NotSupported, the task is skipped and its thread entry
+            ' If any module answers ReturnFalse, the task is skipped and its thread entry
             ' dropped, so it can be picked up again later.
-            If processStepsResponses.FindAll(Function(resp) resp.ReturnStatus = ReturnStatus.NotSupported).Count > 0 Then ' no one knows about it
+            If processStepsResponses.FindAll(Function(resp) resp.ReturnStatus = ReturnStatus.ReturnFalse).Count > 0 Then ' no one knows about it
                 If SolneZa.TaskScheduler.Service.Instance.TaskThreads.ContainsKey(currentTask.TaskId) Then
                     SolneZa.TaskScheduler.Service.Instance.TaskThreads.Remove(currentTask.TaskId)
                     LogManager.WriteDebug(My.Resources.LOG_TASK_SKIP_PRELIM, taskID)
@@ -170,7 +170,7 @@ Partial Friend NotInheritable Class TaskExecutor
                             step_.ServerId = serverId
                             step_.ModuleId = sourceStep.ModuleId
                             step_.ProcessId = sourceStep.ProcessId
-                            step_.Status = StepStatus.Queued
+                            step_.Status = StepStatus.NotExecuted
                             step_.Name = sourceStep.ProcessName
                             If rt.CreatedBy > 0 Then
                                 step_.CreatedBy = rt.CreatedBy
@@ -222,35 +222,35 @@ Partial Friend NotInheritable Class TaskExecutor
 
                 Dim run As Boolean = False
                 Select Case step_.Status
-                    Case StepStatus.Success, StepStatus.Working
+                    Case StepStatus.Completed, StepStatus.Executing
                         run = False
-                    Case StepStatus.Queued
+                    Case StepStatus.NotExecuted
                         run = True
                     ' Cancelled steps fall through with run still False and are skipped.
-                    Case StepStatus.Cancelled
+                    Case StepStatus.Canceled
                     Case StepStatus.Retry
 
                         step_.RetryCount = step_.RetryCount + 1
                         step_.Save()
 
                         run = True
-                    Case StepStatus.Failure ' failure :(
-                        ' Stop marks the task as failed and ExecuteReset marks it as successful.
+                    Case StepStatus.[Error] ' failure :(
+                        ' QuitTaskError marks the task as failed and QuitTaskSuccess marks it as successful.
                         ' Both end the run, and the Finally block still closes the thread's
                         ' connection.
                         Select Case step_.OnFailureAction
-                            Case StepActions.Continue
+                            Case StepActions.NextStep
                                 run = False
-                            Case StepActions.Stop
-                                UpdateTaskWithStatus(currentTask, SolneZa.TaskScheduler.ModuleApi.TaskStatus.Failure)
+                            Case StepActions.QuitTaskError
+                                UpdateTaskWithStatus(currentTask, SolneZa.TaskScheduler.ModuleApi.TaskStatus.TaskError)
                                 SyncLock SolneZa.TaskScheduler.Service.Instance.TaskThreads
                                     'Remove if a thread reference exist
                                     SolneZa.TaskScheduler.Service.Instance.TaskThreads.Remove(Me._taskID)
                                 End SyncLock
 
                                 Exit Sub
-                            Case StepActions.ExecuteReset
-                                UpdateTaskWithStatus(currentTask, SolneZa.TaskScheduler.ModuleApi.TaskStatus.Success)
+                            Case StepActions.QuitTaskSuccess
+                                UpdateTaskWithStatus(currentTask, SolneZa.TaskScheduler.ModuleApi.TaskStatus.Completed)
                                 SyncLock SolneZa.TaskScheduler.Service.Instance.TaskThreads
                                     'Remove if a thread reference exist
                                     SolneZa.TaskScheduler.Service.Instance.TaskThreads.Remove(Me._taskID)
@@ -263,7 +263,7 @@ Partial Friend NotInheritable Class TaskExecutor
                     ' A step runs here when its server is this server, directly or through the
                     ' cached RealServerId. Each call to RunTask handles at most one runnable step
                     ' because of Exit For.
-                    If step_.ServerId = SolneZa.SDK.MonitorConfiguration.ThisServerId OrElse Server.GetServerFromCache(step_.ServerId).RealServerId = SolneZa.SDK.MonitorConfiguration.ThisServerId Then
+                    If step_.ServerId = SolneZa.SDK.MonitorConfiguration.ThisServerId OrElse SolneZa.SDK.Objects.Server.GetServerFromCache(step_.ServerId).RealServerId = SolneZa.SDK.MonitorConfiguration.ThisServerId Then
 
                         Dim prevStep As TaskStep = Nothing
                         If x > 0 Then
@@ -276,7 +276,7 @@ Partial Friend NotInheritable Class TaskExecutor
                         Try
                             ' status can be working if we are restarting this task we cannot wait on the LongTask response since that will be cancelled at shutdown (Too long to wait for)
                             Dim remoteResponse = New SolneZa.SDK.Web.References.ModuleApiGateway.CommandResponse()
-                            Dim remoteServer = Server.GetServerFromCache(step_.ServerId)
+                            Dim remoteServer = SolneZa.SDK.Objects.Server.GetServerFromCache(step_.ServerId)
                             LogManager.WriteDebug(My.Resources.LOG_TASK_SERVER_CMD, currentTask.TaskId, step_.StepId, step_.ServerId)
                             ' When the remote server accepts the step, this server drops its
                             ' thread entry and no longer tracks the task.
@@ -301,7 +301,7 @@ Partial Friend NotInheritable Class TaskExecutor
                         Catch ex As Exception
                             step_.AppendToLog(ex.ToString(), -1S, False)
                             step_.Save()
-                            HandleStepResponse(step_.StepId, Nothing, StepStatus.Failure)
+                            HandleStepResponse(step_.StepId, Nothing, StepStatus.[Error])
 
                             ' If the failed step settled the task, the thread entry is dropped.
                             ' Otherwise the whole run is queued again on the thread pool.

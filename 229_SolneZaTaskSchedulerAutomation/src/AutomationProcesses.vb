@@ -1014,7 +1014,7 @@ Public Class AutomationProcesses
             Engine.AddVariable(f, Fields(f))
         Next
 
-        Engine.SetScript(CStr(dt.Rows(0)("Script")), CStr(dt.Rows(0)("Language")), Nothing)
+        Engine.SetScript(CStr(dt.Rows(0)("Language")), CStr(dt.Rows(0)("Script")), Nothing)
         Try
             Engine.Execute()
         Catch

@@ -46,21 +46,35 @@ Public Module TestDatabase
     ''' <summary>
     ''' Points the SDK at database <paramref name="name"/> through the provider the deployed
     ''' settings name (201 MySqlConnectorManager) and loads Emulator.sql into it if it is empty,
-    ''' as the program's start does.
+    ''' as the program's start does. The database is made afresh once per test run, so rows left
+    ''' by an aborted run and an older schema do not carry over.
     ''' </summary>
     Public Sub UseApplicationDatabase(Optional name As String = "solneza_app_tests")
         Dim cs = StartMariaDb(name)
         UseSettings("DatabaseClass", "SolneZa.DatabaseProviders.MySql.MySqlConnectorManager, SolneZa.DatabaseProviders.MySql",
                     "ConnectionString", cs, "IsEncrypted", "false", "DatabasePath", Path.Combine(RepoRoot, "deploy", "Database"))
-        Dim db = SolneZa.SDK.Database.DatabaseManager.CreateDatabaseManager()
-        db.ImportDatabaseIfEmpty()
-        db.Disconnect()
+        If _freshDatabase = name Then Return
+        Dim db = SolneZa.SDK.Database.DatabaseManager.CreateDatabaseManager(False)
+        Try
+            db.ExecuteNonQuery($"DROP DATABASE {name}")
+            db.ExecuteNonQuery($"CREATE DATABASE {name}")
+            db.ExecuteNonQuery($"USE {name}")
+            db.ImportDatabaseIfEmpty()
+            _freshDatabase = name
+        Finally
+            db.Disconnect()
+        End Try
     End Sub
 
-    ''' <summary>Replaces the SDK's application settings with these keys (plus the debug switches it reads).</summary>
+    Private _freshDatabase As String
+
+    ''' <summary>Replaces the SDK's application settings with these keys (plus the switches and folders it reads, as deploy/bin's config sets them; the folders go to the temp folder).</summary>
     Public Sub UseSettings(ParamArray pairs As String())
         Dim settings As New NameValueCollection From {
-            {"IsDebugEnabled", "false"}, {"IsDebugSqlEnabledFromWebConfig", "false"}}
+            {"IsDebugEnabled", "false"}, {"IsDebugSqlEnabledFromWebConfig", "false"}, {"Cache.Enabled", "false"}}
+        For Each folder In {"SharedPath", "LogPath", "CachePath", "TempPath", "BackupPath"}
+            settings(folder) = Path.Combine(Path.GetTempPath(), "solneza-tests", folder)
+        Next
         For i = 0 To pairs.Length - 1 Step 2
             settings(pairs(i)) = pairs(i + 1)
         Next

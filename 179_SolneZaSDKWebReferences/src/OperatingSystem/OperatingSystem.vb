@@ -43,6 +43,13 @@ Namespace OperatingSystem
         End Function
         
         '''<remarks/>
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://www.solneza.com/Monitor/Standard/OperatingSystem/GetProcessMemoryUsage", RequestNamespace:="http://www.solneza.com/Monitor/Standard/OperatingSystem", ResponseNamespace:="http://www.solneza.com/Monitor/Standard/OperatingSystem", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+        Public Function GetProcessMemoryUsage(ByVal pid As Integer, ByVal recursive As Boolean) As Double
+            Dim results() As Object = Me.Invoke("GetProcessMemoryUsage", New Object() {pid, recursive})
+            Return CType(results(0),Double)
+        End Function
+        
+        '''<remarks/>
         <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://www.solneza.com/Monitor/Standard/OperatingSystem/IsPortAvailableCheckModules", RequestElementName:="IsPortAvailableCheckModules", RequestNamespace:="http://www.solneza.com/Monitor/Standard/OperatingSystem", ResponseElementName:="IsPortAvailableCheckModulesResponse", ResponseNamespace:="http://www.solneza.com/Monitor/Standard/OperatingSystem", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped),  _
          System.Web.Services.WebMethodAttribute(MessageName:="IsPortAvailable1")>  _
         Public Overloads Function IsPortAvailable(ByVal ipAddress As String, ByVal port As Integer, ByVal checkModules As Boolean) As Boolean

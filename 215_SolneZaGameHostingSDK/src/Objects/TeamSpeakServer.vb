@@ -32,8 +32,8 @@ Public Class TeamSpeakServer : Inherits ObjectBase
 		SelectColumns.Add("*")
 		' These computed columns exist only in loaded rows. PreSave removes them before writing,
 		' and their values are cached in backing fields first.
-		SelectColumns.Add("Slots", SqlFunction.Aggregate, "NumberOfSlots")
-		SelectColumns.Add("TS_Id", SqlFunction.Aggregate, "NumberOfServices")
+		SelectColumns.Add("Slots", SqlFunction.Sum, "NumberOfSlots")
+		SelectColumns.Add("TS_Id", SqlFunction.Count, "NumberOfServices")
 		SelectColumns.Add("DC_Name", SqlFunction.None, "DatacenterName")
 		RowStatus = RowStatus.[New]
 		ExcludeReplaceProperties = "TS_Id,NumberOfSlots,NumberOfServices,DatacenterName".Split(","c)

@@ -66,7 +66,7 @@ Namespace SystemMonitor
                 SDK.LogManager.Write(SolneZa.MonitorLib.SystemMonitor.Constants.SERVICE_NAME & ": " & Me.monitorService.Name & " service started", Interfaces.Logging.LogType.Information)
                 _ServiceStatus = ServiceStatus.Running
             Catch ex As Exception
-                _ServiceStatus = ServiceStatus.Error
+                _ServiceStatus = ServiceStatus.StartError
                 SDK.LogManager.WriteError(ex)
             Finally
                 If disconnectConnection = True Then SDK.Database.DatabaseManager.DisconnectThreadConnection()
@@ -88,7 +88,7 @@ Namespace SystemMonitor
                 SDK.Misc.ConsoleUtilities.ClearLastLine()
                 SDK.LogManager.Write(SolneZa.MonitorLib.SystemMonitor.Constants.SERVICE_NAME & ": " & Me.monitorService.Name & " service stopped", Interfaces.Logging.LogType.Information)
             Catch ex As Exception
-                _ServiceStatus = ServiceStatus.Error
+                _ServiceStatus = ServiceStatus.StartError
                 SDK.LogManager.WriteError(ex)
             End Try
         End Sub

@@ -439,6 +439,11 @@ Namespace Database
             Return GetValue(key, Nothing)
         End Function
 
+        ''' <summary>Gets a value from the document converted to T (T's default when the key is absent).</summary>
+        Public Function GetValue(Of T)(ByVal key As String) As T
+            Return CType(GetValue(key, Nothing), T)
+        End Function
+
         ''' <summary>
         '''     Gets a value from the document.
         ''' </summary>

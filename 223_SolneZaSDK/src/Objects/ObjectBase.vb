@@ -1757,7 +1757,7 @@ Namespace Objects
                 Next
 
                 Dim maxColumns As New ColumnList
-                maxColumns.Add(KeyColumns(keyIndex), SqlFunction.Max, "MaxValue")
+                maxColumns.Add(KeyColumns(keyIndex), SqlFunction.Max, "MaxKey")
                 Dim LocalData As DataTable = GetDatabaseManager.TableSelect(maxColumns, New TableList(TableName), keyWhere, Nothing)
 
                 If LocalData Is Nothing Then
@@ -1844,7 +1844,7 @@ Namespace Objects
                         Return True
                     Else
                         Dim maxColumns As New ColumnList
-                        maxColumns.Add(KeyColumns(0), SqlFunction.Max, "MaxValue")
+                        maxColumns.Add(KeyColumns(0), SqlFunction.Max, "MaxKey")
                         ' Without random keys the new key is the table-wide MAX plus one, or 1
                         ' when the table is empty.
                         Dim LocalData As DataTable = GetDatabaseManager.TableSelect(maxColumns, New TableList(TableName), New WhereList)

@@ -554,6 +554,11 @@ Public Class Service
         Return Start(String.Empty, String.Empty, String.Empty)
     End Function
 
+    ''' <summary>Called by the automation with the reason it gives; no user or client address.</summary>
+    Public Function Start(ByVal description As String) As ServiceStatusInfo
+        Return Start(description, String.Empty, String.Empty)
+    End Function
+
     Public Function Start(ByVal description As String, userName As String, clientIP As String) As ServiceStatusInfo
         Dim cacheKey As String = String.Format(StatusCacheKey, ServiceId)
 
@@ -605,6 +610,11 @@ Public Class Service
         Return [Stop](String.Empty, String.Empty, String.Empty)
     End Function
 
+    ''' <summary>Called by the automation with the reason it gives; no user or client address.</summary>
+    Public Function [Stop](ByVal description As String) As ServiceStatusInfo
+        Return [Stop](description, String.Empty, String.Empty)
+    End Function
+
     Public Function [Stop](ByVal description As String, userName As String, clientIP As String) As ServiceStatusInfo
         Dim cacheKey As String = String.Format(StatusCacheKey, ServiceId)
         Dim server As Server = Server.GetServerFromCache(ServerId)
@@ -647,6 +657,11 @@ Public Class Service
 
     Public Function Restart() As ServiceStatusInfo
         Return Restart(String.Empty, String.Empty, String.Empty)
+    End Function
+
+    ''' <summary>Called by the automation with the reason it gives; no user or client address.</summary>
+    Public Function Restart(ByVal description As String) As ServiceStatusInfo
+        Return Restart(description, String.Empty, String.Empty)
     End Function
 
     Public Function Restart(ByVal description As String, userName As String, clientIP As String) As ServiceStatusInfo

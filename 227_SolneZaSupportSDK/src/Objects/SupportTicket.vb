@@ -23,8 +23,8 @@ Public Class SupportTicket
         SelectTables.Add("ModuleSupportCategories")
         SelectColumns.Add("*")
         SelectColumns.Add("Name", SqlFunction.None, "SupportCategoryName")
-        SelectWhere.Add("ModuleSupportTickets.UserId", ColumnOperator.Equal, "ModuleSupportCategories.UserId")
-        SelectWhere.Add("ModuleSupportCategories.SupportCategoryId", ColumnOperator.Equal, "ModuleSupportTickets.SupportCategoryId")
+        SelectWhere.Add("ModuleSupportTickets.UserId", ColumnOperator.TableEqual, "ModuleSupportCategories.UserId")
+        SelectWhere.Add("ModuleSupportCategories.SupportCategoryId", ColumnOperator.TableEqual, "ModuleSupportTickets.SupportCategoryId")
         SetValue("UserId", -1)
         SetValue("TicketId", -1)
         UseApplicationDataField = False
@@ -381,7 +381,7 @@ Public Class SupportTicket
         End If
 
         If String.IsNullOrEmpty(UniqueId) Then SetValue("UniqueId", SolneZa.SDK.Misc.Random.RandomString(8, True, True).ToUpper())
-        If Me.RowStatus = RowStatus.[New] Then
+        If Me.RowStatus = RowStatus.[New] Or Me.RowStatus = RowStatus.NewModified Then
             CreatedOn = Now.ToUniversalTime
             LastResponse = Now.ToUniversalTime
             If Utility.IsWebEnvironment() Then

@@ -271,7 +271,7 @@ Public Class SupportTicketReply
     Protected Overrides Function PreSave() As Boolean
         If MyBase.PreSave Then
             ' Only new rows are stamped, so updates keep the original time and name.
-            If RowStatus = SolneZa.SDK.Objects.RowStatus.[New] Then
+            If RowStatus = SolneZa.SDK.Objects.RowStatus.[New] Or RowStatus = SolneZa.SDK.Objects.RowStatus.NewModified Then
                 ' Stored in UTC; the CreatedOn getter converts it back to local time.
                 Me.CreatedOn = Now.ToUniversalTime()
                 ' New rows saved here get an empty CreatedByName, which OwnerName returns when

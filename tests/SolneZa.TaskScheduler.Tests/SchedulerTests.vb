@@ -1,0 +1,102 @@
+Imports SolneZa.SDK
+Imports SolneZa.SDK.Database
+Imports SolneZa.TaskScheduler.ModuleApi
+Imports Task = SolneZa.TaskScheduler.SDK.Objects.Task
+Imports TaskStep = SolneZa.TaskScheduler.SDK.Objects.TaskStep
+
+''' <summary>A module process for the tests: "Echo" answers its arguments, "Fail" throws.</summary>
+Public Class EchoStep
+    Inherits StepBase
+
+    Public Overrides Sub Start()
+        Select Case Arguments.Command
+            Case "Echo"
+                WriteLog("echo " & Arguments.Arguments)
+                SetResponse(Arguments.Arguments)
+            Case Else
+                Throw New InvalidOperationException("step failed on purpose")
+        End Select
+    End Sub
+End Class
+
+''' <summary>
+''' The scheduler component (228 Service) against the MariaDB of deploy/db.sh: a task whose time
+''' has come is picked up and its steps run through their module process.
+''' </summary>
+<Collection("SDK settings")>
+Public Class SchedulerTests
+
+    ''' <summary>
+    ''' The test's own domain stands for the monitor's default domain; its module processes are
+    ''' registered under its messenger's module id, so their steps run here.
+    ''' </summary>
+    Private Shared Sub PrepareDatabase()
+        TestDatabase.UseApplicationDatabase("solneza_scheduler_tests")
+        AppDomain.CurrentDomain.SetData("IsDefaultAppDomain", True)
+        MonitorConfiguration.ThisServerId = 1
+        Dim db = DatabaseManager.CreateDatabaseManager()
+        Try
+            db.ExecuteNonQuery("DELETE FROM TasksTable")
+            db.ExecuteNonQuery("DELETE FROM TaskSchedulerSteps")
+            db.ExecuteNonQuery("DELETE FROM tblModuleProcess WHERE ModuleId = 'SolneZa'")
+            db.ExecuteNonQuery("INSERT INTO tblModuleProcess (ModuleId, ProcessId, TaskCategory, ProcessClass, Command, Name, Enabled) VALUES " &
+                               "('SolneZa', 1, 2, 'SolneZa.Tests.EchoStep, SolneZa.TaskScheduler.Tests', 'Echo', 'Echo', 1), " &
+                               "('SolneZa', 2, 2, 'SolneZa.Tests.EchoStep, SolneZa.TaskScheduler.Tests', 'Fail', 'Fail', 1)")
+        Finally
+            db.Disconnect()
+        End Try
+    End Sub
+
+    Private Shared Function CreateDueTask(ParamArray processIds As Integer()) As Integer
+        Dim info As New TaskInfo With {.DisplayName = "scheduler test", .UserId = 1, .RunOnceAt = Date.UtcNow.AddMinutes(-1)}
+        For Each processId In processIds
+            info.AddStep(New StepInfo("step " & processId, "SolneZa", processId, 1, "hello " & processId))
+        Next
+        Return info.CreateTask(New SolneZa.SDK.Objects.Server With {.ServerId = 1}).TaskId
+    End Function
+
+    Private Shared Function WaitForEnd(taskId As Integer) As Task
+        Dim deadline = Date.UtcNow.AddSeconds(30)
+        Do
+            Threading.Thread.Sleep(200)
+            Dim current As New Task(taskId)
+            If current.Status = TaskStatus.Completed OrElse current.Status = TaskStatus.TaskError OrElse Date.UtcNow > deadline Then Return current
+        Loop
+    End Function
+
+    <MariaDbFact>
+    Public Sub DueTask_RunsItsStepsInOrder()
+        PrepareDatabase()
+        Dim taskId = CreateDueTask(1, 1)
+        Dim scheduler As New SolneZa.TaskScheduler.Service()
+        scheduler.Start()
+        Try
+            Assert.Equal(TaskStatus.Completed, WaitForEnd(taskId).Status)
+            For stepId = 1 To 2
+                Dim ranStep As New TaskStep(taskId, stepId)
+                Assert.Equal(StepStatus.Completed, ranStep.Status)
+                Assert.Equal("hello 1", ranStep.ReturnValue)
+                Assert.Contains("echo hello 1", ranStep.LogText)
+            Next
+        Finally
+            scheduler.Stop()
+        End Try
+    End Sub
+
+    <MariaDbFact>
+    Public Sub FailingFinalStep_EndsTaskInErrorWithItsException()
+        PrepareDatabase()
+        Dim taskId = CreateDueTask(2)
+        Dim scheduler As New SolneZa.TaskScheduler.Service()
+        scheduler.Start()
+        Try
+            Assert.Equal(TaskStatus.TaskError, WaitForEnd(taskId).Status)
+            Dim failedStep As New TaskStep(taskId, 1)
+            Assert.Equal(StepStatus.[Error], failedStep.Status)
+            Assert.Contains("step failed on purpose", failedStep.LogText)
+        Finally
+            scheduler.Stop()
+        End Try
+    End Sub
+
+End Class

@@ -1,0 +1,27 @@
+Imports SolneZa.TaskScheduler.SDK.Objects
+
+''' <summary>The recurring task's rule for its next run (230 RecurringTask.GetNextRunTimeUtc).</summary>
+Public Class TriggerTests
+
+    Private Shared Function Utc(day As Integer, hour As Integer, minute As Integer) As Date
+        Return New Date(2026, 1, day, hour, minute, 0, DateTimeKind.Utc)
+    End Function
+
+    <Fact>
+    Public Sub NextRunTime_FollowsDailyTriggerRepeatAndOneTimeEnd()
+        Dim everyOtherDay As New Trigger With {.TriggerType = TriggerType.Daily,
+            .Daily = New TriggerDaily With {.StartTimeUtc = Utc(5, 9, 0), .RecurDays = 2}}
+        ' Runs on the 5th, 7th, 9th at 09:00: after a run on the 6th the next is the 7th.
+        Assert.Equal(Utc(7, 9, 0), RecurringTask.GetNextRunTimeUtc(Utc(6, 10, 0), {everyOtherDay}))
+
+        ' Repeated every 15 minutes for an hour: after 09:40 comes 09:45.
+        everyOtherDay.RepeatEvery = 15
+        everyOtherDay.RepeatFor = 60
+        Assert.Equal(Utc(7, 9, 45), RecurringTask.GetNextRunTimeUtc(Utc(7, 9, 40), {everyOtherDay}))
+
+        ' A one-time trigger that has passed gives the 1900 "no further run" mark.
+        Dim once As New Trigger With {.TriggerType = TriggerType.OneTime, .OneTime = New TriggerOneTime With {.StartTimeUtc = Utc(5, 9, 0)}}
+        Assert.Equal(1900, RecurringTask.GetNextRunTimeUtc(Utc(6, 0, 0), {once}).Year)
+    End Sub
+
+End Class
