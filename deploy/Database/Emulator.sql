@@ -1815,8 +1815,8 @@ INSERT INTO `MonitorComponent` (`ModuleId`, `ComponentId`, `ComponentType`, `Dis
  `Description`, `Description2`, `ComponentClass`, `ComponentRegKey`) VALUES
  ('{E8EE0EB0-429C-4095-BA19-C583A92B35DC}', 1, 1, 1, 1, 1, 'Monitor', 'Monitor', 'Monitor web services', '', 'SolneZa.MonitorLib.MonitorWebService, SolneZa.MonitorLib', ''),
  ('{E8EE0EB0-429C-4095-BA19-C583A92B35DC}', 2, 1, 2, 1, 1, 'Control Panel', 'ControlPanel', 'Control panel web site', '', 'SolneZa.MonitorLib.PublicWebService, SolneZa.MonitorLib', ''),
- ('{E8EE0EB0-429C-4095-BA19-C583A92B35DC}', 3, 0, 3, 1, 1, 'System Monitor', 'SystemMonitor', 'Memory, CPU and file transfer monitor', '', 'SolneZa.MonitorLib.SystemMonitor.Service, SolneZa.MonitorLib', ''),
- ('{E8EE0EB0-429C-4095-BA19-C583A92B35DC}', 4, 0, 4, 1, 1, 'FTP Server', 'FtpServer', 'FTP and SFTP server', '', 'SolneZa.FtpServer.Service, SolneZa.FtpServer', ''),
+ ('{E8EE0EB0-429C-4095-BA19-C583A92B35DC}', 3, 2, 3, 1, 1, 'System Monitor', 'SystemMonitor', 'Memory, CPU and file transfer monitor', '', 'SolneZa.MonitorLib.SystemMonitor.Service, SolneZa.MonitorLib', ''),
+ ('{E8EE0EB0-429C-4095-BA19-C583A92B35DC}', 4, 2, 4, 1, 1, 'FTP Server', 'FtpServer', 'FTP and SFTP server', '', 'SolneZa.FtpServer.Service, SolneZa.FtpServer', ''),
  ('TaskScheduler', 1, 0, 5, 1, 1, 'Task Scheduler', 'TaskScheduler', 'Runs scheduled tasks', '', 'SolneZa.TaskScheduler.Service, SolneZa.TaskScheduler', '');
 
 INSERT INTO `ModuleXref` (`ModuleID`, `ComponentID`, `Name`, `CommandName`, `Description`, `ComponentType`, `Visible`) VALUES
