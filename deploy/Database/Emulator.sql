@@ -1822,8 +1822,8 @@ INSERT INTO `MonitorComponent` (`ModuleId`, `ComponentId`, `ComponentType`, `Dis
 INSERT INTO `ModuleXref` (`ModuleID`, `ComponentID`, `Name`, `CommandName`, `Description`, `ComponentType`, `Visible`) VALUES
  ('{E8EE0EB0-429C-4095-BA19-C583A92B35DC}', 1, 'Monitor', 'Monitor', 'Monitor web services', 1, 1),
  ('{E8EE0EB0-429C-4095-BA19-C583A92B35DC}', 2, 'Control Panel', 'ControlPanel', 'Control panel web site', 1, 1),
- ('{E8EE0EB0-429C-4095-BA19-C583A92B35DC}', 3, 'System Monitor', 'SystemMonitor', 'Memory, CPU and file transfer monitor', 0, 1),
- ('{E8EE0EB0-429C-4095-BA19-C583A92B35DC}', 4, 'FTP Server', 'FtpServer', 'FTP and SFTP server', 0, 1),
+ ('{E8EE0EB0-429C-4095-BA19-C583A92B35DC}', 3, 'System Monitor', 'SystemMonitor', 'Memory, CPU and file transfer monitor', 2, 1),
+ ('{E8EE0EB0-429C-4095-BA19-C583A92B35DC}', 4, 'FTP Server', 'FtpServer', 'FTP and SFTP server', 2, 1),
  ('TaskScheduler', 1, 'Task Scheduler', 'TaskScheduler', 'Runs scheduled tasks', 0, 1);
 
 INSERT INTO `MonitorComponentEnabled` (`ModuleId`, `ComponentId`, `ServerId`, `SeparateProcess`, `MaxThreshold`, `MinThreshold`) VALUES
