@@ -87,6 +87,12 @@ Public MustInherit Class StepBase
         RaiseEvent MessageNotification(Me, New StepMessageEventArgs(WriteLogMessage, message, _progress, True))
     End Sub
 
+    ''' <summary>Adds a line that the log shows only in debug mode and reports the progress reached with it.</summary>
+    Public Sub WriteDebugLog(ByVal message As String, ByVal progress As Short)
+        _progress = progress
+        RaiseEvent MessageNotification(Me, New StepMessageEventArgs(WriteLogMessage, message, progress, True))
+    End Sub
+
     ''' <summary>Replaces the last line of the step's log, e.g. a running download count.</summary>
     Public Sub RewriteLastLogEntry(ByVal message As String, ByVal progress As Short, ByVal debug As Boolean)
         _progress = progress

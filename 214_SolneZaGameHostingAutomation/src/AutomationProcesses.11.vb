@@ -11,6 +11,7 @@ Imports SolneZa.SDK.Misc
 Imports Server = SolneZa.GameHosting.SDK.Objects.Server
 Imports Service = SolneZa.GameHosting.SDK.Objects.Service
 Imports ApiConfig = SolneZa.SDK.Objects.ApiConfig
+Imports UserPackage = SolneZa.SDK.Objects.UserPackage
 
 Partial Public Class AutomationProcesses
     Inherits SolneZa.TaskScheduler.ModuleApi.StepBase

@@ -9,6 +9,9 @@ Imports SolneZa.TaskScheduler.ModuleApi
 Imports SolneZa.GameHosting.SDK.Automation
 Imports SolneZa.TaskScheduler.SDK
 Imports System.Threading
+Imports SolneZa.GameHosting.SDK.Objects.Extensions
+Imports ApiConfig = SolneZa.SDK.Objects.ApiConfig
+Imports UserPackage = SolneZa.SDK.Objects.UserPackage
 
 Partial Public Class AutomationProcesses
     Inherits StepBase
@@ -201,7 +204,8 @@ Partial Public Class AutomationProcesses
                                     WriteDebugLog(String.Format("Configuring File System permission for folder {0}", destinationDirectory.FullName))
                                 End If
 
-                                Dim LinOwnerSuccess = SolneZa.SDK.Misc.Linux.SetDirectoryOwnerAutoDetect(destinationDirectory.FullName, False)
+                                SolneZa.SDK.Misc.Linux.SetDirectoryOwnerAutoDetect(destinationDirectory.FullName, False)
+                                Dim LinOwnerSuccess As Boolean = True
 
                                 If SolneZa.SDK.Utility.IsDebugEnabled() Then
                                     WriteDebugLog(String.Format("File Permissions Changed {1} for {0}", destinationDirectory.FullName, LinOwnerSuccess))
@@ -279,7 +283,7 @@ Partial Public Class AutomationProcesses
         ' Custom field key recording the one-time command line applied to this service.
         Dim cmdLineKey As String = String.Format("{0}-PrevCmdLineID", GameHostingServices.MapProcessCallerFunctionToKey)
         Dim gameService As New SolneZa.GameHosting.SDK.Objects.Service(CInt(response("ServerId")))
-        ValidateAccessToService(gameService)
+        CheckServiceSecurity(gameService)
         Dim serviceGame As New Game(gameService.GameId)
         Dim cmdLineId As String = response("CustomCmdLine")
         ' CBool on these flags throws if the argument is missing or not a boolean string.

@@ -234,9 +234,9 @@ Partial Public Class AutomationProcesses
                                 ' The service is passed to RunSteamCmd only when
                                 ' RunAsServiceUser is set.
                                 If gameObj.Steam.RunAsServiceUser Then
-                                    exitCode = Me.RunSteamCmd(gameObj, foldersToDelete, Me.ChildProcesses, 100S, True, steamUser, steamPassword, String.Empty, service.RootDirectory, service, True)
+                                    exitCode = Me.DownloadSteamGameCmd(gameObj, foldersToDelete, Me.ChildProcesses, 100S, True, steamUser, steamPassword, String.Empty, service.RootDirectory, service, True)
                                 Else
-                                    exitCode = Me.RunSteamCmd(gameObj, foldersToDelete, Me.ChildProcesses, 100S, True, steamUser, steamPassword, String.Empty, service.RootDirectory, Nothing, True)
+                                    exitCode = Me.DownloadSteamGameCmd(gameObj, foldersToDelete, Me.ChildProcesses, 100S, True, steamUser, steamPassword, String.Empty, service.RootDirectory, Nothing, True)
                                 End If
 
                                 ' Build and version data are recorded only when SteamCMD exits
@@ -279,7 +279,7 @@ Partial Public Class AutomationProcesses
                             ' On Linux, file permissions are reset after SteamCMD or the
                             ' update tool has written files.
                             If _server.OperatingSystem = SolneZa.SDK.Objects.OperatingSystem.Linux Then
-                                Me.SetLinuxFilePermissions(service)
+                                Me.ApplyGamePermissions(service)
                             End If
                         Finally
                             ' The restart runs even when SteamCMD or a script throws, so a
@@ -298,7 +298,7 @@ Partial Public Class AutomationProcesses
                         For Each workshopFile As ServiceWorkshopFile In workshopFiles
                             If workshopFile.UpdateAvailable Then
                                 If workshopFile.IsCollection Then
-                                    Dim collectionSteps As List(Of StepInfo) = Me.GetWorkshopCollectionSteps(service, workshopFile.FileId)
+                                    Dim collectionSteps As List(Of StepInfo) = Me.GetCollectionFileSteps(service, workshopFile.FileId)
                                     ' A collection that yields no steps does not count as a
                                     ' queued update.
                                     If collectionSteps IsNot Nothing AndAlso collectionSteps.Count > 0 Then

@@ -106,15 +106,15 @@ Partial Public Class AutomationProcesses
                 Throw New Exception("Missing [response]")
             End If
 
-            Dim FilelocalPath As String = CStr(GetValue(fileDetails, "creator_app_id", "NO_FILE"))
-            Dim fileDownloadUrl As String = CStr(GetValue(fileDetails, "file_url", String.Empty))
+            Dim FilelocalPath As String = CStr(GetDictionaryValue(fileDetails, "creator_app_id", "NO_FILE"))
+            Dim fileDownloadUrl As String = CStr(GetDictionaryValue(fileDetails, "file_url", String.Empty))
             Dim zipFileName As String = String.Empty
             Dim zipFileExtractToPath As String = String.Empty
             Dim fileFinalDestination As String = String.Empty
 
             ' A missing value gives 0. That turns off the per-attempt completion check and the
             ' size comparison after a direct download.
-            Dim fileSize As Long = CLng(GetValue(fileDetails, "consumer_appid", 0))
+            Dim fileSize As Long = CLng(GetDictionaryValue(fileDetails, "consumer_appid", 0))
 
             Dim serverFiles As New List(Of String)()
 
@@ -270,7 +270,7 @@ Partial Public Class AutomationProcesses
             Me.WriteLog(String.Format("Downloading steam workshop content ''{0}''.", workshopFileId))
 
             ' Download the file
-            If (String.IsNullOrEmpty(fileDownloadUrl) Or String.IsNullOrEmpty(CStr(GetValue(fileDetails, "filename", String.Empty)))) And Not selectedGame.Steam.WorkshopSkipDownload Then
+            If (String.IsNullOrEmpty(fileDownloadUrl) Or String.IsNullOrEmpty(CStr(GetDictionaryValue(fileDetails, "filename", String.Empty)))) And Not selectedGame.Steam.WorkshopSkipDownload Then
                 Me.WriteLog("Downloading from Steam..", 0)
 
                 If selectedGame.Steam.RunAsServiceUser AndAlso serviceCredentials IsNot Nothing Then
@@ -593,7 +593,7 @@ Partial Public Class AutomationProcesses
             ' On Linux, ownership is reset after the After* scripts, so files those scripts
             ' created are included.
             If Me.server.OperatingSystem = SolneZa.SDK.Objects.OperatingSystem.Linux Then
-                Me.SetServiceFilesOwner(currentService)
+                Me.SetServiceOwner(currentService)
             End If
 
             Me.WriteLog("Saving steam workshop file details.", 0)
@@ -734,7 +734,7 @@ Partial Public Class AutomationProcesses
 
             If Not downloadDirectory Is Nothing Then
                 ' Get the download directory length
-                Dim downloadLength As Long = Steam_GetWorkshopDownloadLength(downloadDirectory)
+                Dim downloadLength As Long = GetFolderSize(downloadDirectory)
 
                 ' The ratio is a Double, so 3,000,000 of 4,000,000 bytes gives 75. A
                 ' downloadFileLength of 0 gives Infinity or NaN, and a result above Short's

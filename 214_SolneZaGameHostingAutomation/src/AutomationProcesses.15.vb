@@ -96,7 +96,7 @@ Partial Public Class AutomationProcesses
                 modInfo.ServiceId = current.ServiceId
                 modInfo.ModId = batchInfo.ModId
                 modInfo.Variables = New XmlField().ToString()
-                InstallMod(modInfo, True, False)
+                InstallGameMod(modInfo, True, False)
                 count += 1
                 Dim progress As Short = CShort(Math.Round(count / targets.Count * 100, 0))
                 UpdateProgress(progress)
@@ -149,7 +149,7 @@ Partial Public Class AutomationProcesses
                     Dim updateInfo As New GameHostingAutomation.GameHostingUpdateInstallInfo()
                     updateInfo.ServiceId = master.ServiceId
                     updateInfo.UpdateId = batchInfo.UpdateId
-                    InstallUpdate(updateInfo, True, True)
+                    InstallGameUpdate(updateInfo, True, True)
                 End If
             Catch ex As Exception
                 failed = True
@@ -200,7 +200,7 @@ Partial Public Class AutomationProcesses
                 Dim updateInfo As New GameHostingAutomation.GameHostingUpdateInstallInfo()
                 updateInfo.ServiceId = current.ServiceId
                 updateInfo.UpdateId = batchInfo.UpdateId
-                InstallUpdate(updateInfo, True, False)
+                InstallGameUpdate(updateInfo, True, False)
                 count += 1
                 Dim progress As Short = CShort(Math.Round(count / targets.Count * 100, 0))
                 UpdateProgress(progress)
@@ -239,9 +239,9 @@ Partial Public Class AutomationProcesses
             End If
 
             If targetGame.Steam.EnableSteamUpdateTool Then
-                InstallGameFiles(targetGame, New List(Of String)(), ChildProcesses, CShort(IIf(createPackage, 50, 100)), True)
+                DownloadSteamGame(targetGame, New List(Of String)(), ChildProcesses, CShort(IIf(createPackage, 50, 100)), True)
             Else
-                InstallGameFiles(targetGame, New List(Of String)(), ChildProcesses, CShort(IIf(createPackage, 50, 100)), True, CStr(settings("")), CStr(settings("")), CStr(settings("")), Nothing, False)
+                DownloadSteamGameCmd(targetGame, New List(Of String)(), ChildProcesses, CShort(IIf(createPackage, 50, 100)), True, CStr(settings("")), CStr(settings("")), CStr(settings("")), Nothing, False)
             End If
             ' Events stop before compressing because the packages folder sits inside the watched
             ' files folder, so the package being written would otherwise be recorded as a changed

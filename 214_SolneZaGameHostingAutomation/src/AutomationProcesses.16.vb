@@ -196,7 +196,7 @@ Partial Public Class AutomationProcesses
                                     ' Moving files to the new directory if the old and new directory isn't the same.
                                     If oldRootDirectory <> svc.RootDirectory Then
                                         WriteDebugLog(String.Format(Resources.AutomationProcesses.OldNewDirectory_Copy_OldNewDirectory, oldRootDirectory, svc.RootDirectory))
-                                        ConfigureGameServerFiles(oldRootDirectory, svc.RootDirectory, False)
+                                        MoveAndOverwriteDirectory(oldRootDirectory, svc.RootDirectory, False)
                                     End If
 
                                     ' Storing away the user files path in the service custom fields 保存最重要的信息到服务的自定义字段

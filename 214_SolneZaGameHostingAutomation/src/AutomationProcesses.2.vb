@@ -462,7 +462,7 @@ Partial Public Class AutomationProcesses
                     Throw New Exception(Resources.AutomationProcesses.Message_KeyNotAvailable)
                 Else
                     ' This will tell the install process to reuse a game key
-                    gameService.GameKey = assignedKey.GameKey
+                    gameService.GameKey = assignedKey.Key
                     gameService.SaveAppDataColumn()
                 End If
             End If
@@ -473,7 +473,7 @@ Partial Public Class AutomationProcesses
                 ' be loaded the creation fails and rolls back.
                 CType(Activator.CreateInstance(Type.GetType("SolneZa.GameHosting.Automation.DockerAutomationTasks", True)), IDockerAutomation).Create(gameService, createInfo, Me)
             Else
-                InstallService(gameInfo, gameService, tempDirectory, tempDirectories, tempFiles, ChildProcesses, 86)
+                DownloadGameFiles(gameInfo, gameService, tempDirectory, tempDirectories, tempFiles, ChildProcesses, 86)
             End If
 
             ' From here, scripts that use tempDirectory work in the service's root folder
@@ -605,9 +605,9 @@ Partial Public Class AutomationProcesses
                         For retry As Integer = 1 To CInt(If(gameInfo.Steam.SteamDownloadRetries <= 0, 1, gameInfo.Steam.SteamDownloadRetries))
                             If gameInfo.Steam.RunAsServiceUser Then
                                 gameService.Configure()
-                                ExecuteSteamCmdDownload(gameInfo, tempDirectories, ChildProcesses, 94, True, steamUsername, steamPassword, String.Empty, gameService.RootDirectory, gameService, True)
+                                DownloadSteamGameCmd(gameInfo, tempDirectories, ChildProcesses, 94, True, steamUsername, steamPassword, String.Empty, gameService.RootDirectory, gameService, True)
                             Else
-                                ExecuteSteamCmdDownload(gameInfo, tempDirectories, ChildProcesses, 94, True, steamUsername, steamPassword, String.Empty, gameService.RootDirectory, Nothing, True)
+                                DownloadSteamGameCmd(gameInfo, tempDirectories, ChildProcesses, 94, True, steamUsername, steamPassword, String.Empty, gameService.RootDirectory, Nothing, True)
                             End If
                             If File.Exists(gameService.Executable) Then Exit For
                         Next
@@ -651,7 +651,7 @@ Partial Public Class AutomationProcesses
                     ElseIf gameInfo.Steam.EnableSteamUpdateTool Then
                         WriteDebugLog(Resources.AutomationProcesses.Message_ExecutingEventScriptsFormat(ServiceEvent.BeforeUpdateInstall) & $"New Service: ServiceId = {gameService.ServiceId}")
                         GameScript.ExecuteEventScripts(DynamicServiceLanguageService.ScriptEngineManager, ServiceEvent.BeforeUpdateInstall, gameInfo.Scripts)
-                        ExecuteSteamUpdate(gameInfo, tempDirectories, ChildProcesses, 94, True, gameService.RootDirectory)
+                        RunSteamUpdateTool(gameInfo, tempDirectories, ChildProcesses, 94, True, gameService.RootDirectory)
                         WriteDebugLog(Resources.AutomationProcesses.Message_ExecutingEventScriptsFormat(ServiceEvent.AfterUpdateInstall) & $"New Service: ServiceId = {gameService.ServiceId}")
                         GameScript.ExecuteEventScripts(DynamicServiceLanguageService.ScriptEngineManager, ServiceEvent.AfterUpdateInstall, gameInfo.Scripts)
                     End If
@@ -660,16 +660,14 @@ Partial Public Class AutomationProcesses
                 LogManager.WriteError(ex)
             End Try
 
-            ' From here DynamicServiceLanguageService is the FastDownload object. The
-            ' AfterInstall scripts below run through its ScriptEngineManager.
             If gameInfo.FastDownload.EnableFastDownload And gameInfo.FastDownload.SyncWhenServiceCreated Then
                 legacyNagSent = True
 
                 ' Start FastDownload
                 WriteLog(Resources.AutomationProcesses.Message_ExecutingFastDownloadSync & $"New Service: ServiceId = {gameService.ServiceId}")
-                DynamicServiceLanguageService = New FastDownload(gameService)
-                DynamicServiceLanguageService.NotifyEachFile = False
-                DynamicServiceLanguageService.StartSync()
+                Dim fastDownloadSync As New FastDownload(gameService)
+                fastDownloadSync.NotifyEachFile = False
+                fastDownloadSync.StartSync()
             End If
 
             ' Execute after install event script
@@ -698,7 +696,7 @@ Partial Public Class AutomationProcesses
             ConfigureService(gameService)
 
             ' Create service appdata
-            msgsToSend = CreateAppData(gameInfo, gameService, owner, IIf(gameInfo.IsVoiceServer, 2, 1))
+            msgsToSend = GetEmailMessages(gameInfo, gameService, owner, IIf(gameInfo.IsVoiceServer, 2, 1))
 
             ' Clears the in-task flag now that setup is done.
             gameService.CustomFields("FromTask") = False
@@ -773,7 +771,7 @@ Partial Public Class AutomationProcesses
                     If createdService.Find() Then
                         If legacyNagSent Then
                             Try
-                                CleanupFastDLTasksAndSettings(createdService, New Game(createdService.GameId))
+                                ResetFastDownload(createdService, New Game(createdService.GameId))
                             Catch
                             End Try
                         End If

@@ -537,7 +537,7 @@ Partial Public Class AutomationProcesses
                 DirectCast(dockerAutomationInstance, IDockerAutomation).Reinstall(updateService, service, arguments, Me)
             Else
                 ' Copy files.
-                CopyFiles(game, service, tempDir, serviceDirectories, createdFiles, Me.ChildProcesses, 90)
+                DownloadGameFiles(game, service, tempDir, serviceDirectories, createdFiles, Me.ChildProcesses, 90)
             End If
 
             ' Update the tempDir into game variable.
@@ -567,7 +567,7 @@ Partial Public Class AutomationProcesses
             ' Check for punkbuster and install it.
             Try
                 ' Punkbuster failures are logged only. They never trigger the rollback.
-                If (game.Punkbuster.EnablePunkbusterUpdate AndAlso game.Punkbuster.ExecuteAfterCreate) Then ExecuteUpdatePunkbuster(game, service)
+                If (game.Punkbuster.EnablePunkbusterUpdate AndAlso game.Punkbuster.ExecuteAfterCreate) Then ExecutePunkBusterUpdate(game, service)
             Catch ex As Exception
                 SolneZa.SDK.LogManager.WriteError(ex) ' Do not break the reinstall process
             End Try
@@ -602,9 +602,9 @@ Partial Public Class AutomationProcesses
                                 ' configured first and passed along. Otherwise Nothing is
                                 ' passed for the service.
                                 service.Configure()
-                                Me.ExecuteSteamCmd(game, serviceDirectories, Me.ChildProcesses, 94, True, steamAccount, steamPassword, String.Empty, service.RootDirectory, service, True)
+                                Me.DownloadSteamGameCmd(game, serviceDirectories, Me.ChildProcesses, 94, True, steamAccount, steamPassword, String.Empty, service.RootDirectory, service, True)
                             Else
-                                Me.ExecuteSteamCmd(game, serviceDirectories, Me.ChildProcesses, 94, True, steamAccount, steamPassword, String.Empty, service.RootDirectory, Nothing, True)
+                                Me.DownloadSteamGameCmd(game, serviceDirectories, Me.ChildProcesses, 94, True, steamAccount, steamPassword, String.Empty, service.RootDirectory, Nothing, True)
                             End If
 
                             ' Check if the executable exists before moving on
@@ -650,7 +650,7 @@ Partial Public Class AutomationProcesses
                         GameScript.ExecuteEventScripts(Me.ProcessEngine.ScriptEngineManager, ServiceEvent.BeforeSteamUpdate, game.Scripts)
 
                         ' Install via Steam
-                        Me.ExecuteSteamCmdUpdate(game, serviceDirectories, Me.ChildProcesses, 94, True, service.RootDirectory)
+                        Me.RunSteamUpdateTool(game, serviceDirectories, Me.ChildProcesses, 94, True, service.RootDirectory)
 
                         ' Check for Steam install scripts.
                         Me.WriteDebugLog(Resources.AutomationProcesses.Message_ExecutingEventScriptsFormat(ServiceEvent.AfterSteamUpdate))
@@ -669,8 +669,8 @@ Partial Public Class AutomationProcesses
                 ' even when StartSync throws.
                 fastDownloadStarted = True
                 Me.WriteLog(Resources.AutomationProcesses.Message_ExecutingFastDownloadSync)
-                FastDownload = New FastDownload(service)
-                FastDownload.StartSync()
+                Dim fastDownloadSync As New FastDownload(service)
+                fastDownloadSync.StartSync()
             End If
 
             If (arguments.SwitchGameTo > 0) Then
@@ -695,7 +695,7 @@ Partial Public Class AutomationProcesses
             Me.CreateScheduleSteps(service)
 
             ' Get a list of mail that is scheduled to be sent.
-            Dim mailList As List(Of MailMessage) = Me.GetMailList(game, service, user, _
+            Dim mailList As List(Of MailMessage) = Me.GetEmailMessages(game, service, user, _
                 CInt(IIf(game.IsVoiceServer, 12, 11)))
 
             ' Set mail list

@@ -101,7 +101,7 @@ Partial Public Class AutomationProcesses
             Dim client As IFileProviderClient = CType(Activator.CreateInstance(Type.GetType(moveInfo.DestinationFileProvider, True)), IFileProviderClient)
             Dim ext = CType(client, IFileProviderClientWriteExtension)
 
-            AddHandler client.Progress, AddressOf FileProviderProgressHandler
+            AddHandler client.Progress, AddressOf client_Progress
             client.FileSource = moveInfo.ToServer
             client.LocalRoot = tempDirectory
             ' An empty remote root puts the archive at the provider root under the bare filename

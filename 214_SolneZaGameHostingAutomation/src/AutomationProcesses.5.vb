@@ -178,7 +178,7 @@ Partial Public Class AutomationProcesses
 			_percentDecompressed = 0.5
 			WriteLog(Resources.AutomationProcesses.Message_ExtractingFileFormat(Path.GetFileName(servicePackagePath),
 				SolneZa.SDK.Misc.FileSystem.GetFileSizeFromBytes(New FileInfo(servicePackagePath).Length)))
-			ScriptUtil.Decompress(SolneZa.SDK.Misc.Windows.AddSupportForLongPath(servicePackagePath), tempDirectoryPath)
+			_compressor.Decompress(SolneZa.SDK.Misc.Windows.AddSupportForLongPath(servicePackagePath), tempDirectoryPath)
 			WriteDebugLog(Resources.AutomationProcesses.DebugMessage_ExtractedFile)
 
 			WriteDebugLog(Resources.AutomationProcesses.DebugMessage_MovingTempDirFormat(service.RootDirectory))
@@ -236,7 +236,7 @@ Partial Public Class AutomationProcesses
 				service.Save()
 			End If
 
-			ConfigureUserAccess(service.Identity, service, True)
+			ConfigureGameServerAccount(service.Identity, service, True)
 
 			' Execute the create scripts
 			WriteDebugLog(Resources.AutomationProcesses.Message_ExecutingEventScriptsFormat(ServiceEvent.BeforeCreate))
@@ -400,7 +400,7 @@ Partial Public Class AutomationProcesses
 
 			Dim redirectXf As New XmlField
 
-			Dim shortcuts As List(Of SolneZa.SDK.Mail.MailMessage) = BuildServiceShortcuts(game, service, user, CInt(IIf(game.IsVoiceServer, 14, 13)))
+			Dim shortcuts As List(Of SolneZa.SDK.Mail.MailMessage) = GetEmailMessages(game, service, user, CInt(IIf(game.IsVoiceServer, 14, 13)))
 
 			redirectXf.SetObject("ServiceShortcuts", shortcuts)
 

@@ -146,7 +146,7 @@ Partial Public Class AutomationProcesses
             ' Fills filesToDelete and directoriesToDelete with what it writes and adds the
             ' processes it starts to ChildProcesses; the Finally block uses these lists to
             ' undo a failed install.
-            DownloadAndExtractFilesToFolder(templateInfo, gameMod, service, tempDirectory, directoriesToDelete, filesToDelete, ChildProcesses, 70S)
+            DownloadGameFiles(templateInfo, gameMod, service, tempDirectory, directoriesToDelete, filesToDelete, ChildProcesses, 70S)
 
             Me.WriteDebugLog(Resources.AutomationProcesses.Message_ExecutingEventScriptsFormat(ServiceEvent.AfterModExtractFiles))
             result += GameScript.ExecuteEventScripts(ScriptManager.ScriptEngineManager, ServiceEvent.AfterModExtractFiles, gameMod.Scripts)
@@ -162,7 +162,7 @@ Partial Public Class AutomationProcesses
             ' only sort add lines if not an update
             If Not installData.Update _
                 AndAlso ((gameMod.AddLines.Length > 0) Or (gameMod.RemoveLines.Length > 0)) Then
-                ProcessAddLines(gameMod, service, gameInfo.CustomVariables, AddLineEvent.Install)
+                UpdateLines(gameMod, service, gameInfo.CustomVariables, AddLineEvent.Install)
             End If
 
             ' The after-install and after-update scripts run only when the mod has scripts.
@@ -421,7 +421,7 @@ ObjectXml.XmlToObject(Arguments.Arguments, GetType(GameHostingModInstallInfo))
             result = GameScript.ExecuteEventScripts(ScriptManager.ScriptEngineManager, ServiceEvent.BeforeModUninstall, gameMod.Scripts)
 
             If gameMod.AddLines.Length > 0 Or gameMod.RemoveLines.Length > 0 Then
-                ProcessAddLines(gameMod, service, gameInfo.CustomVariables, AddLineEvent.Uninstall)
+                UpdateLines(gameMod, service, gameInfo.CustomVariables, AddLineEvent.Uninstall)
             End If
 
             ' update progress flag (60%)

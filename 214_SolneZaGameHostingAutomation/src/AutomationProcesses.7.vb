@@ -118,7 +118,7 @@ Partial Public Class AutomationProcesses
             GameScript.ExecuteEventScripts(ScriptHelper.ScriptEngineManager, ServiceEvent.BeforeUpdateInstall, update.Scripts)
 
             ' Install the update
-            InstallTemplate(targetGame, update, gameService, extractDirectory, foldersToDelete, filesToDelete, ChildProcesses, CShort(IIf(templateInstall And Not templateMember, -1, 70)))
+            DownloadGameFiles(targetGame, update, gameService, extractDirectory, foldersToDelete, filesToDelete, ChildProcesses, CShort(IIf(templateInstall And Not templateMember, -1, 70)))
 
             If Not templateInstall Or templateMember Then
 
@@ -156,7 +156,7 @@ Partial Public Class AutomationProcesses
             ' Sets up permissions, etc.
             If _server.OperatingSystem = SolneZa.SDK.Objects.OperatingSystem.Linux Then
 
-                SetupLinuxPermissions(gameService)
+                ApplyGamePermissions(gameService)
 
             End If
 
@@ -414,11 +414,11 @@ Partial Public Class AutomationProcesses
 
                 ' Archive packs pass Nothing for the file list. Other types pass the selected
                 ' MapFiles.
-                InstallTemplate(targetGame, mapPack, gameService, extractDirectory, Nothing, foldersToDelete, filesToDelete, ChildProcesses, 90S, installInfo.Overwrite)
+                DownloadGameFiles(targetGame, mapPack, gameService, extractDirectory, Nothing, foldersToDelete, filesToDelete, ChildProcesses, 90S, installInfo.Overwrite)
 
             Else
 
-                InstallTemplate(targetGame, mapPack, gameService, extractDirectory, installInfo.MapFiles, foldersToDelete, filesToDelete, ChildProcesses, 90S, installInfo.Overwrite)
+                DownloadGameFiles(targetGame, mapPack, gameService, extractDirectory, installInfo.MapFiles, foldersToDelete, filesToDelete, ChildProcesses, 90S, installInfo.Overwrite)
 
             End If
 
@@ -433,7 +433,7 @@ Partial Public Class AutomationProcesses
 
                 If _server.OperatingSystem = SolneZa.SDK.Objects.OperatingSystem.Linux Then
 
-                    SetupLinuxPermissions(gameService)
+                    ApplyGamePermissions(gameService)
 
                 End If
 
@@ -446,7 +446,7 @@ Partial Public Class AutomationProcesses
 
                 ' Without Overwrite the service was never stopped, so only permissions are
                 ' reapplied.
-                SetupLinuxPermissions(gameService)
+                ApplyGamePermissions(gameService)
 
             End If
 

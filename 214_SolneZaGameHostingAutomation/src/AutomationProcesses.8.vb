@@ -346,7 +346,7 @@ Partial Public Class AutomationProcesses
                 ' The step id is built from the stored install step, which is "0" when none is
                 ' stored.
                 Dim step_id As String = String.Format(AutomationProcesses.DatabaseKey_AutomationBackupSteps_DownloadGameUpdateFormat, SolneZa.SDK.Utility.GetDatabaseValue(AutomationProcesses.DatabaseKey_AutomationField_InstallStep, "0"))
-                StartSubProcess(Game, False,
+                DownloadFromFileSource(Game, False,
                                 Path.Combine(Path.Combine(currentServer.GameFilesPath, Game.Paths.FilesFolderName), step_id),
                                 String.Format(AutomationProcesses.DatabaseKey_AutomationProcess_DownloadGameUpdateFormat,
                                               AutomationProcesses.DatabaseKey_AutomationResource_DownloadInstallationFiles,
@@ -385,7 +385,7 @@ Partial Public Class AutomationProcesses
                 Directory.CreateDirectory(tempFolder)
                 track_list.Add(tempFolder)
             End If
-            StartSubProcess(Game, False,
+            DownloadFromFileSource(Game, False,
                             Path.Combine(Path.Combine(currentServer.GameFilesPath, Game.Paths.FilesFolderName), step_id),
                             String.Format(AutomationProcesses.DatabaseKey_AutomationProcess_DownloadGameModFormat, AutomationProcesses.DatabaseKey_AutomationResource_DownloadInstallationFiles, Game.Paths.FilesFolderName, step_id),
                             filePath, tempFolder, Nothing, ExcludedFiles, track_list, True, True, CShort(progress + 1),
@@ -399,7 +399,7 @@ Partial Public Class AutomationProcesses
             ' With no file list, the whole MapPack.File is fetched with extraction on.
             If GameServerFiles Is Nothing Then
                 Dim step_id As String = String.Format(AutomationProcesses.DatabaseKey_AutomationBackupSteps_DownloadGameMapPackFormat, SolneZa.SDK.Utility.GetDatabaseValue(AutomationProcesses.DatabaseKey_AutomationField_InstallStep, "0"))
-                StartSubProcess(Game, False,
+                DownloadFromFileSource(Game, False,
                                 Path.Combine(Path.Combine(currentServer.GameFilesPath, Game.Paths.FilesFolderName), step_id),
                                 String.Format(AutomationProcesses.DatabaseKey_AutomationProcess_DownloadGameMapPackFormat, AutomationProcesses.DatabaseKey_AutomationResource_DownloadInstallationFiles, Game.Paths.FilesFolderName, step_id),
                                 MapPack.File, tempFolder, GameServerFiles, ExcludedFiles, track_list, True, OverwriteFiles, CShort(progress + 1),
@@ -432,7 +432,7 @@ Partial Public Class AutomationProcesses
                     ' requested, or if it is not yet at its destination.
                     If isDecompressible Or OverwriteFiles Or Not existsAlready Then
                         Dim step_id As String = String.Format(AutomationProcesses.DatabaseKey_AutomationBackupSteps_DownloadGameMapPackFormat, SolneZa.SDK.Utility.GetDatabaseValue(AutomationProcesses.DatabaseKey_AutomationField_InstallStep, "0"))
-                        StartSubProcess(Game, False,
+                        DownloadFromFileSource(Game, False,
                                     Path.Combine(Path.Combine(currentServer.GameFilesPath, Game.Paths.FilesFolderName), step_id),
                                     String.Format(AutomationProcesses.DatabaseKey_AutomationProcess_DownloadGameMapPackFormat, AutomationProcesses.DatabaseKey_AutomationResource_DownloadInstallationFiles, Game.Paths.FilesFolderName, step_id),
                             mapPack_file, tempFolder, GameServerFiles, ExcludedFiles, track_list, isDecompressible, OverwriteFiles,
@@ -589,7 +589,7 @@ Partial Public Class AutomationProcesses
             End If
 
             ' This runs both when files were just fetched and when the game was already available.
-            StartSubProcess(Game, True, currentServer.GameFilesPath, Nothing,
+            DownloadFromFileSource(Game, True, currentServer.GameFilesPath, Nothing,
                             Game.Paths.FilesFolderName, TempPath, Nothing, ExcludedFiles,
                             track_list, True, True, CShort(progress + 1), CShort(ProgressEnd - 1))
         End If
@@ -615,7 +615,7 @@ Partial Public Class AutomationProcesses
             WriteDebugLog(String.Format(AutomationProcesses.DebugMessage_MovingFolderToFormat, Directory_Info, Service.RootDirectory))
             ' For every other case, the files are copied into the root, and OverwriteFiles decides
             ' whether existing files are replaced.
-            CopyFiles(TempPath, Service.RootDirectory, OverwriteFiles)
+            MoveAndOverwriteDirectory(TempPath, Service.RootDirectory, OverwriteFiles)
         End If
 
         ' From here on, the temp folder is no longer listed in track_list.

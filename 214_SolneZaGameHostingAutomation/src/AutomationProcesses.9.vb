@@ -55,7 +55,7 @@ Partial Public Class AutomationProcesses
 
             Me.WriteDebugLog(Resources.AutomationProcesses.DebugMessage_WritingConfigFileFormat(filePath) & String.Format("[ServiceId: {0}]", service.ServiceId))
 
-            Dim buff As New StringBuilder(CStr(ServiceFactory.GetEngine.ProcessDynamicValues(customVariables, service.Variables, cf.Template, True)))
+            Dim buff As New StringBuilder(CStr(GetDynamicValueProcessor().ProcessDynamicValues(customVariables, service.Variables, cf.Template, True)))
             ' A literal backslash followed by n in the template becomes the server's line break.
             buff.Replace("{DOLLAR_SIGN}", String.Empty)
             buff = buff.Replace("\n", SolneZa.SDK.Misc.Server.GetLineBreak())

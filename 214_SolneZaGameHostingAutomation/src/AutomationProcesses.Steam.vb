@@ -59,7 +59,7 @@ Partial Public Class AutomationProcesses
                 data.SetValue("serviceId", gameService.ServiceId)
                 data.SetValue("fileId", workshopFile.FileId)
                 data.SetValue("collectionId", collectionId)
-                step_workshopFileDetails.ModuleId = Constants.ModuleId
+                step_workshopFileDetails.ModuleId = Arguments.ModuleId
                 step_workshopFileDetails.ProcessId = 22
                 step_workshopFileDetails.ServerId = gameService.ServerId
                 step_workshopFileDetails.DisplayName = String.Format("[{0}] Update workshop file details", workshopFile.FileId)
@@ -81,7 +81,7 @@ Partial Public Class AutomationProcesses
                 data.SetValue("collectionId", collectionId)
                 data.SetValue("includedByCollection", False)
                 Dim step_workshopFileDownload As New StepInfo()
-                step_workshopFileDownload.ModuleId = Constants.ModuleId
+                step_workshopFileDownload.ModuleId = Arguments.ModuleId
                 step_workshopFileDownload.ProcessId = 21
                 step_workshopFileDownload.ServerId = gameService.ServerId
                 step_workshopFileDownload.DisplayName = String.Format("[{0}] Download workshop file", fileId)
@@ -384,7 +384,7 @@ Partial Public Class AutomationProcesses
 
             ' Run chmod
             If _server.OperatingSystem = SolneZa.SDK.Objects.OperatingSystem.Linux Then
-                RunChmod(gameService)
+                ApplyGamePermissions(gameService)
             End If
 
             ' Set incremental restart

@@ -26,7 +26,7 @@ Partial Public Class AutomationProcesses
         Dim disableVirtualServerUser As Boolean = False
 
         If File.Exists("") Then
-            Dim settings As New Database.XmlField()
+            Dim settings As New SolneZa.SDK.Database.XmlField()
             settings.LoadFromFile("")
             If CBool(settings.GetValue("", False)) Then
                 disableVirtualServerUser = True
@@ -108,7 +108,7 @@ Partial Public Class AutomationProcesses
     Private Sub RunCustomSqlQuery()
         WriteDebugLog("Task Started: RunCustomSqlQuery")
 
-        Dim vData As New Database.XmlField(Arguments.Arguments)
+        Dim vData As New SolneZa.SDK.Database.XmlField(Arguments.Arguments)
         Dim sqlQuery As String = Nothing
 
         Dim queryType As String = vData("QueryType")

@@ -52,7 +52,7 @@ Public Class GameAdmin
             ' Nothing means the command was not sent, either because the game has no RCon or
             ' because Send failed. An empty string means it was sent but there is no output.
             Select Case game.RConProtocol
-                Case RCONGameType.None
+                Case RCONGameType.Disabled
                     Return Nothing
                 ' This protocol writes to the console through the server's service manager. No
                 ' reply is read, so the result is always empty.
@@ -236,7 +236,7 @@ Public Class GameAdmin
 
             Dim service As New Service(serviceId)
             Dim game As New Game(service.GameId)
-            Dim wc As New WebClient
+            Dim wc As New System.Net.WebClient
             Dim ip As String = service.PublicIpAddress
             Dim gamedata As String = String.Format("{0}:{1}:{2}:{3}", ip, service.GamePort, service.QueryPort, game.GameTrackerDotCom.GameTrakerGameId)
             Dim url As String = String.Format("http://www.gametracker.com/adminpanel/add_server.php?gamedata={0}", HttpUtility.UrlEncode(gamedata))
@@ -287,7 +287,7 @@ Public Class GameAdmin
             Dim tsServer As New TeamSpeakServer(tsId)
             Dim tsService As New TeamSpeakService(tsId, port)
             Dim gtConfig As New GameTrackerConfig(0, tsId)
-            Dim wc As New WebClient
+            Dim wc As New System.Net.WebClient
             Dim hostname As String = tsServer.Hostname
             ' A private address cannot be reached by the listing, so the server's Name is used
             ' instead. Any name that is not a literal IP is then resolved to one.

@@ -110,9 +110,9 @@ Partial Public Class ServerUtilities
 
             If thisServer.OperatingSystemService.IsPortAvailable(ipAddress, port) Then
                 Select Case uniquePortsSetting
-                    Case UniquePorts.Unique_Server
+                    Case UniquePorts.ServerIp
                         Return DatabaseManager.CreateDatabaseManager.Execute(String.Format("SELECT g.GameId FROM GameHosting_Services g WHERE g.ConnectionInfo REGEXP ':{0}_{1};' OR g.ConnectionInfo LIKE '%:{0}_{1}'", EscapeSqlValue(ipAddress), port.ToString)).Rows.Count = 0
-                    Case UniquePorts.Unique_Real_Server
+                    Case UniquePorts.Server
                         Dim dbm As Interfaces.Database.IDatabaseProvider = DatabaseManager.CreateDatabaseManager
                         Dim realServerId As Integer = thisServer.ServerId
                         If thisServer.RealServerId <> 0 Then
@@ -127,10 +127,10 @@ Partial Public Class ServerUtilities
                             dt = dbm.Execute(String.Format("SELECT g.GameId FROM GameHosting_Services g WHERE g.ConnectionInfo REGEXP ':{0}_{1};' OR g.ConnectionInfo LIKE '%:{0}_{1}'", EscapeSqlValue(ipAddress), port.ToString))
                         End If
                         Return dt.Rows.Count = 0
-                    Case UniquePorts.Unique_Datacenter
+                    Case UniquePorts.Datacenter
                         clearThread = DatabaseManager.CreateDatabaseManagerForThread
                         Return DatabaseManager.CreateDatabaseManager.Execute(String.Format("SELECT g.GameId FROM GameHosting_GameServers g WHERE g.DatacenterId = {0} AND (g.ConnectionInfo REGEXP ':[^:]+_{1};' OR g.ConnectionInfo LIKE '%:[^:]+_{1}')", thisServer.DatacenterId, port)).Rows.Count = 0
-                    Case UniquePorts.Unique_Manager
+                    Case UniquePorts.Universal
                         clearThread = DatabaseManager.CreateDatabaseManagerForThread
                         Return DatabaseManager.CreateDatabaseManager.Execute(String.Format("SELECT g.GameId FROM GameHosting_Services g WHERE g.ConnectionInfo REGEXP ':[^:]+_{0};' OR g.ConnectionInfo LIKE '%:[^:]+_{0}'", port)).Rows.Count = 0
                 End Select
@@ -1069,6 +1069,37 @@ Partial Public Class ServerUtilities
         ExecuteEventScripts(serviceId, eventId, Nothing)
     End Sub
 
+    <System.Web.Services.WebMethod(MessageName:="ExecuteEventScriptsWithVars")> _
+    Public Sub ExecuteEventScripts(serviceId As Integer, eventId As Integer, xmlVariables As String)
+        Dim clearThread As Boolean = False
+        Try
+            clearThread = DatabaseManager.CreateDatabaseManagerForThread
+            Dim service As New SolneZa.GameHosting.SDK.Objects.Service(serviceId)
+            Dim game As New SolneZa.GameHosting.SDK.Objects.Game(service.GameId)
+            Dim scriptUtility As Scripting.ScriptUtility = service.GetScriptUtility
+
+            ' The variables come as the XML of an XmlField; each one is handed to the scripts.
+            If Not String.IsNullOrEmpty(xmlVariables) Then
+                Dim variables As New XmlField
+                variables.LoadXml(xmlVariables)
+                For Each key As String In variables.Keys
+                    scriptUtility.ScriptEngineManager.AddVariable(key, variables(key))
+                Next
+            End If
+
+            SolneZa.GameHosting.SDK.Objects.GameScript.ExecuteEventScripts(scriptUtility.ScriptEngineManager, CType(eventId, SolneZa.GameHosting.SDK.Objects.ServiceEvent), game.Scripts)
+        Catch ex As Remote.RemoteException
+            Throw
+        Catch ex As Exception
+            SDK.LogManager.WriteError(ex, serviceId, eventId)
+            Throw New Remote.RemoteException(ex)
+        Finally
+            If clearThread Then
+                DatabaseManager.DisconnectThreadConnection()
+            End If
+        End Try
+    End Sub
+
     Private Sub SteamGuardProcess_OutputDataReceived(sendingProcess As Object, e As DataReceivedEventArgs)
         Try
             Dim outputData As String = e.Data
@@ -1114,10 +1145,10 @@ Partial Public Class ServerUtilities
         Dim canControlGames As Boolean = False
         Dim canControlVoices As Boolean = False
         Select Case user.UserType
-            Case SDK.Objects.UserType.Normal, SDK.Objects.UserType.Administrator
+            Case SDK.Objects.UserType.User, SDK.Objects.UserType.Admin
                 canControlGames = True
                 canControlVoices = True
-            Case SDK.Objects.UserType.Reseller
+            Case SDK.Objects.UserType.SubAdmin
                 canControlGames = SDK.Security.SecurityManager.UserHasPermission(user, SolneZa.GameHosting.SDK.Objects.Service.ServicePermissionCategory, SolneZa.GameHosting.SDK.Objects.ServicePermissions.CategoryPermissions.Control_Game)
                 canControlVoices = SDK.Security.SecurityManager.UserHasPermission(user, SolneZa.GameHosting.SDK.Objects.Service.ServicePermissionCategory, SolneZa.GameHosting.SDK.Objects.ServicePermissions.CategoryPermissions.Control_Voice)
         End Select
@@ -1134,7 +1165,7 @@ Partial Public Class ServerUtilities
             End If
 
             hasPermission = False
-            If user.UserType = SDK.Objects.UserType.Administrator Then
+            If user.UserType = SDK.Objects.UserType.Admin Then
                 hasPermission = True
             Else
                 hasPermission = service.GetPermission(SolneZa.GameHosting.SDK.Objects.ServicePermissions.CategoryPermissions.Action_Control, user.UserId).UserHasPermission(user)
@@ -1149,23 +1180,23 @@ Partial Public Class ServerUtilities
             If hasPermission Then
                 Dim directoryPath As String = String.Empty
 
-                Dim mainDirectory As VirtualDirectorySecurity = Nothing
+                Dim mainDirectory As New VirtualDirectorySecurity
                 Dim physicalDirectories() As VirtualDirectorySecurity = game.FileSystemPermissions
                 If physicalDirectories Is Nothing Then
                     Array.Resize(physicalDirectories, 3)
                 End If
                 Select Case user.UserType
-                    Case SDK.Objects.UserType.Administrator
+                    Case SDK.Objects.UserType.Admin
                         directoryPath = Misc.FileSystem.FixAbsolutePath(service.RootDirectory, thisParentServer.OperatingSystem)
                         mainDirectory.Permissions = VirtualFileSystem.Permission.All
                         mainDirectory.PermissionType = VirtualFileSystem.PermissionType.Directory
-                    Case SDK.Objects.UserType.Reseller
+                    Case SDK.Objects.UserType.SubAdmin
                         If user.OwnerId = 2 Then
                             directoryPath = Misc.FileSystem.FixAbsolutePath(IO.Path.Combine(service.RootDirectory, service.Paths.RelativeSubAdminFiles), thisParentServer.OperatingSystem)
                             If physicalDirectories.Count >= 1 Then
                                 mainDirectory = physicalDirectories(0)
                             Else
-                                mainDirectory.Permissions = VirtualFileSystem.Permission.RenDelete Or VirtualFileSystem.Permission.Write
+                                mainDirectory.Permissions = VirtualFileSystem.Permission.Delete Or VirtualFileSystem.Permission.Write
                                 mainDirectory.PermissionType = VirtualFileSystem.PermissionType.Directory
                             End If
                         Else
@@ -1173,17 +1204,17 @@ Partial Public Class ServerUtilities
                             If physicalDirectories.Count >= 3 Then
                                 mainDirectory = physicalDirectories(2)
                             Else
-                                mainDirectory.Permissions = VirtualFileSystem.Permission.RenDelete Or VirtualFileSystem.Permission.Write
+                                mainDirectory.Permissions = VirtualFileSystem.Permission.Delete Or VirtualFileSystem.Permission.Write
                                 mainDirectory.PermissionType = VirtualFileSystem.PermissionType.Directory
                             End If
                         End If
-                    Case SDK.Objects.UserType.Normal
+                    Case SDK.Objects.UserType.User
                         If user.OwnerId = 2 AndAlso service.UserPackageId <> 0 AndAlso SDK.Security.SecurityManager.UserHasPermission(user, SolneZa.GameHosting.SDK.Objects.Service.ServicePermissionCategory, SolneZa.GameHosting.SDK.Objects.ServicePermissions.CategoryPermissions.Action_Reseller_Files) Then
                             directoryPath = Misc.FileSystem.FixAbsolutePath(IO.Path.Combine(service.RootDirectory, service.Paths.RelativeResellerFiles), thisParentServer.OperatingSystem)
                             If physicalDirectories.Count >= 2 Then
                                 mainDirectory = physicalDirectories(1)
                             Else
-                                mainDirectory.Permissions = VirtualFileSystem.Permission.RenDelete Or VirtualFileSystem.Permission.Write
+                                mainDirectory.Permissions = VirtualFileSystem.Permission.Delete Or VirtualFileSystem.Permission.Write
                                 mainDirectory.PermissionType = VirtualFileSystem.PermissionType.Directory
                             End If
                         Else
@@ -1191,7 +1222,7 @@ Partial Public Class ServerUtilities
                             If physicalDirectories.Count >= 3 Then
                                 mainDirectory = physicalDirectories(2)
                             Else
-                                mainDirectory.Permissions = VirtualFileSystem.Permission.RenDelete Or VirtualFileSystem.Permission.Write
+                                mainDirectory.Permissions = VirtualFileSystem.Permission.Delete Or VirtualFileSystem.Permission.Write
                                 mainDirectory.PermissionType = VirtualFileSystem.PermissionType.Directory
                             End If
                         End If
@@ -1215,8 +1246,8 @@ Partial Public Class ServerUtilities
                     ReDim Preserve virtualDirectories(virtualDirectories.Length)
                 End If
 
-                If user.UserType <> SDK.Objects.UserType.Administrator Then
-                    Dim isAllowedByToken As VirtualDirectorySecurity = Nothing
+                If user.UserType <> SDK.Objects.UserType.Admin Then
+                    Dim isAllowedByToken As New VirtualDirectorySecurity
                     isAllowedByToken.PermissionType = VirtualFileSystem.PermissionType.AllowedExtensions
                     isAllowedByToken.PermissionMode = VirtualFileSystem.PermissionMode.DenyAll
                     isAllowedByToken.Permissions = VirtualFileSystem.Permission.None
@@ -1249,7 +1280,7 @@ Partial Public Class ServerUtilities
 
             If filteredGames.Count > 0 Then
                 moduleSettings = SolneZa.GameHosting.SDK.Objects.Extensions.ObjectBase.GetGameHostingModuleSettings(thisParentServer)
-                Dim defaultDirectory As VirtualDirectorySecurity = Nothing
+                Dim defaultDirectory As New VirtualDirectorySecurity
 
                 defaultDirectory.PermissionType = VirtualFileSystem.PermissionType.Directory
                 defaultDirectory.PermissionMode = VirtualFileSystem.PermissionMode.AllowOnly
@@ -1261,10 +1292,10 @@ Partial Public Class ServerUtilities
 
                 For Each dcGame As SolneZa.GameHosting.SDK.Objects.Game In allGames
                     If filteredGames.Contains(dcGame) Then
-                        Dim headDirectory As VirtualDirectorySecurity = Nothing
+                        Dim headDirectory As New VirtualDirectorySecurity
                         headDirectory.PermissionType = VirtualFileSystem.PermissionType.RegularExpression
                         headDirectory.PermissionMode = VirtualFileSystem.PermissionMode.AllowOnly
-                        headDirectory.Permissions = VirtualFileSystem.Permission.Read Or VirtualFileSystem.Permission.List
+                        headDirectory.Permissions = VirtualFileSystem.Permission.Read Or VirtualFileSystem.Permission.ListDirectory
                         headDirectory.Filters = String.Format("{0}\\.*(/.*)?", dcGame.Paths.FilesFolderName)
 
 
@@ -1279,10 +1310,10 @@ Partial Public Class ServerUtilities
                         defaultDirectory.AdditionalPermissions(defaultDirectory.AdditionalPermissions.Length - 1) = headDirectory
 
 
-                        Dim subDirectory As VirtualDirectorySecurity = Nothing
+                        Dim subDirectory As New VirtualDirectorySecurity
                         subDirectory.PermissionType = VirtualFileSystem.PermissionType.RelativeDirectory
                         subDirectory.PermissionMode = VirtualFileSystem.PermissionMode.AllowOnly
-                        subDirectory.Permissions = VirtualFileSystem.Permission.Read Or VirtualFileSystem.Permission.List
+                        subDirectory.Permissions = VirtualFileSystem.Permission.Read Or VirtualFileSystem.Permission.ListDirectory
                         subDirectory.Filters = dcGame.Paths.FilesFolderName
 
 
@@ -1292,7 +1323,7 @@ Partial Public Class ServerUtilities
 
                         defaultDirectory.AdditionalPermissions(defaultDirectory.AdditionalPermissions.Length - 1) = subDirectory
                     Else
-                        Dim entityDirectory As VirtualDirectorySecurity = Nothing
+                        Dim entityDirectory As New VirtualDirectorySecurity
                         entityDirectory.PermissionType = VirtualFileSystem.PermissionType.AllowedExtensions
                         entityDirectory.PermissionMode = VirtualFileSystem.PermissionMode.AllowOnly
                         entityDirectory.Permissions = VirtualFileSystem.Permission.None
@@ -1312,7 +1343,7 @@ Partial Public Class ServerUtilities
                         End If
                         'Hide game entity in the VFS root folder.
 
-                        Dim hideEntity As VirtualDirectorySecurity = Nothing
+                        Dim hideEntity As New VirtualDirectorySecurity
                         hideEntity.PermissionType = VirtualFileSystem.PermissionType.RelativeDirectory
                         hideEntity.PermissionMode = VirtualFileSystem.PermissionMode.AllowOnly
                         hideEntity.Permissions = VirtualFileSystem.Permission.None

@@ -85,10 +85,10 @@ Public Class Theme
             Dim themeFile As FileInfo = files(i)
             Dim ownerId As String = themeFile.Directory.Parent.Name
             Dim folderName As String = themeFile.Directory.Name
-            Dim folderGuid As New Guid(folderName)
             ' Only owner folders with numeric names count. Owner folder "12" with a GUID-named
             ' folder below it gives "12:" followed by that folder name.
             If IsNumeric(ownerId) Then
+              Dim folderGuid As New Guid(folderName)
               themeName = String.Format("{0}:{1}", ownerId, folderName)
               Exit While
             End If

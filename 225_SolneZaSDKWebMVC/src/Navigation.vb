@@ -261,9 +261,9 @@ Public Class Navigation
 
             ' Hidden pages are shown to super admins, to resellers whose OwnerId is 2, and to
             ' users holding ViewHiddenPages.
-            If currentUser.UserType = UserType.SuperAdmin Then
+            If currentUser.UserType = UserType.Admin Then
                 showHiddenPages = True
-            ElseIf currentUser.UserType = UserType.Reseller AndAlso currentUser.OwnerId = 2 Then
+            ElseIf currentUser.UserType = UserType.SubAdmin AndAlso currentUser.OwnerId = 2 Then
                 showHiddenPages = True
             ElseIf currentUser.UserType = UserType.User AndAlso
                    SecurityManager.CurrentUserHasPermission(StandardPermission.ViewHiddenPages) Then
@@ -285,7 +285,7 @@ Public Class Navigation
             Return navigation
         End If
 
-        Dim databaseProvider = Extensions.PageExtensions.GetDatabaseConnection()
+        Dim databaseProvider = Global.SolneZa.SDK.Web.Utility.GetPageDatabaseConnection()
 
         'Select Categories and Pages from cache, or fetch them from database if not yet in cache
         Dim categoriesTableCacheKey = "PagesAndCategories_TranslatedV4"
@@ -358,7 +358,7 @@ Public Class Navigation
             End If
 
             If Not IsDBNull(drCat("Icon")) AndAlso Not String.IsNullOrEmpty(CStr(drCat("Icon"))) Then
-                categoryInfo.ImageUrl = Template.GetTemplateFile(String.Format("Images/{0}", drCat("Icon")))
+                categoryInfo.ImageUrl = Global.SolneZa.SDK.Web.Theme.GetThemeFileUrl(String.Format("Images/{0}", drCat("Icon")))
             End If
 
             ' A child category is attached only if its parent is already in the tree; when the
@@ -484,7 +484,7 @@ Public Class Navigation
 
                     If drPages IsNot Nothing Then
                         If (Not IsDBNull(drPages("Icon"))) AndAlso Not String.IsNullOrEmpty(CStr(drPages("Icon"))) Then
-                            pageInfo.ImageUrl = Template.GetTemplateFile(String.Format("Images/{0}", drPages("Icon")))
+                            pageInfo.ImageUrl = Global.SolneZa.SDK.Web.Theme.GetThemeFileUrl(String.Format("Images/{0}", drPages("Icon")))
                         End If
                     End If
 
@@ -495,7 +495,7 @@ Public Class Navigation
                                 If SecurityManager.CurrentUserHasPermission(StandardPermission.ViewHiddenPages) Then
                                     addToNav = True
                                 Else
-                                    addToNav = Global.SolneZa.GameHosting.SDK.Objects.Service.GetGameServices().Count > 0
+                                    addToNav = Global.SolneZa.GameHosting.SDK.Objects.Service.GetGameServices(String.Empty).Count > 0
                                 End If
                             End If
 
@@ -503,7 +503,7 @@ Public Class Navigation
                                 If SecurityManager.CurrentUserHasPermission(StandardPermission.ViewHiddenPages) Then
                                     addToNav = True
                                 Else
-                                    addToNav = ((Global.SolneZa.GameHosting.SDK.Objects.Service.GetVoiceServices().Count > 0) OrElse (Global.SolneZa.GameHosting.SDK.Objects.TeamSpeakService.GetTeamSpeakServices().Count > 0))
+                                    addToNav = ((Global.SolneZa.GameHosting.SDK.Objects.Service.GetVoiceServices(String.Empty).Count > 0) OrElse (Global.SolneZa.GameHosting.SDK.Objects.TeamSpeakService.GetTeamSpeakServices().Count > 0))
                                 End If
                             End If
                         End If
@@ -532,13 +532,13 @@ Public Class Navigation
             }
 
         ' FullControl grants every account entry that needs a permission.
-        If SecurityManager.CurrentUserHasPermission(StandardPermission.ViewProfile) Or
-               SecurityManager.CurrentUserHasPermission(StandardPermission.FullControl) Then
+        If SecurityManager.CurrentUserHasPermission(StandardPermission.EditOwnProfile) Or
+               SecurityManager.CurrentUserHasPermission(StandardPermission.Administrator) Then
             accountSettings.Items.Add(New NavigationItem("MyProfile", Global.SolneZa.SDK.Web.Resources.UI.MasterPage.MyProfile, controller.Url.Action("Index", "Home"), "Index", "Home"))
         End If
 
-        If SecurityManager.CurrentUserHasPermission(StandardPermission.EditAccountSecurity) Or
-           SecurityManager.CurrentUserHasPermission(StandardPermission.FullControl) Then
+        If SecurityManager.CurrentUserHasPermission(StandardPermission.ChangePassword) Or
+           SecurityManager.CurrentUserHasPermission(StandardPermission.Administrator) Then
             accountSettings.Items.Add(New NavigationItem("AccountSecurity", Global.SolneZa.SDK.Web.Resources.UI.MasterPage.AccountSecurity, controller.Url.Action("Index", "Security"), "Index", "Dashboard"))
         End If
 

@@ -64,6 +64,7 @@ Public Class Server
     Private prefixes As New ArrayList
     Private username As WindowsIdentity
     Private factory As IAppHost
+    Private hostLock As New Object
     Private baseUrl As String
     Private _rootUrl As String
     Private defaultDocs As String()
@@ -176,25 +177,30 @@ Public Class Server
         ' only through Stop.
         While (Not shutdownInProgress And Not Errored)
             Threading.Thread.Sleep(1000)
-            Try
-                ' A null factory means an earlier pass dropped the host, so it is rebuilt here. If
-                ' rebuilding throws, the general catch reports it and the next pass retries.
-                If factory Is Nothing Then CreateNewAppDomain()
-                If factory.GetLastException IsNot Nothing Then
-                    Throw factory.GetLastException
-                End If
-            Catch ex As System.Net.HttpListenerException
-                ' Listener and unload failures rebuild the host without raising Error. Any other
-                ' exception is raised even during shutdown, because ThrowError ignores
-                ' shutdownInProgress.
-                factory = Nothing
-            Catch ex As System.AppDomainUnloadedException
-                factory = Nothing
-                Threading.Thread.Sleep(1000)
-            Catch ex As Exception
-                factory = Nothing
-                ThrowError(ex)
-            End Try
+            ' Stop takes the same lock, so a pass never rebuilds or polls the host while or
+            ' after Stop tears it down.
+            SyncLock hostLock
+                If shutdownInProgress Then Exit While
+                Try
+                    ' A null factory means an earlier pass dropped the host, so it is rebuilt here. If
+                    ' rebuilding throws, the general catch reports it and the next pass retries.
+                    If factory Is Nothing Then CreateNewAppDomain()
+                    If factory.GetLastException IsNot Nothing Then
+                        Throw factory.GetLastException
+                    End If
+                Catch ex As System.Net.HttpListenerException
+                    ' Listener and unload failures rebuild the host without raising Error. Any other
+                    ' exception is raised even during shutdown, because ThrowError ignores
+                    ' shutdownInProgress.
+                    factory = Nothing
+                Catch ex As System.AppDomainUnloadedException
+                    factory = Nothing
+                    Threading.Thread.Sleep(1000)
+                Catch ex As Exception
+                    factory = Nothing
+                    ThrowError(ex)
+                End Try
+            End SyncLock
         End While
 
     End Sub
@@ -203,19 +209,23 @@ Public Class Server
         ' Set first so the Start loop stops rebuilding the host and HandleError suppresses
         ' teardown errors.
         shutdownInProgress = True
-        If factory IsNot Nothing Then
-            Try
-                ' The host is disposed before its application is shut down and its object stopped.
-                ' The factory is cleared even if a step fails.
-                factory.Dispose()
-                appManager.ShutdownApplication(objectUrl)
-                appManager.StopObject(objectUrl, GetType(IAppHost))
-            Catch ex As Exception
-                Console.WriteLine("Error while shutting down app domain: {0}", ex.ToString)
-            Finally
-                factory = Nothing
-            End Try
-        End If
+        SyncLock hostLock
+            If factory IsNot Nothing Then
+                Try
+                    ' The host is disposed and its object stopped before its application is shut
+                    ' down: the application domain unloads asynchronously after ShutdownApplication,
+                    ' and a call into it while it unloads aborts the calling thread.
+                    ' The factory is cleared even if a step fails.
+                    factory.Dispose()
+                    appManager.StopObject(objectUrl, GetType(IAppHost))
+                    appManager.ShutdownApplication(objectUrl)
+                Catch ex As Exception
+                    Console.WriteLine("Error while shutting down app domain: {0}", ex.ToString)
+                Finally
+                    factory = Nothing
+                End Try
+            End If
+        End SyncLock
         removeSearchFile()
         SetStarted(False)
     End Sub

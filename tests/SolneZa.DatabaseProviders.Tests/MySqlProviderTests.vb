@@ -46,8 +46,8 @@ Public Class MySqlProviderTests
             db.ExecuteNonQuery("CREATE DATABASE solneza_import")
             db.ExecuteNonQuery("USE solneza_import")
             db.ImportDatabaseIfEmpty()
-            Dim tables = db.Tables.Rows.Count
-            Assert.True(tables > 50, $"{tables} tables after the import")
+            Dim script = File.ReadAllText(Path.Combine(RepoRoot, "deploy", "Database", "Emulator.sql"))
+            Assert.Equal(Text.RegularExpressions.Regex.Matches(script, "^CREATE (TABLE|VIEW) ", Text.RegularExpressions.RegexOptions.Multiline).Count, db.Tables.Rows.Count)
             db.ExecuteNonQuery("DELETE FROM Settings WHERE SettingName = 'ModuleVersion_SolneZa'")
             db.ImportDatabaseIfEmpty()
             Assert.Equal(0, db.TableSelect(New TableList("Settings"), New WhereList("SettingName", "ModuleVersion_SolneZa")).Rows.Count)

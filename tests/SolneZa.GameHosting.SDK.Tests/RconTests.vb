@@ -75,6 +75,49 @@ Public Class RconTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub TeamSpeak3Query_LogsInAndRunsCommand()
+        Dim listener As New TcpListener(IPAddress.Loopback, 0)
+        listener.Start()
+        Dim port As Integer = CType(listener.LocalEndpoint, IPEndPoint).Port
+        ' Responder: a TeamSpeak 3 server query, lines ending in LF CR; password "secret".
+        Dim responder As New Thread(
+            Sub()
+                For connection As Integer = 1 To 2
+                    Using client As TcpClient = listener.AcceptTcpClient()
+                        Dim reader As New StreamReader(client.GetStream())
+                        Dim writer As New StreamWriter(client.GetStream()) With {.AutoFlush = True, .NewLine = vbLf & vbCr}
+                        writer.WriteLine("TS3")
+                        writer.WriteLine("Welcome to the TeamSpeak 3 ServerQuery interface.")
+                        Dim line As String = reader.ReadLine()
+                        While line IsNot Nothing AndAlso line <> "quit"
+                            If line = "login client_login_name=serveradmin client_login_password=secret" Then
+                                writer.WriteLine("error id=0 msg=ok")
+                            ElseIf line.StartsWith("login ") Then
+                                writer.WriteLine("error id=520 msg=invalid\sloginname\sor\spassword")
+                            ElseIf line = "version" Then
+                                writer.WriteLine("version=3.13.7 build=1 platform=Linux")
+                                writer.WriteLine("error id=0 msg=ok")
+                            Else
+                                writer.WriteLine("error id=256 msg=command\snot\sfound")
+                            End If
+                            line = reader.ReadLine()
+                        End While
+                    End Using
+                Next
+            End Sub) With {.IsBackground = True}
+        responder.Start()
+
+        Dim rcon As New rconClient() With {.Server = "127.0.0.1", .Port = port, .GameType = RCONGameType.TeamSpeak3, .TimeOut = 300}
+        Assert.Equal(0, rcon.Send(Nothing, Nothing, "secret", "version"))
+        Assert.Equal("version=3.13.7 build=1 platform=Linux" & Environment.NewLine & "Command completed successfully", rcon.ReadResponse())
+
+        Dim refused As New rconClient() With {.Server = "127.0.0.1", .Port = port, .GameType = RCONGameType.TeamSpeak3, .TimeOut = 300}
+        refused.Send(Nothing, Nothing, "wrong", "version")
+        Assert.Contains("invalid loginname or password", refused.ReadResponse())
+        listener.Stop()
+    End Sub
+
     ''' <summary>Source RCON packet: size, id, type, body, two NULs (little-endian).</summary>
     Private Shared Function ReadPacket(stream As Stream) As Tuple(Of Integer, Integer, String)
         Dim size As Integer = BitConverter.ToInt32(ReadExactly(stream, 4), 0)

@@ -48,7 +48,11 @@ Public Class SchedulerTests
     End Sub
 
     Private Shared Function CreateDueTask(ParamArray processIds As Integer()) As Integer
-        Dim info As New TaskInfo With {.DisplayName = "scheduler test", .UserId = 1, .RunOnceAt = Date.UtcNow.AddMinutes(-1)}
+        Return CreateTask(Date.UtcNow.AddMinutes(-1), processIds)
+    End Function
+
+    Private Shared Function CreateTask(runAt As Date, ParamArray processIds As Integer()) As Integer
+        Dim info As New TaskInfo With {.DisplayName = "scheduler test", .UserId = 1, .RunOnceAt = runAt}
         For Each processId In processIds
             info.AddStep(New StepInfo("step " & processId, "SolneZa", processId, 1, "hello " & processId))
         Next
@@ -67,6 +71,7 @@ Public Class SchedulerTests
     <MariaDbFact>
     Public Sub DueTask_RunsItsStepsInOrder()
         PrepareDatabase()
+        Dim laterTaskId = CreateTask(Date.UtcNow.AddHours(1), 1)
         Dim taskId = CreateDueTask(1, 1)
         Dim scheduler As New SolneZa.TaskScheduler.Service()
         scheduler.Start()
@@ -78,6 +83,8 @@ Public Class SchedulerTests
                 Assert.Equal("hello 1", ranStep.ReturnValue)
                 Assert.Contains("echo hello 1", ranStep.LogText)
             Next
+            ' A task whose time has not come stays waiting.
+            Assert.Equal(TaskStatus.Scheduled, New Task(laterTaskId).Status)
         Finally
             scheduler.Stop()
         End Try

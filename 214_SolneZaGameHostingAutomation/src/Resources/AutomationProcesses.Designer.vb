@@ -61,6 +61,60 @@ Public Class AutomationProcesses
         End Set
     End Property
 
+    Public Shared ReadOnly Property MailModuleId() As String
+        Get
+            Return ResourceManager.GetString("MailModuleId", _resourceCulture)
+        End Get
+    End Property
+
+    Public Shared ReadOnly Property Name_RootAccount() As String
+        Get
+            Return ResourceManager.GetString("Name_RootAccount", _resourceCulture)
+        End Get
+    End Property
+
+    Public Shared ReadOnly Property Template_AdministratorUsername() As String
+        Get
+            Return ResourceManager.GetString("Template_AdministratorUsername", _resourceCulture)
+        End Get
+    End Property
+
+    Public Shared ReadOnly Property ServiceAlreadyRunningFormat() As String
+        Get
+            Return ResourceManager.GetString("ServiceAlreadyRunningFormat", _resourceCulture)
+        End Get
+    End Property
+
+    Public Shared ReadOnly Property OldNewDirectory_Copy_OldNewDirectory() As String
+        Get
+            Return ResourceManager.GetString("OldNewDirectory_Copy_OldNewDirectory", _resourceCulture)
+        End Get
+    End Property
+
+    Public Shared ReadOnly Property Message_FoundServicesOnServerFormat() As String
+        Get
+            Return ResourceManager.GetString("Message_FoundServicesOnServerFormat", _resourceCulture)
+        End Get
+    End Property
+
+    Public Shared ReadOnly Property MessageFormat_EventTypeNotSupported() As String
+        Get
+            Return ResourceManager.GetString("MessageFormat_EventTypeNotSupported", _resourceCulture)
+        End Get
+    End Property
+
+    Public Shared ReadOnly Property GetUserHome_UsernameHome() As String
+        Get
+            Return ResourceManager.GetString("GetUserHome_UsernameHome", _resourceCulture)
+        End Get
+    End Property
+
+    Public Shared ReadOnly Property CurrentDir_GameServerConfigurationDir_VirtualServerId() As String
+        Get
+            Return ResourceManager.GetString("CurrentDir_GameServerConfigurationDir_VirtualServerId", _resourceCulture)
+        End Get
+    End Property
+
     Public Shared ReadOnly Property DebugMessage_CreatingDeletionTask() As String
         Get
             Dim text As String = LanguageManager.GetTranslatedText(System.Reflection.Assembly.GetExecutingAssembly().FullName, _fullClassName, ResourceNames.DebugMessage_CreatingDeletionTask, CultureInfo.CurrentCulture)

@@ -29,5 +29,10 @@ Public Structure GameHostingMoveInfo
     ''' Set the old root directory string for manual installed service moves
     ''' </summary>
     Public OldRoot As String
+
+    ''' <summary>
+    ''' Type name ("class, assembly") of the file provider client that writes to the target server
+    ''' </summary>
+    Public DestinationFileProvider As String
 End Structure
 End Namespace

@@ -95,7 +95,8 @@ Namespace Global.SolneZa.SDK.Misc
             Loop Until match.Success
             received = text.ToString()
             Dim before As String = If(match IsNot Nothing AndAlso match.Success, received.Substring(0, match.Index), received)
-            Return before.Split(New String() {vbCrLf, vbLf}, StringSplitOptions.RemoveEmptyEntries)
+            ' Lines may end in LF, CR LF or LF CR (TeamSpeak 3); empty lines are dropped.
+            Return before.Split(ControlChars.Lf).Select(Function(line) line.Trim(ControlChars.Cr)).Where(Function(line) line.Length > 0).ToArray()
         End Function
 
         Public Sub Close()

@@ -136,14 +136,14 @@ Namespace Objects
         End Property
 
         ''' <summary>
-        ''' Unique ids of the installed mods.
+        ''' Unique ids of the installed mods (kept ";"-separated in the InstalledMods column).
         ''' </summary>
-        Public Property InstalledMods As String
+        Public Property InstalledMods As String()
             Get
-                Return GetStringValue("InstalledMods")
+                Return GetStringValue("InstalledMods").Split(New Char() {";"c}, StringSplitOptions.RemoveEmptyEntries)
             End Get
-            Set(value As String)
-                SetValue("InstalledMods", value)
+            Set(value As String())
+                SetValue("InstalledMods", String.Join(";", If(value, New String() {})))
             End Set
         End Property
 
@@ -192,11 +192,15 @@ Namespace Objects
         ''' <summary>
         ''' The service's variable values (column Variables), filtered by SecuredVariables.
         ''' </summary>
-        Public ReadOnly Property Variables As XmlField
+        Public Property Variables As XmlField
             Get
                 If _variables Is Nothing Then _variables = New SecuredVariables(GetStringValue("Variables"), Me)
                 Return _variables
             End Get
+            Set(value As XmlField)
+                SetValue("Variables", If(value Is Nothing, String.Empty, value.ToString()))
+                _variables = Nothing
+            End Set
         End Property
 
         ''' <summary>
@@ -281,6 +285,89 @@ Namespace Objects
             Set(value As String)
                 SetValue("UnparsedCommandLine", value)
             End Set
+        End Property
+
+        ''' <summary>
+        ''' A private service is hidden from public server lists.
+        ''' </summary>
+        Public Property [Private] As Boolean
+            Get
+                Return GetIntegerValue("Private", 0).Equals(1)
+            End Get
+            Set(value As Boolean)
+                SetValue("Private", IIf(value, 1, 0))
+            End Set
+        End Property
+
+        ''' <summary>
+        ''' Ids of the games the owner may switch the service to (";"-separated in the column).
+        ''' </summary>
+        Public Property GameSwitchingAllowedGames As String()
+            Get
+                Return GetStringValue("GameSwitchingAllowedGames").Split(New Char() {";"c}, StringSplitOptions.RemoveEmptyEntries)
+            End Get
+            Set(value As String())
+                SetValue("GameSwitchingAllowedGames", String.Join(";", If(value, New String() {})))
+            End Set
+        End Property
+
+        ''' <summary>
+        ''' Processor limit of the service in percent; 0 for none.
+        ''' </summary>
+        Public Property CpuLimit As Integer
+            Get
+                Return GetIntegerValue("CpuLimit")
+            End Get
+            Set(value As Integer)
+                SetValue("CpuLimit", value)
+            End Set
+        End Property
+
+        ''' <summary>
+        ''' Memory limit of the service in MB; 0 for none.
+        ''' </summary>
+        Public Property MemoryLimitMB As Integer
+            Get
+                Return GetIntegerValue("MemoryLimitMB")
+            End Get
+            Set(value As Integer)
+                SetValue("MemoryLimitMB", value)
+            End Set
+        End Property
+
+        ''' <summary>
+        ''' Virtual memory limit of the service in MB; 0 for none.
+        ''' </summary>
+        Public Property VirtualMemoryLimitMB As Integer
+            Get
+                Return GetIntegerValue("VirtualMemoryLimitMB")
+            End Get
+            Set(value As Integer)
+                SetValue("VirtualMemoryLimitMB", value)
+            End Set
+        End Property
+
+        ''' <summary>
+        ''' Password of RunAsUserName, kept encrypted like the identity passwords.
+        ''' </summary>
+        Public Property RunAsUserPassword As String
+            Get
+                Dim stored As String = GetStringValue("RunAsUserPassword")
+                If String.IsNullOrEmpty(stored) Then Return String.Empty
+                Return SolneZa.SDK.Security.Encryption.DecryptString128Bit(stored)
+            End Get
+            Set(value As String)
+                SetValue("RunAsUserPassword", If(String.IsNullOrEmpty(value), String.Empty, SolneZa.SDK.Security.Encryption.EncryptString128Bit(value)))
+            End Set
+        End Property
+
+        ''' <summary>
+        ''' The service's state as the service manager reports it now.
+        ''' </summary>
+        Public ReadOnly Property ServiceStatus As SolneZa.Interfaces.Server.ServiceStatus
+            Get
+                Return Status.ServiceStatus
+            End Get
         End Property
 
         ''' <summary>
@@ -371,6 +458,60 @@ Namespace Objects
                 If port > 0 AndAlso Not ports.Contains(port) Then ports.Add(port)
             Next
             Return ports
+        End Function
+
+        ''' <summary>
+        ''' Marks the mod installed and keeps the version that was installed.
+        ''' </summary>
+        Public Sub AddToInstalledMods(ByVal gameMod As GameMod)
+            If Not InstalledMods.Contains(gameMod.UniqueModId) Then InstalledMods = InstalledMods.Concat({gameMod.UniqueModId}).ToArray()
+            CustomFields("ModVersion_" & gameMod.UniqueModId) = gameMod.Version
+        End Sub
+
+        ''' <summary>
+        ''' Marks the mod no longer installed.
+        ''' </summary>
+        Public Sub RemoveFromInstallMods(ByVal gameMod As GameMod)
+            InstalledMods = InstalledMods.Where(Function(id) id <> gameMod.UniqueModId).ToArray()
+            CustomFields("ModVersion_" & gameMod.UniqueModId) = Nothing
+        End Sub
+
+        ''' <summary>
+        ''' Empties the service's root directory on its server, for a clean reinstall.
+        ''' </summary>
+        Public Sub Wipe(ByVal options As XmlField)
+            Dim server As SolneZa.SDK.Objects.Server = SolneZa.SDK.Objects.Server.GetServerFromCache(ServerId)
+            If server.FileSystemService.DirectoryExists(RootDirectory) Then server.FileSystemService.DeleteDirectory(RootDirectory)
+            server.FileSystemService.CreateDirectory(RootDirectory)
+        End Sub
+
+        ''' <summary>
+        ''' The version of the mod as installed; 0 when it is not installed or has no version.
+        ''' </summary>
+        Public Function GetInstalledModVersion(ByVal uniqueModId As String) As Integer
+            Dim version As Object = CustomFields("ModVersion_" & uniqueModId)
+            If version Is Nothing OrElse Not IsNumeric(version) Then Return 0
+            Return CInt(version)
+        End Function
+
+        ''' <summary>
+        ''' The file access the current user has on the service's folders: administrators the
+        ''' service root, sub administrators of the administrator the sub administrator files, everyone
+        ''' else the user files.
+        ''' </summary>
+        Public Function GetDirectorySecurityForCurrentUser() As SolneZa.SDK.VirtualFileSystem.VirtualDirectorySecurity
+            Dim user As User = Session.GetCurrentUser()
+            Dim folder As String = RootDirectory
+            If user.UserType = UserType.SubAdmin AndAlso user.OwnerId = 2 Then
+                folder = IO.Path.Combine(RootDirectory, Paths.RelativeSubAdminFiles)
+            ElseIf user.UserType <> UserType.Admin Then
+                folder = IO.Path.Combine(RootDirectory, Paths.RelativeUserFiles)
+            End If
+            Return New SolneZa.SDK.VirtualFileSystem.VirtualDirectorySecurity() With {
+                .VirtualDirectoryName = ConnectionInfo.Replace(":", "_"),
+                .RootPhysicalPath = SolneZa.SDK.Misc.FileSystem.FixAbsolutePath(folder, OperatingSystem),
+                .PermissionType = SolneZa.SDK.VirtualFileSystem.PermissionType.Root,
+                .Permissions = SolneZa.SDK.VirtualFileSystem.Permission.Read Or SolneZa.SDK.VirtualFileSystem.Permission.Write Or SolneZa.SDK.VirtualFileSystem.Permission.Delete}
         End Function
 
         Public Function GetPermission(ByVal permissionKey As String) As GamePermission

@@ -25,7 +25,7 @@ Public Class TeamSpeakServerConnection
     Private _queryUniqueId As Integer = -1
     Private _isConnected As Boolean = False
     Private _isLoggedIn As Boolean = False
-    Private _parseSingleregex As New Regex("(?:([^=]+)=([^\s]+)\s*)+?", RegexOptions.IgnoreCase Or RegexOptions.Singleline)
+    Private _parseSingleregex As New Regex("error id=([0-9]+) msg=([^\s]+)", RegexOptions.IgnoreCase Or RegexOptions.Singleline)
     ''' <summary>
     ''' Unlike the single regex, values here may contain the escape sequences that Escape produces.
     ''' </summary>
@@ -253,14 +253,14 @@ Public Class TeamSpeakServerConnection
     End Function
 
     ''' <summary>
-    ''' Splits on LF. Lines starting with TS3AlertError fill the TS3AlertError and TS3AlertText
+    ''' Splits on LF. The status line ("error id=N msg=text") fills the TS3AlertError and TS3AlertText
     ''' keys. Other lines are split on spaces into unescaped key=value pairs, and a repeated key
     ''' keeps its last value. Tokens without "=" are ignored.
     ''' </summary>
     Friend Function ParseSingleHashtable(result As String) As Hashtable
         Dim results As New Hashtable
         For Each line As String In result.Split(ControlChars.Lf)
-            If line.StartsWith("TS3AlertError") AndAlso _parseSingleregex.IsMatch(line) Then
+            If line.TrimStart(ControlChars.Cr).StartsWith("error id=") AndAlso _parseSingleregex.IsMatch(line) Then
                 ' FIX for multiline results
                 For Each m As Match In _parseSingleregex.Matches(line)
                     If m.Success Then

@@ -113,7 +113,7 @@ Namespace QueryProtocols
 
                 'generate the query parameters so we can then return a result set...
                 Dim sb As New System.Text.StringBuilder
-                For Each val In installVariables.Keys
+                For Each val As String In installVariables.Keys
                     sb.AppendFormat("<{0}>{1}</{0}>", HttpUtility.HtmlEncode(val), HttpUtility.HtmlEncode(CStr(installVariables(val))))
                 Next
 
@@ -145,11 +145,11 @@ Namespace QueryProtocols
                     maxslots = CInt(installVariables.GetValue(game.SlotsRule, 0))
                 End If
 
-                Return GameAdmin.QStatResultFormat(ResultFormat, ipAddress, queryPort, My.Resources.OnlineStatusOnline, hostname, [String].Empty, map, 0, maxslots, 0, 0, 0, 0, sb.ToString(), [String].Empty)
+                Return Resources.GameAdmin.QStatResultFormat(HttpUtility.HtmlEncode(queryProtocol), ipAddress, queryPort, My.Resources.OnlineStatusOnline, hostname, [String].Empty, map, 0, maxslots, 0, 0, 0, 0, sb.ToString(), [String].Empty)
             Catch ex As Exception
                 SDK.LogManager.WriteError(ex)
 
-                Return GameAdmin.QStatResultFormat(ResultFormat, ipAddress, queryPort, My.Resources.OnlineStatusOnline, [String].Empty, [String].Empty, [String].Empty, 0, 0, 0, 0, 0, 0, [String].Empty, [String].Empty)
+                Return Resources.GameAdmin.QStatResultFormat(HttpUtility.HtmlEncode(queryProtocol), ipAddress, queryPort, My.Resources.OnlineStatusOnline, [String].Empty, [String].Empty, [String].Empty, 0, 0, 0, 0, 0, 0, [String].Empty, [String].Empty)
             End Try
         End Function
     End Class

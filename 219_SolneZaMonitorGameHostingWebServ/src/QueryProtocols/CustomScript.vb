@@ -22,7 +22,7 @@ Namespace QueryProtocols
                 Dim script As SolneZa.GameHosting.SDK.Objects.GameScript
                 For Each script In game.Scripts
 
-                    If script.ServiceEvent = SolneZa.GameHosting.SDK.Objects.ServiceEvent.ExecuteServerQuery And (script.OperatingSystem = game.OperatingSystem Or script.OperatingSystem = SDK.Objects.OperatingSystem.Undefined) Then
+                    If script.ServiceEvent = SolneZa.GameHosting.SDK.Objects.ServiceEvent.CustomQuery And (script.OperatingSystem = game.OperatingSystem Or script.OperatingSystem = SDK.Objects.OperatingSystem.Any) Then
 
                         Dim scriptEngine As New SolneZa.SDK.Objects.ScriptEngine(script.ScriptEngineId)
                         Dim scriptCredentials As SolneZa.SDK.Security.Credentials = Nothing
@@ -49,7 +49,7 @@ Namespace QueryProtocols
 
                 SolneZa.SDK.LogManager.WriteError(ex)
 
-                Return GameAdmin.QStatResultFormat(System.Web.HttpUtility.HtmlEncode(queryProtocol), ipAddress, queryPort, My.Resources.OnlineStatusOffline, [String].Empty, [String].Empty, [String].Empty, 0, 0, 0, 0, 0, 0, [String].Empty, [String].Empty)
+                Return Resources.GameAdmin.QStatResultFormat(System.Web.HttpUtility.HtmlEncode(queryProtocol), ipAddress, queryPort, My.Resources.OnlineStatusOffline, [String].Empty, [String].Empty, [String].Empty, 0, 0, 0, 0, 0, 0, [String].Empty, [String].Empty)
 
             End Try
         End Function

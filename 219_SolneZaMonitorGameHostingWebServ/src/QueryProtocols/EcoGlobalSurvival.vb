@@ -62,12 +62,12 @@ Namespace QueryProtocols
                     playerList.Add(String.Format("<{0}>{1}</{0}>", System.Web.HttpUtility.HtmlEncode(key), System.Web.HttpUtility.HtmlEncode(javascriptResponse.Item(key).ToString.Replace(vbNewLine, String.Empty))))
                 Next
 
-                Return GameAdmin.QStatResultFormat(HttpUtility.HtmlEncode(queryProtocol), ipAddress, queryPort, My.Resources.OnlineStatusOnline, HttpUtility.HtmlEncode(returnValue), [String].Empty, [String].Empty, currentPlayers, maxPlayers, 0, 0, 0, 0, String.Join(String.Empty, playerList.ToArray()), String.Join(String.Empty, playtime.ToArray()))
+                Return Resources.GameAdmin.QStatResultFormat(HttpUtility.HtmlEncode(queryProtocol), ipAddress, queryPort, My.Resources.OnlineStatusOnline, HttpUtility.HtmlEncode(returnValue), [String].Empty, [String].Empty, currentPlayers, maxPlayers, 0, 0, 0, 0, String.Join(String.Empty, playerList.ToArray()), String.Join(String.Empty, playtime.ToArray()))
 
             Catch ex As Exception
                 SolneZa.SDK.LogManager.WriteError(ex, queryProtocol, ipAddress, queryPort, rootDirectory, serviceId)
 
-                Return GameAdmin.QStatResultFormat(HttpUtility.HtmlEncode(queryProtocol), ipAddress, queryPort, My.Resources.OnlineStatusOffline, [String].Empty, [String].Empty, [String].Empty, 0, 0, 0, 0, 0, 0, [String].Empty, [String].Empty)
+                Return Resources.GameAdmin.QStatResultFormat(HttpUtility.HtmlEncode(queryProtocol), ipAddress, queryPort, My.Resources.OnlineStatusOffline, [String].Empty, [String].Empty, [String].Empty, 0, 0, 0, 0, 0, 0, [String].Empty, [String].Empty)
             End Try
         End Function
     End Class

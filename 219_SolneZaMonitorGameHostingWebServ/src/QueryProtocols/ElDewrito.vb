@@ -57,7 +57,7 @@ Namespace QueryProtocols
                 playerList.Add(String.Format("<{0}>{1}</{0}>", System.Web.HttpUtility.HtmlEncode(key), System.Web.HttpUtility.HtmlEncode(javascriptResponse.Item(key).ToString.Replace(vbNewLine, String.Empty))))
             Next
 
-            Return GameAdmin.QStatResultFormat(System.Web.HttpUtility.HtmlEncode(queryProtocol), ipAddress, queryPort, My.Resources.OnlineStatusOnline, ServerName, [String].Empty, Description, currentPlayers, maxPlayers, 0, 0, 0, 0, String.Join(String.Empty, playerList.ToArray()), String.Join(String.Empty, playtime.ToArray()))
+            Return Resources.GameAdmin.QStatResultFormat(System.Web.HttpUtility.HtmlEncode(queryProtocol), ipAddress, queryPort, My.Resources.OnlineStatusOnline, ServerName, [String].Empty, Description, currentPlayers, maxPlayers, 0, 0, 0, 0, String.Join(String.Empty, playerList.ToArray()), String.Join(String.Empty, playtime.ToArray()))
         End Function
     End Class
 End Namespace

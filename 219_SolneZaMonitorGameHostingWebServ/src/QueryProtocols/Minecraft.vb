@@ -75,7 +75,7 @@ Namespace QueryProtocols
                 If serviceId > 0 Then
 
                     ' Load data from config
-                    Dim configParser As New SolneZa.Monitor.GameHosting.WebServices.ConfigParser
+                    Dim configParser As New SolneZa.Monitor.GameHosting.WebServices.QueryProtocols.ConfigParser
                     ' The parser's output must be XML with a query_result/server element holding a
                     ' protocol attribute and numplayers, maxplayers, rules, players, name, port2
                     ' and workshopids children. A missing node throws NullReferenceException, and

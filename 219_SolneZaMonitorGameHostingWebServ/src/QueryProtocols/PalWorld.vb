@@ -50,7 +50,7 @@ Namespace QueryProtocols
                 ' port, so "-port=8212" gives 8212. Without one the port is 0 and the query fails
                 ' below.
                 Dim portMatch As String = "\-port=([0-9]+)"
-                Dim rconPortMatch As Match = Regex.Match(s.Service.CommandLineArguments, portMatch)
+                Dim rconPortMatch As Match = Regex.Match(s.CommandLineArguments, portMatch)
                 Dim RestPort As Integer = If(rconPortMatch.Success, Integer.Parse(rconPortMatch.Groups(1).Value), 0)
 
                 If RestPort <= 0 Then Throw New Exception("invalid_palworld_port")

@@ -78,6 +78,50 @@ Namespace Resources
             End Get
         End Property
 
+        Public Shared ReadOnly Property Command_WindowsVirtualServerFormat() As String
+            Get
+                Dim translatedResult = SolneZa.SDK.Language.LanguageManager.GetTranslatedText(System.Reflection.Assembly.GetExecutingAssembly().FullName, _fullClassName, ResourceNames.Command_WindowsVirtualServerFormat, System.Globalization.CultureInfo.CurrentCulture)
+                If Object.ReferenceEquals(translatedResult, Nothing) Then
+                    Return ResourceManager.GetString(ResourceNames.Command_WindowsVirtualServerFormat, _resourceCulture)
+                Else
+                    Return translatedResult
+                End If
+            End Get
+        End Property
+
+        Public Shared ReadOnly Property Command_UnixVirtualServerFormat() As String
+            Get
+                Dim translatedResult = SolneZa.SDK.Language.LanguageManager.GetTranslatedText(System.Reflection.Assembly.GetExecutingAssembly().FullName, _fullClassName, ResourceNames.Command_UnixVirtualServerFormat, System.Globalization.CultureInfo.CurrentCulture)
+                If Object.ReferenceEquals(translatedResult, Nothing) Then
+                    Return ResourceManager.GetString(ResourceNames.Command_UnixVirtualServerFormat, _resourceCulture)
+                Else
+                    Return translatedResult
+                End If
+            End Get
+        End Property
+
+        Public Shared ReadOnly Property SteamCmdDcSyncWindowsDirectory() As String
+            Get
+                Dim translatedResult = SolneZa.SDK.Language.LanguageManager.GetTranslatedText(System.Reflection.Assembly.GetExecutingAssembly().FullName, _fullClassName, ResourceNames.SteamCmdDcSyncWindowsDirectory, System.Globalization.CultureInfo.CurrentCulture)
+                If Object.ReferenceEquals(translatedResult, Nothing) Then
+                    Return ResourceManager.GetString(ResourceNames.SteamCmdDcSyncWindowsDirectory, _resourceCulture)
+                Else
+                    Return translatedResult
+                End If
+            End Get
+        End Property
+
+        Public Shared ReadOnly Property SteamCmdDcSyncLinuxDirectory() As String
+            Get
+                Dim translatedResult = SolneZa.SDK.Language.LanguageManager.GetTranslatedText(System.Reflection.Assembly.GetExecutingAssembly().FullName, _fullClassName, ResourceNames.SteamCmdDcSyncLinuxDirectory, System.Globalization.CultureInfo.CurrentCulture)
+                If Object.ReferenceEquals(translatedResult, Nothing) Then
+                    Return ResourceManager.GetString(ResourceNames.SteamCmdDcSyncLinuxDirectory, _resourceCulture)
+                Else
+                    Return translatedResult
+                End If
+            End Get
+        End Property
+
         Public Shared Function Command_SteamGuardRequestFormat(arg0 As Object, arg1 As Object) As String
             Dim translated = SolneZa.SDK.Language.LanguageManager.GetTranslatedText(System.Reflection.Assembly.GetExecutingAssembly().FullName, _fullClassName, ResourceNames.Command_SteamGuardRequest, System.Globalization.CultureInfo.CurrentCulture)
             If Object.ReferenceEquals(translated, Nothing) Then
@@ -99,6 +143,14 @@ Namespace Resources
             Public Const Command_SteamGuardRequest As String = "Command_SteamGuardRequest"
 
             Public Const QStatResult As String = "QStatResult"
+
+            Public Const Command_WindowsVirtualServerFormat As String = "Command_WindowsVirtualServerFormat"
+
+            Public Const Command_UnixVirtualServerFormat As String = "Command_UnixVirtualServerFormat"
+
+            Public Const SteamCmdDcSyncWindowsDirectory As String = "SteamCmdDcSyncWindowsDirectory"
+
+            Public Const SteamCmdDcSyncLinuxDirectory As String = "SteamCmdDcSyncLinuxDirectory"
 
         End Class
 

@@ -16,5 +16,6 @@ Namespace DynamicForms
         DoubleSlash = 1
         Xml = 2
         [Rem] = 4
+        HashTag = 8
     End Enum
 End Namespace

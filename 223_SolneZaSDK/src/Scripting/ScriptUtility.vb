@@ -187,5 +187,14 @@ Namespace Scripting
 
         Public Event MessageNotification(ByVal sender As Object, ByVal e As LogEventArgs)
 
+
+        ''' <summary>Runs a program (e.g. SteamCMD with a script) in a folder, waits for it and returns its exit code.</summary>
+        Public Function ExecuteScript(ByVal fileName As String, ByVal workingDirectory As String, ByVal arguments As String) As Integer
+            Dim info As New ProcessStartInfo(fileName, arguments) With {.WorkingDirectory = workingDirectory, .UseShellExecute = False}
+            Using scriptProcess As Process = Process.Start(info)
+                scriptProcess.WaitForExit()
+                Return scriptProcess.ExitCode
+            End Using
+        End Function
     End Class
 End Namespace

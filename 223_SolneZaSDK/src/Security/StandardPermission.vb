@@ -52,5 +52,6 @@ Namespace Security
         NonAdminUsers = 34
         ''' <summary>Support staff: may open services of other users.</summary>
         SupportManage = 35
+        ViewHiddenPages = 36
     End Enum
 End Namespace

@@ -20,5 +20,6 @@ Namespace VirtualFileSystem
         Read = ReadFile Or ListDirectory
         Write = WriteFile Or CreateDirectory Or RenameFile Or RenameDirectory
         Delete = DeleteFile Or DeleteDirectory
+        All = Read Or Write Or Delete
     End Enum
 End Namespace

@@ -8,6 +8,7 @@ Imports SolneZa.SDK.Objects
 Imports SolneZa.SDK.Security
 Imports SolneZa.SDK.Web
 Imports SolneZa.SDK.Web.MVC.Models
+Imports Service = SolneZa.GameHosting.SDK.Objects.Service
 
 Namespace Controllers
   <AuthorizeAttribute()>
@@ -68,7 +69,7 @@ Namespace Controllers
       ' The key includes the user id, so icons filtered by one user's permissions are never
       ' returned to another user. Colons in CreatedOn are turned into dashes before going into the
       ' key.
-      Dim cacheKey As String = String.Format(CacheKeys.ServicePageIcons, svc.ServiceId, svc.CreatedOn.ToString().Replace(":"c, "-"c), moduleId, pageId, Global.SolneZa.SDK.Web.Session.GetCurrentUser().UserId, svc.GameId)
+      Dim cacheKey As String = String.Format(CacheKeys.ServicePageIcons, svc.ServiceId, svc.CreatedOn.ToString().Replace(":"c, "-"c), moduleId, pageId, Global.SolneZa.SDK.Session.GetCurrentUser().UserId, svc.GameId)
       Dim cached As Object = Global.SolneZa.SDK.Cache.GetFromCache(cacheKey)
       If cached IsNot Nothing Then Return CType(cached, List(Of PageIconInfo))
       ' Rows.Find below needs this table to have a primary key on the category id.
@@ -84,7 +85,7 @@ Namespace Controllers
           For Each linkScript As GameScript In linkScripts
             ' A script is kept only if it is a link script, its OS is Any or matches the selected
             ' server, and the user may execute it.
-            If linkScript.ServiceEvent = ServiceEvent.LinkScript AndAlso (linkScript.OperatingSystem = Global.SolneZa.SDK.Objects.OperatingSystem.Any OrElse linkScript.OperatingSystem = Global.SolneZa.SDK.Objects.Server.GetSelectedServer().OperatingSystem) AndAlso linkScript.CurrentUserHasExecutePermission(Global.SolneZa.SDK.Objects.Server.GetSelectedServer(), Service.GetSelectedService()) Then
+            If linkScript.ServiceEvent = ServiceEvent.CustomIcon AndAlso (linkScript.OperatingSystem = Global.SolneZa.SDK.Objects.OperatingSystem.Any OrElse linkScript.OperatingSystem = Global.SolneZa.SDK.Objects.Server.GetSelectedServer().OperatingSystem) AndAlso linkScript.CurrentUserHasExecutePermission(Global.SolneZa.SDK.Objects.Server.GetSelectedServer(), Service.GetSelectedService()) Then
               Dim allowed As Boolean = False
               ' A script tied to a mod is shown only when that mod is installed on the service.
               ' The mod list is loaded at most once and reused for the links below.
@@ -300,7 +301,7 @@ Namespace Controllers
     Protected Sub EnforceFeaturePermission(feature As String)
       ' Only a main (non-sub) user asking for the sub-user service-access feature skips the check.
       ' Everyone else needs the service permission, or a SecurityException names the feature.
-      If Not (feature = SecurityController.Feature_SubUsers_ManageServiceAccess And Not Global.SolneZa.SDK.Web.Session.GetCurrentUser().IsSubUser) Then
+      If Not (feature = SecurityController.Feature_SubUsers_ManageServiceAccess And Not Global.SolneZa.SDK.Session.GetCurrentUser().IsSubUser) Then
         If Service.GetSelectedService().GetPermission(feature).CurrentUserHasPermission() = False Then
           Throw New SecurityException(Global.SolneZa.SDK.Resources.GlobalMessages.Message_AccessDenied & String.Format(" (Feature={0})", feature))
         End If
@@ -317,7 +318,7 @@ Namespace Controllers
         Next
         ' Matches EnforceFeaturePermission: main users always have sub-user access management,
         ' sub-users need the permission.
-        If Global.SolneZa.SDK.Web.Session.GetCurrentUser().IsSubUser Then
+        If Global.SolneZa.SDK.Session.GetCurrentUser().IsSubUser Then
           ViewData("feature-canmanage-SubUsers.ManageServiceAccess") = service.GetPermission(SecurityController.Feature_SubUsers_ManageServiceAccess).CurrentUserHasPermission()
         Else
           ViewData("feature-canmanage-SubUsers.ManageServiceAccess") = True

@@ -1,0 +1,86 @@
+Imports System.Net
+Imports System.Net.Sockets
+Imports System.Threading
+Imports System.Xml
+Imports SolneZa.Monitor.GameHosting.WebServices.QueryProtocols
+
+''' <summary>
+''' A Source server query of the monitor's game-hosting web services against a UDP responder on
+''' this machine that answers A2S_INFO, A2S_PLAYER and A2S_RULES.
+''' </summary>
+Public Class QueryProtocolTests
+
+    Private Shared Function Packet(ParamArray parts As Object()) As Byte()
+        Dim data As New List(Of Byte) From {&HFF, &HFF, &HFF, &HFF}
+        For Each part As Object In parts
+            If TypeOf part Is String Then
+                data.AddRange(Text.Encoding.UTF8.GetBytes(CStr(part)))
+                data.Add(0)
+            ElseIf TypeOf part Is Byte() Then
+                data.AddRange(CType(part, Byte()))
+            Else
+                data.Add(CByte(part))
+            End If
+        Next
+        Return data.ToArray()
+    End Function
+
+    ''' <summary>Answers each request once by its type byte until the socket is closed.</summary>
+    Private Shared Sub Respond(server As UdpClient)
+        Try
+            Do
+                Dim remote As New IPEndPoint(IPAddress.Any, 0)
+                Dim request As Byte() = server.Receive(remote)
+                Dim answer As Byte() = Nothing
+                Select Case request(4)
+                    Case &H54
+                        answer = Packet(CByte(&H49), CByte(17), "Test Server", "de_dust2", "cstrike", "Counter-Strike", New Byte() {10, 0}, CByte(1), CByte(16), CByte(0), CByte(AscW("d"c)), CByte(AscW("l"c)), CByte(0), CByte(1), "1.0")
+                    Case &H55
+                        answer = Packet(CByte(&H44), CByte(1), CByte(0), "Alice", BitConverter.GetBytes(7), BitConverter.GetBytes(12.5F))
+                    Case &H56
+                        answer = Packet(CByte(&H45), New Byte() {1, 0}, "sv_gravity", "800")
+                End Select
+                If answer IsNot Nothing Then server.Send(answer, answer.Length, remote)
+            Loop
+        Catch ex As SocketException
+        Catch ex As ObjectDisposedException
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub SourceQueryReturnsServerNamePlayersAndRules()
+        Using server As New UdpClient(New IPEndPoint(IPAddress.Loopback, 0))
+            Dim port As Integer = CType(server.Client.LocalEndPoint, IPEndPoint).Port
+            Dim responder As New Thread(Sub() Respond(server)) With {.IsBackground = True}
+            responder.Start()
+
+            Dim result As String = New SourceUtf8().Query("source", "127.0.0.1", port, String.Empty, 0)
+
+            Dim doc As New XmlDocument
+            doc.LoadXml(result)
+            Dim node As XmlNode = doc.SelectSingleNode("//result")
+            Assert.Equal("200", node.Attributes("status").Value)
+            Assert.Equal("Test Server", node("name").InnerText)
+            Assert.Equal("de_dust2", node("map").InnerText)
+            Assert.Equal("1", node("numplayers").InnerText)
+            Assert.Equal("16", node("maxplayers").InnerText)
+            Assert.Equal("800", node("rules")("sv_gravity").InnerText)
+            Assert.Equal("Alice", node.SelectSingleNode("players/p/n").InnerText)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SourceQueryOfSilentPortReportsOffline()
+        Dim port As Integer
+        Using probe As New UdpClient(New IPEndPoint(IPAddress.Loopback, 0))
+            port = CType(probe.Client.LocalEndPoint, IPEndPoint).Port
+        End Using
+
+        Dim result As String = New SourceUtf8().Query("source", "127.0.0.1", port, String.Empty, 0)
+
+        Dim doc As New XmlDocument
+        doc.LoadXml(result)
+        Assert.Equal("6", doc.SelectSingleNode("//result").Attributes("status").Value)
+    End Sub
+
+End Class
