@@ -8,6 +8,9 @@ Imports System.Web
 ''' </summary>
 Public Class Cache
 
+    ''' <summary>Cache key of the site map table (the menu pages of the master pages).</summary>
+    Public Const CacheSiteMap As String = "CacheSiteMap"
+
     ''' <summary>
     ''' Caching system based on HttpRuntime.Cache
     ''' </summary>

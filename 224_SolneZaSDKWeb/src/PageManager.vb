@@ -13,7 +13,7 @@ Public Class PageManager
         ' Users with Edit permission go back from pages 62 and 63 to page 61; everyone else gets
         ' an empty ParentPageInfo.
         If moduleId = SecurityId.Server And (pageId = 63 Or pageId = 62) Then
-            If SecurityManager.CurrentUserHasPermission(StandardPermission.Edit) Then
+            If SecurityManager.CurrentUserHasPermission(StandardPermission.EditServers) Then
                 Return New ParentPageInfo(moduleId, 61)
             Else
                 Return New ParentPageInfo

@@ -285,7 +285,7 @@ Public Class Navigation
             Return navigation
         End If
 
-        Dim databaseProvider = Global.SolneZa.SDK.Web.Utility.GetPageDatabaseConnection()
+        Dim databaseProvider = Extensions.PageExtensions.GetDatabaseConnection()
 
         'Select Categories and Pages from cache, or fetch them from database if not yet in cache
         Dim categoriesTableCacheKey = "PagesAndCategories_TranslatedV4"

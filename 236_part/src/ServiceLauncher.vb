@@ -24,6 +24,9 @@ Friend Module ServiceLauncher
     Public Sub Main(ByVal args As String())
         Dim last_cpu = 0L
 
+        ' NOTE: This is the process's default domain; module domains hand their requests to it
+        AppDomain.CurrentDomain.SetData("IsDefaultAppDomain", True)
+
         Dim currentDirectory = New FileInfo(Assembly.GetExecutingAssembly().Location).DirectoryName
         Directory.SetCurrentDirectory(currentDirectory)
         Environment.SetEnvironmentVariable(StringLookup.GetString(-504762165), currentDirectory)

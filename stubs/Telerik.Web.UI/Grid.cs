@@ -227,7 +227,7 @@ namespace Telerik.Web.UI
         public GridColumn FindByUniqueName(string uniqueName)
         {
             for (int i = 0; i < Count; i++) if (this[i].EffectiveUniqueName(i) == uniqueName) return this[i];
-            return null;
+            throw new GridException("No column has the UniqueName " + uniqueName);
         }
     }
 
@@ -680,5 +680,14 @@ namespace Telerik.Web.UI
             if (DataSource != null) Rebind();
             else if (!string.IsNullOrEmpty(DataSourceID)) RequiresDataBinding = true;
         }
+    }
+}
+
+namespace Telerik.Web.UI
+{
+    /// <summary>Raised by the grid stand-in when a column looked up by UniqueName does not exist.</summary>
+    public class GridException : System.Exception
+    {
+        public GridException(string message) : base(message) { }
     }
 }

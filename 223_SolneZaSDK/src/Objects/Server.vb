@@ -94,9 +94,9 @@ Namespace Objects
 
             ' Joins TCADatacenter on DatacenterId so the datacenter name comes back with the
             ' server row. PreSave removes that column before writing.
-            SelectWhere.Add("DatacenterId", ColumnOperator.Equal, "TCADatacenter")
+            SelectWhere.Add("TCAServer.DatacenterId", ColumnOperator.TableEqual, "TCADatacenter.DatacenterId")
 
-            SelectColumns.Add("ServerId")
+            SelectColumns.Add("TCAServer.*")
             SelectColumns.Add("DatacenterName", SqlFunction.None, "DatacenterName")
             SelectColumns.Add("UseCustomDatacenterId", SqlFunction.None, "CustomFields")
 

@@ -208,6 +208,9 @@ Namespace Objects
             SelectColumns.Add("MonitorComponentEnabled.ServerId")
             SelectColumns.Add("MonitorComponentEnabled.MaxThreshold")
             SelectColumns.Add("MonitorComponentEnabled.MinThreshold")
+            SelectColumns.Add("MonitorComponentEnabled.SeparateProcess")
+            SelectColumns.Add("MonitorComponent.Name")
+            SelectColumns.Add("MonitorComponent.ComponentClass")
 
             'select tables
             SelectTables.Add("MonitorComponent")
@@ -215,9 +218,9 @@ Namespace Objects
             SelectTables.Add("MonitorComponentEnabled")
 
             'select where
-            SelectWhere.Add("MonitorComponent.ModuleId", ColumnOperator.Equal, "MonitorModule.ModuleId")
-            SelectWhere.Add("MonitorComponentEnabled.ComponentId", ColumnOperator.Equal, "MonitorComponent.ComponentId")
-            SelectWhere.Add("MonitorComponentEnabled.ModuleId", ColumnOperator.Equal, "MonitorComponent.ModuleId")
+            SelectWhere.Add("MonitorComponent.ModuleId", ColumnOperator.TableEqual, "MonitorModule.ModuleId")
+            SelectWhere.Add("MonitorComponentEnabled.ComponentId", ColumnOperator.TableEqual, "MonitorComponent.ComponentId")
+            SelectWhere.Add("MonitorComponentEnabled.ModuleId", ColumnOperator.TableEqual, "MonitorComponent.ModuleId")
 
             'default sort
             DefaultSortColumn = "MonitorComponentEnabled.ServerId"
@@ -551,13 +554,13 @@ Namespace Objects
 #Region "Private Methods"
 
         Private Sub LoadMonitorModule(ByVal monitorService As Boolean)
-            ' Start always passes False, which loads the proxy from the assembly named by
+            ' Start always passes False, which creates the proxy in the app domain of
             ' ModuleId.
             AppDomainManager.CreateAppDomain(ModuleId)
             If monitorService Then
                 mozWrapper = AppDomainManager.CreateInstanceAndUnwrap("SolneZa.SDK.Monitoring.Wrapper", "SolneZa.SDK.Proxies.MonitorServiceProxy", "Proxies/MonitorServiceProxy.cs")
             Else
-                mozWrapper = AppDomainManager.CreateInstanceAndUnwrap(ModuleId, "SolneZa.SDK.Proxies.MonitorServiceProxy", "Proxies/MonitorServiceProxy.cs")
+                mozWrapper = AppDomainManager.CreateInstanceAndUnwrap(ModuleId, "SolneZa.SDK", "SolneZa.SDK.Proxies.MonitorServiceProxy")
             End If
             'configure
             mozWrapper.Name = Name

@@ -43,7 +43,7 @@ Namespace UI
         ''' <summary>
         ''' Status starts as Accepted, and the messages start empty rather than Nothing.
         ''' </summary>
-        Private _returnStatus As ReturnStatus = ReturnStatus.Accepted
+        Private _returnStatus As ReturnStatus = ReturnStatus.Ok
 #End Region
 
         Public Property ReturnStatus As ReturnStatus

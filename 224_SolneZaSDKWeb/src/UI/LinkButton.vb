@@ -114,7 +114,7 @@ Namespace UI
         End Sub
 
         Protected Overrides Sub Render(writer As System.Web.UI.HtmlTextWriter)
-            If Misc.Server.GetCurrentOperatingSystem() = Objects.OperatingSystem.Windows_Server_2008 Then
+            If Misc.Server.GetCurrentOperatingSystem() = Objects.OperatingSystem.Windows Then
                 If SkinID = "LinkButton" Then CssClass = "linux_debug"
             End If
 

@@ -211,7 +211,7 @@ Public Class MasterPage
             Dim elem As RadPanelItem = sideBar.Items.FindItemByValue(TCASDKJS_MP_MyProfile).Items.FindItemByValue("MyProfile")
             elem.ImageUrl = Theme.GetThemeFileUrl(elem.ImageUrl)
             elem.Text = Resources.UI.MasterPage.MyProfile
-            elem.Visible = SecurityManager.CurrentUserHasPermission(StandardPermission.ModifySelfAccount) Or SecurityManager.CurrentUserHasPermission(StandardPermission.AccessControlPanel)
+            elem.Visible = SecurityManager.CurrentUserHasPermission(StandardPermission.EditOwnProfile) Or SecurityManager.CurrentUserHasPermission(StandardPermission.Administrator)
             elem = Nothing
 
             '*************************************************
@@ -220,7 +220,7 @@ Public Class MasterPage
             elem = sideBar.Items.FindItemByValue(TCASDKJS_MP_MyProfile).Items.FindItemByValue("ChangePassword")
             elem.ImageUrl = Theme.GetThemeFileUrl(elem.ImageUrl)
             elem.Text = Resources.UI.MasterPage.AccountSecurity
-            elem.Visible = SecurityManager.CurrentUserHasPermission(StandardPermission.ModifySelfSecurity) Or SecurityManager.CurrentUserHasPermission(StandardPermission.AccessControlPanel)
+            elem.Visible = SecurityManager.CurrentUserHasPermission(StandardPermission.ChangePassword) Or SecurityManager.CurrentUserHasPermission(StandardPermission.Administrator)
             elem = Nothing
             '*************************************************
 

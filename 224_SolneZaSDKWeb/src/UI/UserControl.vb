@@ -674,7 +674,7 @@ Namespace UI
                     If args.Message IsNot Nothing AndAlso Not args.Message.Trim.Equals(String.Empty) Then Message.ShowMessage(args.Message)
                 End If
 
-                If args.ReturnStatus = ReturnStatus.Stopped Then hasError = True
+                If args.ReturnStatus = ReturnStatus.AbortError Then hasError = True
             Next
 
             Return (Not hasError)
@@ -683,7 +683,7 @@ Namespace UI
         Public Overridable Function CallbackFromDynamicControl(ByVal sender As Object, ByVal e As DynamicControlCallbackArgs) As CommandResponse
             ' The default answer rejects the callback; override this to handle requests from
             ' dynamic controls.
-            Return New CommandResponse(SolneZaPage.ModuleId, ReturnStatus.InvalidInformation)
+            Return New CommandResponse(SolneZaPage.ModuleId, ReturnStatus.SafeError)
         End Function
     End Class
 End Namespace

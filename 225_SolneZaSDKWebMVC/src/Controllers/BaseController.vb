@@ -13,6 +13,34 @@ Namespace Controllers
 
     Private _pageInfo As DataRow
     Private _pageInfoLoaded As Boolean = False
+    Private _viewEngineCollection As ViewEngineCollection
+
+    ''' <summary>
+    ''' The view engines that View and PartialView use: a copy of the application's engines, to
+    ''' which a controller may add its own (MVC 3's Controller has no such collection).
+    ''' </summary>
+    Public Property ViewEngineCollection As ViewEngineCollection
+      Get
+        If _viewEngineCollection Is Nothing Then _viewEngineCollection = New ViewEngineCollection(ViewEngines.Engines.ToList())
+        Return _viewEngineCollection
+      End Get
+      Set(value As ViewEngineCollection)
+        _viewEngineCollection = value
+      End Set
+    End Property
+
+    Protected Overrides Function View(viewName As String, masterName As String, model As Object) As ViewResult
+      Dim result As ViewResult = MyBase.View(viewName, masterName, model)
+      result.ViewEngineCollection = ViewEngineCollection
+      Return result
+    End Function
+
+    Protected Overrides Function PartialView(viewName As String, model As Object) As PartialViewResult
+      Dim result As PartialViewResult = MyBase.PartialView(viewName, model)
+      result.ViewEngineCollection = ViewEngineCollection
+      Return result
+    End Function
+
 
     ''' <summary>The controller name of the current route, e.g. "Home".</summary>
     Public ReadOnly Property Controller As String

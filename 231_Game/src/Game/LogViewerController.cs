@@ -76,7 +76,7 @@ namespace Game
             EnforceFeaturePermission("LogViewer");
 
             var service = Service.GetSelectedService();
-            var server = Server.GetSelectedServer();
+            var server = SolneZa.SDK.Objects.Server.GetSelectedServer();
 
             VirtualDirectorySecurity directorySecurity;
             RemoteDownload remoteDownload;
@@ -163,7 +163,7 @@ namespace Game
             RemoteTail _;
             Service service = Service.GetSelectedService();
             SolneZa.GameHosting.SDK.Objects.Game game = Game.GetSelectedGame();
-            var server = Server.GetSelectedServer();
+            var server = SolneZa.SDK.Objects.Server.GetSelectedServer();
 
             var directorySecurity = Service.GetSelectedService().GetDirectorySecurityForCurrentUser();
             var god = new VirtualDirectory(server.OperatingSystem, directorySecurity);
@@ -222,7 +222,7 @@ namespace Game
         {
             var service = Service.GetSelectedService();
             var game = Game.GetSelectedGame();
-            var server = Server.GetSelectedServer();
+            var server = SolneZa.SDK.Objects.Server.GetSelectedServer();
 
             var files = server.FileSystemService;
 
@@ -254,7 +254,7 @@ namespace Game
         {
 
             var service = Service.GetSelectedService();
-            var server = Server.GetSelectedServer();
+            var server = SolneZa.SDK.Objects.Server.GetSelectedServer();
 
             var files = server.FileSystemService;
 

@@ -264,8 +264,8 @@ namespace Game
 
             // Web-redirect and no-task mods skip the task scheduler. The client is sent to the
             // service's InstallMod page instead.
-            if ((mod.InstallType & ModInstallType.WebRedirect) == ModInstallType.WebRedirect
-                || (mod.InstallType & ModInstallType.NoTask) == ModInstallType.NoTask)
+            if ((mod.InstallType & InstallType.WebRedirect) == InstallType.WebRedirect
+                || (mod.InstallType & InstallType.NoTask) == InstallType.NoTask)
             {
                 return Json(new { IsTask = false, Url = Url.Content($"~/Service/InstallMod/{service.ServiceId}?modid={mod.ModId}") });
             }
@@ -377,14 +377,14 @@ namespace Game
                 throw new ClientException(SolneZa.SDK.Resources.GlobalMessages.Message_AccessDenied);
             }
 
-            var hasUninstallScripts = !mod.Scripts.Cast<GameScript>().Any(x => x.ServiceEvent == ServiceEvent.ModUninstalled || x.ServiceEvent == ServiceEvent.ModUninstalling);
+            var hasUninstallScripts = !mod.Scripts.Cast<GameScript>().Any(x => x.ServiceEvent == ServiceEvent.AfterModUninstall || x.ServiceEvent == ServiceEvent.BeforeModUninstall);
 
             if (((bool)service.CustomFields["__TCA:PROCESSING"]) || ((int)service.StatusFromDb.ServiceStatus == -1))
             {
                 throw new ClientException(Resources.Game.ServiceMods.ModCantBeUpdated);
             }
 
-            if ((mod.InstallType & ModInstallType.WebRedirect) == ModInstallType.WebRedirect || (mod.InstallType & ModInstallType.NoTask) == ModInstallType.NoTask)
+            if ((mod.InstallType & InstallType.WebRedirect) == InstallType.WebRedirect || (mod.InstallType & InstallType.NoTask) == InstallType.NoTask)
             {
                 return Json(new { IsTask = false, Url = Url.Content($"~/Service/InstallMod/{service.ServiceId}?modid={mod.ModId}") });
             }

@@ -89,7 +89,7 @@ namespace Game
             // Refuses the install while the service is already being processed or its status is
             // changing, so two tasks never change the same service at once. The cast assumes the
             // custom field is always present as a bool.
-            if ((bool)service.CustomFields["__TCA:PROCESSING"] || service.StatusFromDb.ServiceStatus == ServiceStatus.Changing)
+            if ((bool)service.CustomFields["__TCA:PROCESSING"] || service.StatusFromDb.ServiceStatus == SolneZa.Interfaces.Server.ServiceStatus.Unknown)
             {
                 throw new ClientException(ServiceMods.ModCantBeInstalled);
             }

@@ -7,7 +7,6 @@ using System.Web.Mvc;
 using System.Diagnostics;
 using System.Threading;
 
-using SolneZa.SDK.Must;
 
 using SolneZa.SDK.Database;
 using SolneZa.SDK.Misc;
@@ -65,9 +64,9 @@ namespace Task
             // check runs after the sleep. The single & and | operators evaluate every operand on
             // each pass.
             while (Stopper.Elapsed.TotalSeconds <= 60 &
-            (Task.Status == SolneZa.TaskScheduler.ModuleApi.TaskStatus.Canceling |
-            Task.Status == SolneZa.TaskScheduler.ModuleApi.TaskStatus.Suspending |
-            Task.Status == SolneZa.TaskScheduler.ModuleApi.TaskStatus.Running));
+            (Task.Status == SolneZa.TaskScheduler.ModuleApi.TaskStatus.Executing |
+            Task.Status == SolneZa.TaskScheduler.ModuleApi.TaskStatus.Executing |
+            Task.Status == SolneZa.TaskScheduler.ModuleApi.TaskStatus.Executing));
 
             Stopper.Stop();
             Stopper = null;
@@ -123,7 +122,7 @@ namespace Task
             var redirectScript = string.Empty;
 
             // Redirect targets are only looked up while the task is running.
-            if (Task.Status == SolneZa.TaskScheduler.ModuleApi.TaskStatus.Running)
+            if (Task.Status == SolneZa.TaskScheduler.ModuleApi.TaskStatus.Executing)
             {
                 SolneZa.SDK.Objects.ObjectList Steps = TaskStep.GetTaskSteps(Task.TaskId);
                 // Steps are scanned in list order, and the first step with a non-empty target

@@ -5,10 +5,10 @@ using SolneZa.GameHosting.SDK.Objects.Extensions;
 using SolneZa.SDK.Database;
 using SolneZa.SDK.Misc;
 using SolneZa.SDK.Objects;
-using SolneZa.SDK.Web.MVC.Attributes;
 using SolneZa.SDK.Web.MVC.Controllers;
 using SolneZa.SDK.Web.MVC.Extensions;
 using SolneZa.Web.MVC.Settings.Models.ApiConfig;
+using ApiConfig = SolneZa.SDK.Objects.ApiConfig;
 
 
 namespace Settings
@@ -124,8 +124,8 @@ namespace Settings
             model.TeamSpeakServerIds = (string[])gameHostingModule["TeamSpeakServerIds"] ?? new string[] { "*" };
             // Without a stored value, selection defaults to ByLocation, and the boxed value is
             // cast back to the enum.
-            model.ServerSelection = (ServerSelectionMethod)(gameHostingModule["ServerSelection"] ?? ServerSelectionMethod.ByLocation);
-            model.TeamSpeakServerSelection = (ServerSelectionMethod)(gameHostingModule["TeamSpeakServerSelection"] ?? ServerSelectionMethod.ByLocation);
+            model.ServerSelection = (ServerSelectionMethod)(gameHostingModule["ServerSelection"] ?? ServerSelectionMethod.LessSlots);
+            model.TeamSpeakServerSelection = (ServerSelectionMethod)(gameHostingModule["TeamSpeakServerSelection"] ?? ServerSelectionMethod.LessSlots);
             // A missing flag reads as false, so the failure behaviour is off until it is saved.
             model.FailIfSeriviceNotFound = (bool)(gameHostingModule["FailIfSeriviceNotFound"] ?? false);
             model.FailIfSeriviceNotFoundSuspend = (bool)(gameHostingModule["FailIfSeriviceNotFoundSuspend"] ?? false);

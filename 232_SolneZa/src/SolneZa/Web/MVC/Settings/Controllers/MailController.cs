@@ -3,7 +3,6 @@ using System.Web;
 using System.Web.Mvc;
 using SolneZa.SDK.Mail;
 using SolneZa.SDK.Security;
-using SolneZa.SDK.Web.MVC.Attributes;
 using SolneZa.SDK.Web.MVC.Controllers;
 using SolneZa.SDK.Web.MVC.Extensions;
 using SolneZa.Web.MVC.Settings.Models.Mail;

@@ -3,9 +3,7 @@ using System.Web;
 using System.Web.Mvc;
 using SolneZa.SDK.Objects;
 using SolneZa.SDK.Security;
-using SolneZa.SDK.Utilities;
 using SolneZa.SDK.Web.MVC;
-using SolneZa.SDK.Web.MVC.Attributes;
 using SolneZa.SDK.Web.MVC.Controllers;
 using SolneZa.Web.MVC.Settings.Models.Security;
 
@@ -42,7 +40,7 @@ namespace SolneZa.Web.MVC.Settings.Controllers
 
                 // The new config starts hidden, and the model's values are copied onto it before
                 // it is saved.
-                var securityConfig = new SecurityConfig() { RowStatus = RowStatus.Hidden };
+                var securityConfig = new SecurityConfig() { RowStatus = RowStatus.DataModified };
                 securityConfig = model.PopulateModel(securityConfig);
                 securityConfig.Save();
 

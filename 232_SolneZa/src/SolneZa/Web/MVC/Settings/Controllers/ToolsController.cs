@@ -1,6 +1,5 @@
 using System.Web;
 using System.Web.Mvc;
-using SolneZa.SDK.Web.MVC.Attributes;
 using SolneZa.SDK.Web.MVC.Controllers;
 
 namespace SolneZa.Web.MVC.Settings.Controllers
