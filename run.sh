@@ -23,10 +23,16 @@ export SOLNEZA_PORT=${SOLNEZA_PORT:-8080}
 export MONO_IOMAP=all
 
 stop_all() {
+    # Ctrl-C first: a component's start stops its component on it (Monitor.StartComponent).
+    for f in "$PIDS"/*.pid; do
+        [ -f "$f" ] && kill -INT "$(cat "$f")" 2>/dev/null || true
+    done
     for f in "$PIDS"/*.pid; do
         [ -f "$f" ] || continue
         pid=$(cat "$f")
-        kill "$pid" 2>/dev/null && echo "Stopped $(basename "$f" .pid) ($pid)."
+        for _ in 1 2 3 4 5 6 7 8 9 10; do kill -0 "$pid" 2>/dev/null || break; sleep 0.5; done
+        kill "$pid" 2>/dev/null || true
+        echo "Stopped $(basename "$f" .pid) ($pid)."
         rm -f "$f"
     done
     for f in "$BIN"/*.lock "$BIN"/Processes/*.pid; do

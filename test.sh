@@ -19,6 +19,7 @@ for dll in tests/*/bin/Debug/*.Tests.dll; do
   total=$((total + t - s)); failed=$((failed + f + e))
   [ $rc -ne 0 ] && status=1
 done
+deploy/db.sh stop >/dev/null 2>&1 || true
 echo "tests: $((total - failed)) passed, $failed failed"
 [ $failed -eq 0 ] && [ $total -gt 0 ] || status=1
 exit $status

@@ -31,7 +31,7 @@ Partial Class ServiceInformation
     ''' <summary>
     ''' Declared with Dim, so it is private to this class.
     ''' </summary>
-    Dim panelServiceInformation As PanelEx
+    Dim panelServiceInformation As SolneZa.SDK.Web.UI.Panel
     ''' <summary>
     ''' Each metric has a row field and a value cell field. Setting the row invisible hides the
     ''' caption and the value together.

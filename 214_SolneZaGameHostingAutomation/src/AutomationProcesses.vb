@@ -6,6 +6,7 @@ Imports SolneZa.SDK
 Imports SolneZa.SDK.Misc
 Imports SolneZa.SDK.Web
 Imports SolneZa.TaskScheduler.ModuleApi
+Imports Utility = SolneZa.SDK.Utility
 
 Partial Public Class AutomationProcesses
     Inherits StepBase

@@ -10,6 +10,7 @@ using SolneZa.SDK.Misc;
 using SolneZa.SDK.Objects;
 using SolneZa.SDK.Security;
 using SolneZa.SDK.Web.MVC;
+using Utility = SolneZa.SDK.Utility;
 
 namespace SolneZa.QuickLogin
 {

@@ -13,17 +13,8 @@ Namespace QueryProtocols
     Public MustInherit Class Epic
         Implements IQueryProtocol
 
-        ''' <summary>
-        ''' Address of the Epic Online Services API. The monitor's appSetting "EpicApiUrl" points it
-        ''' elsewhere.
-        ''' </summary>
-        Public Shared ReadOnly Property ApiUrl As String
-            Get
-                Dim configured As String = System.Configuration.ConfigurationManager.AppSettings("EpicApiUrl")
-                If String.IsNullOrEmpty(configured) Then Return "https://api.epicgames.dev"
-                Return configured.TrimEnd("/"c)
-            End Get
-        End Property
+        ''' <summary>Address of the Epic Online Services API.</summary>
+        Private Const ApiUrl As String = "https://api.epicgames.dev"
 
         Public MustOverride ReadOnly Property ClientId As String
         Public MustOverride ReadOnly Property ClientSecret As String
