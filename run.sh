@@ -91,7 +91,8 @@ export SOLNEZA_USER=${SOLNEZA_USER:-$(id -un)}
 cd "$BIN"
 start() { # name, program, arguments...
     local name=$1; shift
-    nohup setsid mono "$@" >"$RUN/logs/$name.out" 2>&1 </dev/null &
+    # Background jobs of a script ignore Ctrl-C; the components are stopped with it, so restore it.
+    nohup setsid env --default-signal=INT mono "$@" >"$RUN/logs/$name.out" 2>&1 </dev/null &
     echo $! >"$PIDS/$name.pid"
 }
 start ServiceManager Monitor.exe
@@ -111,5 +112,8 @@ for f in "$PIDS"/*.pid; do
 done
 echo
 echo "Control panel: http://localhost:$SOLNEZA_PORT/"
+if ! (exec 3<>"/dev/tcp/127.0.0.1/$SOLNEZA_PORT") 2>/dev/null; then
+    echo "  (not answering: the monitor's own start of its web sites is hidden code; see .run/logs)"
+fi
 echo "Login: admin / Admin123!"
 echo "Logs: .run/logs. Stop with: ./run.sh stop"

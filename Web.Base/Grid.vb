@@ -23,6 +23,22 @@ Public Class Grid
     Public Property EnableMultiRowSelection As Boolean
     Public Property EnableSelectAll As Boolean
     Public Property EnableMaxHeight As Boolean
+    Public Property DataSourceAssembly As String
+    Public Property EnableCache As Boolean
+    Public Property EnableExport As Boolean
+    Public Property EnableFiltering As Boolean
+    Public Property EnableGrouping As Boolean
+    Public Property EnablePaging As Boolean
+    Public Property EnableRefresh As Boolean
+    Public Property EnableSorting As Boolean
+    Public Property ShowFooter As Boolean
+    Public Property ShowHeader As Boolean
+    Public Property AlwaysShowMessage As Boolean
+    Public Property EnableAutoResize As Boolean
+    Public Property EnableDragAndDrop As Boolean
+    Public Property PostBackOnRowClick As Boolean
+    Public Property ShowCursorOnMouseOverRow As Boolean
+    Public Property SkipMVC As Boolean
 
     Public ReadOnly Property Grid As Telerik.Web.UI.RadGrid
         Get

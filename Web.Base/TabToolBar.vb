@@ -13,6 +13,9 @@ Public Class TabToolBar
 
     Public Property DisableBottomBorder As Boolean
     Public Property CenterMessage As Boolean
+    Public Property DisableLeftBorder As Boolean
+    Public Property DisableRightBorder As Boolean
+    Public Property UseCellCss As Boolean
 
     Public ReadOnly Property ToolBar As Telerik.Web.UI.RadToolBar
         Get

@@ -30,9 +30,11 @@ ASSEMBLIES = [
      + glob.glob(os.path.join(ROOT, "035_WebGameHosting/src/*.vb"))
      + glob.glob(os.path.join(ROOT, "110_WebGameHosting/src/ASP/*.vb"))),
     ("App_Web_SolneZa_CSharp", "021_ASP/src/bin/Debug",
-     glob.glob(os.path.join(ROOT, "021_ASP/src/*.cs"))
-     + glob.glob(os.path.join(ROOT, "134_ASP/src/ASP/*.cs"))),
+     glob.glob(os.path.join(ROOT, "021_ASP/src/*.cs"))),
 ]
+
+# Build folders of assemblies that the site loads by name only (web.config's DatabaseClass).
+BY_NAME = ["201_SolneZaDatabaseProvidersMySql/src/bin/Debug"]
 
 # Classes whose generated code sets no AppRelativeVirtualPath: the path their markup and callers use.
 PATHS = {
@@ -57,7 +59,7 @@ def compiled_classes(files):
             continue
         for m in CLASS_RE.finditer(text):
             name = m.group(1)
-            if not re.match(r"^(interface_|app_themes_|global_asax$|neatupload_|MVC$)", name):
+            if not re.match(r"^(interface_|app_themes_|global_asax$|default_aspx$|neatupload_|MVC$)", name):
                 continue
             end = CLASS_RE.search(text, m.end())
             vpath = PATH_RE.search(text, m.end(), end.start() if end else len(text))
@@ -82,18 +84,40 @@ def main():
     for old in glob.glob(os.path.join(bindir, "*.compiled")):
         os.remove(old)
     written = 0
+    copied = set()
     for assembly, outdir, files in ASSEMBLIES:
         outdir = os.path.join(ROOT, outdir)
         if not os.path.exists(os.path.join(outdir, assembly + ".dll")):
             print("site.py: %s.dll not built (%s), skipped" % (assembly, outdir), file=sys.stderr)
             continue
         for dll in glob.glob(os.path.join(outdir, "*.dll")) + glob.glob(os.path.join(outdir, "*.pdb")):
-            shutil.copy2(dll, bindir)
+            # A later build folder holds copies of the earlier assemblies: the first copy wins.
+            if os.path.basename(dll) not in copied:
+                shutil.copy2(dll, bindir)
+                copied.add(os.path.basename(dll))
         for name, (vpath, result_type) in sorted(compiled_classes(files).items()):
             with open(os.path.join(bindir, name + ".compiled"), "w", encoding="utf-8") as f:
                 f.write('<preserve resultType="%s" virtualPath="%s" assembly="%s" type="ASP.%s" />\n'
                         % (result_type, vpath, assembly, name))
             written += 1
+            if vpath == "/Default.aspx":
+                # The host's default document for "/" is "default.aspx", and virtual paths are
+                # case-sensitive: the login page answers under both spellings.
+                with open(os.path.join(bindir, name + ".lower.compiled"), "w", encoding="utf-8") as f:
+                    f.write('<preserve resultType="%s" virtualPath="/default.aspx" assembly="%s" type="ASP.%s" />\n'
+                            % (result_type, assembly, name))
+                # The host maps "/" to a default document only where that file exists; its
+                # content is never read (the compiled entry wins).
+                open(os.path.join(SITE, "default.aspx"), "w").close()
+    for outdir in BY_NAME:
+        for dll in glob.glob(os.path.join(ROOT, outdir, "*.dll")):
+            if not os.path.exists(os.path.join(bindir, os.path.basename(dll))):
+                shutil.copy2(dll, bindir)
+    # SolneZa.SDK.Web's Theme reads the selected system theme's Theme.config (none in the source).
+    theme = os.path.join(SITE, "themes", "system", "Default", "Theme.config")
+    os.makedirs(os.path.dirname(theme), exist_ok=True)
+    if not os.path.exists(theme):
+        open(theme, "w").close()
     with open(os.path.join(SITE, "PrecompiledApp.config"), "w", encoding="utf-8") as f:
         f.write('<precompiledApp version="2" updatable="false"/>\n')
     print("site.py: %d compiled entries in %s" % (written, bindir))

@@ -23,7 +23,7 @@ Partial Public Class interface_gamehosting_usercontrols_creategamevoiceserver_as
         MyBase.New()
         Me.AppRelativeVirtualPath = "~/Interface/GameHosting/UserControls/CreateGameVoiceServer.ascx"
         If (Not interface_gamehosting_usercontrols_creategamevoiceserver_ascx.__initialized) Then
-            interface_gamehosting_usercontrols_creategamevoiceserver_ascx.__stringResource = Me.ReadStringResource()
+            interface_gamehosting_usercontrols_creategamevoiceserver_ascx.__stringResource = Nothing ' Mono reads this from a Win32 resource, which an SDK build lacks: the resource pieces write nothing
             interface_gamehosting_usercontrols_creategamevoiceserver_ascx.__initialized = True
         End If
     End Sub

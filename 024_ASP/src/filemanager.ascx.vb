@@ -31,7 +31,7 @@ Public Class interface_base_usercontrols_filemanager_filemanager_ascx
         Me.AppRelativeVirtualPath = "~/Interface/Base/UserControls/FileManager/FileManager.ascx"
         ' Only the first instance reads the resource; each later constructor skips the read.
         If Not __initialized Then
-            __stringResource = Me.ReadStringResource()
+            __stringResource = Nothing ' Mono reads this from a Win32 resource, which an SDK build lacks: the resource pieces write nothing
             __initialized = True
         End If
     End Sub

@@ -41,10 +41,9 @@ Namespace ASP
             ' Relative URLs and "~" paths used by this control resolve against this virtual path,
             ' so it must match where the .ascx file lives.
             Me.AppRelativeVirtualPath = "~/Interface/Base/UserControls/MailTemplate.ascx"
-            ' The flag is set only after ReadStringResource returns. If that read throws, the flag
-            ' stays False and the next instance tries the read again.
+            ' The string resource is set up once per application domain.
             If (interface_base_usercontrols_mailtemplate_ascx.__initialized = False) Then
-                interface_base_usercontrols_mailtemplate_ascx.__stringResource = Me.ReadStringResource()
+                interface_base_usercontrols_mailtemplate_ascx.__stringResource = Nothing ' Mono reads this from a Win32 resource, which an SDK build lacks: the resource pieces write nothing
                 interface_base_usercontrols_mailtemplate_ascx.__initialized = True
             End If
         End Sub

@@ -252,7 +252,7 @@ Public Class app_themes_code_default_main_master
     Public Sub New()
         Me.AppRelativeVirtualPath = "~/App_Themes_Code/Default/Main.master"
         If Not __initialized Then
-            __stringResource = Me.ReadStringResource()
+            __stringResource = Nothing ' Mono reads this from a Win32 resource, which an SDK build lacks: the resource pieces write nothing
             __initialized = True
         End If
         Me.ContentPlaceHolders.Add("contentplaceholdermain")

@@ -22,7 +22,7 @@ Partial Public Class app_themes_code_mvc_main_master
         ' The string resource is read once per AppDomain and shared by every instance through the
         ' Shared fields.
         If Not __initialized Then
-            __stringResource = Me.ReadStringResource()
+            __stringResource = Nothing ' Mono reads this from a Win32 resource, which an SDK build lacks: the resource pieces write nothing
             __initialized = True
         End If
         ' These are the lowercased placeholder IDs. A content page's ContentPlaceHolderID must

@@ -17,7 +17,7 @@ Partial Public Class interface_gamehosting_usercontrols_serviceactions_ascx
     Public Sub New()
         Me.AppRelativeVirtualPath = "~/Interface/GameHosting/UserControls/ServiceActions.ascx"
         If Not __initialized Then
-            __stringResource = Me.ReadStringResource()
+            __stringResource = Nothing ' Mono reads this from a Win32 resource, which an SDK build lacks: the resource pieces write nothing
             __initialized = True
         End If
     End Sub

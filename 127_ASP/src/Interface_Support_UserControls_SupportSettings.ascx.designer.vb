@@ -15,7 +15,7 @@ Public Class interface_support_usercontrols_supportsettings_ascx
     Public Sub New()
         Me.AppRelativeVirtualPath = "~/Interface/Support/UserControls/SupportSettings.ascx"
         If Not initialized Then
-            stringResource = Me.ReadStringResource()
+            stringResource = Nothing ' Mono reads this from a Win32 resource, which an SDK build lacks: the resource pieces write nothing
             initialized = True
         End If
     End Sub

@@ -34,7 +34,7 @@ Partial Public Class interface_support_usercontrols_supportticketdetails_ascx
         ' The string resource is read on the first construction and kept in a Shared field, so
         ' later instances reuse it without reading it again.
         If Not __initialized Then
-            __stringResource = Me.ReadStringResource()
+            __stringResource = Nothing ' Mono reads this from a Win32 resource, which an SDK build lacks: the resource pieces write nothing
             __initialized = True
         End If
     End Sub

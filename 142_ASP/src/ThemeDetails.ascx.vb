@@ -27,7 +27,7 @@ Partial Public Class interface_base_usercontrols_themedetails_ascx
         ' The string resource is read by the first instance constructed and kept in shared fields
         ' for all later instances.
         If Not __initialized Then
-            __stringResource = Me.ReadStringResource()
+            __stringResource = Nothing ' Mono reads this from a Win32 resource, which an SDK build lacks: the resource pieces write nothing
             __initialized = True
         End If
     End Sub

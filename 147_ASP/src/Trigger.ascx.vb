@@ -13,7 +13,7 @@ Namespace ASP
             ' The string resource is read on the first construction only and kept in shared
             ' fields. Every later instance in the application domain reuses that copy.
             If Not initialized Then
-                stringResource = Me.ReadStringResource()
+                stringResource = Nothing ' Mono reads this from a Win32 resource, which an SDK build lacks: the resource pieces write nothing
                 initialized = True
             End If
         End Sub

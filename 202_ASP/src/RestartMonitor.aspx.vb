@@ -18,7 +18,7 @@ Public Class interface_configuration_restartmonitor_aspx
         ' The shared resource and file dependencies are built once, by the first instance, and
         ' reused by every later request.
         If Not __initialized Then
-            __stringResource = Me.ReadStringResource()
+            __stringResource = Nothing ' Mono reads this from a Win32 resource, which an SDK build lacks: the resource pieces write nothing
             Dim dependencies As String() = New String(1) {}
             dependencies(0) = "~/Interface/Configuration/RestartMonitor.aspx"
             dependencies(1) = "~/App_Themes_Code/Default/Dialog.master"

@@ -64,7 +64,7 @@ Partial Public Class AutomationProcesses
         If _chosenIp Is Nothing Then Throw New Exception(Resources.AutomationProcesses.Message_NoServersFound)
 
         service.IpAddress = _chosenIp
-        service.Port = _chosenPort
+        service.GamePort = _chosenPort
         If ports.QueryPort > 0 Then service.QueryPort = _chosenPort + ports.QueryPort - ports.GamePort
         If ports.RConPort > 0 Then service.RConPort = _chosenPort + ports.RConPort - ports.GamePort
         WriteLog(Resources.AutomationProcesses.Message_FoundIPAndPortFormat(_chosenIp, _chosenPort), progressEnd)

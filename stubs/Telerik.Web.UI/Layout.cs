@@ -163,6 +163,18 @@ namespace Telerik.Web.UI
     {
         public event EventHandler<DockCommandEventArgs> Command;
 
+        private WebControl _titlebar;
+
+        /// <summary>The dock's title bar: the first child, rendered before the content.</summary>
+        public WebControl TitlebarContainer
+        {
+            get
+            {
+                if (_titlebar == null) { _titlebar = new WebControl(HtmlTextWriterTag.Div) { ID = "T" }; Controls.AddAt(0, _titlebar); }
+                return _titlebar;
+            }
+        }
+
         public void RaisePostBackEvent(string eventArgument)
         {
             Command?.Invoke(this, new DockCommandEventArgs(eventArgument));
@@ -173,7 +185,7 @@ namespace Telerik.Web.UI
 
     public enum SchedulerViewType { DayView, WeekView, MonthView, TimelineView, MultiDayView, ResourceView, AgendaView, YearView }
 
-    public class SchedulerLocalization
+    public class SchedulerStrings
     {
         public string ConfirmDeleteText { get; set; }
     }
@@ -199,7 +211,7 @@ namespace Telerik.Web.UI
         public bool ShowFullTime { get; set; }
         public SchedulerViewType SelectedView { get; set; }
         public string OnClientAppointmentClick { get; set; }
-        public SchedulerLocalization Localization { get; } = new SchedulerLocalization();
+        public SchedulerStrings Localization { get; } = new SchedulerStrings();
         public TimelineViewSettings TimelineView { get; } = new TimelineViewSettings();
 
         protected override void PerformDataBinding(IEnumerable data)

@@ -14,5 +14,7 @@ Namespace Web.Base
         Protected WithEvents TRBottomRow As System.Web.UI.HtmlControls.HtmlTableRow
         Protected WithEvents PanelContainer As SolneZa.SDK.Web.UI.Panel
 
+        Public Property EnableSelection As Boolean
+
     End Class
 End Namespace

@@ -24,7 +24,7 @@ Namespace Global.ASP
             MyBase.New()
             Me.AppRelativeVirtualPath = "~/Interface/GameHosting/UserControls/ServiceInformation.ascx"
             If Not __initialized Then
-                __stringResource = Me.ReadStringResource()
+                __stringResource = Nothing ' Mono reads this from a Win32 resource, which an SDK build lacks: the resource pieces write nothing
                 __initialized = True
             End If
         End Sub

@@ -834,4 +834,8 @@ Partial Public Class GameDetails
     Protected WithEvents CheckBoxDisableQueryMonitoring As SolneZa.SDK.Web.UI.CheckBox
     Protected WithEvents LabelServiceRconPort As SolneZa.SDK.Web.UI.Label
 
+    Protected WithEvents RadScriptBlock1 As Telerik.Web.UI.RadScriptBlock
+    Protected WithEvents RadTabStripGameDetails As Telerik.Web.UI.RadTabStrip
+    Protected WithEvents TabToolBar1 As Global.Web.Base.TabToolBar
+
 End Class

@@ -38,9 +38,13 @@ Public Class ServerDetails
     Protected WithEvents TRTSDNSDomains As System.Web.UI.HtmlControls.HtmlTableRow
     Protected WithEvents TRTSDNSExe As System.Web.UI.HtmlControls.HtmlTableRow
     Protected WithEvents TRTSDNSIni As System.Web.UI.HtmlControls.HtmlTableRow
-    Protected ServersFastDownload As Object
+    Protected WithEvents ServersFastDownload As Global.Web.Base.ServerSelection
     Protected WithEvents CheckBoxEnableFastDownload As SolneZa.SDK.Web.UI.CheckBox
     Protected WithEvents CheckBoxSeparateVoiceServices As SolneZa.SDK.Web.UI.CheckBox
     Protected WithEvents CheckBoxSeparateVoiceSlots As SolneZa.SDK.Web.UI.CheckBox
+
+    Protected WithEvents LabelFastDownloadSavePath As SolneZa.SDK.Web.UI.Label
+    Protected WithEvents PanelGameHosting As SolneZa.SDK.Web.UI.Panel
+    Protected WithEvents RadScriptBlock1 As Telerik.Web.UI.RadScriptBlock
 
 End Class

@@ -84,4 +84,11 @@ Partial Public Class ServiceInformation
 
     Public Property AutoRefreshTime As Integer
 
+    ''' <summary>
+    ''' Start, Stop and Restart: the compiled class wires their Click here. Its body in
+    ''' serviceinformation.2.ascx.vb (left out of the build) is empty as well.
+    ''' </summary>
+    Protected Sub LinkButtonClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    End Sub
+
 End Class

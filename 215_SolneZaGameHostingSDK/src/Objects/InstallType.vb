@@ -22,5 +22,15 @@ Public Enum InstallType
     ''' </summary>
     ConfigEditor = 2
 
+    ''' <summary>
+    ''' The mod is installed from the service's InstallMod page rather than by a task
+    ''' </summary>
+    WebRedirect = 4
+
+    ''' <summary>
+    ''' The mod is installed without a scheduler task
+    ''' </summary>
+    NoTask = 8
+
 End Enum
 End Namespace

@@ -714,6 +714,14 @@ Namespace Objects
             Return Filter(GetServices(), Function(s) s.IsVoiceServer AndAlso Matches(s, search))
         End Function
 
+        Public Shared Function GetGameServices(ByVal query As SolneZa.Interfaces.Database.CustomQueryInfo) As ObjectList
+            Return Filter(New Service().GetObjectList(query), Function(s) Not s.IsVoiceServer)
+        End Function
+
+        Public Shared Function GetVoiceServices(ByVal query As SolneZa.Interfaces.Database.CustomQueryInfo) As ObjectList
+            Return Filter(New Service().GetObjectList(query), Function(s) s.IsVoiceServer)
+        End Function
+
         ''' <summary>
         ''' An empty search matches every service; else the text is looked for in the connection
         ''' info, owner, server and game names.
