@@ -101,13 +101,9 @@ def main():
                         % (result_type, vpath, assembly, name))
             written += 1
             if vpath == "/Default.aspx":
-                # The host's default document for "/" is "default.aspx", and virtual paths are
-                # case-sensitive: the login page answers under both spellings.
-                with open(os.path.join(bindir, name + ".lower.compiled"), "w", encoding="utf-8") as f:
-                    f.write('<preserve resultType="%s" virtualPath="/default.aspx" assembly="%s" type="ASP.%s" />\n'
-                            % (result_type, assembly, name))
-                # The host maps "/" to a default document only where that file exists; its
-                # content is never read (the compiled entry wins).
+                # The host maps "/" to its default document "default.aspx" only where that file
+                # exists; its content is never read (the compiled entry wins, and under
+                # MONO_IOMAP=all, as the site runs, virtual paths match in any case).
                 open(os.path.join(SITE, "default.aspx"), "w").close()
     for outdir in BY_NAME:
         for dll in glob.glob(os.path.join(ROOT, outdir, "*.dll")):
