@@ -318,6 +318,14 @@ CREATE TABLE `ModuleCommands` (
   PRIMARY KEY (`ModuleID`, `CommandID`)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
+CREATE TABLE `SitePageIconCategories` (
+  `CategoryId` INT NOT NULL,
+  `Name` TEXT NULL,
+  `SortOrder` INT NULL,
+  `Icon` TEXT NULL,
+  PRIMARY KEY (`CategoryId`)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
 CREATE TABLE `ModuleSupportTickets` (
   `UserId` INT NOT NULL,
   `TicketId` INT NOT NULL,
@@ -1799,6 +1807,7 @@ CREATE VIEW `TCA_DataCenters` AS SELECT `datacenterId` AS `DC_Id`, `name` AS `DC
 CREATE VIEW `gsp_Servers` AS SELECT `ServerId`, `Name` AS `ServerName` FROM `TCAServer`;
 CREATE VIEW `gsp_Users` AS SELECT `user_id` AS `UserId`, `user_name` AS `Username` FROM `tc_users`;
 CREATE VIEW `ModuleSupportCategories` AS SELECT `UserId`, `SupportCategoryId`, `Name` FROM `SupportCategory`;
+CREATE VIEW `Ticket` AS SELECT * FROM `ModuleSupportTickets`;
 
 -- Seed data: this server, its components, pages, roles, the administrator, settings, one game.
 INSERT INTO `Settings` (`SettingName`, `SettingValue`) VALUES
