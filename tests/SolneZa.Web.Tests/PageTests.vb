@@ -34,7 +34,7 @@ Public Class PageTests
     End Function
 
     <MariaDbFact>
-    Public Sub LoginPage_IsServedFromThePageAssembly()
+    Public Sub LoginPage_IsServedAndItsPostbackRefusesAWrongPassword()
         TestDatabase.UseApplicationDatabase("solneza_web_tests")
         Dim site As String = CreateSite()
         Dim probe As New TcpListener(IPAddress.Loopback, 0)
@@ -62,6 +62,21 @@ Public Class PageTests
             Assert.Contains("LoginMainBody", html)
             Assert.Contains("Control Panel Login", html)
             Assert.Contains("name=""ctl00$ContentPlaceHolderMain$Login1$TextBoxUserId""", html)
+            Assert.DoesNotContain(">WrongPassword</span>", html)
+
+            ' A postback of the form with a wrong password (as the button's __doPostBack sends it) fires
+            ' the login button's handler, which answers with the login control's warning.
+            Dim form As New Specialized.NameValueCollection()
+            For Each field As Text.RegularExpressions.Match In Text.RegularExpressions.Regex.Matches(html, "<input type=""hidden"" name=""([^""]*)"" id=""[^""]*"" value=""([^""]*)""")
+                form(field.Groups(1).Value) = Net.WebUtility.HtmlDecode(field.Groups(2).Value)
+            Next
+            form("ctl00$ContentPlaceHolderMain$Login1$TextBoxUserId") = "admin"
+            form("ctl00$ContentPlaceHolderMain$Login1$TextBoxPassword") = "wrong"
+            form("__EVENTTARGET") = "ctl00$ContentPlaceHolderMain$Login1$ButtonLogin"
+            Using client As New WebClient()
+                html = Text.Encoding.UTF8.GetString(client.UploadValues("http://127.0.0.1:" & port & "/Default.aspx", form))
+            End Using
+            Assert.Contains(">WrongPassword</span>", html)
         Finally
             server.Stop()
             serverThread.Join(30000)
