@@ -3,7 +3,7 @@ Imports SolneZa.SDK.Database
 
 ''' <summary>
 ''' One round trip through the SDK's DatabaseManager API: create a table, insert rows, read a
-''' page back with the query builder (where, order, paging), update, delete, and a failing
+''' page back with the query builder (where, order, paging), update, delete, count, and a failing
 ''' statement that must come back as the SDK's DatabaseException.
 ''' </summary>
 Public Module ProviderRoundTrip
@@ -44,6 +44,9 @@ Public Module ProviderRoundTrip
             Dim names = db.TableSelect(New TableList(table), New WhereList()).Rows.Cast(Of DataRow).
                 OrderBy(Function(r) Convert.ToInt32(r("Id"))).Select(Function(r) CStr(r("Name"))).ToArray()
             Assert.Equal({"Ann", "Bo", "Dee"}, names)
+            Dim count As New ColumnList
+            count.Add("Id", SqlFunction.Count, "NumberOfRows")
+            Assert.Equal(3L, Convert.ToInt64(db.TableSelect(count, New TableList(table), New WhereList(), New OrderList()).Rows(0)("NumberOfRows")))
 
             Assert.Throws(Of DatabaseException)(Sub() db.ExecuteNonQuery($"UPDATE {table} SET Missing = 1"))
         Finally

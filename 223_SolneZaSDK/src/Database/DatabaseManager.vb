@@ -1440,7 +1440,7 @@ Namespace Database
                 Case SqlFunction.Sum
                     builder.AppendFormat("SUM({0})", columnInfo.ColumnName.ToString())
                 Case SqlFunction.Count
-                    builder.AppendFormat(" IS {0}", columnInfo.ColumnName)
+                    builder.AppendFormat("COUNT({0})", columnInfo.ColumnName)
                 Case Else
                     Throw New NotImplementedException(
                         $"Select command not implemented, please use another approach: {columnInfo.Command}")
