@@ -54,7 +54,7 @@ PROJECTS=(236_part/src/App.vbproj 236_part/src/WebHost/WebHost.vbproj 236_part/s
           213_SolneZaFtpServer/src/SolneZaFtpServer.vbproj 228_SolneZaTaskScheduler/src/SolneZaTaskScheduler.vbproj
           220_SolneZaMonitorStandardWebService/src/SolneZaMonitorStandardWebService.vbproj
           219_SolneZaMonitorGameHostingWebServ/src/SolneZaMonitorGameHostingWebServ.vbproj
-          210_MonitorWebBase/src/MonitorWebBase.vbproj 001_ASP/src/App.vbproj)
+          210_MonitorWebBase/src/MonitorWebBase.vbproj 001_ASP/src/App.vbproj 237_My/src/App.vbproj)
 for p in "${PROJECTS[@]}"; do
     [ -f "$p" ] || continue
     if ! dotnet build "$p" -nologo -v:q -clp:ErrorsOnly >"$RUN.build.log" 2>&1; then
@@ -69,10 +69,12 @@ deploy/db.sh import
 # Run folder: the monitor and the service manager with everything they load by name.
 mkdir -p "$PIDS" "$RUN/logs" "$BIN/Processes"
 for p in 201_SolneZaDatabaseProvidersMySql/src 213_SolneZaFtpServer/src 228_SolneZaTaskScheduler/src \
-         236_part/src/WebHost 236_part/src/ServiceMan 236_part/src; do
+         236_part/src/WebHost 236_part/src/ServiceMan 236_part/src 237_My/src; do
     [ -d "$p/bin/Debug" ] || continue
     cp -u "$p"/bin/Debug/*.dll "$p"/bin/Debug/*.exe "$BIN"/ 2>/dev/null || true
 done
+# The service console's remoting settings (its client channel to the service manager).
+cp -u 237_My/src/bin/Debug/SolneZaServiceBrowser.exe.config "$BIN"/ 2>/dev/null || true
 # The service manager opens its settings and the launcher's as those of these two programs.
 [ -f "$BIN/ServiceLauncher.exe" ] || : >"$BIN/ServiceLauncher.exe"
 # The monitor opens its own settings under a hidden file name; this is its stand-in text.

@@ -1,5 +1,6 @@
 Imports SolneZa.Interfaces.Server
 Imports SolneZa.SDK.Database
+Imports SolneZa.SDK.Objects
 
 ''' <summary>
 ''' SolneZaServiceBrowser.exe run as its own process from the service manager's folder, as
@@ -22,25 +23,40 @@ Public Class ServiceBrowserTests
         serviceConfig.SaveToFile(Path.Combine(_fixture.Root, "{SolneZa}", "services", "902", "conf.config"))
     End Sub
 
-    Private Function RunBrowser(arguments As String, ByRef errorText As String) As Integer
+    ''' <summary>
+    ''' Runs the browser; output is what it wrote, its standard output followed by its errors.
+    ''' </summary>
+    Private Function RunBrowser(arguments As String, ByRef output As String) As Integer
         Dim startInfo As New ProcessStartInfo("mono", String.Format("""{0}"" {1}", Path.Combine(_fixture.Root, "SolneZaServiceBrowser.exe"), arguments)) With {
             .UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True}
         startInfo.EnvironmentVariables("MONO_IOMAP") = "all"
         Using browser As Process = Process.Start(startInfo)
-            browser.StandardOutput.ReadToEnd()
-            errorText = browser.StandardError.ReadToEnd()
+            output = browser.StandardOutput.ReadToEnd()
+            output &= browser.StandardError.ReadToEnd()
             browser.WaitForExit()
             Return browser.ExitCode
         End Using
     End Function
 
     <Fact>
-    Public Sub StartAndStopActionsDriveTheServiceManager()
-        Dim errorText As String = Nothing
-        Assert.Equal(0, RunBrowser("action=start servicegiven=902", errorText))
-        Assert.Equal(ServiceStatus.Running, SolneZa.ServiceManLib.ServiceManager.ProcessControllerManager.GetController(902).GetStatus().ServiceStatus)
+    Public Sub StartRestartAndStopActionsDriveTheServiceManager()
+        Dim output As String = Nothing
+        Assert.Equal(0, RunBrowser("action=start servicegiven=902", output))
+        Dim started As ServiceStatusInfo = SolneZa.ServiceManLib.ServiceManager.ProcessControllerManager.GetController(902).GetStatus()
+        Assert.Equal(ServiceStatus.Running, started.ServiceStatus)
 
-        Assert.Equal(0, RunBrowser("action=stop servicegiven=902", errorText))
+        Assert.Equal(1, RunBrowser("action=start servicegiven=902", output))
+        Assert.Contains("is already running", output)
+
+        Assert.Equal(0, RunBrowser("action=restart servicegiven=902", output))
+        Dim restarted As ServiceStatusInfo = SolneZa.ServiceManLib.ServiceManager.ProcessControllerManager.GetController(902).GetStatus()
+        Assert.Equal(ServiceStatus.Running, restarted.ServiceStatus)
+        Assert.NotEqual(started.ProcessId, restarted.ProcessId)
+
+        Assert.Equal(0, RunBrowser("action=written servicegiven=902 written=status", output))
+        Assert.Contains("Successfully wrote a command ""status""", output)
+
+        Assert.Equal(0, RunBrowser("action=stop servicegiven=902", output))
         Assert.Equal(ServiceStatus.Stopped, SolneZa.ServiceManLib.ServiceManager.ProcessControllerManager.GetController(902).GetStatus().ServiceStatus)
     End Sub
 
@@ -48,9 +64,11 @@ Public Class ServiceBrowserTests
     <InlineData("action=stop servicegiven=999", "doesn't seem to exist")>
     <InlineData("servicegiven=902", "'action' is required")>
     <InlineData("action=stop servicegiven=abc", "must be a numeric id")>
+    <InlineData("action=status servicegiven=902", "Action ""status"" is undefined")>
+    <InlineData("action=attach instanceguid=1", "kernel32")>
     Public Sub WrongArgumentsEndWithTheErrorAndExitCode1(arguments As String, message As String)
-        Dim errorText As String = Nothing
-        Assert.Equal(1, RunBrowser(arguments, errorText))
-        Assert.Contains(message, errorText)
+        Dim output As String = Nothing
+        Assert.Equal(1, RunBrowser(arguments, output))
+        Assert.Contains(message, output)
     End Sub
 End Class
