@@ -632,7 +632,7 @@ Public Class LinuxProcessController
 				' The stop escalates in order: the console stop command up to StopTimeOut seconds,
 				' then Ctrl-C for 1.5 seconds, then the process tree is killed, then kill -15 and
 				' kill -9 on the main process.
-				If CType(Me.ServiceConfig.GetValue("ConsoleLogEnabled"), Boolean) = True And Not String.IsNullOrEmpty(CType(Me.ServiceConfig("StopCommand"), String)) Then
+				If CType(Me.ServiceConfig.GetValue("EnableConsoleLog"), Boolean) = True And Not String.IsNullOrEmpty(CType(Me.ServiceConfig("StopCommand"), String)) Then
 					Try
 						LogManager.WriteDebug("Stopping controller: {0} by WriteCommand loop start.", Me.ServiceId)
 						Dim stopConsoleThread As New Thread(AddressOf Me.StopWithConsoleCommands)

@@ -505,7 +505,7 @@ Public MustInherit Class ProcessController
     Protected Sub ExecuteScripts(ByVal pid As Integer, ByVal serviceEvent As ServiceManagerEvent)
         ExecuteScripts(pid, serviceEvent, Nothing)
 
-        Dim tempPath As String = Me._serviceConfig("ServiceTempPath").ToString()
+        Dim tempPath As String = CStr(Me._serviceConfig("ServiceTempPath"))
 
         If String.IsNullOrEmpty(tempPath) Then
             tempPath = GetTempPath()

@@ -1942,12 +1942,17 @@ INSERT INTO `SolneZa_SmtpConfig` (`UserId`, `SendMethod`, `SecureMode`, `MailSer
  `DefaultFromName`, `DefaultFromEmail`, `UseDefault`, `SendFromMaster`) VALUES
  (1, 0, 0, 'localhost', 25, '', '', 'Control Panel', 'admin@localhost', 1, 0);
 
--- One game definition (Linux, OperatingSystem 4) to create services from.
+-- One game definition (Linux, OperatingSystem 4) to create services from: it launches the game-server
+-- stand-in (stubs/GameServer: server.sh runs GameServer.exe, laid out in <GameFilesPath>/files) and is
+-- queried with the Steam server query (219 QueryProtocols.SourceUtf8).
+INSERT INTO `QueryProtocols` (`Name`, `Type`, `ClassName`, `Arguments`) VALUES
+ ('SourceUtf8', 0, 'SolneZa.Monitor.GameHosting.WebServices.QueryProtocols.SourceUtf8, SolneZa.Monitor.GameHosting.WebServices', '');
+
 INSERT INTO `GameHosting_Games` (`GameId`, `IsVoiceServer`, `OperatingSystem`, `Name`, `ServiceNameFromQuery`, `ExcludeFromLoadBalancing`, `ShortName`,
  `QueryProtocol`, `EnableCommunityImages`, `RConProtocol`, `RConCommands`, `PrivateRuleName`, `PrivateRuleValue`, `ExcludeRules`, `HostNameRule`,
  `MapRule`, `SlotsRule`, `ShowInCreateList`, `IsTemplate`, `MinSlots`, `MaxSlots`, `DefaultSlots`, `CustomHomeView`, `CustomStatusView`,
  `BackgroundImage`, `JoinUrl`) VALUES
- (1, 0, 4, 'Generic Game Server', 0, 0, 'generic', '', 0, 0, '', '', '', '', '', '', '', 1, 0, 1, 64, 16, '', '', '', '');
+ (1, 0, 4, 'Generic Game Server', 0, 0, 'generic', 'SourceUtf8', 0, 18, '', '', '', '', '', '', '', 1, 0, 1, 64, 16, '', '', '', '');
 
 INSERT INTO `xgspaths` (`gameid`, `serviceid`, `relexe`, `relworkingdir`, `relsubadminfiles`, `relresellerfiles`, `reluserfiles`, `filesfoldername`,
  `enableexternaldownload`, `externaldownloadurl`, `externaldownloadsavename`, `externaldownloadextractoption`, `externaldownloadscriptengineid`,
@@ -1960,6 +1965,12 @@ INSERT INTO `ta_GamePorts` (`gameId`, `onlyUsePrimaryIP`, `onlyUseDefaultPorts`,
 
 INSERT INTO `FileOptions` (`GameId`, `CmdLine`, `FtpCmdLine`, `CustomCmdLine`, `PassiveCmdLine`, `CustomCmdLineParameterSelection`, `ServerSetupOptions`) VALUES
  (1, '', '', '', '', 0, '');
+
+INSERT INTO `GameTextConsoles` (`GameId`, `ManagedInput`, `ManagedOutput`, `StopCommands`, `WaitForExit`) VALUES
+ (1, 1, 1, 'quit', 1);
+
+INSERT INTO `SDKGameWebConsoles` (`GameId`, `EnableWebConsole`, `OutputSource`, `InputSource`, `LogFile`, `PrintRConResponse`, `OutputFilters`) VALUES
+ (1, 1, 0, 1, 'logs/server.log', 0, '');
 
 INSERT INTO `GameGeneralConfig` (`GameId`, `ServiceId`, `StartOnCPU0`, `InteractWithDesktop`, `DFTCFGIcon`, `EnableLogViewer`, `LogExtensions`,
  `BrandedText`, `AddSpaceToBrandedText`, `BrandedTextAtEnd`, `BrandedTextRegularExpression`, `BrandedTextRegExCaseInsensitive`, `StopDelay`,

@@ -1,0 +1,186 @@
+Imports System.Net
+Imports System.Net.Sockets
+Imports System.Reflection
+Imports System.Collections.Specialized
+Imports System.Web
+Imports System.Web.Hosting
+Imports System.Xml
+Imports SolneZa.Interfaces.Server
+Imports SolneZa.SDK
+Imports SolneZa.SDK.Database
+Imports IServiceManagerProxy = SolneZa.SDK.Remote.IServiceManagerProxy
+Imports SolneZa.ServiceLauncherInterface
+Imports SolneZa.ServiceManLib
+
+''' <summary>
+''' A service manager (226) started in a folder of its own, reached by remoting as the monitor's
+''' web services reach it; its services run the game-server stand-in (server.sh, GameServer.exe)
+''' as the seeded game definition launches it. The launcher of the default user runs in this process.
+''' </summary>
+Public NotInheritable Class GameServerFixture
+    Implements IDisposable
+
+    Public ReadOnly Root As String = Path.Combine(Path.GetTempPath(), "solneza-gameservices-" & Guid.NewGuid().ToString("N"))
+    Private ReadOnly _manager As New ServiceManager()
+
+    Public Sub New()
+        Directory.CreateDirectory(Root)
+        File.WriteAllText(Path.Combine(Root, "Monitor.exe"), String.Empty)
+        File.WriteAllText(Path.Combine(Root, "ServiceLauncher.exe"), String.Empty)
+        File.WriteAllText(Path.Combine(Root, "Monitor.exe.config"),
+            "<configuration><appSettings><add key=""Sys_thisServer"" value=""1"" /><add key=""LogPath"" value=""Logs"" /></appSettings>" &
+            "<system.runtime.remoting><application><service>" &
+            "<wellknown mode=""Singleton"" type=""SolneZa.ServiceManLib.ServiceManagerProxy, SolneZa.ServiceManLib"" objectUri=""MonitorService"" />" &
+            "</service><channels><channel ref=""tcp"" name=""SolneZaServiceMan"" port=""0"" bindTo=""127.0.0.1"">" &
+            "<serverProviders><formatter ref=""binary"" typeFilterLevel=""Full"" /></serverProviders>" &
+            "</channel></channels></application></system.runtime.remoting></configuration>")
+        Directory.SetCurrentDirectory(Root)
+        If Utility.AppSettings Is Nothing Then Utility.AppSettings = New NameValueCollection()
+        ServiceManager.ServiceLaunchers("solneza") = New ServiceLauncher()
+        _manager.StartConsole()
+    End Sub
+
+    ''' <summary>A free UDP and TCP port on this machine.</summary>
+    Public Shared Function FreePort() As Integer
+        Dim listener As New TcpListener(IPAddress.Loopback, 0)
+        listener.Start()
+        Dim port As Integer = CType(listener.LocalEndpoint, IPEndPoint).Port
+        listener.Stop()
+        Return port
+    End Function
+
+    ''' <summary>
+    ''' Lays out the game's files (server.sh, GameServer.exe) in root/game&lt;id&gt; and writes the
+    ''' service manager's Services/&lt;id&gt;/ServiceConfig.xml that runs server.sh on the port.
+    ''' </summary>
+    Public Function CreateService(serviceId As Integer, port As Integer) As String
+        Dim gameFolder As String = Path.Combine(Root, "game" & serviceId)
+        Directory.CreateDirectory(gameFolder)
+        For Each name As String In {"server.sh", "GameServer.exe"}
+            File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, name), Path.Combine(gameFolder, name), True)
+        Next
+        Process.Start("chmod", "+x """ & Path.Combine(gameFolder, "server.sh") & """").WaitForExit()
+
+        Dim configFolder As String = Path.Combine(Root, "Services", CStr(serviceId))
+        Directory.CreateDirectory(configFolder)
+        Dim config As New XmlField()
+        config("ServiceID") = serviceId
+        config("ProcessStarter") = Path.Combine(gameFolder, "server.sh")
+        config("ExeCMD") = "-ip 127.0.0.1 -port " & port
+        config("ServicePath") = gameFolder
+        config("EnableConsoleLog") = True
+        config("StopCommand") = "quit"
+        config("StopTimeOut") = 5
+        config("ServiceStartupMode") = CInt(SolneZa.SDK.Objects.ServiceStartup.Manual)
+        config.SaveToFile(Path.Combine(configFolder, "ServiceConfig.xml"))
+        Return gameFolder
+    End Function
+
+    ''' <summary>Waits up to ten seconds for the condition.</summary>
+    Public Shared Function WaitFor(condition As Func(Of Boolean)) As Boolean
+        For i As Integer = 1 To 100
+            If condition() Then Return True
+            Threading.Thread.Sleep(100)
+        Next
+        Return condition()
+    End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Dim monitorThread = CType(GetType(ServiceManager).GetField("MonitorThread", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(_manager), Threading.Thread)
+        _manager.Stop(True)
+        monitorThread?.Abort()
+        Try
+            Directory.Delete(Root, True)
+        Catch
+        End Try
+    End Sub
+End Class
+
+<CollectionDefinition("GameServer")>
+Public NotInheritable Class GameServerCollection
+    Implements ICollectionFixture(Of GameServerFixture)
+End Class
+
+''' <summary>
+''' The service jobs of the control panel as the service manager (226), the monitor's web services
+''' (219, 220) and the SDK (215) carry them out against the game-server stand-in.
+''' </summary>
+<Collection("GameServer")>
+Public Class GameServiceTests
+    Private ReadOnly _fixture As GameServerFixture
+
+    Public Sub New(fixture As GameServerFixture)
+        _fixture = fixture
+    End Sub
+
+    Private Shared Function ReadLog(gameFolder As String) As String
+        Dim log As String = Path.Combine(gameFolder, "logs", "server.log")
+        If Not File.Exists(log) Then Return String.Empty
+        Using reader As New StreamReader(New FileStream(log, FileMode.Open, FileAccess.Read, FileShare.ReadWrite))
+            Return reader.ReadToEnd()
+        End Using
+    End Function
+
+    <Fact>
+    Public Sub StartConsoleQueryAndStop_ChangeTheGameServersStatus()
+        Dim port As Integer = GameServerFixture.FreePort()
+        Dim gameFolder As String = _fixture.CreateService(911, port)
+        Dim proxy As IServiceManagerProxy = SolneZa.SDK.Remote.ServiceManager.GetInstance()
+        proxy.Install(911)
+
+        Assert.Equal(ServiceStatus.Running, proxy.Start(911, "test", "tester", String.Empty).ServiceStatus)
+        Assert.True(GameServerFixture.WaitFor(Function() ReadLog(gameFolder).Contains("started on 127.0.0.1:" & port)))
+        Assert.Equal(ServiceStatus.Running, proxy.GetStatus(911).ServiceStatus)
+
+        ' Console: the command reaches the server's standard input and shows in its log and console output.
+        proxy.WriteConsoleCommand(911, "say hello players")
+        Assert.True(GameServerFixture.WaitFor(Function() ReadLog(gameFolder).Contains("Server: hello players")))
+        Assert.Contains("Server: hello players", File.ReadAllText(Path.Combine(gameFolder, "console.log")))
+
+        ' Query status: the seeded game's protocol (219 SourceUtf8) read by the SDK's query results (215).
+        Dim reply As String = New SolneZa.Monitor.GameHosting.WebServices.QueryProtocols.SourceUtf8().Query("SourceUtf8", "127.0.0.1", port, gameFolder, 911)
+        Dim doc As New XmlDocument()
+        doc.LoadXml(reply)
+        Assert.Equal("200", doc.SelectSingleNode("//result").Attributes("status").Value)
+        Dim results = SolneZa.GameHosting.SDK.GameMonitor.ServerQuery.GetQueryResults(Text.Encoding.UTF8.GetBytes(reply))
+        Assert.Equal(16, results.MaxPlayers)
+        Assert.Equal("default", results.Map)
+
+        Assert.Equal(ServiceStatus.Stopped, proxy.Stop(911, "test", "tester", String.Empty).ServiceStatus)
+        Assert.Equal(ServiceStatus.Stopped, proxy.GetStatus(911).ServiceStatus)
+        Assert.Contains("Server stopped", ReadLog(gameFolder))
+
+        ' Delete: the service manager forgets the service.
+        proxy.Uninstall(911)
+        Assert.ThrowsAny(Of Exception)(Function() proxy.GetStatus(911))
+    End Sub
+
+    <Fact>
+    Public Sub AnAlreadyUsedPortIsRefused()
+        Dim port As Integer = GameServerFixture.FreePort()
+        Dim firstFolder As String = _fixture.CreateService(912, port)
+        Dim secondFolder As String = _fixture.CreateService(913, port)
+        Dim proxy As IServiceManagerProxy = SolneZa.SDK.Remote.ServiceManager.GetInstance()
+        proxy.Install(912)
+        proxy.Install(913)
+        Try
+            proxy.Start(912, "test", "tester", String.Empty)
+            Assert.True(GameServerFixture.WaitFor(Function() ReadLog(firstFolder).Contains("started on")))
+
+            ' The monitor's port check (220) that the create job asks refuses the port in use.
+            ScriptedDatabase.Install()
+            SolneZa.SDK.MonitorConfiguration.ThisServerId = 1
+            ScriptedDatabase.Answer(ScriptedDatabase.Row("ServerId", 1, "Name", "Test"), "TCAServer")
+            HttpContext.Current = New HttpContext(New SimpleWorkerRequest("/", Path.GetTempPath(), "OperatingSystem.asmx", String.Empty, New StringWriter()))
+            Assert.False(New SolneZa.Monitor.Standard.WebServices.OperatingSystem().IsPortAvailable("127.0.0.1", port, False))
+
+            ' A second server on the same port does not come up.
+            proxy.Start(913, "test", "tester", String.Empty)
+            Assert.True(GameServerFixture.WaitFor(Function() ReadLog(secondFolder).Contains("Could not bind")))
+            Assert.True(GameServerFixture.WaitFor(Function() proxy.GetStatus(913).ServiceStatus <> ServiceStatus.Running))
+        Finally
+            HttpContext.Current = Nothing
+            proxy.Stop(912, "test", "tester", String.Empty)
+        End Try
+    End Sub
+End Class
