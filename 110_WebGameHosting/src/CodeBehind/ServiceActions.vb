@@ -101,6 +101,122 @@ Public Class ServiceActions
         End Get
     End Property
 
+    Private _service As SolneZa.GameHosting.SDK.Objects.Service
+
+    ''' <summary>
+    ''' Shows the selected service's actions: suspend or enable, startup and priority, slots,
+    ''' billing, move and reinstall links, delete now or at a time.
+    ''' </summary>
+    Protected Sub Page_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
+        _service = ServiceTasks.SelectedService()
+        If _service Is Nothing Then Return
+
+        HyperLinkMove.NavigateUrl = String.Format(HyperLinkMove.NavigateUrl, _service.ServiceId)
+        HyperLinkReinstall.NavigateUrl = String.Format(HyperLinkReinstall.NavigateUrl, _service.ServiceId)
+
+        If Not IsPostBack Then
+            For Each startup As SolneZa.SDK.Objects.ServiceStartup In [Enum].GetValues(GetType(SolneZa.SDK.Objects.ServiceStartup))
+                DropDownListServiceStartup.Items.Add(New System.Web.UI.WebControls.ListItem(startup.ToString(), CStr(CInt(startup))))
+            Next
+            For Each priority As ProcessPriorityClass In [Enum].GetValues(GetType(ProcessPriorityClass))
+                DropDownListServicePriority.Items.Add(New System.Web.UI.WebControls.ListItem(priority.ToString(), CStr(CInt(priority))))
+            Next
+            For Each status As SolneZa.SDK.Objects.BillingStatus In [Enum].GetValues(GetType(SolneZa.SDK.Objects.BillingStatus))
+                DropDownListBillingStatus.Items.Add(New System.Web.UI.WebControls.ListItem(status.ToString(), CStr(CInt(status))))
+            Next
+            DropDownListServiceStartup.SelectedValue = CStr(CInt(_service.Startup))
+            DropDownListServicePriority.SelectedValue = CStr(CInt(_service.Priority))
+            DropDownListBillingStatus.SelectedValue = CStr(CInt(_service.BillingStatus))
+            TextBoxBillingId.Text = _service.BillingId
+            NumericTextBoxSlots.Value = _service.Slots
+            RadioButtonPrivate.Checked = _service.Private
+            RadioButtonPublic.Checked = Not _service.Private
+            RadioButtonDeleteNow.Checked = True
+        End If
+        ShowSuspendState()
+    End Sub
+
+    Private Sub ShowSuspendState()
+        Dim suspended As Boolean = _service.Startup = SolneZa.SDK.Objects.ServiceStartup.Disabled
+        TRSuspendService.Visible = Not suspended
+        TRBelowSuspendService.Visible = Not suspended
+        TREnableService.Visible = suspended
+        TRBelowEnableService.Visible = suspended
+    End Sub
+
+    ''' <summary>Runs an action on the service and shows its error, if any.</summary>
+    Private Sub RunAction(action As Action)
+        Try
+            action()
+        Catch ex As Exception
+            Message1.ShowErrorMessage(ex)
+        End Try
+    End Sub
+
+    Protected Sub LinkButtonSuspendService_Click(ByVal sender As Object, ByVal e As EventArgs) Handles LinkButtonSuspendService.Click
+        RunAction(Sub() _service.Suspend())
+        ShowSuspendState()
+    End Sub
+
+    Protected Sub LinkButtonEnableService_Click(ByVal sender As Object, ByVal e As EventArgs) Handles LinkButtonEnableService.Click
+        RunAction(Sub() _service.Unsuspend(False, False))
+        ShowSuspendState()
+    End Sub
+
+    Protected Sub TogglePanel(ByVal sender As Object, ByVal e As EventArgs) Handles LinkButtonAdvancedSettings.Click, LinkButtonChangeSlots.Click, LinkButtonDeleteService.Click, LinkButtonSetBillingInfo.Click
+        Dim panel As System.Web.UI.WebControls.Panel = If(sender Is LinkButtonAdvancedSettings, PanelAdvancedSettings, If(sender Is LinkButtonChangeSlots, PanelChangeSlots, If(sender Is LinkButtonDeleteService, PanelDeleteSchedule, CType(PanelSetBillingInfo, System.Web.UI.WebControls.Panel))))
+        panel.Visible = Not panel.Visible
+    End Sub
+
+    ''' <summary>Startup and priority are saved and handed to the service manager.</summary>
+    Protected Sub ButtonChangeAdvancedSettings_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ButtonChangeAdvancedSettings.Click
+        RunAction(Sub()
+                      _service.Startup = CType(CInt(DropDownListServiceStartup.SelectedValue), SolneZa.SDK.Objects.ServiceStartup)
+                      _service.Priority = CType(CInt(DropDownListServicePriority.SelectedValue), ProcessPriorityClass)
+                      _service.Save()
+                      _service.Configure()
+                  End Sub)
+        ShowSuspendState()
+    End Sub
+
+    ''' <summary>Slots stay within the game's minimum and maximum.</summary>
+    Protected Sub ButtonChangeSlots_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ButtonChangeSlots.Click
+        Dim slots As Integer = CInt(NumericTextBoxSlots.Value.GetValueOrDefault())
+        If slots < _service.Game.MinSlots OrElse slots > _service.Game.MaxSlots Then
+            LabelMinSlotsReminder.Visible = slots < _service.Game.MinSlots
+            LabelMaxSlotsReminder.Visible = slots > _service.Game.MaxSlots
+            Return
+        End If
+        RunAction(Sub()
+                      _service.Slots = slots
+                      _service.Private = RadioButtonPrivate.Checked
+                      _service.Save()
+                      _service.Configure()
+                  End Sub)
+        PanelChangeSlots.Visible = False
+    End Sub
+
+    Protected Sub ButtonSetBillingInfo_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ButtonSetBillingInfo.Click
+        RunAction(Sub()
+                      _service.BillingId = TextBoxBillingId.Text
+                      _service.BillingStatus = CType(CInt(DropDownListBillingStatus.SelectedValue), SolneZa.SDK.Objects.BillingStatus)
+                      _service.Save()
+                  End Sub)
+        PanelSetBillingInfo.Visible = False
+    End Sub
+
+    ''' <summary>Deletion is the automation's delete job, now or at the chosen time.</summary>
+    Protected Sub ButtonDeleteService_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ButtonDeleteService.Click
+        RunAction(Sub()
+                      Dim deletionInfo As New SolneZa.GameHosting.SDK.Automation.GameHostingDeletionInfo()
+                      deletionInfo.ServiceIds = {_service.ServiceId}
+                      deletionInfo.UserId = _service.UserId
+                      Dim deleteTime As Date = If(RadioButtonDeleteTime.Checked, ServiceTasks.SelectedTime(DateTimeDeletionTime), Date.Now)
+                      Dim task As SolneZa.TaskScheduler.SDK.Objects.Task = ServiceTasks.ScheduleServiceTask(_service, "DeleteProcess", deletionInfo, deleteTime)
+                      Response.Redirect(String.Format("~/Interface/TaskScheduler/TaskStatusPopup.aspx?taskid={0}", task.TaskId), False)
+                  End Sub)
+    End Sub
+
     Protected Sub CustomActionLoad(ByVal sender As Object, ByVal e As EventArgs)
     End Sub
 

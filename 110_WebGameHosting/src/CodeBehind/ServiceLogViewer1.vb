@@ -34,10 +34,77 @@ Public Class ServiceLogViewer1
         End Get
     End Property
 
-    Protected Sub GridLinkButtonClick(ByVal sender As Object, ByVal e As EventArgs)
+    Private _service As SolneZa.GameHosting.SDK.Objects.Service
+
+    Private ReadOnly Property Server As SolneZa.GameHosting.SDK.Objects.Server
+        Get
+            Return SolneZa.GameHosting.SDK.Objects.Server.GetServerFromCache(_service.ServerId)
+        End Get
+    End Property
+
+    Private ReadOnly Property ServiceFolder As String
+        Get
+            Return String.Format("{0}Services\{1}", Server.FileSystemDirectorySeparator, _service.ServiceId)
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' Server logs are the files under the service's root whose extension the game's log viewer
+    ''' lists (GeneralConfig.LogExtensions); service logs are the files of its service manager folder.
+    ''' </summary>
+    Protected Sub Page_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
+        _service = SolneZa.GameHosting.SDK.Objects.Service.GetSelectedService()
+        If _service Is Nothing OrElse Not _service.GeneralConfig.EnableLogViewer Then
+            PanelContainer.Visible = False
+            Return
+        End If
+
+        Dim extensions As String() = _service.GeneralConfig.LogExtensions.Split({","c, ";"c}, StringSplitOptions.RemoveEmptyEntries).Select(Function(x) "." & x.Trim().TrimStart("."c).ToLowerInvariant()).ToArray()
+        Dim logs As New List(Of SolneZa.SDK.Web.References.FileSystem.FileInfo)
+        AddFiles(_service.RootDirectory, extensions, logs, 3)
+        LogFiles.DataSource = logs.OrderByDescending(Function(f) f.LastWriteTimeUtc).ToList()
+        LogFiles.DataBind()
+
+        Dim serviceLogs As New List(Of SolneZa.SDK.Web.References.FileSystem.FileInfo)
+        If Server.FileSystemService.DirectoryExists(ServiceFolder) Then serviceLogs.AddRange(Server.FileSystemService.GetFiles(ServiceFolder))
+        ServiceFiles.DataSource = serviceLogs
+        ServiceFiles.DataBind()
     End Sub
 
+    Private Sub AddFiles(folder As String, extensions As String(), files As List(Of SolneZa.SDK.Web.References.FileSystem.FileInfo), depth As Integer)
+        If String.IsNullOrEmpty(folder) OrElse Not Server.FileSystemService.DirectoryExists(folder) Then Return
+        files.AddRange(Server.FileSystemService.GetFiles(folder).Where(Function(f) extensions.Contains(f.Extension.ToLowerInvariant())))
+        If depth = 0 Then Return
+        For Each subFolder As SolneZa.SDK.Web.References.FileSystem.DirectoryInfo In Server.FileSystemService.GetDirectories(folder)
+            AddFiles(subFolder.FullName, extensions, files, depth - 1)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Download sends the file as an attachment; Stream and StreamNewWindow show its text in the
+    ''' browser. Only files under the service's root or its service manager folder are sent.
+    ''' </summary>
+    Protected Sub GridLinkButtonClick(ByVal sender As Object, ByVal e As EventArgs)
+        Dim button As System.Web.UI.WebControls.LinkButton = CType(sender, System.Web.UI.WebControls.LinkButton)
+        Dim fileName As String = button.CommandArgument
+        If fileName.Contains("..") OrElse Not (fileName.StartsWith(_service.RootDirectory, StringComparison.OrdinalIgnoreCase) OrElse fileName.StartsWith(ServiceFolder, StringComparison.OrdinalIgnoreCase)) Then Return
+
+        Dim contents As Byte() = Server.FileSystemService.ReadFile(fileName)
+        Response.Clear()
+        If button.CommandName = "Download" Then
+            Response.ContentType = "application/octet-stream"
+            Response.AddHeader("Content-Disposition", String.Format("attachment; filename=""{0}""", IO.Path.GetFileName(fileName.Replace("\"c, "/"c))))
+        Else
+            Response.ContentType = "text/plain"
+        End If
+        Response.BinaryWrite(contents)
+        Response.End()
+    End Sub
+
+    ''' <summary>StreamNewWindow opens its answer in a new window.</summary>
     Protected Sub GridLinkButtonLoad(ByVal sender As Object, ByVal e As EventArgs)
+        Dim button As System.Web.UI.WebControls.LinkButton = CType(sender, System.Web.UI.WebControls.LinkButton)
+        If button.CommandName = "StreamNewWindow" Then button.OnClientClick = "document.forms[0].target='_blank';setTimeout(function(){document.forms[0].target='';},500);"
     End Sub
 
 End Class

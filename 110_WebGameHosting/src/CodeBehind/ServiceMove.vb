@@ -29,4 +29,68 @@ Public Class ServiceMove
     Protected WithEvents RadMultiPageMove As Telerik.Web.UI.RadMultiPage
     Protected WithEvents PanelContainer As SolneZa.SDK.Web.UI.Panel
 
+    Private _service As SolneZa.GameHosting.SDK.Objects.Service
+
+    ''' <summary>
+    ''' Offers the other servers (of the service's operating system, or all of them) and the chosen
+    ''' server's addresses; Save on the tool bar schedules the move.
+    ''' </summary>
+    Protected Sub Page_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
+        _service = ServiceTasks.SelectedService()
+        If _service Is Nothing Then
+            PanelContainer.Visible = False
+            Return
+        End If
+        AddHandler CType(TabToolBar1, Web.Base.TabToolBar).ToolBar.ButtonClick, AddressOf ToolBar_ButtonClick
+        AddHandler ServerList(Servers1).SelectedIndexChanged, AddressOf Servers_SelectedIndexChanged
+        AddHandler ServerList(Servers2).SelectedIndexChanged, AddressOf Servers_SelectedIndexChanged
+
+        If Not IsPostBack Then
+            For Each server As SolneZa.SDK.Objects.Server In SolneZa.SDK.Objects.Server.GetServers()
+                If server.ServerId = _service.ServerId Then Continue For
+                ServerList(Servers2).Items.Add(New System.Web.UI.WebControls.ListItem(server.Name, CStr(server.ServerId)))
+                If server.OperatingSystem = _service.OperatingSystem Then ServerList(Servers1).Items.Add(New System.Web.UI.WebControls.ListItem(server.Name, CStr(server.ServerId)))
+            Next
+        End If
+        Servers1.Visible = Not CheckBoxShowAllServers.Checked
+        Servers2.Visible = CheckBoxShowAllServers.Checked
+    End Sub
+
+    Private Shared Function ServerList(selection As System.Web.UI.Control) As SolneZa.SDK.Web.UI.AdvancedDropDownList
+        Return CType(selection, Web.Base.ServerSelection).DropDownList
+    End Function
+
+    Private ReadOnly Property SelectedServerId As Integer
+        Get
+            Dim value As String = ServerList(If(CheckBoxShowAllServers.Checked, Servers2, Servers1)).SelectedValue
+            Return If(String.IsNullOrEmpty(value), 0, CInt(value))
+        End Get
+    End Property
+
+    Private Sub Servers_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs)
+        DropDownListServerIps.Items.Clear()
+        If SelectedServerId = 0 Then Return
+        For Each ip As SolneZa.SDK.Objects.ServerIp In SolneZa.SDK.Objects.ServerIp.GetIps(SelectedServerId)
+            DropDownListServerIps.Items.Add(ip.IpAddress)
+        Next
+    End Sub
+
+    Private Sub ToolBar_ButtonClick(ByVal sender As Object, ByVal e As Telerik.Web.UI.RadToolBarEventArgs)
+        If e.Item.Value <> "save" OrElse SelectedServerId = 0 Then Return
+        Dim toolBar As Web.Base.TabToolBar = CType(TabToolBar1, Web.Base.TabToolBar)
+        Try
+            Dim moveInfo As New SolneZa.GameHosting.SDK.Automation.GameHostingMoveInfo()
+            moveInfo.ServiceId = _service.ServiceId
+            moveInfo.ToServer = SelectedServerId
+            moveInfo.ServerIp = DropDownListServerIps.SelectedValue
+            moveInfo.DeleteOriginal = Not CheckBoxKeepOriginal.Checked
+            moveInfo.OldRoot = _service.RootDirectory
+            Dim moveTime As Date = If(RadioButtonMoveTime.Checked, ServiceTasks.SelectedTime(DateTimeMoveTime), Date.Now)
+            Dim task As SolneZa.TaskScheduler.SDK.Objects.Task = ServiceTasks.ScheduleServiceTask(_service, "MoveService", moveInfo, moveTime)
+            Response.Redirect(String.Format("~/Interface/TaskScheduler/TaskStatusPopup.aspx?taskid={0}", task.TaskId), False)
+        Catch ex As Exception
+            toolBar.Message.ShowErrorMessage(ex)
+        End Try
+    End Sub
+
 End Class

@@ -69,6 +69,68 @@ Public Class ServiceQueryStatus1
     Protected WithEvents PanelContainer As SolneZa.SDK.Web.UI.Panel
     Protected WithEvents RadScriptBlock1 As Telerik.Web.UI.RadScriptBlock
 
+    ''' <summary>
+    ''' With a selected service (srvid) its query status is shown and RCon commands go to it; without
+    ''' one the query tool asks any address with the chosen protocol.
+    ''' </summary>
+    Protected Sub Page_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
+        Dim service As SolneZa.GameHosting.SDK.Objects.Service = SolneZa.GameHosting.SDK.Objects.Service.GetSelectedService()
+        PanelQueryTool.Visible = service Is Nothing
+        PanelRConContainer.Visible = service IsNot Nothing AndAlso service.Game.RConProtocol <> 0
+
+        If service Is Nothing Then
+            If Not IsPostBack Then
+                Dim protocols As DataTable = SolneZa.SDK.Database.DatabaseManager.CreateDatabaseManager.TableSelect(New SolneZa.Interfaces.Database.TableList("QueryProtocols"), New SolneZa.Interfaces.Database.WhereList)
+                For Each row As DataRow In protocols.Rows
+                    DropDownListQueryProtocol.Items.Add(CStr(row("Name")))
+                Next
+            End If
+            Return
+        End If
+
+        If String.IsNullOrEmpty(service.Game.QueryProtocol) Then
+            PanelStatusSummary.Visible = False
+            Return
+        End If
+        Dim server As SolneZa.GameHosting.SDK.Objects.Server = SolneZa.GameHosting.SDK.Objects.Server.GetServerFromCache(service.ServerId)
+        ShowResults(SolneZa.GameHosting.SDK.GameMonitor.ServerQuery.GetQueryResults(server, service.Game, service))
+    End Sub
+
+    Protected Sub ButtonQuery_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ButtonQuery.Click
+        If Not Page.IsValid Then Return
+        ShowResults(SolneZa.GameHosting.SDK.GameMonitor.ServerQuery.GetQueryResults(DropDownListQueryProtocol.SelectedValue, TextBoxGameServerIp.Text, CInt(NumericTextBoxQueryPort.Value)))
+    End Sub
+
+    Private Sub ShowResults(results As SolneZa.GameHosting.SDK.GameMonitor.QueryResults)
+        LabelNameDisplay.Text = results.Name
+        LabelMapDisplay.Text = results.Map
+        LabelGameTypeDisplay.Text = results.GameType
+        LabelPlayersDisplay.Text = String.Format("{0} / {1}", results.NumPlayers, results.MaxPlayers)
+        LabelSpectatorsDisplay.Text = String.Format("{0} / {1}", results.NumSpectators, results.MaxSpectators)
+        GridPlayers.DataSource = results.Players
+        GridPlayers.DataBind()
+        GridVariables.DataSource = results.Rules.ToList()
+        GridVariables.DataBind()
+    End Sub
+
+    ''' <summary>Sends the command with the service's game RCon and shows the server's reply.</summary>
+    Protected Sub LinkButtonExecuteCommand_Click(ByVal sender As Object, ByVal e As EventArgs) Handles LinkButtonExecuteCommand.Click
+        Dim service As SolneZa.GameHosting.SDK.Objects.Service = SolneZa.GameHosting.SDK.Objects.Service.GetSelectedService()
+        If service Is Nothing OrElse Not Page.IsValid Then Return
+        Try
+            Dim password As String = TextBoxRConPassword.Text
+            If String.IsNullOrEmpty(password) Then password = CStr(service.CustomFields("RConPassword"))
+            If CheckBoxSaveRConPassword.Checked Then
+                service.CustomFields("RConPassword") = TextBoxRConPassword.Text
+                service.Save()
+            End If
+            Dim reply As String = SolneZa.GameHosting.SDK.Objects.Server.GetServerFromCache(service.ServerId).GameAdminService.ExecuteRConCommand(service.ServiceId, password, TextBoxRConCommand.Text)
+            If reply IsNot Nothing Then MessageRCon.ShowMessage(reply)
+        Catch ex As Exception
+            MessageRCon.ShowErrorMessage(ex)
+        End Try
+    End Sub
+
     Protected ReadOnly Property Message_TeamspeakHostnameFormat As String
         Get
             Return GetLocalResourceMessage("Message_TeamspeakHostnameFormat")
