@@ -282,7 +282,7 @@ Namespace Objects
             SelectColumns = Database.GetSelectColumnsFromArray("GameFiles.FileId,GameId,DynamicForms.ModId,RelativePath,Description,ViewOrder,ValueTable,ConfigEditor,ReadValues,HideReadFailureMessage,UpdateAutomatically,HidePath".Split(",".ToCharArray()))
             SelectTables.Add("DynamicForms")
             SelectTables.Add("GameFiles")
-            SelectWhere.Add("GameFiles.FileId", ColumnOperator.Equal, "DynamicForms.DynamicFormId")
+            SelectWhere.Add("GameFiles.FileId", ColumnOperator.TableEqual, "DynamicForms.DynamicFormId")
 
             RowStatus = RowStatus.[New]
         End Sub

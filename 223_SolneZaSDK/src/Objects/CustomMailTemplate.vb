@@ -25,8 +25,8 @@ Public Class CustomMailTemplate
         SelectColumns.Add("b.ModuleName", SqlFunction.None, "TypeName")
         SelectColumns.Add("a.DefaultVariableSources", SqlFunction.None, "AdditionalVariableSources")
         ' Tell the object to always user the WHERE param below.  The first param is the column name or a vaule (depending on the operator parameter), second param is the operator, the third param is the value
-        SelectWhere.Add("a.ModuleId", ColumnOperator.Equal, "b.ModuleId")
-        SelectWhere.Add("a.TypeId", ColumnOperator.Equal, "b.ModuleTypeId")
+        SelectWhere.Add("a.ModuleId", ColumnOperator.TableEqual, "b.ModuleId")
+        SelectWhere.Add("a.TypeId", ColumnOperator.TableEqual, "b.ModuleTypeId")
         ' Default the sort order
         AdvancedSort.Add("UserId DESC")
         ' Identifies the primary key(s) for the table

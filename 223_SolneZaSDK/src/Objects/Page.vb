@@ -11,7 +11,7 @@ Namespace Objects
             ' active can be found.
             SelectTables.Add("Pages")
             SelectTables.Add("CoreSecurityRoleTypes")
-            SelectWhere.Add("Pages.CoreSecurityRoleTypeId", Interfaces.Database.ColumnOperator.Equal, "CoreSecurityRoleTypes.CoreSecurityRoleTypeId")
+            SelectWhere.Add("Pages.CoreSecurityRoleTypeId", Interfaces.Database.ColumnOperator.TableEqual, "CoreSecurityRoleTypes.CoreSecurityRoleTypeId")
             SelectWhere.Add("CoreSecurityRoleTypes.IsActive", Interfaces.Database.ColumnOperator.Equal, 1)
 
             ' Composite key. Key values, for example in ObjectList.FindByKey, go in the order
