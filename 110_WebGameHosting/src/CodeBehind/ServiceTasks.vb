@@ -16,6 +16,7 @@ Friend Module ServiceTasks
         Dim startNow As Boolean = scheduledTime <= Date.Now
 
         Dim task As New Task()
+        task.GenerateKey()
         task.Name = String.Format("{0}: {1}", process.Name, service.Name)
         task.UserId = service.UserId
         task.ServerId = service.ServerId
