@@ -84,11 +84,37 @@ Partial Public Class ServiceInformation
 
     Public Property AutoRefreshTime As Integer
 
+    ''' <summary>Shows the selected service's status from the service manager.</summary>
+    Protected Sub ServiceStatus_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+        Dim service As SolneZa.GameHosting.SDK.Objects.Service = ServiceTasks.SelectedService()
+        If service IsNot Nothing AndAlso Not IsPostBack Then ShowStatus(service.Status)
+    End Sub
+
+    Private Sub ShowStatus(status As SolneZa.SDK.Objects.ServiceStatusInfo)
+        LabelServiceStatusDisplay.Text = If(String.IsNullOrEmpty(status.ServiceStatusTranslated), status.ServiceStatus.ToString(), status.ServiceStatusTranslated)
+        TRStartedOn.Visible = status.ServiceStatus = SolneZa.Interfaces.Server.ServiceStatus.Running
+        LabelStartedOnDisplay.Text = status.StartTime.ToString()
+    End Sub
+
     ''' <summary>
-    ''' Start, Stop and Restart: the compiled class wires their Click here. Its body in
-    ''' serviceinformation.2.ascx.vb (left out of the build) is empty as well.
+    ''' Start, Stop and Restart: the compiled class wires their Click here and the button's
+    ''' CommandName tells them apart. The service manager's answer is shown as the new status.
     ''' </summary>
     Protected Sub LinkButtonClick(ByVal sender As Object, ByVal e As System.EventArgs)
+        Dim service As SolneZa.GameHosting.SDK.Objects.Service = ServiceTasks.SelectedService()
+        If service Is Nothing Then Return
+        Try
+            Select Case CType(sender, System.Web.UI.WebControls.LinkButton).CommandName
+                Case "Start"
+                    ShowStatus(service.Start())
+                Case "Stop"
+                    ShowStatus(service.[Stop]())
+                Case Else
+                    ShowStatus(service.Restart())
+            End Select
+        Catch ex As Exception
+            Message1.ShowErrorMessage(ex)
+        End Try
     End Sub
 
 End Class
