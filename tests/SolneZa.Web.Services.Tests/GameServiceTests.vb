@@ -132,8 +132,14 @@ Public Class GameServiceTests
         Assert.True(GameServerFixture.WaitFor(Function() ReadLog(gameFolder).Contains("started on 127.0.0.1:" & port)))
         Assert.Equal(ServiceStatus.Running, proxy.GetStatus(911).ServiceStatus)
 
-        ' Console: the command reaches the server's standard input and shows in its log and console output.
-        proxy.WriteConsoleCommand(911, "say hello players")
+        ' Console: the monitor's web method that the web console's input calls (220) hands the
+        ' command to the server's standard input; it shows in its log and its console output.
+        HttpContext.Current = New HttpContext(New SoapRequest())
+        Try
+            Call New SolneZa.Monitor.Standard.WebServices.ServiceManager().WriteConsoleCommand(911, "say hello players")
+        Finally
+            HttpContext.Current = Nothing
+        End Try
         Assert.True(GameServerFixture.WaitFor(Function() ReadLog(gameFolder).Contains("Server: hello players")))
         Assert.Contains("Server: hello players", File.ReadAllText(Path.Combine(gameFolder, "console.log")))
 
@@ -155,6 +161,15 @@ Public Class GameServiceTests
         Assert.ThrowsAny(Of Exception)(Function() proxy.GetStatus(911))
     End Sub
 
+    ''' <summary>A SOAP request to the monitor's web services, from a worker request of this (unsigned) assembly as the monitor's own web host makes it.</summary>
+    Private Class SoapRequest
+        Inherits SimpleWorkerRequest
+
+        Public Sub New()
+            MyBase.New("/", Path.GetTempPath(), "ServiceManager.asmx", String.Empty, New StringWriter())
+        End Sub
+    End Class
+
     <Fact>
     Public Sub AnAlreadyUsedPortIsRefused()
         Dim port As Integer = GameServerFixture.FreePort()
@@ -171,7 +186,7 @@ Public Class GameServiceTests
             ScriptedDatabase.Install()
             SolneZa.SDK.MonitorConfiguration.ThisServerId = 1
             ScriptedDatabase.Answer(ScriptedDatabase.Row("ServerId", 1, "Name", "Test"), "TCAServer")
-            HttpContext.Current = New HttpContext(New SimpleWorkerRequest("/", Path.GetTempPath(), "OperatingSystem.asmx", String.Empty, New StringWriter()))
+            HttpContext.Current = New HttpContext(New SoapRequest())
             Assert.False(New SolneZa.Monitor.Standard.WebServices.OperatingSystem().IsPortAvailable("127.0.0.1", port, False))
 
             ' A second server on the same port does not come up.
