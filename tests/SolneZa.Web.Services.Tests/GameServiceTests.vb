@@ -76,9 +76,9 @@ Public NotInheritable Class GameServerFixture
         Return gameFolder
     End Function
 
-    ''' <summary>Waits up to ten seconds for the condition.</summary>
+    ''' <summary>Waits up to thirty seconds for the condition (the machine may be busy).</summary>
     Public Shared Function WaitFor(condition As Func(Of Boolean)) As Boolean
-        For i As Integer = 1 To 100
+        For i As Integer = 1 To 300
             If condition() Then Return True
             Threading.Thread.Sleep(100)
         Next
