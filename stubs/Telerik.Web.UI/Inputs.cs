@@ -135,6 +135,20 @@ namespace Telerik.Web.UI
         }
 
         public override ControlCollection Controls { get { EnsureChildControls(); return base.Controls; } }
+
+        private string Format { get { return Mode == TextBoxMode.Date ? "yyyy-MM-dd" : Mode == TextBoxMode.Time ? "HH:mm" : "yyyy-MM-ddTHH:mm"; } }
+
+        /// <summary>The date in the field (its HTML value format); null when empty or unreadable.</summary>
+        public DateTime? SelectedDate
+        {
+            get
+            {
+                DateTime value;
+                if (DateTime.TryParseExact(DateInput.Text, Format, CultureInfo.InvariantCulture, DateTimeStyles.None, out value)) return value;
+                return null;
+            }
+            set { DateInput.Text = value.HasValue ? value.Value.ToString(Format, CultureInfo.InvariantCulture) : ""; }
+        }
     }
 
     public class RadTimePicker : RadDatePicker

@@ -1,7 +1,12 @@
+Imports SolneZa.Support.SDK
+Imports SolneZa.Support.SDK.Objects
+
 Namespace Web.Support
 
     ''' <summary>
-    ''' Code-behind of ~/Interface/Support/UserControls/SupportSettings.ascx (ASP.interface_support_usercontrols_supportsettings_ascx): the controls its compiled class assigns.
+    ''' Code-behind of ~/Interface/Support/UserControls/SupportSettings.ascx (ASP.interface_support_usercontrols_supportsettings_ascx):
+    ''' the support settings of the viewed account (SupportConfig) and, for the system account, the
+    ''' attachment settings all accounts use; the tool bar's Save stores them.
     ''' </summary>
     Public Class SupportSettings1
         Inherits SolneZa.SDK.Web.UI.UserControl
@@ -36,6 +41,45 @@ Namespace Web.Support
         Protected WithEvents RadMultiPageSupportSettings As Telerik.Web.UI.RadMultiPage
         Protected WithEvents PanelContainer As SolneZa.SDK.Web.UI.Panel
         Protected WithEvents RadScriptBlock1 As Telerik.Web.UI.RadScriptBlock
+
+        Private Sub SupportSettings_Init(sender As Object, e As EventArgs) Handles Me.Init
+            AddHandler TabToolBar1.ToolBar.ButtonClick, AddressOf ToolBar_ButtonClick
+            Message = CType(TabToolBar1.FindControl("Message1"), SolneZa.SDK.Web.UI.Message)
+        End Sub
+
+        Private Sub SupportSettings_Load(sender As Object, e As EventArgs) Handles Me.Load
+            If IsPostBack Then Return
+            Dim config As New SupportConfig()
+            For Each name As String In [Enum].GetNames(GetType(UserDisplayName))
+                DropDownlistDisplayName.Items.Add(New ListItem(name, name))
+            Next
+            CheckBoxEnableSupport.Checked = config.Enabled
+            CheckBoxAssignToFirstViewer.Checked = config.AutoAssign
+            CheckBoxDeleteUserTickets.Checked = config.DeleteTicketsWithUser
+            DropDownlistDisplayName.SelectedValue = config.DisplayName.ToString()
+            NumericTextBoxAutoCloseTickets.Value = config.AutoCloseDays
+            CheckBoxEnableAttachments.Checked = config.EnableAttachments
+            TextBoxAllowedExtensions.Text = config.AttachmentExtensions
+            NumericTextBoxMaxUploadSize.Value = config.MaxUploadSize \ 1024
+            ' The attachment settings are the system account's, shared by all accounts.
+            TabGlobalSettings.Visible = config.UserId = 1
+        End Sub
+
+        Private Sub ToolBar_ButtonClick(sender As Object, e As Telerik.Web.UI.RadToolBarEventArgs)
+            If e.Item.Value <> "save" Then Return
+            Dim config As New SupportConfig()
+            config.Enabled = CheckBoxEnableSupport.Checked
+            config.AutoAssign = CheckBoxAssignToFirstViewer.Checked
+            config.DeleteTicketsWithUser = CheckBoxDeleteUserTickets.Checked
+            config.DisplayName = CType([Enum].Parse(GetType(UserDisplayName), DropDownlistDisplayName.SelectedValue), UserDisplayName)
+            config.AutoCloseDays = NumericTextBoxAutoCloseTickets.IntegerValue
+            If config.UserId = 1 Then
+                config.EnableAttachments = CheckBoxEnableAttachments.Checked
+                config.AttachmentExtensions = TextBoxAllowedExtensions.Text
+                config.MaxUploadSize = CLng(NumericTextBoxMaxUploadSize.IntegerValue) * 1024
+            End If
+            If config.Save() Then Message.ShowMessage(Resources.Objects.SupportConfig.Message_Saved)
+        End Sub
 
     End Class
 End Namespace

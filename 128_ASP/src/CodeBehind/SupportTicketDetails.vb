@@ -1,7 +1,15 @@
+Imports SolneZa.SDK
+Imports SolneZa.SDK.Security
+Imports SolneZa.Support.SDK
+Imports SolneZa.Support.SDK.Objects
+
 Namespace Web.Support
 
     ''' <summary>
-    ''' Code-behind of ~/Interface/Support/UserControls/SupportTicketDetails.ascx (ASP.interface_support_usercontrols_supportticketdetails_ascx): the controls its compiled class assigns.
+    ''' Code-behind of ~/Interface/Support/UserControls/SupportTicketDetails.ascx (ASP.interface_support_usercontrols_supportticketdetails_ascx):
+    ''' a new ticket (department, priority, subject, first message), or the ticket the query string's
+    ''' Ticket names with its replies, a reply, the staff's private notes and its options (department,
+    ''' priority, status, subject); the tool bar's Save stores what the selected tab holds.
     ''' </summary>
     Public Class SupportTicketDetails
         Inherits SolneZa.SDK.Web.UI.UserControl
@@ -82,6 +90,162 @@ Namespace Web.Support
         Protected Function GetFileIcon(ByVal fileName As String) As String
             Throw New NotImplementedException("GetFileIcon")
         End Function
+
+        ''' <summary>Staff (users without the non-administrator permission) answer tickets and keep notes.</summary>
+        Protected ReadOnly Property IsAdministrator As Boolean
+            Get
+                Return Not SecurityManager.CurrentUserHasPermission(StandardPermission.NonAdminUsers)
+            End Get
+        End Property
+
+        ''' <summary>The ticket the query string names; Nothing for a new ticket.</summary>
+        Protected ReadOnly Property SelectedTicket As SupportTicket
+            Get
+                If IsAdministrator Then Return SupportTicket.GetSelectedAdminSupportTicket()
+                Return SupportTicket.GetSelectedSupportTicket()
+            End Get
+        End Property
+
+        Private Sub SupportTicketDetails_Init(sender As Object, e As EventArgs) Handles Me.Init
+            AddHandler TabToolBar1.ToolBar.ButtonClick, AddressOf ToolBar_ButtonClick
+            Message = CType(TabToolBar1.FindControl("Message1"), SolneZa.SDK.Web.UI.Message)
+        End Sub
+
+        Private Sub SupportTicketDetails_Load(sender As Object, e As EventArgs) Handles Me.Load
+            If Not IsPostBack Then
+                BindLists()
+                ShowTicket()
+            End If
+        End Sub
+
+        Private Sub BindLists()
+            For Each list As SolneZa.SDK.Web.UI.DropDownList In {DropDownListDepartment, DropDownListOptionsDepartment}
+                list.DataSource = SupportCategory.GetCategories(SupportTicket.GetTicketUserIdForCurrentUser())
+                list.DataBind()
+            Next
+            For Each list As SolneZa.SDK.Web.UI.DropDownList In {DropDownListPriority, DropDownListOptionsPriority}
+                For Each name As String In [Enum].GetNames(GetType(SupportTicketPriority))
+                    list.Items.Add(New ListItem(name, name))
+                Next
+            Next
+            DropDownListPriority.SelectedValue = SupportTicketPriority.Normal.ToString()
+            For Each name As String In [Enum].GetNames(GetType(SupportTicketStatus))
+                DropDownListOptionsStatus.Items.Add(New ListItem(name, name))
+            Next
+        End Sub
+
+        ''' <summary>Shows the form of a new ticket, or the ticket with its replies, notes and options.</summary>
+        Private Sub ShowTicket()
+            Dim ticket As SupportTicket = SelectedTicket
+            Dim isNew As Boolean = ticket Is Nothing
+            For Each editor As System.Web.UI.Control In New System.Web.UI.Control() {DropDownListDepartment, DropDownListPriority, TextBoxSubject, RequiredFieldValidatorSubject, DropDownListRelatedService}
+                editor.Visible = isNew
+            Next
+            For Each display As System.Web.UI.Control In New System.Web.UI.Control() {LabelDepartmentDisplay, LabelPriorityDisplay, LabelSubjectDisplay, LabelRelatedServiceDisplay, TRStatus}
+                display.Visible = Not isNew
+            Next
+            TRTicketUser.Visible = isNew AndAlso IsAdministrator
+            TabSupportTicketNotes.Visible = Not isNew AndAlso IsAdministrator
+            TabSupportTicketOptions.Visible = Not isNew AndAlso IsAdministrator
+            TabToolBar1.ButtonDelete.Visible = Not isNew AndAlso IsAdministrator
+            If isNew Then Return
+
+            LabelDepartmentDisplay.Text = HttpUtility.HtmlEncode(ticket.Department)
+            LabelPriorityDisplay.Text = ticket.Priority.ToString()
+            LabelStatusDisplay.Text = ticket.Status.ToString()
+            LabelSubjectDisplay.Text = HttpUtility.HtmlEncode(ticket.Subject)
+            ' The history's repeater is declared by the compiled class alone.
+            Dim history As Repeater = CType(FindControl("RepeaterTicketHistory"), Repeater)
+            history.DataSource = SupportTicketReply.GetTicketReplies(ticket.UserId, ticket.TicketId)
+            history.DataBind()
+            If IsAdministrator Then
+                RepeaterTicketNotes.DataSource = SupportTicketReply.GetTicketNotes(ticket.UserId, ticket.TicketId)
+                RepeaterTicketNotes.DataBind()
+                DropDownListOptionsDepartment.SelectedValue = CStr(ticket.SupportCategoryId)
+                DropDownListOptionsPriority.SelectedValue = ticket.Priority.ToString()
+                DropDownListOptionsStatus.SelectedValue = ticket.Status.ToString()
+                TextBoxOptionsSubject.Text = ticket.Subject
+            End If
+        End Sub
+
+        Private Sub ToolBar_ButtonClick(sender As Object, e As Telerik.Web.UI.RadToolBarEventArgs)
+            Select Case e.Item.Value
+                Case "save"
+                    If TabSupportTicketNotes.Selected Then
+                        SaveNote()
+                    ElseIf TabSupportTicketOptions.Selected Then
+                        SaveOptions()
+                    Else
+                        SaveMessage()
+                    End If
+                Case "delete"
+                    If SelectedTicket.Delete() Then Response.Redirect("~/Interface/Support/SupportTickets.aspx", False)
+            End Select
+        End Sub
+
+        ''' <summary>Opens the new ticket with its first message, or adds the reply to the ticket.</summary>
+        Private Sub SaveMessage()
+            Page.Validate("NewTicket")
+            If Not Page.IsValid Then Return
+            Dim ticket As SupportTicket = SelectedTicket
+            Dim isNew As Boolean = ticket Is Nothing
+            If isNew Then
+                ticket = New SupportTicket With {.UserId = SupportTicket.GetTicketUserIdForCurrentUser(), .OwnerId = SolneZa.SDK.Session.GetCurrentUser.UserId,
+                                                 .SupportCategoryId = CInt(DropDownListDepartment.SelectedValue), .Subject = TextBoxSubject.Text,
+                                                 .Priority = CType([Enum].Parse(GetType(SupportTicketPriority), DropDownListPriority.SelectedValue), SupportTicketPriority),
+                                                 .Status = SupportTicketStatus.Open}
+                ticket.GenerateKey()
+            Else
+                ticket.Status = If(IsAdministrator, SupportTicketStatus.Answered, SupportTicketStatus.ClientReply)
+                ticket.LastResponse = Date.UtcNow
+            End If
+            If Not ticket.Save() OrElse Not AddReply(ticket, TextBoxMessage.Text, False) Then Return
+
+            If isNew Then
+                ticket.SendNewTicketAdminNotificationEmail()
+                ticket.SendNewTicketUserNotificationEmail()
+                Message.ShowMessage(Resources.Objects.SupportTicket.Message_Created)
+                Response.Redirect(Request.Path & "?Ticket=" & ticket.TicketId, False)
+            Else
+                If IsAdministrator Then ticket.SendNewTicketReplyByAdminUserNotificationEmail() Else ticket.SendNewTicketReplyAdminNotificationEmail()
+                TextBoxMessage.Text = String.Empty
+                Message.ShowMessage(Resources.Objects.SupportTicket.Message_Updated)
+                ShowTicket()
+            End If
+        End Sub
+
+        Private Sub SaveNote()
+            Page.Validate("TicketNotes")
+            If Not Page.IsValid Then Return
+            If AddReply(SelectedTicket, TextBoxPrivateNote.Text, True) Then
+                TextBoxPrivateNote.Text = String.Empty
+                Message.ShowMessage(Resources.Objects.SupportTicket.Message_Updated)
+                ShowTicket()
+            End If
+        End Sub
+
+        ''' <summary>Stores the options tab: department, priority, status (closing the ticket) and subject.</summary>
+        Private Sub SaveOptions()
+            Page.Validate("TicketOptions")
+            If Not Page.IsValid Then Return
+            Dim ticket As SupportTicket = SelectedTicket
+            ticket.SupportCategoryId = CInt(DropDownListOptionsDepartment.SelectedValue)
+            ticket.Priority = CType([Enum].Parse(GetType(SupportTicketPriority), DropDownListOptionsPriority.SelectedValue), SupportTicketPriority)
+            ticket.Status = CType([Enum].Parse(GetType(SupportTicketStatus), DropDownListOptionsStatus.SelectedValue), SupportTicketStatus)
+            ticket.Subject = TextBoxOptionsSubject.Text
+            If ticket.Save() Then
+                Message.ShowMessage(Resources.Objects.SupportTicket.Message_OptionsSaved)
+                ShowTicket()
+            End If
+        End Sub
+
+        Private Function AddReply(ticket As SupportTicket, text As String, isNote As Boolean) As Boolean
+            Dim reply As New SupportTicketReply With {.UserId = ticket.UserId, .TicketId = ticket.TicketId, .Message = text,
+                                                       .OwnerId = SolneZa.SDK.Session.GetCurrentUser.UserId, .IsPrivateNote = isNote, .IsAdminReply = IsAdministrator}
+            reply.GenerateKey()
+            Return reply.Save()
+        End Function
+
 
     End Class
 End Namespace

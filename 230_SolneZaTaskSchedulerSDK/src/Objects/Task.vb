@@ -426,11 +426,13 @@ Namespace Objects
             Dim statusFilter As Integer() = Nothing
             Array.Resize(statusFilter, 0)
 
-            ' Each selected flag grows the array by one and writes its status code into the new
-            ' last slot. For example, notExecuted and completed give {0, 3}.
+            ' Each selected flag grows the array and writes its status codes into the new last
+            ' slots. For example, notExecuted and completed give {0, 2, 3}.
+            ' Not executed covers the tasks waiting for their time (Scheduled, 2) as well.
             If notExecuted Then
-                ReDim Preserve statusFilter(statusFilter.Length)
-                statusFilter(statusFilter.Length - 1) = 0
+                ReDim Preserve statusFilter(statusFilter.Length + 1)
+                statusFilter(statusFilter.Length - 2) = 0
+                statusFilter(statusFilter.Length - 1) = 2
             End If
 
             If executing Then
