@@ -72,11 +72,11 @@ Namespace Web.Support
             config.AutoAssign = CheckBoxAssignToFirstViewer.Checked
             config.DeleteTicketsWithUser = CheckBoxDeleteUserTickets.Checked
             config.DisplayName = CType([Enum].Parse(GetType(UserDisplayName), DropDownlistDisplayName.SelectedValue), UserDisplayName)
-            config.AutoCloseDays = NumericTextBoxAutoCloseTickets.IntegerValue
+            config.AutoCloseDays = CInt(NumericTextBoxAutoCloseTickets.Value.GetValueOrDefault())
             If config.UserId = 1 Then
                 config.EnableAttachments = CheckBoxEnableAttachments.Checked
                 config.AttachmentExtensions = TextBoxAllowedExtensions.Text
-                config.MaxUploadSize = CLng(NumericTextBoxMaxUploadSize.IntegerValue) * 1024
+                config.MaxUploadSize = CLng(CInt(NumericTextBoxMaxUploadSize.Value.GetValueOrDefault())) * 1024
             End If
             If config.Save() Then Message.ShowMessage(Resources.Objects.SupportConfig.Message_Saved)
         End Sub

@@ -18,7 +18,7 @@ Partial Public Class TaskStatusPopup1
     Protected ReadOnly Property SelectedTask As Task
         Get
             If _task Is Nothing Then
-                _task = New Task(Integer.Parse(Request.QueryString("taskid")))
+                _task = New Task(Integer.Parse(HttpContext.Current.Request.QueryString("taskid")))
             End If
             Return _task
         End Get

@@ -106,17 +106,17 @@ Public Class Trigger
                 Case TriggerType.OneTime
                     result.OneTime = New TriggerOneTime With {.StartTimeUtc = GetStartTimeUtc(DateTimeOneTimeStartTime)}
                 Case TriggerType.Daily
-                    result.Daily = New TriggerDaily With {.StartTimeUtc = GetStartTimeUtc(DateTimeDailyStartTime), .RecurDays = NumericTextBoxDailyRecur.IntegerValue}
+                    result.Daily = New TriggerDaily With {.StartTimeUtc = GetStartTimeUtc(DateTimeDailyStartTime), .RecurDays = CInt(NumericTextBoxDailyRecur.Value.GetValueOrDefault())}
                 Case TriggerType.Weekly
-                    result.Weekly = New TriggerWeekly With {.StartTimeUtc = GetStartTimeUtc(DateTimeWeeklyStartTime), .RecurWeeks = NumericTextBoxWeeklyRecur.IntegerValue,
+                    result.Weekly = New TriggerWeekly With {.StartTimeUtc = GetStartTimeUtc(DateTimeWeeklyStartTime), .RecurWeeks = CInt(NumericTextBoxWeeklyRecur.Value.GetValueOrDefault()),
                                                             .Days = CType(CheckedFlags(_weekDays), Days)}
                 Case TriggerType.Monthly
                     result.Monthly = New TriggerMonthly With {.StartTimeUtc = GetStartTimeUtc(DateTimeMonthlyStartTime),
                                                               .Months = CType(CheckedFlags(_months), Months), .Days = CType(CheckedFlags(_monthDays), NumericDays)}
             End Select
             If result.TriggerType <> TriggerType.OneTime AndAlso CheckBoxRepeatTask.Checked Then
-                result.RepeatEvery = NumericTextBoxRepeatInterval.IntegerValue * If(DropDownListRepeatInterval.SelectedValue = "1", 60, 1)
-                result.RepeatFor = NumericTextBoxRepeatIntervalFor.IntegerValue * If(DropDownListRepeatIntervalFor.SelectedValue = "1", 60, 1)
+                result.RepeatEvery = CInt(NumericTextBoxRepeatInterval.Value.GetValueOrDefault()) * If(DropDownListRepeatInterval.SelectedValue = "1", 60, 1)
+                result.RepeatFor = CInt(NumericTextBoxRepeatIntervalFor.Value.GetValueOrDefault()) * If(DropDownListRepeatIntervalFor.SelectedValue = "1", 60, 1)
             End If
             Return result
         End Get
