@@ -1,11 +1,15 @@
+Imports System.Reflection
+Imports System.Web
+Imports System.Web.UI.WebControls
 Imports SolneZa.SDK.Objects
 Imports SolneZa.Support.SDK
 Imports SolneZa.Support.SDK.Objects
 
 ''' <summary>
-''' What the support pages (SupportTicketDetails, SupportSettings) store, through the 227 objects
-''' they save, in deploy/db.sh's MariaDB. The pages themselves need a signed-in user, and the login
-''' is blocked by hidden user-table names.
+''' The support pages (SupportTicketDetails, SupportSettings) against deploy/db.sh's MariaDB. The
+''' ticket page reads the signed-in user, and the login is blocked by hidden user-table names, so
+''' its closing is checked through the 227 ticket it saves; the settings page runs in a request
+''' with the SDK's security check off.
 ''' </summary>
 <Collection("SDK settings")>
 Public Class SupportPageTests
@@ -35,21 +39,39 @@ Public Class SupportPageTests
     End Sub
 
     ''' <summary>
-    ''' The settings page's values are kept per account; a reseller's account keeps its own support
-    ''' settings but reads the attachment settings of the system account, which only it may set.
+    ''' The settings page's Save stores the system account's support and attachment settings (no one
+    ''' is signed in, so the page shows account 1); another account reads the system's attachment
+    ''' settings with its own support settings.
     ''' </summary>
     <MariaDbFact>
-    Public Sub Settings_SavedPerAccountWithTheSystemsAttachmentSettings()
+    Public Sub Settings_SavedFromTheToolBarAndSharedAttachmentSettings()
         TestDatabase.UseApplicationDatabase("solneza_web_tasks_tests")
-        Dim system As New SupportConfig(1) With {.Enabled = True, .EnableAttachments = True, .AttachmentExtensions = "txt,log", .MaxUploadSize = 500 * 1024}
-        Assert.True(system.Save())
-        Dim reseller As New SupportConfig(7) With {.Enabled = True, .AutoCloseDays = 5, .DisplayName = UserDisplayName.FullName, .EnableAttachments = False}
-        Assert.True(reseller.Save())
+        HttpContext.Current = New HttpContext(New HttpRequest("", "http://localhost/x.aspx", ""), New HttpResponse(IO.TextWriter.Null))
+        Try
+            Dim page As New ASP.interface_support_usercontrols_supportsettings_ascx()
+            page.InitializeAsUserControl(CType(Runtime.Serialization.FormatterServices.GetUninitializedObject(GetType(System.Web.UI.Page)), System.Web.UI.Page))
+            ObjectBase.GlobalSkipSecurityCheck = True
+            page.GetType().GetMethod("OnInit", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(page, {EventArgs.Empty})
+            CType(page.FindControl("CheckBoxEnableSupport"), CheckBox).Checked = True
+            CType(page.FindControl("DropDownlistDisplayName"), DropDownList).Items.Add(New ListItem("FullName", "FullName"))
+            CType(page.FindControl("NumericTextBoxAutoCloseTickets"), SolneZa.SDK.Web.UI.NumericTextBox).Value = 5
+            CType(page.FindControl("CheckBoxEnableAttachments"), CheckBox).Checked = True
+            CType(page.FindControl("TextBoxAllowedExtensions"), TextBox).Text = "txt,log"
+            CType(page.FindControl("NumericTextBoxMaxUploadSize"), SolneZa.SDK.Web.UI.NumericTextBox).Value = 500
+            Dim toolBar = CType(page.FindControl("TabToolBar1"), Global.Web.Base.TabToolBar)
+            page.GetType().BaseType.GetMethod("ToolBar_ButtonClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(page, {toolBar.ToolBar, New Telerik.Web.UI.RadToolBarEventArgs(toolBar.ButtonSave)})
+        Finally
+            HttpContext.Current = Nothing
+        End Try
 
+        Dim system As New SupportConfig(1)
+        Assert.True(system.Enabled)
+        Assert.Equal(5, system.AutoCloseDays)
+        Assert.Equal(UserDisplayName.FullName, system.DisplayName)
+        Dim reseller As New SupportConfig(7) With {.Enabled = False, .EnableAttachments = False}
+        Assert.True(reseller.Save())
         Dim stored As New SupportConfig(7)
-        Assert.True(stored.Enabled)
-        Assert.Equal(5, stored.AutoCloseDays)
-        Assert.Equal(UserDisplayName.FullName, stored.DisplayName)
+        Assert.False(stored.Enabled)
         Assert.True(stored.EnableAttachments)
         Assert.Equal("txt,log", stored.AttachmentExtensions)
         Assert.Equal(500L * 1024, stored.MaxUploadSize)

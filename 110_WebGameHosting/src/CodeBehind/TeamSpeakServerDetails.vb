@@ -1,5 +1,10 @@
+Imports VoiceHost = SolneZa.GameHosting.SDK.Objects.TeamSpeakServer
+
 ''' <summary>
-''' Code-behind of ~/Interface/GameHosting/UserControls/TeamSpeakServerDetails.ascx (ASP.interface_gamehosting_usercontrols_teamspeakserverdetails_ascx): the controls its compiled class assigns.
+''' Code-behind of ~/Interface/GameHosting/UserControls/TeamSpeakServerDetails.ascx (ASP.interface_gamehosting_usercontrols_teamspeakserverdetails_ascx):
+''' the voice host that the query string's teamspeakid names, or a new one: its connection (host
+''' name, query port, super admin), data center, version and the defaults its voice servers get;
+''' the tool bar's Save stores it.
 ''' </summary>
 Public Class TeamSpeakServerDetails
     Inherits SolneZa.SDK.Web.UI.UserControl
@@ -9,7 +14,7 @@ Public Class TeamSpeakServerDetails
     Protected WithEvents TabDefaultSettings As Telerik.Web.UI.RadTab
     Protected WithEvents TabServiceSettings As Telerik.Web.UI.RadTab
     Protected WithEvents RadTabStripTeamSpeakServer As Telerik.Web.UI.RadTabStrip
-    Protected WithEvents TabToolBar1 As SolneZa.SDK.Web.UI.UserControl
+    Protected WithEvents TabToolBar1 As Global.Web.Base.TabToolBar
     Protected WithEvents LabelTeamSpeakServerId As SolneZa.SDK.Web.UI.Label
     Protected WithEvents LabelTeamSpeakServerIdDisplay As SolneZa.SDK.Web.UI.Label
     Protected WithEvents LabelDatacenter As SolneZa.SDK.Web.UI.Label
@@ -79,5 +84,86 @@ Public Class TeamSpeakServerDetails
     Protected WithEvents PageViewServiceSettings As Telerik.Web.UI.RadPageView
     Protected WithEvents RadMultiPageTeamSpeakServer As Telerik.Web.UI.RadMultiPage
     Protected WithEvents PanelContainer As SolneZa.SDK.Web.UI.Panel
+
+    Private Sub TeamSpeakServerDetails_Init(sender As Object, e As EventArgs) Handles Me.Init
+        AddHandler TabToolBar1.ToolBar.ButtonClick, AddressOf ToolBar_ButtonClick
+        Message = CType(TabToolBar1.FindControl("Message1"), SolneZa.SDK.Web.UI.Message)
+    End Sub
+
+    Private Sub TeamSpeakServerDetails_Load(sender As Object, e As EventArgs) Handles Me.Load
+        If IsPostBack Then Return
+        DropDownListDatacenter.DataSource = SolneZa.SDK.Objects.Datacenter.GetDatacenters()
+        DropDownListDatacenter.DataBind()
+        Dim server As VoiceHost = VoiceHost.GetSelectedTeamSpeakServer()
+        If server Is Nothing Then Return
+        DropDownListDatacenter.SelectedValue = CStr(server.DatacenterId)
+        DropDownListTeamspeakVersion.SelectedValue = CStr(server.Version)
+        CheckBoxEnabled.Checked = server.Enabled
+        TextBoxName.Text = server.Name
+        TextBoxHostname.Text = server.Hostname
+        NumericTextBoxTelnetPort.Value = server.TelnetPort
+        NumericTextBoxWebPort.Value = server.WebPort
+        NumericTextBoxStartPort.Value = server.StartPort
+        TextBoxSuperAdmin.Text = server.SuperAdminLogin
+        TextBoxSuperAdminPassword.Attributes("value") = server.SuperAdminPassword
+        CheckBoxResolveHostname.Checked = server.ResolveResellerHostname
+        CheckBoxEnableSnapShots.Checked = server.EnableSnapShots
+        NumericTextBoxMaxSnapShots.Value = server.MaxSnapShots
+        TextBoxWebPostPostUrl.Text = server.WebPostPostUrl
+        TextBoxWebPostLinkUrl.Text = server.WebPostLinkUrl
+        TextBoxWelcomeMessage.Text = server.WelcomeMessage
+        TextBoxTS3WelcomeMessage.Text = server.WelcomeMessage
+        TextBoxUploadQuota.Text = CStr(server.UploadQuota)
+        TextBoxDownloadQuota.Text = CStr(server.DownloadQuota)
+    End Sub
+
+    ''' <summary>The settings panels and the version 3 reminder follow the chosen version.</summary>
+    Private Sub TeamSpeakServerDetails_PreRender(sender As Object, e As EventArgs) Handles Me.PreRender
+        Dim isVersion3 As Boolean = DropDownListTeamspeakVersion.SelectedValue = "3"
+        PanelTS2Settings.Visible = Not isVersion3
+        PanelTS3Settings.Visible = isVersion3
+        TeamSpeak3Reminder.Visible = isVersion3
+    End Sub
+
+    Private Sub ToolBar_ButtonClick(sender As Object, e As Telerik.Web.UI.RadToolBarEventArgs)
+        If e.Item.Value <> "save" Then Return
+        Page.Validate("TeamSpeakServer")
+        If Not Page.IsValid Then Return
+        Dim server As VoiceHost = VoiceHost.GetSelectedTeamSpeakServer()
+        If server Is Nothing Then
+            server = New VoiceHost()
+            server.GenerateKey()
+        End If
+        server.DatacenterId = CInt(DropDownListDatacenter.SelectedValue)
+        server.Version = CInt(DropDownListTeamspeakVersion.SelectedValue)
+        server.Enabled = CheckBoxEnabled.Checked
+        server.Name = TextBoxName.Text
+        server.Hostname = TextBoxHostname.Text
+        server.TelnetPort = CInt(NumericTextBoxTelnetPort.Value.GetValueOrDefault())
+        server.WebPort = CInt(NumericTextBoxWebPort.Value.GetValueOrDefault())
+        server.StartPort = CInt(NumericTextBoxStartPort.Value.GetValueOrDefault())
+        server.SuperAdminLogin = TextBoxSuperAdmin.Text
+        If TextBoxSuperAdminPassword.Text.Length > 0 Then server.SuperAdminPassword = TextBoxSuperAdminPassword.Text
+        server.ResolveResellerHostname = CheckBoxResolveHostname.Checked
+        server.EnableSnapShots = CheckBoxEnableSnapShots.Checked
+        server.MaxSnapShots = CInt(NumericTextBoxMaxSnapShots.Value.GetValueOrDefault())
+        server.WebPostPostUrl = TextBoxWebPostPostUrl.Text
+        server.WebPostLinkUrl = TextBoxWebPostLinkUrl.Text
+        If server.Version = 3 Then
+            server.WelcomeMessage = TextBoxTS3WelcomeMessage.Text
+        Else
+            server.WelcomeMessage = TextBoxWelcomeMessage.Text
+            server.UploadQuota = CULng(Val(TextBoxUploadQuota.Text))
+            server.DownloadQuota = CULng(Val(TextBoxDownloadQuota.Text))
+        End If
+        If server.Save() Then
+            ShowSdkMessage(SolneZa.GameHosting.SDK.Resources.Objects.TeamSpeakServer.Message_Saved)
+        End If
+    End Sub
+
+    ''' <summary>Shows the SDK's message on the tool bar; its text is absent from the source (an empty resource set) unless a translation holds it.</summary>
+    Private Sub ShowSdkMessage(text As String)
+        If text IsNot Nothing Then Message.ShowMessage(text)
+    End Sub
 
 End Class

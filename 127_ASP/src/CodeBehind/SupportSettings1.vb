@@ -78,7 +78,12 @@ Namespace Web.Support
                 config.AttachmentExtensions = TextBoxAllowedExtensions.Text
                 config.MaxUploadSize = CLng(CInt(NumericTextBoxMaxUploadSize.Value.GetValueOrDefault())) * 1024
             End If
-            If config.Save() Then Message.ShowMessage(Resources.Objects.SupportConfig.Message_Saved)
+            If config.Save() Then ShowSdkMessage(Resources.Objects.SupportConfig.Message_Saved)
+        End Sub
+
+        ''' <summary>Shows the SDK's message on the tool bar; its text is absent from the source (an empty resource set) unless a translation holds it.</summary>
+        Private Sub ShowSdkMessage(text As String)
+            If text IsNot Nothing Then Message.ShowMessage(text)
         End Sub
 
     End Class

@@ -204,12 +204,12 @@ Namespace Web.Support
             If isNew Then
                 ticket.SendNewTicketAdminNotificationEmail()
                 ticket.SendNewTicketUserNotificationEmail()
-                Message.ShowMessage(Resources.Objects.SupportTicket.Message_Created)
+                ShowSdkMessage(Resources.Objects.SupportTicket.Message_Created)
                 Response.Redirect(Request.Path & "?Ticket=" & ticket.TicketId, False)
             Else
                 If IsAdministrator Then ticket.SendNewTicketReplyByAdminUserNotificationEmail() Else ticket.SendNewTicketReplyAdminNotificationEmail()
                 TextBoxMessage.Text = String.Empty
-                Message.ShowMessage(Resources.Objects.SupportTicket.Message_Updated)
+                ShowSdkMessage(Resources.Objects.SupportTicket.Message_Updated)
                 ShowTicket()
             End If
         End Sub
@@ -219,7 +219,7 @@ Namespace Web.Support
             If Not Page.IsValid Then Return
             If AddReply(SelectedTicket, TextBoxPrivateNote.Text, True) Then
                 TextBoxPrivateNote.Text = String.Empty
-                Message.ShowMessage(Resources.Objects.SupportTicket.Message_Updated)
+                ShowSdkMessage(Resources.Objects.SupportTicket.Message_Updated)
                 ShowTicket()
             End If
         End Sub
@@ -234,7 +234,7 @@ Namespace Web.Support
             ticket.Status = CType([Enum].Parse(GetType(SupportTicketStatus), DropDownListOptionsStatus.SelectedValue), SupportTicketStatus)
             ticket.Subject = TextBoxOptionsSubject.Text
             If ticket.Save() Then
-                Message.ShowMessage(Resources.Objects.SupportTicket.Message_OptionsSaved)
+                ShowSdkMessage(Resources.Objects.SupportTicket.Message_OptionsSaved)
                 ShowTicket()
             End If
         End Sub
@@ -246,6 +246,10 @@ Namespace Web.Support
             Return reply.Save()
         End Function
 
+        ''' <summary>Shows the SDK's message on the tool bar; its text is absent from the source (an empty resource set) unless a translation holds it.</summary>
+        Private Sub ShowSdkMessage(text As String)
+            If text IsNot Nothing Then Message.ShowMessage(text)
+        End Sub
 
     End Class
 End Namespace
