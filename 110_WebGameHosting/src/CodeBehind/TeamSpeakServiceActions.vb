@@ -1,5 +1,9 @@
+Imports SolneZa.SDK.Objects
+Imports VoiceService = SolneZa.GameHosting.SDK.Objects.TeamSpeakService
+
 ''' <summary>
-''' Code-behind of ~/Interface/GameHosting/UserControls/TeamSpeakServiceActions.ascx (ASP.interface_gamehosting_usercontrols_teamspeakserviceactions_ascx): the controls its compiled class assigns.
+''' Code-behind of ~/Interface/GameHosting/UserControls/TeamSpeakServiceActions.ascx (ASP.interface_gamehosting_usercontrols_teamspeakserviceactions_ascx):
+''' the actions on the selected voice server: suspend, enable and its billing id and status.
 ''' </summary>
 Public Class TeamSpeakServiceActions
     Inherits SolneZa.SDK.Web.UI.UserControl
@@ -90,5 +94,31 @@ Public Class TeamSpeakServiceActions
     Protected WithEvents ButtonSetBillingInfo As SolneZa.SDK.Web.UI.Button
     Protected WithEvents PanelSetBillingInfo As SolneZa.SDK.Web.UI.Panel
     Protected WithEvents PlaceHolderSetBillindInfo As SolneZa.SDK.Web.UI.PlaceHolder
+
+    Private Sub TeamSpeakServiceActions_Load(sender As Object, e As EventArgs) Handles Me.Load
+        If IsPostBack Then Return
+        For Each name As String In [Enum].GetNames(GetType(BillingStatus))
+            DropDownListBillingStatus.Items.Add(New System.Web.UI.WebControls.ListItem(name, name))
+        Next
+        Dim service As VoiceService = VoiceService.GetSelectedTeamSpeakService()
+        TextBoxBillingId.Text = service.BillingId
+        DropDownListBillingStatus.SelectedValue = service.BillingStatus.ToString()
+    End Sub
+
+    ''' <summary>Suspend stops the voice server and keeps it; enable starts it again.</summary>
+    Private Sub LinkButtonSuspendService_Click(sender As Object, e As EventArgs) Handles LinkButtonSuspendService.Click
+        VoiceService.GetSelectedTeamSpeakService().Suspend()
+    End Sub
+
+    Private Sub LinkButtonEnableService_Click(sender As Object, e As EventArgs) Handles LinkButtonEnableService.Click
+        VoiceService.GetSelectedTeamSpeakService().Unsuspend()
+    End Sub
+
+    Private Sub ButtonSetBillingInfo_Click(sender As Object, e As EventArgs) Handles ButtonSetBillingInfo.Click
+        Dim service As VoiceService = VoiceService.GetSelectedTeamSpeakService()
+        service.BillingId = TextBoxBillingId.Text
+        service.BillingStatus = CType([Enum].Parse(GetType(BillingStatus), DropDownListBillingStatus.SelectedValue), BillingStatus)
+        service.Save()
+    End Sub
 
 End Class

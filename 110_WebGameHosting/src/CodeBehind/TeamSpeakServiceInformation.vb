@@ -1,5 +1,10 @@
+Imports VoiceService = SolneZa.GameHosting.SDK.Objects.TeamSpeakService
+
 ''' <summary>
-''' Code-behind of ~/Interface/GameHosting/UserControls/TeamSpeakServiceInformation.ascx (ASP.interface_gamehosting_usercontrols_teamspeakserviceinformation_ascx): the controls its compiled class assigns and the handlers it wires.
+''' Code-behind of ~/Interface/GameHosting/UserControls/TeamSpeakServiceInformation.ascx (ASP.interface_gamehosting_usercontrols_teamspeakserviceinformation_ascx):
+''' the voice server that the query string's ts3_tsid and sintPort name: its owner, unique id,
+''' connection, web admin and status, and its Start, Restart and Stop commands. Status, unique id
+''' and the commands go through the voice server's query connection, whose command texts are hidden.
 ''' </summary>
 Public Class TeamSpeakServiceInformation
     Inherits SolneZa.SDK.Web.UI.UserControl
@@ -55,7 +60,34 @@ Public Class TeamSpeakServiceInformation
     Protected WithEvents RadMultiPageServiceHome As Telerik.Web.UI.RadMultiPage
     Protected WithEvents PanelContainer As SolneZa.SDK.Web.UI.Panel
 
+    Private Sub TeamSpeakServiceInformation_Load(sender As Object, e As EventArgs) Handles Me.Load
+        ShowService(VoiceService.GetSelectedTeamSpeakService())
+    End Sub
+
+    Private Sub ShowService(service As VoiceService)
+        HyperLinkOwnerIdDisplay.Text = HttpUtility.HtmlEncode(service.UserName)
+        LabelUniqueIdDisplay.Text = HttpUtility.HtmlEncode(service.UniqueServiceId)
+        HyperLinkConnectionInfoDisplay.Text = service.ConnectionInfo
+        HyperLinkWebAdmin.Text = service.WebInfo
+        LabelServiceStatusDisplay.Text = service.Status.ToString()
+    End Sub
+
+    ''' <summary>Start, Restart and Stop (the buttons' CommandName) on the voice server.</summary>
     Protected Sub LinkButtonClick(ByVal sender As Object, ByVal e As EventArgs)
+        Dim service As VoiceService = VoiceService.GetSelectedTeamSpeakService()
+        Dim done As Boolean
+        Select Case CType(sender, System.Web.UI.WebControls.LinkButton).CommandName
+            Case "Start"
+                done = service.Start()
+            Case "Restart"
+                done = service.Restart()
+            Case "Stop"
+                done = service.Stop()
+        End Select
+        If Not done Then
+            Message1.ShowErrorMessage(SolneZa.GameHosting.SDK.Resources.Objects.TeamSpeakService.Message_CouldNotConnect, Nothing)
+        End If
+        ShowService(service)
     End Sub
 
 End Class
