@@ -179,7 +179,7 @@ Namespace Web.Support
                         SaveMessage()
                     End If
                 Case "delete"
-                    If SelectedTicket.Delete() Then Response.Redirect("~/Interface/Support/SupportTickets.aspx", False)
+                    If SelectedTicket.Delete() Then Response.Redirect(Request.Path, False)
             End Select
         End Sub
 
