@@ -84,6 +84,13 @@ mkdir -p "$ROOT/deploy/monitor/bin"
 for p in 220_SolneZaMonitorStandardWebService/src 219_SolneZaMonitorGameHostingWebServ/src 210_MonitorWebBase/src; do
     [ -d "$p/bin/Debug" ] && cp -u "$p"/bin/Debug/*.dll "$ROOT/deploy/monitor/bin/" 2>/dev/null || true
 done
+# Game files: the seeded game launches the game-server stand-in (stubs/GameServer) from
+# <GameFilesPath>/files; server 1's game-hosting setting GameFilesPath points at .run/games.
+dotnet build stubs/GameServer/GameServer.csproj -nologo -v:q -clp:ErrorsOnly >/dev/null
+mkdir -p "$RUN/games/files"
+cp -u stubs/GameServer/bin/Debug/GameServer.exe stubs/GameServer/server.sh "$RUN/games/files/"
+chmod +x "$RUN/games/files/server.sh"
+mariadb --no-defaults --socket="$RUN/mysql/mysqld.sock" -u root solneza -e "UPDATE TCAServer SET app_data = '<?xml version=\"1.0\" encoding=\"utf-16\" standalone=\"yes\"?><Context><Value ColumnName=\"GameHosting\" value=\"&lt;?xml version=&quot;1.0&quot; encoding=&quot;utf-16&quot; standalone=&quot;yes&quot;?&gt;&lt;Context&gt;&lt;Value ColumnName=&quot;GameFilesPath&quot; value=&quot;$RUN/games&quot; typeAssemblyName=&quot;System.String, mscorlib&quot; /&gt;&lt;/Context&gt;\" typeAssemblyName=\"System.String, mscorlib\" /></Context>' WHERE ServerId = 1 AND (app_data IS NULL OR app_data = '')"
 # The control panel's site (deploy/web), when the page assembly builds.
 if [ -f 001_ASP/src/bin/Debug/App_Web_SolneZa.dll ]; then python3 deploy/site.py; fi
 
