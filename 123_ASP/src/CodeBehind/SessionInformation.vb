@@ -1,7 +1,12 @@
+Imports SolneZa.SDK.Objects
+Imports SolneZa.SDK.Security
+
 Namespace Web.Base
 
     ''' <summary>
-    ''' Code-behind of ~/Interface/Base/UserControls/SessionInformation.ascx (ASP.interface_base_usercontrols_sessioninformation_ascx): the controls its compiled class assigns and the handlers it wires.
+    ''' Code-behind of ~/Interface/Base/UserControls/SessionInformation.ascx (ASP.interface_base_usercontrols_sessioninformation_ascx): shows
+    ''' who is logged in, from where and since when, with the links the user's permissions allow, and
+    ''' changes the user's password (current password, new one twice) from its links.
     ''' </summary>
     Public Class SessionInformation
         Inherits SolneZa.SDK.Web.UI.UserControl
@@ -33,8 +38,71 @@ Namespace Web.Base
         Protected WithEvents XmlHttpPanel1 As SolneZa.SDK.Web.UI.XmlHttpPanel
         Protected WithEvents RadAjaxPanelSessionInfo As Telerik.Web.UI.RadAjaxPanel
 
-        Protected Sub ProcessPasswordLinkCommand(ByVal sender As Object, ByVal e As EventArgs)
+        Private Sub Page_Load(sender As Object, e As EventArgs) Handles Me.Load
+            If Not IsPostBack Then ShowSessionInformation()
         End Sub
+
+        ''' <summary>
+        ''' Shows the current user's name, address and last login; nothing when nobody is logged in.
+        ''' </summary>
+        Protected Sub ShowSessionInformation()
+            Dim current As User = SolneZa.SDK.Session.GetCurrentUser()
+            If current Is Nothing Then
+                PlaceHolderSessionInfo.Visible = False
+                Return
+            End If
+            LabelUserid.Text = HttpUtility.HtmlEncode(current.UserName)
+            LabelLoggedInFromIP.Text = HttpUtility.HtmlEncode(SolneZa.SDK.Session.GetUserIP())
+            Dim lastLogin As DateTime = SolneZa.SDK.Session.GetLastLogin()
+            If lastLogin.Year > 1900 Then
+                LabelLastLoginDate.Text = HttpUtility.HtmlEncode(lastLogin.ToString() & " " & SolneZa.SDK.Session.GetLastLoginIp())
+            End If
+            PlaceHolderEditOwnDetailsLink.Visible = SecurityManager.CurrentUserHasPermission(StandardPermission.EditOwnProfile)
+            PlaceHolderChangePasswordLink.Visible = SecurityManager.CurrentUserHasPermission(StandardPermission.ChangePassword)
+        End Sub
+
+        ''' <summary>
+        ''' The password links: ChangePassword opens the form, CancelChangePassword goes back to the
+        ''' session information, ApplyPasswordChange changes the password and shows the outcome.
+        ''' </summary>
+        Protected Sub ProcessPasswordLinkCommand(ByVal sender As Object, ByVal e As EventArgs)
+            PlaceHolderMessage.Visible = False
+            Select Case CType(sender, IButtonControl).CommandName
+                Case "ChangePassword"
+                    PlaceHolderSessionInfo.Visible = False
+                    PlaceHolderChangePassword.Visible = True
+                Case "CancelChangePassword"
+                    PlaceHolderChangePassword.Visible = False
+                    PlaceHolderSessionInfo.Visible = True
+                    ShowSessionInformation()
+                Case "ApplyPasswordChange"
+                    PlaceHolderChangePassword.Visible = False
+                    PlaceHolderMessage.Visible = True
+                    Dim changed As Boolean = ChangePassword(SolneZa.SDK.Session.GetCurrentUser(), TextBoxCurrentPassword.Text, TextBoxNewPassword.Text, TextBoxVerifyNewPassword.Text)
+                    LinkButtonPasswordChangedOK.Visible = changed
+                    LinkButtonPasswordErrorOK.Visible = Not changed
+            End Select
+        End Sub
+
+        ''' <summary>
+        ''' Sets the user's new password when the current one matches and both new ones agree; the
+        ''' user's password rules (SecurityConfig) refuse a password that breaks them.
+        ''' </summary>
+        Protected Function ChangePassword(current As User, currentPassword As String, newPassword As String, verifyPassword As String) As Boolean
+            Try
+                If current Is Nothing OrElse Not current.ComparePassword(currentPassword) Then
+                    Throw New SecurityException(SolneZa.SDK.Resources.GlobalMessages.Message_AccessDenied)
+                End If
+                If String.IsNullOrEmpty(newPassword) Then Throw New Exception(SolneZa.SDK.Resources.Objects.User.Message_PasswordRequired)
+                If newPassword <> verifyPassword Then Throw New Exception(SolneZa.SDK.Resources.Objects.User.Message_SaveError)
+                If Not current.SetPassword(newPassword) Then Throw New Exception(SolneZa.SDK.Resources.Objects.User.Message_SaveError)
+                Message1.ShowMessage(SolneZa.SDK.Resources.Objects.User.Message_SavedSelf)
+                Return True
+            Catch ex As Exception
+                Message1.ShowErrorMessage(ex.Message, ex)
+                Return False
+            End Try
+        End Function
 
     End Class
 End Namespace

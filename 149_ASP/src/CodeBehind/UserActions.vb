@@ -1,7 +1,11 @@
+Imports SolneZa.SDK.Objects
+
 Namespace Web.Base
 
     ''' <summary>
-    ''' Code-behind of ~/Interface/Base/UserControls/UserActions.ascx (ASP.interface_base_usercontrols_useractions_ascx): the controls its compiled class assigns.
+    ''' Code-behind of ~/Interface/Base/UserControls/UserActions.ascx (ASP.interface_base_usercontrols_useractions_ascx): suspends or
+    ''' enables the selected user (alone or with the users below), turns off the user's two-step
+    ''' verification and links to the user's deletion; the rows shown follow the user's status.
     ''' </summary>
     Public Class UserActions
         Inherits SolneZa.SDK.Web.UI.UserControl
@@ -37,6 +41,59 @@ Namespace Web.Base
         Protected WithEvents TRUserDelete As System.Web.UI.HtmlControls.HtmlTableRow
         Protected WithEvents TRBelowUserDelete As System.Web.UI.HtmlControls.HtmlTableRow
         Protected WithEvents Message1 As SolneZa.SDK.Web.UI.Message
+
+        Private Sub Page_PreRender(sender As Object, e As EventArgs) Handles Me.PreRender
+            Try
+                ShowActions(User.GetSelectedUser())
+            Catch ex As Exception
+                Message1.ShowErrorMessage(ex.Message, ex)
+            End Try
+        End Sub
+
+        ''' <summary>
+        ''' An active user can be suspended, a suspended one enabled; two-step can be turned off only
+        ''' where the user has it on.
+        ''' </summary>
+        Protected Sub ShowActions(selected As User)
+            If selected Is Nothing Then
+                Visible = False
+                Return
+            End If
+            Dim suspended As Boolean = selected.Status = UserStatus.Suspended
+            PlaceHolderActive.Visible = Not suspended
+            PlaceHolderInactive.Visible = suspended
+            TRDisableTwoStep.Visible = selected.RequiresTwoStepVerification
+            TRBelowDisableTwoStep.Visible = TRDisableTwoStep.Visible
+        End Sub
+
+        Private Sub LinkButtonSuspendUser_Click(sender As Object, e As EventArgs) Handles LinkButtonSuspendUser.Click, LinkButtonSuspendAll.Click
+            Try
+                User.GetSelectedUser().Suspend(sender Is LinkButtonSuspendAll, True)
+                Message1.ShowMessage(If(sender Is LinkButtonSuspendAll, SolneZa.SDK.Resources.Objects.User.Message_SuspendedAll, SolneZa.SDK.Resources.Objects.User.Message_Suspended))
+            Catch ex As Exception
+                Message1.ShowErrorMessage(ex.Message, ex)
+            End Try
+        End Sub
+
+        Private Sub LinkButtonEnableUser_Click(sender As Object, e As EventArgs) Handles LinkButtonEnableUser.Click, LinkButtonEnableAll.Click
+            Try
+                User.GetSelectedUser().Enable(sender Is LinkButtonEnableAll, True)
+                Message1.ShowMessage(If(sender Is LinkButtonEnableAll, SolneZa.SDK.Resources.Objects.User.Message_EnabledAll, SolneZa.SDK.Resources.Objects.User.Message_Enabled))
+            Catch ex As Exception
+                Message1.ShowErrorMessage(ex.Message, ex)
+            End Try
+        End Sub
+
+        Private Sub LinkButtonDisableTwoStep_Click(sender As Object, e As EventArgs) Handles LinkButtonDisableTwoStep.Click
+            Try
+                Dim selected As User = User.GetSelectedUser()
+                selected.RequiresTwoStepVerification = False
+                selected.Save()
+                Message1.ShowMessage(SolneZa.SDK.Resources.Objects.User.Message_TwoStepDisabled)
+            Catch ex As Exception
+                Message1.ShowErrorMessage(ex.Message, ex)
+            End Try
+        End Sub
 
     End Class
 End Namespace

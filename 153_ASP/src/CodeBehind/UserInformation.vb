@@ -1,7 +1,11 @@
+Imports SolneZa.SDK.Objects
+
 Namespace Web.Base
 
     ''' <summary>
-    ''' Code-behind of ~/Interface/Base/UserControls/UserInformation.ascx (ASP.interface_base_usercontrols_userinformation_ascx): the controls its compiled class assigns.
+    ''' Code-behind of ~/Interface/Base/UserControls/UserInformation.ascx (ASP.interface_base_usercontrols_userinformation_ascx): the selected
+    ''' user's owner, e-mail, last login, status and notes, the summary of a sub-admin's users and the
+    ''' user's actions.
     ''' </summary>
     Public Class UserInformation
         Inherits SolneZa.SDK.Web.UI.UserControl
@@ -32,6 +36,37 @@ Namespace Web.Base
         Protected WithEvents PageViewUserActions As Telerik.Web.UI.RadPageView
         Protected WithEvents RadMultiPageUserHome As Telerik.Web.UI.RadMultiPage
         Protected WithEvents PanelContainer As SolneZa.SDK.Web.UI.Panel
+
+        Private Sub Page_Load(sender As Object, e As EventArgs) Handles Me.Load
+            PlaceHolderActions.Controls.Add(LoadControl("~/Interface/Base/UserControls/UserActions.ascx"))
+            If IsPostBack Then Return
+            Try
+                ShowUser(User.GetSelectedUser())
+            Catch ex As Exception
+                Message1.ShowErrorMessage(ex.Message, ex)
+                PanelContainer.Enabled = False
+            End Try
+        End Sub
+
+        Protected Sub ShowUser(selected As User)
+            If selected.OwnerId > 0 Then
+                LabelOwnerIdDisplay.Visible = False
+                HyperLinkOwnerIdDisplay.Visible = True
+                HyperLinkOwnerIdDisplay.Text = HttpUtility.HtmlEncode(selected.OwnerIdFriendlyName)
+            Else
+                LabelOwnerIdDisplay.Visible = True
+                HyperLinkOwnerIdDisplay.Visible = False
+            End If
+            HyperLinkUserEmailDisplay.Text = HttpUtility.HtmlEncode(selected.Email1)
+            HyperLinkUserEmailDisplay.NavigateUrl = "mailto:" & selected.Email1
+            If selected.LastLogin.Year > 1900 Then LabelLastLoginDisplay.Text = HttpUtility.HtmlEncode(selected.LastLogin.ToString() & " " & selected.LastLoginIp)
+            LabelUserStatusDisplay.Text = selected.Status.ToString()
+            TextBoxLabelNotes.Text = selected.Notes
+            TRNotes.Visible = Not String.IsNullOrEmpty(selected.Notes)
+            Dim isSubAdmin As Boolean = selected.UserType = UserType.SubAdmin
+            TabUserSummary.Visible = isSubAdmin
+            If isSubAdmin Then PlaceHolderSummary.Controls.Add(LoadControl("~/Interface/Base/UserControls/UserSummary.ascx"))
+        End Sub
 
     End Class
 End Namespace
