@@ -18,7 +18,7 @@ Namespace Web.Base
         ''' <summary>
         ''' Puts the message's subject and text into the place holder and marks the message read.
         ''' </summary>
-        Friend Shared Sub ShowNotification(holder As System.Web.UI.WebControls.PlaceHolder, message As UserMessage)
+        Public Shared Sub ShowNotification(holder As System.Web.UI.WebControls.PlaceHolder, message As UserMessage)
             If message Is Nothing Then Return
             holder.Controls.Add(New LiteralControl("<h3>" & HttpUtility.HtmlEncode(message.Subject) & "</h3><div>" & message.Message & "</div>"))
             If Not message.Read Then
