@@ -21,10 +21,15 @@ Public Class UserPagesTests
     ''' <summary>A request whose handler is a page of the SDK, as the site's pages are.</summary>
     Private Shared Function PageRequest(query As String) As HttpContext
         Dim context = Request(query)
-        context.Handler = _handler
-        ' The runtime sets the current handler when it runs one: done here as it does.
+        Handle(context, _handler)
+        Return context
+    End Function
+
+    ''' <summary>Makes the page the request's current handler, as the runtime does when it runs it.</summary>
+    Private Shared Function Handle(context As HttpContext, page As System.Web.UI.Page) As HttpContext
+        context.Handler = page
         Dim push = GetType(HttpContext).GetMethod("PushHandler", BindingFlags.Instance Or BindingFlags.NonPublic)
-        If push IsNot Nothing Then push.Invoke(context, {_handler})
+        If push IsNot Nothing Then push.Invoke(context, {page})
         Return context
     End Function
 
@@ -90,6 +95,23 @@ Public Class UserPagesTests
                     Field(Of HtmlControls.HtmlGenericControl)(page, "ExceptionDetails").InnerText,
                     If(Field(Of WebControls.PlaceHolder)(page, "PlaceHolderWebException").Visible, Field(Of HtmlControls.HtmlGenericControl)(page, "WebExceptionDetails").InnerText, Nothing)}
         End Function
+
+        ''' <summary>
+        ''' The about page where the master server's monitor gives no licence: the key, its
+        ''' entry box and the save button, shown or not.
+        ''' </summary>
+        Public Function AboutWithoutLicence(settings As String()) As Boolean()
+            TestDatabase.UseSettings(settings)
+            Dim context = New HttpContext(New Hosting.SimpleWorkerRequest("Interface/Base/About.aspx", "", TextWriter.Null))
+            HttpContext.Current = context
+            Dim page As New ASP.interface_base_about_aspx()
+            Build(page)
+            Raise(page, "__BuildControlContent1", New Control())
+            Handle(context, page)
+            Raise(page, "Page_Load", page, EventArgs.Empty)
+            Return {Field(Of WebControls.Label)(page, "LabelKeyDisplay").Visible, Field(Of WebControls.TextBox)(page, "TextBoxKey").Visible,
+                    Field(Of WebControls.PlaceHolder)(page, "PlaceHolderSave").Visible}
+        End Function
     End Class
 
     Private Shared _host As PageHost
@@ -124,6 +146,13 @@ Public Class UserPagesTests
         Assert.Equal("The role &lt;x&gt; was not found.", shown(0))
         Assert.Contains("InvalidOperationException", shown(1))
         Assert.Contains("Unhandled", shown(2))
+    End Sub
+
+    <MariaDbFact>
+    Public Sub About_OffersTheKeyEntryWhereTheMonitorGivesNoLicence()
+        TestDatabase.UseApplicationDatabase("solneza_web_users_tests")
+        Dim settings = SolneZa.SDK.Utility.AppSettings
+        Assert.Equal({False, True, True}, Host().AboutWithoutLicence(settings.AllKeys.SelectMany(Function(k) {k, settings(k)}).ToArray()))
     End Sub
 
     <MariaDbFact>

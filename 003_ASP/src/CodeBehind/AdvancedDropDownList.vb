@@ -1,7 +1,8 @@
 Namespace Web.Base
 
     ''' <summary>
-    ''' Code-behind of ~/Interface/Base/UserControls/ObjectSelection/AdvancedDropDownList.ascx (ASP.interface_base_usercontrols_objectselection_advanceddropdownlist_ascx): the controls its compiled class assigns.
+    ''' Code-behind of ~/Interface/Base/UserControls/ObjectSelection/AdvancedDropDownList.ascx (ASP.interface_base_usercontrols_objectselection_advanceddropdownlist_ascx):
+    ''' a drop-down list with its validator; the data fields its container gives go to the list.
     ''' </summary>
     Public Class AdvancedDropDownList
         Inherits SolneZa.SDK.Web.UI.UserControl
@@ -12,6 +13,12 @@ Namespace Web.Base
 
         Public Property DataTextField As String
         Public Property DataValueField As String
+
+        Protected Overrides Sub OnInit(e As EventArgs)
+            MyBase.OnInit(e)
+            If Not String.IsNullOrEmpty(DataTextField) Then AdvancedDropDownList1.DataTextField = DataTextField
+            If Not String.IsNullOrEmpty(DataValueField) Then AdvancedDropDownList1.DataValueField = DataValueField
+        End Sub
 
         Public ReadOnly Property DropDownList As SolneZa.SDK.Web.UI.AdvancedDropDownList
             Get

@@ -1,7 +1,11 @@
+Imports SolneZa.SDK.Objects
+
 Namespace Web.Base
 
     ''' <summary>
-    ''' Code-behind of ~/Interface/Base/UserControls/UserPackageActions.ascx (ASP.interface_base_usercontrols_userpackageactions_ascx): the controls its compiled class assigns.
+    ''' Code-behind of ~/Interface/Base/UserControls/UserPackageActions.ascx (ASP.interface_base_usercontrols_userpackageactions_ascx): suspends
+    ''' or enables the selected user package (or all the user's packages) and deletes it; the rows shown
+    ''' follow the package's status.
     ''' </summary>
     Public Class UserPackageActions
         Inherits SolneZa.SDK.Web.UI.UserControl
@@ -36,6 +40,59 @@ Namespace Web.Base
         Protected WithEvents TRBelowUserPackageDelete As System.Web.UI.HtmlControls.HtmlTableRow
         Protected WithEvents PlaceHolderDelete As SolneZa.SDK.Web.UI.PlaceHolder
         Protected WithEvents Message1 As SolneZa.SDK.Web.UI.Message
+
+        Private Sub Page_PreRender(sender As Object, e As EventArgs) Handles Me.PreRender
+            Try
+                Dim selected As UserPackage = UserPackage.GetSelectedUserPackage()
+                If selected Is Nothing OrElse selected.RowStatus = RowStatus.New Then
+                    Visible = False
+                    Return
+                End If
+                PlaceHolderActive.Visible = selected.Status <> PackageStatus.Suspended
+                PlaceHolderInactive.Visible = selected.Status = PackageStatus.Suspended
+            Catch ex As Exception
+                Message1.ShowErrorMessage(ex.Message, ex)
+            End Try
+        End Sub
+
+        ''' <summary>
+        ''' The selected package, or with "all" every package of its user.
+        ''' </summary>
+        Private Function Packages(all As Boolean) As IEnumerable(Of UserPackage)
+            Dim selected As UserPackage = UserPackage.GetSelectedUserPackage()
+            If Not all Then Return {selected}
+            Return UserPackage.GetUserPackages(selected.UserId).Cast(Of UserPackage)()
+        End Function
+
+        Private Sub LinkButtonSuspend_Click(sender As Object, e As EventArgs) Handles LinkButtonSuspendUserPackage.Click, LinkButtonSuspendAll.Click
+            Try
+                For Each package As UserPackage In Packages(sender Is LinkButtonSuspendAll)
+                    package.Suspend(True)
+                Next
+                Message1.ShowMessage(If(sender Is LinkButtonSuspendAll, SolneZa.SDK.Resources.Objects.UserPackage.Message_SuspendedAll, SolneZa.SDK.Resources.Objects.UserPackage.Message_Suspended))
+            Catch ex As Exception
+                Message1.ShowErrorMessage(ex.Message, ex)
+            End Try
+        End Sub
+
+        Private Sub LinkButtonEnable_Click(sender As Object, e As EventArgs) Handles LinkButtonEnableUserPackage.Click, LinkButtonEnableAll.Click
+            Try
+                For Each package As UserPackage In Packages(sender Is LinkButtonEnableAll)
+                    package.Unsuspend(True)
+                Next
+                Message1.ShowMessage(If(sender Is LinkButtonEnableAll, SolneZa.SDK.Resources.Objects.UserPackage.Message_EnabledAll, SolneZa.SDK.Resources.Objects.UserPackage.Message_Enabled))
+            Catch ex As Exception
+                Message1.ShowErrorMessage(ex.Message, ex)
+            End Try
+        End Sub
+
+        Private Sub LinkButtonDelete_Click(sender As Object, e As EventArgs) Handles LinkButtonDelete.Click
+            Try
+                If Not UserPackage.GetSelectedUserPackage().Delete() Then Message1.ShowMessage(SolneZa.SDK.Resources.Objects.UserPackage.Message_DeleteError)
+            Catch ex As Exception
+                Message1.ShowErrorMessage(ex.Message, ex)
+            End Try
+        End Sub
 
     End Class
 End Namespace

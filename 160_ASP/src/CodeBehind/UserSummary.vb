@@ -1,7 +1,10 @@
+Imports SolneZa.SDK.Objects
+
 Namespace Web.Base
 
     ''' <summary>
-    ''' Code-behind of ~/Interface/Base/UserControls/UserSummary.ascx (ASP.interface_base_usercontrols_usersummary_ascx): the controls its compiled class assigns.
+    ''' Code-behind of ~/Interface/Base/UserControls/UserSummary.ascx (ASP.interface_base_usercontrols_usersummary_ascx): how many users
+    ''' and sub-admins the selected user owns.
     ''' </summary>
     Public Class UserSummary
         Inherits SolneZa.SDK.Web.UI.UserControl
@@ -17,6 +20,15 @@ Namespace Web.Base
         Protected WithEvents LinkButtonViewSubAdmins As SolneZa.SDK.Web.UI.LinkButton
         Protected WithEvents TableSubAdminList As System.Web.UI.HtmlControls.HtmlTable
         Protected WithEvents TRSubAdminCount As System.Web.UI.HtmlControls.HtmlTableRow
+
+        Private Sub Page_Load(sender As Object, e As EventArgs) Handles Me.Load
+            If IsPostBack Then Return
+            Dim selected As User = User.GetSelectedUser()
+            If selected Is Nothing Then Return
+            LabelUserCountDisplay.Text = selected.GetSubUsers().Count.ToString()
+            TRSubAdminCount.Visible = selected.UserType = UserType.Admin OrElse selected.IsTopLevelSubAdmin()
+            If TRSubAdminCount.Visible Then LabelSubAdminCountDisplay.Text = selected.GetSubAdmins().Count.ToString()
+        End Sub
 
     End Class
 End Namespace
