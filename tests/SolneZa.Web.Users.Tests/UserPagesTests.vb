@@ -112,9 +112,35 @@ Public Class UserPagesTests
             Return {Field(Of WebControls.Label)(page, "LabelKeyDisplay").Visible, Field(Of WebControls.TextBox)(page, "TextBoxKey").Visible,
                     Field(Of WebControls.PlaceHolder)(page, "PlaceHolderSave").Visible}
         End Function
+
+        ''' <summary>
+        ''' The permissions builder: parses the source, adds an empty group, and gives the source back.
+        ''' </summary>
+        Public Function RebuildPermissions(settings As String(), source As String) As String
+            TestDatabase.UseSettings(settings)
+            Dim context = New HttpContext(New Hosting.SimpleWorkerRequest("Interface/Base/PermissionsBuilder.aspx", "", TextWriter.Null))
+            HttpContext.Current = context
+            Dim page As New ASP.interface_base_permissionsbuilder_aspx()
+            Build(page)
+            Dim content As New Control()
+            Raise(page, "__BuildControlContent1", content)
+            page.Controls.Add(content)
+            Handle(context, page)
+            Field(Of WebControls.TextBox)(page, "TextBoxSource").Text = source
+            Raise(page, "ButtonParse_Click", page, EventArgs.Empty)
+            Raise(page, "ButtonAddGroup_Click", page, EventArgs.Empty)
+            Raise(page, "ButtonGetSource_Click", page, EventArgs.Empty)
+            Return Field(Of WebControls.TextBox)(page, "TextBoxUpdatedSource").Text
+        End Function
     End Class
 
     Private Shared _host As PageHost
+
+    ''' <summary>The SDK's settings of this domain, as key/value pairs for the host's domain.</summary>
+    Private Shared Function Settings() As String()
+        Dim current = SolneZa.SDK.Utility.AppSettings
+        Return current.AllKeys.SelectMany(Function(k) {k, current(k)}).ToArray()
+    End Function
 
     Private Shared Function Host() As PageHost
         If _host Is Nothing Then
@@ -151,8 +177,25 @@ Public Class UserPagesTests
     <MariaDbFact>
     Public Sub About_OffersTheKeyEntryWhereTheMonitorGivesNoLicence()
         TestDatabase.UseApplicationDatabase("solneza_web_users_tests")
-        Dim settings = SolneZa.SDK.Utility.AppSettings
-        Assert.Equal({False, True, True}, Host().AboutWithoutLicence(settings.AllKeys.SelectMany(Function(k) {k, settings(k)}).ToArray()))
+        Assert.Equal({False, True, True}, Host().AboutWithoutLicence(Settings()))
+    End Sub
+
+    <MariaDbFact>
+    Public Sub PermissionsBuilder_GivesBackTheParsedGroupsWithTheAddedOne()
+        TestDatabase.UseApplicationDatabase("solneza_web_users_tests")
+        AddTestPermissions()
+        Assert.Equal("({Test.Module,2,72,0}{Test.Module,1,0,0})({Other.Module,3,0,512})()",
+                     Host().RebuildPermissions(Settings(), "({Test.Module,2,72}{Test.Module,1})({Other.Module,3,0,512})"))
+    End Sub
+
+    Private Shared Sub AddTestPermissions()
+        Dim db = SolneZa.SDK.Database.DatabaseManager.CreateDatabaseManager()
+        Try
+            db.ExecuteNonQuery("DELETE FROM CoreSecurityPermissions WHERE ModuleId = 'Test.Module'")
+            db.ExecuteNonQuery("INSERT INTO CoreSecurityPermissions (PermissionId, ModuleId, Name, PermissionTypeId) VALUES (1, 'Test.Module', 'View users', 0), (2, 'Test.Module', 'Edit users', 0)")
+        Finally
+            db.Disconnect()
+        End Try
     End Sub
 
     <MariaDbFact>
@@ -174,13 +217,7 @@ Public Class UserPagesTests
     Public Sub RoleDetails_SavesTheRoleAndItsCheckedPermissions()
         TestDatabase.UseApplicationDatabase("solneza_web_users_tests")
         HttpContext.Current = Nothing
-        Dim db = SolneZa.SDK.Database.DatabaseManager.CreateDatabaseManager()
-        Try
-            db.ExecuteNonQuery("DELETE FROM CoreSecurityPermissions WHERE ModuleId = 'Test.Module'")
-            db.ExecuteNonQuery("INSERT INTO CoreSecurityPermissions (PermissionId, ModuleId, Name, PermissionTypeId) VALUES (1, 'Test.Module', 'View users', 0), (2, 'Test.Module', 'Edit users', 0)")
-        Finally
-            db.Disconnect()
-        End Try
+        AddTestPermissions()
         Dim role As New Role() With {.RoleId = 30, .Name = "Staff", .OwnerId = SecurityManager.SystemAdminUserId}
         If Not role.Find() Then role.Save()
 
