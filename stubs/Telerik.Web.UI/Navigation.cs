@@ -355,19 +355,19 @@ namespace Telerik.Web.UI
     {
         private RadToolBarItemCollection _items;
 
+        /// <summary>Raised on the postback of a button (its argument is the button's index).</summary>
+        public event EventHandler<RadToolBarEventArgs> ButtonClick;
+
+        void IPostBackEventHandler.RaisePostBackEvent(string eventArgument)
+        {
+            int index;
+            if (!int.TryParse(eventArgument, NumberStyles.Integer, CultureInfo.InvariantCulture, out index) || index < 0 || index >= Items.Count) return;
+            if (ButtonClick != null) ButtonClick(this, new RadToolBarEventArgs(Items[index]));
+        }
+
         public RadToolBarItemCollection Items { get { return _items ?? (_items = new RadToolBarItemCollection(this)); } }
         public string OnClientButtonClicked { get; set; }
         public string OnClientButtonClicking { get; set; }
-
-        // A button posts back its index (see RadToolBarButton.Render).
-        public event EventHandler<RadToolBarEventArgs> ButtonClick;
-
-        public void RaisePostBackEvent(string eventArgument)
-        {
-            int index;
-            if (int.TryParse(eventArgument, NumberStyles.Integer, CultureInfo.InvariantCulture, out index) && index >= 0 && index < Items.Count)
-                ButtonClick?.Invoke(this, new RadToolBarEventArgs(Items[index]));
-        }
 
         protected override void RenderContents(HtmlTextWriter writer)
         {
