@@ -146,6 +146,7 @@ Namespace Web.Base
                 If isNew Then
                     selected.RoleType = If(CheckBoxIsSubAdminRole.Checked, RoleType.SubAdmin, RoleType.User)
                     selected.OwnerId = SolneZa.SDK.Security.SecurityManager.GetCurrentUserObjectOwner()
+                    selected.GenerateKey()
                 End If
                 If selected.IsSubAdminRole Then selected.ResellerThemeLimit = NumericTextBoxThemeLimit.IntegerValue
                 RecordInformation1.SaveRecord(selected)
