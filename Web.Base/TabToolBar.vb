@@ -23,6 +23,18 @@ Public Class TabToolBar
         End Get
     End Property
 
+    ''' <summary>
+    ''' The message beside the tool bar, where the page behind it shows its outcome.
+    ''' </summary>
+    Public Overrides Property Message As SolneZa.SDK.Web.UI.Message
+        Get
+            Return Message1
+        End Get
+        Set(value As SolneZa.SDK.Web.UI.Message)
+            Message1 = value
+        End Set
+    End Property
+
     Public ReadOnly Property ButtonSave As Telerik.Web.UI.RadToolBarButton
         Get
             Return FindButton("save")

@@ -1,7 +1,11 @@
+Imports SolneZa.SDK.Objects
+
 Namespace Web.Base
 
     ''' <summary>
-    ''' Code-behind of ~/Interface/Base/UserControls/ServerDetails.ascx (ASP.interface_base_usercontrols_serverdetails_ascx): the controls its compiled class assigns.
+    ''' Code-behind of ~/Interface/Base/UserControls/ServerDetails.ascx (ASP.interface_base_usercontrols_serverdetails_ascx):
+    ''' shows the server the query string's serverId names (a new server without one), saves it on the
+    ''' tool bar's Save button and deletes it on Delete.
     ''' </summary>
     Public Class ServerDetails
         Inherits SolneZa.SDK.Web.UI.UserControl
@@ -167,6 +171,215 @@ Namespace Web.Base
         Protected WithEvents LabelDCDownloadPassword As SolneZa.SDK.Web.UI.Label
         Protected WithEvents TextBoxDCDownloadPassword As SolneZa.SDK.Web.UI.TextBox
         Protected WithEvents LabelInformation As SolneZa.SDK.Web.UI.Label
+
+        Private _selectedServer As Server
+
+        ''' <summary>
+        ''' The server the query string names (serverId), or a new server when it names none.
+        ''' </summary>
+        Public Property SelectedServer As Server
+            Get
+                If _selectedServer Is Nothing Then
+                    _selectedServer = SolneZa.SDK.Objects.Server.GetSelectedServer()
+                    If _selectedServer Is Nothing Then _selectedServer = New Server()
+                End If
+                Return _selectedServer
+            End Get
+            Set(value As Server)
+                _selectedServer = value
+            End Set
+        End Property
+
+        Protected Overrides Sub OnInit(e As EventArgs)
+            MyBase.OnInit(e)
+            AddHandler TabToolBar1.ToolBar.ButtonClick, AddressOf ToolBarButtonClick
+        End Sub
+
+        Private Sub Page_Load(sender As Object, e As EventArgs) Handles Me.Load
+            If Not IsPostBack Then
+                FillLists()
+                LoadServer(SelectedServer)
+            End If
+        End Sub
+
+        Private Sub ToolBarButtonClick(sender As Object, e As Telerik.Web.UI.RadToolBarEventArgs)
+            Select Case e.Item.Value
+                Case "save"
+                    Page.Validate()
+                    If Page.IsValid Then SaveServer()
+                Case "delete"
+                    DeleteServer()
+            End Select
+        End Sub
+
+        ''' <summary>
+        ''' Fills the drop-down lists with the values a server can take.
+        ''' </summary>
+        Protected Sub FillLists()
+            DropDownListOperatingSystem.Items.Clear()
+            For Each os As SolneZa.SDK.Objects.OperatingSystem In New SolneZa.SDK.Objects.OperatingSystem() {SolneZa.SDK.Objects.OperatingSystem.Windows, SolneZa.SDK.Objects.OperatingSystem.Linux}
+                DropDownListOperatingSystem.Items.Add(New ListItem(os.ToString(), CInt(os).ToString()))
+            Next
+            DropDownListBillingStatus.Items.Clear()
+            For Each status As BillingStatus In [Enum].GetValues(GetType(BillingStatus))
+                DropDownListBillingStatus.Items.Add(New ListItem(status.ToString(), CInt(status).ToString()))
+            Next
+            DropDownListMonitorPriority.Items.Clear()
+            For Each priority As ProcessPriorityClass In [Enum].GetValues(GetType(ProcessPriorityClass))
+                DropDownListMonitorPriority.Items.Add(New ListItem(priority.ToString(), CInt(priority).ToString()))
+            Next
+            DropDownListDatacenter.Items.Clear()
+            For Each dc As Datacenter In Datacenter.GetDatacenters()
+                DropDownListDatacenter.Items.Add(New ListItem(dc.Name, dc.DatacenterId.ToString()))
+            Next
+            DropDownListPrivateNetwork.Items.Clear()
+            DropDownListPrivateNetwork.Items.Add(New ListItem(String.Empty, "0"))
+            For Each network As PrivateNetwork In PrivateNetwork.GetPrivateNetworks()
+                DropDownListPrivateNetwork.Items.Add(New ListItem(network.Name, network.PrivateNetworkId.ToString()))
+            Next
+        End Sub
+
+        ''' <summary>
+        ''' Shows the server's values in the controls.
+        ''' </summary>
+        Protected Sub LoadServer(svr As Server)
+            TextBoxServerName.Text = svr.Name
+            CheckBoxEnabled.Checked = svr.Enabled
+            CheckBoxIsMaster.Checked = svr.IsMaster
+            CheckBoxDisableUpdates.Checked = svr.DisableUpdates
+            TextBoxPrimaryIp.Text = svr.PrimaryIp
+            TextBoxFirewallIp.Text = svr.FirewallIp
+            TextBoxPrivateNetworkIp.Text = svr.PrivateNetworkIp
+            NumericTextBoxStandardPort.Value = svr.StandardPort
+            NumericTextBoxSecurePort.Value = svr.SecurePort
+            CheckBoxBindAllIps.Checked = svr.BindAllIps
+            CheckBoxWindowsFirewallSupport.Checked = svr.WindowsFirewallEnabled
+            CheckBoxuPnPRouterSupport.Checked = svr.uPnPPortForwardingEnabled
+            CheckBoxEnableBasicAuth.Checked = svr.ControlPanelEnableBasicAuth
+            TextBoxRealm.Text = svr.ControlPanelRealm
+            TextBoxLogOutUrl.Text = svr.ControlPanelLogOutUrl
+            TextBoxBillingId.Text = svr.BillingId
+            RadioButtonUseGlobalKeepAlive.Checked = svr.KeepAlive = KeepAlive.UseGlobal
+            RadiotButtonEnableKeepAlive.Checked = svr.KeepAlive = KeepAlive.Enabled
+            RadioButtonDisableKeepAlive.Checked = svr.KeepAlive = KeepAlive.Disabled
+            SelectValue(DropDownListOperatingSystem, CInt(svr.OperatingSystem))
+            SelectValue(DropDownListBillingStatus, CInt(svr.BillingStatus))
+            SelectValue(DropDownListMonitorPriority, CInt(svr.MonitorPriority))
+            SelectValue(DropDownListPrivateNetwork, svr.PrivateNetworkId)
+            If svr.RowStatus <> RowStatus.New Then SelectValue(DropDownListDatacenter, svr.DatacenterId)
+            For i As Integer = 1 To 15
+                CustomFieldBox(i).Text = CStr(CallByName(svr, "CustomField" & i, CallType.Get))
+            Next
+            TextBoxMySqlPluginServer.Text = svr.MySqlPluginIp
+            TextBoxMySqlPluginRoot.Text = svr.MySqlPluginRoot
+            TextBoxPluginPhpMyAdmin.Text = svr.MySqlPluginPhpMyAdmin
+            CheckBoxMySqlPluginUseDatacenter.Checked = svr.MySqlPluginUseDatacenter
+            TextBoxDCSyncUrl.Text = svr.DCSyncUrl
+            TextBoxDCDownloadServer.Text = svr.DCDownloadServer
+            TextBoxDCDownloadUser.Text = svr.DCDownloadUser
+            If TabToolBar1 IsNot Nothing AndAlso TabToolBar1.ButtonDelete IsNot Nothing Then TabToolBar1.ButtonDelete.Visible = svr.RowStatus <> RowStatus.New
+        End Sub
+
+        ''' <summary>
+        ''' Copies the values of the controls into the server.
+        ''' </summary>
+        Protected Sub ApplyServer(svr As Server)
+            svr.Name = TextBoxServerName.Text.Trim()
+            svr.Enabled = CheckBoxEnabled.Checked
+            svr.IsMaster = CheckBoxIsMaster.Checked
+            svr.DisableUpdates = CheckBoxDisableUpdates.Checked
+            svr.PrimaryIp = TextBoxPrimaryIp.Text.Trim()
+            svr.FirewallIp = TextBoxFirewallIp.Text.Trim()
+            svr.PrivateNetworkIp = TextBoxPrivateNetworkIp.Text.Trim()
+            svr.StandardPort = IntegerValue(NumericTextBoxStandardPort)
+            svr.SecurePort = IntegerValue(NumericTextBoxSecurePort)
+            svr.BindAllIps = CheckBoxBindAllIps.Checked
+            svr.WindowsFirewallEnabled = CheckBoxWindowsFirewallSupport.Checked
+            svr.uPnPPortForwardingEnabled = CheckBoxuPnPRouterSupport.Checked
+            svr.ControlPanelEnableBasicAuth = CheckBoxEnableBasicAuth.Checked
+            svr.ControlPanelRealm = TextBoxRealm.Text
+            svr.ControlPanelLogOutUrl = TextBoxLogOutUrl.Text
+            svr.BillingId = TextBoxBillingId.Text
+            If RadiotButtonEnableKeepAlive.Checked Then
+                svr.KeepAlive = KeepAlive.Enabled
+            ElseIf RadioButtonDisableKeepAlive.Checked Then
+                svr.KeepAlive = KeepAlive.Disabled
+            Else
+                svr.KeepAlive = KeepAlive.UseGlobal
+            End If
+            If DropDownListOperatingSystem.SelectedValue <> String.Empty Then svr.OperatingSystem = CType(CInt(DropDownListOperatingSystem.SelectedValue), SolneZa.SDK.Objects.OperatingSystem)
+            If DropDownListBillingStatus.SelectedValue <> String.Empty Then svr.BillingStatus = CType(CInt(DropDownListBillingStatus.SelectedValue), BillingStatus)
+            If DropDownListMonitorPriority.SelectedValue <> String.Empty Then svr.MonitorPriority = CType(CInt(DropDownListMonitorPriority.SelectedValue), ProcessPriorityClass)
+            If DropDownListPrivateNetwork.SelectedValue <> String.Empty Then svr.PrivateNetworkId = CInt(DropDownListPrivateNetwork.SelectedValue)
+            If DropDownListDatacenter.SelectedValue <> String.Empty AndAlso Not svr.IsVirtual Then svr.DatacenterId = CInt(DropDownListDatacenter.SelectedValue)
+            For i As Integer = 1 To 15
+                CallByName(svr, "CustomField" & i, CallType.Let, CustomFieldBox(i).Text)
+            Next
+            svr.MySqlPluginIp = TextBoxMySqlPluginServer.Text
+            svr.MySqlPluginRoot = TextBoxMySqlPluginRoot.Text
+            If TextBoxMySqlPluginPassword.Text <> String.Empty Then svr.MySqlPluginPassword = TextBoxMySqlPluginPassword.Text
+            svr.MySqlPluginPhpMyAdmin = TextBoxPluginPhpMyAdmin.Text
+            svr.MySqlPluginUseDatacenter = CheckBoxMySqlPluginUseDatacenter.Checked
+            svr.DCSyncUrl = TextBoxDCSyncUrl.Text
+            svr.DCDownloadServer = TextBoxDCDownloadServer.Text
+            svr.DCDownloadUser = TextBoxDCDownloadUser.Text
+            If TextBoxDCDownloadPassword.Text <> String.Empty Then svr.DCDownloadPassword = TextBoxDCDownloadPassword.Text
+        End Sub
+
+        ''' <summary>
+        ''' Saves the values of the controls to the selected server and shows the outcome.
+        ''' </summary>
+        Protected Function SaveServer() As Boolean
+            Try
+                ApplyServer(SelectedServer)
+                SelectedServer.Save()
+                ' The dynamic tabs (e.g. the FTP server's settings) save their part of the server.
+                If Not DynamicControlCallback(New SolneZa.SDK.Web.UI.DynamicControlCallbackArgs("Save", SelectedServer)) Then Return False
+                ShowMessage(SolneZa.SDK.Resources.Objects.Server.Message_Saved, Nothing)
+                Return True
+            Catch ex As Exception
+                ShowMessage(SolneZa.SDK.Resources.Objects.Server.Message_SaveError, ex)
+                Return False
+            End Try
+        End Function
+
+        ''' <summary>
+        ''' Deletes the selected server and shows the outcome.
+        ''' </summary>
+        Protected Function DeleteServer() As Boolean
+            Try
+                SelectedServer.Delete()
+                Return True
+            Catch ex As Exception
+                ShowMessage(ex.Message, ex)
+                Return False
+            End Try
+        End Function
+
+        Private Sub ShowMessage(text As String, ex As Exception)
+            If TabToolBar1 Is Nothing OrElse TabToolBar1.Message Is Nothing Then Return
+            If ex Is Nothing Then
+                TabToolBar1.Message.ShowMessage(text)
+            Else
+                TabToolBar1.Message.ShowErrorMessage(text, ex)
+            End If
+        End Sub
+
+        Private Function CustomFieldBox(index As Integer) As SolneZa.SDK.Web.UI.TextBox
+            Return {TextBoxCustomField1, TextBoxCustomField2, TextBoxCustomField3, TextBoxCustomField4, TextBoxCustomField5,
+                    TextBoxCustomField6, TextBoxCustomField7, TextBoxCustomField8, TextBoxCustomField9, TextBoxCustomField10,
+                    TextBoxCustomField11, TextBoxCustomField12, TextBoxCustomField13, TextBoxCustomField14, TextBoxCustomField15}(index - 1)
+        End Function
+
+        Private Shared Sub SelectValue(list As SolneZa.SDK.Web.UI.DropDownList, value As Integer)
+            Dim item As ListItem = list.Items.FindByValue(value.ToString())
+            If item IsNot Nothing Then list.SelectedValue = item.Value
+        End Sub
+
+
+        Private Shared Function IntegerValue(box As SolneZa.SDK.Web.UI.NumericTextBox) As Integer
+            Return CInt(box.Value.GetValueOrDefault())
+        End Function
 
     End Class
 End Namespace

@@ -1,0 +1,95 @@
+
+Imports SolneZa.SDK.Objects
+Imports SolneZa.SDK.Web.UI
+
+''' <summary>
+''' The server pages' jobs through their code-behind classes (Web.Base.ServerDetails,
+''' Web.SolneZaFtp.ServerDetails) against the seeded server 1 of Emulator.sql. The pages' own
+''' request path stops at the login (README), so the tests call the page logic the tool bar runs.
+''' </summary>
+Public Class ServerPageTests
+
+    Private Const Database As String = "solneza_web_servers_tests"
+
+    <MariaDbFact>
+    Public Sub ServerDetails_ShowsAndSavesThisServer()
+        TestDatabase.UseApplicationDatabase(Database)
+        Dim page = ControlHarness.Build(Of Global.Web.Base.ServerDetails)()
+        page.SelectedServer = New Server(1)
+        ControlHarness.Invoke(page, "FillLists")
+        ControlHarness.Invoke(page, "LoadServer", page.SelectedServer)
+        Dim name = ControlHarness.Control(Of TextBox)(page, "TextBoxServerName")
+        Dim port = ControlHarness.Control(Of NumericTextBox)(page, "NumericTextBoxStandardPort")
+        Assert.Equal("localhost", name.Text)
+        Assert.Equal(8880.0, port.Value)
+        Assert.Equal(CStr(CInt(SolneZa.SDK.Objects.OperatingSystem.Linux)), ControlHarness.Control(Of DropDownList)(page, "DropDownListOperatingSystem").SelectedValue)
+
+        name.Text = "edited"
+        port.Value = 8890
+        ControlHarness.Control(Of TextBox)(page, "TextBoxCustomField3").Text = "rack 3"
+        Assert.True(CBool(ControlHarness.Invoke(page, "SaveServer")))
+
+        Dim saved As New Server(1)
+        Assert.Equal("edited", saved.Name)
+        Assert.Equal(8890, saved.StandardPort)
+        Assert.Equal("rack 3", saved.CustomField3)
+        Assert.True(saved.IsMaster)
+    End Sub
+
+    <MariaDbFact>
+    Public Sub ServerDetails_DeletesASecondServer_AndANewRealServerWaitsForTheLicence()
+        TestDatabase.UseApplicationDatabase(Database)
+        Dim db = SolneZa.SDK.Database.DatabaseManager.CreateDatabaseManager(False)
+        Try
+            db.ExecuteNonQuery("INSERT INTO TCAServer (ServerId, OwnerId, RealServerId, DatacenterId, CustomFields, IsMaster, OperatingSystem, IP, Name, Enabled, MonitorLogin, MonitorPassword) " &
+                               "VALUES (2, 0, 0, 1, '', 0, 4, '127.0.0.2', 'second', 0, 'x', 'y')")
+        Finally
+            db.Disconnect()
+        End Try
+
+        Dim page = ControlHarness.Build(Of Global.Web.Base.ServerDetails)()
+        page.SelectedServer = New Server(2)
+        Assert.True(CBool(ControlHarness.Invoke(page, "DeleteServer")))
+        Assert.DoesNotContain(Server.GetServers().Cast(Of Server)(), Function(s) s.ServerId = 2)
+
+        ' A new real server is checked against the master's licence (Server.PreSave), which no
+        ' monitor answers here: the page reports the refusal and stores nothing.
+        Dim newPage = ControlHarness.Build(Of Global.Web.Base.ServerDetails)()
+        newPage.SelectedServer = New Server()
+        ControlHarness.Invoke(newPage, "FillLists")
+        ControlHarness.Control(Of TextBox)(newPage, "TextBoxServerName").Text = "third"
+        ControlHarness.Control(Of CheckBox)(newPage, "CheckBoxEnabled").Checked = True
+        Assert.False(CBool(ControlHarness.Invoke(newPage, "SaveServer")))
+        Assert.Equal(1, Server.GetServers().Count)
+    End Sub
+
+    <MariaDbFact>
+    Public Sub FtpServerDetails_SavesTheSettingsTheFtpServerReads()
+        TestDatabase.UseApplicationDatabase(Database)
+        Dim page = ControlHarness.Build(Of Global.Web.SolneZaFtp.ServerDetails)()
+        Dim listing = ControlHarness.Control(Of DropDownList)(page, "DropDownListDirectoryListingStyle")
+        listing.Items.Add(New System.Web.UI.WebControls.ListItem("Ms-DOS/Windows", "0"))
+        listing.Items.Add(New System.Web.UI.WebControls.ListItem("UNIX", "1"))
+        ControlHarness.Invoke(page, "LoadSettings", New Server(1))
+        Assert.Equal(8821, CInt(ControlHarness.Control(Of NumericTextBox)(page, "NumericTextBoxFtpServerPort").Value))
+        Assert.Equal("1", listing.SelectedValue)
+
+        ControlHarness.Control(Of NumericTextBox)(page, "NumericTextBoxFtpServerPort").Value = 8822
+        ControlHarness.Control(Of NumericTextBox)(page, "NumericTextBoxPassivePortStart").Value = 50000
+        ControlHarness.Control(Of CheckBox)(page, "CheckBoxEnabled").Checked = False
+        ControlHarness.Control(Of CheckBox)(page, "CheckBoxSeparateProcess").Checked = True
+        Dim args As New DynamicControlCallbackArgs("Save", New Server(1))
+        page.ParentCallback(Nothing, args)
+        Assert.Equal(SolneZa.SDK.Integration.ReturnStatus.Ok, args.ReturnStatus)
+
+        ' As the monitor hands them to 213's ServiceV2 (ServerEnabledComponent.LoadMonitorModule).
+        Dim settings = New Server(1).GetModuleSettings(New SolneZa.FtpServer.ServiceV2().ConfigurationKey)
+        Assert.Equal(8822, DirectCast(settings.GetValue("bind_port", 8821), Integer))
+        Assert.Equal(50000, CInt(settings.GetValue("general_data_port_begin", 0)))
+        Assert.True(CBool(settings.GetValue("disabled", False)))
+        Assert.Equal("Unix Style Listing", CStr(settings.GetValue("DirListingStyle", "")))
+        Assert.Contains(ServerEnabledComponent.GetServerComponents(1).Cast(Of ServerEnabledComponent)(),
+                        Function(c) c.ComponentClass.StartsWith("SolneZa.FtpServer.") AndAlso c.SeparateProcess)
+    End Sub
+
+End Class
