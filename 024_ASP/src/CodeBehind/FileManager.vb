@@ -1,7 +1,11 @@
+Imports SolneZa.SDK.Objects
+
 Namespace Web.Base
 
     ''' <summary>
-    ''' Code-behind of ~/Interface/Base/UserControls/FileManager/FileManager.ascx (ASP.interface_base_usercontrols_filemanager_filemanager_ascx): the controls its compiled class assigns and the handlers it wires.
+    ''' Code-behind of ~/Interface/Base/UserControls/FileManager/FileManager.ascx (ASP.interface_base_usercontrols_filemanager_filemanager_ascx): lists, edits, renames, downloads and
+    ''' deletes files of a server's folder (RootDirectory) through the server's FileSystem web service (179 client);
+    ''' a path outside RootDirectory is refused.
     ''' </summary>
     Public Class FileManager
         Inherits SolneZa.SDK.Web.UI.UserControl
@@ -21,6 +25,171 @@ Namespace Web.Base
         Protected WithEvents RadSplitter1 As Telerik.Web.UI.RadSplitter
         Protected WithEvents PanelContainer As SolneZa.SDK.Web.UI.Panel
         Protected WithEvents RadScriptBlock1 As Telerik.Web.UI.RadScriptBlock
+
+        ''' <summary>
+        ''' The folder the user may work in (e.g. a service's root); nothing outside it is reached.
+        ''' </summary>
+        Public Property RootDirectory As String
+            Get
+                Return CStr(ViewState("RootDirectory"))
+            End Get
+            Set(value As String)
+                ViewState("RootDirectory") = value
+            End Set
+        End Property
+
+        ''' <summary>
+        ''' The folder shown, the root until the user opens another.
+        ''' </summary>
+        Public Property CurrentDirectory As String
+            Get
+                Return If(CStr(ViewState("CurrentDirectory")), RootDirectory)
+            End Get
+            Set(value As String)
+                ViewState("CurrentDirectory") = value
+            End Set
+        End Property
+
+        Private _selectedServer As Server
+
+        ''' <summary>
+        ''' The server whose file system is shown (the query string's serverId unless set).
+        ''' </summary>
+        Public Property SelectedServer As Server
+            Get
+                If _selectedServer Is Nothing Then _selectedServer = SolneZa.SDK.Objects.Server.GetSelectedServer()
+                Return _selectedServer
+            End Get
+            Set(value As Server)
+                _selectedServer = value
+            End Set
+        End Property
+
+        Protected ReadOnly Property FileSystem As SolneZa.SDK.Web.References.FileSystem.FileSystem
+            Get
+                Return SelectedServer.FileSystemService
+            End Get
+        End Property
+
+        Private ReadOnly Property Separator As Char
+            Get
+                Return If(RootDirectory.Contains("\"), "\"c, "/"c)
+            End Get
+        End Property
+
+        Private Sub Page_Load(sender As Object, e As EventArgs) Handles Me.Load
+            If Not IsPostBack AndAlso Not String.IsNullOrEmpty(RootDirectory) Then ListFolder()
+        End Sub
+
+        ''' <summary>
+        ''' The full path of <paramref name="path"/> (relative to the folder shown, or full); a path
+        ''' that leads outside the root directory is refused.
+        ''' </summary>
+        Protected Function ResolvePath(path As String) As String
+            Dim sep As Char = Separator
+            Dim root As String = RootDirectory.TrimEnd(sep)
+            Dim full As String = path.Replace("/"c, sep).Replace("\"c, sep)
+            If Not (full.StartsWith(sep) OrElse (full.Length > 1 AndAlso full(1) = ":"c)) Then full = CurrentDirectory.TrimEnd(sep) & sep & full
+            Dim parts As New List(Of String)
+            For Each part As String In full.Split(sep)
+                If part = ".." Then
+                    If parts.Count > 1 Then parts.RemoveAt(parts.Count - 1)
+                ElseIf part <> "." AndAlso (part <> String.Empty OrElse parts.Count = 0) Then
+                    parts.Add(part)
+                End If
+            Next
+            full = String.Join(sep, parts)
+            Dim comparison As StringComparison = If(sep = "\"c, StringComparison.OrdinalIgnoreCase, StringComparison.Ordinal)
+            If Not (String.Equals(full, root, comparison) OrElse full.StartsWith(root & sep, comparison)) Then
+                Throw New Security.SecurityException(SolneZa.SDK.Resources.GlobalMessages.Message_PathIsNotValid)
+            End If
+            Return full
+        End Function
+
+        ''' <summary>
+        ''' Shows the folders and files of the folder shown.
+        ''' </summary>
+        Protected Sub ListFolder()
+            Dim folder As String = ResolvePath(CurrentDirectory)
+            Dim items As New List(Of Object)
+            items.AddRange(FileSystem.GetDirectories(folder))
+            items.AddRange(FileSystem.GetFiles(folder))
+            FolderContents.DataSource = items
+            FolderContents.DataBind()
+        End Sub
+
+        Protected Sub CreateFolder(name As String)
+            FileSystem.CreateDirectory(ResolvePath(name))
+        End Sub
+
+        Protected Sub Upload(name As String, contents As Byte())
+            FileSystem.CreateBinary(ResolvePath(name), contents, False)
+        End Sub
+
+        Protected Function ReadText(name As String) As String
+            Return Encoding.UTF8.GetString(FileSystem.ReadFile(ResolvePath(name)))
+        End Function
+
+        Protected Sub SaveText(name As String, text As String)
+            FileSystem.CreateBinary(ResolvePath(name), Encoding.UTF8.GetBytes(text), False)
+        End Sub
+
+        Protected Sub Rename(name As String, newName As String)
+            FileSystem.Move(RootDirectory, CurrentDirectory, {ResolvePath(name)}, {ResolvePath(newName)}, False, Nothing)
+        End Sub
+
+        Protected Sub Delete(name As String)
+            Dim path As String = ResolvePath(name)
+            If FileSystem.DirectoryExists(path) Then
+                FileSystem.DeleteDirectory(path)
+            Else
+                FileSystem.DeleteFile(path)
+            End If
+        End Sub
+
+        ''' <summary>
+        ''' Compresses the files into an archive in the folder shown; returns the archive's name.
+        ''' </summary>
+        Protected Function Compress(names As IEnumerable(Of String)) As String
+            Return FileSystem.CompressFiles(RootDirectory, names.Select(Function(n) ResolvePath(n)).ToArray(), Nothing, 0)
+        End Function
+
+        Protected Sub Download(name As String)
+            Dim path As String = ResolvePath(name)
+            Response.Clear()
+            Response.ContentType = "application/octet-stream"
+            Response.AddHeader("Content-Disposition", "attachment; filename=""" & path.Substring(path.LastIndexOf(Separator) + 1) & """")
+            Response.BinaryWrite(FileSystem.ReadBinary(path))
+            Response.End()
+        End Sub
+
+        ''' <summary>
+        ''' Runs a grid row's command (its CommandName; CommandArgument is the item's path).
+        ''' </summary>
+        Private Sub RunCommand(commandName As String, argument As String)
+            Try
+                Select Case commandName
+                    Case "ChangeDir"
+                        CurrentDirectory = ResolvePath(argument)
+                        ListFolder()
+                    Case "EditFile"
+                        HiddenFieldNodeValue.Value = ResolvePath(argument)
+                        TextBoxEditor.Text = ReadText(argument)
+                    Case "Rename"
+                        ViewState("RenameSource") = argument
+                    Case "RenameApply"
+                        ' The new name is the one typed into the row (HiddenFieldRename).
+                        Rename(CStr(ViewState("RenameSource")), HiddenFieldRename.Value)
+                        ListFolder()
+                    Case "Download"
+                        Download(argument)
+                End Select
+            Catch ex As Threading.ThreadAbortException
+                Throw
+            Catch ex As Exception
+                If TabToolBar1 IsNot Nothing AndAlso TabToolBar1.Message IsNot Nothing Then TabToolBar1.Message.ShowErrorMessage(ex)
+            End Try
+        End Sub
 
         Protected ReadOnly Property Message_Rename As String
             Get
@@ -65,9 +234,11 @@ Namespace Web.Base
         End Property
 
         Protected Sub GridImageButtonClick(ByVal sender As Object, ByVal e As System.Web.UI.ImageClickEventArgs)
+            RunCommand(CType(sender, IButtonControl).CommandName, CType(sender, IButtonControl).CommandArgument)
         End Sub
 
         Protected Sub GridLinkButtonClick(ByVal sender As Object, ByVal e As EventArgs)
+            RunCommand(CType(sender, IButtonControl).CommandName, CType(sender, IButtonControl).CommandArgument)
         End Sub
 
         Protected Sub GridLinkButtonLoad(ByVal sender As Object, ByVal e As EventArgs)
@@ -77,9 +248,11 @@ Namespace Web.Base
         End Sub
 
         Protected Sub ImageButtonProcessAction(ByVal sender As Object, ByVal e As System.Web.UI.ImageClickEventArgs)
+            RunCommand(CType(sender, IButtonControl).CommandName, CType(sender, IButtonControl).CommandArgument)
         End Sub
 
         Protected Sub LinkButtonClick(ByVal sender As Object, ByVal e As EventArgs)
+            RunCommand(CType(sender, IButtonControl).CommandName, CType(sender, IButtonControl).CommandArgument)
         End Sub
 
     End Class
