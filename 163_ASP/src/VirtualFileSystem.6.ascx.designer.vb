@@ -2,8 +2,8 @@ Option Strict On
 Option Explicit On
 
 
-Namespace ASP
-Partial Class interface_base_usercontrols_virtualfilesystem_ascx
+Namespace Web.Base
+Partial Class VirtualFileSystem
     
     '''<summary>
     '''RadScriptBlock1 control.

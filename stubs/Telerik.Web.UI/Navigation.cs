@@ -271,7 +271,9 @@ namespace Telerik.Web.UI
                 writer.RenderBeginTag(HtmlTextWriterTag.Input);
                 writer.RenderEndTag();
             }
-            ItemRenderer.Link(writer, this, null, null, null, "rtIn");
+            // A tree with a server-side NodeClick handler posts the node's value back.
+            string click = tree != null && tree.HasNodeClick && Enabled ? tree.Page.ClientScript.GetPostBackEventReference(tree, Value) + ";return false;" : null;
+            ItemRenderer.Link(writer, this, null, null, click, "rtIn");
             if (_nodes != null && _nodes.Count > 0)
             {
                 if (!Expanded) writer.AddStyleAttribute(HtmlTextWriterStyle.Display, "none");
@@ -281,9 +283,30 @@ namespace Telerik.Web.UI
         }
     }
 
-    public class RadTreeView : RadDataBoundControl, IPostBackDataHandler
+    public class RadTreeNodeEventArgs : EventArgs
+    {
+        public RadTreeNodeEventArgs(RadTreeNode node) { Node = node; }
+        public RadTreeNode Node { get; }
+    }
+
+    public class RadTreeView : RadDataBoundControl, IPostBackDataHandler, IPostBackEventHandler
     {
         private RadTreeNodeCollection _nodes;
+
+        public event EventHandler<RadTreeNodeEventArgs> NodeClick;
+        internal bool HasNodeClick { get { return NodeClick != null; } }
+
+        /// <summary>The node clicked (by its value) becomes the selected one and raises NodeClick.</summary>
+        public void RaisePostBackEvent(string eventArgument)
+        {
+            RadTreeNode clicked = null;
+            foreach (RadTreeNode node in Nodes.Deep(n => n.Nodes))
+            {
+                node.Selected = clicked == null && node.Value == eventArgument;
+                if (node.Selected) clicked = node;
+            }
+            if (clicked != null) NodeClick?.Invoke(this, new RadTreeNodeEventArgs(clicked));
+        }
 
         public RadTreeNodeCollection Nodes { get { return _nodes ?? (_nodes = new RadTreeNodeCollection(this)); } }
         public bool CheckBoxes { get; set; }
