@@ -92,4 +92,21 @@ Public Class ServerPageTests
                         Function(c) c.ComponentClass.StartsWith("SolneZa.FtpServer.") AndAlso c.SeparateProcess)
     End Sub
 
+    <MariaDbFact>
+    Public Sub ServerComponents_DisablesAndEnablesAComponentOfThisServer()
+        TestDatabase.UseApplicationDatabase(Database)
+        Dim page = ControlHarness.Build(Of Global.Web.Base.ServerComponents1)()
+        page.ServerId = 1
+        Dim enabled = CType(ControlHarness.Invoke(page, "EnabledComponents"), List(Of String))
+        Assert.Equal(5, enabled.Count)
+        Dim isFtp = Function(c As ServerEnabledComponent) c.ComponentClass.StartsWith("SolneZa.FtpServer.")
+
+        ControlHarness.Invoke(page, "SaveEnabledComponents", enabled.Where(Function(k) Not k.EndsWith("|4")).ToList())
+        Assert.DoesNotContain(ServerEnabledComponent.GetServerComponents(1).Cast(Of ServerEnabledComponent)(), isFtp)
+
+        ControlHarness.Invoke(page, "SaveEnabledComponents", enabled)
+        Assert.Contains(ServerEnabledComponent.GetServerComponents(1).Cast(Of ServerEnabledComponent)(), isFtp)
+        Assert.Equal(5, ServerEnabledComponent.GetServerComponents(1).Count)
+    End Sub
+
 End Class

@@ -23,12 +23,12 @@ Public Class ModuleComponent
         Me.AdvancedSort.Add("Name")
         Me.UseApplicationDataField = False
 
-        Me.SelectColumns.Add("ModuleID")
+        Me.SelectColumns.Add("ModuleXref.*")
         Me.SelectColumns.Add("DisplayOrder", SqlFunction.None, "ModuleName")
         Me.SelectTables.Add("Modules")
         Me.SelectTables.Add("ModuleXref")
         ' Joins on ModuleID and keeps only modules whose HasComponent is 1.
-        Me.SelectWhere.Add("Modules.ModuleID", ColumnOperator.Equal, "ModuleXref.ModuleID")
+        Me.SelectWhere.Add("Modules.ModuleID", ColumnOperator.TableEqual, "ModuleXref.ModuleID")
         Me.SelectWhere.Add("HasComponent", 1)
 
         Me.RowStatus = RowStatus.[New]
