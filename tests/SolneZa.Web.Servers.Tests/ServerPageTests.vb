@@ -37,7 +37,7 @@ Public Class ServerPageTests
     End Sub
 
     <MariaDbFact>
-    Public Sub ServerDetails_DeletesASecondServer_AndANewRealServerWaitsForTheLicence()
+    Public Sub ServerDetails_DeletesASecondServer_NewRealServersWaitForTheLicence_VirtualOnesAreAdded()
         TestDatabase.UseApplicationDatabase(Database)
         Dim db = SolneZa.SDK.Database.DatabaseManager.CreateDatabaseManager(False)
         Try
@@ -60,7 +60,15 @@ Public Class ServerPageTests
         ControlHarness.Control(Of TextBox)(newPage, "TextBoxServerName").Text = "third"
         ControlHarness.Control(Of CheckBox)(newPage, "CheckBoxEnabled").Checked = True
         Assert.False(CBool(ControlHarness.Invoke(newPage, "SaveServer")))
-        Assert.Equal(1, Server.GetServers().Count)
+        Assert.Equal(1, Server.GetServers(True, Nothing).Count)
+
+        ' A virtual server on this one is not counted against the licence.
+        Dim virtualServers = ControlHarness.Build(Of Global.Web.Base.VirtualServers)()
+        Dim added = CType(ControlHarness.Invoke(virtualServers, "CreateVirtualServer", 1), Server)
+        Dim stored As New Server(added.ServerId)
+        Assert.True(stored.IsVirtual)
+        Assert.Equal(1, stored.DatacenterId)
+        Assert.Contains(Server.GetEnabledVirtualServers(1).Cast(Of Server)(), Function(s) s.ServerId = added.ServerId)
     End Sub
 
     <MariaDbFact>

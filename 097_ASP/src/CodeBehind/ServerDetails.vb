@@ -332,6 +332,7 @@ Namespace Web.Base
         Protected Function SaveServer() As Boolean
             Try
                 ApplyServer(SelectedServer)
+                If SelectedServer.ServerId < 1 Then SelectedServer.GenerateKey()
                 SelectedServer.Save()
                 ' The dynamic tabs (e.g. the FTP server's settings) save their part of the server.
                 If Not DynamicControlCallback(New SolneZa.SDK.Web.UI.DynamicControlCallbackArgs("Save", SelectedServer)) Then Return False
