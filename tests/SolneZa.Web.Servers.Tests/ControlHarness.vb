@@ -1,6 +1,9 @@
 Imports System.Reflection
 Imports System.Web.UI
 
+' The tests share the SDK's settings and the test database: one at a time.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ''' <summary>
 ''' Builds a code-behind class with plain instances of the controls its compiled class would assign
 ''' (those of the page assembly's ASP classes stay Nothing), and calls its members.
