@@ -117,4 +117,26 @@ Public Class ServerPageTests
         Assert.Equal(5, ServerEnabledComponent.GetServerComponents(1).Count)
     End Sub
 
+    <MariaDbFact>
+    Public Sub FileServerDetails_AddsAFileServerAndDeletesIt()
+        TestDatabase.UseApplicationDatabase(Database)
+        Dim page = ControlHarness.Build(Of Global.Web.Base.FileServerDetails)()
+        page.SelectedFileServer = New FileServer()
+        ControlHarness.Control(Of TextBox)(page, "TextBoxName").Text = "files"
+        ControlHarness.Control(Of TextBox)(page, "TextBoxFtpIp").Text = "127.0.0.1"
+        ControlHarness.Control(Of NumericTextBox)(page, "NumericTextBoxFtpPort").Value = 8821
+        ControlHarness.Control(Of TextBox)(page, "TextBoxFtpPassword").Text = "secret"
+        Assert.True(CBool(ControlHarness.Invoke(page, "SaveFileServer")))
+
+        Dim saved = Assert.Single(FileServer.GetFileServers().Cast(Of FileServer)())
+        Assert.Equal("files", saved.Name)
+        Assert.Equal(8821, saved.FtpPort)
+        Assert.Equal("secret", saved.FtpPassword)
+
+        Dim details = ControlHarness.Build(Of Global.Web.Base.FileServerDetails)()
+        details.SelectedFileServer = New FileServer(saved.FileServerId)
+        Assert.True(CBool(ControlHarness.Invoke(details, "DeleteFileServer")))
+        Assert.Empty(FileServer.GetFileServers())
+    End Sub
+
 End Class
