@@ -53,15 +53,22 @@ Namespace Web.Base
         Private _selectedServer As Server
 
         ''' <summary>
-        ''' The server whose file system is shown (the query string's serverId unless set).
+        ''' The server whose file system is shown: the one set, else the query string's serverId.
         ''' </summary>
         Public Property SelectedServer As Server
             Get
-                If _selectedServer Is Nothing Then _selectedServer = SolneZa.SDK.Objects.Server.GetSelectedServer()
+                If _selectedServer Is Nothing Then
+                    If ViewState("ServerId") IsNot Nothing Then
+                        _selectedServer = SolneZa.SDK.Objects.Server.GetServerFromCache(CInt(ViewState("ServerId")))
+                    Else
+                        _selectedServer = SolneZa.SDK.Objects.Server.GetSelectedServer()
+                    End If
+                End If
                 Return _selectedServer
             End Get
             Set(value As Server)
                 _selectedServer = value
+                ViewState("ServerId") = value.ServerId
             End Set
         End Property
 
@@ -77,7 +84,41 @@ Namespace Web.Base
             End Get
         End Property
 
+        Protected Overrides Sub OnInit(e As EventArgs)
+            MyBase.OnInit(e)
+            AddHandler TabToolBar1.ToolBar.ButtonClick, AddressOf ToolBarButtonClick
+        End Sub
+
+        ''' <summary>
+        ''' Save writes the file open in the editor (HiddenFieldNodeValue); Delete removes the rows
+        ''' checked in the folder's grid.
+        ''' </summary>
+        Private Sub ToolBarButtonClick(sender As Object, e As Telerik.Web.UI.RadToolBarEventArgs)
+            Try
+                Select Case e.Item.Value
+                    Case "save"
+                        If HiddenFieldNodeValue.Value <> String.Empty Then SaveText(HiddenFieldNodeValue.Value, TextBoxEditor.Text)
+                    Case "delete"
+                        For Each item As Telerik.Web.UI.GridDataItem In FolderContents.Items
+                            Dim selected = TryCast(item.FindControl("SelectCheckBox"), System.Web.UI.WebControls.CheckBox)
+                            If selected IsNot Nothing AndAlso selected.Checked Then Delete(CStr(item.GetDataKeyValue("FullName")))
+                        Next
+                        ListFolder()
+                End Select
+            Catch ex As Exception
+                TabToolBar1.Message.ShowErrorMessage(ex)
+            End Try
+        End Sub
+
         Private Sub Page_Load(sender As Object, e As EventArgs) Handles Me.Load
+            ' Without a root set by the page, the query string's service (srvid) gives its folder.
+            If String.IsNullOrEmpty(RootDirectory) Then
+                Dim svc As Service = Service.GetSelectedService()
+                If svc IsNot Nothing Then
+                    RootDirectory = svc.RootDirectory
+                    SelectedServer = SolneZa.SDK.Objects.Server.GetServerFromCache(svc.ServerId)
+                End If
+            End If
             If Not IsPostBack AndAlso Not String.IsNullOrEmpty(RootDirectory) Then ListFolder()
         End Sub
 
@@ -114,6 +155,7 @@ Namespace Web.Base
             Dim items As New List(Of Object)
             items.AddRange(FileSystem.GetDirectories(folder))
             items.AddRange(FileSystem.GetFiles(folder))
+            FolderContents.MasterTableView.DataKeyNames = {"FullName"}
             FolderContents.DataSource = items
             FolderContents.DataBind()
         End Sub
