@@ -292,8 +292,8 @@ Namespace Web.Base
             PanelAdvancedFilePermissions.Visible = Not PanelBasicFilePermissions.Visible
             PanelBasicFilePathPermissions.Visible = DropDownListFilePathPermissionsMode.SelectedValue <> PermissionMode.Advanced.ToString()
             PanelAdvancedFilePathPermissions.Visible = Not PanelBasicFilePathPermissions.Visible
-            PanelBasicSubDirectoryPermissions.Visible = DropDownListSubDirectoryPathPermissionsMode.SelectedValue <> PermissionMode.Advanced.ToString()
-            PanelAdvancedSubDirectoryPathPermissions.Visible = Not PanelBasicSubDirectoryPermissions.Visible
+            PanelAdvancedSubDirectoryPathPermissions.Visible = DropDownListSubDirectoryPathPermissionsMode.SelectedValue = PermissionMode.Advanced.ToString()
+            If PanelBasicSubDirectoryPermissions IsNot Nothing Then PanelBasicSubDirectoryPermissions.Visible = Not PanelAdvancedSubDirectoryPathPermissions.Visible
         End Sub
 
         Private Function ModeList(type As PermissionType) As SolneZa.SDK.Web.UI.DropDownList
@@ -328,8 +328,13 @@ Namespace Web.Base
                         {CheckBoxFilePathPermissionReadFiles, Permission.ReadFile}, {CheckBoxFilePathPermissionWriteFiles, Permission.WriteFile},
                         {CheckBoxFilePathPermissionRenameFiles, Permission.RenameFile}, {CheckBoxFilePathPermissionDeleteFiles, Permission.DeleteFile}}
                 Case PermissionType.SubDirectoryPath
-                    If Not advanced Then Return New Dictionary(Of SolneZa.SDK.Web.UI.CheckBox, Permission) From {
-                        {CheckBoxSubDirectoryPathPermissionBasic, Permission.Read}, {CheckBoxSkipSecOnDirList, Permission.SkipDirectoryListingSecurity}}
+                    If Not advanced Then
+                        ' The compiled class builds no basic subdirectory boxes; those present count.
+                        Dim basic As New Dictionary(Of SolneZa.SDK.Web.UI.CheckBox, Permission)
+                        If CheckBoxSubDirectoryPathPermissionBasic IsNot Nothing Then basic.Add(CheckBoxSubDirectoryPathPermissionBasic, Permission.Read)
+                        If CheckBoxSkipSecOnDirList IsNot Nothing Then basic.Add(CheckBoxSkipSecOnDirList, Permission.SkipDirectoryListingSecurity)
+                        Return basic
+                    End If
                     Return New Dictionary(Of SolneZa.SDK.Web.UI.CheckBox, Permission) From {
                         {CheckBoxSubDirectoryPathPermissionWriteFiles, Permission.WriteFile}, {CheckBoxSubDirectoryPathPermissionRenameFiles, Permission.RenameFile},
                         {CheckBoxSubDirectoryPathPermissionDeleteFiles, Permission.DeleteFile}, {CheckBoxSubDirectoryPathPermissionListDirectories, Permission.ListDirectory},
