@@ -1,52 +1,118 @@
 Imports System.Collections.Specialized
 Imports System.Configuration
-
-Imports SolneZa.SDK.Web.UI
+Imports System.Net
+Imports System.Net.Sockets
+Imports System.Text.RegularExpressions
+Imports System.Threading
+Imports SolneZa.WebServer
 
 ''' <summary>
-''' The configuration utility (014 Default.aspx, Web.Configuration.Configuration): its Finish
-''' writes the database settings into the monitor's settings file.
+''' The configuration utility (014 Default.aspx, no login needed) served by the project's web host
+''' (233) as a precompiled site: the wizard's steps are posted as a browser would, and Finish writes
+''' the database settings into the monitor's settings file (ConfigPath).
 ''' </summary>
 Public Class ConfigurationTests
 
-    <Fact>
+    <MariaDbFact>
     Public Sub Configuration_SavesTheDatabaseSettings()
-        Dim folder = Path.Combine(Path.GetTempPath(), "solneza-config-" & Guid.NewGuid().ToString("N"))
-        Directory.CreateDirectory(folder)
+        TestDatabase.UseApplicationDatabase("solneza_web_servers_tests")
+        Dim site As String = Path.Combine(Path.GetTempPath(), "web-config-" & Guid.NewGuid().ToString("N"))
+        Dim configFolder As String = Path.Combine(site, "cfg")
+        Directory.CreateDirectory(Path.Combine(site, "bin"))
+        Directory.CreateDirectory(configFolder)
+        For Each dll As String In Directory.GetFiles(AppDomain.CurrentDomain.BaseDirectory, "*.dll")
+            File.Copy(dll, Path.Combine(site, "bin", Path.GetFileName(dll)))
+        Next
+        File.WriteAllText(Path.Combine(site, "PrecompiledApp.config"), "<precompiledApp version=""2"" updatable=""false""/>")
+        File.WriteAllText(Path.Combine(site, "bin", "configuration_aspx.compiled"),
+            "<preserve resultType=""3"" virtualPath=""/Interface/Configuration/Default.aspx"" assembly=""App_Web_SolneZa"" type=""ASP.interface_configuration_default_aspx"" />")
+        Dim settings = SolneZa.SDK.Utility.AppSettings
+        File.WriteAllText(Path.Combine(site, "web.config"),
+            "<?xml version=""1.0""?><configuration><appSettings><add key=""AjaxEnabled"" value=""true""/>" &
+            String.Concat(settings.AllKeys.Select(Function(k) "<add key=""" & k & """ value=""" & System.Security.SecurityElement.Escape(settings(k)) & """/>")) &
+            "<add key=""ConfigPath"" value=""" & configFolder & """/></appSettings><system.web>" &
+            "<compilation debug=""true"" targetFramework=""4.5""/><customErrors mode=""Off""/></system.web></configuration>")
+        Directory.CreateDirectory(Path.Combine(site, "themes", "system", "Default"))
+        File.WriteAllText(Path.Combine(site, "themes", "system", "Default", "Theme.config"), "")
+        Dim monitorExe = Path.Combine(configFolder, SolneZa.SDK.Utility.MonitorConfigFile)
+        File.WriteAllText(monitorExe, "")
+        File.WriteAllText(monitorExe & ".config", "<?xml version=""1.0""?><configuration><appSettings>" &
+            "<add key=""ConnectionString"" value=""Server=old;Database=old;User ID=old;Password=kept"" /><add key=""ThisServerId"" value=""1"" /></appSettings></configuration>")
+
+        Dim probe As New TcpListener(IPAddress.Loopback, 0)
+        probe.Start()
+        Dim port As Integer = CType(probe.LocalEndpoint, IPEndPoint).Port
+        probe.Stop()
+        Dim server As New Server("http://127.0.0.1", port, "/", site, Server.DefaultDefaultDocuments, Server.DefaultRestrictedDirs)
+        Dim serverThread As New Thread(AddressOf server.Start) With {.IsBackground = True}
+        serverThread.Start()
         Try
-            Dim exe = Path.Combine(folder, SolneZa.SDK.Utility.MonitorConfigFile)
-            File.WriteAllText(exe, "")
-            File.WriteAllText(exe & ".config", "<?xml version=""1.0""?><configuration><appSettings>" &
-                "<add key=""ConnectionString"" value=""Server=old;Database=old;User ID=old;Password=kept"" /><add key=""ThisServerId"" value=""1"" />" &
-                "</appSettings></configuration>")
+            Dim waited As Integer = 0
+            While Not (server.Started Or server.Errored) AndAlso waited < 60000
+                Thread.Sleep(100)
+                waited += 100
+            End While
+            Assert.True(server.Started)
 
-            Dim page = ControlHarness.Build(Of Global.Web.Configuration.Configuration)()
-            Dim dbms = ControlHarness.Control(Of DropDownList)(page, "DropDownListDBMS")
-            dbms.Items.Add(New System.Web.UI.WebControls.ListItem("SQLite", "SqLite"))
-            dbms.Items.Add(New System.Web.UI.WebControls.ListItem("MySQL", "MySql"))
-            ControlHarness.Invoke(page, "LoadDatabaseSettings", New NameValueCollection From {
-                {"DatabaseClass", "SolneZa.DatabaseProviders.MySql.MySqlConnectorManager, SolneZa.DatabaseProviders.MySql"},
-                {"ConnectionString", "Server=127.0.0.1;Port=3306;Database=solneza;User ID=solneza;Password=solneza;SslMode=None"}})
-            Assert.Equal("MySql", dbms.SelectedValue)
-            Assert.Equal("127.0.0.1:3306", ControlHarness.Control(Of TextBox)(page, "TextBoxDatabaseServer").Text)
-            Assert.Equal("solneza", ControlHarness.Control(Of TextBox)(page, "TextBoxDatabaseName").Text)
-
-            ControlHarness.Control(Of TextBox)(page, "TextBoxDatabaseServer").Text = "db.local:3307"
-            ControlHarness.Control(Of TextBox)(page, "TextBoxDatabaseName").Text = "panel"
-            ControlHarness.Invoke(page, "SaveDatabaseSettings", exe)
-
-            Dim settings = ConfigurationManager.OpenExeConfiguration(exe).AppSettings.Settings
-            Assert.Equal("SolneZa.DatabaseProviders.MySql.MySqlConnectorManager, SolneZa.DatabaseProviders.MySql", settings("DatabaseClass").Value)
-            Dim saved As New Data.Common.DbConnectionStringBuilder() With {.ConnectionString = settings("ConnectionString").Value}
-            Assert.Equal("db.local", saved("Server"))
-            Assert.Equal("3307", saved("Port"))
-            Assert.Equal("panel", saved("Database"))
-            Assert.Equal("kept", saved("Password"))
-            Assert.Equal("None", saved("SslMode"))
-            Assert.Equal("1", settings("ThisServerId").Value)
+            ' Intro (master server), licence, database, server details, overrides, finish.
+            Dim url = "http://127.0.0.1:" & port & "/Interface/Configuration/Default.aspx"
+            Dim html As String = Send(url, Nothing)
+            html = PostBack(url, html, "Configuration1$ServerType", "RadioButtonMasterServer", "Configuration1$ButtonNext", "Next")
+            html = PostBack(url, html, "Configuration1$ButtonNext", "Next")
+            Assert.Contains("value=""solneza""", html)
+            html = PostBack(url, html, "Configuration1$DropDownListDBMS", "MySql", "Configuration1$TextBoxDatabaseServer", "db.local:3307",
+                            "Configuration1$TextBoxDatabaseName", "panel", "Configuration1$TextBoxDatabaseServerUser", "panel_user", "Configuration1$ButtonNext", "Next")
+            html = PostBack(url, html, "Configuration1$ButtonNext", "Next")
+            html = PostBack(url, html, "Configuration1$ButtonNext", "Next")
+            PostBack(url, html, "Configuration1$Restart", "RadioButtonDontRestartMonitor", "Configuration1$ButtonFinish", "Finish")
         Finally
-            Directory.Delete(folder, True)
+            server.Stop()
+            serverThread.Join(30000)
+        End Try
+
+        Dim saved = ConfigurationManager.OpenExeConfiguration(monitorExe).AppSettings.Settings
+        Assert.Equal("SolneZa.DatabaseProviders.MySql.MySqlConnectorManager, SolneZa.DatabaseProviders.MySql", saved("DatabaseClass").Value)
+        Dim connection As New Data.Common.DbConnectionStringBuilder() With {.ConnectionString = saved("ConnectionString").Value}
+        Assert.Equal("db.local", connection("Server"))
+        Assert.Equal("3307", connection("Port"))
+        Assert.Equal("panel", connection("Database"))
+        Assert.Equal("panel_user", connection("User ID"))
+        ' No password typed: the stored one stays.
+        Assert.Equal("kept", connection("Password"))
+        Assert.Equal("1", saved("ThisServerId").Value)
+        Try
+            Directory.Delete(site, True)
+        Catch
         End Try
     End Sub
+
+    ''' <summary>Posts the page's hidden fields with <paramref name="fields"/> (name, value, ...).</summary>
+    Private Function PostBack(url As String, html As String, ParamArray fields As String()) As String
+        Dim form As New NameValueCollection
+        For Each input As Match In Regex.Matches(html, "<input[^>]*type=""hidden""[^>]*>")
+            form(Regex.Match(input.Value, "name=""([^""]*)""").Groups(1).Value) = WebUtility.HtmlDecode(Regex.Match(input.Value, "value=""([^""]*)""").Groups(1).Value)
+        Next
+        For i = 0 To fields.Length - 1 Step 2
+            form(fields(i)) = fields(i + 1)
+        Next
+        Return Send(url, form)
+    End Function
+
+    Private ReadOnly _cookies As New CookieContainer()
+
+    Private Function Send(url As String, form As NameValueCollection) As String
+        Dim request = CType(WebRequest.Create(url), HttpWebRequest)
+        request.CookieContainer = _cookies
+        If form IsNot Nothing Then
+            request.Method = "POST"
+            request.ContentType = "application/x-www-form-urlencoded"
+            Using writer As New StreamWriter(request.GetRequestStream())
+                writer.Write(String.Join("&", form.AllKeys.Select(Function(k) WebUtility.UrlEncode(k) & "=" & WebUtility.UrlEncode(form(k)))))
+            End Using
+        End If
+        Using response = request.GetResponse(), reader As New StreamReader(response.GetResponseStream())
+            Return reader.ReadToEnd()
+        End Using
+    End Function
 
 End Class
