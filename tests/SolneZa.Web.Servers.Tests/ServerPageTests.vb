@@ -72,7 +72,7 @@ Public Class ServerPageTests
     End Sub
 
     <MariaDbFact>
-    Public Sub FtpServerDetails_SavesTheSettingsTheFtpServerReads()
+    Public Sub FtpServerDetails_SavesTheSettingsTheFtpServerStartsWith()
         TestDatabase.UseApplicationDatabase(Database)
         Dim page = ControlHarness.Build(Of Global.Web.SolneZaFtp.ServerDetails)()
         Dim listing = ControlHarness.Control(Of DropDownList)(page, "DropDownListDirectoryListingStyle")
@@ -82,22 +82,34 @@ Public Class ServerPageTests
         Assert.Equal(8821, CInt(ControlHarness.Control(Of NumericTextBox)(page, "NumericTextBoxFtpServerPort").Value))
         Assert.Equal("1", listing.SelectedValue)
 
-        ControlHarness.Control(Of NumericTextBox)(page, "NumericTextBoxFtpServerPort").Value = 8822
-        ControlHarness.Control(Of NumericTextBox)(page, "NumericTextBoxPassivePortStart").Value = 50000
-        ControlHarness.Control(Of CheckBox)(page, "CheckBoxEnabled").Checked = False
+        Dim probe As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        probe.Start()
+        Dim port As Integer = CType(probe.LocalEndpoint, Net.IPEndPoint).Port
+        probe.Stop()
+        ControlHarness.Control(Of TextBox)(page, "TextBoxWelcomeMessage").Text = "Panel files"
+        ControlHarness.Control(Of TextBox)(page, "TextBoxFtpServerIp").Text = "127.0.0.1"
+        ControlHarness.Control(Of NumericTextBox)(page, "NumericTextBoxFtpServerPort").Value = port
         ControlHarness.Control(Of CheckBox)(page, "CheckBoxSeparateProcess").Checked = True
         Dim args As New DynamicControlCallbackArgs("Save", New Server(1))
         page.ParentCallback(Nothing, args)
         Assert.Equal(SolneZa.SDK.Integration.ReturnStatus.Ok, args.ReturnStatus)
-
-        ' As the monitor hands them to 213's ServiceV2 (ServerEnabledComponent.LoadMonitorModule).
-        Dim settings = New Server(1).GetModuleSettings(New SolneZa.FtpServer.ServiceV2().ConfigurationKey)
-        Assert.Equal(8822, DirectCast(settings.GetValue("bind_port", 8821), Integer))
-        Assert.Equal(50000, CInt(settings.GetValue("general_data_port_begin", 0)))
-        Assert.True(CBool(settings.GetValue("disabled", False)))
-        Assert.Equal("Unix Style Listing", CStr(settings.GetValue("DirListingStyle", "")))
         Assert.Contains(ServerEnabledComponent.GetServerComponents(1).Cast(Of ServerEnabledComponent)(),
                         Function(c) c.ComponentClass.StartsWith("SolneZa.FtpServer.") AndAlso c.SeparateProcess)
+
+        ' 213's ServiceV2 started with the settings as the monitor hands them on
+        ' (ServerEnabledComponent.LoadMonitorModule) listens where the page said and greets with its message.
+        Dim ftp As New SolneZa.FtpServer.ServiceV2()
+        SolneZa.SDK.MonitorConfiguration.ThisServerId = 1
+        Try
+            ftp.Initialize(New SolneZa.SDK.Proxies.MonitorServiceProxy() With {.Name = "FTP"}, New Server(1).GetModuleSettings(ftp.ConfigurationKey))
+            ftp.Start()
+            Using client As New Net.Sockets.TcpClient("127.0.0.1", port), reader As New StreamReader(client.GetStream())
+                Assert.Equal("220 Panel files", reader.ReadLine())
+            End Using
+        Finally
+            ftp.Stop()
+            SolneZa.SDK.MonitorConfiguration.ThisServerId = 0
+        End Try
     End Sub
 
     <MariaDbFact>
