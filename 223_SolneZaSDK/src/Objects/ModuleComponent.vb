@@ -23,7 +23,7 @@ Public Class ModuleComponent
         Me.AdvancedSort.Add("Name")
         Me.UseApplicationDataField = False
 
-        Me.SelectColumns.Add("ModuleID")
+        Me.SelectColumns.Add("ModuleXref.*")
         Me.SelectColumns.Add("DisplayOrder", SqlFunction.None, "ModuleName")
         Me.SelectTables.Add("Modules")
         Me.SelectTables.Add("ModuleXref")
