@@ -242,8 +242,9 @@ namespace Telerik.Web.UI
         public decimal MinimumValue { get { return (decimal?)ViewState["MinimumValue"] ?? 0m; } set { ViewState["MinimumValue"] = value; } }
         public decimal MaximumValue { get { return (decimal?)ViewState["MaximumValue"] ?? 100m; } set { ViewState["MaximumValue"] = value; } }
         public decimal SmallChange { get { return (decimal?)ViewState["SmallChange"] ?? 1m; } set { ViewState["SmallChange"] = value; } }
-        internal decimal Value { get { return (decimal?)ViewState["Value"] ?? 0m; } set { ViewState["Value"] = value; } }
+        public decimal Value { get { return (decimal?)ViewState["Value"] ?? 0m; } set { ViewState["Value"] = value; } }
         public string OnClientValueChanged { get; set; }
+        public event EventHandler ValueChanged;
 
         protected override void AddAttributesToRender(HtmlTextWriter writer)
         {
@@ -260,11 +261,12 @@ namespace Telerik.Web.UI
         bool IPostBackDataHandler.LoadPostData(string postDataKey, NameValueCollection postCollection)
         {
             decimal value;
-            if (decimal.TryParse(postCollection[postDataKey], NumberStyles.Number, CultureInfo.InvariantCulture, out value)) Value = value;
-            return false;
+            if (!decimal.TryParse(postCollection[postDataKey], NumberStyles.Number, CultureInfo.InvariantCulture, out value) || value == Value) return false;
+            Value = value;
+            return true;
         }
 
-        void IPostBackDataHandler.RaisePostDataChangedEvent() { }
+        void IPostBackDataHandler.RaisePostDataChangedEvent() { ValueChanged?.Invoke(this, EventArgs.Empty); }
     }
 
     /// <summary>A colour input holding SelectedColor.</summary>

@@ -318,7 +318,7 @@ namespace Telerik.Web.UI
     {
         public RadEditor() : base(HtmlTextWriterTag.Textarea) { }
 
-        internal string Content { get { return (string)ViewState["Content"] ?? ""; } set { ViewState["Content"] = value; } }
+        public string Content { get { return (string)ViewState["Content"] ?? ""; } set { ViewState["Content"] = value; } }
         public string ContentAreaCssFile { get; set; }
         public bool EnableResize { get; set; }
         public EditorToolGroupCollection Tools { get; } = new EditorToolGroupCollection();

@@ -345,13 +345,29 @@ namespace Telerik.Web.UI
         }
     }
 
-    public class RadToolBar : RadDataBoundControl
+    public class RadToolBarEventArgs : EventArgs
+    {
+        public RadToolBarEventArgs(RadToolBarButton item) { Item = item; }
+        public RadToolBarButton Item { get; }
+    }
+
+    public class RadToolBar : RadDataBoundControl, IPostBackEventHandler
     {
         private RadToolBarItemCollection _items;
 
         public RadToolBarItemCollection Items { get { return _items ?? (_items = new RadToolBarItemCollection(this)); } }
         public string OnClientButtonClicked { get; set; }
         public string OnClientButtonClicking { get; set; }
+
+        /// <summary>Raised by a button's postback (the button's index is the event argument).</summary>
+        public event EventHandler<RadToolBarEventArgs> ButtonClick;
+
+        public void RaisePostBackEvent(string eventArgument)
+        {
+            int index;
+            if (int.TryParse(eventArgument, NumberStyles.Integer, CultureInfo.InvariantCulture, out index) && index >= 0 && index < Items.Count)
+                ButtonClick?.Invoke(this, new RadToolBarEventArgs(Items[index]));
+        }
 
         protected override void RenderContents(HtmlTextWriter writer)
         {

@@ -1,7 +1,10 @@
+Imports SolneZa.SDK.Database
+Imports SolneZa.SDK.DynamicForms
+
 Namespace Web.Base
 
     ''' <summary>
-    ''' Code-behind of ~/Interface/Base/UserControls/DynamicForms/FormViewer/Label.ascx (ASP.interface_base_usercontrols_dynamicforms_formviewer_label_ascx): the controls its compiled class assigns.
+    ''' Code-behind of ~/Interface/Base/UserControls/DynamicForms/FormViewer/Label.ascx (ASP.interface_base_usercontrols_dynamicforms_formviewer_label_ascx): the controls its compiled class assigns, and the page logic: a read-only value of a dynamic form.
     ''' </summary>
     Public Class Label1
         Inherits SolneZa.SDK.Web.UI.UserControl
@@ -15,5 +18,22 @@ Namespace Web.Base
         Public Property CanDisplay As Boolean
         Public Property EnableSelection As Boolean
 
+
+        Private _viewer As FormViewer
+        Private _item As NodeConfig
+
+        ''' <summary>
+        ''' The variable the item stands for.
+        ''' </summary>
+        Public ReadOnly Property VariableName As String
+
+        Public Sub SetItem(viewer As FormViewer, item As NodeConfig, name As String)
+            _viewer = viewer
+            _item = item
+            _VariableName = name
+            LabelTextBox.Text = item.Label
+            CheckBoxSelected.Checked = viewer.IsSelected(name)
+            Label1.Text = If(name Is Nothing, item.Description, viewer.GetValue(name))
+        End Sub
     End Class
 End Namespace

@@ -1,7 +1,10 @@
+Imports SolneZa.SDK.Database
+Imports SolneZa.SDK.DynamicForms
+
 Namespace Web.Base
 
     ''' <summary>
-    ''' Code-behind of ~/Interface/Base/UserControls/DynamicForms/FormViewer/Header.ascx (ASP.interface_base_usercontrols_dynamicforms_formviewer_header_ascx): the controls its compiled class assigns.
+    ''' Code-behind of ~/Interface/Base/UserControls/DynamicForms/FormViewer/Header.ascx (ASP.interface_base_usercontrols_dynamicforms_formviewer_header_ascx): the controls its compiled class assigns, and the page logic: a heading of a dynamic form.
     ''' </summary>
     Public Class Header
         Inherits SolneZa.SDK.Web.UI.UserControl
@@ -11,5 +14,21 @@ Namespace Web.Base
         Public Property CanDisplay As Boolean
         Public Property EnableSelection As Boolean
 
+
+        Private _viewer As FormViewer
+        Private _item As NodeConfig
+
+        ''' <summary>
+        ''' The variable the item stands for.
+        ''' </summary>
+        Public ReadOnly Property VariableName As String
+
+        Public Sub SetItem(viewer As FormViewer, item As NodeConfig, name As String)
+            _viewer = viewer
+            _item = item
+            _VariableName = name
+            LabelHeader.Text = item.Label
+            LabelHeader.ToolTip = item.Description
+        End Sub
     End Class
 End Namespace
