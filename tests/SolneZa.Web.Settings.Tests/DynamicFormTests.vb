@@ -59,7 +59,7 @@ Public Class DynamicFormTests
             Post(viewer.FindControl("Item1").FindControl("TextBox1"), "My server")
             Post(viewer.FindControl("Item2").FindControl("NumericTextBoxItem"), "24")
             Dim section = viewer.FindControl("Item3")
-            System.Web.HttpContext.Current = New System.Web.HttpContext(New System.Web.Hosting.SimpleWorkerRequest("/", Path.GetTempPath(), "x.aspx", "", TextWriter.Null))
+            UsePage()
             CType(section.FindControl("LinkButtonAddNew"), IPostBackEventHandler).RaisePostBackEvent(String.Empty)
 
             Assert.Equal("My server", values("HostName"))

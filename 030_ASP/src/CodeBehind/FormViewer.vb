@@ -200,7 +200,7 @@ Namespace Web.Base
         Friend Function SetValue(item As NodeConfig, name As String, value As String) As Boolean
             If name Is Nothing Then Return False
             If item.ValueRequired AndAlso String.IsNullOrEmpty(value) Then
-                If Message IsNot Nothing Then Message.ShowErrorMessage(item.RequiredMessage, Nothing)
+                If Message IsNot Nothing Then Message.ShowErrorMessage(If(String.IsNullOrEmpty(item.RequiredMessage), "Item " & item.ItemId, item.RequiredMessage), Nothing)
                 Return False
             End If
             _values(name) = value
