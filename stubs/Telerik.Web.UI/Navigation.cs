@@ -271,7 +271,9 @@ namespace Telerik.Web.UI
                 writer.RenderBeginTag(HtmlTextWriterTag.Input);
                 writer.RenderEndTag();
             }
-            ItemRenderer.Link(writer, this, null, null, null, "rtIn");
+            // A tree with a NodeClick handler posts the node's value back.
+            string click = tree != null && tree.PostsNodeClicks ? tree.Page.ClientScript.GetPostBackEventReference(tree, Value) + ";return false;" : null;
+            ItemRenderer.Link(writer, this, null, null, click, "rtIn");
             if (_nodes != null && _nodes.Count > 0)
             {
                 if (!Expanded) writer.AddStyleAttribute(HtmlTextWriterStyle.Display, "none");
@@ -281,9 +283,39 @@ namespace Telerik.Web.UI
         }
     }
 
-    public class RadTreeView : RadDataBoundControl, IPostBackDataHandler
+    public class RadTreeNodeEventArgs : EventArgs
+    {
+        public RadTreeNodeEventArgs(RadTreeNode node) { Node = node; }
+        public RadTreeNode Node { get; }
+    }
+
+    public class RadTreeView : RadDataBoundControl, IPostBackDataHandler, IPostBackEventHandler
     {
         private RadTreeNodeCollection _nodes;
+
+        /// <summary>Raised when a node is clicked; the clicked node becomes the selected one.</summary>
+        public event EventHandler<RadTreeNodeEventArgs> NodeClick;
+
+        internal bool PostsNodeClicks { get { return NodeClick != null && Page != null; } }
+
+        public RadTreeNode SelectedNode
+        {
+            get { foreach (RadTreeNode node in Nodes.Deep(n => n.Nodes)) if (node.Selected) return node; return null; }
+        }
+
+        public RadTreeNode FindNodeByValue(string value)
+        {
+            foreach (RadTreeNode node in Nodes.Deep(n => n.Nodes)) if (node.Value == value) return node;
+            return null;
+        }
+
+        public void RaisePostBackEvent(string eventArgument)
+        {
+            RadTreeNode clicked = FindNodeByValue(eventArgument);
+            if (clicked == null) return;
+            foreach (RadTreeNode node in Nodes.Deep(n => n.Nodes)) node.Selected = node == clicked;
+            NodeClick?.Invoke(this, new RadTreeNodeEventArgs(clicked));
+        }
 
         public RadTreeNodeCollection Nodes { get { return _nodes ?? (_nodes = new RadTreeNodeCollection(this)); } }
         public bool CheckBoxes { get; set; }

@@ -1,7 +1,8 @@
 Namespace Web.Base
 
     ''' <summary>
-    ''' Code-behind of ~/Interface/Base/UserControls/ThemeDetails.ascx (ASP.interface_base_usercontrols_themedetails_ascx): the controls its compiled class assigns and the handlers it wires.
+    ''' Code-behind of ~/Interface/Base/UserControls/ThemeDetails.ascx (ASP.interface_base_usercontrols_themedetails_ascx): the controls its compiled class assigns and the handlers it wires, and the
+    ''' page logic: a custom theme (~/themes/owner/id/Theme.config) shown, saved, deleted and applied.
     ''' </summary>
     Public Class ThemeDetails
         Inherits SolneZa.SDK.Web.UI.UserControl
@@ -122,7 +123,135 @@ Namespace Web.Base
             End Get
         End Property
 
+        ''' <summary>
+        ''' A theme option's list shows the option's value.
+        ''' </summary>
         Protected Sub DropDownList_Databinding(ByVal sender As Object, ByVal e As EventArgs)
+            Dim list = CType(sender, System.Web.UI.WebControls.DropDownList)
+            Dim value As String = CStr(DataBinder.Eval(list.BindingContainer, "DataItem.Value"))
+            If list.Items.FindByValue(value) IsNot Nothing Then list.SelectedValue = value
+        End Sub
+
+        ''' <summary>
+        ''' The theme's owner and id: from the query string, or a new id for a new theme.
+        ''' </summary>
+        Private ReadOnly Property ThemeOwner As String
+            Get
+                Dim owner As String = Request.QueryString("themeowner")
+                If String.IsNullOrEmpty(owner) Then owner = If(SolneZa.SDK.Session.IsAuthenticated(), SolneZa.SDK.Session.GetCurrentUser().UserId, 1).ToString()
+                Return CInt(owner).ToString()
+            End Get
+        End Property
+
+        Private ReadOnly Property ThemeId As String
+            Get
+                If ViewState("ThemeId") Is Nothing Then
+                    Dim id As String = Request.QueryString("themeid")
+                    ViewState("ThemeId") = If(String.IsNullOrEmpty(id), Guid.NewGuid(), New Guid(id)).ToString()
+                End If
+                Return CStr(ViewState("ThemeId"))
+            End Get
+        End Property
+
+        Private ReadOnly Property ThemeFolder As String
+            Get
+                Return Server.MapPath(String.Format("~/themes/{0}/{1}/", ThemeOwner, ThemeId))
+            End Get
+        End Property
+
+        Private ReadOnly Property ToolBarMessage As SolneZa.SDK.Web.UI.Message
+            Get
+                Return CType(TabToolBar1.FindControl("Message1"), SolneZa.SDK.Web.UI.Message)
+            End Get
+        End Property
+
+        Protected Sub Page_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
+            AddHandler TabToolBar1.ToolBar.ButtonClick, AddressOf TabToolBar1_ButtonClick
+            If IsPostBack Then Return
+
+            Dim systemThemes As New IO.DirectoryInfo(Server.MapPath("~/themes/system"))
+            DropDownListSystemTheme.Items.Clear()
+            If systemThemes.Exists Then
+                For Each folder As IO.DirectoryInfo In systemThemes.GetDirectories()
+                    DropDownListSystemTheme.Items.Add(folder.Name)
+                Next
+            End If
+            LabelThemeLocationDisplay.Text = String.Format("~/themes/{0}/{1}/", ThemeOwner, ThemeId)
+
+            Dim configFile As String = IO.Path.Combine(ThemeFolder, "Theme.config")
+            TabToolBar1.ButtonDelete.Visible = IO.File.Exists(configFile)
+            If Not IO.File.Exists(configFile) Then Return
+
+            Dim config As New SolneZa.SDK.Database.XmlField()
+            config.LoadFromFile(configFile)
+            DropDownListSystemTheme.SelectedValue = CStr(config.GetValue("ThemeName", "Default"))
+            TextBoxName.Text = CStr(config.GetValue("Name", String.Empty))
+            TextBoxPageTitle.Text = CStr(config.GetValue("ThemeTitle", String.Empty))
+            TextBoxLogOutUrl.Text = CStr(config.GetValue("ThemeLogoutUrl", String.Empty))
+            TextBoxHtmlHeader.Text = CStr(config.GetValue("ThemeHtmlHeader", String.Empty))
+            TextBoxHtmlFooter.Text = CStr(config.GetValue("ThemeHtmlFooter", String.Empty))
+            CheckBoxEnabled.Checked = CBool(config.GetValue("Enabled", True))
+            CheckBoxDefaultResellerTheme.Checked = CBool(config.GetValue("DefaultResellerTheme", False))
+            TextBoxConsoleBackgroundColor.Text = CStr(config.GetValue("ConsoleBackgroundColor", String.Empty))
+            TextBoxConsoleTextColor.Text = CStr(config.GetValue("ConsoleTextColor", String.Empty))
+            TextBoxTextEditorTheme.Text = CStr(config.GetValue("TextEditorTheme", String.Empty))
+            CheckBoxEnableCDN.Checked = CBool(config.GetValue("EnableCDN", False))
+            For Each hostNameFile As String In IO.Directory.GetFiles(ThemeFolder, "*.HostName")
+                TextBoxHostName.Text = IO.Path.GetFileNameWithoutExtension(hostNameFile)
+            Next
+        End Sub
+
+        ''' <summary>
+        ''' Saves the theme on the tool bar's Save button, deletes it on Delete.
+        ''' </summary>
+        Protected Sub TabToolBar1_ButtonClick(ByVal sender As Object, ByVal e As Telerik.Web.UI.RadToolBarEventArgs)
+            Try
+                Select Case e.Item.Value
+                    Case "save"
+                        Page.Validate()
+                        If Not Page.IsValid Then Return
+                        SaveTheme()
+                        ToolBarMessage.ShowMessage(GetLocalResourceMessage("Message_Saved"))
+                    Case "delete"
+                        If IO.Directory.Exists(ThemeFolder) Then IO.Directory.Delete(ThemeFolder, True)
+                        ToolBarMessage.ShowMessage(GetLocalResourceMessage("Message_Deleted"))
+                End Select
+            Catch ex As Exception
+                ToolBarMessage.ShowErrorMessage(ex)
+            End Try
+        End Sub
+
+        Private Sub SaveTheme()
+            IO.Directory.CreateDirectory(ThemeFolder)
+            Dim configFile As String = IO.Path.Combine(ThemeFolder, "Theme.config")
+            Dim config As New SolneZa.SDK.Database.XmlField()
+            If IO.File.Exists(configFile) Then config.LoadFromFile(configFile)
+            config("ThemeName") = If(DropDownListSystemTheme.SelectedValue = String.Empty, "Default", DropDownListSystemTheme.SelectedValue)
+            config("Name") = TextBoxName.Text
+            config("ThemeTitle") = TextBoxPageTitle.Text
+            config("ThemeLogoutUrl") = TextBoxLogOutUrl.Text
+            config("ThemeHtmlHeader") = TextBoxHtmlHeader.Text
+            config("ThemeHtmlFooter") = TextBoxHtmlFooter.Text
+            config("Enabled") = CheckBoxEnabled.Checked
+            config("DefaultResellerTheme") = CheckBoxDefaultResellerTheme.Checked
+            config("ConsoleBackgroundColor") = TextBoxConsoleBackgroundColor.Text
+            config("ConsoleTextColor") = TextBoxConsoleTextColor.Text
+            config("TextEditorTheme") = TextBoxTextEditorTheme.Text
+            config("EnableCDN") = CheckBoxEnableCDN.Checked
+            config.SaveToFile(configFile)
+
+            ' The host name that selects the theme is the name of an empty file beside it.
+            For Each hostNameFile As String In IO.Directory.GetFiles(ThemeFolder, "*.HostName")
+                IO.File.Delete(hostNameFile)
+            Next
+            If TextBoxHostName.Text.Trim() <> String.Empty Then IO.File.WriteAllText(IO.Path.Combine(ThemeFolder, IO.Path.GetFileName(TextBoxHostName.Text.Trim()) & ".HostName"), String.Empty)
+        End Sub
+
+        ''' <summary>
+        ''' Makes this theme the one the control panel shows.
+        ''' </summary>
+        Protected Sub LinkButtonApplyAspx_Click(ByVal sender As Object, ByVal e As EventArgs) Handles LinkButtonApplyAspx.Click
+            SolneZa.SDK.Web.Theme.SetSelectedTheme(String.Format("{0}:{1}", ThemeOwner, ThemeId))
         End Sub
 
     End Class
