@@ -65,23 +65,33 @@ Public Class MailSettingsTests
     End Class
 
     ''' <summary>
-    ''' A one-message SMTP server on loopback: it offers AUTH, takes one mail and keeps its
-    ''' envelope and data.
+    ''' An SMTP server on loopback for the tests: it offers AUTH, takes the mails of the sessions
+    ''' expected and keeps each one's recipients and data.
     ''' </summary>
-    Private Class SmtpSink
+    Friend Class SmtpSink
         Public ReadOnly Listener As New TcpListener(IPAddress.Loopback, 0)
-        Public Received As String
+        Public ReadOnly Mails As New List(Of String)
         Private ReadOnly _thread As Thread
 
-        Public Sub New()
+        Public Sub New(Optional sessions As Integer = 1)
             Listener.Start()
-            _thread = New Thread(AddressOf Serve) With {.IsBackground = True}
+            _thread = New Thread(Sub()
+                                     For i = 1 To sessions
+                                         Serve()
+                                     Next
+                                 End Sub) With {.IsBackground = True}
             _thread.Start()
         End Sub
 
         Public ReadOnly Property Port As Integer
             Get
                 Return CType(Listener.LocalEndpoint, IPEndPoint).Port
+            End Get
+        End Property
+
+        Public ReadOnly Property Received As String
+            Get
+                Return If(Mails.Count = 0, Nothing, Mails(0))
             End Get
         End Property
 
@@ -110,7 +120,9 @@ Public Class MailSettingsTests
                             If line = "." Then Exit Do
                             mail.AppendLine(line)
                         Loop
-                        Received = mail.ToString()
+                        SyncLock Mails
+                            Mails.Add(mail.ToString())
+                        End SyncLock
                         writer.WriteLine("250 queued")
                     ElseIf command = "QUIT" Then
                         writer.WriteLine("221 bye")

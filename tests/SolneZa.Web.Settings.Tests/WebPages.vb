@@ -77,6 +77,11 @@ Public Module WebPages
         Next
     End Sub
 
+    ''' <summary>Runs the Init phase of a control tree, as the page does (item templates instantiate then).</summary>
+    Public Sub RunInit(ctrl As Control)
+        GetType(Control).GetMethod("InitRecursive", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(ctrl, New Object() {Nothing})
+    End Sub
+
     ''' <summary>Ends the request and the skipped checks.</summary>
     Public Sub EndRequest()
         HttpContext.Current = Nothing

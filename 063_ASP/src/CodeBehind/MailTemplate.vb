@@ -1,7 +1,8 @@
 Namespace Web.Base
 
     ''' <summary>
-    ''' Code-behind of ~/Interface/Base/UserControls/MailTemplate.ascx (ASP.interface_base_usercontrols_mailtemplate_ascx): the controls its compiled class assigns.
+    ''' Code-behind of ~/Interface/Base/UserControls/MailTemplate.ascx (ASP.interface_base_usercontrols_mailtemplate_ascx): the controls its compiled class assigns, and the
+    ''' page logic: a mail template's sender, recipients, subject and bodies edited (the roles the template holds are kept).
     ''' </summary>
     Public Class MailTemplate
         Inherits SolneZa.SDK.Web.UI.UserControl
@@ -42,5 +43,56 @@ Namespace Web.Base
 
         Public Property TemplateTitle As String
 
+
+        Protected Sub Page_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
+            LabelTemplateTitle.Text = TemplateTitle
+            TRTitle.Visible = Not String.IsNullOrEmpty(TemplateTitle)
+        End Sub
+
+        Private Shared Function SplitEmails(ByVal text As String) As List(Of String)
+            Return text.Split(New Char() {","c, ";"c, ControlChars.Cr, ControlChars.Lf}, StringSplitOptions.RemoveEmptyEntries).Select(Function(a) a.Trim()).Where(Function(a) a <> String.Empty).ToList()
+        End Function
+
+        Private Sub SetBody(ByVal id As String, ByVal value As String)
+            Dim ctrl = SolneZa.SDK.Web.Utility.FindControlById(RadPanelBarBodyTemplate, id)
+            If TypeOf ctrl Is Telerik.Web.UI.RadEditor Then CType(ctrl, Telerik.Web.UI.RadEditor).Content = value
+            If TypeOf ctrl Is System.Web.UI.WebControls.TextBox Then CType(ctrl, System.Web.UI.WebControls.TextBox).Text = value
+        End Sub
+
+        Private Function GetBody(ByVal id As String) As String
+            Dim ctrl = SolneZa.SDK.Web.Utility.FindControlById(RadPanelBarBodyTemplate, id)
+            If TypeOf ctrl Is Telerik.Web.UI.RadEditor Then Return CType(ctrl, Telerik.Web.UI.RadEditor).Content
+            If TypeOf ctrl Is System.Web.UI.WebControls.TextBox Then Return CType(ctrl, System.Web.UI.WebControls.TextBox).Text
+            Return String.Empty
+        End Function
+
+        ''' <summary>
+        ''' The template as the form holds it.
+        ''' </summary>
+        Public Property Template As SolneZa.SDK.Mail.MailTemplate
+            Get
+                Dim value As SolneZa.SDK.Mail.MailTemplate = If(ViewState("Template"), New SolneZa.SDK.Mail.MailTemplate())
+                value.FromName = TextBoxFromName.Text
+                value.FromEmail = TextBoxFromEmail.Text
+                value.ToEmails = SplitEmails(TextBoxToEmails.Text)
+                value.CcEmails = SplitEmails(TextBoxCcEmails.Text)
+                value.BccEmails = SplitEmails(TextBoxBccEmails.Text)
+                value.Subject = TextBoxSubject.Text
+                value.HtmlBody = GetBody("RadEditorHtmlBody")
+                value.TextBody = GetBody("TextBoxTextBody")
+                Return value
+            End Get
+            Set(value As SolneZa.SDK.Mail.MailTemplate)
+                ViewState("Template") = value
+                TextBoxFromName.Text = value.FromName
+                TextBoxFromEmail.Text = value.FromEmail
+                TextBoxToEmails.Text = String.Join(", ", value.ToEmails)
+                TextBoxCcEmails.Text = String.Join(", ", value.CcEmails)
+                TextBoxBccEmails.Text = String.Join(", ", value.BccEmails)
+                TextBoxSubject.Text = value.Subject
+                SetBody("RadEditorHtmlBody", value.HtmlBody)
+                SetBody("TextBoxTextBody", value.TextBody)
+            End Set
+        End Property
     End Class
 End Namespace

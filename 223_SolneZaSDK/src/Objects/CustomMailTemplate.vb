@@ -21,12 +21,12 @@ Public Class CustomMailTemplate
         ' AdditionalVariableSources come only from this join and its aliases, so PreSave removes
         ' them.
         SelectTables.Add("System_Modules")
-        SelectColumns.Add("a.*")
-        SelectColumns.Add("b.ModuleName", SqlFunction.None, "TypeName")
-        SelectColumns.Add("a.DefaultVariableSources", SqlFunction.None, "AdditionalVariableSources")
+        SelectColumns.Add("CustomMailTemplates.*")
+        SelectColumns.Add("System_Modules.ModuleName", SqlFunction.None, "TypeName")
+        SelectColumns.Add("CustomMailTemplates.DefaultVariableSources", SqlFunction.None, "AdditionalVariableSources")
         ' Tell the object to always user the WHERE param below.  The first param is the column name or a vaule (depending on the operator parameter), second param is the operator, the third param is the value
-        SelectWhere.Add("a.ModuleId", ColumnOperator.Equal, "b.ModuleId")
-        SelectWhere.Add("a.TypeId", ColumnOperator.Equal, "b.ModuleTypeId")
+        SelectWhere.Add("CustomMailTemplates.ModuleId", ColumnOperator.TableEqual, "System_Modules.ModuleId")
+        SelectWhere.Add("CustomMailTemplates.TypeId", ColumnOperator.TableEqual, "System_Modules.ModuleTypeId")
         ' Default the sort order
         AdvancedSort.Add("UserId DESC")
         ' Identifies the primary key(s) for the table
@@ -398,7 +398,7 @@ Public Class CustomMailTemplate
         userWhere.Add("UserId", 1)
         Dim enabledWhere = New WhereList With {.Operator = WhereOperator.OR}
         enabledWhere.Add("IsCustom", 0)
-        enabledWhere.Add("a.ModuleId", "28CD5337-D4E2-4FBE-88C3-6EC6309BF30F")
+        enabledWhere.Add("CustomMailTemplates.ModuleId", "28CD5337-D4E2-4FBE-88C3-6EC6309BF30F")
         Dim whereGroup = New WhereGroup From {userWhere, enabledWhere}
         Return obj.GetObjectList(whereGroup)
     End Function
@@ -448,7 +448,7 @@ Public Class CustomMailTemplate
         If ownerId = 2 Then ownerId = 1
         ownerWhere.Add("UserId", ownerId)
         If Not (String.IsNullOrEmpty(moduleId)) Then
-            ownerWhere.Add("a.ModuleId", moduleId)
+            ownerWhere.Add("CustomMailTemplates.ModuleId", moduleId)
         End If
         ' Ids of zero or below add no base template filter.
         If baseTemplateId > 0 Then
@@ -467,10 +467,10 @@ Public Class CustomMailTemplate
         If userId = 2 Then userId = 1
         ownerWhere.Add("UserId", userId)
         If Not(String.IsNullOrEmpty(moduleId)) Then
-            ownerWhere.Add("a.ModuleId", moduleId)
+            ownerWhere.Add("CustomMailTemplates.ModuleId", moduleId)
         End If
         If typeId > 0 Then
-            ownerWhere.Add("a.TypeId", typeId)
+            ownerWhere.Add("CustomMailTemplates.TypeId", typeId)
         End If
         Dim ml As ObjectList = obj.GetObjectList(ownerWhere)
         Dim defaultTemplates = GetDefaultMailTemplates()

@@ -2278,7 +2278,7 @@ Namespace Objects
         ''' </summary>
         ''' <param name="parser">the parser to process</param>
         Public Sub ReplacePropertyValues(parser As InputParser)
-            ' The short type name is the prefix, so tokens look like "User_Email" for a type named
+            ' The short type name is the prefix, so tokens look like "$[User.Email]" for a type named
             ' User.
             ReplacePropertyValues(Me.GetType().Name, parser)
         End Sub
@@ -2337,9 +2337,9 @@ Namespace Objects
         ''' <param name="objectName">The name of the objct</param>
         ''' <param name="parser">The parser to process</param>
         Public Sub ReplacePropertyValues(objectName As String, parser As InputParser)
-            ' Templates that never mention "name_" are skipped without reflecting over any
+            ' Templates that never mention "name." are skipped without reflecting over any
             ' property. The test ignores case.
-            If parser.Input.IndexOf(String.Format("{0}_", objectName), StringComparison.InvariantCultureIgnoreCase) <> -1 Then
+            If parser.Input.IndexOf(String.Format("{0}.", objectName), StringComparison.InvariantCultureIgnoreCase) <> -1 Then
                 If Not ObjectPropertiesCache.ContainsKey(Me.GetType().Name) Then
                     SyncLock ObjectPropertiesCache
                         ObjectPropertiesCache(Me.GetType().Name) = Me.GetType().GetProperties()
@@ -2349,7 +2349,7 @@ Namespace Objects
                 For Each prop As PropertyInfo In ObjectPropertiesCache(Me.GetType().Name)
                     Try
                         If Array.IndexOf(ExcludeReplaceProperties, prop.Name) = -1 And prop.GetGetMethod().GetParameters().Length = 0 Then
-                            Dim propertyKey As String = String.Format("{0}_{1}", objectName, prop.Name)
+                            Dim propertyKey As String = String.Format("{0}.{1}", objectName, prop.Name)
 
                             ' Only properties whose token appears in the input are read. Getters
                             ' the template does not use never run.
