@@ -1,7 +1,8 @@
 Namespace Web.Base
 
     ''' <summary>
-    ''' Code-behind of ~/Interface/Base/UserControls/ApiSettings.ascx (ASP.interface_base_usercontrols_apisettings_ascx): the controls its compiled class assigns.
+    ''' Code-behind of ~/Interface/Base/UserControls/ApiSettings.ascx (ASP.interface_base_usercontrols_apisettings_ascx): the controls its compiled class assigns, and the
+    ''' page logic: the owner's API settings (billing API on or off, the role new API users get) shown and saved.
     ''' </summary>
     Public Class ApiSettings
         Inherits SolneZa.SDK.Web.UI.UserControl
@@ -17,5 +18,45 @@ Namespace Web.Base
         Protected WithEvents RadMultiPageApiSettings As Telerik.Web.UI.RadMultiPage
         Protected WithEvents PanelContainer As SolneZa.SDK.Web.UI.Panel
 
+
+        Private ReadOnly Property ToolBarMessage As SolneZa.SDK.Web.UI.Message
+            Get
+                Return CType(TabToolBar1.FindControl("Message1"), SolneZa.SDK.Web.UI.Message)
+            End Get
+        End Property
+
+        ''' <summary>
+        ''' The API settings of the signed-in owner (the administrator's outside a session); each
+        ''' owner's are kept under its user id.
+        ''' </summary>
+        Private Shared Function GetConfig() As SolneZa.SDK.Objects.ApiConfig
+            Return New SolneZa.SDK.Objects.ApiConfig(If(SolneZa.SDK.Session.IsAuthenticated(), SolneZa.SDK.Session.GetCurrentUser().UserId, 1))
+        End Function
+
+        Protected Sub Page_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
+            AddHandler TabToolBar1.ToolBar.ButtonClick, AddressOf TabToolBar1_ButtonClick
+            TabToolBar1.ButtonDelete.Visible = False
+            If IsPostBack Then Return
+
+            DropDownListRole.DataSource = SolneZa.SDK.Objects.Role.GetMyRoles()
+            DropDownListRole.DataBind()
+            Dim config = GetConfig()
+            CheckBoxEnableBillingApi.Checked = CBool(If(config.CustomFields("EnableBillingApi"), False))
+            Dim roleId As String = CStr(config.CustomFields("DefaultRoleId"))
+            If DropDownListRole.Items.FindByValue(roleId) IsNot Nothing Then DropDownListRole.SelectedValue = roleId
+        End Sub
+
+        Protected Sub TabToolBar1_ButtonClick(ByVal sender As Object, ByVal e As Telerik.Web.UI.RadToolBarEventArgs)
+            If e.Item.Value <> "save" Then Return
+            Try
+                Dim config = GetConfig()
+                config.CustomFields("EnableBillingApi") = CheckBoxEnableBillingApi.Checked
+                config.CustomFields("DefaultRoleId") = DropDownListRole.SelectedValue
+                config.Save()
+                ToolBarMessage.ShowMessage(GetLocalResourceMessage("Message_Saved"))
+            Catch ex As Exception
+                ToolBarMessage.ShowErrorMessage(ex)
+            End Try
+        End Sub
     End Class
 End Namespace
