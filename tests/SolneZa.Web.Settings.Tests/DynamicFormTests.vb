@@ -11,7 +11,7 @@ Imports SolneZa.SDK.Objects
 Public Class DynamicFormTests
 
     Private Shared Function Build(Of T As System.Web.UI.UserControl)(ctrl As T) As T
-        ctrl.InitializeAsUserControl(New System.Web.UI.Page())
+        ctrl.InitializeAsUserControl(If(CType(System.Web.HttpContext.Current?.Handler, System.Web.UI.Page), New System.Web.UI.Page()))
         Return ctrl
     End Function
 
@@ -30,44 +30,70 @@ Public Class DynamicFormTests
             .VariableId = variableId, .Label = "Item " & id, .Description = String.Empty, .Configuration = config, .ViewOrder = id, .ValueRequired = required, .RequiredMessage = "Value " & id & " is required"}
     End Function
 
+    Private Class FormBuilderControl
+        Inherits ASP.interface_base_usercontrols_dynamicforms_formbuilder_ascx
+
+        Public Sub Open()
+            DynamicFormSource = "Tests"
+            InitializeAsUserControl(CType(System.Web.HttpContext.Current.Handler, System.Web.UI.Page))
+            OnLoad(EventArgs.Empty)
+        End Sub
+
+        ''' <summary>Adds an item as a user does: New Item, its type, variable and label, the type's settings, Save.</summary>
+        Public Sub AddItem(type As DynamicFormItemType, variableId As Integer, label As String, Optional settings As Action(Of Control) = Nothing)
+            RadTreeViewItems.RaisePostBackEvent("__NewItem")
+            DropDownListItemType.SelectedValue = type.ToString()
+            DropDownListItemType_SelectedIndexChanged(DropDownListItemType, EventArgs.Empty)
+            DropDownListVariable.SelectedValue = "Tests|1|" & variableId
+            TextBoxLabel.Text = label
+            If settings IsNot Nothing Then settings(PlaceHolderItemConfig.FindControl("ItemConfig"))
+            TabToolBar1.ToolBar.RaisePostBackEvent("0")
+        End Sub
+    End Class
+
+    ''' <summary>
+    ''' A form built in the form builder with a text box, a numeric box and a repeat section is
+    ''' shown by the form viewer; the values posted are read back from the page's values field.
+    ''' </summary>
     <MariaDbFact>
     Public Sub Form_BuiltFilledAndReadBack()
         UseApplicationDatabase("solneza_web_settings_tests")
-        ObjectBase.GlobalSkipSecurityCheck = True
         Try
-            SolneZa.SDK.Database.DatabaseManager.CreateDatabaseManager().ExecuteNonQuery("DELETE FROM dynamicFormItems WHERE source = 'Tests'")
-            ' The builder's editors give each item its configuration.
-            Dim textConfig = Build(New ASP.interface_base_usercontrols_dynamicforms_formbuilder_textbox_ascx())
-            textConfig.SetConfig(String.Empty)
-            Dim numericConfig = Build(New ASP.interface_base_usercontrols_dynamicforms_formbuilder_numerictextbox_ascx())
-            numericConfig.SetConfig(String.Empty)
-            Dim sectionConfig = Build(New ASP.interface_base_usercontrols_dynamicforms_formbuilder_repeatsection_ascx())
-            sectionConfig.SetConfig(String.Empty)
-            CType(sectionConfig.FindControl("TextBoxNewTemplate"), SolneZa.SDK.Web.UI.TextBox).Text = "map new_map"
-            For Each formItem In {Item(1, DynamicFormItemType.TextBox, 1, textConfig.GetConfig()), Item(2, DynamicFormItemType.NumericTextBox, 2, numericConfig.GetConfig()),
-                                  Item(3, DynamicFormItemType.RepeatSection, 3, sectionConfig.GetConfig())}
-                Assert.True(formItem.Save())
+            UsePage(query:="SourceId=1&FormId=1")
+            Dim db = SolneZa.SDK.Database.DatabaseManager.CreateDatabaseManager()
+            db.ExecuteNonQuery("DELETE FROM dynamicFormItems WHERE source = 'Tests'")
+            db.ExecuteNonQuery("DELETE FROM CustomVariables WHERE Source = 'Tests'")
+            Dim customs As New ObjectList(Variable(1, "HostName"), Variable(2, "MaxPlayers"), Variable(3, "Maps"))
+            For Each customVariable As CustomVariable In customs
+                customVariable.DefaultValue = String.Empty
+                Assert.True(customVariable.Save())
             Next
 
-            Dim customs As New ObjectList(Variable(1, "HostName"), Variable(2, "MaxPlayers"), Variable(3, "Maps"))
+            Dim builder As New FormBuilderControl()
+            builder.Open()
+            builder.AddItem(DynamicFormItemType.TextBox, 1, "Host name")
+            builder.AddItem(DynamicFormItemType.NumericTextBox, 2, "Players")
+            builder.AddItem(DynamicFormItemType.RepeatSection, 3, "Maps",
+                            Sub(editor) CType(editor.FindControl("TextBoxNewTemplate"), System.Web.UI.WebControls.TextBox).Text = "map new_map")
+            Dim items = DynamicFormItem.GetDynamicFormItems("Tests", "1", 1)
+            Assert.Equal(New DynamicFormItemType() {DynamicFormItemType.TextBox, DynamicFormItemType.NumericTextBox, DynamicFormItemType.RepeatSection},
+                         items.Cast(Of DynamicFormItem).OrderBy(Function(i) i.ViewOrder).Select(Function(i) i.ItemType).ToArray())
+
             Dim values As New XmlField()
             values("HostName") = "old name"
             values("Maps") = "map one" & vbNewLine & "map two"
             Dim viewer = Build(New ASP.interface_base_usercontrols_dynamicforms_formviewer_ascx())
-            viewer.SetFormDataSource(New ObjectList(), customs, values, DynamicFormItem.GetDynamicFormItems("Tests", "1", 1))
+            viewer.SetFormDataSource(New ObjectList(), customs, values, items)
 
             Post(viewer.FindControl("Item1").FindControl("TextBox1"), "My server")
             Post(viewer.FindControl("Item2").FindControl("NumericTextBoxItem"), "24")
-            Dim section = viewer.FindControl("Item3")
-            UsePage()
-            CType(section.FindControl("LinkButtonAddNew"), IPostBackEventHandler).RaisePostBackEvent(String.Empty)
+            CType(viewer.FindControl("Item3").FindControl("LinkButtonAddNew"), IPostBackEventHandler).RaisePostBackEvent(String.Empty)
 
             Assert.Equal("My server", values("HostName"))
             Assert.Equal("24", values("MaxPlayers"))
             Assert.Equal("map one" & vbNewLine & "map two" & vbNewLine & "map new_map", values("Maps"))
         Finally
-            System.Web.HttpContext.Current = Nothing
-            ObjectBase.GlobalSkipSecurityCheck = False
+            EndRequest()
         End Try
     End Sub
 

@@ -8,6 +8,7 @@ Namespace Web.Base
     ''' </summary>
     Public Class ItemSource
         Inherits SolneZa.SDK.Web.UI.UserControl
+        Implements IItemConfig
 
         Protected WithEvents RadAjaxManagerProxy1 As Telerik.Web.UI.RadAjaxManagerProxy
         Protected WithEvents LabelStartIndex As SolneZa.SDK.Web.UI.Label
@@ -39,6 +40,21 @@ Namespace Web.Base
         Protected WithEvents PlaceHolderFileSystem As System.Web.UI.WebControls.PlaceHolder
         Protected WithEvents RadScriptBlock1 As Telerik.Web.UI.RadScriptBlock
 
+
+        Public Property ParentPanel As SolneZa.SDK.Web.UI.Panel Implements IItemConfig.ParentPanel
+
+        ''' <summary>
+        ''' The item source settings as a list item's configuration (an XmlField document).
+        ''' </summary>
+        Public Function GetConfig() As String Implements IItemConfig.GetConfig
+            Dim config As New XmlField()
+            GetConfig(config)
+            Return config.ToString()
+        End Function
+
+        Public Sub SetConfig(ByVal config As String) Implements IItemConfig.SetConfig
+            SetConfig(New XmlField(config))
+        End Sub
 
         ''' <summary>
         ''' The custom list of an item's configuration (key CustomItems).
