@@ -4,7 +4,7 @@ Namespace ASP
 
     ''' <summary>
     ''' Compiled class of ~/Interface/Base/UserControls/LanguageDetails.ascx (absent from the source),
-    ''' built from its markup beside the code-behind: the tab strip and tool bar, the language's id,
+    ''' built from its markup (058): the tab strip and tool bar, the language's id,
     ''' name, culture list and default flag, and its culture's formats.
     ''' </summary>
     Public Class interface_base_usercontrols_languagedetails_ascx

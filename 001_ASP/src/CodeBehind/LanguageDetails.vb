@@ -4,7 +4,7 @@ Imports SolneZa.SDK.Objects
 Namespace Web.Base
 
     ''' <summary>
-    ''' Code-behind of ~/Interface/Base/UserControls/LanguageDetails.ascx (markup beside this file):
+    ''' Code-behind of ~/Interface/Base/UserControls/LanguageDetails.ascx (markup in 058):
     ''' a language of the control panel shown with its culture's formats, added (picked from the
     ''' cultures .NET knows) and saved from the tool bar.
     ''' </summary>

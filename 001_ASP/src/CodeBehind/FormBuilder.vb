@@ -4,8 +4,8 @@ Imports SolneZa.SDK.Web.DynamicForms
 Namespace Web.Base
 
     ''' <summary>
-    ''' Code-behind of ~/Interface/Base/UserControls/DynamicForms/FormBuilder.ascx (markup beside this
-    ''' file): the items of a dynamic form listed in a tree, each added, edited (type, variable,
+    ''' Code-behind of ~/Interface/Base/UserControls/DynamicForms/FormBuilder.ascx (markup in
+    ''' 029): the items of a dynamic form listed in a tree, each added, edited (type, variable,
     ''' required message, parent condition, label, description and the settings of its type's
     ''' editor) and saved or deleted from the tool bar.
     ''' </summary>
@@ -142,7 +142,9 @@ Namespace Web.Base
                 Case DynamicFormItemType.TextBox.ToString() : editor = New ASP.interface_base_usercontrols_dynamicforms_formbuilder_textbox_ascx()
                 Case DynamicFormItemType.NumericTextBox.ToString() : editor = New ASP.interface_base_usercontrols_dynamicforms_formbuilder_numerictextbox_ascx()
                 Case DynamicFormItemType.RepeatSection.ToString() : editor = New ASP.interface_base_usercontrols_dynamicforms_formbuilder_repeatsection_ascx()
-                Case DynamicFormItemType.ComboBox.ToString(), DynamicFormItemType.MultiSelectList.ToString() : editor = New ASP.interface_base_usercontrols_dynamicforms_formbuilder_common_itemsource_ascx()
+                Case DynamicFormItemType.CheckBox.ToString() : editor = New ASP.interface_base_usercontrols_dynamicforms_formbuilder_checkbox_ascx()
+                Case DynamicFormItemType.MultiSelectList.ToString() : editor = New ASP.interface_base_usercontrols_dynamicforms_formbuilder_multiselectlist_ascx()
+                Case DynamicFormItemType.ComboBox.ToString() : editor = New ASP.interface_base_usercontrols_dynamicforms_formbuilder_common_itemsource_ascx()
                 Case Else : editor = Nothing
             End Select
             _itemConfig = TryCast(editor, IItemConfig)
