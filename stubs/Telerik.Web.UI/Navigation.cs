@@ -271,8 +271,8 @@ namespace Telerik.Web.UI
                 writer.RenderBeginTag(HtmlTextWriterTag.Input);
                 writer.RenderEndTag();
             }
-            // A tree with a server-side NodeClick handler posts the node's value back.
-            string click = tree != null && tree.HasNodeClick && Enabled ? tree.Page.ClientScript.GetPostBackEventReference(tree, Value) + ";return false;" : null;
+            // A tree with a NodeClick handler posts the node's value back.
+            string click = tree != null && tree.PostsNodeClicks ? tree.Page.ClientScript.GetPostBackEventReference(tree, Value) + ";return false;" : null;
             ItemRenderer.Link(writer, this, null, null, click, "rtIn");
             if (_nodes != null && _nodes.Count > 0)
             {
@@ -293,19 +293,28 @@ namespace Telerik.Web.UI
     {
         private RadTreeNodeCollection _nodes;
 
+        /// <summary>Raised when a node is clicked; the clicked node becomes the selected one.</summary>
         public event EventHandler<RadTreeNodeEventArgs> NodeClick;
-        internal bool HasNodeClick { get { return NodeClick != null; } }
 
-        /// <summary>The node clicked (by its value) becomes the selected one and raises NodeClick.</summary>
+        internal bool PostsNodeClicks { get { return NodeClick != null && Page != null; } }
+
+        public RadTreeNode SelectedNode
+        {
+            get { foreach (RadTreeNode node in Nodes.Deep(n => n.Nodes)) if (node.Selected) return node; return null; }
+        }
+
+        public RadTreeNode FindNodeByValue(string value)
+        {
+            foreach (RadTreeNode node in Nodes.Deep(n => n.Nodes)) if (node.Value == value) return node;
+            return null;
+        }
+
         public void RaisePostBackEvent(string eventArgument)
         {
-            RadTreeNode clicked = null;
-            foreach (RadTreeNode node in Nodes.Deep(n => n.Nodes))
-            {
-                node.Selected = clicked == null && node.Value == eventArgument;
-                if (node.Selected) clicked = node;
-            }
-            if (clicked != null) NodeClick?.Invoke(this, new RadTreeNodeEventArgs(clicked));
+            RadTreeNode clicked = FindNodeByValue(eventArgument);
+            if (clicked == null) return;
+            foreach (RadTreeNode node in Nodes.Deep(n => n.Nodes)) node.Selected = node == clicked;
+            NodeClick?.Invoke(this, new RadTreeNodeEventArgs(clicked));
         }
 
         public RadTreeNodeCollection Nodes { get { return _nodes ?? (_nodes = new RadTreeNodeCollection(this)); } }
@@ -381,11 +390,11 @@ namespace Telerik.Web.UI
         /// <summary>Raised on the postback of a button (its argument is the button's index).</summary>
         public event EventHandler<RadToolBarEventArgs> ButtonClick;
 
-        void IPostBackEventHandler.RaisePostBackEvent(string eventArgument)
+        public void RaisePostBackEvent(string eventArgument)
         {
             int index;
-            if (!int.TryParse(eventArgument, NumberStyles.Integer, CultureInfo.InvariantCulture, out index) || index < 0 || index >= Items.Count) return;
-            if (ButtonClick != null) ButtonClick(this, new RadToolBarEventArgs(Items[index]));
+            if (int.TryParse(eventArgument, NumberStyles.Integer, CultureInfo.InvariantCulture, out index) && index >= 0 && index < Items.Count)
+                ButtonClick?.Invoke(this, new RadToolBarEventArgs(Items[index]));
         }
 
         public RadToolBarItemCollection Items { get { return _items ?? (_items = new RadToolBarItemCollection(this)); } }
