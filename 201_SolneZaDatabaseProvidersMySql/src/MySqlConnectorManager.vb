@@ -400,6 +400,15 @@ Public Class MySqlConnectorManager
         Return MySqlEscape.Escape(SqlValue)
     End Function
 
+    ''' <summary>
+    ''' MySQL reserves words that objects use as column names (KEY in xpermissions), so a plain
+    ''' column name is written in backquotes; qualified names, "*" and expressions stay as given.
+    ''' </summary>
+    Protected Overrides Function QuoteColumnName(ByVal columnName As String) As String
+        If columnName Is Nothing OrElse Not System.Text.RegularExpressions.Regex.IsMatch(columnName, "^[A-Za-z_][A-Za-z0-9_]*$") Then Return columnName
+        Return "`" & columnName & "`"
+    End Function
+
     Private Sub MySqlSqlException(ByVal e As SqlExceptionArgs) Handles MyBase.SqlException
         ' An exact type comparison, so exceptions derived from MySqlException are not handled
         ' here.

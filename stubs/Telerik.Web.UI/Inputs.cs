@@ -77,7 +77,8 @@ namespace Telerik.Web.UI
                 if (value == null) { Text = ""; return; }
                 double v = value.Value;
                 if (NumberFormat.AllowRounding) v = Math.Round(v, NumberFormat.DecimalDigits, MidpointRounding.AwayFromZero);
-                Text = v.ToString(NumberFormat.AllowRounding ? "N" + NumberFormat.DecimalDigits.ToString(CultureInfo.InvariantCulture) : "R", NumberFormat.ToNumberFormatInfo());
+                // The posted text is the plain number (27015, 1.5); the format applies to the display only.
+                Text = v.ToString("R", CultureInfo.InvariantCulture);
             }
         }
     }

@@ -62,4 +62,128 @@ Public Class GameCustomVariableDetails
     Protected WithEvents RadMultiPageCustomVariableDetails As Telerik.Web.UI.RadMultiPage
     Protected WithEvents PanelContainer As SolneZa.SDK.Web.UI.Panel
 
+
+    Private Sub Page_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
+        Select Case ToolBarCommand.GetPostedCommand(Page, TabToolBar1)
+            Case "save"
+                SaveVariable()
+            Case "delete"
+                DeleteVariable()
+        End Select
+        If Not IsPostBack Then ShowVariable()
+    End Sub
+
+    ''' <summary>Fills the form from the game's variable that the query string names (GameId, VariableId).</summary>
+    Private Sub ShowVariable()
+        Dim game As SolneZa.GameHosting.SDK.Objects.Game = SolneZa.GameHosting.SDK.Objects.Game.GetSelectedGame()
+        If DropDownListItemType.Items.Count = 0 Then
+            For Each itemType As SolneZa.SDK.Objects.DynamicFormItemType In [Enum].GetValues(GetType(SolneZa.SDK.Objects.DynamicFormItemType))
+                DropDownListItemType.Items.Add(New System.Web.UI.WebControls.ListItem(itemType.ToString(), CStr(CInt(itemType))))
+            Next
+        End If
+        If DropDownListParentVariable.Items.Count = 0 AndAlso game IsNot Nothing Then
+            DropDownListParentVariable.Items.Add(New System.Web.UI.WebControls.ListItem(String.Empty, "-1"))
+            For Each other As SolneZa.SDK.Objects.CustomVariable In game.CustomVariables
+                DropDownListParentVariable.Items.Add(New System.Web.UI.WebControls.ListItem(other.Name, CStr(other.VariableId)))
+            Next
+        End If
+        Dim variable As SolneZa.SDK.Objects.CustomVariable = SolneZa.GameHosting.SDK.Objects.Game.GetSelectedGameCustomVariable()
+        If variable Is Nothing Then Return
+        TextBoxVariableName.Text = variable.Name
+        TextBoxDefaultValue.Text = variable.DefaultValue
+        CheckBoxIsNumeric.Checked = variable.IsNumeric
+        CheckBoxPreserveValue.Checked = variable.PreserveValue
+        NumericTextBoxViewOrder.Value = variable.ViewOrder
+        Dim config As SolneZa.GameHosting.SDK.Objects.GameVariableConfig = SolneZa.GameHosting.SDK.Objects.Extensions.CustomVariable.GetVariableConfig(variable)
+        CheckBoxCmdLineParameter.Checked = config.CmdLineParameter
+        CheckBoxSyncCmdLineParameter.Checked = config.SyncCmdLineParameter
+        CheckBoxDisableSpace.Checked = config.DisableSpace
+        CheckBoxScriptParameter.Checked = config.ScriptParameter
+        CheckBoxSaveScriptValue.Checked = config.SaveValueFromScript
+        CheckBoxDockerParameter.Checked = config.DockerParameter
+        CheckBoxAdminAccess.Checked = config.AdminAccess
+        CheckBoxSubAdminAccess.Checked = config.SubAdminAccess
+        CheckBoxResellerAccess.Checked = config.ResellerAccess
+        CheckBoxUserAccess.Checked = config.UserAccess
+        CheckBoxServerOwnerAccess.Checked = config.ServerOwnerAccess
+        CheckBoxRequired.Checked = config.ValueRequired
+        TextBoxRequiredMessage.Text = config.RequiredMessage
+        DropDownListItemType.SelectedValue = CStr(CInt(config.ItemType))
+        If DropDownListParentVariable.Items.FindByValue(CStr(config.ParentVariableId)) IsNot Nothing Then DropDownListParentVariable.SelectedValue = CStr(config.ParentVariableId)
+        TextBoxParentVariableValue.Text = config.ParentVariableValue
+        TextBoxLabel.Text = config.Label
+        TextBoxDescription.Text = config.Description
+        TextBoxCustomCmdLineTemplate.Text = config.CustomCmdLineTemplate
+        CheckBoxSkipIfNotSelected.Checked = config.SkipIfNotSelected
+        NumericTextBoxCmdLineViewOrder.Value = config.ViewOrder
+    End Sub
+
+    ''' <summary>
+    ''' Saves the form as the selected variable, or as a new variable of the selected game, and its
+    ''' parameter options (command line, script, access) as the variable's configuration.
+    ''' </summary>
+    Protected Function SaveVariable() As SolneZa.SDK.Objects.CustomVariable
+        Dim message As SolneZa.SDK.Web.UI.Message = ToolBarCommand.GetMessage(TabToolBar1)
+        Try
+            Page.Validate()
+            If Not Page.IsValid Then Return Nothing
+            Dim variable As SolneZa.SDK.Objects.CustomVariable = SolneZa.GameHosting.SDK.Objects.Game.GetSelectedGameCustomVariable()
+            If variable Is Nothing Then
+                variable = New SolneZa.SDK.Objects.CustomVariable()
+                variable.Source = GetType(SolneZa.GameHosting.SDK.Objects.Game).ToString()
+                variable.SourceId = CStr(SolneZa.GameHosting.SDK.Objects.Game.GetSelectedGame().GameId)
+                variable.GenerateKey()
+            End If
+            variable.Name = TextBoxVariableName.Text
+            variable.DefaultValue = TextBoxDefaultValue.Text
+            variable.IsNumeric = CheckBoxIsNumeric.Checked
+            variable.PreserveValue = CheckBoxPreserveValue.Checked
+            variable.ViewOrder = NumericTextBoxViewOrder.IntegerValue
+            variable.Save()
+
+            Dim config As SolneZa.GameHosting.SDK.Objects.GameVariableConfig = SolneZa.GameHosting.SDK.Objects.Extensions.CustomVariable.GetVariableConfig(variable)
+            config.CmdLineParameter = CheckBoxCmdLineParameter.Checked
+            config.SyncCmdLineParameter = CheckBoxSyncCmdLineParameter.Checked
+            config.DisableSpace = CheckBoxDisableSpace.Checked
+            config.ScriptParameter = CheckBoxScriptParameter.Checked
+            config.SaveValueFromScript = CheckBoxSaveScriptValue.Checked
+            config.DockerParameter = CheckBoxDockerParameter.Checked
+            config.AdminAccess = CheckBoxAdminAccess.Checked
+            config.SubAdminAccess = CheckBoxSubAdminAccess.Checked
+            config.ResellerAccess = CheckBoxResellerAccess.Checked
+            config.UserAccess = CheckBoxUserAccess.Checked
+            config.ServerOwnerAccess = CheckBoxServerOwnerAccess.Checked
+            config.ValueRequired = CheckBoxRequired.Checked
+            config.RequiredMessage = TextBoxRequiredMessage.Text
+            If DropDownListItemType.SelectedValue <> String.Empty Then config.ItemType = CType(CInt(DropDownListItemType.SelectedValue), SolneZa.SDK.Objects.DynamicFormItemType)
+            If CInt(Val(DropDownListParentVariable.SelectedValue)) > 0 Then
+                config.ParentVariableSource = variable.Source
+                config.ParentVariableSourceId = variable.SourceId
+                config.ParentVariableId = CInt(DropDownListParentVariable.SelectedValue)
+                config.ParentVariableValue = TextBoxParentVariableValue.Text
+            End If
+            config.Label = TextBoxLabel.Text
+            config.Description = TextBoxDescription.Text
+            config.CustomCmdLineTemplate = TextBoxCustomCmdLineTemplate.Text
+            config.SkipIfNotSelected = CheckBoxSkipIfNotSelected.Checked
+            config.ViewOrder = NumericTextBoxCmdLineViewOrder.IntegerValue
+            config.Save()
+            ToolBarCommand.ShowSdkMessage(message, Function() SolneZa.SDK.Resources.Objects.CustomVariable.Message_Saved)
+            Return variable
+        Catch ex As Exception
+            If message Is Nothing Then Throw
+            message.ShowErrorMessage(ex)
+            Return Nothing
+        End Try
+    End Function
+
+    Protected Sub DeleteVariable()
+        Try
+            SolneZa.GameHosting.SDK.Objects.Game.GetSelectedGameCustomVariable().Delete()
+            Response.Redirect("~/Interface/GameHosting/EditGame.aspx?gameid=" & Request.QueryString("GameId"), False)
+        Catch ex As Exception
+            ToolBarCommand.GetMessage(TabToolBar1).ShowErrorMessage(ex)
+        End Try
+    End Sub
+
 End Class

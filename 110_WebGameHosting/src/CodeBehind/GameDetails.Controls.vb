@@ -838,4 +838,170 @@ Partial Public Class GameDetails
     Protected WithEvents RadTabStripGameDetails As Telerik.Web.UI.RadTabStrip
     Protected WithEvents TabToolBar1 As Global.Web.Base.TabToolBar
 
+
+    Private Sub Page_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
+        FillLists()
+        Select Case ToolBarCommand.GetPostedCommand(Page, TabToolBar1)
+            Case "save"
+                SaveGame()
+            Case "delete"
+                DeleteGame()
+        End Select
+        If Not IsPostBack AndAlso SolneZa.GameHosting.SDK.Objects.Game.GetSelectedGame() IsNot Nothing Then
+            ShowGame(SolneZa.GameHosting.SDK.Objects.Game.GetSelectedGame())
+        End If
+    End Sub
+
+    ''' <summary>The operating systems, the query protocols of the QueryProtocols table and the RCon protocols.</summary>
+    Private Sub FillLists()
+        If DropDownOperatingSystem.Items.Count = 0 Then
+            For Each os As SolneZa.SDK.Objects.OperatingSystem In New SolneZa.SDK.Objects.OperatingSystem() {SolneZa.SDK.Objects.OperatingSystem.Windows, SolneZa.SDK.Objects.OperatingSystem.Linux}
+                DropDownOperatingSystem.Items.Add(New System.Web.UI.WebControls.ListItem(os.ToString(), CStr(CInt(os))))
+            Next
+        End If
+        If DropDownListQueryProtocol.Items.Count = 0 Then
+            DropDownListQueryProtocol.Items.Add(New System.Web.UI.WebControls.ListItem(String.Empty, String.Empty))
+            Dim protocols As DataTable = SolneZa.SDK.Database.DatabaseManager.CreateDatabaseManager().TableSelect(New SolneZa.Interfaces.Database.TableList("QueryProtocols"), New SolneZa.Interfaces.Database.WhereList())
+            For Each row As DataRow In protocols.Select(String.Empty, "Name")
+                DropDownListQueryProtocol.Items.Add(New System.Web.UI.WebControls.ListItem(CStr(row("Name")), CStr(row("Name"))))
+            Next
+        End If
+        If DropDownListRconProtocol.Items.Count = 0 Then
+            For Each protocol As SolneZa.GameHosting.SDK.RCONGameType In [Enum].GetValues(GetType(SolneZa.GameHosting.SDK.RCONGameType))
+                DropDownListRconProtocol.Items.Add(New System.Web.UI.WebControls.ListItem(protocol.ToString(), CStr(CInt(protocol))))
+            Next
+        End If
+    End Sub
+
+    Private Shared Sub SelectValue(ByVal list As System.Web.UI.WebControls.ListControl, ByVal value As String)
+        If list.Items.FindByValue(value) IsNot Nothing Then list.SelectedValue = value
+    End Sub
+
+    ''' <summary>Fills the game's general settings, executable, ports and command lines.</summary>
+    Private Sub ShowGame(ByVal game As SolneZa.GameHosting.SDK.Objects.Game)
+        TextBoxName.Text = game.Name
+        TextBoxShortName.Text = game.ShortName
+        SelectValue(DropDownOperatingSystem, CStr(CInt(game.OperatingSystem)))
+        NumericTextBoxMinSlots.Value = game.MinSlots
+        NumericTextBoxMaxSlots.Value = game.MaxSlots
+        NumericTextBoxDefaultSlots.Value = game.DefaultSlots
+        CheckBoxShowInCreateList.Checked = game.ShowInCreateList
+        CheckBoxIsVoiceServer.Checked = game.IsVoiceServer
+        CheckBoxIsGameTemplate.Checked = game.IsTemplate
+        CheckBoxCreateSymlink.Checked = game.CreateSymlink
+        CheckBoxExcludeFromLoadBalancing.Checked = game.ExcludeFromLoadBalancing
+        SelectValue(DropDownListQueryProtocol, game.QueryProtocol)
+        CheckBoxEnableCommunityImages.Checked = game.EnableCommunityImages
+        CheckBoxServiceNameFromQuery.Checked = game.ServiceNameFromQuery
+        TextBoxHostNameServerVariable.Text = game.HostNameRule
+        TextBoxMapServerVariable.Text = game.MapRule
+        TextBoxSlotsServerVariable.Text = game.SlotsRule
+        TextBoxPrivateServerVariable.Text = game.PrivateRuleName
+        TextBoxPrivateServerVariableValue.Text = game.PrivateRuleValue
+        TextBoxExcludeRules.Text = String.Join(",", game.ExcludeRules)
+        SelectValue(DropDownListRconProtocol, CStr(CInt(game.RConProtocol)))
+        TextBoxCustomHomeView.Text = game.CustomHomeView
+        TextBoxCustomStatusView.Text = game.CustomStatusView
+        TextBoxCustomBackground.Text = game.BackgroundImage
+        TextBoxJoinUrl.Text = game.JoinUrl
+        TextBoxRelativeExecutable.Text = game.Paths.RelativeExecutable
+        CheckBoxSkipExeError.Checked = game.Paths.SkipExeError
+        CheckBoxOnlyUsePrimaryIP.Checked = game.Ports.OnlyUsePrimaryIP
+        CheckBoxOnlyUseDefaultPorts.Checked = game.Ports.OnlyUseDefaultPorts
+        CheckBoxSupportsIpv6.Checked = game.Ports.SupportsIpv6
+        NumericTextBoxGamePort.Value = game.Ports.GamePort
+        NumericTextBoxQueryPort.Value = game.Ports.QueryPort
+        NumericTextBoxRConPort.Value = game.Ports.RConPort
+        NumericTextBoxGamePortIncrement.Value = game.Ports.PortIncrement
+        TextBoxQueryPortExpression.Text = game.Ports.QueryPortExpression
+        TextBoxRConPortExpression.Text = game.Ports.RConPortExpression
+        TextBoxDefaultCmdLine.Text = game.CommandLines.DefaultCmdLine
+        TextBoxPrivateCmdLine.Text = game.CommandLines.PrivateCmdLine
+        TextBoxDefaultCustomCmdLine.Text = game.CommandLines.DefaultCustomCmdLine
+        TextBoxPrivateCustomCmdLine.Text = game.CommandLines.PrivateCustomCmdLine
+        CheckBoxDisableCustomCmdLineParameterSelection.Checked = game.CommandLines.DisableCustomCmdLineParameterSelection
+    End Sub
+
+    ''' <summary>
+    ''' Saves the form as the selected game, or as a new game when the query string names none, with
+    ''' its executable, ports, command lines and feature permissions.
+    ''' </summary>
+    Protected Function SaveGame() As SolneZa.GameHosting.SDK.Objects.Game
+        Dim message As SolneZa.SDK.Web.UI.Message = ToolBarCommand.GetMessage(TabToolBar1)
+        Try
+            Page.Validate()
+            If Not Page.IsValid Then Return Nothing
+            Dim game As SolneZa.GameHosting.SDK.Objects.Game = SolneZa.GameHosting.SDK.Objects.Game.GetSelectedGame()
+            Dim isNew As Boolean = game Is Nothing
+            If isNew Then
+                game = New SolneZa.GameHosting.SDK.Objects.Game()
+                game.GenerateKey()
+            End If
+            game.Name = TextBoxName.Text
+            game.ShortName = TextBoxShortName.Text
+            game.OperatingSystem = CType(CInt(DropDownOperatingSystem.SelectedValue), SolneZa.SDK.Objects.OperatingSystem)
+            game.MinSlots = NumericTextBoxMinSlots.IntegerValue
+            game.MaxSlots = NumericTextBoxMaxSlots.IntegerValue
+            game.DefaultSlots = NumericTextBoxDefaultSlots.IntegerValue
+            game.ShowInCreateList = CheckBoxShowInCreateList.Checked
+            game.IsVoiceServer = CheckBoxIsVoiceServer.Checked
+            game.IsTemplate = CheckBoxIsGameTemplate.Checked
+            game.CreateSymlink = CheckBoxCreateSymlink.Checked
+            game.ExcludeFromLoadBalancing = CheckBoxExcludeFromLoadBalancing.Checked
+            game.QueryProtocol = DropDownListQueryProtocol.SelectedValue
+            game.EnableCommunityImages = CheckBoxEnableCommunityImages.Checked
+            game.ServiceNameFromQuery = CheckBoxServiceNameFromQuery.Checked
+            game.HostNameRule = TextBoxHostNameServerVariable.Text
+            game.MapRule = TextBoxMapServerVariable.Text
+            game.SlotsRule = TextBoxSlotsServerVariable.Text
+            game.PrivateRuleName = TextBoxPrivateServerVariable.Text
+            game.PrivateRuleValue = TextBoxPrivateServerVariableValue.Text
+            game.ExcludeRules = TextBoxExcludeRules.Text.Split(New Char() {","c}, StringSplitOptions.RemoveEmptyEntries)
+            game.RConProtocol = CType(CInt(Val(DropDownListRconProtocol.SelectedValue)), SolneZa.GameHosting.SDK.RCONGameType)
+            game.CustomHomeView = TextBoxCustomHomeView.Text
+            game.CustomStatusView = TextBoxCustomStatusView.Text
+            game.BackgroundImage = TextBoxCustomBackground.Text
+            game.JoinUrl = TextBoxJoinUrl.Text
+            game.Save()
+
+            game.Paths.RelativeExecutable = TextBoxRelativeExecutable.Text
+            game.Paths.SkipExeError = CheckBoxSkipExeError.Checked
+            game.Paths.Save()
+            game.Ports.OnlyUsePrimaryIP = CheckBoxOnlyUsePrimaryIP.Checked
+            game.Ports.OnlyUseDefaultPorts = CheckBoxOnlyUseDefaultPorts.Checked
+            game.Ports.SupportsIpv6 = CheckBoxSupportsIpv6.Checked
+            game.Ports.GamePort = NumericTextBoxGamePort.IntegerValue
+            game.Ports.QueryPort = NumericTextBoxQueryPort.IntegerValue
+            game.Ports.RConPort = NumericTextBoxRConPort.IntegerValue
+            game.Ports.PortIncrement = NumericTextBoxGamePortIncrement.IntegerValue
+            game.Ports.QueryPortExpression = TextBoxQueryPortExpression.Text
+            game.Ports.RConPortExpression = TextBoxRConPortExpression.Text
+            game.Ports.Save()
+            game.CommandLines.DefaultCmdLine = TextBoxDefaultCmdLine.Text
+            game.CommandLines.PrivateCmdLine = TextBoxPrivateCmdLine.Text
+            game.CommandLines.DefaultCustomCmdLine = TextBoxDefaultCustomCmdLine.Text
+            game.CommandLines.PrivateCustomCmdLine = TextBoxPrivateCustomCmdLine.Text
+            game.CommandLines.DisableCustomCmdLineParameterSelection = CheckBoxDisableCustomCmdLineParameterSelection.Checked
+            game.CommandLines.Save()
+            If GamePermissions1 IsNot Nothing Then GamePermissions1.SavePermissions(game.GameId)
+            ToolBarCommand.ShowSdkMessage(message, Function() SolneZa.GameHosting.SDK.Resources.Objects.Game.Message_Saved)
+            ' The new game is edited further on its own page, so a second save does not add another.
+            If isNew Then Response.Redirect("~/Interface/GameHosting/EditGame.aspx?gameid=" & game.GameId, False)
+            Return game
+        Catch ex As Exception
+            If message Is Nothing Then Throw
+            message.ShowErrorMessage(ex)
+            Return Nothing
+        End Try
+    End Function
+
+    Protected Sub DeleteGame()
+        Try
+            SolneZa.GameHosting.SDK.Objects.Game.GetSelectedGame().Delete()
+            PanelContainer.Visible = False
+        Catch ex As Exception
+            ToolBarCommand.GetMessage(TabToolBar1).ShowErrorMessage(ex)
+        End Try
+    End Sub
+
 End Class

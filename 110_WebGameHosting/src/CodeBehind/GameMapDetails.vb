@@ -35,4 +35,70 @@ Public Class GameMapDetails
     Protected WithEvents RadMultiPageMapDetails As Telerik.Web.UI.RadMultiPage
     Protected WithEvents PanelContainer As SolneZa.SDK.Web.UI.Panel
 
+
+    Private Sub Page_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
+        If DropDownListType.Items.Count = 0 Then
+            For Each packType As SolneZa.GameHosting.SDK.Objects.MapPackType In [Enum].GetValues(GetType(SolneZa.GameHosting.SDK.Objects.MapPackType))
+                DropDownListType.Items.Add(New System.Web.UI.WebControls.ListItem(packType.ToString(), CStr(CInt(packType))))
+            Next
+        End If
+        Select Case ToolBarCommand.GetPostedCommand(Page, TabToolBar1)
+            Case "save"
+                SaveMapPack()
+            Case "delete"
+                DeleteMapPack()
+        End Select
+        If Not IsPostBack Then ShowMapPack()
+    End Sub
+
+    ''' <summary>Fills the form from the map pack that the query string names (cgid, packid).</summary>
+    Private Sub ShowMapPack()
+        Dim pack As SolneZa.GameHosting.SDK.Objects.GameMapPack = SolneZa.GameHosting.SDK.Objects.GameMapPack.GetSelectedMapPack()
+        If pack Is Nothing Then Return
+        TextBoxMapPackName.Text = pack.Name
+        TextBoxComments.Text = pack.Comments
+        DropDownListType.SelectedValue = CStr(CInt(pack.MapPackType))
+        TextBoxCompressedFile.Text = pack.File
+        TextBoxCopyPath.Text = pack.CopyPath
+        CheckBoxExtractFiles.Checked = pack.ExtractFiles
+    End Sub
+
+    ''' <summary>Saves the form as the selected map pack, or as a new map pack of the selected game.</summary>
+    Protected Function SaveMapPack() As SolneZa.GameHosting.SDK.Objects.GameMapPack
+        Dim message As SolneZa.SDK.Web.UI.Message = ToolBarCommand.GetMessage(TabToolBar1)
+        Try
+            Page.Validate()
+            If Not Page.IsValid Then Return Nothing
+            Dim pack As SolneZa.GameHosting.SDK.Objects.GameMapPack = SolneZa.GameHosting.SDK.Objects.GameMapPack.GetSelectedMapPack()
+            If pack Is Nothing Then
+                pack = New SolneZa.GameHosting.SDK.Objects.GameMapPack()
+                ' The map pages name the game as cgid (GetSelectedMapPack reads it so too).
+                pack.GameId = CInt(If(Request.QueryString("cgid"), CStr(SolneZa.GameHosting.SDK.Objects.Game.GetSelectedGame().GameId)))
+                pack.GenerateKey()
+            End If
+            pack.Name = TextBoxMapPackName.Text
+            pack.Comments = TextBoxComments.Text
+            pack.MapPackType = CType(CInt(DropDownListType.SelectedValue), SolneZa.GameHosting.SDK.Objects.MapPackType)
+            pack.File = TextBoxCompressedFile.Text
+            pack.CopyPath = TextBoxCopyPath.Text
+            pack.ExtractFiles = CheckBoxExtractFiles.Checked
+            pack.Save()
+            ToolBarCommand.ShowSdkMessage(message, Function() SolneZa.GameHosting.SDK.Resources.Objects.GameMapPack.Message_Saved)
+            Return pack
+        Catch ex As Exception
+            If message Is Nothing Then Throw
+            message.ShowErrorMessage(ex)
+            Return Nothing
+        End Try
+    End Function
+
+    Protected Sub DeleteMapPack()
+        Try
+            SolneZa.GameHosting.SDK.Objects.GameMapPack.GetSelectedMapPack().Delete()
+            Response.Redirect("~/Interface/GameHosting/EditGame.aspx?gameid=" & Request.QueryString("cgid"), False)
+        Catch ex As Exception
+            ToolBarCommand.GetMessage(TabToolBar1).ShowErrorMessage(ex)
+        End Try
+    End Sub
+
 End Class

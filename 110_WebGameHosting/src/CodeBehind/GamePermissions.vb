@@ -178,4 +178,59 @@ Public Class GamePermissions
 
     Public Property SubUserMode As Boolean
 
+
+    Private Sub Page_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
+        If Not IsPostBack AndAlso SolneZa.GameHosting.SDK.Objects.Game.GetSelectedGame() IsNot Nothing Then
+            LoadPermissions(SolneZa.GameHosting.SDK.Objects.Game.GetSelectedGame().GameId)
+        End If
+    End Sub
+
+    ''' <summary>Ticks each row's boxes from the game's permission under the row's PermissionKey.</summary>
+    Public Sub LoadPermissions(ByVal gameId As Integer)
+        For Each row As System.Web.UI.HtmlControls.HtmlTableRow In PermissionsTable.Rows
+            Dim key As String = row.Attributes("PermissionKey")
+            If String.IsNullOrEmpty(key) Then Continue For
+            Dim permission As New SolneZa.GameHosting.SDK.Objects.GamePermission(gameId, key)
+            SetChecked(row, "SubAdminAccess", permission.SubAdminAccess)
+            SetChecked(row, "ResellerAccess", permission.ResellerAccess)
+            SetChecked(row, "ResellerOverride", permission.ResellerOverride)
+            SetChecked(row, "UserAccess", permission.UserAccess)
+        Next
+    End Sub
+
+    ''' <summary>Saves each row's boxes as the game's permission under the row's PermissionKey.</summary>
+    Public Sub SavePermissions(ByVal gameId As Integer)
+        For Each row As System.Web.UI.HtmlControls.HtmlTableRow In PermissionsTable.Rows
+            Dim key As String = row.Attributes("PermissionKey")
+            If String.IsNullOrEmpty(key) Then Continue For
+            Dim permission As New SolneZa.GameHosting.SDK.Objects.GamePermission(gameId, key)
+            permission.SubAdminAccess = IsChecked(row, "SubAdminAccess")
+            permission.ResellerAccess = IsChecked(row, "ResellerAccess")
+            permission.ResellerOverride = IsChecked(row, "ResellerOverride")
+            permission.UserAccess = IsChecked(row, "UserAccess")
+            permission.Save()
+        Next
+    End Sub
+
+    ''' <summary>The row's check box for one access column; a few are named "...ResellerOverrides".</summary>
+    Private Shared Function FindCheckBox(ByVal parent As Control, ByVal column As String) As System.Web.UI.WebControls.CheckBox
+        For Each child As Control In parent.Controls
+            Dim box As System.Web.UI.WebControls.CheckBox = TryCast(child, System.Web.UI.WebControls.CheckBox)
+            If box IsNot Nothing AndAlso box.ID IsNot Nothing AndAlso (box.ID.EndsWith(column) OrElse box.ID.EndsWith(column & "s")) Then Return box
+            Dim found As System.Web.UI.WebControls.CheckBox = FindCheckBox(child, column)
+            If found IsNot Nothing Then Return found
+        Next
+        Return Nothing
+    End Function
+
+    Private Shared Sub SetChecked(ByVal row As Control, ByVal column As String, ByVal value As Boolean)
+        Dim box As System.Web.UI.WebControls.CheckBox = FindCheckBox(row, column)
+        If box IsNot Nothing Then box.Checked = value
+    End Sub
+
+    Private Shared Function IsChecked(ByVal row As Control, ByVal column As String) As Boolean
+        Dim box As System.Web.UI.WebControls.CheckBox = FindCheckBox(row, column)
+        Return box IsNot Nothing AndAlso box.Checked
+    End Function
+
 End Class

@@ -49,4 +49,120 @@ Public Class GameScriptDetails
     Protected WithEvents PanelContainer As SolneZa.SDK.Web.UI.Panel
     Protected WithEvents RadScriptBlock1 As Telerik.Web.UI.RadScriptBlock
 
+
+    Private Sub Page_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
+        FillLists()
+        Select Case ToolBarCommand.GetPostedCommand(Page, TabToolBar1)
+            Case "save"
+                SaveScript()
+            Case "delete"
+                DeleteScript()
+        End Select
+        If Not IsPostBack Then ShowScript()
+    End Sub
+
+    Private Sub FillLists()
+        If DropDownOperatingSystem.Items.Count = 0 Then
+            For Each os As SolneZa.SDK.Objects.OperatingSystem In [Enum].GetValues(GetType(SolneZa.SDK.Objects.OperatingSystem))
+                DropDownOperatingSystem.Items.Add(New System.Web.UI.WebControls.ListItem(os.ToString(), CStr(CInt(os))))
+            Next
+        End If
+        If DropDownListServiceEvent.Items.Count = 0 Then
+            For Each serviceEvent As SolneZa.GameHosting.SDK.Objects.ServiceEvent In [Enum].GetValues(GetType(SolneZa.GameHosting.SDK.Objects.ServiceEvent))
+                DropDownListServiceEvent.Items.Add(New System.Web.UI.WebControls.ListItem(serviceEvent.ToString(), CStr(CInt(serviceEvent))))
+            Next
+        End If
+        If DropDownListScriptEngines.Items.Count = 0 Then
+            For Each engine As SolneZa.SDK.Objects.ScriptEngine In SolneZa.SDK.Objects.ScriptEngine.GetScriptEngines()
+                DropDownListScriptEngines.Items.Add(New System.Web.UI.WebControls.ListItem(engine.Name, CStr(engine.ScriptEngineId)))
+            Next
+        End If
+    End Sub
+
+    Private Shared Sub SelectValue(ByVal list As System.Web.UI.WebControls.ListControl, ByVal value As Integer)
+        If list.Items.FindByValue(CStr(value)) IsNot Nothing Then list.SelectedValue = CStr(value)
+    End Sub
+
+    ''' <summary>Fills the form from the script that the query string names (gameId, scriptId).</summary>
+    Private Sub ShowScript()
+        Dim script As SolneZa.GameHosting.SDK.Objects.GameScript = SolneZa.GameHosting.SDK.Objects.GameScript.GetSelectedGameScript()
+        If script Is Nothing Then Return
+        SelectValue(DropDownOperatingSystem, script.OperatingSystem)
+        TextBoxDescription.Text = script.Description
+        TextBoxName.Text = script.Name
+        SelectValue(DropDownListScriptEngines, script.ScriptEngineId)
+        NumericTextBoxExecutionOrder.Value = script.ExecutionOrder
+        SelectValue(DropDownListServiceEvent, script.ServiceEvent)
+        CheckBoxIgnoreExecutionErrors.Checked = script.IgnoreErrors
+        CheckboxAllowScheduling.Checked = script.AllowScheduling
+        NumericTextBoxScheduledTasksIntervalLimit.Value = script.ScheduledTasksIntervalLimit
+        CheckboxSubAdminAccess.Checked = script.SubAdminAccess
+        CheckboxResellerAccess.Checked = script.ResellerAccess
+        CheckboxUserAccess.Checked = script.UserAccess
+        CheckboxServerOwnerAccess.Checked = script.ServerOwnerAccess
+        CheckboxPromptVariables.Checked = script.PromptVariables
+        CheckboxStopService.Checked = script.StopService
+        CheckBoxExecuteAsServiceUser.Checked = script.ExecuteAsServiceUser
+        CheckBoxMVCPopupWindow.Checked = script.ExecuteInPopup
+        TextBoxImageUrl.Text = script.ImageUrl
+        TextBoxOutputFilters.Text = String.Join(",", script.OutputFilters)
+        TextBoxCustomPrompt.Text = script.CustomPrompt
+        CodeEditor1.ScriptEngineId = script.ScriptEngineId
+        CodeEditor1.Text = script.ScriptContents
+    End Sub
+
+    ''' <summary>Saves the form as the selected script, or as a new script of the selected game (of the mod or update the query string names).</summary>
+    Protected Function SaveScript() As SolneZa.GameHosting.SDK.Objects.GameScript
+        Dim message As SolneZa.SDK.Web.UI.Message = ToolBarCommand.GetMessage(TabToolBar1)
+        Try
+            Page.Validate()
+            If Not Page.IsValid Then Return Nothing
+            Dim script As SolneZa.GameHosting.SDK.Objects.GameScript = SolneZa.GameHosting.SDK.Objects.GameScript.GetSelectedGameScript()
+            If script Is Nothing Then
+                script = New SolneZa.GameHosting.SDK.Objects.GameScript()
+                script.GameId = SolneZa.GameHosting.SDK.Objects.Game.GetSelectedGame().GameId
+                script.ModId = CInt(Val(Request.QueryString("modId")))
+                script.UpdateId = CInt(Val(Request.QueryString("updateId")))
+                script.GenerateKey()
+            End If
+            script.OperatingSystem = CType(CInt(DropDownOperatingSystem.SelectedValue), SolneZa.SDK.Objects.OperatingSystem)
+            script.Description = TextBoxDescription.Text
+            script.Name = TextBoxName.Text
+            script.ScriptEngineId = CInt(Val(DropDownListScriptEngines.SelectedValue))
+            script.ExecutionOrder = NumericTextBoxExecutionOrder.IntegerValue
+            script.ServiceEvent = CType(CInt(DropDownListServiceEvent.SelectedValue), SolneZa.GameHosting.SDK.Objects.ServiceEvent)
+            script.IgnoreErrors = CheckBoxIgnoreExecutionErrors.Checked
+            script.AllowScheduling = CheckboxAllowScheduling.Checked
+            script.ScheduledTasksIntervalLimit = NumericTextBoxScheduledTasksIntervalLimit.IntegerValue
+            script.SubAdminAccess = CheckboxSubAdminAccess.Checked
+            script.ResellerAccess = CheckboxResellerAccess.Checked
+            script.UserAccess = CheckboxUserAccess.Checked
+            script.ServerOwnerAccess = CheckboxServerOwnerAccess.Checked
+            script.PromptVariables = CheckboxPromptVariables.Checked
+            script.StopService = CheckboxStopService.Checked
+            script.ExecuteAsServiceUser = CheckBoxExecuteAsServiceUser.Checked
+            script.ExecuteInPopup = CheckBoxMVCPopupWindow.Checked
+            script.ImageUrl = TextBoxImageUrl.Text
+            script.OutputFilters = TextBoxOutputFilters.Text.Split(New Char() {","c}, StringSplitOptions.RemoveEmptyEntries)
+            script.CustomPrompt = TextBoxCustomPrompt.Text
+            script.ScriptContents = CodeEditor1.Text
+            script.Save()
+            ToolBarCommand.ShowSdkMessage(message, Function() SolneZa.GameHosting.SDK.Resources.Objects.GameScript.Message_Saved)
+            Return script
+        Catch ex As Exception
+            If message Is Nothing Then Throw
+            message.ShowErrorMessage(ex)
+            Return Nothing
+        End Try
+    End Function
+
+    Protected Sub DeleteScript()
+        Try
+            SolneZa.GameHosting.SDK.Objects.GameScript.GetSelectedGameScript().Delete()
+            Response.Redirect("~/Interface/GameHosting/EditGame.aspx?gameid=" & Request.QueryString("gameId"), False)
+        Catch ex As Exception
+            ToolBarCommand.GetMessage(TabToolBar1).ShowErrorMessage(ex)
+        End Try
+    End Sub
+
 End Class

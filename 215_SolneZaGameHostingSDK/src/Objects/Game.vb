@@ -1069,8 +1069,8 @@ Namespace Objects
                         ' The AppData column is dropped from objects that do not use the
                         ' application data field. The game's own table keeps it, which Import
                         ' relies on when it edits AppData.
-                        If Not ob.UseApplicationDataField And ob.ObjectData.Columns.Contains("AppData") Then
-                            ob.ObjectData.Columns.Remove("AppData")
+                        If Not ob.UseApplicationDataField And ob.ObjectData.Columns.Contains("app_data") Then
+                            ob.ObjectData.Columns.Remove("app_data")
                         End If
                         ' Check to see if this is Steam then clear out the account if the setting is disabled
                         If p.Name = "Steam" AndAlso ob.ObjectData.Rows.Count > 0 AndAlso Not includeSteamAccount Then
@@ -1083,7 +1083,9 @@ Namespace Objects
                             ob.ObjectData.Rows(0)("SteamPassword") = String.Empty
                             ob.ObjectData.Rows(0)("SteamGuardCode") = String.Empty
                         End If
-                        dataSet.Tables.Add(ob.ObjectData)
+                        ' GameCmdLines and GameBukGetConfig map one FileOptions row, so a second
+                        ' object of a table already added holds that same row and is left out.
+                        If Not dataSet.Tables.Contains(ob.ObjectData.TableName) Then dataSet.Tables.Add(ob.ObjectData)
                     ElseIf GetType(SolneZa.SDK.Objects.ObjectList).IsAssignableFrom(p.PropertyType) AndAlso p.Name <> "AllScripts" Then
                         Dim list As SolneZa.SDK.Objects.ObjectList = CType(p.GetValue(Me), SolneZa.SDK.Objects.ObjectList)
                         If list.Count > 0 Then
@@ -1095,8 +1097,8 @@ Namespace Objects
                             If ob.ObjectData.DataSet IsNot Nothing Then
                                 ob.ObjectData.DataSet.Tables.Remove(ob.ObjectData)
                             End If
-                            If Not ob.UseApplicationDataField And ob.ObjectData.Columns.Contains("AppData") Then
-                                ob.ObjectData.Columns.Remove("AppData")
+                            If Not ob.UseApplicationDataField And ob.ObjectData.Columns.Contains("app_data") Then
+                                ob.ObjectData.Columns.Remove("app_data")
                             End If
                             ' A DataSet cannot hold two tables with one name. When a later list
                             ' uses a table name already present, its rows are copied into the
@@ -1125,8 +1127,8 @@ Namespace Objects
                     If p.ObjectData.DataSet IsNot Nothing Then
                         p.ObjectData.DataSet.Tables.Remove(p.ObjectData)
                     End If
-                    If Not p.UseApplicationDataField And p.ObjectData.Columns.Contains("AppData") Then
-                        p.ObjectData.Columns.Remove("AppData")
+                    If Not p.UseApplicationDataField And p.ObjectData.Columns.Contains("app_data") Then
+                        p.ObjectData.Columns.Remove("app_data")
                     End If
                     dataSet.Tables.Add(p.ObjectData)
                 End If
@@ -1139,8 +1141,8 @@ Namespace Objects
                     If v.ObjectData.DataSet IsNot Nothing Then
                         v.ObjectData.DataSet.Tables.Remove(v.ObjectData)
                     End If
-                    If Not v.UseApplicationDataField And v.ObjectData.Columns.Contains("AppData") Then
-                        v.ObjectData.Columns.Remove("AppData")
+                    If Not v.UseApplicationDataField And v.ObjectData.Columns.Contains("app_data") Then
+                        v.ObjectData.Columns.Remove("app_data")
                     End If
                     dataSet.Tables.Add(v.ObjectData)
                 End If
@@ -1154,8 +1156,8 @@ Namespace Objects
                     If v.ObjectData.DataSet IsNot Nothing Then
                         v.ObjectData.DataSet.Tables.Remove(v.ObjectData)
                     End If
-                    If Not v.UseApplicationDataField And v.ObjectData.Columns.Contains("AppData") Then
-                        v.ObjectData.Columns.Remove("AppData")
+                    If Not v.UseApplicationDataField And v.ObjectData.Columns.Contains("app_data") Then
+                        v.ObjectData.Columns.Remove("app_data")
                     End If
 
                     If serviceDt Is Nothing Then
@@ -1184,8 +1186,8 @@ Namespace Objects
                             If form.ObjectData.DataSet IsNot Nothing Then
                                 form.ObjectData.DataSet.Tables.Remove(form.ObjectData)
                             End If
-                            If Not form.UseApplicationDataField And form.ObjectData.Columns.Contains("AppData") Then
-                                form.ObjectData.Columns.Remove("AppData")
+                            If Not form.UseApplicationDataField And form.ObjectData.Columns.Contains("app_data") Then
+                                form.ObjectData.Columns.Remove("app_data")
                             End If
 
                             If dataSet.Tables.Contains(form.ObjectData.TableName) Then
@@ -1208,8 +1210,8 @@ Namespace Objects
                             If formItem.ObjectData.DataSet IsNot Nothing Then
                                 formItem.ObjectData.DataSet.Tables.Remove(formItem.ObjectData)
                             End If
-                            If Not formItem.UseApplicationDataField And formItem.ObjectData.Columns.Contains("AppData") Then
-                                formItem.ObjectData.Columns.Remove("AppData")
+                            If Not formItem.UseApplicationDataField And formItem.ObjectData.Columns.Contains("app_data") Then
+                                formItem.ObjectData.Columns.Remove("app_data")
                             End If
                             If dataSet.Tables.Contains(formItem.ObjectData.TableName) Then
                                 ' The loop reuses formItem. Each item's row is taken at its own
@@ -2959,16 +2961,16 @@ Namespace Objects
                         ' The key removed is PermissionKeyName followed by ".DCAllowGameEdit".
                         ' Without the DcSettings flag, the imported game does not take over that
                         ' value.
-                        Dim field As New SolneZa.SDK.Database.XmlField(CStr(ds.Tables("GameHosting_Games").Rows(0)("AppData")))
+                        Dim field As New SolneZa.SDK.Database.XmlField(CStr(ds.Tables("GameHosting_Games").Rows(0)("app_data")))
                         field.RemoveValue(String.Format("{0}.DCAllowGameEdit", PermissionKeyName))
-                        ds.Tables("GameHosting_Games").Rows(0)("AppData") = field.ToString()
+                        ds.Tables("GameHosting_Games").Rows(0)("app_data") = field.ToString()
                     End If
                     If Not SolneZa.SDK.Misc.Flags.ContainsFlag(options.ImportFeatures, GameImportFeatures.DcGameExport) Then
-                        Dim field As New SolneZa.SDK.Database.XmlField(CStr(ds.Tables("GameHosting_Games").Rows(0)("AppData")))
+                        Dim field As New SolneZa.SDK.Database.XmlField(CStr(ds.Tables("GameHosting_Games").Rows(0)("app_data")))
                         ' The same rule applies to ".DCAllowGameExport" when the DcGameExport flag
                         ' is absent.
                         field.RemoveValue(String.Format("{0}.DCAllowGameExport", PermissionKeyName))
-                        ds.Tables("GameHosting_Games").Rows(0)("AppData") = field.ToString()
+                        ds.Tables("GameHosting_Games").Rows(0)("app_data") = field.ToString()
                     End If
 
                     If newGame Then
@@ -3206,9 +3208,9 @@ Namespace Objects
                             If newGame Then
                                 ' Generating a new ID so that this isn't a constant value for exported Services
                                 Try
-                                    Dim field As New SolneZa.SDK.Database.XmlField(CStr(obRow("AppData")))
+                                    Dim field As New SolneZa.SDK.Database.XmlField(CStr(obRow("app_data")))
                                     field("GuidMap") = System.Guid.NewGuid().ToString()
-                                    obRow("AppData") = field.ToString()
+                                    obRow("app_data") = field.ToString()
                                 Catch
                                     ' Didn't exist before, keep going.
                                 End Try
@@ -3757,7 +3759,7 @@ Namespace Objects
 
         ''' <summary>
         ''' Runs only when RowStatus is InsertOnly and the game is not a template. It refuses the
-        ''' save when any GameHosting_Services row references this GameId. The constructor sets
+        ''' save when any gsp_Services row (the services table) references this GameId. The constructor sets
         ''' AlwaysSave, so the check applies only after RowStatus is changed.
         ''' </summary>
         Protected Overrides Sub ValidateDataFields()
@@ -3766,7 +3768,7 @@ Namespace Objects
                 Dim dbman As SolneZa.Interfaces.Database.IDatabaseProvider = Me.GetDatabaseManager()
                 If dbman Is Nothing Then dbman = SolneZa.SDK.Database.DatabaseManager.CreateDatabaseManager()
                 Dim tables As New SolneZa.Interfaces.Database.TableList()
-                tables.Add("GameHosting_Services")
+                tables.Add("gsp_Services")
                 Dim where As New SolneZa.Interfaces.Database.WhereList()
                 where.Add("GameId", GameId)
                 If dbman.TableSelect(tables, where).Rows.Count > 0 Then
@@ -3816,7 +3818,7 @@ Namespace Objects
                 Dim dbman As SolneZa.Interfaces.Database.IDatabaseProvider = Me.GetDatabaseManager()
                 If dbman Is Nothing Then dbman = SolneZa.SDK.Database.DatabaseManager.CreateDatabaseManager()
                 Dim tables As New SolneZa.Interfaces.Database.TableList()
-                tables.Add("GameHosting_Services")
+                tables.Add("gsp_Services")
                 Dim where As New SolneZa.Interfaces.Database.WhereList()
                 where.Add("GameId", GameId)
                 If dbman.TableSelect(tables, where).Rows.Count > 0 Then

@@ -276,13 +276,12 @@ Namespace Objects
             AdvancedSort.Add("ViewOrder")
             AdvancedSort.Add("RelativePath")
 
-            ' ModId is read from DynamicForms, joined where GameFiles.FileId equals DynamicFormId.
-            ' Each config file therefore has a dynamic form with the same id; PostDelete relies on
-            ' this.
-            SelectColumns = Database.GetSelectColumnsFromArray("GameFiles.FileId,GameId,DynamicForms.ModId,RelativePath,Description,ViewOrder,ValueTable,ConfigEditor,ReadValues,HideReadFailureMessage,UpdateAutomatically,HidePath".Split(",".ToCharArray()))
+            ' The join on GameFiles.FileId = DynamicFormId means each config file has a dynamic
+            ' form with the same id; PostDelete relies on this.
+            SelectColumns = Database.GetSelectColumnsFromArray("GameFiles.FileId,GameId,GameFiles.ModId,RelativePath,Description,ViewOrder,ValueTable,ConfigEditor,ReadValues,HideReadFailureMessage,UpdateAutomatically,HidePath".Split(",".ToCharArray()))
             SelectTables.Add("DynamicForms")
             SelectTables.Add("GameFiles")
-            SelectWhere.Add("GameFiles.FileId", ColumnOperator.Equal, "DynamicForms.DynamicFormId")
+            SelectWhere.Add("GameFiles.FileId", ColumnOperator.TableEqual, "DynamicForms.DynamicFormId")
 
             RowStatus = RowStatus.[New]
         End Sub
@@ -554,13 +553,13 @@ Namespace Objects
 
         ''' <summary>
         ''' Removes the dynamic form tied to this file. It is matched by this type's name, a source
-        ''' id of "gameId.fileId" (e.g. "12.5"), and DynamicFormId equal to FileId. Nothing happens
+        ''' id of "gameId_fileId" (e.g. "12_5"), as the import writes it, and DynamicFormId equal to FileId. Nothing happens
         ''' if no form is found.
         ''' </summary>
         Protected Overrides Sub PostDelete()
             Dim form As New DynamicForm()
             form.Source = Me.GetType.ToString()
-            form.SourceId = CStr(Me.GameId) & "." & CStr(Me.FileId)
+            form.SourceId = CStr(Me.GameId) & "_" & CStr(Me.FileId)
             form.DynamicFormId = Me.FileId
 
             If form.Find() Then

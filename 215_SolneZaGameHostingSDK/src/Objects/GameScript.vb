@@ -18,7 +18,7 @@ Namespace Objects
         Public Sub New()
             MyBase.New()
             MyBase.TableName = "avail_game_script"
-            MyBase.KeyColumns = "game_id, script_id".Split(",")
+            MyBase.KeyColumns = "game_id,script_id".Split(",")
 
             ' default values
             SetValue("game_id", -1)

@@ -896,7 +896,7 @@ Namespace Database
                                     Throw New NotImplementedException("Conversion type of value to SQL type is not implemented yet: " & value.GetType().ToString())
                                 End If
 
-                                sbWhere.AppendFormat("{0}={1}", primaryKeyValue.ColumnName, valueQuoted)
+                                sbWhere.AppendFormat("{0}={1}", QuoteColumnName(primaryKeyValue.ColumnName), valueQuoted)
                             Next
 
                             Dim sql = sbWhere.ToString()
@@ -940,7 +940,7 @@ Namespace Database
 
             For i = 0 To row.Table.Columns.Count - 1
                 If i > 0 Then sqlBuilder.Append(",")
-                sqlBuilder.Append(row.Table.Columns(i).ColumnName)
+                sqlBuilder.Append(QuoteColumnName(row.Table.Columns(i).ColumnName))
             Next
             sqlBuilder.Append(")VALUES(")
             For i = 0 To row.Table.Columns.Count - 1
@@ -1029,22 +1029,22 @@ Namespace Database
 
                         If Row.Item(i).GetType().Equals(GetType(String)) Then 'String
                             sqlColumnValues &=
-                                $"{Row.Table.Columns(i).ColumnName}={StringQuote}{PrepareSqlValue(CStr(Row.Item(i)))}{StringQuote}"
+                                $"{QuoteColumnName(Row.Table.Columns(i).ColumnName)}={StringQuote}{PrepareSqlValue(CStr(Row.Item(i)))}{StringQuote}"
                         ElseIf Row.Item(i).GetType().Equals(GetType(DateTime)) Then 'Date
                             sqlColumnValues &=
-                                $"{Row.Table.Columns(i).ColumnName}={DateTimeStartQuote}{CDate(Row.Item(i)).ToString(DateTimeFormat, CultureInfo.InvariantCulture.DateTimeFormat)}{DateTimeEndQuote}"
+                                $"{QuoteColumnName(Row.Table.Columns(i).ColumnName)}={DateTimeStartQuote}{CDate(Row.Item(i)).ToString(DateTimeFormat, CultureInfo.InvariantCulture.DateTimeFormat)}{DateTimeEndQuote}"
                         ElseIf Row.Item(i).GetType().Equals(GetType(Integer)) Then 'Integer
-                            sqlColumnValues &= $"{Row.Table.Columns(i).ColumnName}={Row.Item(i).ToString}"
+                            sqlColumnValues &= $"{QuoteColumnName(Row.Table.Columns(i).ColumnName)}={Row.Item(i).ToString}"
                         ElseIf Row.Item(i).GetType().Equals(GetType(UInteger)) Or
                                Row.Item(i).GetType().Equals(GetType(Long)) Or
                                Row.Item(i).GetType().Equals(GetType(Long)) _
                             Or Row.Item(i).GetType().Equals(GetType(ULong)) Then
-                            sqlColumnValues &= $"{Row.Table.Columns(i).ColumnName}={Row.Item(i).ToString}"
+                            sqlColumnValues &= $"{QuoteColumnName(Row.Table.Columns(i).ColumnName)}={Row.Item(i).ToString}"
                         ElseIf Row.Item(i).GetType().Equals(GetType(Double)) Then 'Double
                             sqlColumnValues &=
-                                $"{Row.Table.Columns(i).ColumnName}={CDbl(Row.Item(i)).ToString("############0.0#########", CultureInfo.InvariantCulture)}"
+                                $"{QuoteColumnName(Row.Table.Columns(i).ColumnName)}={CDbl(Row.Item(i)).ToString("############0.0#########", CultureInfo.InvariantCulture)}"
                         ElseIf Row.Item(i).GetType().Equals(GetType(DBNull)) Then
-                            sqlColumnValues &= $"{Row.Table.Columns(i).ColumnName}={NullValue}"
+                            sqlColumnValues &= $"{QuoteColumnName(Row.Table.Columns(i).ColumnName)}={NullValue}"
                         Else
                             Throw New NotImplementedException(
                                 "Conversion type of value to SQL type is not implemented yet: " &
@@ -1267,7 +1267,7 @@ Namespace Database
                         And Not whereInfo.Column.FormatNumeric _
                         And Not whereInfo.Column.FormatString Then
                         If whereInfo.Column.ColumnName IsNot Nothing Then
-                            builder.Append(whereInfo.Column.ColumnName.ToString).Append(operatorValue)
+                            builder.Append(QuoteColumnName(whereInfo.Column.ColumnName.ToString)).Append(operatorValue)
                         Else
                             builder.Append(NullValue).Append(operatorValue)
                         End If
@@ -1298,6 +1298,14 @@ Namespace Database
                 builder.Append(")"c)
             End If
             Return builder
+        End Function
+
+        ''' <summary>
+        ''' A column name as the statements write it. Providers whose engine reserves words that the
+        ''' objects use as column names (xpermissions.key) quote it; the default writes it as it is.
+        ''' </summary>
+        Protected Overridable Function QuoteColumnName(ByVal columnName As String) As String
+            Return columnName
         End Function
 
         Protected Overridable Function AppendRightWhere(ByVal columnOperator As ColumnOperator, ByVal rightValue As Object) _
@@ -1336,7 +1344,7 @@ Namespace Database
                         And Not column.FormatNumeric _
                         And Not column.FormatString Then
                         currentStep = 7
-                        builder.Append(CStr(column.ColumnName))
+                        builder.Append(QuoteColumnName(CStr(column.ColumnName)))
 
                         currentStep = 8
                         If Not String.IsNullOrEmpty(column.Alias) Then
@@ -1468,7 +1476,7 @@ Namespace Database
                     And Not orderInfo.Column.FormatDateTime _
                     And Not orderInfo.Column.FormatNumeric _
                     And Not orderInfo.Column.FormatString Then
-                    builder.Append(orderInfo.Column.ColumnName.ToString())
+                    builder.Append(QuoteColumnName(orderInfo.Column.ColumnName.ToString()))
                 Else
                     ColumnInfoToString(builder, orderInfo.Column, ColumnOperator.Equal)
                 End If

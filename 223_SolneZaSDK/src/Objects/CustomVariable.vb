@@ -124,9 +124,9 @@ Public Class CustomVariable
         End Get
         Set(ByVal Value As String)
             If String.IsNullOrEmpty(Value) Then Throw New ArgumentNullException("Name")
-            ' The name is wrapped as a variable token, e.g. "Port" becomes "%Port%". The parser
-            ' must recognize it, so leading or trailing % signs must not be passed.
-            Dim ip As New InputParser(String.Format("%{0}%", Value))
+            ' The name is wrapped as a custom variable token, e.g. "Port" becomes "![Port]". The
+            ' parser must recognize it, so only letters, digits and underscores pass.
+            Dim ip As New InputParser(String.Format(InputParser.CustomVariableFormat, Value))
             If ip.CustomVariables.Length = 0 Then Throw New Exception(Resources.Objects.CustomVariable.Message_NameNotValidFormat(Value))
             SetValue("Name", Value)
         End Set
