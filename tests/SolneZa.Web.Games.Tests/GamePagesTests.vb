@@ -88,8 +88,15 @@ Public Class GamePagesTests
     End Sub
 
     <MariaDbFact>
-    Public Sub MapAndUpdate_AreAddedToTheGame()
+    Public Sub ModMapAndUpdate_AreAddedToTheGame()
         Dim game = CreateGame("Maps Test")
+        Request("GameId=" & game.GameId)
+        Dim modPage = WithControls(New GameModDetails())
+        SetText(modPage, "TextBoxModName", "Counter-Strike Source")
+        SetText(modPage, "TextBoxLinFile", "css.tar.gz")
+        Field(Of RadioButton)(modPage, "RadioButtonDefaultValues").Checked = True
+        Run(modPage, "SaveMod")
+
         Request("cgid=" & game.GameId)
         Dim mapPage = WithControls(New GameMapDetails())
         Field(Of DropDownList)(mapPage, "DropDownListType").Items.Add(New ListItem("CompressedMapFiles", "1"))
@@ -104,6 +111,9 @@ Public Class GamePagesTests
         Run(updatePage, "SaveUpdate")
 
         Dim stored As New Game(game.GameId)
+        Dim gameMod = stored.Mods.Cast(Of GameMod)().Single()
+        Assert.Equal({"Counter-Strike Source", "css.tar.gz"}, {gameMod.Name, gameMod.LinuxFileName})
+        Assert.Equal(InstallType.DefaultValues, gameMod.InstallType)
         Assert.Equal({"Classic maps"}, stored.MapPacks.Cast(Of GameMapPack)().Select(Function(m) m.Name))
         Assert.Equal({"metamod.tar.gz"}, stored.Updates.Cast(Of GameUpdate)().Select(Function(u) u.LinuxFileName))
     End Sub

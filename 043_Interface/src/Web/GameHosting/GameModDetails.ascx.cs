@@ -116,5 +116,165 @@ namespace Web.GameHosting
         protected Web.Base.Grid GridRemoveLines;
 
         #endregion
+
+        protected override void OnLoad(System.EventArgs e)
+        {
+            base.OnLoad(e);
+            switch (PostedToolBarCommand())
+            {
+                case "save": SaveMod(); break;
+                case "delete": DeleteMod(); break;
+            }
+            if (!IsPostBack) ShowMod();
+        }
+
+        /// <summary>The tool bar button ("save", "delete") whose index the tool bar posted back, or "".</summary>
+        private string PostedToolBarCommand()
+        {
+            if (!IsPostBack || TabToolBar1 == null || TabToolBar1.ToolBar == null) return string.Empty;
+            if (Request.Form["__EVENTTARGET"] != TabToolBar1.ToolBar.UniqueID) return string.Empty;
+            int index;
+            if (!int.TryParse(Request.Form["__EVENTARGUMENT"], out index) || index < 0 || index >= TabToolBar1.ToolBar.Items.Count) return string.Empty;
+            return TabToolBar1.ToolBar.Items[index].Value;
+        }
+
+        private SolneZa.SDK.Web.UI.Message ToolBarMessage
+        {
+            get { return TabToolBar1 == null ? null : TabToolBar1.FindControl("Message1") as SolneZa.SDK.Web.UI.Message; }
+        }
+
+        /// <summary>The game's other mods and its updates, to pick required and incompatible ones from.</summary>
+        private void FillLists(int gameId)
+        {
+            if (ListBoxRequiredMods.Items.Count > 0) return;
+            foreach (SolneZa.GameHosting.SDK.Objects.GameMod other in SolneZa.GameHosting.SDK.Objects.GameMod.GetMods(gameId))
+            {
+                ListBoxRequiredMods.Items.Add(new System.Web.UI.WebControls.ListItem(other.Name, other.ModId.ToString()));
+                ListBoxIncompatibleMods.Items.Add(new System.Web.UI.WebControls.ListItem(other.Name, other.ModId.ToString()));
+            }
+            foreach (SolneZa.GameHosting.SDK.Objects.GameUpdate update in SolneZa.GameHosting.SDK.Objects.GameUpdate.GetUpdates(gameId))
+                ListBoxRequiredUpdates.Items.Add(new System.Web.UI.WebControls.ListItem(update.Name, update.UpdateId.ToString()));
+        }
+
+        private static void Select(System.Web.UI.WebControls.ListBox list, int[] ids)
+        {
+            foreach (System.Web.UI.WebControls.ListItem item in list.Items)
+                item.Selected = System.Array.IndexOf(ids ?? new int[0], int.Parse(item.Value)) >= 0;
+        }
+
+        private static int[] Selected(System.Web.UI.WebControls.ListBox list)
+        {
+            var ids = new System.Collections.Generic.List<int>();
+            foreach (System.Web.UI.WebControls.ListItem item in list.Items)
+                if (item.Selected) ids.Add(int.Parse(item.Value));
+            return ids.ToArray();
+        }
+
+        /// <summary>Fills the form from the mod that the query string names (GameId, ModId).</summary>
+        private void ShowMod()
+        {
+            var game = SolneZa.GameHosting.SDK.Objects.Game.GetSelectedGame();
+            if (game != null) FillLists(game.GameId);
+            var mod = SolneZa.GameHosting.SDK.Objects.GameMod.GetSelectedMod();
+            if (mod == null) return;
+            TextBoxModName.Text = mod.Name;
+            TextBoxImageUrl.Text = mod.ImageUrl;
+            TextBoxModGroup.Text = mod.GroupName;
+            TextBoxComments.Text = mod.Comments;
+            NumericTextBoxIncrementalVersion.Value = mod.Version;
+            TextBoxInstallMessage.Text = mod.PostInstallMessage;
+            TextBoxHomePage.Text = mod.HomePageUrl;
+            TextBoxHelp.Text = mod.HelpUrl;
+            TextBoxWinFile.Text = mod.WindowsFileName;
+            TextBoxLinFile.Text = mod.LinuxFileName;
+            TextBoxExtractPath.Text = mod.ExtractPath;
+            TextBoxCommandLine.Text = mod.CommandLine;
+            Select(ListBoxRequiredMods, mod.RequiredMods);
+            Select(ListBoxIncompatibleMods, mod.IncompatibleMods);
+            Select(ListBoxRequiredUpdates, mod.RequiredUpdates);
+            var both = SolneZa.GameHosting.SDK.Objects.InstallType.DefaultValues | SolneZa.GameHosting.SDK.Objects.InstallType.ConfigEditor;
+            RadioButtonBoth.Checked = (mod.InstallType & both) == both;
+            RadioButtonDefaultValues.Checked = (mod.InstallType & both) == SolneZa.GameHosting.SDK.Objects.InstallType.DefaultValues;
+            RadioButtonConfigEditor.Checked = (mod.InstallType & both) == SolneZa.GameHosting.SDK.Objects.InstallType.ConfigEditor;
+            RadioButtonSilent.Checked = (mod.InstallType & both) == 0;
+            CheckBoxInstalledByDefault.Checked = mod.DefaultInstall;
+            CheckBoxAlwaysUpdate.Checked = mod.UpdateAlwaysVisible;
+            CheckBoxUninstallable.Checked = mod.Uninstallable;
+            CheckBoxDisableRestart.Checked = mod.DisableRestart;
+            CheckBoxUserAccess.Checked = mod.UserAccess;
+            CheckBoxResellerAccess.Checked = mod.ResellerAccess;
+            CheckBoxSubAdminAccess.Checked = mod.SubAdminAccess;
+        }
+
+        /// <summary>Saves the form as the selected mod, or as a new mod of the selected game.</summary>
+        protected SolneZa.GameHosting.SDK.Objects.GameMod SaveMod()
+        {
+            var message = ToolBarMessage;
+            try
+            {
+                Page.Validate();
+                if (!Page.IsValid) return null;
+                var mod = SolneZa.GameHosting.SDK.Objects.GameMod.GetSelectedMod();
+                if (mod == null)
+                {
+                    mod = new SolneZa.GameHosting.SDK.Objects.GameMod();
+                    mod.GameId = SolneZa.GameHosting.SDK.Objects.Game.GetSelectedGame().GameId;
+                    mod.GenerateKey();
+                }
+                mod.Name = TextBoxModName.Text;
+                mod.ImageUrl = TextBoxImageUrl.Text;
+                mod.GroupName = TextBoxModGroup.Text;
+                mod.Comments = TextBoxComments.Text;
+                mod.Version = NumericTextBoxIncrementalVersion.IntegerValue;
+                mod.PostInstallMessage = TextBoxInstallMessage.Text;
+                mod.HomePageUrl = TextBoxHomePage.Text;
+                mod.HelpUrl = TextBoxHelp.Text;
+                mod.WindowsFileName = TextBoxWinFile.Text;
+                mod.LinuxFileName = TextBoxLinFile.Text;
+                mod.ExtractPath = TextBoxExtractPath.Text;
+                mod.CommandLine = TextBoxCommandLine.Text;
+                mod.RequiredMods = Selected(ListBoxRequiredMods);
+                mod.IncompatibleMods = Selected(ListBoxIncompatibleMods);
+                mod.RequiredUpdates = Selected(ListBoxRequiredUpdates);
+                var installType = SolneZa.GameHosting.SDK.Objects.InstallType.Silent;
+                if (RadioButtonBoth.Checked || RadioButtonDefaultValues.Checked) installType |= SolneZa.GameHosting.SDK.Objects.InstallType.DefaultValues;
+                if (RadioButtonBoth.Checked || RadioButtonConfigEditor.Checked) installType |= SolneZa.GameHosting.SDK.Objects.InstallType.ConfigEditor;
+                mod.InstallType = installType;
+                mod.DefaultInstall = CheckBoxInstalledByDefault.Checked;
+                mod.UpdateAlwaysVisible = CheckBoxAlwaysUpdate.Checked;
+                mod.Uninstallable = CheckBoxUninstallable.Checked;
+                mod.DisableRestart = CheckBoxDisableRestart.Checked;
+                mod.UserAccess = CheckBoxUserAccess.Checked;
+                mod.ResellerAccess = CheckBoxResellerAccess.Checked;
+                mod.SubAdminAccess = CheckBoxSubAdminAccess.Checked;
+                mod.Save();
+                if (message != null)
+                {
+                    try { message.ShowMessage(SolneZa.GameHosting.SDK.Resources.Objects.GameMod.Message_Saved); }
+                    // The SDK's message texts are hidden resources (not in the source).
+                    catch (System.Resources.MissingManifestResourceException) { }
+                }
+                return mod;
+            }
+            catch (System.Exception ex)
+            {
+                if (message == null) throw;
+                message.ShowErrorMessage(ex);
+                return null;
+            }
+        }
+
+        protected void DeleteMod()
+        {
+            try
+            {
+                SolneZa.GameHosting.SDK.Objects.GameMod.GetSelectedMod().Delete();
+                Response.Redirect("~/Interface/GameHosting/EditGame.aspx?gameid=" + Request.QueryString["GameId"], false);
+            }
+            catch (System.Exception ex)
+            {
+                ToolBarMessage.ShowErrorMessage(ex);
+            }
+        }
     }
 }
