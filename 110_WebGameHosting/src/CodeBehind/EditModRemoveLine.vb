@@ -18,4 +18,57 @@ Public Class EditModRemoveLine
     Protected WithEvents ButtonDelete As SolneZa.SDK.Web.UI.Button
     Protected WithEvents ButtonCancel As SolneZa.SDK.Web.UI.Button
 
+
+    ''' <summary>The line of the selected mod (GameId, ModId) that the query string's id names, or Nothing for a new one.</summary>
+    Private Function FindLine(ByVal gameMod As SolneZa.GameHosting.SDK.Objects.GameMod) As SolneZa.GameHosting.SDK.Objects.GameModRemoveLine
+        Return gameMod.RemoveLines.FirstOrDefault(Function(l) l.Id = Request.QueryString("id"))
+    End Function
+
+    Private Sub Page_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
+        If DropDownOperatingSystem.Items.Count = 0 Then
+            For Each os As SolneZa.SDK.Objects.OperatingSystem In [Enum].GetValues(GetType(SolneZa.SDK.Objects.OperatingSystem))
+                DropDownOperatingSystem.Items.Add(New System.Web.UI.WebControls.ListItem(os.ToString(), CStr(CInt(os))))
+            Next
+            For Each lineEvent As SolneZa.GameHosting.SDK.Objects.AddLineEvent In [Enum].GetValues(GetType(SolneZa.GameHosting.SDK.Objects.AddLineEvent))
+                DropDownListEvent.Items.Add(New System.Web.UI.WebControls.ListItem(lineEvent.ToString(), CStr(CInt(lineEvent))))
+            Next
+        End If
+        If IsPostBack Then Return
+        Dim line As SolneZa.GameHosting.SDK.Objects.GameModRemoveLine = FindLine(SolneZa.GameHosting.SDK.Objects.GameMod.GetSelectedMod())
+        ButtonDelete.Visible = line IsNot Nothing
+        If line Is Nothing Then Return
+        DropDownOperatingSystem.SelectedValue = CStr(CInt(line.OperatingSystem))
+        DropDownListEvent.SelectedValue = CStr(CInt(line.Event))
+        TextBoxFile.Text = line.File
+        TextBoxFindLine.Text = line.FindLine
+        CheckBoxRegEx.Checked = line.IsRegEx
+        CheckBoxError.Checked = line.ErrorOnFailure
+    End Sub
+
+    ''' <summary>Adds the line to the mod's remove lines, or changes the one the query string names.</summary>
+    Protected Sub ButtonApply_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ButtonApply.Click
+        Dim gameMod As SolneZa.GameHosting.SDK.Objects.GameMod = SolneZa.GameHosting.SDK.Objects.GameMod.GetSelectedMod()
+        Dim lines As List(Of SolneZa.GameHosting.SDK.Objects.GameModRemoveLine) = gameMod.RemoveLines.ToList()
+        Dim line As SolneZa.GameHosting.SDK.Objects.GameModRemoveLine = FindLine(gameMod)
+        If line Is Nothing Then
+            line = New SolneZa.GameHosting.SDK.Objects.GameModRemoveLine()
+            line.Id = Guid.NewGuid().ToString()
+            lines.Add(line)
+        End If
+        line.OperatingSystem = CType(CInt(DropDownOperatingSystem.SelectedValue), SolneZa.SDK.Objects.OperatingSystem)
+        line.Event = CType(CInt(DropDownListEvent.SelectedValue), SolneZa.GameHosting.SDK.Objects.AddLineEvent)
+        line.File = TextBoxFile.Text
+        line.FindLine = TextBoxFindLine.Text
+        line.IsRegEx = CheckBoxRegEx.Checked
+        line.ErrorOnFailure = CheckBoxError.Checked
+        gameMod.RemoveLines = lines.ToArray()
+        gameMod.Save()
+    End Sub
+
+    Protected Sub ButtonDelete_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ButtonDelete.Click
+        Dim gameMod As SolneZa.GameHosting.SDK.Objects.GameMod = SolneZa.GameHosting.SDK.Objects.GameMod.GetSelectedMod()
+        gameMod.RemoveLines = gameMod.RemoveLines.Where(Function(l) l.Id <> Request.QueryString("id")).ToArray()
+        gameMod.Save()
+    End Sub
+
 End Class

@@ -24,4 +24,62 @@ Public Class GameKeyDetails
     Protected WithEvents RadMultiPageKeyDetails As Telerik.Web.UI.RadMultiPage
     Protected WithEvents PanelContainer As SolneZa.SDK.Web.UI.Panel
 
+
+    Private Sub Page_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
+        Select Case ToolBarCommand.GetPostedCommand(Page, TabToolBar1)
+            Case "save"
+                SaveKey()
+            Case "delete"
+                DeleteKey()
+        End Select
+        If Not IsPostBack Then ShowKey()
+    End Sub
+
+    ''' <summary>Fills the form from the key that the query string names (cgid, keyid).</summary>
+    Private Sub ShowKey()
+        Dim key As SolneZa.GameHosting.SDK.Objects.GameKey = SolneZa.GameHosting.SDK.Objects.GameKey.GetSelectedKey()
+        If key Is Nothing Then Return
+        TextBoxKey.Text = key.Key
+        If DropDownListServerIps.Items.FindByValue(key.IpAddress) Is Nothing Then DropDownListServerIps.Items.Add(key.IpAddress)
+        DropDownListServerIps.SelectedValue = key.IpAddress
+        CheckBoxHide.Checked = key.Hide
+        CheckBoxReusable.Checked = key.Reusable
+        CheckBoxAssigned.Checked = key.Assigned
+    End Sub
+
+    ''' <summary>Saves the form as the selected key, or as a new key of the game that cgid names.</summary>
+    Protected Function SaveKey() As SolneZa.GameHosting.SDK.Objects.GameKey
+        Dim message As SolneZa.SDK.Web.UI.Message = ToolBarCommand.GetMessage(TabToolBar1)
+        Try
+            Page.Validate()
+            If Not Page.IsValid Then Return Nothing
+            Dim key As SolneZa.GameHosting.SDK.Objects.GameKey = SolneZa.GameHosting.SDK.Objects.GameKey.GetSelectedKey()
+            If key Is Nothing Then
+                key = New SolneZa.GameHosting.SDK.Objects.GameKey()
+                key.GameId = CInt(If(Request.QueryString("cgid"), CStr(SolneZa.GameHosting.SDK.Objects.Game.GetSelectedGame().GameId)))
+                key.GenerateKey()
+            End If
+            key.Key = TextBoxKey.Text
+            key.IpAddress = DropDownListServerIps.SelectedValue
+            key.Hide = CheckBoxHide.Checked
+            key.Reusable = CheckBoxReusable.Checked
+            key.Save()
+            ToolBarCommand.ShowSdkMessage(message, Function() SolneZa.GameHosting.SDK.Resources.Objects.GameKey.Message_Saved)
+            Return key
+        Catch ex As Exception
+            If message Is Nothing Then Throw
+            message.ShowErrorMessage(ex)
+            Return Nothing
+        End Try
+    End Function
+
+    Protected Sub DeleteKey()
+        Try
+            SolneZa.GameHosting.SDK.Objects.GameKey.GetSelectedKey().Delete()
+            Response.Redirect("~/Interface/GameHosting/GameKeys.aspx?cgid=" & Request.QueryString("cgid"), False)
+        Catch ex As Exception
+            ToolBarCommand.GetMessage(TabToolBar1).ShowErrorMessage(ex)
+        End Try
+    End Sub
+
 End Class

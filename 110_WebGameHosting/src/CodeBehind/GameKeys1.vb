@@ -15,4 +15,25 @@ Public Class GameKeys1
     Protected WithEvents HyperLinkCancel As SolneZa.SDK.Web.UI.HyperLink
     Protected WithEvents PanelImport As SolneZa.SDK.Web.UI.Panel
 
+
+    ''' <summary>
+    ''' Adds one key of the game that cgid names for every line of the import box, hidden and
+    ''' reusable as the boxes say; the import panel then closes.
+    ''' </summary>
+    Protected Sub LinkButtonImport_Click(ByVal sender As Object, ByVal e As EventArgs) Handles LinkButtonImport.Click
+        Dim gameId As Integer = CInt(If(Request.QueryString("cgid"), CStr(SolneZa.GameHosting.SDK.Objects.Game.GetSelectedGame().GameId)))
+        For Each line As String In TextBoxKeys.Text.Split(New String() {vbCrLf, vbLf}, StringSplitOptions.RemoveEmptyEntries)
+            If line.Trim() = String.Empty Then Continue For
+            Dim key As New SolneZa.GameHosting.SDK.Objects.GameKey()
+            key.GameId = gameId
+            key.GenerateKey()
+            key.Key = line.Trim()
+            key.Hide = CheckBoxHide.Checked
+            key.Reusable = CheckBoxReusable.Checked
+            key.Save()
+        Next
+        TextBoxKeys.Text = String.Empty
+        PanelImport.Visible = False
+    End Sub
+
 End Class

@@ -30,4 +30,69 @@ Public Class GameLinkDetails
     Protected WithEvents PanelGeneralContainer As SolneZa.SDK.Web.UI.Panel
     Protected WithEvents PanelContainer As SolneZa.SDK.Web.UI.Panel
 
+
+    Private Sub Page_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
+        Select Case ToolBarCommand.GetPostedCommand(Page, TabToolBar1)
+            Case "save"
+                SaveLink()
+            Case "delete"
+                DeleteLink()
+        End Select
+        If Not IsPostBack Then ShowLink()
+    End Sub
+
+    ''' <summary>Fills the form from the link that the query string names (cgid, linkid).</summary>
+    Private Sub ShowLink()
+        Dim link As SolneZa.GameHosting.SDK.Objects.GameLink = SolneZa.GameHosting.SDK.Objects.GameLink.GetSelectedLink()
+        If link Is Nothing Then Return
+        TextBoxName.Text = link.Name
+        TextBoxDescription.Text = link.Description
+        TextBoxUrl.Text = link.Url
+        TextBoxStyle.Text = link.Style
+        TextBoxImageUrl.Text = link.ImageUrl
+        NumericTextBoxViewOrder.Value = link.ViewOrder
+        CheckBoxNewWindow.Checked = link.NewPage
+        CheckBoxIframe.Checked = link.OpenInsidePanel
+    End Sub
+
+    ''' <summary>Saves the form as the selected link, or as a new link of the game that cgid names (of the mod modid names).</summary>
+    Protected Function SaveLink() As SolneZa.GameHosting.SDK.Objects.GameLink
+        Dim message As SolneZa.SDK.Web.UI.Message = ToolBarCommand.GetMessage(TabToolBar1)
+        Try
+            Page.Validate()
+            If Not Page.IsValid Then Return Nothing
+            Dim link As SolneZa.GameHosting.SDK.Objects.GameLink = SolneZa.GameHosting.SDK.Objects.GameLink.GetSelectedLink()
+            If link Is Nothing Then
+                link = New SolneZa.GameHosting.SDK.Objects.GameLink()
+                link.GameId = CInt(If(Request.QueryString("cgid"), CStr(SolneZa.GameHosting.SDK.Objects.Game.GetSelectedGame().GameId)))
+                link.ModId = CInt(Val(Request.QueryString("modid")))
+                link.GenerateKey()
+            End If
+            link.Name = TextBoxName.Text
+            link.Description = TextBoxDescription.Text
+            link.Url = TextBoxUrl.Text
+            link.Style = TextBoxStyle.Text
+            link.ImageUrl = TextBoxImageUrl.Text
+            link.ViewOrder = NumericTextBoxViewOrder.IntegerValue
+            link.NewPage = CheckBoxNewWindow.Checked
+            link.OpenInsidePanel = CheckBoxIframe.Checked
+            link.Save()
+            ToolBarCommand.ShowSdkMessage(message, Function() SolneZa.GameHosting.SDK.Resources.Objects.GameLink.Message_Saved)
+            Return link
+        Catch ex As Exception
+            If message Is Nothing Then Throw
+            message.ShowErrorMessage(ex)
+            Return Nothing
+        End Try
+    End Function
+
+    Protected Sub DeleteLink()
+        Try
+            SolneZa.GameHosting.SDK.Objects.GameLink.GetSelectedLink().Delete()
+            Response.Redirect("~/Interface/GameHosting/EditGame.aspx?gameid=" & Request.QueryString("cgid"), False)
+        Catch ex As Exception
+            ToolBarCommand.GetMessage(TabToolBar1).ShowErrorMessage(ex)
+        End Try
+    End Sub
+
 End Class

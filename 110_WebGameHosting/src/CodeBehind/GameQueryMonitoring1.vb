@@ -89,4 +89,57 @@ Public Class GameQueryMonitoring1
     Protected WithEvents PanelContainer As SolneZa.SDK.Web.UI.Panel
     Protected WithEvents RadScriptBlock1 As Telerik.Web.UI.RadScriptBlock
 
+
+    Private Sub Page_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
+        If ToolBarCommand.GetPostedCommand(Page, TabToolBar1) = "save" Then SaveQueryMonitoring()
+        If Not IsPostBack AndAlso SolneZa.GameHosting.SDK.Objects.Game.GetSelectedGame() IsNot Nothing Then ShowQueryMonitoring()
+    End Sub
+
+    ''' <summary>Fills the form from the selected game's monitoring settings (its template's where it has one).</summary>
+    Private Sub ShowQueryMonitoring()
+        Dim monitoring As SolneZa.GameHosting.SDK.Objects.GameQueryMonitoring = SolneZa.GameHosting.SDK.Objects.Game.GetSelectedGame().QueryMonitoring
+        NumericTextBoxQueryInterval.Value = monitoring.QueryInterval
+        NumericTextBoxQueryIntervalRetry.Value = monitoring.QueryIntervalRetry
+        CheckBoxEnableQueryFailureDetection.Checked = monitoring.EnableQueryFailureDetection
+        NumericTextBoxMaxRestarts.Value = monitoring.QueryFailureMaxAllowed
+        CheckBoxEnableSlotDetection.Checked = monitoring.EnableSlotDetection
+        NumericTextBoxAditionalSlotsAllowed.Value = monitoring.SlotDetectionAdditionalSlots
+        CheckBoxEnablePrivateDetection.Checked = monitoring.EnablePrivateDetection
+        CheckBoxEnableBrandDetection.Checked = monitoring.EnableBrandDetection
+        CheckBoxEnableRuleDetection.Checked = monitoring.EnableRuleDetection
+        CheckBoxEnableLiveStats.Checked = monitoring.EnableLiveStats
+        CheckBoxEnableStats.Checked = monitoring.EnableStats
+        NumericTextBoxStatsCollectionInterval.Value = monitoring.StatsInterval
+        NumericTextBoxDetailedStatsMaxDays.Value = monitoring.StatsDetailedMaxDays
+        NumericTextBoxHistoricalStatsMaxDays.Value = monitoring.StatsHistoricalMaxDays
+    End Sub
+
+    Protected Sub SaveQueryMonitoring()
+        Dim message As SolneZa.SDK.Web.UI.Message = ToolBarCommand.GetMessage(TabToolBar1)
+        Try
+            Page.Validate()
+            If Not Page.IsValid Then Return
+            Dim monitoring As SolneZa.GameHosting.SDK.Objects.GameQueryMonitoring = SolneZa.GameHosting.SDK.Objects.Game.GetSelectedGame().QueryMonitoring
+            monitoring.QueryInterval = NumericTextBoxQueryInterval.IntegerValue
+            monitoring.QueryIntervalRetry = NumericTextBoxQueryIntervalRetry.IntegerValue
+            monitoring.EnableQueryFailureDetection = CheckBoxEnableQueryFailureDetection.Checked
+            monitoring.QueryFailureMaxAllowed = NumericTextBoxMaxRestarts.IntegerValue
+            monitoring.EnableSlotDetection = CheckBoxEnableSlotDetection.Checked
+            monitoring.SlotDetectionAdditionalSlots = NumericTextBoxAditionalSlotsAllowed.IntegerValue
+            monitoring.EnablePrivateDetection = CheckBoxEnablePrivateDetection.Checked
+            monitoring.EnableBrandDetection = CheckBoxEnableBrandDetection.Checked
+            monitoring.EnableRuleDetection = CheckBoxEnableRuleDetection.Checked
+            monitoring.EnableLiveStats = CheckBoxEnableLiveStats.Checked
+            monitoring.EnableStats = CheckBoxEnableStats.Checked
+            monitoring.StatsInterval = NumericTextBoxStatsCollectionInterval.IntegerValue
+            monitoring.StatsDetailedMaxDays = NumericTextBoxDetailedStatsMaxDays.IntegerValue
+            monitoring.StatsHistoricalMaxDays = NumericTextBoxHistoricalStatsMaxDays.IntegerValue
+            monitoring.Save()
+            ToolBarCommand.ShowSdkMessage(message, Function() SolneZa.GameHosting.SDK.Resources.Objects.GameQueryMonitoring.Message_Saved)
+        Catch ex As Exception
+            If message Is Nothing Then Throw
+            message.ShowErrorMessage(ex)
+        End Try
+    End Sub
+
 End Class

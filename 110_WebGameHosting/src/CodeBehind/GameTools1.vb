@@ -35,4 +35,17 @@ Public Class GameTools1
     Protected WithEvents RadMultiPageTools As Telerik.Web.UI.RadMultiPage
     Protected WithEvents PanelContainer As SolneZa.SDK.Web.UI.Panel
 
+
+    ''' <summary>
+    ''' Shows the chosen tool's process control: the tool list's values name the place holders
+    ''' (PlaceHolder1 holds the restart, PlaceHolder2 the batch update, and so on); the time row
+    ''' shows when the tool runs at a set time.
+    ''' </summary>
+    Private Sub Page_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
+        For Each holder As Control In New Control() {PlaceHolder1, PlaceHolder2, PlaceHolder3, PlaceHolder5, PlaceHolder6, PlaceHolder7, PlaceHolder8}
+            holder.Visible = holder.ID = "PlaceHolder" & DropDownListTool.SelectedValue
+        Next
+        TRExecuteTime.Visible = RadioButtonExecuteTime.Checked
+    End Sub
+
 End Class

@@ -18,4 +18,13 @@ Public Class ProcessSteamGameDownloader
     Protected WithEvents PlaceHolderSteamLogin As SolneZa.SDK.Web.UI.PlaceHolder
     Protected WithEvents LabelInformation As SolneZa.SDK.Web.UI.Label
 
+
+    ''' <summary>The games to pick the one to download from.</summary>
+    Private Sub Page_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
+        If IsPostBack OrElse DropDownListGame.Items.Count > 0 Then Return
+        For Each game As SolneZa.GameHosting.SDK.Objects.Game In SolneZa.GameHosting.SDK.Objects.Game.GetGames()
+            DropDownListGame.Items.Add(New System.Web.UI.WebControls.ListItem(game.NameWithOperatingSystem, CStr(game.GameId)))
+        Next
+    End Sub
+
 End Class
