@@ -244,7 +244,7 @@ namespace Telerik.Web.UI
         public RadTreeNodeCollection Nodes { get { return _nodes ?? (_nodes = new RadTreeNodeCollection(this)); } }
         public bool Expanded { get { return (bool?)ViewState["Expanded"] ?? false; } set { ViewState["Expanded"] = value; } }
         public bool Selected { get { return (bool?)ViewState["Selected"] ?? false; } set { ViewState["Selected"] = value; } }
-        internal bool Checked { get { return (bool?)ViewState["Checked"] ?? false; } set { ViewState["Checked"] = value; } }
+        public bool Checked { get { return (bool?)ViewState["Checked"] ?? false; } set { ViewState["Checked"] = value; } }
 
         internal RadTreeView TreeView
         {
@@ -345,9 +345,25 @@ namespace Telerik.Web.UI
         }
     }
 
-    public class RadToolBar : RadDataBoundControl
+    public class RadToolBarEventArgs : EventArgs
+    {
+        public RadToolBarEventArgs(RadToolBarButton item) { Item = item; }
+        public RadToolBarButton Item { get; }
+    }
+
+    public class RadToolBar : RadDataBoundControl, IPostBackEventHandler
     {
         private RadToolBarItemCollection _items;
+
+        /// <summary>Raised on the postback of a button (its argument is the button's index).</summary>
+        public event EventHandler<RadToolBarEventArgs> ButtonClick;
+
+        void IPostBackEventHandler.RaisePostBackEvent(string eventArgument)
+        {
+            int index;
+            if (!int.TryParse(eventArgument, NumberStyles.Integer, CultureInfo.InvariantCulture, out index) || index < 0 || index >= Items.Count) return;
+            if (ButtonClick != null) ButtonClick(this, new RadToolBarEventArgs(Items[index]));
+        }
 
         public RadToolBarItemCollection Items { get { return _items ?? (_items = new RadToolBarItemCollection(this)); } }
         public string OnClientButtonClicked { get; set; }

@@ -15,7 +15,7 @@ Public Class GameBukGetConfig
 
 
     Private Sub Page_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
-        If ToolBarCommand.GetPostedCommand(Page, TabToolBar1) = "save" Then SaveBukGet()
+        ToolBarCommand.OnButtonClick(TabToolBar1, Sub(command) If command = "save" Then SaveBukGet())
         If Not IsPostBack AndAlso SolneZa.GameHosting.SDK.Objects.Game.GetSelectedGame() IsNot Nothing Then
             Dim config As SolneZa.GameHosting.SDK.Objects.GameBukGetConfig = SolneZa.GameHosting.SDK.Objects.Game.GetSelectedGame().BukGet
             CheckBoxEnable.Checked = config.Enabled

@@ -37,12 +37,7 @@ Public Class GameConfigFileDetails
 
 
     Private Sub Page_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
-        Select Case ToolBarCommand.GetPostedCommand(Page, TabToolBar1)
-            Case "save"
-                SaveConfigFile()
-            Case "delete"
-                DeleteConfigFile()
-        End Select
+        ToolBarCommand.OnButtonClick(TabToolBar1, Sub(command) If command = "save" Then SaveConfigFile() Else If command = "delete" Then DeleteConfigFile())
         If Not IsPostBack Then ShowConfigFile()
     End Sub
 

@@ -64,12 +64,7 @@ Public Class GameCustomVariableDetails
 
 
     Private Sub Page_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
-        Select Case ToolBarCommand.GetPostedCommand(Page, TabToolBar1)
-            Case "save"
-                SaveVariable()
-            Case "delete"
-                DeleteVariable()
-        End Select
+        ToolBarCommand.OnButtonClick(TabToolBar1, Sub(command) If command = "save" Then SaveVariable() Else If command = "delete" Then DeleteVariable())
         If Not IsPostBack Then ShowVariable()
     End Sub
 

@@ -841,12 +841,7 @@ Partial Public Class GameDetails
 
     Private Sub Page_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
         FillLists()
-        Select Case ToolBarCommand.GetPostedCommand(Page, TabToolBar1)
-            Case "save"
-                SaveGame()
-            Case "delete"
-                DeleteGame()
-        End Select
+        ToolBarCommand.OnButtonClick(TabToolBar1, Sub(command) If command = "save" Then SaveGame() Else If command = "delete" Then DeleteGame())
         If Not IsPostBack AndAlso SolneZa.GameHosting.SDK.Objects.Game.GetSelectedGame() IsNot Nothing Then
             ShowGame(SolneZa.GameHosting.SDK.Objects.Game.GetSelectedGame())
         End If

@@ -26,12 +26,7 @@ Public Class GameKeyDetails
 
 
     Private Sub Page_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
-        Select Case ToolBarCommand.GetPostedCommand(Page, TabToolBar1)
-            Case "save"
-                SaveKey()
-            Case "delete"
-                DeleteKey()
-        End Select
+        ToolBarCommand.OnButtonClick(TabToolBar1, Sub(command) If command = "save" Then SaveKey() Else If command = "delete" Then DeleteKey())
         If Not IsPostBack Then ShowKey()
     End Sub
 

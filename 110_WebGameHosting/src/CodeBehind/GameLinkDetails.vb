@@ -32,12 +32,7 @@ Public Class GameLinkDetails
 
 
     Private Sub Page_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
-        Select Case ToolBarCommand.GetPostedCommand(Page, TabToolBar1)
-            Case "save"
-                SaveLink()
-            Case "delete"
-                DeleteLink()
-        End Select
+        ToolBarCommand.OnButtonClick(TabToolBar1, Sub(command) If command = "save" Then SaveLink() Else If command = "delete" Then DeleteLink())
         If Not IsPostBack Then ShowLink()
     End Sub
 

@@ -42,12 +42,7 @@ Public Class GameMapDetails
                 DropDownListType.Items.Add(New System.Web.UI.WebControls.ListItem(packType.ToString(), CStr(CInt(packType))))
             Next
         End If
-        Select Case ToolBarCommand.GetPostedCommand(Page, TabToolBar1)
-            Case "save"
-                SaveMapPack()
-            Case "delete"
-                DeleteMapPack()
-        End Select
+        ToolBarCommand.OnButtonClick(TabToolBar1, Sub(command) If command = "save" Then SaveMapPack() Else If command = "delete" Then DeleteMapPack())
         If Not IsPostBack Then ShowMapPack()
     End Sub
 

@@ -91,7 +91,7 @@ Public Class GameQueryMonitoring1
 
 
     Private Sub Page_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
-        If ToolBarCommand.GetPostedCommand(Page, TabToolBar1) = "save" Then SaveQueryMonitoring()
+        ToolBarCommand.OnButtonClick(TabToolBar1, Sub(command) If command = "save" Then SaveQueryMonitoring())
         If Not IsPostBack AndAlso SolneZa.GameHosting.SDK.Objects.Game.GetSelectedGame() IsNot Nothing Then ShowQueryMonitoring()
     End Sub
 

@@ -52,12 +52,7 @@ Public Class GameScriptDetails
 
     Private Sub Page_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
         FillLists()
-        Select Case ToolBarCommand.GetPostedCommand(Page, TabToolBar1)
-            Case "save"
-                SaveScript()
-            Case "delete"
-                DeleteScript()
-        End Select
+        ToolBarCommand.OnButtonClick(TabToolBar1, Sub(command) If command = "save" Then SaveScript() Else If command = "delete" Then DeleteScript())
         If Not IsPostBack Then ShowScript()
     End Sub
 

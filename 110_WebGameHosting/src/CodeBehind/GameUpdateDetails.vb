@@ -39,12 +39,7 @@ Public Class GameUpdateDetails
 
 
     Private Sub Page_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
-        Select Case ToolBarCommand.GetPostedCommand(Page, TabToolBar1)
-            Case "save"
-                SaveUpdate()
-            Case "delete"
-                DeleteUpdate()
-        End Select
+        ToolBarCommand.OnButtonClick(TabToolBar1, Sub(command) If command = "save" Then SaveUpdate() Else If command = "delete" Then DeleteUpdate())
         If Not IsPostBack Then ShowUpdate()
     End Sub
 

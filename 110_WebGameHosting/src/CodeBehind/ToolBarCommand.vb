@@ -1,18 +1,15 @@
 ''' <summary>
-''' The button of a page's tab tool bar (Web.Base.TabToolBar) that posted the request back: its
-''' RadToolBar posts with the button's index as the event argument, and the details pages of the
-''' games area save or delete on "save" and "delete".
+''' The tab tool bar (Web.Base.TabToolBar) of the games area's details pages: they save or delete
+''' when its "save" or "delete" button posts the page back.
 ''' </summary>
 Friend Module ToolBarCommand
 
-    Friend Function GetPostedCommand(ByVal page As System.Web.UI.Page, ByVal tabToolBar As System.Web.UI.Control) As String
+    ''' <summary>Runs the handler with the value of the tool bar button that posts the page back.</summary>
+    Friend Sub OnButtonClick(ByVal tabToolBar As System.Web.UI.Control, ByVal handler As Action(Of String))
         Dim bar As Global.Web.Base.TabToolBar = TryCast(tabToolBar, Global.Web.Base.TabToolBar)
-        If page Is Nothing OrElse Not page.IsPostBack OrElse bar Is Nothing OrElse bar.ToolBar Is Nothing Then Return String.Empty
-        If page.Request.Form("__EVENTTARGET") <> bar.ToolBar.UniqueID Then Return String.Empty
-        Dim index As Integer
-        If Not Integer.TryParse(page.Request.Form("__EVENTARGUMENT"), index) OrElse index < 0 OrElse index >= bar.ToolBar.Items.Count Then Return String.Empty
-        Return CType(bar.ToolBar.Items(index), Telerik.Web.UI.RadToolBarButton).Value
-    End Function
+        If bar Is Nothing OrElse bar.ToolBar Is Nothing Then Return
+        AddHandler bar.ToolBar.ButtonClick, Sub(sender, e) handler(e.Item.Value)
+    End Sub
 
     ''' <summary>The tool bar's message, where the page shows the SDK's messages.</summary>
     Friend Function GetMessage(ByVal tabToolBar As System.Web.UI.Control) As SolneZa.SDK.Web.UI.Message

@@ -120,22 +120,17 @@ namespace Web.GameHosting
         protected override void OnLoad(System.EventArgs e)
         {
             base.OnLoad(e);
-            switch (PostedToolBarCommand())
+            if (TabToolBar1 != null && TabToolBar1.ToolBar != null) TabToolBar1.ToolBar.ButtonClick += ToolBar_ButtonClick;
+            if (!IsPostBack) ShowMod();
+        }
+
+        private void ToolBar_ButtonClick(object sender, RadToolBarEventArgs e)
+        {
+            switch (e.Item.Value)
             {
                 case "save": SaveMod(); break;
                 case "delete": DeleteMod(); break;
             }
-            if (!IsPostBack) ShowMod();
-        }
-
-        /// <summary>The tool bar button ("save", "delete") whose index the tool bar posted back, or "".</summary>
-        private string PostedToolBarCommand()
-        {
-            if (!IsPostBack || TabToolBar1 == null || TabToolBar1.ToolBar == null) return string.Empty;
-            if (Request.Form["__EVENTTARGET"] != TabToolBar1.ToolBar.UniqueID) return string.Empty;
-            int index;
-            if (!int.TryParse(Request.Form["__EVENTARGUMENT"], out index) || index < 0 || index >= TabToolBar1.ToolBar.Items.Count) return string.Empty;
-            return TabToolBar1.ToolBar.Items[index].Value;
         }
 
         private SolneZa.SDK.Web.UI.Message ToolBarMessage
