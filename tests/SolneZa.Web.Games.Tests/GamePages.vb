@@ -79,6 +79,34 @@ Public Module GamePages
         End Try
     End Function
 
+    ''' <summary>The page's tab tool bar with its Save, Delete and Cancel buttons, as its compiled class builds it.</summary>
+    Private Class ToolBar
+        Inherits Global.Web.Base.TabToolBar
+
+        Public Sub New()
+            RadToolBar1 = New Telerik.Web.UI.RadToolBar() With {.ID = "RadToolBar1"}
+            For Each value In {"save", "delete", "cancel"}
+                RadToolBar1.Items.Add(New Telerik.Web.UI.RadToolBarButton() With {.Value = value})
+            Next
+            Controls.Add(RadToolBar1)
+        End Sub
+    End Class
+
+    ''' <summary>Loads the page (its Load handler) with its tab tool bar and returns the tool bar.</summary>
+    Public Function LoadWithToolBar(page As Control) As Telerik.Web.UI.RadToolBar
+        Dim bar As New ToolBar()
+        page.GetType().GetProperty("TabToolBar1", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(page, bar)
+        page.Controls.Add(bar)
+        Run(page, "Page_Load", page, EventArgs.Empty)
+        Return bar.ToolBar
+    End Function
+
+    ''' <summary>Posts the tool bar's button back, as a click on it does.</summary>
+    Public Sub Click(toolBar As Telerik.Web.UI.RadToolBar, value As String)
+        Dim index = toolBar.Items.Cast(Of Telerik.Web.UI.RadToolBarButton)().ToList().FindIndex(Function(b) b.Value = value)
+        CType(toolBar, IPostBackEventHandler).RaisePostBackEvent(CStr(index))
+    End Sub
+
     Public Sub SetText(control As Control, name As String, value As String)
         Field(Of System.Web.UI.WebControls.TextBox)(control, name).Text = value
     End Sub

@@ -46,11 +46,12 @@ Public Class GamePagesTests
         Request("gameid=" & created.GameId)
         Dim page = WithControls(New GameDetails())
         Field(Of DropDownList)(page, "DropDownOperatingSystem").Items.Add(New ListItem("Linux", CStr(CInt(SolneZa.SDK.Objects.OperatingSystem.Linux))))
-        Run(page, "ShowGame", Game.GetSelectedGame())
+        Dim toolBar = LoadWithToolBar(page)
         Assert.Equal("srcds_run", Field(Of TextBox)(page, "TextBoxRelativeExecutable").Text)
         Field(Of SolneZa.SDK.Web.UI.NumericTextBox)(page, "NumericTextBoxGamePort").Value = 28015
-        Assert.Equal(created.GameId, CType(Run(page, "SaveGame"), Game).GameId)
+        Click(toolBar, "save")
         Assert.Equal(28015, New Game(created.GameId).Ports.GamePort)
+        Assert.Equal(1, Game.GetGames("Details Test").Count)
     End Sub
 
     ''' <summary>
