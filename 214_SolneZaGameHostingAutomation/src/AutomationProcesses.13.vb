@@ -315,7 +315,7 @@ Partial Public Class AutomationProcesses
                                     ' ForceUpdate set, under the same task and server.
                                     Dim workshopStep As New TaskStep() With {
                                         .TaskId = Me.Arguments.TaskId,
-                                        .ModuleId = "GameHostingAutomationModule",
+                                        .ModuleId = Me.Arguments.ModuleId,
                                         .ProcessId = 21,
                                         .ServerId = service.ServerId,
                                         .Name = String.Format("Update workshop file {0}", workshopFile.FileId),

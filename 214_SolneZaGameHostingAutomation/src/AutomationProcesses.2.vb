@@ -568,8 +568,8 @@ Partial Public Class AutomationProcesses
             UpdateProgress(90)
             CurrentProcessId = 90
 
-            ' Update the screens
-            CreateScreens(gameInfo.Identity, gameService, True)
+            ' Set up the account the service runs as
+            ConfigureGameServerAccount(gameInfo.Identity, gameService, True)
 
             ' PunkBuster and Steam failures are only logged and creation continues; a missing
             ' executable is still caught by the check further down.

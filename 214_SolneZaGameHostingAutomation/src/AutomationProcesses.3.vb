@@ -561,8 +561,8 @@ Partial Public Class AutomationProcesses
             ' Clear override start up command, Fixes Minecraft issue.
             database.ExecuteNonQuery($"UPDATE gameserver SET overrideStartupCmdLine = 0 WHERE serviceId = {service.ServiceId}")
 
-            ' Set up the schedule.
-            SetupSchedule(service.Identity, service, True)
+            ' Set up the account the service runs as.
+            ConfigureGameServerAccount(service.Identity, service, True)
 
             ' Check for punkbuster and install it.
             Try
@@ -691,8 +691,8 @@ Partial Public Class AutomationProcesses
             ' Configure the service again.
             service.Configure()
 
-            ' Create schedules for this service
-            Me.CreateScheduleSteps(service)
+            ' Have the monitor configure the service
+            Me.ConfigureService(service)
 
             ' Get a list of mail that is scheduled to be sent.
             Dim mailList As List(Of MailMessage) = Me.GetEmailMessages(game, service, user, _

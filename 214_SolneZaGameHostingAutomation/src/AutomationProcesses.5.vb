@@ -255,7 +255,7 @@ Partial Public Class AutomationProcesses
 			service.Save()
 
 			WriteDebugLog("Removed the manual install flag.")
-			CreateServiceShortcuts(service)
+			ConfigureService(service)
 
 			_progress = 90
 			UpdateProgress(_progress)

@@ -41,6 +41,27 @@ Partial Public Class AutomationProcesses
         Next
     End Sub
 
+    ''' <summary>
+    ''' Drops the forced workshop updates (process 21 steps with ForceUpdate, queued by the update
+    ''' check) that still wait to run for the service on its server, which no longer holds it.
+    ''' </summary>
+    Private Sub RemoveForceUpdates(ByVal game As Game, ByVal service As Service)
+        For Each pending As SolneZa.TaskScheduler.SDK.Objects.Task In SolneZa.TaskScheduler.SDK.Objects.Task.GetPendingTasks(service.ServerId)
+            For Each queued As SolneZa.TaskScheduler.SDK.Objects.TaskStep In SolneZa.TaskScheduler.SDK.Objects.TaskStep.GetTaskSteps(pending.TaskId)
+                If queued.ProcessId <> 21 OrElse queued.Status <> StepStatus.NotExecuted OrElse String.IsNullOrEmpty(queued.Arguments) Then Continue For
+                Dim stepArguments As New SolneZa.SDK.Database.XmlField(queued.Arguments)
+                If CBool(stepArguments.GetValue("ForceUpdate", False)) AndAlso CInt(stepArguments.GetValue("ServiceId", 0)) = service.ServiceId Then queued.Delete()
+            Next
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Called before a workshop file is installed. Nothing in the source says which of the
+    ''' service's arguments get in the way of that install, so the service is left as it is.
+    ''' </summary>
+    Private Sub RemoveProblemArguments(ByVal service As Service)
+    End Sub
+
     ''' <summary>Waits (up to a minute) until a service that is stopping has stopped.</summary>
     Private Sub WaitForExit(ByVal service As Service)
         Dim watch = Stopwatch.StartNew()

@@ -1754,6 +1754,9 @@ CREATE TABLE `snGamesUsers` (
 
 CREATE TABLE `tblAutomatedScripts` (
   `ScriptId` INT NOT NULL,
+  `Script` MEDIUMTEXT NULL,
+  `Language` TEXT NULL,
+  `IgnoreError` INT NULL,
   `app_data` MEDIUMTEXT NULL,
   PRIMARY KEY (`ScriptId`)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
@@ -1834,7 +1837,17 @@ INSERT INTO `ServerIp` (`ServerId`, `IpAddress`, `IsPublic`, `Hostname`, `UserId
 
 INSERT INTO `gsp_Modules` (`ModuleId`, `ServiceName`, `ModuleVersion`, `ModuleEnabled`, `ComponentDirectory`, `NameSpace`) VALUES
  ('{E8EE0EB0-429C-4095-BA19-C583A92B35DC}', 'SolneZa', '1.0.0', 1, '', 'SolneZa.MonitorLib'),
- ('TaskScheduler', 'TaskScheduler', '1.0.0', 1, '', 'SolneZa.TaskScheduler');
+ ('TaskScheduler', 'TaskScheduler', '1.0.0', 1, '', 'SolneZa.TaskScheduler'),
+ ('d3b2aa93-7e2b-4e0d-8080-67d14b2fa8a9', 'GameHosting', '1.0.0', 1, '', 'SolneZa.GameHosting.Automation');
+
+-- Game-hosting task steps (process ids as the callers build them: 231 ModsController/UpdatesController,
+-- 214's deletion and workshop steps); Command names the job AutomationProcesses.Start runs.
+INSERT INTO `tblModuleProcess` (`ModuleId`, `ProcessId`, `TaskCategory`, `ProcessClass`, `Command`, `Name`, `Enabled`) VALUES
+ ('d3b2aa93-7e2b-4e0d-8080-67d14b2fa8a9', 2, 0, 'SolneZa.GameHosting.Automation.AutomationProcesses, SolneZa.GameHosting.Automation', 'DeleteProcess', 'Delete service', 1),
+ ('d3b2aa93-7e2b-4e0d-8080-67d14b2fa8a9', 8, 0, 'SolneZa.GameHosting.Automation.AutomationProcesses, SolneZa.GameHosting.Automation', 'InstallGameMod', 'Install mod', 1),
+ ('d3b2aa93-7e2b-4e0d-8080-67d14b2fa8a9', 9, 0, 'SolneZa.GameHosting.Automation.AutomationProcesses, SolneZa.GameHosting.Automation', 'UnInstallGameMod', 'Uninstall mod', 1),
+ ('d3b2aa93-7e2b-4e0d-8080-67d14b2fa8a9', 10, 0, 'SolneZa.GameHosting.Automation.AutomationProcesses, SolneZa.GameHosting.Automation', 'InstallGameUpdate', 'Install update', 1),
+ ('d3b2aa93-7e2b-4e0d-8080-67d14b2fa8a9', 21, 0, 'SolneZa.GameHosting.Automation.AutomationProcesses, SolneZa.GameHosting.Automation', 'InstallWorkshopFile', 'Install workshop file', 1);
 
 INSERT INTO `MonitorModule` (`ModuleId`, `ModuleName`) VALUES
  ('{E8EE0EB0-429C-4095-BA19-C583A92B35DC}', 'SolneZa'),
