@@ -9,7 +9,7 @@ Public Module TestDatabase
 
     Public ReadOnly Property RepoRoot As String
         Get
-            Dim dir = New DirectoryInfo(AppDomain.CurrentDomain.BaseDirectory)
+            Dim dir = New DirectoryInfo(Path.GetDirectoryName(Reflection.Assembly.GetExecutingAssembly().Location))
             Do Until dir Is Nothing OrElse File.Exists(Path.Combine(dir.FullName, "deploy", "db.sh"))
                 dir = dir.Parent
             Loop

@@ -48,8 +48,8 @@ Public Class Service
         SelectColumns.Add("ServerName", SqlFunction.None, "ServerName")
         ' These conditions form the join, so a service whose server or user row is missing is not
         ' returned.
-        SelectWhere.Add("gsp_Servers.ServerId", ColumnOperator.Equal, "gsp_Services.ServerId")
-        SelectWhere.Add("gsp_Users.UserId", ColumnOperator.Equal, "gsp_Services.UserId")
+        SelectWhere.Add("gsp_Servers.ServerId", ColumnOperator.TableEqual, "gsp_Services.ServerId")
+        SelectWhere.Add("gsp_Users.UserId", ColumnOperator.TableEqual, "gsp_Services.UserId")
 
         ' Columns to exclude in the AddAllValues method
         ExcludeReplaceProperties = "|ServiceManagerScripts|Status|".Split("|".ToCharArray())

@@ -1,0 +1,55 @@
+Imports SolneZa.SDK.Database
+
+''' <summary>
+''' The step the game-hosting jobs (214) share, run against the monitor's web services answering on
+''' this machine (MonitorSite) for server 1. The jobs themselves stop earlier, at the hidden User
+''' object each of them loads (its table and columns are hidden strings).
+''' </summary>
+<Collection("SDK settings")>
+Public Class AutomationTests
+
+    Private Const GameId As Integer = 901
+
+    ''' <summary>
+    ''' The create, reinstall, move and mod jobs end by configuring the service: its manifest for
+    ''' the service manager is written through the monitor's file system service (Monitor/Standard/
+    ''' FileSystem.asmx), under the monitor's folder.
+    ''' </summary>
+    <MariaDbFact>
+    Public Sub Configure_WritesTheManifestThroughTheMonitorsFileSystem()
+        UseApplicationDatabase("solneza_automation_tests")
+        Dim root = Path.Combine(Path.GetTempPath(), "solneza-automation-" & Guid.NewGuid().ToString("N"))
+        Dim workingFolder = Environment.CurrentDirectory
+        Using site As New MonitorSite(CStr(SolneZa.SDK.Utility.AppSettings("ConnectionString")))
+            Try
+                Directory.CreateDirectory(root)
+                Environment.CurrentDirectory = root
+                SolneZa.SDK.MonitorConfiguration.ThisServerId = 1
+                Dim serviceRoot = Path.Combine(root, "users", "svc")
+                Dim db = DatabaseManager.CreateDatabaseManager()
+                Try
+                    db.ExecuteNonQuery($"UPDATE TCAServer SET StandardPort = {site.Port}, SecurePort = 0, IP = '127.0.0.1', OperatingSystem = 4 WHERE ServerId = 1")
+                    db.ExecuteNonQuery($"DELETE FROM GameHosting_Games WHERE GameId = {GameId}")
+                    db.ExecuteNonQuery($"INSERT INTO GameHosting_Games (GameId, Name, ShortName, OperatingSystem) VALUES ({GameId}, 'Test Game', 'testgame', 4)")
+                    db.ExecuteNonQuery("DELETE FROM gsp_Services WHERE ServiceId = 4711")
+                    db.ExecuteNonQuery("INSERT INTO gsp_Services (ServiceId, ServerId, UserId, GameId, IpAddress, GamePort, Slots, Startup, Priority, RootDirectory, WorkingDirectory, Executable) " &
+                                       $"VALUES (4711, 1, 1, {GameId}, '127.0.0.1', 27015, 8, 3, 32, '{serviceRoot}', '{serviceRoot}', '{Path.Combine(serviceRoot, "run.sh")}')")
+                Finally
+                    db.Disconnect()
+                End Try
+
+                Dim service As New SolneZa.GameHosting.SDK.Objects.Service(4711)
+                service.Configure()
+
+                Dim manifest As New XmlField(File.ReadAllText(Path.Combine(root, "Services", "4711", "service.manifest"), Text.Encoding.Unicode))
+                Assert.Equal(Path.Combine(serviceRoot, "run.sh"), manifest("Executable"))
+                Assert.Equal("127.0.0.1", manifest("IP"))
+                Assert.Equal("Test Game", manifest("Description"))
+            Finally
+                Environment.CurrentDirectory = workingFolder
+                Directory.Delete(root, True)
+            End Try
+        End Using
+    End Sub
+
+End Class
