@@ -9,10 +9,15 @@ Public Module TestDatabase
 
     Public ReadOnly Property RepoRoot As String
         Get
-            Dim dir = New DirectoryInfo(Path.GetDirectoryName(Reflection.Assembly.GetExecutingAssembly().Location))
-            Do Until dir Is Nothing OrElse File.Exists(Path.Combine(dir.FullName, "deploy", "db.sh"))
-                dir = dir.Parent
-            Loop
+            ' The test domain's folder, or (tests run in the runner's own domain) the test assembly's.
+            Dim dir As DirectoryInfo = Nothing
+            For Each start In {AppDomain.CurrentDomain.BaseDirectory, Path.GetDirectoryName(New Uri(Reflection.Assembly.GetExecutingAssembly().CodeBase).LocalPath)}
+                dir = New DirectoryInfo(start)
+                Do Until dir Is Nothing OrElse File.Exists(Path.Combine(dir.FullName, "deploy", "db.sh"))
+                    dir = dir.Parent
+                Loop
+                If dir IsNot Nothing Then Exit For
+            Next
             If dir Is Nothing Then Throw New InvalidOperationException("deploy/db.sh not found above the test folder.")
             Return dir.FullName
         End Get
