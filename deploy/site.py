@@ -5,8 +5,9 @@
 
 Copies the page assemblies and everything they reference from their build folders into
 <site>/bin, writes <site>/PrecompiledApp.config and one <site>/bin/<class>.compiled entry per
-compiled page, user control, master page, theme and global.asax. System.Web's BuildManager reads
-these entries instead of compiling markup, so the site needs no .aspx/.ascx/.master files.
+compiled page, user control, master page, theme and global.asax, and makes the folders the code
+writes to. System.Web's BuildManager reads these entries instead of compiling markup, so the site
+needs no .aspx/.ascx/.master files.
 
 The virtual path of each entry is the AppRelativeVirtualPath that the compiled class sets (without
 "~"); the few classes that set none get the path their markup and callers use (PATHS below).
@@ -114,6 +115,10 @@ def main():
     os.makedirs(os.path.dirname(theme), exist_ok=True)
     if not os.path.exists(theme):
         open(theme, "w").close()
+    # Folders the code writes to: ~/Temp (Global.asax copies the shared assemblies there) and
+    # ~/App_Data/TicketAttachments (227 SupportTicketAttachment saves attachments there).
+    for folder in ("Temp", os.path.join("App_Data", "TicketAttachments")):
+        os.makedirs(os.path.join(SITE, folder), exist_ok=True)
     with open(os.path.join(SITE, "PrecompiledApp.config"), "w", encoding="utf-8") as f:
         f.write('<precompiledApp version="2" updatable="false"/>\n')
     print("site.py: %d compiled entries in %s" % (written, bindir))

@@ -50,7 +50,8 @@ Public Class Server
         appManager = ApplicationManager.GetApplicationManager
     End Sub
 
-    Public Shared DefaultRestrictedDirs As String() = {"/bin", "/obj", "/App_Data", "/App_Themes", "/Properties", "/packages"}
+    ' App_Themes stays open: the compiled theme links its style sheets from there into every page.
+    Public Shared DefaultRestrictedDirs As String() = {"/bin", "/obj", "/App_Data", "/Properties", "/packages"}
     Public Shared DefaultDefaultDocuments As String() = {"default.aspx", "default.asmx", "Default.htm", "Default.html", "index.htm"}
 #End Region
 

@@ -132,6 +132,9 @@ Namespace UI
 				End If
 			End If
 
+			' The client functions the button calls (TCAButtonOnClientClick, DisableButton).
+			ScriptManager.RegisterClientScriptInclude(Me, GetType(Button), "SolneZaButton", ResolveClientUrl("~/JavaScript/SolneZa/Button.js"))
+
 			If DisableOnSubmit = True Then
 				If String.IsNullOrEmpty(ValidationGroup) = False Then
 					Attributes("validationgroup") = ValidationGroup
