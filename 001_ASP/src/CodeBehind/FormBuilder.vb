@@ -73,6 +73,40 @@ Namespace Web.Base
             End Set
         End Property
 
+        ''' <summary>
+        ''' The variables the items are bound to: the custom variables of VariableSource and
+        ''' VariableSourceId and the default variables of DefaultVariableSource (the form's own source
+        ''' and id where the host sets none; a game's config file takes its game's and the service's).
+        ''' </summary>
+        Public Property VariableSource As String
+            Get
+                Return If(_variableSource, DynamicFormSource)
+            End Get
+            Set(value As String)
+                _variableSource = value
+            End Set
+        End Property
+
+        Public Property VariableSourceId As String
+            Get
+                Return If(_variableSourceId, SourceId)
+            End Get
+            Set(value As String)
+                _variableSourceId = value
+            End Set
+        End Property
+
+        Public Property DefaultVariableSource As String
+            Get
+                Return If(_defaultVariableSource, DynamicFormSource)
+            End Get
+            Set(value As String)
+                _defaultVariableSource = value
+            End Set
+        End Property
+
+        Private _variableSource, _variableSourceId, _defaultVariableSource As String
+
         Private ReadOnly Property ToolBarMessage As SolneZa.SDK.Web.UI.Message
             Get
                 Return CType(TabToolBar1.FindControl("Message1"), SolneZa.SDK.Web.UI.Message)
@@ -100,10 +134,10 @@ Namespace Web.Base
                     DropDownListItemType.Items.Add(itemType)
                 Next
                 Dim variables As New List(Of ListItem) From {New ListItem(String.Empty, String.Empty)}
-                For Each variable As DefaultVariable In DefaultVariable.GetDefaultVariables(DynamicFormSource)
+                For Each variable As DefaultVariable In DefaultVariable.GetDefaultVariables(DefaultVariableSource)
                     variables.Add(New ListItem(variable.Name, String.Join("|", variable.Source, String.Empty, variable.VariableId)))
                 Next
-                For Each variable As CustomVariable In CustomVariable.GetCustomVariables(DynamicFormSource, SourceId)
+                For Each variable As CustomVariable In CustomVariable.GetCustomVariables(VariableSource, VariableSourceId)
                     variables.Add(New ListItem(variable.Name, String.Join("|", variable.Source, variable.SourceId, variable.VariableId)))
                 Next
                 DropDownListVariable.Items.AddRange(variables.ToArray())

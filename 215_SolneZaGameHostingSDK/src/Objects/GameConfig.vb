@@ -282,6 +282,9 @@ Namespace Objects
             SelectTables.Add("DynamicForms")
             SelectTables.Add("GameFiles")
             SelectWhere.Add("GameFiles.FileId", ColumnOperator.TableEqual, "DynamicForms.DynamicFormId")
+            ' FileId counts per game, so the forms of other games' files with the same id join too:
+            ' their rows repeat this file's columns and are taken once.
+            SelectInfo = New SelectInfo With {.Distinct = True}
 
             RowStatus = RowStatus.[New]
         End Sub

@@ -109,6 +109,8 @@ Namespace Database
             Return MyBase.Add(value)
         End Function
         Public Overloads Function Add(ByVal column As String) As Integer
+            ' A column given with its direction ("UserId DESC", as CustomMailTemplate sorts) sorts that way.
+            If column IsNot Nothing AndAlso column.EndsWith(" DESC", StringComparison.OrdinalIgnoreCase) Then Return Add(column.Substring(0, column.Length - 5).TrimEnd(), OrderDirection.Descending)
             Return Add(column, OrderDirection.Ascending)
         End Function
         Public Overloads Function Add(ByVal column As String, ByVal order As OrderDirection) As Integer
