@@ -39,6 +39,36 @@ Public Class SupportPageTests
     End Sub
 
     ''' <summary>
+    ''' The category edit form's Apply saves a new category with its sub-admins under the next id of
+    ''' the system account; its Delete deletes it.
+    ''' </summary>
+    <MariaDbFact>
+    Public Sub Category_SavedAndDeletedFromItsEditForm()
+        TestDatabase.UseApplicationDatabase("solneza_web_tasks_tests")
+        HttpContext.Current = New HttpContext(New HttpRequest("", "http://localhost/x.aspx", ""), New HttpResponse(IO.TextWriter.Null))
+        Try
+            Dim page = CType(Runtime.Serialization.FormatterServices.GetUninitializedObject(GetType(System.Web.UI.Page)), System.Web.UI.Page)
+            Dim form As New ASP.userfiles_support_solneza_usercontrols_supportcategorydetails_ascx()
+            form.InitializeAsUserControl(page)
+            page.Validate()
+            ObjectBase.GlobalSkipSecurityCheck = True
+            CType(form.FindControl("TextBoxCategoryName"), TextBox).Text = "Billing"
+            Dim subAdmins = CType(form.FindControl("ListBoxSubAdminAccess"), ListBox)
+            subAdmins.Items.Add(New ListItem("helper", "5") With {.Selected = True})
+            subAdmins.Items.Add(New ListItem("other", "6"))
+            form.GetType().BaseType.GetMethod("ButtonApply_Click", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(form, {Nothing, EventArgs.Empty})
+
+            Dim saved = SupportCategory.GetCategories(1).Cast(Of SupportCategory).Single(Function(c) c.Name = "Billing")
+            Assert.Equal({"5"}, saved.SubAdmins)
+            form.DataItem = saved
+            form.GetType().BaseType.GetMethod("ButtonDelete_Click", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(form, {Nothing, EventArgs.Empty})
+            Assert.DoesNotContain("Billing", SupportCategory.GetCategories(1).Cast(Of SupportCategory).Select(Function(c) c.Name))
+        Finally
+            HttpContext.Current = Nothing
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' The settings page's Save stores the system account's support and attachment settings (no one
     ''' is signed in, so the page shows account 1); another account reads the system's attachment
     ''' settings with its own support settings.

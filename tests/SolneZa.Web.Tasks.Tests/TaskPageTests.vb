@@ -77,6 +77,30 @@ Public Class TaskPageTests
         End Try
     End Sub
 
+    ''' <summary>The log of a running task lists each step under the task's name, with the running step's latest line as its current status.</summary>
+    <MariaDbFact>
+    Public Sub TaskLog_ShowsEachStepsLogOfARunningTask()
+        TestDatabase.UseApplicationDatabase("solneza_web_tasks_tests")
+        Try
+            Dim taskId = CreateTask("logged task", Date.UtcNow, "unpack", "install")
+            Dim running As New TaskStep(taskId, 2) With {.Status = StepStatus.Executing}
+            running.AppendToLog("installing files", 10, False)
+            running.Save()
+
+            Dim log = CreateControl(Of ASP.interface_taskscheduler_usercontrols_tasklog_ascx)("taskid=" & taskId & "&debuglog=0")
+            ObjectBase.GlobalSkipSecurityCheck = True
+            Invoke(log, "BindLog")
+
+            Dim repeater = CType(log.FindControl("RepeaterTaskLog"), Repeater)
+            Assert.Equal("logged task", CType(repeater.Controls(0).FindControl("LabelTaskName"), Label).Text)
+            Assert.Equal({"unpack", "install"}, repeater.Items.Cast(Of RepeaterItem).Select(Function(i) CType(i.FindControl("LabelTaskStepName"), Label).Text))
+            Dim shownLog = String.Concat(repeater.Items(1).Controls.OfType(Of System.Web.UI.LiteralControl).Select(Function(l) l.Text))
+            Assert.Contains("Current Status: <b><i>installing files</i></b>", shownLog)
+        Finally
+            HttpContext.Current = Nothing
+        End Try
+    End Sub
+
     ''' <summary>
     ''' The trigger editor gives back the weekly schedule it was shown, and its next run follows the
     ''' chosen weekdays: after Monday's run comes Friday, then the next Monday; a repeat of two hours
