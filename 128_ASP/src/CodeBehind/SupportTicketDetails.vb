@@ -87,8 +87,9 @@ Namespace Web.Support
             End Get
         End Property
 
+        ''' <summary>The icon of an attachment's download link: the theme's download image, whatever the file's type.</summary>
         Protected Function GetFileIcon(ByVal fileName As String) As String
-            Throw New NotImplementedException("GetFileIcon")
+            Return "~/App_Themes/MVC/Images/ControlPanel/Other/Download.png"
         End Function
 
         ''' <summary>Staff (users without the non-administrator permission) answer tickets and keep notes.</summary>
@@ -129,6 +130,11 @@ Namespace Web.Support
                 Next
             Next
             DropDownListPriority.SelectedValue = SupportTicketPriority.Normal.ToString()
+            ' The services of the signed-in user that a new ticket can be about; none is the first choice.
+            DropDownListRelatedService.DataSource = SolneZa.SDK.Session.GetCurrentUser.GetServices()
+            DropDownListRelatedService.DataBind()
+            DropDownListRelatedService.Items.Insert(0, New ListItem(String.Empty, String.Empty))
+            TRAttachment.Visible = New SupportConfig().EnableAttachments
             For Each name As String In [Enum].GetNames(GetType(SupportTicketStatus))
                 DropDownListOptionsStatus.Items.Add(New ListItem(name, name))
             Next
@@ -154,6 +160,7 @@ Namespace Web.Support
             LabelPriorityDisplay.Text = ticket.Priority.ToString()
             LabelStatusDisplay.Text = ticket.Status.ToString()
             LabelSubjectDisplay.Text = HttpUtility.HtmlEncode(ticket.Subject)
+            ShowRelatedService(ticket)
             ' The history's repeater is declared by the compiled class alone.
             Dim history As Repeater = CType(FindControl("RepeaterTicketHistory"), Repeater)
             history.DataSource = SupportTicketReply.GetTicketReplies(ticket.UserId, ticket.TicketId)
@@ -166,6 +173,38 @@ Namespace Web.Support
                 DropDownListOptionsStatus.SelectedValue = ticket.Status.ToString()
                 TextBoxOptionsSubject.Text = ticket.Subject
             End If
+        End Sub
+
+        ''' <summary>
+        ''' Shows the ticket's related service (Source and SourceId name one of its creator's services
+        ''' as "Source|SourceId"), linked where the service has a page; the options tab offers the
+        ''' creator's services.
+        ''' </summary>
+        Private Sub ShowRelatedService(ticket As SupportTicket)
+            Dim uniqueId As String = String.Format("{0}|{1}", ticket.Source, ticket.SourceId)
+            Dim services As SolneZa.SDK.Objects.UserServiceInfo() = New SolneZa.SDK.Objects.User(ticket.OwnerId).GetServices()
+            For Each service In services
+                If service.UniqueId <> uniqueId Then Continue For
+                LabelRelatedServiceDisplay.Text = HttpUtility.HtmlEncode(service.Name)
+                HyperLinkRelatedService.Text = HttpUtility.HtmlEncode(service.Name)
+                HyperLinkRelatedService.NavigateUrl = service.Url
+                HyperLinkRelatedService.Visible = Not String.IsNullOrEmpty(service.Url)
+                LabelRelatedServiceDisplay.Visible = Not HyperLinkRelatedService.Visible
+            Next
+            If Not IsAdministrator Then Return
+            DropDownListOptionsRelatedService.Items.Clear()
+            DropDownListOptionsRelatedService.Items.Add(New ListItem(String.Empty, String.Empty))
+            For Each service In services
+                DropDownListOptionsRelatedService.Items.Add(New ListItem(service.Name, service.UniqueId))
+            Next
+            If DropDownListOptionsRelatedService.Items.FindByValue(uniqueId) IsNot Nothing Then DropDownListOptionsRelatedService.SelectedValue = uniqueId
+        End Sub
+
+        ''' <summary>Sets the ticket's Source and SourceId from a service's "Source|SourceId"; an empty one clears them.</summary>
+        Private Shared Sub SetRelatedService(ticket As SupportTicket, uniqueId As String)
+            Dim parts As String() = uniqueId.Split({"|"c}, 2)
+            ticket.Source = parts(0)
+            ticket.SourceId = If(parts.Length > 1, parts(1), String.Empty)
         End Sub
 
         Private Sub ToolBar_ButtonClick(sender As Object, e As Telerik.Web.UI.RadToolBarEventArgs)
@@ -187,6 +226,12 @@ Namespace Web.Support
         Private Sub SaveMessage()
             Page.Validate("NewTicket")
             If Not Page.IsValid Then Return
+            Dim config As New SupportConfig()
+            If FileUploadAttachment.HasFile AndAlso Not AttachmentAllowed(config) Then
+                ' The limits are shown beside the upload, in its error label.
+                LabelAttachmentLimits.Text = HttpUtility.HtmlEncode(String.Format("{0}, {1} KB", config.AttachmentExtensions, config.MaxUploadSize \ 1024))
+                Return
+            End If
             Dim ticket As SupportTicket = SelectedTicket
             Dim isNew As Boolean = ticket Is Nothing
             If isNew Then
@@ -194,12 +239,16 @@ Namespace Web.Support
                                                  .SupportCategoryId = CInt(DropDownListDepartment.SelectedValue), .Subject = TextBoxSubject.Text,
                                                  .Priority = CType([Enum].Parse(GetType(SupportTicketPriority), DropDownListPriority.SelectedValue), SupportTicketPriority),
                                                  .Status = SupportTicketStatus.Open}
+                SetRelatedService(ticket, DropDownListRelatedService.SelectedValue)
                 ticket.GenerateKey()
             Else
                 ticket.Status = If(IsAdministrator, SupportTicketStatus.Answered, SupportTicketStatus.ClientReply)
                 ticket.LastResponse = Date.UtcNow
             End If
-            If Not ticket.Save() OrElse Not AddReply(ticket, TextBoxMessage.Text, False) Then Return
+            If Not ticket.Save() Then Return
+            Dim reply As SupportTicketReply = AddReply(ticket, TextBoxMessage.Text, False)
+            If reply Is Nothing Then Return
+            If FileUploadAttachment.HasFile Then SaveAttachment(reply)
 
             If isNew Then
                 ticket.SendNewTicketAdminNotificationEmail()
@@ -217,7 +266,7 @@ Namespace Web.Support
         Private Sub SaveNote()
             Page.Validate("TicketNotes")
             If Not Page.IsValid Then Return
-            If AddReply(SelectedTicket, TextBoxPrivateNote.Text, True) Then
+            If AddReply(SelectedTicket, TextBoxPrivateNote.Text, True) IsNot Nothing Then
                 TextBoxPrivateNote.Text = String.Empty
                 ShowSdkMessage(Resources.Objects.SupportTicket.Message_Updated)
                 ShowTicket()
@@ -233,18 +282,42 @@ Namespace Web.Support
             ticket.Priority = CType([Enum].Parse(GetType(SupportTicketPriority), DropDownListOptionsPriority.SelectedValue), SupportTicketPriority)
             ticket.Status = CType([Enum].Parse(GetType(SupportTicketStatus), DropDownListOptionsStatus.SelectedValue), SupportTicketStatus)
             ticket.Subject = TextBoxOptionsSubject.Text
+            SetRelatedService(ticket, DropDownListOptionsRelatedService.SelectedValue)
             If ticket.Save() Then
                 ShowSdkMessage(Resources.Objects.SupportTicket.Message_OptionsSaved)
                 ShowTicket()
             End If
         End Sub
 
-        Private Function AddReply(ticket As SupportTicket, text As String, isNote As Boolean) As Boolean
+        ''' <summary>Saves the reply or note; Nothing when it was not saved.</summary>
+        Private Function AddReply(ticket As SupportTicket, text As String, isNote As Boolean) As SupportTicketReply
             Dim reply As New SupportTicketReply With {.UserId = ticket.UserId, .TicketId = ticket.TicketId, .Message = text,
                                                        .OwnerId = SolneZa.SDK.Session.GetCurrentUser.UserId, .IsPrivateNote = isNote, .IsAdminReply = IsAdministrator}
             reply.GenerateKey()
-            Return reply.Save()
+            Return If(reply.Save(), reply, Nothing)
         End Function
+
+        ''' <summary>
+        ''' An attachment is taken while the settings allow attachments, its extension is one of
+        ''' theirs and it is no larger than their size.
+        ''' </summary>
+        Private Function AttachmentAllowed(config As SupportConfig) As Boolean
+            Dim extension As String = IO.Path.GetExtension(FileUploadAttachment.FileName).TrimStart("."c)
+            Dim extensions = config.AttachmentExtensions.Split(","c).Select(Function(x) x.Trim().TrimStart("."c))
+            Return config.EnableAttachments AndAlso extensions.Contains(extension, StringComparer.OrdinalIgnoreCase) AndAlso
+                FileUploadAttachment.PostedFile.ContentLength <= config.MaxUploadSize
+        End Function
+
+        ''' <summary>Stores the uploaded file as the reply's attachment: its row, and the file in the attachments folder under the name its keys give.</summary>
+        Private Sub SaveAttachment(reply As SupportTicketReply)
+            Dim attachment As New SupportTicketAttachment With {.UserId = reply.UserId, .TicketId = reply.TicketId, .ReplyId = reply.ReplyId,
+                                                                 .FileName = IO.Path.GetFileName(FileUploadAttachment.FileName)}
+            attachment.GenerateKey()
+            If Not attachment.Save() Then Return
+            Dim folder As String = Server.MapPath(SupportTicketAttachment.AttachmentsWebFolder)
+            IO.Directory.CreateDirectory(folder)
+            FileUploadAttachment.SaveAs(IO.Path.Combine(folder, String.Format(SupportTicketAttachment.AttachmentFileNameFormat, attachment.UserId, attachment.TicketId, attachment.ReplyId, attachment.AttachId)))
+        End Sub
 
         ''' <summary>Shows the SDK's message on the tool bar; its text is absent from the source (an empty resource set) unless a translation holds it.</summary>
         Private Sub ShowSdkMessage(text As String)
