@@ -60,7 +60,7 @@ def compiled_classes(files):
             continue
         for m in CLASS_RE.finditer(text):
             name = m.group(1)
-            if not re.match(r"^(interface_|app_themes_|global_asax$|default_aspx$|neatupload_|MVC$)", name):
+            if not re.match(r"^(interface_|userfiles_|app_themes_|global_asax$|default_aspx$|neatupload_|MVC$)", name):
                 continue
             end = CLASS_RE.search(text, m.end())
             vpath = PATH_RE.search(text, m.end(), end.start() if end else len(text))
