@@ -150,6 +150,15 @@ namespace Telerik.Web.UI
             }
             set { DateInput.Text = value.HasValue ? value.Value.ToString(Format, CultureInfo.InvariantCulture) : ""; }
         }
+
+        /// <summary>The earliest date the field offers (the HTML min); DateTime.MinValue for none.</summary>
+        public DateTime MinDate { get; set; }
+
+        protected override void OnPreRender(EventArgs e)
+        {
+            base.OnPreRender(e);
+            if (MinDate > DateTime.MinValue) DateInput.Attributes["min"] = MinDate.ToString(Format, CultureInfo.InvariantCulture);
+        }
     }
 
     public class RadTimePicker : RadDatePicker

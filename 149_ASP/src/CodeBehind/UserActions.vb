@@ -3,8 +3,8 @@ Imports SolneZa.SDK.Objects
 Namespace Web.Base
 
     ''' <summary>
-    ''' Code-behind of ~/Interface/Base/UserControls/UserActions.ascx (ASP.interface_base_usercontrols_useractions_ascx): suspends or
-    ''' enables the selected user (alone or with the users below), turns off the user's two-step
+    ''' Code-behind of ~/Interface/Base/UserControls/UserActions.ascx (ASP.interface_base_usercontrols_useractions_ascx): sends the
+    ''' selected user a mail template, suspends or enables the selected user (alone or with the users below), turns off the user's two-step
     ''' verification and links to the user's deletion; the rows shown follow the user's status.
     ''' </summary>
     Public Class UserActions
@@ -41,6 +41,43 @@ Namespace Web.Base
         Protected WithEvents TRUserDelete As System.Web.UI.HtmlControls.HtmlTableRow
         Protected WithEvents TRBelowUserDelete As System.Web.UI.HtmlControls.HtmlTableRow
         Protected WithEvents Message1 As SolneZa.SDK.Web.UI.Message
+
+        Private Sub Page_Load(sender As Object, e As EventArgs) Handles Me.Load
+            If IsPostBack Then Return
+            Try
+                FillEmailTemplates(DropDownListEmailTemplates)
+            Catch ex As Exception
+                Message1.ShowErrorMessage(ex.Message, ex)
+            End Try
+        End Sub
+
+        ''' <summary>
+        ''' The enabled mail templates of the signed-in user's owner, keyed by their unique key.
+        ''' </summary>
+        Friend Shared Sub FillEmailTemplates(list As SolneZa.SDK.Web.UI.DropDownList)
+            list.DataSource = CustomMailTemplate.GetCustomMailTemplates().Cast(Of CustomMailTemplate)().Where(Function(t) t.Enabled).ToList()
+            list.DataBind()
+        End Sub
+
+        ''' <summary>
+        ''' Sends the template the key names to the user, its variables filled from the given objects
+        ''' and its sender from the template owner's company information.
+        ''' </summary>
+        Friend Shared Sub SendEmailTemplate(templateKey As String, recipient As User, ParamArray objects As ObjectBase())
+            Dim template As CustomMailTemplate = CType(CustomMailTemplate.GetCustomMailTemplates().FindByUniqueKey(templateKey), CustomMailTemplate)
+            Dim script As New SolneZa.SDK.Scripting.ScriptUtility(New ObjectList(objects))
+            recipient.SendMessage(script.ProcessDynamicMailTemplate(New SolneZa.SDK.Mail.CompanyInfo(template.UserId), template.Template, True))
+        End Sub
+
+        Private Sub LinkButtonSendEmail_Click(sender As Object, e As EventArgs) Handles LinkButtonSendEmail.Click
+            Try
+                Dim selected As User = User.GetSelectedUser()
+                SendEmailTemplate(DropDownListEmailTemplates.SelectedValue, selected, selected)
+                Message1.ShowMessage(SolneZa.SDK.Resources.Mail.MailMessage.Message_Sent)
+            Catch ex As Exception
+                Message1.ShowErrorMessage(ex.Message, ex)
+            End Try
+        End Sub
 
         Private Sub Page_PreRender(sender As Object, e As EventArgs) Handles Me.PreRender
             Try

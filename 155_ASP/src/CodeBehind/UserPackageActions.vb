@@ -3,8 +3,8 @@ Imports SolneZa.SDK.Objects
 Namespace Web.Base
 
     ''' <summary>
-    ''' Code-behind of ~/Interface/Base/UserControls/UserPackageActions.ascx (ASP.interface_base_usercontrols_userpackageactions_ascx): suspends
-    ''' or enables the selected user package (or all the user's packages) and deletes it; the rows shown
+    ''' Code-behind of ~/Interface/Base/UserControls/UserPackageActions.ascx (ASP.interface_base_usercontrols_userpackageactions_ascx): sends the
+    ''' package's user a mail template, suspends or enables the selected user package (or all the user's packages) and deletes it; the rows shown
     ''' follow the package's status.
     ''' </summary>
     Public Class UserPackageActions
@@ -40,6 +40,26 @@ Namespace Web.Base
         Protected WithEvents TRBelowUserPackageDelete As System.Web.UI.HtmlControls.HtmlTableRow
         Protected WithEvents PlaceHolderDelete As SolneZa.SDK.Web.UI.PlaceHolder
         Protected WithEvents Message1 As SolneZa.SDK.Web.UI.Message
+
+        Private Sub Page_Load(sender As Object, e As EventArgs) Handles Me.Load
+            If IsPostBack Then Return
+            Try
+                UserActions.FillEmailTemplates(DropDownListEmailTemplates)
+            Catch ex As Exception
+                Message1.ShowErrorMessage(ex.Message, ex)
+            End Try
+        End Sub
+
+        Private Sub LinkButtonSendEmail_Click(sender As Object, e As EventArgs) Handles LinkButtonSendEmail.Click
+            Try
+                Dim selected As UserPackage = UserPackage.GetSelectedUserPackage()
+                Dim owner As New User(selected.UserId)
+                UserActions.SendEmailTemplate(DropDownListEmailTemplates.SelectedValue, owner, selected, owner)
+                Message1.ShowMessage(SolneZa.SDK.Resources.Mail.MailMessage.Message_Sent)
+            Catch ex As Exception
+                Message1.ShowErrorMessage(ex.Message, ex)
+            End Try
+        End Sub
 
         Private Sub Page_PreRender(sender As Object, e As EventArgs) Handles Me.PreRender
             Try

@@ -16,5 +16,12 @@ Namespace Web.Base
 
         Public Property AllowOldDates As Boolean
 
+        ''' <summary>
+        ''' Unless old dates are allowed, the picker offers none before the user's present time.
+        ''' </summary>
+        Private Sub Page_Load(sender As Object, e As EventArgs) Handles Me.Load
+            If Not AllowOldDates Then DateTimePicker1.MinDate = SolneZa.SDK.Misc.Dates.UniversalTimeToCurrentTimeZone(DateTime.UtcNow)
+        End Sub
+
     End Class
 End Namespace
