@@ -1,4 +1,4 @@
-<%@ Control Language="C#" AutoEventWireup="false" Inherits="Web.Base.DatacenterDetails" %>
+<%@ Control Language="vb" AutoEventWireup="false" Inherits="Web.Base.DatacenterDetails" %>
 
 <telerik:RadAjaxManagerProxy ID="RadAjaxManager1" runat="server">
 </telerik:RadAjaxManagerProxy>

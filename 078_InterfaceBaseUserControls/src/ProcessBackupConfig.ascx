@@ -1,4 +1,4 @@
-<%@ Control Language="C#" Inherits="Web.Base.ProcessBackupConfig" AutoEventWireup="false" %>
+<%@ Control Language="VB" Inherits="Web.Base.ProcessBackupConfig" AutoEventWireup="false" %>
 <tr>
     <td class="FieldName"><asp:Label ID="LabelSavePath" EnableViewState="False" runat="server" SkinID="Label" Text="Save Path:" /></td>
     <td class="FieldValue">

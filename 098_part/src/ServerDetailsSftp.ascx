@@ -1,4 +1,4 @@
-<%@ Control Language="C#" AutoEventWireup="false" CodeBehind="ServerDetailsSftp.ascx.vb" Inherits="Web.SolneZaFtp.ServerDetailsSftp" %>
+<%@ Control Language="VB" AutoEventWireup="false" CodeBehind="ServerDetailsSftp.ascx.vb" Inherits="Web.SolneZaFtp.ServerDetailsSftp" %>
 <table  cellspacing="0" cellpadding="0" border="0" class="Table">
     <tr>
         <td class="SolneZa_VerticalSpacer" colspan="2"></td>
