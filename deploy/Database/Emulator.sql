@@ -1754,6 +1754,10 @@ CREATE TABLE `snGamesUsers` (
 
 CREATE TABLE `tblAutomatedScripts` (
   `ScriptId` INT NOT NULL,
+  `Name` TEXT NULL,
+  `Language` TEXT NULL,
+  `Script` MEDIUMTEXT NULL,
+  `IgnoreError` INT NULL,
   `app_data` MEDIUMTEXT NULL,
   PRIMARY KEY (`ScriptId`)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;

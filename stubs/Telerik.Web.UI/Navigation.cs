@@ -245,6 +245,7 @@ namespace Telerik.Web.UI
         public bool Expanded { get { return (bool?)ViewState["Expanded"] ?? false; } set { ViewState["Expanded"] = value; } }
         public bool Selected { get { return (bool?)ViewState["Selected"] ?? false; } set { ViewState["Selected"] = value; } }
         public bool Checked { get { return (bool?)ViewState["Checked"] ?? false; } set { ViewState["Checked"] = value; } }
+        public string NavigateUrl { get { return (string)ViewState["NavigateUrl"] ?? ""; } set { ViewState["NavigateUrl"] = value; } }
 
         internal RadTreeView TreeView
         {
@@ -273,7 +274,7 @@ namespace Telerik.Web.UI
             }
             // A tree with a NodeClick handler posts the node's value back.
             string click = tree != null && tree.PostsNodeClicks ? tree.Page.ClientScript.GetPostBackEventReference(tree, Value) + ";return false;" : null;
-            ItemRenderer.Link(writer, this, null, null, click, "rtIn");
+            ItemRenderer.Link(writer, this, NavigateUrl, null, click, "rtIn");
             if (_nodes != null && _nodes.Count > 0)
             {
                 if (!Expanded) writer.AddStyleAttribute(HtmlTextWriterStyle.Display, "none");
