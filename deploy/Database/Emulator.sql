@@ -1754,8 +1754,9 @@ CREATE TABLE `snGamesUsers` (
 
 CREATE TABLE `tblAutomatedScripts` (
   `ScriptId` INT NOT NULL,
-  `Script` MEDIUMTEXT NULL,
+  `Name` TEXT NULL,
   `Language` TEXT NULL,
+  `Script` MEDIUMTEXT NULL,
   `IgnoreError` INT NULL,
   `app_data` MEDIUMTEXT NULL,
   PRIMARY KEY (`ScriptId`)
