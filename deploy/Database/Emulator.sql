@@ -1842,13 +1842,18 @@ INSERT INTO `gsp_Modules` (`ModuleId`, `ServiceName`, `ModuleVersion`, `ModuleEn
  ('d3b2aa93-7e2b-4e0d-8080-67d14b2fa8a9', 'GameHosting', '1.0.0', 1, '', 'SolneZa.GameHosting.Automation');
 
 -- Game-hosting task steps (process ids as the callers build them: 231 ModsController/UpdatesController,
--- 214's deletion and workshop steps); Command names the job AutomationProcesses.Start runs.
+-- 214's deletion and workshop steps; the service pages and restart task details find 30-33 by their
+-- Command); Command names the job AutomationProcesses.Start runs.
 INSERT INTO `tblModuleProcess` (`ModuleId`, `ProcessId`, `TaskCategory`, `ProcessClass`, `Command`, `Name`, `Enabled`) VALUES
  ('d3b2aa93-7e2b-4e0d-8080-67d14b2fa8a9', 2, 0, 'SolneZa.GameHosting.Automation.AutomationProcesses, SolneZa.GameHosting.Automation', 'DeleteProcess', 'Delete service', 1),
  ('d3b2aa93-7e2b-4e0d-8080-67d14b2fa8a9', 8, 0, 'SolneZa.GameHosting.Automation.AutomationProcesses, SolneZa.GameHosting.Automation', 'InstallGameMod', 'Install mod', 1),
  ('d3b2aa93-7e2b-4e0d-8080-67d14b2fa8a9', 9, 0, 'SolneZa.GameHosting.Automation.AutomationProcesses, SolneZa.GameHosting.Automation', 'UnInstallGameMod', 'Uninstall mod', 1),
  ('d3b2aa93-7e2b-4e0d-8080-67d14b2fa8a9', 10, 0, 'SolneZa.GameHosting.Automation.AutomationProcesses, SolneZa.GameHosting.Automation', 'InstallGameUpdate', 'Install update', 1),
- ('d3b2aa93-7e2b-4e0d-8080-67d14b2fa8a9', 21, 0, 'SolneZa.GameHosting.Automation.AutomationProcesses, SolneZa.GameHosting.Automation', 'InstallWorkshopFile', 'Install workshop file', 1);
+ ('d3b2aa93-7e2b-4e0d-8080-67d14b2fa8a9', 21, 0, 'SolneZa.GameHosting.Automation.AutomationProcesses, SolneZa.GameHosting.Automation', 'InstallWorkshopFile', 'Install workshop file', 1),
+ ('d3b2aa93-7e2b-4e0d-8080-67d14b2fa8a9', 30, 0, 'SolneZa.GameHosting.Automation.AutomationProcesses, SolneZa.GameHosting.Automation', 'MoveService', 'Move service', 1),
+ ('d3b2aa93-7e2b-4e0d-8080-67d14b2fa8a9', 31, 0, 'SolneZa.GameHosting.Automation.AutomationProcesses, SolneZa.GameHosting.Automation', 'ReinstallGameService', 'Reinstall service', 1),
+ ('d3b2aa93-7e2b-4e0d-8080-67d14b2fa8a9', 32, 0, 'SolneZa.GameHosting.Automation.AutomationProcesses, SolneZa.GameHosting.Automation', 'InstallMapPack', 'Install map pack', 1),
+ ('d3b2aa93-7e2b-4e0d-8080-67d14b2fa8a9', 33, 0, 'SolneZa.GameHosting.Automation.AutomationProcesses, SolneZa.GameHosting.Automation', 'RestartServer', 'Restart service', 1);
 
 INSERT INTO `MonitorModule` (`ModuleId`, `ModuleName`) VALUES
  ('{E8EE0EB0-429C-4095-BA19-C583A92B35DC}', 'SolneZa'),
