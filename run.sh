@@ -55,7 +55,7 @@ PROJECTS=(236_part/src/App.vbproj 236_part/src/WebHost/WebHost.vbproj 236_part/s
           214_SolneZaGameHostingAutomation/src/SolneZaGameHostingAutomation.vbproj
           220_SolneZaMonitorStandardWebService/src/SolneZaMonitorStandardWebService.vbproj
           219_SolneZaMonitorGameHostingWebServ/src/SolneZaMonitorGameHostingWebServ.vbproj
-          210_MonitorWebBase/src/MonitorWebBase.vbproj 001_ASP/src/App.vbproj 237_My/src/App.vbproj)
+          210_MonitorWebBase/src/MonitorWebBase.vbproj 148_ASP/src/App.vbproj 001_ASP/src/App.vbproj 237_My/src/App.vbproj)
 for p in "${PROJECTS[@]}"; do
     [ -f "$p" ] || continue
     if ! dotnet build "$p" -nologo -v:q -clp:ErrorsOnly >"$RUN.build.log" 2>&1; then
@@ -82,7 +82,7 @@ cp -u 237_My/src/bin/Debug/SolneZaServiceBrowser.exe.config "$BIN"/ 2>/dev/null 
 ln -sf SolneZa-MonitorService.exe "$BIN/-504762157"
 # The monitor's web site (the setting 159442375 names ../monitor): web services and pages.
 mkdir -p "$ROOT/deploy/monitor/bin"
-for p in 220_SolneZaMonitorStandardWebService/src 219_SolneZaMonitorGameHostingWebServ/src 210_MonitorWebBase/src; do
+for p in 220_SolneZaMonitorStandardWebService/src 219_SolneZaMonitorGameHostingWebServ/src 210_MonitorWebBase/src 148_ASP/src; do
     [ -d "$p/bin/Debug" ] && cp -u "$p"/bin/Debug/*.dll "$ROOT/deploy/monitor/bin/" 2>/dev/null || true
 done
 # Game files: the seeded game launches the game-server stand-in (stubs/GameServer) from
