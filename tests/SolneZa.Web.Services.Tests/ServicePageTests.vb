@@ -60,4 +60,33 @@ Public Class ServicePageTests
         Assert.Equal(1, deletion.UserId)
     End Sub
 
+    <MariaDbFact>
+    Public Sub CommandLineApply_SavesTheServicesVariables()
+        UseApplicationDatabase("solneza_web_services_tests")
+        ObjectBase.GlobalSkipSecurityCheck = True
+        SolneZa.SDK.MonitorConfiguration.ThisServerId = 0
+        Dim db = SolneZa.SDK.Database.DatabaseManager.CreateDatabaseManager()
+        db.ExecuteNonQuery("INSERT INTO gsp_Services (ServiceId, ServerId, UserId, GameId, ServiceName, RootDirectory, Startup, GamePort, Slots, IpAddress) VALUES (502, 1, 1, 1, 'Command line', '/tmp/solneza-502', 1, 27016, 16, '127.0.0.1')")
+
+        Dim page As New SolneZa.SDK.Web.UI.Page()
+        HttpContext.Current = New HttpContext(New HttpRequest("", "http://localhost/Servers.aspx", "srvid=502"), New HttpResponse(IO.TextWriter.Null))
+        Try
+            ' In place of a signed-in administrator, as in the test above.
+            ObjectBase.GlobalSkipSecurityCheck = True
+            SolneZa.SDK.Utility.PageLoadVariables("392265186") = New User()
+            Dim commandLine As New ASP.interface_gamehosting_usercontrols_servicecmdlineparameters_ascx()
+            commandLine.InitializeAsUserControl(page)
+            Invoke(commandLine, "Page_Load", commandLine, EventArgs.Empty)
+            ' Nobody can log in, so the form shows no variable (each asks the user's access): the
+            ' value is put where the form viewer keeps what the user posts.
+            Dim values = CType(commandLine.GetType().BaseType.GetField("_values", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(commandLine), SolneZa.SDK.Database.XmlField)
+            values("MapName") = "de_dust2"
+            Invoke(commandLine, "ButtonApply_Click", commandLine, EventArgs.Empty)
+        Finally
+            HttpContext.Current = Nothing
+        End Try
+
+        Assert.Equal("de_dust2", New SolneZa.GameHosting.SDK.Objects.Service(502).Variables.GetValue("MapName", Nothing))
+    End Sub
+
 End Class
