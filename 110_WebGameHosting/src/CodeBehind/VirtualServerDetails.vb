@@ -1,8 +1,13 @@
+Imports SolneZa.GameHosting.SDK.Objects.Extensions
+
 ''' <summary>
-''' Code-behind of ~/Interface/GameHosting/UserControls/VirtualServerDetails.ascx (ASP.interface_gamehosting_usercontrols_virtualserverdetails_ascx): the controls its compiled class assigns.
+''' Code-behind of ~/Interface/GameHosting/UserControls/VirtualServerDetails.ascx (ASP.interface_gamehosting_usercontrols_virtualserverdetails_ascx): the controls its compiled class assigns, and the
+''' page logic: a virtual server's game hosting settings (paths, folder template, service and slot
+''' limits), a dynamic part of the server's details saved with the server into the settings that
+''' 215's Server reads.
 ''' </summary>
 Public Class VirtualServerDetails
-    Inherits SolneZa.SDK.Web.UI.UserControl
+    Inherits SolneZa.SDK.Web.UI.DynamicUserControl
 
     Protected WithEvents CheckBoxDisableNewServices As SolneZa.SDK.Web.UI.CheckBox
     Protected WithEvents LabelUserFilesPath As SolneZa.SDK.Web.UI.Label
@@ -33,5 +38,48 @@ Public Class VirtualServerDetails
     Protected WithEvents TRCustomGameFilesPath As System.Web.UI.HtmlControls.HtmlTableRow
     Protected WithEvents PanelGameHosting As SolneZa.SDK.Web.UI.Panel
     Protected WithEvents RadScriptBlock1 As Telerik.Web.UI.RadScriptBlock
+
+    Public Overrides Sub ParentCallback(sender As Object, e As SolneZa.SDK.Web.UI.DynamicControlCallbackArgs)
+        If e.Action <> "Save" OrElse Not TypeOf e.Object Is SolneZa.SDK.Objects.Server Then Return
+        Try
+            Dim svr As SolneZa.SDK.Objects.Server = CType(e.Object, SolneZa.SDK.Objects.Server)
+            Dim settings As SolneZa.SDK.Database.XmlField = svr.GetGameHostingModuleSettings()
+            settings.SetValue("DisableNewServices", CheckBoxDisableNewServices.Checked)
+            settings.SetValue("UserFilesPath", TextBoxUserFilesPath.Text.Trim())
+            settings.SetValue("FolderTemplate", TextBoxFolderTemplate.Text.Trim())
+            settings.SetValue("MaxServices", CInt(NumericTextBoxServiceLimit.Value.GetValueOrDefault()))
+            settings.SetValue("MaxSlots", CInt(NumericTextBoxSlotLimit.Value.GetValueOrDefault()))
+            settings.SetValue("SeparateVoiceServices", CheckBoxSeparateVoiceServices.Checked)
+            settings.SetValue("MaxVoiceServices", CInt(NumericTextBoxVoiceServiceLimit.Value.GetValueOrDefault()))
+            settings.SetValue("SeparateVoiceSlots", CheckBoxSeparateVoiceSlots.Checked)
+            settings.SetValue("MaxVoiceSlots", CInt(NumericTextBoxVoiceSlotLimit.Value.GetValueOrDefault()))
+            settings.SetValue("SkipSuspendedServices", CheckBoxSkipSuspendedServices.Checked)
+            settings.SetValue("VSUseCustomGameFiles", CheckBoxCustomGameFilesPath.Checked)
+            If CheckBoxCustomGameFilesPath.Checked Then settings.SetValue("GameFilesPath", TextBoxGameFilesPath.Text.Trim())
+            svr.SaveGameHostingModuleSettings(settings)
+        Catch ex As Exception
+            e.ErrorMessage = ex.Message
+            e.ReturnStatus = SolneZa.SDK.Integration.ReturnStatus.AbortError
+        End Try
+    End Sub
+
+    Protected Sub Page_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
+        If IsPostBack Then Return
+        Dim selected As SolneZa.SDK.Objects.Server = SolneZa.SDK.Objects.Server.GetSelectedServer()
+        If selected Is Nothing Then Return
+        Dim svr As New SolneZa.GameHosting.SDK.Objects.Server(selected.ServerId)
+        CheckBoxDisableNewServices.Checked = svr.DisableNewServices
+        TextBoxUserFilesPath.Text = svr.UserFilesPath
+        TextBoxFolderTemplate.Text = svr.FolderTemplate
+        NumericTextBoxServiceLimit.Value = svr.MaxServices
+        NumericTextBoxSlotLimit.Value = svr.MaxSlots
+        CheckBoxSeparateVoiceServices.Checked = svr.SeparateVoiceServices
+        NumericTextBoxVoiceServiceLimit.Value = svr.MaxVoiceServices
+        CheckBoxSeparateVoiceSlots.Checked = svr.SeparateVoiceSots
+        NumericTextBoxVoiceSlotLimit.Value = svr.MaxVoiceSlots
+        CheckBoxSkipSuspendedServices.Checked = svr.SkipSuspendedServices
+        CheckBoxCustomGameFilesPath.Checked = svr.VSUseCustomGameFiles
+        TextBoxGameFilesPath.Text = svr.GameFilesPath
+    End Sub
 
 End Class
