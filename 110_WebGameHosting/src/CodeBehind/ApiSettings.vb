@@ -38,39 +38,14 @@ Public Class ApiSettings
         Return New SolneZa.SDK.Objects.ApiConfig(If(SolneZa.SDK.Session.IsAuthenticated(), SolneZa.SDK.Session.GetCurrentUser().UserId, 1))
     End Function
 
-    Private Shared Function SelectedValues(list As SolneZa.SDK.Web.UI.ListBox) As String()
-        Return list.Items.Cast(Of ListItem)().Where(Function(i) i.Selected).Select(Function(i) i.Value).ToArray()
-    End Function
-
-    Private Shared Sub SelectValues(list As SolneZa.SDK.Web.UI.ListBox, values As String())
-        For Each item As ListItem In list.Items
-            item.Selected = values.Contains(item.Value)
-        Next
-    End Sub
-
-    Private Shared Sub SelectValue(list As SolneZa.SDK.Web.UI.DropDownList, value As Object)
-        If list.Items.FindByValue(CStr(value)) IsNot Nothing Then list.SelectedValue = CStr(value)
-    End Sub
-
-    ''' <summary>The selection methods by name; the list's enum resource gives their captions.</summary>
-    Private Shared Sub BindSelectionMethods(list As SolneZa.SDK.Web.UI.DropDownList, value As SolneZa.GameHosting.SDK.Objects.ServerSelectionMethod)
-        list.DataSource = [Enum].GetNames(GetType(SolneZa.GameHosting.SDK.Objects.ServerSelectionMethod))
-        list.DataBind()
-        SelectValue(list, value.ToString())
-    End Sub
-
-    Private Shared Function SelectionMethod(list As SolneZa.SDK.Web.UI.DropDownList) As Integer
-        Return CInt([Enum].Parse(GetType(SolneZa.GameHosting.SDK.Objects.ServerSelectionMethod), list.SelectedValue))
-    End Function
-
     Public Overrides Sub ParentCallback(sender As Object, e As SolneZa.SDK.Web.UI.DynamicControlCallbackArgs)
         If e.Action <> "Save" OrElse Not TypeOf e.Object Is SolneZa.SDK.Objects.ApiConfig Then Return
         Try
             Dim config As SolneZa.SDK.Objects.ApiConfig = CType(e.Object, SolneZa.SDK.Objects.ApiConfig)
             Dim settings As SolneZa.SDK.Database.XmlField = config.GetGameHostingModuleSettings()
-            settings.SetValue(ApiConfigSettings.ServerSelectionMethod, SelectionMethod(DropDownListServerSelection))
+            settings.SetValue(ApiConfigSettings.ServerSelectionMethod, CInt(SelectionMethod(DropDownListServerSelection)))
             settings.SetValue(ApiConfigSettings.GameServerIds, SelectedValues(ListBoxServers), GetType(String()))
-            settings.SetValue(ApiConfigSettings.TeamSpeakServerSelectionMethod, SelectionMethod(DropDownListTeamspeakServerSelection))
+            settings.SetValue(ApiConfigSettings.TeamSpeakServerSelectionMethod, CInt(SelectionMethod(DropDownListTeamspeakServerSelection)))
             settings.SetValue(ApiConfigSettings.TeamSpeakServerIds, SelectedValues(ListBoxTeamspeakServers), GetType(String()))
             settings.SetValue(ApiConfigSettings.FailIfServiceNotFoundDelete, CheckBoxFailIfServiceDoesNotExist.Checked)
             settings.SetValue(ApiConfigSettings.FailIfServiceNotFoundSuspend, CheckBoxFailIfServiceDoesNotExistSuspend.Checked)

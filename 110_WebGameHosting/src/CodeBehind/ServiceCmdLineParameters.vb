@@ -18,7 +18,7 @@ Public Class ServiceCmdLineParameters
     Private _values As XmlField
 
     Protected Sub Page_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
-        _service = SolneZa.GameHosting.SDK.Objects.Service.GetSelectedService()
+        _service = ServiceTasks.SelectedService()
         If _service Is Nothing Then
             Visible = False
             Return

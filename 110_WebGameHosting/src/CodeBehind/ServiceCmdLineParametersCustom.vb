@@ -25,7 +25,7 @@ Public Class ServiceCmdLineParametersCustom
     Private _commandLine As CustomCmdLine
 
     Protected Sub Page_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
-        _service = Service.GetSelectedService()
+        _service = ServiceTasks.SelectedService()
         If _service Is Nothing Then
             Visible = False
             Return

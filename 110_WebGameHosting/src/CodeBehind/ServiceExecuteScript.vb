@@ -29,7 +29,7 @@ Public Class ServiceExecuteScript
     Protected Sub Page_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
         Dim toolBar As Web.Base.TabToolBar = CType(TabToolBar1, Web.Base.TabToolBar)
         Try
-            _service = New Service(CInt(Request.QueryString("serviceid")))
+            _service = ServiceTasks.SelectedService()
             _scriptId = CInt(Request.QueryString("scriptid"))
             _modId = CInt(If(Request.QueryString("modid"), "0"))
             _isGlobal = Request.QueryString("global") = "1"

@@ -9,7 +9,7 @@ Public Class ServiceLink
     Protected WithEvents CustomLink As System.Web.UI.HtmlControls.HtmlGenericControl
 
     Protected Sub Page_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
-        Dim service As SolneZa.GameHosting.SDK.Objects.Service = SolneZa.GameHosting.SDK.Objects.Service.GetSelectedService()
+        Dim service As SolneZa.GameHosting.SDK.Objects.Service = ServiceTasks.SelectedService()
         Dim link As SolneZa.GameHosting.SDK.Objects.GameLink = SolneZa.GameHosting.SDK.Objects.GameLink.GetSelectedLink()
         If service Is Nothing OrElse link Is Nothing OrElse Not link.CurrentUserHasPermission(SolneZa.GameHosting.SDK.Objects.Server.GetServerFromCache(service.ServerId), service) Then
             CustomLink.Visible = False
