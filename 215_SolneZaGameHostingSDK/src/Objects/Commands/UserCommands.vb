@@ -760,7 +760,7 @@ Namespace Objects.Commands
             For Each svc In services
                 canViewService = False
                 If currentUser.IsSubUser Then
-                    If svc.GetPermission("subuser", currentUser.UserId).SubUserAccess Then
+                    If svc.GetPermission("GeneralAccess", currentUser.UserId).SubUserAccess Then
                         canViewService = True
                     End If
                 Else
