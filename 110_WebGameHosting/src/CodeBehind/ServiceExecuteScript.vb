@@ -33,23 +33,34 @@ Public Class ServiceExecuteScript
             _scriptId = CInt(Request.QueryString("scriptid"))
             _modId = CInt(If(Request.QueryString("modid"), "0"))
             _isGlobal = Request.QueryString("global") = "1"
+            Dim contents As String = String.Empty
 
             If _isGlobal Then
                 Dim script As New GlobalGameScript(_scriptId)
                 If Not script.CurrentUserHasExecutePermission(SolneZa.GameHosting.SDK.Objects.Server.GetServerFromCache(_service.ServerId), _service) Then Throw New SolneZa.SDK.Security.SecurityException(SolneZa.SDK.Resources.GlobalMessages.Message_AccessDenied)
                 _scriptName = script.Name
                 _executeInPopup = script.ExecuteInPopup
+                contents = script.ScriptContents
             Else
                 Dim script As GameScript = _service.Game.AllScripts.Cast(Of GameScript)().First(Function(s) s.ScriptId = _scriptId AndAlso s.ModId = _modId)
                 If Not script.CurrentUserHasExecutePermission(SolneZa.GameHosting.SDK.Objects.Server.GetServerFromCache(_service.ServerId), _service) Then Throw New SolneZa.SDK.Security.SecurityException(SolneZa.SDK.Resources.GlobalMessages.Message_AccessDenied)
                 _scriptName = script.Name
                 _executeInPopup = script.ExecuteInPopup
+                contents = script.ScriptContents
             End If
 
             AddHandler toolBar.ToolBar.ButtonClick, AddressOf ToolBar_ButtonClick
+            ' The script's variables are those whose names its text holds, as the automation finds them.
+            Dim used As New HashSet(Of String)
+            For Each variable As SolneZa.SDK.Objects.CustomVariable In _service.Game.CustomVariables
+                If contents.IndexOf(variable.Name, StringComparison.OrdinalIgnoreCase) >= 0 Then used.Add(variable.Source & "|" & variable.VariableId)
+            Next
+            For Each variable As SolneZa.SDK.Objects.DefaultVariable In ServiceVariableItems.GetDefaultVariables()
+                If contents.IndexOf(variable.Name, StringComparison.OrdinalIgnoreCase) >= 0 Then used.Add(variable.Source & "|" & variable.VariableId)
+            Next
             Dim viewer As FormViewerInterface = CType(FormViewer1, FormViewerInterface)
             viewer.Message = toolBar.Message
-            viewer.SetFormDataSource(ServiceVariableItems.GetDefaultVariables(), _service.Game.CustomVariables, _values, ServiceVariableItems.GetItems(_service, Function(c) c.ScriptParameter))
+            viewer.SetFormDataSource(ServiceVariableItems.GetDefaultVariables(), _service.Game.CustomVariables, _values, ServiceVariableItems.GetItems(_service, Function(c) c.ScriptParameter AndAlso used.Contains(c.Source & "|" & c.VariableId)))
         Catch ex As Exception
             PanelContainer.Visible = False
             toolBar.Message.ShowErrorMessage(ex)
