@@ -89,4 +89,38 @@ Public Class ServicePageTests
         Assert.Equal("de_dust2", New SolneZa.GameHosting.SDK.Objects.Service(502).Variables.GetValue("MapName", Nothing))
     End Sub
 
+    <MariaDbFact>
+    Public Sub ApiSettings_SaveHandsTheApiConfigToItsGameHostingPart()
+        UseApplicationDatabase("solneza_web_services_tests")
+        SolneZa.SDK.MonitorConfiguration.ThisServerId = 0
+        ' The server lists are kept as XML: the serializer reads its settings before a request is set (see above).
+        SolneZa.SDK.Misc.ObjectXml.ObjectToXml(New String() {})
+        Dim page As New SolneZa.SDK.Web.UI.Page()
+        HttpContext.Current = New HttpContext(New HttpRequest("", "http://localhost/ApiSettings.aspx", ""), New HttpResponse(IO.TextWriter.Null))
+        ' The page is the request's handler, as when the runtime runs it (its messages find it there).
+        GetType(HttpContext).GetMethod("PushHandler", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(HttpContext.Current, {page})
+        Try
+            ' In place of a signed-in administrator, as in the tests above.
+            ObjectBase.GlobalSkipSecurityCheck = True
+            Dim settings As New ASP.interface_base_usercontrols_apisettings_ascx()
+            settings.InitializeAsUserControl(page)
+            Dim gameHosting As New ASP.interface_gamehosting_usercontrols_apisettings_ascx()
+            gameHosting.InitializeAsUserControl(page)
+            For Each list In {"DropDownListServerSelection", "DropDownListTeamspeakServerSelection"}
+                Field(Of System.Web.UI.WebControls.DropDownList)(gameHosting, list).Items.Add("LessSlots")
+            Next
+            ' The markup checks it; unset, the setting reads True.
+            Field(Of System.Web.UI.WebControls.CheckBox)(gameHosting, "CheckBoxFailIfServiceDoesNotExist").Checked = False
+            ' As the page adds its dynamic tabs of type "ApiSettings".
+            settings.AddDynamicControl(gameHosting)
+            Dim toolBar = Field(Of ASP.interface_base_usercontrols_tabtoolbar_ascx)(settings, "TabToolBar1")
+            Invoke(settings, "TabToolBar1_ButtonClick", toolBar.ToolBar, New Telerik.Web.UI.RadToolBarEventArgs(toolBar.ButtonSave))
+        Finally
+            HttpContext.Current = Nothing
+        End Try
+
+        ' The game hosting part saved its setting with the API settings.
+        Assert.False(SolneZa.GameHosting.SDK.Objects.Extensions.ApiConfig.GetFailIfServiceNotFoundDelete(New ApiConfig(1)))
+    End Sub
+
 End Class

@@ -274,6 +274,8 @@ Namespace Web.Base
                     ShowMessage(SolneZa.SDK.Resources.Objects.User.Message_SaveError, Nothing)
                     Return False
                 End If
+                ' The dynamic tabs (e.g. a sub-user's service permissions) save their part of the user.
+                If Not DynamicControlCallback(New SolneZa.SDK.Web.UI.DynamicControlCallbackArgs("Save", selected)) Then Return False
                 ShowMessage(If(IsOwnProfile, SolneZa.SDK.Resources.Objects.User.Message_SavedSelf, SolneZa.SDK.Resources.Objects.User.Message_Saved), Nothing)
                 Return True
             Catch ex As Exception

@@ -53,6 +53,8 @@ Namespace Web.Base
                 config.CustomFields("EnableBillingApi") = CheckBoxEnableBillingApi.Checked
                 config.CustomFields("DefaultRoleId") = DropDownListRole.SelectedValue
                 config.Save()
+                ' The dynamic tabs (the game hosting part) save their part of the API settings.
+                If Not DynamicControlCallback(New SolneZa.SDK.Web.UI.DynamicControlCallbackArgs("Save", config)) Then Return
                 ToolBarMessage.ShowMessage(GetLocalResourceMessage("Message_Saved"))
             Catch ex As Exception
                 ToolBarMessage.ShowErrorMessage(ex)
