@@ -1,7 +1,7 @@
 // Stand-in for Telerik UI for ASP.NET AJAX (Telerik.Web.UI), which no registry here serves.
 // Written from the callers; this file: splitter and panes (divs), window and window manager (hidden
 // divs with an iframe), tool tip (a div shown on Show()), dock (a div that raises Command on
-// postback), scheduler (a list of appointments), site map (nested lists), editor (a textarea with
+// postback) and its layout and zones (divs), scheduler (a list of appointments), site map (nested lists), editor (a textarea with
 // the tool settings kept for the callers) and spell checker (renders nothing: no spelling service).
 using System;
 using System.Collections;
@@ -179,6 +179,16 @@ namespace Telerik.Web.UI
         {
             Command?.Invoke(this, new DockCommandEventArgs(eventArgument));
         }
+    }
+
+    /// <summary>Holds the dock zones of a page (a div around them).</summary>
+    public class RadDockLayout : RadWebControl { }
+
+    /// <summary>A column of docks (a div holding them).</summary>
+    public class RadDockZone : RadWebControl
+    {
+        public Unit MinHeight { get; set; }
+        public Unit MinWidth { get; set; }
     }
 
     // ---- Scheduler ----

@@ -302,7 +302,8 @@ Public Class UserWidget
 		SetValue(ColumnName(UserWidgetOption.USERID), -1)
 		SetValue(ColumnName(UserWidgetOption.VIEWORDER), -1)
 
-		' Fetch the widget's user control information
+		' The widget's own row (its keys, view order and app_data), then its user control's information
+		SelectColumns.Add(GetTableName(CommonObjectTable.UserWidgets) & ".*")
 		SelectColumns.Add(ColumnName(UserWidgetOption.MODULECOMPID))
 		SelectColumns.Add(ColumnName(UserWidgetOption.NAME))
 
