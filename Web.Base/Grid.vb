@@ -1,9 +1,13 @@
 ''' <summary>
 ''' Code-behind of ~/Interface/Base/UserControls/Grid/Grid.ascx (markup in 052): a RadGrid under a
-''' tab tool bar, bound to the objects of the class that DataSourceClass names.
+''' tab tool bar, bound to the objects of the class that DataSourceClass names. With grid settings
+''' on, the columns checked in the grid settings dialog come back in the field the dialog fills
+''' (window.DialogReturnValueField) with the page's AJAX request or postback naming this grid
+''' (window.DialogUniqueId).
 ''' </summary>
 Public Class Grid
     Inherits SolneZa.SDK.Web.UI.UserControl
+    Implements IPostBackEventHandler
 
     Protected WithEvents RadAjaxManagerGrid As Telerik.Web.UI.RadAjaxManagerProxy
     Protected WithEvents RadScriptBlock1 As Telerik.Web.UI.RadScriptBlock
@@ -51,5 +55,40 @@ Public Class Grid
             Return TabToolBar1
         End Get
     End Property
+
+    ''' <summary>The field the grid settings dialog writes the checked columns into.</summary>
+    Private ReadOnly Property ReturnValueField As String
+        Get
+            Return ClientID & "ReturnValue"
+        End Get
+    End Property
+
+    Protected Overrides Sub OnLoad(e As EventArgs)
+        MyBase.OnLoad(e)
+        If Not EnableGridSettings Then Return
+        ScriptManager.RegisterHiddenField(Page, ReturnValueField, String.Empty)
+        If SolneZaPage IsNot Nothing AndAlso SolneZaPage.DefaultAjaxManager IsNot Nothing Then AddHandler SolneZaPage.DefaultAjaxManager.AjaxRequest, AddressOf DialogAjaxRequest
+    End Sub
+
+    Private Sub DialogAjaxRequest(sender As Object, e As Telerik.Web.UI.AjaxRequestEventArgs)
+        If e.Argument = UniqueID Then ShowColumns(Request.Form(ReturnValueField))
+    End Sub
+
+    Public Sub RaisePostBackEvent(eventArgument As String) Implements IPostBackEventHandler.RaisePostBackEvent
+        ShowColumns(Request.Form(ReturnValueField))
+    End Sub
+
+    ''' <summary>
+    ''' Keeps the checked columns (the dialog gets them as selected_columns when it opens again) and
+    ''' shows only those of the grid's columns.
+    ''' </summary>
+    Protected Sub ShowColumns(selectedColumns As String)
+        If selectedColumns Is Nothing Then Return
+        HiddenFieldSelectedColumns.Value = selectedColumns
+        Dim selected As New HashSet(Of String)(selectedColumns.Split(","c))
+        For Each column As Telerik.Web.UI.GridColumn In WebGrid.Columns
+            If column.DataField <> String.Empty Then column.Visible = selected.Contains(column.DataField)
+        Next
+    End Sub
 
 End Class

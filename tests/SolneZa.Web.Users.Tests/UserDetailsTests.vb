@@ -77,4 +77,17 @@ Partial Public Class UserPagesTests
         Assert.Equal("Email,City", CStr(dialog.GetType().BaseType.GetMethod("GetSelectedColumns", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(dialog, Nothing)))
     End Sub
 
+    <Fact>
+    Public Sub Grid_KeepsTheColumnsTheSettingsDialogGivesBackAndShowsOnlyThose()
+        HttpContext.Current = Nothing
+        Dim grid = Build(New ASP.interface_base_usercontrols_grid_grid_ascx())
+        grid.Grid.Columns.Add(New Telerik.Web.UI.GridBoundColumn() With {.DataField = "Name"})
+        grid.Grid.Columns.Add(New Telerik.Web.UI.GridBoundColumn() With {.DataField = "Email"})
+        Raise(grid, "ShowColumns", "Name,City")
+        ' The dialog opens next time with these (its selected_columns).
+        Assert.Equal("Name,City", Field(Of WebControls.HiddenField)(grid, "HiddenFieldSelectedColumns").Value)
+        Assert.True(grid.Grid.Columns(0).Visible)
+        Assert.False(grid.Grid.Columns(1).Visible)
+    End Sub
+
 End Class
