@@ -614,6 +614,7 @@ CREATE TABLE `TCAServer` (
 CREATE TABLE `TCA_GH_TeamSpeakServers` (
   `TS_Id` INT NOT NULL,
   `ServiceId` INT NULL,
+  `Slots` INT NULL,
   `DatacenterId` INT NULL,
   `UserId` INT NULL,
   `BaseName` TEXT NULL,

@@ -28,7 +28,7 @@ Public Class TeamSpeakServer : Inherits ObjectBase
 		SelectTables.Add("TCA_DataCenters")
 		' Joins each server to its datacenter row so that DC_Name comes back as DatacenterName
 		' without a second query.
-		SelectWhere.Add("DatacenterId", ColumnOperator.Equal, "DC_Id")
+		SelectWhere.Add("DatacenterId", ColumnOperator.TableEqual, "DC_Id")
 		SelectColumns.Add("*")
 		' These computed columns exist only in loaded rows. PreSave removes them before writing,
 		' and their values are cached in backing fields first.
