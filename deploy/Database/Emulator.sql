@@ -1856,6 +1856,10 @@ INSERT INTO `tblModuleProcess` (`ModuleId`, `ProcessId`, `TaskCategory`, `Proces
  ('d3b2aa93-7e2b-4e0d-8080-67d14b2fa8a9', 32, 0, 'SolneZa.GameHosting.Automation.AutomationProcesses, SolneZa.GameHosting.Automation', 'InstallMapPack', 'Install map pack', 1),
  ('d3b2aa93-7e2b-4e0d-8080-67d14b2fa8a9', 33, 0, 'SolneZa.GameHosting.Automation.AutomationProcesses, SolneZa.GameHosting.Automation', 'RestartServer', 'Restart service', 1);
 
+-- The script engine the SDK runs by default (ScriptEngineManager.DefaultScriptEngine "ipy").
+INSERT INTO `ScriptEngines` (`ScriptEngineId`, `Name`, `EmbeddedDotNet`, `ShortName`, `TypeName`) VALUES
+ (1, 'IronPython', 1, 'ipy', 'SolneZa.SDK.Scripting.Engines.IronPythonEngine, SolneZa.SDK');
+
 INSERT INTO `MonitorModule` (`ModuleId`, `ModuleName`) VALUES
  ('{E8EE0EB0-429C-4095-BA19-C583A92B35DC}', 'SolneZa'),
  ('TaskScheduler', 'Task Scheduler');

@@ -59,8 +59,6 @@ Public Class SettingsControlTests
         Dim output = Path.Combine(Path.GetTempPath(), $"solneza-script-{Guid.NewGuid():N}.txt")
         Dim db = DatabaseManager.CreateDatabaseManager(False)
         Try
-            db.ExecuteNonQuery("DELETE FROM ScriptEngines")
-            db.ExecuteNonQuery("INSERT INTO ScriptEngines (ScriptEngineId, Name, EmbeddedDotNet, ShortName, TypeName) VALUES (1, 'IronPython', 1, 'ipy', 'SolneZa.SDK.Scripting.Engines.IronPythonEngine, SolneZa.SDK')")
             db.ExecuteNonQuery("DELETE FROM tblAutomatedScripts")
             db.ExecuteNonQuery($"INSERT INTO tblAutomatedScripts (ScriptId, Name, Language, Script, IgnoreError) VALUES (7, 'Write id', 'ipy', 'with open(r""{output}"", ""w"") as f: f.write(str(ScriptId))', 0)")
         Finally
