@@ -60,7 +60,7 @@ Namespace Web.SolneZaFtp
             NumericTextBoxCompressionLevel.Value = CInt(settings.GetValue("CompressionLevel", 5))
             CheckBoxApplyLimitsToAdmin.Checked = CBool(settings.GetValue("ApplySpeedLimitsAdmins", False))
             CheckBoxEnableIpV6.Checked = CBool(settings.GetValue("UseIPv6", False))
-            Dim component As ServerEnabledComponent = FindSftpComponent(svr.ServerId)
+            Dim component As ServerEnabledComponent = ServerDetails.FindComponent(svr.ServerId, "SolneZa.FtpServer.ServiceSftp")
             CheckBoxSeparateProcess.Checked = component IsNot Nothing AndAlso component.SeparateProcess
         End Sub
 
@@ -68,37 +68,23 @@ Namespace Web.SolneZaFtp
             Dim settings As XmlField = svr.GetModuleSettings(ConfigurationKey)
             settings.SetValue("Disable", Not CheckBoxEnabled.Checked)
             settings.SetValue("IP", TextBoxFtpServerIp.Text.Trim())
-            settings.SetValue("TcpPort", IntegerValue(NumericTextBoxFtpServerPort))
-            settings.SetValue("BufferSize", IntegerValue(NumericTextBoxBufferSize))
-            settings.SetValue("MaxIdleDuration", IntegerValue(NumericTextBoxSessionTimeout))
-            settings.SetValue("MaxDownloadSpeed", IntegerValue(NumericTextBoxMaxDownloadSpeed))
-            settings.SetValue("MaxUploadSpeed", IntegerValue(NumericTextBoxMaxUploadSpeed))
+            settings.SetValue("TcpPort", ServerDetails.IntegerValue(NumericTextBoxFtpServerPort))
+            settings.SetValue("BufferSize", ServerDetails.IntegerValue(NumericTextBoxBufferSize))
+            settings.SetValue("MaxIdleDuration", ServerDetails.IntegerValue(NumericTextBoxSessionTimeout))
+            settings.SetValue("MaxDownloadSpeed", ServerDetails.IntegerValue(NumericTextBoxMaxDownloadSpeed))
+            settings.SetValue("MaxUploadSpeed", ServerDetails.IntegerValue(NumericTextBoxMaxUploadSpeed))
             settings.SetValue("UseCompression", CheckBoxEnableCompression.Checked)
-            settings.SetValue("CompressionLevel", IntegerValue(NumericTextBoxCompressionLevel))
+            settings.SetValue("CompressionLevel", ServerDetails.IntegerValue(NumericTextBoxCompressionLevel))
             settings.SetValue("ApplySpeedLimitsAdmins", CheckBoxApplyLimitsToAdmin.Checked)
             settings.SetValue("UseIPv6", CheckBoxEnableIpV6.Checked)
             svr.SaveModuleSettings(ConfigurationKey, settings)
 
-            Dim component As ServerEnabledComponent = FindSftpComponent(svr.ServerId)
+            Dim component As ServerEnabledComponent = ServerDetails.FindComponent(svr.ServerId, "SolneZa.FtpServer.ServiceSftp")
             If component IsNot Nothing AndAlso component.SeparateProcess <> CheckBoxSeparateProcess.Checked Then
                 component.SeparateProcess = CheckBoxSeparateProcess.Checked
                 component.Save()
             End If
         End Sub
-
-        ''' <summary>
-        ''' The server's enabled component whose class is the SFTP server's (213 ServiceSftp).
-        ''' </summary>
-        Private Shared Function FindSftpComponent(serverId As Integer) As ServerEnabledComponent
-            For Each component As ServerEnabledComponent In ServerEnabledComponent.GetServerComponents(serverId)
-                If component.ComponentClass.StartsWith("SolneZa.FtpServer.ServiceSftp", StringComparison.OrdinalIgnoreCase) Then Return component
-            Next
-            Return Nothing
-        End Function
-
-        Private Shared Function IntegerValue(box As SolneZa.SDK.Web.UI.NumericTextBox) As Integer
-            Return CInt(box.Value.GetValueOrDefault())
-        End Function
 
     End Class
 End Namespace

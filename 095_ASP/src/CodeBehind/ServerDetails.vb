@@ -97,7 +97,7 @@ Namespace Web.SolneZaFtp
             CheckBoxEnableFtps.Checked = tlsMode <> 0
             If DropDownListTlsMode.Items.FindByValue(tlsMode.ToString()) IsNot Nothing Then DropDownListTlsMode.SelectedValue = tlsMode.ToString()
             DropDownListDirectoryListingStyle.SelectedValue = If(CStr(settings.GetValue("DirListingStyle", UnixListingStyle)) = UnixListingStyle, "1", "0")
-            Dim component As ServerEnabledComponent = FindFtpComponent(svr.ServerId)
+            Dim component As ServerEnabledComponent = FindComponent(svr.ServerId)
             CheckBoxSeparateProcess.Checked = component IsNot Nothing AndAlso component.SeparateProcess
         End Sub
 
@@ -128,7 +128,7 @@ Namespace Web.SolneZaFtp
             settings.SetValue("DirListingStyle", If(DropDownListDirectoryListingStyle.SelectedValue = "0", DropDownListDirectoryListingStyle.SelectedItem.Text, UnixListingStyle))
             svr.SaveModuleSettings(ConfigurationKey, settings)
 
-            Dim component As ServerEnabledComponent = FindFtpComponent(svr.ServerId)
+            Dim component As ServerEnabledComponent = FindComponent(svr.ServerId)
             If component IsNot Nothing AndAlso component.SeparateProcess <> CheckBoxSeparateProcess.Checked Then
                 component.SeparateProcess = CheckBoxSeparateProcess.Checked
                 component.Save()
@@ -136,17 +136,17 @@ Namespace Web.SolneZaFtp
         End Sub
 
         ''' <summary>
-        ''' The server's enabled component whose class is the FTP server's (213).
+        ''' The server's enabled component whose class starts with <paramref name="classPrefix"/>: the
+        ''' FTP server's (213) here, the SFTP server's on the SFTP tab.
         ''' </summary>
-        Private Shared Function FindFtpComponent(serverId As Integer) As ServerEnabledComponent
+        Friend Shared Function FindComponent(serverId As Integer, Optional classPrefix As String = "SolneZa.FtpServer.") As ServerEnabledComponent
             For Each component As ServerEnabledComponent In ServerEnabledComponent.GetServerComponents(serverId)
-                If component.ComponentClass.StartsWith("SolneZa.FtpServer.", StringComparison.OrdinalIgnoreCase) Then Return component
+                If component.ComponentClass.StartsWith(classPrefix, StringComparison.OrdinalIgnoreCase) Then Return component
             Next
             Return Nothing
         End Function
 
-
-        Private Shared Function IntegerValue(box As SolneZa.SDK.Web.UI.NumericTextBox) As Integer
+        Friend Shared Function IntegerValue(box As SolneZa.SDK.Web.UI.NumericTextBox) As Integer
             Return CInt(box.Value.GetValueOrDefault())
         End Function
 
