@@ -59,7 +59,7 @@ Public Class MailSettingsTests
 
         Public ReadOnly Property Messages As SolneZa.SDK.Web.UI.Message
             Get
-                Return CType(TabToolBar1.FindControl("Message1"), SolneZa.SDK.Web.UI.Message)
+                Return TabToolBar1.Message
             End Get
         End Property
     End Class

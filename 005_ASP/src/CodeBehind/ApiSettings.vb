@@ -21,7 +21,7 @@ Namespace Web.Base
 
         Private ReadOnly Property ToolBarMessage As SolneZa.SDK.Web.UI.Message
             Get
-                Return CType(TabToolBar1.FindControl("Message1"), SolneZa.SDK.Web.UI.Message)
+                Return TabToolBar1.Message
             End Get
         End Property
 

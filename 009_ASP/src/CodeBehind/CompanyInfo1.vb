@@ -55,7 +55,7 @@ Namespace Web.Base
         ''' </summary>
         Protected Sub TabToolBar1_ButtonClick(ByVal sender As Object, ByVal e As Telerik.Web.UI.RadToolBarEventArgs)
             If e.Item.Value <> "save" Then Return
-            Dim message = CType(TabToolBar1.FindControl("Message1"), SolneZa.SDK.Web.UI.Message)
+            Dim message = TabToolBar1.Message
             Page.Validate()
             If Not Page.IsValid Then Return
 

@@ -87,7 +87,7 @@ Public Class TeamSpeakServerDetails
 
     Private Sub TeamSpeakServerDetails_Init(sender As Object, e As EventArgs) Handles Me.Init
         AddHandler TabToolBar1.ToolBar.ButtonClick, AddressOf ToolBar_ButtonClick
-        Message = CType(TabToolBar1.FindControl("Message1"), SolneZa.SDK.Web.UI.Message)
+        Message = TabToolBar1.Message
     End Sub
 
     Private Sub TeamSpeakServerDetails_Load(sender As Object, e As EventArgs) Handles Me.Load

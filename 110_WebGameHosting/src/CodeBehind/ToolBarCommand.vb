@@ -13,9 +13,9 @@ Friend Module ToolBarCommand
 
     ''' <summary>The tool bar's message, where the page shows the SDK's messages.</summary>
     Friend Function GetMessage(ByVal tabToolBar As System.Web.UI.Control) As SolneZa.SDK.Web.UI.Message
-        Dim bar As SolneZa.SDK.Web.UI.UserControl = TryCast(tabToolBar, SolneZa.SDK.Web.UI.UserControl)
+        Dim bar As Global.Web.Base.TabToolBar = TryCast(tabToolBar, Global.Web.Base.TabToolBar)
         If bar Is Nothing Then Return Nothing
-        Return TryCast(bar.FindControl("Message1"), SolneZa.SDK.Web.UI.Message)
+        Return bar.Message
     End Function
 
     ''' <summary>

@@ -109,7 +109,7 @@ Namespace Web.Support
 
         Private Sub SupportTicketDetails_Init(sender As Object, e As EventArgs) Handles Me.Init
             AddHandler TabToolBar1.ToolBar.ButtonClick, AddressOf ToolBar_ButtonClick
-            Message = CType(TabToolBar1.FindControl("Message1"), SolneZa.SDK.Web.UI.Message)
+            Message = TabToolBar1.Message
         End Sub
 
         Private Sub SupportTicketDetails_Load(sender As Object, e As EventArgs) Handles Me.Load
