@@ -18,8 +18,7 @@ Namespace Database
 
         Private ReadOnly _xmlDoc As XmlDocument
         Private _node As XmlNode
-        Private ReadOnly _dateTimeFormat As String = Encoding.Unicode.GetString(
-            Convert.FromBase64String("QwBvAG4AcwB0AGEAbgB0AHMALgBTAG8AcgB0AGEAYgBsAGUARABhAHQAZQBUAGkAbQBlAFAAYQB0AHQAZQByAA=="))
+        Private ReadOnly _dateTimeFormat As String = CultureInfo.InvariantCulture.DateTimeFormat.SortableDateTimePattern
 
         Private _modified As Boolean = False
 
