@@ -866,13 +866,88 @@ Partial Public Class GameDetails
                 DropDownListRconProtocol.Items.Add(New System.Web.UI.WebControls.ListItem(protocol.ToString(), CStr(CInt(protocol))))
             Next
         End If
+        FillEnum(DropDownListRunAs, GetType(SolneZa.GameHosting.SDK.Objects.RunAs))
+        FillEnum(DropDownListUniquePorts, GetType(SolneZa.GameHosting.SDK.Objects.UniquePorts))
+        FillEnum(DropDownListExternalDownloadExtractOption, GetType(SolneZa.GameHosting.SDK.Objects.ExternalDownloadExtractOptions))
+        If DropDownListExternalDownloadScriptEngine.Items.Count = 0 Then
+            For Each engine As SolneZa.SDK.Objects.ScriptEngine In SolneZa.SDK.Objects.ScriptEngine.GetScriptEngines()
+                DropDownListExternalDownloadScriptEngine.Items.Add(New System.Web.UI.WebControls.ListItem(engine.Name, CStr(engine.ScriptEngineId)))
+            Next
+        End If
+        ' The template games a section can be read from (0: the game's own), and the custom mail templates.
+        For Each list As System.Web.UI.WebControls.DropDownList In TemplateLists().Values.Distinct()
+            If list.Items.Count = 0 Then
+                list.Items.Add(New System.Web.UI.WebControls.ListItem(String.Empty, "0"))
+                For Each template As SolneZa.GameHosting.SDK.Objects.Game In SolneZa.GameHosting.SDK.Objects.Game.GetGameTemplates()
+                    list.Items.Add(New System.Web.UI.WebControls.ListItem(template.NameWithOperatingSystem, CStr(template.GameId)))
+                Next
+            End If
+        Next
+        For Each list As System.Web.UI.WebControls.DropDownList In {DropDownListInstallUserTemplate, DropDownListInstallAdminTemplate, DropDownListReinstallUserTemplate, DropDownListReinstallAdminTemplate}
+            If list.Items.Count = 0 Then
+                list.Items.Add(New System.Web.UI.WebControls.ListItem(String.Empty, String.Empty))
+                For Each template As SolneZa.SDK.Objects.CustomMailTemplate In SolneZa.SDK.Objects.CustomMailTemplate.GetCustomMailTemplates(1)
+                    list.Items.Add(New System.Web.UI.WebControls.ListItem(template.Name, template.UniqueKeyValue))
+                Next
+            End If
+        Next
+        ' The user roles whose datacenter users may sync the game (DCSyncRoles holds their ids).
+        If ListBoxFileServerRoles.Items.Count = 0 Then
+            Dim ownerId As Integer = If(SolneZa.SDK.Session.IsAuthenticated(), SolneZa.SDK.Security.SecurityManager.GetCurrentUserObjectOwner(), 1)
+            For Each role As SolneZa.SDK.Objects.Role In SolneZa.SDK.Objects.Role.GetRoles(ownerId)
+                If Not role.IsSubAdminRole Then ListBoxFileServerRoles.Items.Add(New System.Web.UI.WebControls.ListItem(role.Name, CStr(role.RoleId)))
+            Next
+        End If
     End Sub
+
+    Private Shared Sub FillEnum(ByVal list As System.Web.UI.WebControls.ListControl, ByVal enumType As Type)
+        If list.Items.Count > 0 Then Return
+        For Each value As Object In [Enum].GetValues(enumType)
+            list.Items.Add(New System.Web.UI.WebControls.ListItem(value.ToString(), CStr(CInt(value))))
+        Next
+    End Sub
+
+    ''' <summary>The template drop-downs by the GameTemplates key (the section of the Game's …Template property) each sets.</summary>
+    Private Function TemplateLists() As Dictionary(Of String, System.Web.UI.WebControls.DropDownList)
+        Return New Dictionary(Of String, System.Web.UI.WebControls.DropDownList) From {
+            {"Paths", DropDownListFileAndDirectoriesTemplate}, {"GeneralConfig", DropDownListGeneralSettingsTemplate},
+            {"Ports", DropDownListGamePortsTemplate}, {"CommandLines", DropDownListCommandLinesTemplate},
+            {"Steam", DropDownListSteamTemplate}, {"BukGet", DropDownListBukGet}, {"Punkbuster", DropDownListPunkbusterTemplate},
+            {"QueryMonitoring", DropDownListQueryMonitoring}, {"FileSystemPermissions", DropDownListFileSystemPermissionsTemplate},
+            {"MailTemplates", DropDownListMailTemplate}, {"FeaturePermissions", DropDownListFeaturePermissionsTemplate},
+            {"FileManager", DropDownListFileManagerTemplate}, {"Identity", DropDownListIdentityTemplate},
+            {"TextConsole", DropDownListTextConsoleTemplate}, {"WebConsole", DropDownListWebConsoleTemplate},
+            {"FastDownload", DropDownListFastDownloadTemplate}, {"CustomVariables", DropDownListCustomVariablesConfigFilesTemplate},
+            {"ConfigFiles", DropDownListCustomVariablesConfigFilesTemplate}, {"Scripts", DropDownListScriptsTemplate},
+            {"Mods", DropDownListModsTemplate}, {"MapPacks", DropDownListMapPacksTemplate}, {"Updates", DropDownListUpdatesTemplate},
+            {"Keys", DropDownListKeysTemplate}, {"Links", DropDownListLinksTemplate}, {"GameTrackerDotCom", DropDownListGameTrackerDotCom}}
+    End Function
+
+    ''' <summary>The boxes of custom ports 1–50 (GamePorts.CustomPortN), walked by number.</summary>
+    Private Function CustomPortBoxes() As SolneZa.SDK.Web.UI.NumericTextBox()
+        Return {NumericTextBoxCustomPort1, NumericTextBoxCustomPort2, NumericTextBoxCustomPort3, NumericTextBoxCustomPort4, NumericTextBoxCustomPort5,
+                NumericTextBoxCustomPort6, NumericTextBoxCustomPort7, NumericTextBoxCustomPort8, NumericTextBoxCustomPort9, NumericTextBoxCustomPort10,
+                NumericTextBoxCustomPort11, NumericTextBoxCustomPort12, NumericTextBoxCustomPort13, NumericTextBoxCustomPort14, NumericTextBoxCustomPort15,
+                NumericTextBoxCustomPort16, NumericTextBoxCustomPort17, NumericTextBoxCustomPort18, NumericTextBoxCustomPort19, NumericTextBoxCustomPort20,
+                NumericTextBoxCustomPort21, NumericTextBoxCustomPort22, NumericTextBoxCustomPort23, NumericTextBoxCustomPort24, NumericTextBoxCustomPort25,
+                NumericTextBoxCustomPort26, NumericTextBoxCustomPort27, NumericTextBoxCustomPort28, NumericTextBoxCustomPort29, NumericTextBoxCustomPort30,
+                NumericTextBoxCustomPort31, NumericTextBoxCustomPort32, NumericTextBoxCustomPort33, NumericTextBoxCustomPort34, NumericTextBoxCustomPort35,
+                NumericTextBoxCustomPort36, NumericTextBoxCustomPort37, NumericTextBoxCustomPort38, NumericTextBoxCustomPort39, NumericTextBoxCustomPort40,
+                NumericTextBoxCustomPort41, NumericTextBoxCustomPort42, NumericTextBoxCustomPort43, NumericTextBoxCustomPort44, NumericTextBoxCustomPort45,
+                NumericTextBoxCustomPort46, NumericTextBoxCustomPort47, NumericTextBoxCustomPort48, NumericTextBoxCustomPort49, NumericTextBoxCustomPort50}
+    End Function
+
+    ''' <summary>The expression boxes of custom ports 1–10 (GamePorts.CustomPortNExpression; the later ports have none).</summary>
+    Private Function CustomPortExpressionBoxes() As SolneZa.SDK.Web.UI.TextBox()
+        Return {TextBoxCustomPort1Expression, TextBoxCustomPort2Expression, TextBoxCustomPort3Expression, TextBoxCustomPort4Expression, TextBoxCustomPort5Expression,
+                TextBoxCustomPort6Expression, TextBoxCustomPort7Expression, TextBoxCustomPort8Expression, TextBoxCustomPort9Expression, TextBoxCustomPort10Expression}
+    End Function
 
     Private Shared Sub SelectValue(ByVal list As System.Web.UI.WebControls.ListControl, ByVal value As String)
         If list.Items.FindByValue(value) IsNot Nothing Then list.SelectedValue = value
     End Sub
 
-    ''' <summary>Fills the game's general settings, executable, ports and command lines.</summary>
+    ''' <summary>Fills the game's settings, each section from its own object on the game, and the section templates.</summary>
     Private Sub ShowGame(ByVal game As SolneZa.GameHosting.SDK.Objects.Game)
         TextBoxName.Text = game.Name
         TextBoxShortName.Text = game.ShortName
@@ -915,11 +990,124 @@ Partial Public Class GameDetails
         TextBoxDefaultCustomCmdLine.Text = game.CommandLines.DefaultCustomCmdLine
         TextBoxPrivateCustomCmdLine.Text = game.CommandLines.PrivateCustomCmdLine
         CheckBoxDisableCustomCmdLineParameterSelection.Checked = game.CommandLines.DisableCustomCmdLineParameterSelection
+        TextBoxV1GameId.Text = game.V1GameId
+        CheckBoxSyncWithFileServerUsers.Checked = game.DCSync
+        CheckBoxSyncSteamAccount.Checked = game.DCIncludeSteamAccount
+        CheckBoxAllowGameExport.Checked = game.DCAllowGameExport
+        CheckBoxAllowGameEdit.Checked = game.DCAllowGameEdit
+        For Each item As System.Web.UI.WebControls.ListItem In ListBoxFileServerRoles.Items
+            item.Selected = game.DCSyncRoles.Contains(item.Value)
+        Next
+        With game.Paths
+            CheckBoxEnableExternalDownload.Checked = .EnableExternalDownload
+            TextBoxExternalDownloadUrl.Text = .ExternalDownloadUrl
+            TextBoxExternalDownloadSaveName.Text = .ExternalDownloadSaveName
+            SelectValue(DropDownListExternalDownloadExtractOption, CStr(CInt(.ExternalDownloadExtractOption)))
+            SelectValue(DropDownListExternalDownloadScriptEngine, CStr(.ExternalDownloadScriptEngineId))
+            TextBoxExternalDownloadScript.Text = .ExternalDownloadScript
+            TextBoxExternalDownloadLicense.Text = .ExternalDownloadLicense
+        End With
+        SelectValue(DropDownListUniquePorts, CStr(CInt(game.Ports.UniquePorts)))
+        RadioButtonForceBindIPDisabled.Checked = game.Ports.EnableForceBindIp = SolneZa.GameHosting.SDK.Objects.ForceBindIp.Disabled
+        RadioButtonForceBindIPEnabled32.Checked = game.Ports.EnableForceBindIp = SolneZa.GameHosting.SDK.Objects.ForceBindIp.ForceBindIp32
+        RadioButtonForceBindIPEnabled64.Checked = game.Ports.EnableForceBindIp = SolneZa.GameHosting.SDK.Objects.ForceBindIp.ForceBindIp64
+        Dim ports As SolneZa.SDK.Web.UI.NumericTextBox() = CustomPortBoxes()
+        For n As Integer = 1 To ports.Length
+            ports(n - 1).Value = CInt(CallByName(game.Ports, "CustomPort" & n, CallType.Get))
+        Next
+        Dim expressions As SolneZa.SDK.Web.UI.TextBox() = CustomPortExpressionBoxes()
+        For n As Integer = 1 To expressions.Length
+            expressions(n - 1).Text = CStr(CallByName(game.Ports, "CustomPort" & n & "Expression", CallType.Get))
+        Next
+        With game.GeneralConfig
+            CheckBoxAlwaysStartCPU0.Checked = .StartOnCPU0
+            CheckBoxEnableInteractDesktop.Checked = .InteractWithDesktop
+            CheckBoxEnableConfigFilesIcon.Checked = .EnableDefaultConfigIcon
+            CheckBoxEnableLogViewer.Checked = .EnableLogViewer
+            TextBoxLogExtensions.Text = .LogExtensions
+            TextBoxBrandedText.Text = .BrandedText
+            CheckBoxSpaceBrandedText.Checked = .AddSpaceToBrandedText
+            CheckBoxBrandedTextAtEnd.Checked = .BrandedTextAtEnd
+            TextBoxBrandedTextRegularExpression.Text = .BrandedTextRegularExpression
+            CheckBoxBrandedTextRegularExpressionCaseInsensitive.Checked = .BrandedTextRegExCaseInsensitive
+            NumericTextBoxStopDelay.Value = .StopDelay
+            NumericTextBoxScheduledTasksLimit.Value = .ScheduledTasksLimit
+            NumericTextBoxScheduledTasksIntervalLimit.Value = .ScheduledTasksIntervalLimit
+            CheckBoxForceConfigEditorCreation.Checked = .ForceConfigEditor
+            CheckBoxCollapseModGroups.Checked = .CollapseModGroups
+            CheckBoxReuseKeySameIp.Checked = .ReuseKeysOnIp
+        End With
+        With game.Steam
+            RadioButtonSteamUpdateHldsUpdateTool.Checked = .EnableSteamUpdateTool
+            RadioButtonSteamUpdateSteamCmd.Checked = .EnableSteamCmd
+            RadioButtonSteamUpdateDisabled.Checked = Not .EnableSteamUpdateTool AndAlso Not .EnableSteamCmd
+            TextBoxSteamGameType.Text = .SteamGameType
+            NumericTextBoxSteamStoreId.Value = .SteamStoreGameId
+            TextBoxSteamExtraOptions.Text = .ExtraCommandLineOptions
+            TextBoxSteamAccount.Text = .SteamAccount
+            NumericTextBoxSteamDownloadRetries.Value = .SteamDownloadRetries
+            CheckBoxSteamValidate.Checked = .Validate
+            CheckBoxSteamUpdateAfterCreate.Checked = .ExecuteAfterCreate
+            CheckBoxSteamUpdateAsServiceUser.Checked = .RunAsServiceUser
+            CheckBoxWorkshopEnable.Checked = .WorkshopEnabled
+            CheckBoxWorkshopCollectionsEnable.Checked = .WorkshopCollectionsEnabled
+            CheckBoxWorkshopInstalledIcon.Checked = .WorkshopInstalledIcon
+            CheckBoxWorkshopUpdatableIcon.Checked = .WorkshopUpdatableIcon
+            CheckBoxWorkshopStopService.Checked = .WorkshopStopService
+            CheckBoxDeleteSteamAppsOnError.Checked = .DeleteSteamAppsOnFirstWorkshopError
+            CheckBoxWorkshopSkipDownload.Checked = .WorkshopSkipDownload
+            CheckBoxAllowUnlistedSearch.Checked = .AllowUnlistedSearch
+            TextBoxWorkshopFileIdFormat.Text = .WorkshopFileIdFormat
+            TextBoxWorkshopFileIdSeparator.Text = .WorkshopFileIdSeparator
+            TextBoxWorkshopAccount.Text = .WorkshopAcount
+            CheckBoxUseStoreBackgrounds.Checked = .UseStoreBackgrounds
+        End With
+        With game.Punkbuster
+            CheckBoxPunkbusterUpdateEnabled.Checked = .EnablePunkbusterUpdate
+            TextBoxRelativePBPath.Text = .PunkbusterRelativePath
+            TextBoxPBDownloadUrl.Text = .PunkbusterDownloadUrl
+            CheckBoxPBUpdateAfterCreate.Checked = .ExecuteAfterCreate
+        End With
+        SelectValue(DropDownListRunAs, CStr(CInt(game.Identity.RunAs)))
+        TextBoxSpecificUser.Text = game.Identity.UserName
+        With game.TextConsole
+            CheckBoxControlConsoleInput.Checked = .ManagedInput
+            CheckBoxControlConsoleOutput.Checked = .ManagedOutput
+            TextBoxStopCommands.Text = .StopCommands
+            NumericTextBoxStopCommandsWaitSeconds.Value = .WaitForExit
+        End With
+        With game.WebConsole
+            CheckBoxEnableWebConsole.Checked = .EnableWebConsole
+            RadioButtonConsoleInputRCon.Checked = .InputSource = SolneZa.GameHosting.SDK.Objects.WebConsoleInputSource.RCon
+            RadioButtonConsoleInputConsole.Checked = .InputSource = SolneZa.GameHosting.SDK.Objects.WebConsoleInputSource.ConsoleCommands
+            RadioButtonConsoleInputNone.Checked = .InputSource = SolneZa.GameHosting.SDK.Objects.WebConsoleInputSource.None
+            RadioButtonConsoleOutputLogFile.Checked = .OutputSource = SolneZa.GameHosting.SDK.Objects.WebConsoleOutputSource.LogFile
+            RadioButtonConsoleOutputConsole.Checked = .OutputSource = SolneZa.GameHosting.SDK.Objects.WebConsoleOutputSource.ConsoleOutput
+            RadioButtonConsoleOutputWrapper.Checked = .OutputSource = SolneZa.GameHosting.SDK.Objects.WebConsoleOutputSource.Wrapper
+            TextBoxConsoleOutputLogFile.Text = .LogFile
+            CheckBoxPrintRConResponse.Checked = .PrintRConResponse
+            TextBoxOutputFilters.Text = String.Join(",", .OutputFilters)
+        End With
+        With game.FastDownload
+            CheckBoxEnableFastDownload.Checked = .EnableFastDownload
+            CheckBoxFastDownloadRequiresHttps.Checked = .RequiresHttps
+            TextBoxFastDownloadRoot.Text = .RelativeRootDirectory
+            TextBoxFastDownloadUrl.Text = .UrlExpression
+            TextBoxFastDownloadFiles.Text = .Files
+            TextBoxFastDownloadExcludeFiles.Text = .ExcludeFiles
+        End With
+        SelectValue(DropDownListInstallUserTemplate, game.MailTemplates.InstallUserTemplateId)
+        SelectValue(DropDownListInstallAdminTemplate, game.MailTemplates.InstallAdminTemplateId)
+        SelectValue(DropDownListReinstallUserTemplate, game.MailTemplates.ReinstallUserTemplateId)
+        SelectValue(DropDownListReinstallAdminTemplate, game.MailTemplates.ReinstallAdminTemplateId)
+        For Each template In TemplateLists()
+            SelectValue(template.Value, CStr(New SolneZa.GameHosting.SDK.Objects.GameTemplate(game.GameId, template.Key).TemplateGameId))
+        Next
     End Sub
 
     ''' <summary>
     ''' Saves the form as the selected game, or as a new game when the query string names none, with
-    ''' its executable, ports, command lines and feature permissions.
+    ''' each section through its own object, the section templates and the feature permissions.
     ''' </summary>
     Protected Function SaveGame() As SolneZa.GameHosting.SDK.Objects.Game
         Dim message As SolneZa.SDK.Web.UI.Message = ToolBarCommand.GetMessage(TabToolBar1)
@@ -957,10 +1145,25 @@ Partial Public Class GameDetails
             game.CustomStatusView = TextBoxCustomStatusView.Text
             game.BackgroundImage = TextBoxCustomBackground.Text
             game.JoinUrl = TextBoxJoinUrl.Text
+            game.V1GameId = TextBoxV1GameId.Text
+            game.DCSync = CheckBoxSyncWithFileServerUsers.Checked
+            game.DCIncludeSteamAccount = CheckBoxSyncSteamAccount.Checked
+            game.DCAllowGameExport = CheckBoxAllowGameExport.Checked
+            game.DCAllowGameEdit = CheckBoxAllowGameEdit.Checked
+            game.DCSyncRoles = ListBoxFileServerRoles.Items.Cast(Of System.Web.UI.WebControls.ListItem)().Where(Function(item) item.Selected).Select(Function(item) item.Value).ToArray()
             game.Save()
 
             game.Paths.RelativeExecutable = TextBoxRelativeExecutable.Text
             game.Paths.SkipExeError = CheckBoxSkipExeError.Checked
+            With game.Paths
+                .EnableExternalDownload = CheckBoxEnableExternalDownload.Checked
+                .ExternalDownloadUrl = TextBoxExternalDownloadUrl.Text
+                .ExternalDownloadSaveName = TextBoxExternalDownloadSaveName.Text
+                .ExternalDownloadExtractOption = CType(CInt(Val(DropDownListExternalDownloadExtractOption.SelectedValue)), SolneZa.GameHosting.SDK.Objects.ExternalDownloadExtractOptions)
+                .ExternalDownloadScriptEngineId = CInt(Val(DropDownListExternalDownloadScriptEngine.SelectedValue))
+                .ExternalDownloadScript = TextBoxExternalDownloadScript.Text
+                .ExternalDownloadLicense = TextBoxExternalDownloadLicense.Text
+            End With
             game.Paths.Save()
             game.Ports.OnlyUsePrimaryIP = CheckBoxOnlyUsePrimaryIP.Checked
             game.Ports.OnlyUseDefaultPorts = CheckBoxOnlyUseDefaultPorts.Checked
@@ -971,6 +1174,17 @@ Partial Public Class GameDetails
             game.Ports.PortIncrement = NumericTextBoxGamePortIncrement.IntegerValue
             game.Ports.QueryPortExpression = TextBoxQueryPortExpression.Text
             game.Ports.RConPortExpression = TextBoxRConPortExpression.Text
+            game.Ports.UniquePorts = CType(CInt(Val(DropDownListUniquePorts.SelectedValue)), SolneZa.GameHosting.SDK.Objects.UniquePorts)
+            game.Ports.EnableForceBindIp = If(RadioButtonForceBindIPEnabled32.Checked, SolneZa.GameHosting.SDK.Objects.ForceBindIp.ForceBindIp32,
+                If(RadioButtonForceBindIPEnabled64.Checked, SolneZa.GameHosting.SDK.Objects.ForceBindIp.ForceBindIp64, SolneZa.GameHosting.SDK.Objects.ForceBindIp.Disabled))
+            Dim ports As SolneZa.SDK.Web.UI.NumericTextBox() = CustomPortBoxes()
+            For n As Integer = 1 To ports.Length
+                CallByName(game.Ports, "CustomPort" & n, CallType.Let, ports(n - 1).IntegerValue)
+            Next
+            Dim expressions As SolneZa.SDK.Web.UI.TextBox() = CustomPortExpressionBoxes()
+            For n As Integer = 1 To expressions.Length
+                CallByName(game.Ports, "CustomPort" & n & "Expression", CallType.Let, expressions(n - 1).Text)
+            Next
             game.Ports.Save()
             game.CommandLines.DefaultCmdLine = TextBoxDefaultCmdLine.Text
             game.CommandLines.PrivateCmdLine = TextBoxPrivateCmdLine.Text
@@ -978,6 +1192,110 @@ Partial Public Class GameDetails
             game.CommandLines.PrivateCustomCmdLine = TextBoxPrivateCustomCmdLine.Text
             game.CommandLines.DisableCustomCmdLineParameterSelection = CheckBoxDisableCustomCmdLineParameterSelection.Checked
             game.CommandLines.Save()
+            With game.GeneralConfig
+                .StartOnCPU0 = CheckBoxAlwaysStartCPU0.Checked
+                .InteractWithDesktop = CheckBoxEnableInteractDesktop.Checked
+                .EnableDefaultConfigIcon = CheckBoxEnableConfigFilesIcon.Checked
+                .EnableLogViewer = CheckBoxEnableLogViewer.Checked
+                .LogExtensions = TextBoxLogExtensions.Text
+                .BrandedText = TextBoxBrandedText.Text
+                .AddSpaceToBrandedText = CheckBoxSpaceBrandedText.Checked
+                .BrandedTextAtEnd = CheckBoxBrandedTextAtEnd.Checked
+                .BrandedTextRegularExpression = TextBoxBrandedTextRegularExpression.Text
+                .BrandedTextRegExCaseInsensitive = CheckBoxBrandedTextRegularExpressionCaseInsensitive.Checked
+                .StopDelay = NumericTextBoxStopDelay.IntegerValue
+                .ScheduledTasksLimit = NumericTextBoxScheduledTasksLimit.IntegerValue
+                .ScheduledTasksIntervalLimit = NumericTextBoxScheduledTasksIntervalLimit.IntegerValue
+                .ForceConfigEditor = CheckBoxForceConfigEditorCreation.Checked
+                .CollapseModGroups = CheckBoxCollapseModGroups.Checked
+                .ReuseKeysOnIp = CheckBoxReuseKeySameIp.Checked
+                .Save()
+            End With
+            With game.Steam
+                ' One column holds the update tool: 1 the HLDS update tool, 2 SteamCmd, 0 none.
+                .EnableSteamCmd = RadioButtonSteamUpdateSteamCmd.Checked
+                If RadioButtonSteamUpdateHldsUpdateTool.Checked Then .EnableSteamUpdateTool = True
+                .SteamGameType = TextBoxSteamGameType.Text
+                .SteamStoreGameId = NumericTextBoxSteamStoreId.IntegerValue
+                .ExtraCommandLineOptions = TextBoxSteamExtraOptions.Text
+                .SteamAccount = TextBoxSteamAccount.Text
+                If TextBoxSteamPassword.Text <> String.Empty Then .SteamPassword = TextBoxSteamPassword.Text
+                .SteamDownloadRetries = NumericTextBoxSteamDownloadRetries.IntegerValue
+                .Validate = CheckBoxSteamValidate.Checked
+                .ExecuteAfterCreate = CheckBoxSteamUpdateAfterCreate.Checked
+                .RunAsServiceUser = CheckBoxSteamUpdateAsServiceUser.Checked
+                .WorkshopEnabled = CheckBoxWorkshopEnable.Checked
+                .WorkshopCollectionsEnabled = CheckBoxWorkshopCollectionsEnable.Checked
+                .WorkshopInstalledIcon = CheckBoxWorkshopInstalledIcon.Checked
+                .WorkshopUpdatableIcon = CheckBoxWorkshopUpdatableIcon.Checked
+                .WorkshopStopService = CheckBoxWorkshopStopService.Checked
+                .DeleteSteamAppsOnFirstWorkshopError = CheckBoxDeleteSteamAppsOnError.Checked
+                .WorkshopSkipDownload = CheckBoxWorkshopSkipDownload.Checked
+                .AllowUnlistedSearch = CheckBoxAllowUnlistedSearch.Checked
+                .WorkshopFileIdFormat = TextBoxWorkshopFileIdFormat.Text
+                .WorkshopFileIdSeparator = TextBoxWorkshopFileIdSeparator.Text
+                .WorkshopAcount = TextBoxWorkshopAccount.Text
+                If TextBoxWorkshopPassword.Text <> String.Empty Then .WorkshopPassword = TextBoxWorkshopPassword.Text
+                .UseStoreBackgrounds = CheckBoxUseStoreBackgrounds.Checked
+                .Save()
+            End With
+            With game.Punkbuster
+                .EnablePunkbusterUpdate = CheckBoxPunkbusterUpdateEnabled.Checked
+                .PunkbusterRelativePath = TextBoxRelativePBPath.Text
+                .PunkbusterDownloadUrl = TextBoxPBDownloadUrl.Text
+                .ExecuteAfterCreate = CheckBoxPBUpdateAfterCreate.Checked
+                .Save()
+            End With
+            With game.Identity
+                .RunAs = CType(CInt(Val(DropDownListRunAs.SelectedValue)), SolneZa.GameHosting.SDK.Objects.RunAs)
+                .UserName = TextBoxSpecificUser.Text
+                If TextBoxSpecificUserPassword.Text <> String.Empty Then .Password = TextBoxSpecificUserPassword.Text
+                .Save()
+            End With
+            With game.TextConsole
+                .ManagedInput = CheckBoxControlConsoleInput.Checked
+                .ManagedOutput = CheckBoxControlConsoleOutput.Checked
+                .StopCommands = TextBoxStopCommands.Text
+                ' The wait is at least a second; an empty box keeps the stored wait (1 second on a new game).
+                If NumericTextBoxStopCommandsWaitSeconds.Text <> String.Empty Then .WaitForExit = NumericTextBoxStopCommandsWaitSeconds.IntegerValue
+                .Save()
+            End With
+            With game.WebConsole
+                .EnableWebConsole = CheckBoxEnableWebConsole.Checked
+                .InputSource = If(RadioButtonConsoleInputConsole.Checked, SolneZa.GameHosting.SDK.Objects.WebConsoleInputSource.ConsoleCommands,
+                    If(RadioButtonConsoleInputNone.Checked, SolneZa.GameHosting.SDK.Objects.WebConsoleInputSource.None, SolneZa.GameHosting.SDK.Objects.WebConsoleInputSource.RCon))
+                .OutputSource = If(RadioButtonConsoleOutputConsole.Checked, SolneZa.GameHosting.SDK.Objects.WebConsoleOutputSource.ConsoleOutput,
+                    If(RadioButtonConsoleOutputWrapper.Checked, SolneZa.GameHosting.SDK.Objects.WebConsoleOutputSource.Wrapper, SolneZa.GameHosting.SDK.Objects.WebConsoleOutputSource.LogFile))
+                .LogFile = TextBoxConsoleOutputLogFile.Text
+                .PrintRConResponse = CheckBoxPrintRConResponse.Checked
+                .OutputFilters = TextBoxOutputFilters.Text.Split(","c)
+                .Save()
+            End With
+            With game.FastDownload
+                .EnableFastDownload = CheckBoxEnableFastDownload.Checked
+                .RequiresHttps = CheckBoxFastDownloadRequiresHttps.Checked
+                .RelativeRootDirectory = TextBoxFastDownloadRoot.Text
+                .UrlExpression = TextBoxFastDownloadUrl.Text
+                .Files = TextBoxFastDownloadFiles.Text
+                .ExcludeFiles = TextBoxFastDownloadExcludeFiles.Text
+                .Save()
+            End With
+            With game.MailTemplates
+                .InstallUserTemplateId = DropDownListInstallUserTemplate.SelectedValue
+                .InstallAdminTemplateId = DropDownListInstallAdminTemplate.SelectedValue
+                .ReinstallUserTemplateId = DropDownListReinstallUserTemplate.SelectedValue
+                .ReinstallAdminTemplateId = DropDownListReinstallAdminTemplate.SelectedValue
+                .Save()
+            End With
+            ' The sections above are saved to the game they were read from; a changed template applies from the next load.
+            For Each template In TemplateLists()
+                Dim row As New SolneZa.GameHosting.SDK.Objects.GameTemplate(game.GameId, template.Key)
+                Dim templateGameId As Integer = CInt(Val(template.Value.SelectedValue))
+                If templateGameId <> Math.Max(row.TemplateGameId, 0) Then
+                    row.TemplateGameId = templateGameId
+                    row.Save()
+                End If
+            Next
             If GamePermissions1 IsNot Nothing Then GamePermissions1.SavePermissions(game.GameId)
             ToolBarCommand.ShowSdkMessage(message, Function() SolneZa.GameHosting.SDK.Resources.Objects.Game.Message_Saved)
             ' The new game is edited further on its own page, so a second save does not add another.
