@@ -32,7 +32,6 @@ Friend NotInheritable Class ListenerWorkerRequest
 		".cshtml",
 		".vb",
 		".resx",
-		".ashx",
 		".config",
 		".settings",
 		".designer",
