@@ -107,4 +107,86 @@ Public Class SupportPageTests
         Assert.Equal(500L * 1024, stored.MaxUploadSize)
     End Sub
 
+    ''' <summary>A request to the attachment handler that keeps what the handler sends.</summary>
+    Private Class DownloadRequest
+        Inherits Hosting.SimpleWorkerRequest
+
+        Public ReadOnly Body As New MemoryStream()
+        Public ReadOnly Headers As New Dictionary(Of String, String)
+
+        Public Sub New(site As String, query As String)
+            MyBase.New("/", site, "Interface/Support/DownloadAttachment.ashx", query, TextWriter.Null)
+        End Sub
+
+        Public Overrides Function MapPath(virtualPath As String) As String
+            Return Path.Combine(GetAppPathTranslated(), virtualPath.TrimStart("/"c))
+        End Function
+
+        Public Overrides Sub SendResponseFromMemory(data As Byte(), length As Integer)
+            Body.Write(data, 0, length)
+        End Sub
+
+        Public Overrides Sub SendKnownResponseHeader(index As Integer, value As String)
+            Headers(GetKnownResponseHeaderName(index)) = value
+        End Sub
+
+        Public Overrides Sub SendUnknownResponseHeader(name As String, value As String)
+            Headers(name) = value
+        End Sub
+    End Class
+
+    ''' <summary>
+    ''' The attachment link of a ticket's reply, through the handler the shipped web.config registers
+    ''' for it: a reply's attachment, stored as the ticket page stores it, comes back byte for byte
+    ''' with its file name and type; an unknown attachment id gets the SDK's error and no file. The request runs
+    ''' with the SDK's security check off (the login is blocked), as an administrator's would pass it;
+    ''' without it, the anonymous request gets the SDK's access denied.
+    ''' </summary>
+    <MariaDbFact>
+    Public Sub DownloadAttachment_SendsTheRepliesAttachmentAndRefusesAnUnknownOne()
+        TestDatabase.UseApplicationDatabase("solneza_web_tasks_tests")
+        Dim entry = XDocument.Load(Path.Combine(TestDatabase.RepoRoot, "deploy", "web", "web.config")).Descendants("httpHandlers").Elements("add").
+            Single(Function(e) CStr(e.Attribute("path")).EndsWith("/Interface/Support/DownloadAttachment.ashx"))
+        Dim handler = CType(Activator.CreateInstance(Type.GetType(CStr(entry.Attribute("type")), True)), IHttpHandler)
+        Dim site As String = Path.Combine(Path.GetTempPath(), "support-attachments-" & Guid.NewGuid().ToString("N"))
+        AppDomain.CurrentDomain.SetData(".appPath", site & Path.DirectorySeparatorChar)
+        AppDomain.CurrentDomain.SetData(".appVPath", "/")
+        Dim category As New SupportCategory With {.Name = "Attachments"}
+        Try
+            Assert.True(category.GenerateKey() AndAlso category.Save())
+            Dim ticket As New SupportTicket With {.UserId = 1, .OwnerId = 1, .SupportCategoryId = category.SupportCategoryId, .Subject = "Log",
+                                                   .Priority = SupportTicketPriority.Normal, .Status = SupportTicketStatus.Open}
+            Assert.True(ticket.GenerateKey() AndAlso ticket.Save())
+            Dim reply As New SupportTicketReply With {.UserId = 1, .TicketId = ticket.TicketId, .Message = "See the log.", .OwnerId = 1}
+            Assert.True(reply.GenerateKey() AndAlso reply.Save())
+            Dim attachment As New SupportTicketAttachment With {.UserId = 1, .TicketId = ticket.TicketId, .ReplyId = reply.ReplyId, .FileName = "server.txt"}
+            Assert.True(attachment.GenerateKey() AndAlso attachment.Save())
+            Dim folder As String = Path.Combine(site, "App_Data", "TicketAttachments")
+            Directory.CreateDirectory(folder)
+            Dim content As Byte() = {0, 1, 2, 255, 13, 10, 65}
+            File.WriteAllBytes(Path.Combine(folder, String.Format(SupportTicketAttachment.AttachmentFileNameFormat, 1, ticket.TicketId, reply.ReplyId, attachment.AttachId)), content)
+
+            Dim request As New DownloadRequest(site, $"ticketid={ticket.TicketId}&replyid={reply.ReplyId}&attachid={attachment.AttachId}&http-compress=false")
+            HttpContext.Current = New HttpContext(request)
+            ObjectBase.GlobalSkipSecurityCheck = True
+            handler.ProcessRequest(HttpContext.Current)
+            HttpContext.Current.Response.Flush()
+            Assert.Equal(content, request.Body.ToArray())
+            Assert.Equal("attachment; filename=""server.txt""", request.Headers("Content-Disposition"))
+            Assert.StartsWith("text/plain", request.Headers("Content-Type"))
+
+            Dim unknown As New DownloadRequest(site, $"ticketid={ticket.TicketId}&replyid={reply.ReplyId}&attachid={attachment.AttachId + 1}&http-compress=false")
+            HttpContext.Current = New HttpContext(unknown)
+            ObjectBase.GlobalSkipSecurityCheck = True
+            Assert.Throws(Of ArgumentException)(Sub() handler.ProcessRequest(HttpContext.Current))
+            HttpContext.Current.Response.Flush()
+            Assert.Equal(0, unknown.Body.Length)
+        Finally
+            HttpContext.Current = Nothing
+            Directory.Delete(site, True)
+            SolneZa.SDK.Database.DatabaseManager.CreateDatabaseManager().ExecuteNonQuery($"DELETE FROM ModuleSupportTickets WHERE UserId = 1 AND SupportCategoryId = {category.SupportCategoryId}")
+            SolneZa.SDK.Database.DatabaseManager.CreateDatabaseManager().ExecuteNonQuery($"DELETE FROM SupportCategory WHERE UserId = 1 AND SupportCategoryId = {category.SupportCategoryId}")
+        End Try
+    End Sub
+
 End Class
