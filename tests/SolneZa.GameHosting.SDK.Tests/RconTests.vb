@@ -1,7 +1,7 @@
 Imports System.IO
 Imports SolneZa.GameHosting.SDK
 
-''' <summary>rconClient against responders on this machine: Source RCON over TCP, GoldSrc over UDP.</summary>
+''' <summary>rconClient against responders on this machine: Source RCON over TCP, GoldSrc and BattlEye over UDP.</summary>
 Public Class RconTests
 
     <Fact>
@@ -116,6 +116,45 @@ Public Class RconTests
         refused.Send(Nothing, Nothing, "wrong", "version")
         Assert.Contains("invalid loginname or password", refused.ReadResponse())
         listener.Stop()
+    End Sub
+
+    <Fact>
+    Public Sub BattlEyeRcon_LogsInAndCollectsTheAnswer()
+        Using server As New UdpClient(New IPEndPoint(IPAddress.Loopback, 0))
+            Dim port As Integer = CType(server.Client.LocalEndPoint, IPEndPoint).Port
+            ' Responder: "BE", CRC32 of the rest, 0xFF, type, payload; accepts "secret" (type 0) and
+            ' answers a command (type 1) under its sequence number.
+            Dim responder As New Thread(
+                Sub()
+                    Try
+                        Do
+                            Dim remote As New IPEndPoint(IPAddress.Any, 0)
+                            Dim payload As Byte() = server.Receive(remote).Skip(6).ToArray()
+                            Dim reply As Byte() = If(payload(1) = 0,
+                                {If(Encoding.UTF8.GetString(payload, 2, payload.Length - 2) = "secret", CByte(1), CByte(0))},
+                                {payload(2)}.Concat(Encoding.UTF8.GetBytes("ran " & Encoding.UTF8.GetString(payload, 3, payload.Length - 3))).ToArray())
+                            Dim body As Byte() = {CByte(&HFF), payload(1)}.Concat(reply).ToArray()
+                            Dim crc As New ICSharpCode.SharpZipLib.Checksum.Crc32()
+                            crc.Update(body)
+                            Dim packet As Byte() = Encoding.ASCII.GetBytes("BE").Concat(BitConverter.GetBytes(CUInt(crc.Value))).Concat(body).ToArray()
+                            server.Send(packet, packet.Length, remote)
+                        Loop
+                    Catch ex As SocketException
+                    Catch ex As ObjectDisposedException
+                    End Try
+                End Sub) With {.IsBackground = True}
+            responder.Start()
+
+            ' As the game admin web service (219) calls it: the service's address and RCon port.
+            Dim service As New Objects.Service() With {.IpAddress = "127.0.0.1", .RConPort = port}
+            Dim rcon As New rconClient() With {.Server = "127.0.0.1", .Port = port, .GameType = RCONGameType.BattleEye, .TimeOut = 300}
+            Assert.Equal(0, rcon.Send(Nothing, service, "secret", "players"))
+            Assert.Equal("ran players" & vbNewLine, rcon.ReadResponse())
+
+            Dim refused As New rconClient() With {.Server = "127.0.0.1", .Port = port, .GameType = RCONGameType.BattleEye, .TimeOut = 300}
+            refused.Send(Nothing, service, "wrong", "players")
+            Assert.Equal("Invalid RCON Password.", refused.ReadResponse())
+        End Using
     End Sub
 
     ''' <summary>Source RCON packet: size, id, type, body, two NULs (little-endian).</summary>

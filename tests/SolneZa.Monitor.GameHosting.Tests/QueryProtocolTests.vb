@@ -5,8 +5,8 @@ Imports System.Xml
 Imports SolneZa.Monitor.GameHosting.WebServices.QueryProtocols
 
 ''' <summary>
-''' A Source server query of the monitor's game-hosting web services against a UDP responder on
-''' this machine that answers A2S_INFO, A2S_PLAYER and A2S_RULES.
+''' Source and SCUM server queries of the monitor's game-hosting web services against a UDP
+''' responder on this machine that answers A2S_INFO, A2S_PLAYER and A2S_RULES.
 ''' </summary>
 Public Class QueryProtocolTests
 
@@ -66,6 +66,24 @@ Public Class QueryProtocolTests
             Assert.Equal("16", node("maxplayers").InnerText)
             Assert.Equal("800", node("rules")("sv_gravity").InnerText)
             Assert.Equal("Alice", node.SelectSingleNode("players/p/n").InnerText)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ScumQueryReturnsServerNameAndPlayerCounts()
+        Using server As New UdpClient(New IPEndPoint(IPAddress.Loopback, 0))
+            Dim port As Integer = CType(server.Client.LocalEndPoint, IPEndPoint).Port
+            Dim responder As New Thread(Sub() Respond(server)) With {.IsBackground = True}
+            responder.Start()
+
+            Dim doc As New XmlDocument
+            doc.LoadXml(New Scum().Query("scum", "127.0.0.1", port, String.Empty, 0))
+            Dim node As XmlNode = doc.SelectSingleNode("//result")
+            Assert.Equal("200", node.Attributes("status").Value)
+            Assert.Equal("Test Server", node("name").InnerText)
+            Assert.Equal("1", node("numplayers").InnerText)
+            Assert.Equal("16", node("maxplayers").InnerText)
+            Assert.Equal("1.0", node("rules")("Version").InnerText)
         End Using
     End Sub
 
