@@ -12,7 +12,7 @@ Imports SolneZa.SDK.VirtualFileSystem
 
 ''' <summary>
 ''' The FTP service (213 ServiceV2) on a local port, its users and module commands answered by the
-''' scripted database, driven by a plain FTP client.
+''' scripted database, driven by a plain FTP client and by 229's FTP backup step.
 ''' </summary>
 Public Class FtpServiceTests
     Implements IDisposable
@@ -85,6 +85,26 @@ Public Class FtpServiceTests
         Assert.Contains("530", withoutCode.Message)
         Assert.Throws(Of WebException)(
             Function() Send("files/", WebRequestMethods.Ftp.ListDirectory, New NetworkCredential(UserName, "wrong" & "<TCA-G-Auth>" & CurrentCode())))
+    End Sub
+
+    ''' <summary>229's BackupFilesToFTP step, as the scheduler runs it, uploads a file into the user's folder.</summary>
+    <Fact>
+    Public Sub BackupFilesToFtpStep_UploadsTheFile()
+        Dim local As String = Path.Combine(Path.GetDirectoryName(_folder), "backup.tar.gz")
+        File.WriteAllText(local, "backup")
+        Dim fields As New XmlField()
+        fields("UploadType") = 1
+        fields("LocalPath") = local
+        fields("RemotePath") = "files"
+        fields("FtpServer") = "127.0.0.1:" & _port
+        fields("FtpUser") = UserName
+        fields("FtpPassword") = Password & "<TCA-G-Auth>" & CurrentCode()
+
+        Dim process As New SolneZa.TaskScheduler.Automation.AutomationProcesses()
+        process.Start(New SolneZa.TaskScheduler.ModuleApi.StepArguments With {.Command = "BackupFilesToFTP", .Arguments = fields.ToString()})
+
+        Assert.Null(process.Exception)
+        Assert.Equal("backup", File.ReadAllText(Path.Combine(_folder, "backup.tar.gz")))
     End Sub
 
     Private Function Send(path As String, method As String, login As NetworkCredential, Optional upload As String = Nothing) As String
