@@ -1,61 +1,27 @@
 Imports System.Collections.Specialized
 Imports System.Configuration
 Imports System.Net
-Imports System.Net.Sockets
 Imports System.Text.RegularExpressions
-Imports System.Threading
-Imports SolneZa.WebServer
 
 ''' <summary>
 ''' The configuration utility (014 Default.aspx, no login needed) served by the project's web host
-''' (233) as a precompiled site: the wizard's steps are posted as a browser would, and Finish writes
-''' the database settings into the monitor's settings file (ConfigPath).
+''' (233) from the shipped deploy/web: the wizard's steps are posted as a browser would, and Finish
+''' writes the database settings into the monitor's settings file in the host's working folder.
 ''' </summary>
 Public Class ConfigurationTests
 
     <MariaDbFact>
     Public Sub Configuration_SavesTheDatabaseSettings()
         TestDatabase.UseApplicationDatabase("solneza_web_servers_tests")
-        Dim site As String = Path.Combine(Path.GetTempPath(), "web-config-" & Guid.NewGuid().ToString("N"))
-        Dim configFolder As String = Path.Combine(site, "cfg")
-        Directory.CreateDirectory(Path.Combine(site, "bin"))
-        Directory.CreateDirectory(configFolder)
-        For Each dll As String In Directory.GetFiles(AppDomain.CurrentDomain.BaseDirectory, "*.dll")
-            File.Copy(dll, Path.Combine(site, "bin", Path.GetFileName(dll)))
-        Next
-        File.WriteAllText(Path.Combine(site, "PrecompiledApp.config"), "<precompiledApp version=""2"" updatable=""false""/>")
-        File.WriteAllText(Path.Combine(site, "bin", "configuration_aspx.compiled"),
-            "<preserve resultType=""3"" virtualPath=""/Interface/Configuration/Default.aspx"" assembly=""App_Web_SolneZa"" type=""ASP.interface_configuration_default_aspx"" />")
-        Dim settings = SolneZa.SDK.Utility.AppSettings
-        File.WriteAllText(Path.Combine(site, "web.config"),
-            "<?xml version=""1.0""?><configuration><appSettings><add key=""AjaxEnabled"" value=""true""/>" &
-            String.Concat(settings.AllKeys.Select(Function(k) "<add key=""" & k & """ value=""" & System.Security.SecurityElement.Escape(settings(k)) & """/>")) &
-            "<add key=""ConfigPath"" value=""" & configFolder & """/></appSettings><system.web>" &
-            "<compilation debug=""true"" targetFramework=""4.5""/><customErrors mode=""Off""/></system.web></configuration>")
-        Directory.CreateDirectory(Path.Combine(site, "themes", "system", "Default"))
-        File.WriteAllText(Path.Combine(site, "themes", "system", "Default", "Theme.config"), "")
-        Dim monitorExe = Path.Combine(configFolder, SolneZa.SDK.Utility.MonitorConfigFile)
-        File.WriteAllText(monitorExe, "")
-        File.WriteAllText(monitorExe & ".config", "<?xml version=""1.0""?><configuration><appSettings>" &
-            "<add key=""ConnectionString"" value=""Server=old;Database=old;User ID=old;Password=kept"" /><add key=""ThisServerId"" value=""1"" /></appSettings></configuration>")
-
-        Dim probe As New TcpListener(IPAddress.Loopback, 0)
-        probe.Start()
-        Dim port As Integer = CType(probe.LocalEndpoint, IPEndPoint).Port
-        probe.Stop()
-        Dim server As New Server("http://127.0.0.1", port, "/", site, Server.DefaultDefaultDocuments, Server.DefaultRestrictedDirs)
-        Dim serverThread As New Thread(AddressOf server.Start) With {.IsBackground = True}
-        serverThread.Start()
-        Try
-            Dim waited As Integer = 0
-            While Not (server.Started Or server.Errored) AndAlso waited < 60000
-                Thread.Sleep(100)
-                waited += 100
-            End While
-            Assert.True(server.Started)
+        Using site As New ShippedSite("web", CStr(SolneZa.SDK.Utility.AppSettings("ConnectionString")))
+            ' The site's settings name no ConfigPath: Finish writes into the host's working folder.
+            Dim monitorExe = Path.Combine(Environment.CurrentDirectory, SolneZa.SDK.Utility.MonitorConfigFile)
+            File.WriteAllText(monitorExe, "")
+            File.WriteAllText(monitorExe & ".config", "<?xml version=""1.0""?><configuration><appSettings>" &
+                "<add key=""ConnectionString"" value=""Server=old;Database=old;User ID=old;Password=kept"" /><add key=""ThisServerId"" value=""1"" /></appSettings></configuration>")
 
             ' Intro (master server), licence, database, server details, overrides, finish.
-            Dim url = "http://127.0.0.1:" & port & "/Interface/Configuration/Default.aspx"
+            Dim url = "http://127.0.0.1:" & site.Port & "/Interface/Configuration/Default.aspx"
             Dim html As String = Send(url, Nothing)
             html = PostBack(url, html, "Configuration1$ServerType", "RadioButtonMasterServer", "Configuration1$ButtonNext", "Next")
             html = PostBack(url, html, "Configuration1$ButtonNext", "Next")
@@ -65,25 +31,17 @@ Public Class ConfigurationTests
             html = PostBack(url, html, "Configuration1$ButtonNext", "Next")
             html = PostBack(url, html, "Configuration1$ButtonNext", "Next")
             PostBack(url, html, "Configuration1$Restart", "RadioButtonDontRestartMonitor", "Configuration1$ButtonFinish", "Finish")
-        Finally
-            server.Stop()
-            serverThread.Join(30000)
-        End Try
-
-        Dim saved = ConfigurationManager.OpenExeConfiguration(monitorExe).AppSettings.Settings
-        Assert.Equal("SolneZa.DatabaseProviders.MySql.MySqlConnectorManager, SolneZa.DatabaseProviders.MySql", saved("DatabaseClass").Value)
-        Dim connection As New Data.Common.DbConnectionStringBuilder() With {.ConnectionString = saved("ConnectionString").Value}
-        Assert.Equal("db.local", connection("Server"))
-        Assert.Equal("3307", connection("Port"))
-        Assert.Equal("panel", connection("Database"))
-        Assert.Equal("panel_user", connection("User ID"))
-        ' No password typed: the stored one stays.
-        Assert.Equal("kept", connection("Password"))
-        Assert.Equal("1", saved("ThisServerId").Value)
-        Try
-            Directory.Delete(site, True)
-        Catch
-        End Try
+            Dim saved = ConfigurationManager.OpenExeConfiguration(monitorExe).AppSettings.Settings
+            Assert.Equal("SolneZa.DatabaseProviders.MySql.MySqlConnectorManager, SolneZa.DatabaseProviders.MySql", saved("DatabaseClass").Value)
+            Dim connection As New Data.Common.DbConnectionStringBuilder() With {.ConnectionString = saved("ConnectionString").Value}
+            Assert.Equal("db.local", connection("Server"))
+            Assert.Equal("3307", connection("Port"))
+            Assert.Equal("panel", connection("Database"))
+            Assert.Equal("panel_user", connection("User ID"))
+            ' No password typed: the stored one stays.
+            Assert.Equal("kept", connection("Password"))
+            Assert.Equal("1", saved("ThisServerId").Value)
+        End Using
     End Sub
 
     ''' <summary>Posts the page's hidden fields with <paramref name="fields"/> (name, value, ...).</summary>
