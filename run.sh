@@ -55,7 +55,8 @@ PROJECTS=(236_part/src/App.vbproj 236_part/src/WebHost/WebHost.vbproj 236_part/s
           214_SolneZaGameHostingAutomation/src/SolneZaGameHostingAutomation.vbproj
           220_SolneZaMonitorStandardWebService/src/SolneZaMonitorStandardWebService.vbproj
           219_SolneZaMonitorGameHostingWebServ/src/SolneZaMonitorGameHostingWebServ.vbproj
-          210_MonitorWebBase/src/MonitorWebBase.vbproj 148_ASP/src/App.vbproj 001_ASP/src/App.vbproj 237_My/src/App.vbproj)
+          210_MonitorWebBase/src/MonitorWebBase.vbproj 148_ASP/src/App.vbproj 001_ASP/src/App.vbproj 237_My/src/App.vbproj
+          238_part/src/ProxyHost.csproj)
 for p in "${PROJECTS[@]}"; do
     [ -f "$p" ] || continue
     if ! dotnet build "$p" -nologo -v:q -clp:ErrorsOnly >"$RUN.build.log" 2>&1; then
@@ -80,11 +81,6 @@ cp -u 237_My/src/bin/Debug/SolneZaServiceBrowser.exe.config "$BIN"/ 2>/dev/null 
 [ -f "$BIN/ServiceLauncher.exe" ] || : >"$BIN/ServiceLauncher.exe"
 # The monitor opens its own settings under a hidden file name; this is its stand-in text.
 ln -sf SolneZa-MonitorService.exe "$BIN/-504762157"
-# The monitor's web site (the setting 159442375 names ../monitor): web services and pages.
-mkdir -p "$ROOT/deploy/monitor/bin"
-for p in 220_SolneZaMonitorStandardWebService/src 219_SolneZaMonitorGameHostingWebServ/src 210_MonitorWebBase/src 148_ASP/src; do
-    [ -d "$p/bin/Debug" ] && cp -u "$p"/bin/Debug/*.dll "$ROOT/deploy/monitor/bin/" 2>/dev/null || true
-done
 # Game files: the seeded game launches the game-server stand-in (stubs/GameServer) from
 # <GameFilesPath>/files; server 1's game-hosting setting GameFilesPath points at .run/games.
 dotnet build stubs/GameServer/GameServer.csproj -nologo -v:q -clp:ErrorsOnly >/dev/null
@@ -92,8 +88,10 @@ mkdir -p "$RUN/games/files"
 cp -u stubs/GameServer/bin/Debug/GameServer.exe stubs/GameServer/server.sh "$RUN/games/files/"
 chmod +x "$RUN/games/files/server.sh"
 mariadb --no-defaults --socket="$RUN/mysql/mysqld.sock" -u root solneza -e "UPDATE TCAServer SET app_data = '<?xml version=\"1.0\" encoding=\"utf-16\" standalone=\"yes\"?><Context><Value ColumnName=\"GameHosting\" value=\"&lt;?xml version=&quot;1.0&quot; encoding=&quot;utf-16&quot; standalone=&quot;yes&quot;?&gt;&lt;Context&gt;&lt;Value ColumnName=&quot;GameFilesPath&quot; value=&quot;$RUN/games&quot; typeAssemblyName=&quot;System.String, mscorlib&quot; /&gt;&lt;/Context&gt;\" typeAssemblyName=\"System.String, mscorlib\" /></Context>' WHERE ServerId = 1 AND (app_data IS NULL OR app_data = '')"
-# The control panel's site (deploy/web), when the page assembly builds.
+# The control panel's site (deploy/web), when the page assembly builds, and the monitor's
+# (deploy/monitor; the setting 159442375 names ../monitor): its web services and upload page.
 if [ -f 001_ASP/src/bin/Debug/App_Web_SolneZa.dll ]; then python3 deploy/site.py; fi
+python3 deploy/site.py deploy/monitor
 
 stop_all
 export SOLNEZA_MONO_PATH=$BIN/SolneZa-WebHost.exe

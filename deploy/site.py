@@ -1,7 +1,9 @@
 #!/usr/bin/env python3
-"""Lays out the control panel's web site (deploy/web) from the build output, as a precompiled site.
+"""Lays out the control panel's web site (deploy/web) or the monitor's (deploy/monitor) from the
+build output, as a precompiled site.
 
-    deploy/site.py [site folder]      (default: deploy/web, beside this script)
+    deploy/site.py [site folder]      (default: deploy/web, beside this script; a folder named
+                                       "monitor" is laid out as the monitor's site)
 
 Copies the page assemblies and everything they reference from their build folders into
 <site>/bin, writes <site>/PrecompiledApp.config and one <site>/bin/<class>.compiled entry per
@@ -11,7 +13,8 @@ needs no .aspx/.ascx/.master files.
 
 The virtual path of each entry is the AppRelativeVirtualPath that the compiled class sets (without
 "~"); the few classes that set none get the path their markup and callers use (PATHS below).
-Run it after building 001_ASP/src/App.vbproj (and 021_ASP/src/App.csproj for the C# pages).
+Run it after building 001_ASP/src/App.vbproj (and 021_ASP/src/App.csproj for the C# pages), for
+the monitor's site after building 148_ASP/src/App.vbproj and the web services (219, 220).
 """
 import glob
 import os
@@ -21,6 +24,7 @@ import sys
 
 ROOT = os.path.dirname(os.path.dirname(os.path.abspath(__file__)))
 SITE = os.path.abspath(sys.argv[1]) if len(sys.argv) > 1 else os.path.join(ROOT, "deploy", "web")
+MONITOR = os.path.basename(SITE) == "monitor"
 
 # Page assemblies: (assembly name, build folder, source files holding its ASP classes).
 ASSEMBLIES = [
@@ -36,6 +40,11 @@ ASSEMBLIES = [
 
 # Build folders of assemblies that the site loads by name only (web.config's DatabaseClass).
 BY_NAME = ["201_SolneZaDatabaseProvidersMySql/src/bin/Debug"]
+
+if MONITOR:
+    # The monitor's site: its upload page (148) and the web services its .asmx files name (219, 220).
+    ASSEMBLIES = [("App_Web_Monitor", "148_ASP/src/bin/Debug", glob.glob(os.path.join(ROOT, "148_ASP/src/*.vb")))]
+    BY_NAME += ["220_SolneZaMonitorStandardWebService/src/bin/Debug", "219_SolneZaMonitorGameHostingWebServ/src/bin/Debug"]
 
 # Classes whose generated code sets no AppRelativeVirtualPath: the path their markup and callers use.
 PATHS = {
@@ -60,7 +69,7 @@ def compiled_classes(files):
             continue
         for m in CLASS_RE.finditer(text):
             name = m.group(1)
-            if not re.match(r"^(interface_|userfiles_|app_themes_|global_asax$|default_aspx$|neatupload_|MVC$)", name):
+            if not re.match(r"^(interface_|userfiles_|public_|app_themes_|global_asax$|default_aspx$|neatupload_|MVC$)", name):
                 continue
             end = CLASS_RE.search(text, m.end())
             vpath = PATH_RE.search(text, m.end(), end.start() if end else len(text))
@@ -110,15 +119,16 @@ def main():
         for dll in glob.glob(os.path.join(ROOT, outdir, "*.dll")):
             if not os.path.exists(os.path.join(bindir, os.path.basename(dll))):
                 shutil.copy2(dll, bindir)
-    # SolneZa.SDK.Web's Theme reads the selected system theme's Theme.config (none in the source).
-    theme = os.path.join(SITE, "themes", "system", "Default", "Theme.config")
-    os.makedirs(os.path.dirname(theme), exist_ok=True)
-    if not os.path.exists(theme):
-        open(theme, "w").close()
-    # Folders the code writes to: ~/Temp (Global.asax copies the shared assemblies there) and
-    # ~/App_Data/TicketAttachments (227 SupportTicketAttachment saves attachments there).
-    for folder in ("Temp", os.path.join("App_Data", "TicketAttachments")):
-        os.makedirs(os.path.join(SITE, folder), exist_ok=True)
+    if not MONITOR:
+        # SolneZa.SDK.Web's Theme reads the selected system theme's Theme.config (none in the source).
+        theme = os.path.join(SITE, "themes", "system", "Default", "Theme.config")
+        os.makedirs(os.path.dirname(theme), exist_ok=True)
+        if not os.path.exists(theme):
+            open(theme, "w").close()
+        # Folders the code writes to: ~/Temp (Global.asax copies the shared assemblies there) and
+        # ~/App_Data/TicketAttachments (227 SupportTicketAttachment saves attachments there).
+        for folder in ("Temp", os.path.join("App_Data", "TicketAttachments")):
+            os.makedirs(os.path.join(SITE, folder), exist_ok=True)
     with open(os.path.join(SITE, "PrecompiledApp.config"), "w", encoding="utf-8") as f:
         f.write('<precompiledApp version="2" updatable="false"/>\n')
     print("site.py: %d compiled entries in %s" % (written, bindir))

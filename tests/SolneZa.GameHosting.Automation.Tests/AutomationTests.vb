@@ -2,8 +2,8 @@ Imports SolneZa.SDK.Database
 
 ''' <summary>
 ''' The step the game-hosting jobs (214) share, run against the monitor's web services answering on
-''' this machine (MonitorSite) for server 1. The jobs themselves stop earlier, at the hidden User
-''' object each of them loads (its table and columns are hidden strings).
+''' this machine (a copy of deploy/monitor) for server 1. The jobs themselves stop earlier, at the
+''' hidden User object each of them loads (its table and columns are hidden strings).
 ''' </summary>
 <Collection("SDK settings")>
 Public Class AutomationTests
@@ -18,37 +18,30 @@ Public Class AutomationTests
     <MariaDbFact>
     Public Sub Configure_WritesTheManifestThroughTheMonitorsFileSystem()
         UseApplicationDatabase("solneza_automation_tests")
-        Dim root = Path.Combine(Path.GetTempPath(), "solneza-automation-" & Guid.NewGuid().ToString("N"))
-        Dim workingFolder = Environment.CurrentDirectory
-        Using site As New MonitorSite(CStr(SolneZa.SDK.Utility.AppSettings("ConnectionString")))
+        Using site As New ShippedSite("monitor", CStr(SolneZa.SDK.Utility.AppSettings("ConnectionString")))
+            ' The monitor's folder: the host's working folder (deploy/bin of the site's copy).
+            Dim root = Environment.CurrentDirectory
+            SolneZa.SDK.MonitorConfiguration.ThisServerId = 1
+            Dim serviceRoot = Path.Combine(root, "users", "svc")
+            Dim db = DatabaseManager.CreateDatabaseManager()
             Try
-                Directory.CreateDirectory(root)
-                Environment.CurrentDirectory = root
-                SolneZa.SDK.MonitorConfiguration.ThisServerId = 1
-                Dim serviceRoot = Path.Combine(root, "users", "svc")
-                Dim db = DatabaseManager.CreateDatabaseManager()
-                Try
-                    db.ExecuteNonQuery($"UPDATE TCAServer SET StandardPort = {site.Port}, SecurePort = 0, IP = '127.0.0.1', OperatingSystem = 4 WHERE ServerId = 1")
-                    db.ExecuteNonQuery($"DELETE FROM GameHosting_Games WHERE GameId = {GameId}")
-                    db.ExecuteNonQuery($"INSERT INTO GameHosting_Games (GameId, Name, ShortName, OperatingSystem) VALUES ({GameId}, 'Test Game', 'testgame', 4)")
-                    db.ExecuteNonQuery("DELETE FROM gsp_Services WHERE ServiceId = 4711")
-                    db.ExecuteNonQuery("INSERT INTO gsp_Services (ServiceId, ServerId, UserId, GameId, IpAddress, GamePort, Slots, Startup, Priority, RootDirectory, WorkingDirectory, Executable) " &
-                                       $"VALUES (4711, 1, 1, {GameId}, '127.0.0.1', 27015, 8, 3, 32, '{serviceRoot}', '{serviceRoot}', '{Path.Combine(serviceRoot, "run.sh")}')")
-                Finally
-                    db.Disconnect()
-                End Try
-
-                Dim service As New SolneZa.GameHosting.SDK.Objects.Service(4711)
-                service.Configure()
-
-                Dim manifest As New XmlField(File.ReadAllText(Path.Combine(root, "Services", "4711", "service.manifest"), Text.Encoding.Unicode))
-                Assert.Equal(Path.Combine(serviceRoot, "run.sh"), manifest("Executable"))
-                Assert.Equal("127.0.0.1", manifest("IP"))
-                Assert.Equal("Test Game", manifest("Description"))
+                db.ExecuteNonQuery($"UPDATE TCAServer SET StandardPort = {site.Port}, SecurePort = 0, IP = '127.0.0.1', OperatingSystem = 4 WHERE ServerId = 1")
+                db.ExecuteNonQuery($"DELETE FROM GameHosting_Games WHERE GameId = {GameId}")
+                db.ExecuteNonQuery($"INSERT INTO GameHosting_Games (GameId, Name, ShortName, OperatingSystem) VALUES ({GameId}, 'Test Game', 'testgame', 4)")
+                db.ExecuteNonQuery("DELETE FROM gsp_Services WHERE ServiceId = 4711")
+                db.ExecuteNonQuery("INSERT INTO gsp_Services (ServiceId, ServerId, UserId, GameId, IpAddress, GamePort, Slots, Startup, Priority, RootDirectory, WorkingDirectory, Executable) " &
+                                   $"VALUES (4711, 1, 1, {GameId}, '127.0.0.1', 27015, 8, 3, 32, '{serviceRoot}', '{serviceRoot}', '{Path.Combine(serviceRoot, "run.sh")}')")
             Finally
-                Environment.CurrentDirectory = workingFolder
-                Directory.Delete(root, True)
+                db.Disconnect()
             End Try
+
+            Dim service As New SolneZa.GameHosting.SDK.Objects.Service(4711)
+            service.Configure()
+
+            Dim manifest As New XmlField(File.ReadAllText(Path.Combine(root, "Services", "4711", "service.manifest"), Text.Encoding.Unicode))
+            Assert.Equal(Path.Combine(serviceRoot, "run.sh"), manifest("Executable"))
+            Assert.Equal("127.0.0.1", manifest("IP"))
+            Assert.Equal("Test Game", manifest("Description"))
         End Using
     End Sub
 

@@ -1,0 +1,1 @@
+<%@ WebService Class="SolneZa.Monitor.GameHosting.WebServices.GameAdmin, SolneZa.Monitor.GameHosting.WebServices" %>

@@ -1,0 +1,1 @@
+<%@ WebService Class="SolneZa.Monitor.GameHosting.WebServices.ServerUtilities, SolneZa.Monitor.GameHosting.WebServices" %>

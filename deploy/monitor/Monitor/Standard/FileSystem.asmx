@@ -1,0 +1,1 @@
+<%@ WebService Class="SolneZa.Monitor.Standard.WebServices.FileSystem, SolneZa.Monitor.Standard.WebServices" %>

@@ -1,0 +1,1 @@
+<%@ WebService Class="SolneZa.Monitor.Standard.WebServices.ModuleApiGateway, SolneZa.Monitor.Standard.WebServices" %>

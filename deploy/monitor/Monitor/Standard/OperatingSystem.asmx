@@ -1,0 +1,1 @@
+<%@ WebService Class="SolneZa.Monitor.Standard.WebServices.OperatingSystem, SolneZa.Monitor.Standard.WebServices" %>

@@ -1,0 +1,1 @@
+<%@ WebService Class="SolneZa.Monitor.Standard.WebServices.ServerUtilities, SolneZa.Monitor.Standard.WebServices" %>

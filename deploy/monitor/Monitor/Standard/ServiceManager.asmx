@@ -1,0 +1,1 @@
+<%@ WebService Class="SolneZa.Monitor.Standard.WebServices.ServiceManager, SolneZa.Monitor.Standard.WebServices" %>
