@@ -5,7 +5,8 @@ Namespace Web.Base
     ''' <summary>
     ''' Code-behind of ~/Interface/Base/UserControls/FileManager/FileManager.ascx (ASP.interface_base_usercontrols_filemanager_filemanager_ascx): lists, edits, renames, downloads and
     ''' deletes files of a server's folder (RootDirectory) through the server's FileSystem web service (179 client);
-    ''' a path outside RootDirectory is refused.
+    ''' a path outside RootDirectory is refused. What the game's file manager settings (FileManagerSettings)
+    ''' turn off is neither offered nor done.
     ''' </summary>
     Public Class FileManager
         Inherits SolneZa.SDK.Web.UI.UserControl
@@ -71,6 +72,35 @@ Namespace Web.Base
                 ViewState("ServerId") = value.ServerId
             End Set
         End Property
+
+        Private _settings As SolneZa.SDK.Database.XmlField
+
+        ''' <summary>
+        ''' The file manager settings of the game of the query string's service (srvid); none, so
+        ''' nothing turned off, for a folder that is not a game service's.
+        ''' </summary>
+        Protected ReadOnly Property Settings As SolneZa.SDK.Database.XmlField
+            Get
+                If _settings Is Nothing Then
+                    _settings = New SolneZa.SDK.Database.XmlField()
+                    Dim svc As Service = Service.GetSelectedService()
+                    If svc IsNot Nothing Then
+                        Dim gameService As New SolneZa.GameHosting.SDK.Objects.Service(svc.ServiceId)
+                        If gameService.GameId > 0 Then _settings = gameService.Game.GetModuleSettings(FileManagerSettings.ConfigurationKey)
+                    End If
+                End If
+                Return _settings
+            End Get
+        End Property
+
+        Private Function IsEnabled(setting As String) As Boolean
+            Return CBool(Settings.GetValue(setting, True))
+        End Function
+
+        ''' <summary>Refuses what the settings turn off.</summary>
+        Private Sub Demand(allowed As Boolean)
+            If Not allowed Then Throw New Security.SecurityException(SolneZa.SDK.Resources.GlobalMessages.Message_AccessDenied)
+        End Sub
 
         Protected ReadOnly Property FileSystem As SolneZa.SDK.Web.References.FileSystem.FileSystem
             Get
@@ -165,15 +195,28 @@ Namespace Web.Base
         End Sub
 
         Protected Sub Upload(name As String, contents As Byte())
+            Demand(IsEnabled("EnableUploads"))
             FileSystem.CreateBinary(ResolvePath(name), contents, False)
         End Sub
 
+        ''' <summary>
+        ''' The text of a file the settings let the editor open: one of the editable extensions
+        ''' (e.g. *.cfg;*.txt; none given: any) and within the editable size in KB (0: none).
+        ''' </summary>
         Protected Function ReadText(name As String) As String
-            Return Encoding.UTF8.GetString(FileSystem.ReadFile(ResolvePath(name)))
+            Dim path As String = ResolvePath(name)
+            Dim extensions As String = CStr(Settings.GetValue("EditExtensions", String.Empty))
+            Demand(extensions = String.Empty OrElse extensions.Split(";"c).Any(Function(pattern) pattern.Trim() <> String.Empty AndAlso LCase(path) Like "*" & LCase(pattern.Trim())))
+            Dim contents As Byte() = FileSystem.ReadFile(path)
+            Dim maxSize As Object = Settings.GetValue("MaxEditableSize")
+            Demand(maxSize Is Nothing OrElse (CDbl(maxSize) > 0 AndAlso contents.Length <= CDbl(maxSize) * 1024))
+            Return Encoding.UTF8.GetString(contents)
         End Function
 
         Protected Sub SaveText(name As String, text As String)
-            FileSystem.CreateBinary(ResolvePath(name), Encoding.UTF8.GetBytes(text), False)
+            Dim contents As Byte() = Encoding.UTF8.GetBytes(text)
+            If CBool(Settings.GetValue("WriteBom", False)) Then contents = Encoding.UTF8.GetPreamble().Concat(contents).ToArray()
+            FileSystem.CreateBinary(ResolvePath(name), contents, False)
         End Sub
 
         Protected Sub Rename(name As String, newName As String)
@@ -193,10 +236,12 @@ Namespace Web.Base
         ''' Compresses the files into an archive in the folder shown; returns the archive's name.
         ''' </summary>
         Protected Function Compress(names As IEnumerable(Of String)) As String
-            Return FileSystem.CompressFiles(RootDirectory, names.Select(Function(n) ResolvePath(n)).ToArray(), Nothing, 0)
+            Demand(IsEnabled("EnableCompression"))
+            Return FileSystem.CompressFiles(RootDirectory, names.Select(Function(n) ResolvePath(n)).ToArray(), Nothing, CLng(Settings.GetValue("MaxCompressSize", 0)) * 1024)
         End Function
 
         Protected Sub Download(name As String)
+            Demand(IsEnabled("EnableDownloads"))
             Dim path As String = ResolvePath(name)
             Response.Clear()
             Response.ContentType = "application/octet-stream"
@@ -286,7 +331,19 @@ Namespace Web.Base
         Protected Sub GridLinkButtonLoad(ByVal sender As Object, ByVal e As EventArgs)
         End Sub
 
+        ''' <summary>
+        ''' A row's edit, download and extract buttons show only where the settings allow them.
+        ''' </summary>
         Protected Sub ImageButtonActionLoad(ByVal sender As Object, ByVal e As EventArgs)
+            Dim button As System.Web.UI.Control = CType(sender, System.Web.UI.Control)
+            Select Case CType(sender, IButtonControl).CommandName
+                Case "EditFile"
+                    button.Visible = Not Settings.HasValue("MaxEditableSize") OrElse CDbl(Settings.GetValue("MaxEditableSize")) > 0
+                Case "Download"
+                    button.Visible = IsEnabled("EnableDownloads")
+                Case "Extract"
+                    button.Visible = IsEnabled("EnableDecompression")
+            End Select
         End Sub
 
         Protected Sub ImageButtonProcessAction(ByVal sender As Object, ByVal e As System.Web.UI.ImageClickEventArgs)

@@ -979,6 +979,8 @@ Partial Public Class GameDetails
             game.CommandLines.DisableCustomCmdLineParameterSelection = CheckBoxDisableCustomCmdLineParameterSelection.Checked
             game.CommandLines.Save()
             If GamePermissions1 IsNot Nothing Then GamePermissions1.SavePermissions(game.GameId)
+            ' The file manager tab's class (Web.Base.FileManagerSettings) is in the page assembly, above this one.
+            If FileManagerSettings1 IsNot Nothing Then CObj(FileManagerSettings1).SaveSettings(game)
             ToolBarCommand.ShowSdkMessage(message, Function() SolneZa.GameHosting.SDK.Resources.Objects.Game.Message_Saved)
             ' The new game is edited further on its own page, so a second save does not add another.
             If isNew Then Response.Redirect("~/Interface/GameHosting/EditGame.aspx?gameid=" & game.GameId, False)
