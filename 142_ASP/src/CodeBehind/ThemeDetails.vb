@@ -2,7 +2,8 @@ Namespace Web.Base
 
     ''' <summary>
     ''' Code-behind of ~/Interface/Base/UserControls/ThemeDetails.ascx (ASP.interface_base_usercontrols_themedetails_ascx): the controls its compiled class assigns and the handlers it wires, and the
-    ''' page logic: a custom theme (~/themes/owner/id/Theme.config) shown, saved, deleted and applied.
+    ''' page logic: a custom theme (~/themes/owner/id/Theme.config) shown, saved, deleted and applied, with
+    ''' its own stylesheets, script and background kept in its folder.
     ''' </summary>
     Public Class ThemeDetails
         Inherits SolneZa.SDK.Web.UI.UserControl
@@ -159,6 +160,18 @@ Namespace Web.Base
             End Get
         End Property
 
+        ''' <summary>
+        ''' The theme's own files and their upload and delete boxes. They are kept beside Theme.config,
+        ''' where the site serves them: Theme.GetThemeFileUrl takes a custom theme's file over the system
+        ''' theme's of the same name, and the header and footer reach them through {THEMEBASEURL}.
+        ''' </summary>
+        Private Function ThemeFiles() As Tuple(Of String, FileUpload, SolneZa.SDK.Web.UI.CheckBox)()
+            Return {Tuple.Create("Custom.css", FileUploadCustomCss, CheckBoxDeleteCustomCss),
+                    Tuple.Create("CustomMvc.css", FileUploadCustomMvcCss, CheckBoxDeleteCustomMvcCss),
+                    Tuple.Create("CustomMvc.js", FileUploadCustomMvcJavascript, CheckBoxDeleteCustomMvcJavascript),
+                    Tuple.Create("Background.jpg", FileUploadCustomMvcBackground, CheckBoxDeleteCustomBackground)}
+        End Function
+
         Private ReadOnly Property ToolBarMessage As SolneZa.SDK.Web.UI.Message
             Get
                 Return TabToolBar1.Message
@@ -177,6 +190,14 @@ Namespace Web.Base
                 Next
             End If
             LabelThemeLocationDisplay.Text = String.Format("~/themes/{0}/{1}/", ThemeOwner, ThemeId)
+            ' The variables the SDK replaces in the header and footer (Theme.GetCustomHtml).
+            DropDownListVariables.Items.Clear()
+            For Each variable As String In {"{THEMEBASEURL}", "{SYSTEMBASEURL}", "{ROLEID}", "%UserID%", "%Username%", "%FirstName%", "%LastName%", "%Email%", "%Email2%", "%RegisterDate%", "%RegisterTimestamp%"}
+                DropDownListVariables.Items.Add(variable)
+            Next
+            For Each themeFile In ThemeFiles()
+                themeFile.Item3.Visible = IO.File.Exists(IO.Path.Combine(ThemeFolder, themeFile.Item1))
+            Next
 
             Dim configFile As String = IO.Path.Combine(ThemeFolder, "Theme.config")
             TabToolBar1.ButtonDelete.Visible = IO.File.Exists(configFile)
@@ -245,6 +266,15 @@ Namespace Web.Base
                 IO.File.Delete(hostNameFile)
             Next
             If TextBoxHostName.Text.Trim() <> String.Empty Then IO.File.WriteAllText(IO.Path.Combine(ThemeFolder, IO.Path.GetFileName(TextBoxHostName.Text.Trim()) & ".HostName"), String.Empty)
+
+            ' A file whose delete box is ticked is removed; an uploaded one takes its place.
+            For Each themeFile In ThemeFiles()
+                Dim path As String = IO.Path.Combine(ThemeFolder, themeFile.Item1)
+                If themeFile.Item3.Checked AndAlso IO.File.Exists(path) Then IO.File.Delete(path)
+                If themeFile.Item2.HasFile Then themeFile.Item2.SaveAs(path)
+                themeFile.Item3.Checked = False
+                themeFile.Item3.Visible = IO.File.Exists(path)
+            Next
         End Sub
 
         ''' <summary>
