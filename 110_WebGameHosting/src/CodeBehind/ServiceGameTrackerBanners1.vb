@@ -1,5 +1,6 @@
 ''' <summary>
-''' Code-behind of ~/Interface/GameHosting/UserControls/ServiceGameTrackerBanners.ascx (ASP.interface_gamehosting_usercontrols_servicegametrackerbanners_ascx): the controls its compiled class assigns.
+''' Code-behind of ~/Interface/GameHosting/UserControls/ServiceGameTrackerBanners.ascx (ASP.interface_gamehosting_usercontrols_servicegametrackerbanners_ascx): the controls its compiled class assigns, and the
+''' banner codes (HTML and forum) that the selected service's game gives in its GameTracker settings.
 ''' </summary>
 Public Class ServiceGameTrackerBanners1
     Inherits SolneZa.SDK.Web.UI.UserControl
@@ -52,5 +53,22 @@ Public Class ServiceGameTrackerBanners1
     Protected WithEvents PageViewBanners As Telerik.Web.UI.RadPageView
     Protected WithEvents RadMultiPageBanners As Telerik.Web.UI.RadMultiPage
     Protected WithEvents PanelContainer As SolneZa.SDK.Web.UI.Panel
+
+    Private Sub Page_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
+        Dim service As SolneZa.GameHosting.SDK.Objects.Service = ServiceTasks.SelectedService()
+        If service Is Nothing Then
+            PanelContainer.Visible = False
+            Return
+        End If
+        If IsPostBack Then Return
+        Dim config As SolneZa.GameHosting.SDK.Objects.GameTrackerConfig = service.Game.GameTrackerDotCom
+        TextBox560x95BannerHtmlCode.Text = config.Custom560x90Html
+        TextBox560x95BannerForumCode.Text = config.Custom560x90Forum
+        TextBox350x20BannerHtmlCode.Text = config.Custom350x20Html
+        TextBox350x20BannerForumCode.Text = config.Custom350x20Forum
+        TextBox160BannerHtmlCode.Text = config.Custom160Html
+        TextBox160BannerForumCode.Text = config.Custom160Forum
+        TextBoxHtmlBannerHtmlCode.Text = config.CustomHtmlHtml
+    End Sub
 
 End Class

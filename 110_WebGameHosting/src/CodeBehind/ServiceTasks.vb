@@ -3,15 +3,16 @@ Imports SolneZa.TaskScheduler.SDK.Objects
 ''' <summary>
 ''' Runs a game-hosting automation job of a service (move, reinstall, map pack, delete) the way the
 ''' task scheduler runs every job: as a task of one step whose module process has the job's command,
-''' with the job's information as the step's arguments.
+''' with the job's information as the step's arguments (an XmlField as it is, other information as
+''' its XML form).
 ''' </summary>
-Friend Module ServiceTasks
+Public Module ServiceTasks
 
     ''' <summary>
     ''' Saves the task for the service's owner and server. A time not after now starts it at once;
     ''' a later one leaves it scheduled for the scheduler to pick up.
     ''' </summary>
-    Friend Function ScheduleServiceTask(service As SolneZa.GameHosting.SDK.Objects.Service, command As String, arguments As Object, scheduledTime As Date) As Task
+    Public Function ScheduleServiceTask(service As SolneZa.GameHosting.SDK.Objects.Service, command As String, arguments As Object, scheduledTime As Date) As Task
         Dim process As ModuleProcess = ModuleProcess.GetModuleProcesses().Cast(Of ModuleProcess)().First(Function(p) p.Command = command)
         Dim startNow As Boolean = scheduledTime <= Date.Now
 
@@ -34,7 +35,7 @@ Friend Module ServiceTasks
         taskStep.ProcessId = process.ProcessId
         taskStep.ServerId = service.ServerId
         taskStep.Name = process.Name
-        taskStep.Arguments = SolneZa.SDK.Misc.ObjectXml.ObjectToXml(arguments)
+        taskStep.Arguments = If(TypeOf arguments Is SolneZa.SDK.Database.XmlField, arguments.ToString(), SolneZa.SDK.Misc.ObjectXml.ObjectToXml(arguments))
         taskStep.Save()
 
         If startNow Then task.Start()
@@ -45,7 +46,7 @@ Friend Module ServiceTasks
     ''' The selected service: srvid as the SDK reads it, else serviceid, the name the service
     ''' pages' own links (move, reinstall, execute script) give it.
     ''' </summary>
-    Friend Function SelectedService() As SolneZa.GameHosting.SDK.Objects.Service
+    Public Function SelectedService() As SolneZa.GameHosting.SDK.Objects.Service
         Dim service As SolneZa.GameHosting.SDK.Objects.Service = SolneZa.GameHosting.SDK.Objects.Service.GetSelectedService()
         If service IsNot Nothing Then Return service
         Dim serviceId As String = HttpContext.Current.Request.QueryString("serviceid")

@@ -3,8 +3,9 @@ Imports VoiceHost = SolneZa.GameHosting.SDK.Objects.TeamSpeakServer
 ''' <summary>
 ''' Code-behind of ~/Interface/GameHosting/UserControls/TeamSpeakServerDetails.ascx (ASP.interface_gamehosting_usercontrols_teamspeakserverdetails_ascx):
 ''' the voice host that the query string's teamspeakid names, or a new one: its connection (host
-''' name, query port, super admin), data center, version and the defaults its voice servers get;
-''' the tool bar's Save stores it.
+''' name, query port, super admin), data center, version and the defaults its voice servers get,
+''' and the service that runs it on one of the panel's servers (its TeamSpeak server program); the
+''' tool bar's Save stores it.
 ''' </summary>
 Public Class TeamSpeakServerDetails
     Inherits SolneZa.SDK.Web.UI.UserControl
@@ -94,6 +95,9 @@ Public Class TeamSpeakServerDetails
         If IsPostBack Then Return
         DropDownListDatacenter.DataSource = SolneZa.SDK.Objects.Datacenter.GetDatacenters()
         DropDownListDatacenter.DataBind()
+        For Each serviceServer As SolneZa.SDK.Objects.Server In SolneZa.SDK.Objects.Server.GetServers()
+            ServiceServerList.Items.Add(New System.Web.UI.WebControls.ListItem(serviceServer.Name, CStr(serviceServer.ServerId)))
+        Next
         Dim server As VoiceHost = VoiceHost.GetSelectedTeamSpeakServer()
         If server Is Nothing Then Return
         DropDownListDatacenter.SelectedValue = CStr(server.DatacenterId)
@@ -115,7 +119,20 @@ Public Class TeamSpeakServerDetails
         TextBoxTS3WelcomeMessage.Text = server.WelcomeMessage
         TextBoxUploadQuota.Text = CStr(server.UploadQuota)
         TextBoxDownloadQuota.Text = CStr(server.DownloadQuota)
+        CheckBoxTeamSpeakService.Checked = server.ServiceId > 0
+        If server.ServiceId = 0 Then Return
+        Dim service As New SolneZa.SDK.Objects.Service(server.ServiceId)
+        ServiceServerList.SelectedValue = CStr(service.ServerId)
+        TextBoxTeamSpeakExecutable.Text = service.Executable
+        TextBoxTeamSpeakArguments.Text = service.CommandLineArguments
+        TextBoxTeamSpeakWorkingDir.Text = service.WorkingDirectory
     End Sub
+
+    Private ReadOnly Property ServiceServerList As SolneZa.SDK.Web.UI.AdvancedDropDownList
+        Get
+            Return CType(ServersTeamSpeakDedicatedServer, Global.Web.Base.ServerSelection).DropDownList
+        End Get
+    End Property
 
     ''' <summary>The settings panels and the version 3 reminder follow the chosen version.</summary>
     Private Sub TeamSpeakServerDetails_PreRender(sender As Object, e As EventArgs) Handles Me.PreRender
@@ -156,10 +173,28 @@ Public Class TeamSpeakServerDetails
             server.UploadQuota = CULng(Val(TextBoxUploadQuota.Text))
             server.DownloadQuota = CULng(Val(TextBoxDownloadQuota.Text))
         End If
+        server.ServiceId = If(CheckBoxTeamSpeakService.Checked, SaveService(server), 0)
         If server.Save() Then
             ShowSdkMessage(SolneZa.GameHosting.SDK.Resources.Objects.TeamSpeakServer.Message_Saved)
         End If
     End Sub
+
+    ''' <summary>
+    ''' The service that runs the voice host's server program on the chosen server, as the service
+    ''' manager starts it (executable, arguments, working folder); owned by the voice host's owner.
+    ''' </summary>
+    Private Function SaveService(server As VoiceHost) As Integer
+        Dim service As New SolneZa.SDK.Objects.Service()
+        If server.ServiceId > 0 Then service = New SolneZa.SDK.Objects.Service(server.ServiceId) Else service.GenerateKey()
+        service.ServerId = CInt(ServiceServerList.SelectedValue)
+        service.UserId = server.OwnerId
+        service.Name = server.Name
+        service.Executable = TextBoxTeamSpeakExecutable.Text
+        service.CommandLineArguments = TextBoxTeamSpeakArguments.Text
+        service.WorkingDirectory = TextBoxTeamSpeakWorkingDir.Text
+        service.Save()
+        Return service.ServiceId
+    End Function
 
     ''' <summary>Shows the SDK's message on the tool bar; its text is absent from the source (an empty resource set) unless a translation holds it.</summary>
     Private Sub ShowSdkMessage(text As String)

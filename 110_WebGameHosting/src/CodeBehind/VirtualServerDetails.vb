@@ -3,7 +3,7 @@ Imports SolneZa.GameHosting.SDK.Objects.Extensions
 ''' <summary>
 ''' Code-behind of ~/Interface/GameHosting/UserControls/VirtualServerDetails.ascx (ASP.interface_gamehosting_usercontrols_virtualserverdetails_ascx): the controls its compiled class assigns, and the
 ''' page logic: a virtual server's game hosting settings (paths, folder template, service and slot
-''' limits), a dynamic part of the server's details saved with the server into the settings that
+''' limits, the games the automation may put on it: none picked is all), a dynamic part of the server's details saved with the server into the settings that
 ''' 215's Server reads.
 ''' </summary>
 Public Class VirtualServerDetails
@@ -56,6 +56,8 @@ Public Class VirtualServerDetails
             settings.SetValue("SkipSuspendedServices", CheckBoxSkipSuspendedServices.Checked)
             settings.SetValue("VSUseCustomGameFiles", CheckBoxCustomGameFilesPath.Checked)
             If CheckBoxCustomGameFilesPath.Checked Then settings.SetValue("GameFilesPath", TextBoxGameFilesPath.Text.Trim())
+            Dim games As String() = ListBoxAllowedGames.Items.Cast(Of System.Web.UI.WebControls.ListItem)().Where(Function(i) i.Selected).Select(Function(i) i.Value).ToArray()
+            settings.SetValue("GameHostingModule_SupportedGames", If(games.Length > 0, games, {"*"}))
             svr.SaveGameHostingModuleSettings(settings)
         Catch ex As Exception
             e.ErrorMessage = ex.Message
@@ -80,6 +82,10 @@ Public Class VirtualServerDetails
         CheckBoxSkipSuspendedServices.Checked = svr.SkipSuspendedServices
         CheckBoxCustomGameFilesPath.Checked = svr.VSUseCustomGameFiles
         TextBoxGameFilesPath.Text = svr.GameFilesPath
+        Dim games As String() = CType(svr.GetGameHostingModuleSettings().GetValue("GameHostingModule_SupportedGames", New String() {"*"}), String())
+        For Each game As SolneZa.GameHosting.SDK.Objects.Game In SolneZa.GameHosting.SDK.Objects.Game.GetGames()
+            ListBoxAllowedGames.Items.Add(New System.Web.UI.WebControls.ListItem(game.NameWithOperatingSystem, CStr(game.GameId)) With {.Selected = games.Contains(CStr(game.GameId))})
+        Next
     End Sub
 
 End Class

@@ -2,7 +2,8 @@ Imports SolneZa.TaskScheduler.SDK.Objects
 
 ''' <summary>
 ''' Code-behind of ~/Interface/TaskScheduler/UserControls/TaskManager.ascx (ASP.interface_taskscheduler_usercontrols_taskmanager_ascx):
-''' the scheduler view of the tasks that the status boxes and the chosen server select.
+''' the scheduler view of the tasks that the status boxes, the chosen server and the chosen service
+''' (the tasks whose source id is the service's) select.
 ''' </summary>
 Public Class TaskManager1
     Inherits SolneZa.SDK.Web.UI.UserControl
@@ -30,6 +31,10 @@ Public Class TaskManager1
 
     Private Sub TaskManager_Load(sender As Object, e As EventArgs) Handles Me.Load
         If Not IsPostBack Then
+            DropDownListServices.Items.Add(String.Empty)
+            For Each service As SolneZa.SDK.Objects.Service In SolneZa.SDK.Objects.Service.GetServices()
+                DropDownListServices.Items.Add(New System.Web.UI.WebControls.ListItem(service.Name, CStr(service.ServiceId)))
+            Next
             BindTasks()
         End If
     End Sub
@@ -49,7 +54,7 @@ Public Class TaskManager1
         End If
         RadSchedulerTasks.DataSource = Task.GetTasks(Date.UtcNow.AddMonths(-1), Date.UtcNow.AddMonths(1),
                                                      CheckBoxNotExecuted.Checked, CheckBoxExecuting.Checked, CheckBoxCompleted.Checked,
-                                                     CheckBoxCanceled.Checked, CheckBoxError.Checked, serverId, Nothing, Nothing)
+                                                     CheckBoxCanceled.Checked, CheckBoxError.Checked, serverId, Nothing, DropDownListServices.SelectedValue)
         RadSchedulerTasks.DataBind()
     End Sub
 
