@@ -4,7 +4,8 @@ Namespace Web.Configuration
 
     ''' <summary>
     ''' Code-behind of ~/Interface/Configuration/UserControls/Configuration.ascx (ASP.interface_configuration_usercontrols_configuration_ascx):
-    ''' the configuration utility's wizard; Finish writes the database settings into the monitor's settings file.
+    ''' the configuration utility's wizard; Finish writes the database settings into the monitor's settings file
+    ''' (for a remote server, the uploaded settings file) and this server's details into its row.
     ''' </summary>
     Public Class Configuration
         Inherits SolneZa.SDK.Web.UI.UserControl
@@ -109,7 +110,7 @@ Namespace Web.Configuration
 
         Private Sub Page_Load(sender As Object, e As EventArgs) Handles Me.Load
             If Not IsPostBack Then
-                LoadDatabaseSettings(SolneZa.SDK.Utility.AppSettings)
+                LoadDatabaseSettings(MonitorSettings())
                 ShowStep(0)
             End If
         End Sub
@@ -132,12 +133,22 @@ Namespace Web.Configuration
 
         Private Sub ButtonFinish_Click(sender As Object, e As EventArgs) Handles ButtonFinish.Click
             Try
-                If RadioButtonMasterServer.Checked Then SaveDatabaseSettings(Path.Combine(SolneZa.SDK.Utility.AppSettings("ConfigPath") & String.Empty, SolneZa.SDK.Utility.MonitorConfigFile))
+                If RadioButtonMasterServer.Checked Then
+                    SaveDatabaseSettings(MonitorExePath)
+                    If ViewState(PanelServerDetails.ID) IsNot Nothing Then SaveServerDetails()
+                    If ViewState(PanelOverrides.ID) IsNot Nothing Then SolneZa.SDK.Utility.SetDatabaseValue("DisableUnsafeTasks", CheckBoxDisableUnsafeTasks.Checked.ToString())
+                ElseIf ViewState(FileUploadConfigFile.ID) IsNot Nothing Then
+                    File.WriteAllText(MonitorExePath & ".config", CStr(ViewState(FileUploadConfigFile.ID)))
+                End If
             Catch ex As Exception
                 Message1.ShowErrorMessage(ex)
                 Return
             End Try
-            If RadioButtonRestartMonitor.Checked Then Response.Redirect("~/Interface/Configuration/RestartMonitor.aspx")
+            If RadioButtonDontRestartMonitor.Checked Then
+                Message1.ShowMessage(SolneZa.SDK.Resources.Objects.Server.Message_Saved)
+            Else
+                Response.Redirect("~/Interface/Configuration/RestartMonitor.aspx")
+            End If
         End Sub
 
         ''' <summary>
@@ -145,7 +156,22 @@ Namespace Web.Configuration
         ''' </summary>
         Protected Sub ShowStep(index As Integer)
             Dim panels = Steps
+            ' The remote server's settings file comes with the request that leaves its step.
+            If panels(StepIndex) Is PanelRemoteConfig AndAlso FileUploadConfigFile.HasFile Then
+                ViewState(FileUploadConfigFile.ID) = New StreamReader(FileUploadConfigFile.FileContent).ReadToEnd()
+            End If
             index = Math.Max(0, Math.Min(index, panels.Length - 1))
+            ' This server's details and the overrides are read from the database when their step
+            ' first opens (the database step comes before them).
+            If ViewState(panels(index).ID) Is Nothing Then
+                Try
+                    If panels(index) Is PanelServerDetails Then LoadServerDetails()
+                    If panels(index) Is PanelOverrides Then CheckBoxDisableUnsafeTasks.Checked = CBool(SolneZa.SDK.Utility.GetDatabaseValue("DisableUnsafeTasks", CStr(False)))
+                    ViewState(panels(index).ID) = True
+                Catch ex As Exception
+                    Message1.ShowErrorMessage(ex)
+                End Try
+            End If
             For Each panel In New SolneZa.SDK.Web.UI.Panel() {PanelIntro, PanelMasterLicInfo, PanelDBConnection, PanelServerDetails, PanelOverrides, PanelRemoteConfig, PanelFinish}
                 panel.Visible = panel Is panels(index)
             Next
@@ -154,6 +180,85 @@ Namespace Web.Configuration
             ButtonNext.Visible = index < panels.Length - 1
             ButtonFinish.Visible = index = panels.Length - 1
             ShowDatabaseFields()
+        End Sub
+
+        ''' <summary>
+        ''' The monitor's settings file that Finish writes (ConfigPath), without its ".config".
+        ''' </summary>
+        Private Shared ReadOnly Property MonitorExePath As String
+            Get
+                Return Path.Combine(SolneZa.SDK.Utility.AppSettings("ConfigPath") & String.Empty, SolneZa.SDK.Utility.MonitorConfigFile)
+            End Get
+        End Property
+
+        ''' <summary>
+        ''' The settings of the monitor's settings file, so that what Finish wrote shows again;
+        ''' the site's own settings while the file doesn't exist.
+        ''' </summary>
+        Private Shared Function MonitorSettings() As NameValueCollection
+            If Not File.Exists(MonitorExePath & ".config") Then Return SolneZa.SDK.Utility.AppSettings
+            Dim settings As New NameValueCollection
+            For Each setting As KeyValueConfigurationElement In ConfigurationManager.OpenExeConfiguration(MonitorExePath).AppSettings.Settings
+                settings(setting.Key) = setting.Value
+            Next
+            Return settings
+        End Function
+
+        ''' <summary>
+        ''' This server's row (the site's ThisServerId setting, else the master server's).
+        ''' </summary>
+        Private Shared Function ThisServer() As SolneZa.SDK.Objects.Server
+            Dim serverId As Integer
+            If Not Integer.TryParse(SolneZa.SDK.Utility.AppSettings("ThisServerId"), serverId) OrElse serverId < 1 Then serverId = SolneZa.SDK.MonitorConfiguration.MasterServerId
+            Return New SolneZa.SDK.Objects.Server(serverId)
+        End Function
+
+        ''' <summary>
+        ''' Shows the certificates of the machine's store with the one the monitor's settings name,
+        ''' and this server's details with its primary IP among this machine's addresses.
+        ''' </summary>
+        Protected Sub LoadServerDetails()
+            Dim thumbprint As String = MonitorSettings()("SolneZaCertThumbPrint") & String.Empty
+            DropDownListCertificates.Items.Clear()
+            Dim store As New System.Security.Cryptography.X509Certificates.X509Store(System.Security.Cryptography.X509Certificates.StoreName.My, System.Security.Cryptography.X509Certificates.StoreLocation.LocalMachine)
+            Try
+                store.Open(System.Security.Cryptography.X509Certificates.OpenFlags.ReadOnly)
+                For Each certificate In store.Certificates
+                    DropDownListCertificates.Items.Add(New ListItem(certificate.Subject, certificate.Thumbprint))
+                Next
+            Finally
+                store.Close()
+            End Try
+            If thumbprint <> String.Empty AndAlso DropDownListCertificates.Items.FindByValue(thumbprint) Is Nothing Then DropDownListCertificates.Items.Add(thumbprint)
+            If thumbprint <> String.Empty Then DropDownListCertificates.SelectedValue = thumbprint
+            CheckBoxCustomCertificate.Checked = thumbprint <> String.Empty
+            TRCustomCert.Visible = CheckBoxCustomCertificate.Checked
+
+            Dim svr As SolneZa.SDK.Objects.Server = ThisServer()
+            DropDownListPrimaryIp.Items.Clear()
+            For Each ip As String In SolneZa.SDK.Misc.Network.GetIPAddresses().Union({svr.PrimaryIp}).Where(Function(a) a <> String.Empty)
+                DropDownListPrimaryIp.Items.Add(ip)
+            Next
+            If svr.PrimaryIp <> String.Empty Then DropDownListPrimaryIp.SelectedValue = svr.PrimaryIp
+            TextBoxFirewallIp.Text = svr.FirewallIp
+            NumericTextBoxStandardPort.Value = svr.StandardPort
+            NumericTextBoxSecurePort.Value = svr.SecurePort
+            CheckBoxWindowsFirewallSupport.Checked = svr.WindowsFirewallEnabled
+            CheckBoxuPnPRouterSupport.Checked = svr.uPnPPortForwardingEnabled
+        End Sub
+
+        ''' <summary>
+        ''' Saves the step's fields into this server's row, as the server details page saves them.
+        ''' </summary>
+        Protected Sub SaveServerDetails()
+            Dim svr As SolneZa.SDK.Objects.Server = ThisServer()
+            svr.PrimaryIp = DropDownListPrimaryIp.SelectedValue
+            svr.FirewallIp = TextBoxFirewallIp.Text.Trim()
+            svr.StandardPort = CInt(NumericTextBoxStandardPort.Value.GetValueOrDefault())
+            svr.SecurePort = CInt(NumericTextBoxSecurePort.Value.GetValueOrDefault())
+            svr.WindowsFirewallEnabled = CheckBoxWindowsFirewallSupport.Checked
+            svr.uPnPPortForwardingEnabled = CheckBoxuPnPRouterSupport.Checked
+            svr.Save()
         End Sub
 
         Private Sub ShowDatabaseFields()
@@ -215,7 +320,8 @@ Namespace Web.Configuration
             End If
             For Each setting In {New KeyValuePair(Of String, String)("DatabaseClass", databaseClass),
                                  New KeyValuePair(Of String, String)("ConnectionString", connection.ConnectionString),
-                                 New KeyValuePair(Of String, String)("IsEncrypted", "false")}
+                                 New KeyValuePair(Of String, String)("IsEncrypted", "false"),
+                                 New KeyValuePair(Of String, String)("SolneZaCertThumbPrint", If(CheckBoxCustomCertificate.Checked, DropDownListCertificates.SelectedValue, String.Empty))}
                 settings.Remove(setting.Key)
                 settings.Add(setting.Key, setting.Value)
             Next
