@@ -136,7 +136,7 @@ Namespace Web.Configuration
                 If RadioButtonMasterServer.Checked Then
                     SaveDatabaseSettings(MonitorExePath)
                     If ViewState(PanelServerDetails.ID) IsNot Nothing Then SaveServerDetails()
-                    If ViewState(PanelOverrides.ID) IsNot Nothing Then SolneZa.SDK.Utility.SetDatabaseValue("DisableUnsafeTasks", CheckBoxDisableUnsafeTasks.Checked.ToString())
+                    If ViewState(PanelOverrides.ID) IsNot Nothing Then SaveOverrides()
                 ElseIf ViewState(FileUploadConfigFile.ID) IsNot Nothing Then
                     File.WriteAllText(MonitorExePath & ".config", CStr(ViewState(FileUploadConfigFile.ID)))
                 End If
@@ -144,11 +144,8 @@ Namespace Web.Configuration
                 Message1.ShowErrorMessage(ex)
                 Return
             End Try
-            If RadioButtonDontRestartMonitor.Checked Then
-                Message1.ShowMessage(SolneZa.SDK.Resources.Objects.Server.Message_Saved)
-            Else
-                Response.Redirect("~/Interface/Configuration/RestartMonitor.aspx")
-            End If
+            If RadioButtonRestartMonitor.Checked Then Response.Redirect("~/Interface/Configuration/RestartMonitor.aspx")
+            If RadioButtonDontRestartMonitor.Checked Then Message1.ShowMessage(SolneZa.SDK.Resources.Objects.Server.Message_Saved)
         End Sub
 
         ''' <summary>
@@ -161,12 +158,12 @@ Namespace Web.Configuration
                 ViewState(FileUploadConfigFile.ID) = New StreamReader(FileUploadConfigFile.FileContent).ReadToEnd()
             End If
             index = Math.Max(0, Math.Min(index, panels.Length - 1))
-            ' This server's details and the overrides are read from the database when their step
-            ' first opens (the database step comes before them).
+            ' This server's details and the overrides are read when their step first opens (the
+            ' database step comes before them).
             If ViewState(panels(index).ID) Is Nothing Then
                 Try
                     If panels(index) Is PanelServerDetails Then LoadServerDetails()
-                    If panels(index) Is PanelOverrides Then CheckBoxDisableUnsafeTasks.Checked = CBool(SolneZa.SDK.Utility.GetDatabaseValue("DisableUnsafeTasks", CStr(False)))
+                    If panels(index) Is PanelOverrides Then LoadOverrides()
                     ViewState(panels(index).ID) = True
                 Catch ex As Exception
                     Message1.ShowErrorMessage(ex)
@@ -260,6 +257,35 @@ Namespace Web.Configuration
             svr.uPnPPortForwardingEnabled = CheckBoxuPnPRouterSupport.Checked
             svr.Save()
         End Sub
+
+        ''' <summary>
+        ''' The overrides the FTP server reads (restricted files, service and Linux executables) from
+        ''' SecurityConfig/OverridePopup in the monitor's folder; unsafe tasks from the settings.
+        ''' </summary>
+        Protected Sub LoadOverrides()
+            Dim popup As New SolneZa.SDK.Database.XmlField()
+            If File.Exists(OverridesFile) Then popup.LoadFromFile(OverridesFile)
+            TextBoxRestrictedFiles.Text = CStr(popup.GetValue("Blacklist", String.Empty))
+            CheckBoxRestrictServiceExecutables.Checked = CBool(popup.GetValue("RestrictServiceExe", False))
+            CheckBoxRestrictLinuxExecutables.Checked = CBool(popup.GetValue("RestrictLinuxExe", False))
+            CheckBoxDisableUnsafeTasks.Checked = CBool(SolneZa.SDK.Utility.GetDatabaseValue("DisableUnsafeTasks", CStr(False)))
+        End Sub
+
+        Protected Sub SaveOverrides()
+            Dim popup As New SolneZa.SDK.Database.XmlField()
+            popup("Blacklist") = TextBoxRestrictedFiles.Text.Trim()
+            popup("RestrictServiceExe") = CheckBoxRestrictServiceExecutables.Checked
+            popup("RestrictLinuxExe") = CheckBoxRestrictLinuxExecutables.Checked
+            Directory.CreateDirectory(Path.GetDirectoryName(Path.GetFullPath(OverridesFile)))
+            popup.SaveToFile(OverridesFile)
+            SolneZa.SDK.Utility.SetDatabaseValue("DisableUnsafeTasks", CheckBoxDisableUnsafeTasks.Checked.ToString())
+        End Sub
+
+        Private Shared ReadOnly Property OverridesFile As String
+            Get
+                Return Path.Combine(SolneZa.SDK.Utility.AppSettings("ConfigPath") & String.Empty, "SecurityConfig", "OverridePopup")
+            End Get
+        End Property
 
         Private Sub ShowDatabaseFields()
             PlaceHolderDatabaseServer.Visible = DropDownListDBMS.SelectedValue <> "SqLite"
