@@ -181,6 +181,22 @@ Namespace UI
             End Get
         End Property
 
+        ''' <summary>The session key of the language chosen on the login page.</summary>
+        Public Const SessionLanguage As String = "Language"
+
+        ''' <summary>
+        ''' The session's language is the request's culture, by which the translations of pages,
+        ''' menus and control properties are looked up.
+        ''' </summary>
+        Protected Overrides Sub InitializeCulture()
+            Dim language As String = If(Context.Session Is Nothing, Nothing, CStr(Context.Session(SessionLanguage)))
+            If Not String.IsNullOrEmpty(language) Then
+                Culture = language
+                UICulture = language
+            End If
+            MyBase.InitializeCulture()
+        End Sub
+
         Protected Overrides Sub OnPreInit(ByVal e As EventArgs)
             If RequiresAuthentication AndAlso Not SDK.Session.IsAuthenticated() Then
                 Utility.Redirect("~/Default.aspx?returnUrl=" & HttpUtility.UrlEncode(Request.RawUrl))
