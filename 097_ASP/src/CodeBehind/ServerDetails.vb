@@ -237,6 +237,14 @@ Namespace Web.Base
             For Each network As PrivateNetwork In PrivateNetwork.GetPrivateNetworks()
                 DropDownListPrivateNetwork.Items.Add(New ListItem(network.Name, network.PrivateNetworkId.ToString()))
             Next
+            ' The virtual server's mail templates: the custom mail templates, by their keys.
+            For Each list In TemplateLists
+                list.Items.Clear()
+                list.Items.Add(New ListItem(String.Empty, String.Empty))
+                For Each template As CustomMailTemplate In CustomMailTemplate.GetCustomMailTemplates(1)
+                    list.Items.Add(New ListItem(template.Name, template.UniqueKeyValue))
+                Next
+            Next
         End Sub
 
         ''' <summary>
@@ -277,6 +285,25 @@ Namespace Web.Base
             TextBoxDCSyncUrl.Text = svr.DCSyncUrl
             TextBoxDCDownloadServer.Text = svr.DCDownloadServer
             TextBoxDCDownloadUser.Text = svr.DCDownloadUser
+            Dim monitoring As VirtualServerMonitoringOptions = svr.VirtualServerMonitoringOptions
+            NumericTextBoxVirtualServerCheckInterval.Value = monitoring.CheckInterval \ 1000
+            NumericTextBoxMaxMemoryDetections.Value = monitoring.MemoryLimitMaxDetections
+            Dim templateIds As String() = {monitoring.MemoryLimitMailUserTemplateId, monitoring.MemoryLimitMailAdminTemplateId, monitoring.MemoryLimitMaxDetectionsUserTemplateId, monitoring.MemoryLimitMaxDetectionsAdminTemplateId}
+            For i As Integer = 0 To TemplateLists.Length - 1
+                If TemplateLists(i).Items.FindByValue(templateIds(i)) IsNot Nothing Then TemplateLists(i).SelectedValue = templateIds(i)
+            Next
+            ' Global settings, read by the SDK's web proxy support.
+            TextBoxWebProxyIp.Text = SolneZa.SDK.Utility.GetDatabaseValue("WebProxyIpList", String.Empty)
+            TextBoxWebProxyIpHeader.Text = SolneZa.SDK.Utility.GetDatabaseValue("WebProxyIpHeader", String.Empty)
+            CheckBoxWebProxyDebug.Checked = SolneZa.SDK.Utility.GetDatabaseValue("WebProxyDebug", "false").Equals("true", StringComparison.InvariantCultureIgnoreCase)
+            ' The certificate the server's monitor reads from its settings file, through its web services.
+            If svr.RowStatus <> RowStatus.New Then
+                Try
+                    TextBoxCustomThumbPrint.Text = svr.ServerUtilitiesService.GetMonitorAppSetting("SolneZaCertThumbPrint")
+                Catch ex As Exception
+                End Try
+            End If
+            ViewState(TextBoxCustomThumbPrint.ID) = TextBoxCustomThumbPrint.Text
             If TabToolBar1 IsNot Nothing AndAlso TabToolBar1.ButtonDelete IsNot Nothing Then TabToolBar1.ButtonDelete.Visible = svr.RowStatus <> RowStatus.New
         End Sub
 
@@ -324,7 +351,21 @@ Namespace Web.Base
             svr.DCDownloadServer = TextBoxDCDownloadServer.Text
             svr.DCDownloadUser = TextBoxDCDownloadUser.Text
             If TextBoxDCDownloadPassword.Text <> String.Empty Then svr.DCDownloadPassword = TextBoxDCDownloadPassword.Text
+            Dim monitoring As VirtualServerMonitoringOptions = svr.VirtualServerMonitoringOptions
+            monitoring.CheckInterval = IntegerValue(NumericTextBoxVirtualServerCheckInterval) * 1000
+            monitoring.MemoryLimitMaxDetections = IntegerValue(NumericTextBoxMaxMemoryDetections)
+            monitoring.MemoryLimitMailUserTemplateId = DropDownListMemoryLimitUserTemplate.SelectedValue
+            monitoring.MemoryLimitMailAdminTemplateId = DropDownListMemoryLimitAdminTemplate.SelectedValue
+            monitoring.MemoryLimitMaxDetectionsUserTemplateId = DropDownListMaxMemoryDetectionsUserTemplate.SelectedValue
+            monitoring.MemoryLimitMaxDetectionsAdminTemplateId = DropDownListMaxMemoryDetectionsAdminTemplate.SelectedValue
+            svr.VirtualServerMonitoringOptions = monitoring
         End Sub
+
+        Private ReadOnly Property TemplateLists As SolneZa.SDK.Web.UI.DropDownList()
+            Get
+                Return {DropDownListMemoryLimitUserTemplate, DropDownListMemoryLimitAdminTemplate, DropDownListMaxMemoryDetectionsUserTemplate, DropDownListMaxMemoryDetectionsAdminTemplate}
+            End Get
+        End Property
 
         ''' <summary>
         ''' Saves the values of the controls to the selected server and shows the outcome.
@@ -334,6 +375,10 @@ Namespace Web.Base
                 ApplyServer(SelectedServer)
                 If SelectedServer.ServerId < 1 Then SelectedServer.GenerateKey()
                 SelectedServer.Save()
+                SolneZa.SDK.Utility.SetDatabaseValue("WebProxyIpList", TextBoxWebProxyIp.Text.Trim())
+                SolneZa.SDK.Utility.SetDatabaseValue("WebProxyIpHeader", TextBoxWebProxyIpHeader.Text.Trim())
+                SolneZa.SDK.Utility.SetDatabaseValue("WebProxyDebug", CheckBoxWebProxyDebug.Checked.ToString().ToLowerInvariant())
+                If TextBoxCustomThumbPrint.Text.Trim() <> CStr(ViewState(TextBoxCustomThumbPrint.ID)) Then SelectedServer.ServerUtilitiesService.SetMonitorAppSetting("SolneZaCertThumbPrint", TextBoxCustomThumbPrint.Text.Trim())
                 ' The dynamic tabs (e.g. the FTP server's settings) save their part of the server.
                 If Not DynamicControlCallback(New SolneZa.SDK.Web.UI.DynamicControlCallbackArgs("Save", SelectedServer)) Then Return False
                 ShowMessage(SolneZa.SDK.Resources.Objects.Server.Message_Saved, Nothing)
