@@ -27,12 +27,16 @@ Public Class ServerPageTests
         name.Text = "edited"
         port.Value = 8890
         ControlHarness.Control(Of TextBox)(page, "TextBoxCustomField3").Text = "rack 3"
+        ControlHarness.Control(Of TextBox)(page, "TextBoxWebProxyIp").Text = "10.0.0.5"
+        ControlHarness.Control(Of NumericTextBox)(page, "NumericTextBoxVirtualServerCheckInterval").Value = 30
         Assert.True(CBool(ControlHarness.Invoke(page, "SaveServer")))
+        Assert.Equal("10.0.0.5", SolneZa.SDK.Utility.GetDatabaseValue("WebProxyIpList"))
 
         Dim saved As New Server(1)
         Assert.Equal("edited", saved.Name)
         Assert.Equal(8890, saved.StandardPort)
         Assert.Equal("rack 3", saved.CustomField3)
+        Assert.Equal(30000, saved.VirtualServerMonitoringOptions.CheckInterval)
         Assert.True(saved.IsMaster)
     End Sub
 

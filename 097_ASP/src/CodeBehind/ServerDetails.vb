@@ -303,7 +303,7 @@ Namespace Web.Base
                 Catch ex As Exception
                 End Try
             End If
-            ViewState(TextBoxCustomThumbPrint.ID) = TextBoxCustomThumbPrint.Text
+            ViewState("CustomThumbPrint") = TextBoxCustomThumbPrint.Text
             If TabToolBar1 IsNot Nothing AndAlso TabToolBar1.ButtonDelete IsNot Nothing Then TabToolBar1.ButtonDelete.Visible = svr.RowStatus <> RowStatus.New
         End Sub
 
@@ -378,7 +378,7 @@ Namespace Web.Base
                 SolneZa.SDK.Utility.SetDatabaseValue("WebProxyIpList", TextBoxWebProxyIp.Text.Trim())
                 SolneZa.SDK.Utility.SetDatabaseValue("WebProxyIpHeader", TextBoxWebProxyIpHeader.Text.Trim())
                 SolneZa.SDK.Utility.SetDatabaseValue("WebProxyDebug", CheckBoxWebProxyDebug.Checked.ToString().ToLowerInvariant())
-                If TextBoxCustomThumbPrint.Text.Trim() <> CStr(ViewState(TextBoxCustomThumbPrint.ID)) Then SelectedServer.ServerUtilitiesService.SetMonitorAppSetting("SolneZaCertThumbPrint", TextBoxCustomThumbPrint.Text.Trim())
+                If TextBoxCustomThumbPrint.Text.Trim() <> CStr(ViewState("CustomThumbPrint")) Then SelectedServer.ServerUtilitiesService.SetMonitorAppSetting("SolneZaCertThumbPrint", TextBoxCustomThumbPrint.Text.Trim())
                 ' The dynamic tabs (e.g. the FTP server's settings) save their part of the server.
                 If Not DynamicControlCallback(New SolneZa.SDK.Web.UI.DynamicControlCallbackArgs("Save", SelectedServer)) Then Return False
                 ShowMessage(SolneZa.SDK.Resources.Objects.Server.Message_Saved, Nothing)
