@@ -72,9 +72,12 @@ Namespace Web.Base
             DropDownListSource.SelectedValue = CStr(config.GetValue("Source", ItemDataSource.CustomList.ToString()))
             Dim items = TryCast(config.GetObject("CustomItems"), CustomDataSourceItem())
             HiddenFieldCustomItems.Value = If(items Is Nothing, String.Empty, SolneZa.SDK.Misc.ObjectXml.ObjectToXml(items))
+            DropDownListFileSystemFilterType.SelectedValue = CStr(config.GetValue("FileSystemFilterType", ItemFileSystemSourceType.Files.ToString()))
             TextBoxFilter.Text = CStr(config.GetValue("Filter", String.Empty))
             TextBoxExcludeFilter.Text = CStr(config.GetValue("ExcludeFilter", String.Empty))
             CheckBoxIncludeSubDirectories.Checked = CBool(config.GetValue("IncludeSubDirectories", False))
+            DropDownListItemValue.SelectedValue = CStr(config.GetValue("ItemValue", ItemFileSourceFormat.FileName.ToString()))
+            DropDownListItemDisplay.SelectedValue = CStr(config.GetValue("ItemDisplay", ItemFileSourceFormat.FileName.ToString()))
             TextBoxValueFormat.Text = CStr(config.GetValue("ValueFormat", String.Empty))
             TextBoxDisplayRegex.Text = CStr(config.GetValue("DisplayRegex", String.Empty))
             TextBoxDisplayFormat.Text = CStr(config.GetValue("DisplayFormat", String.Empty))
@@ -90,9 +93,12 @@ Namespace Web.Base
             If HiddenFieldCustomItems.Value <> String.Empty Then
                 config.SetObject("CustomItems", SolneZa.SDK.Misc.ObjectXml.XmlToObject(HiddenFieldCustomItems.Value, GetType(CustomDataSourceItem())))
             End If
+            config("FileSystemFilterType") = DropDownListFileSystemFilterType.SelectedValue
             config("Filter") = TextBoxFilter.Text
             config("ExcludeFilter") = TextBoxExcludeFilter.Text
             config("IncludeSubDirectories") = CheckBoxIncludeSubDirectories.Checked
+            config("ItemValue") = DropDownListItemValue.SelectedValue
+            config("ItemDisplay") = DropDownListItemDisplay.SelectedValue
             config("ValueFormat") = TextBoxValueFormat.Text
             config("DisplayRegex") = TextBoxDisplayRegex.Text
             config("DisplayFormat") = TextBoxDisplayFormat.Text
