@@ -109,6 +109,9 @@ Namespace Web.Configuration
         End Property
 
         Private Sub Page_Load(sender As Object, e As EventArgs) Handles Me.Load
+            ' The utility runs before anyone can sign in: this request reads and saves this server's
+            ' row without a user's permissions.
+            SolneZa.SDK.Objects.ObjectBase.GlobalSkipSecurityCheck = True
             If Not IsPostBack Then
                 LoadDatabaseSettings(MonitorSettings())
                 ShowStep(0)
@@ -145,7 +148,7 @@ Namespace Web.Configuration
                 Return
             End Try
             If RadioButtonRestartMonitor.Checked Then Response.Redirect("~/Interface/Configuration/RestartMonitor.aspx")
-            If RadioButtonDontRestartMonitor.Checked Then Message1.ShowMessage(SolneZa.SDK.Resources.Objects.Server.Message_Saved)
+            If RadioButtonDontRestartMonitor.Checked AndAlso SolneZa.SDK.Resources.Objects.Server.Message_Saved IsNot Nothing Then Message1.ShowMessage(SolneZa.SDK.Resources.Objects.Server.Message_Saved)
         End Sub
 
         ''' <summary>
