@@ -34,4 +34,49 @@ Public Class PageTests
         End Using
     End Sub
 
+    <MariaDbFact>
+    Public Sub LoginPage_LanguageChoiceSetsTheSessionsLanguage()
+        TestDatabase.UseApplicationDatabase("solneza_web_tests")
+        Dim db = SolneZa.SDK.Database.DatabaseManager.CreateDatabaseManager(False)
+        Try
+            db.ExecuteNonQuery("INSERT IGNORE INTO Languages (LanguageId, Name, IsDefault) VALUES ('de-DE', 'Deutsch', 0)")
+        Finally
+            db.Disconnect()
+        End Try
+        Using site As New ShippedSite("web", CStr(SolneZa.SDK.Utility.AppSettings("ConnectionString")))
+            Dim url = "http://127.0.0.1:" & site.Port & "/Default.aspx"
+            Dim cookies As New CookieContainer()
+            Dim html As String = Send(url, cookies, Nothing)
+            Assert.Contains(">Deutsch</option>", html)
+            Assert.DoesNotContain("<option selected=""selected"" value=""de-DE"">", html)
+
+            ' The list posts back on its choice; the session's language is the culture of the pages
+            ' that follow (the list shows it chosen).
+            Dim form As New Specialized.NameValueCollection()
+            For Each field As Text.RegularExpressions.Match In Text.RegularExpressions.Regex.Matches(html, "<input type=""hidden"" name=""([^""]*)"" id=""[^""]*"" value=""([^""]*)""")
+                form(field.Groups(1).Value) = Net.WebUtility.HtmlDecode(field.Groups(2).Value)
+            Next
+            form("ctl00$ContentPlaceHolderMain$Login1$DropDownListLanguages") = "de-DE"
+            form("__EVENTTARGET") = "ctl00$ContentPlaceHolderMain$Login1$DropDownListLanguages"
+            Send(url, cookies, form)
+            html = Send(url, cookies, Nothing)
+            Assert.Contains("<option selected=""selected"" value=""de-DE"">", html)
+        End Using
+    End Sub
+
+    Private Shared Function Send(url As String, cookies As CookieContainer, form As Specialized.NameValueCollection) As String
+        Dim request = CType(WebRequest.Create(url), HttpWebRequest)
+        request.CookieContainer = cookies
+        If form IsNot Nothing Then
+            request.Method = "POST"
+            request.ContentType = "application/x-www-form-urlencoded"
+            Using writer As New StreamWriter(request.GetRequestStream())
+                writer.Write(String.Join("&", form.AllKeys.Select(Function(k) WebUtility.UrlEncode(k) & "=" & WebUtility.UrlEncode(form(k)))))
+            End Using
+        End If
+        Using response = request.GetResponse(), reader As New StreamReader(response.GetResponseStream())
+            Return reader.ReadToEnd()
+        End Using
+    End Function
+
 End Class

@@ -41,7 +41,7 @@ Namespace Web.Base
             If IsPostBack Then Return
             DropDownListLanguages.DataSource = SolneZa.SDK.Objects.Language.GetLanguages()
             DropDownListLanguages.DataBind()
-            Dim language As ListItem = DropDownListLanguages.Items.FindByValue(Globalization.CultureInfo.CurrentUICulture.Name)
+            Dim language As ListItem = If(DropDownListLanguages.Items.FindByValue(Globalization.CultureInfo.CurrentUICulture.Name), DropDownListLanguages.Items.FindByValue(SolneZa.SDK.Objects.Language.GetDefaultLanguageId()))
             If language IsNot Nothing Then DropDownListLanguages.SelectedValue = language.Value
             Dim themes As New IO.DirectoryInfo(Server.MapPath("~/themes/system"))
             If themes.Exists Then

@@ -18,6 +18,8 @@ Namespace ASP
             MyBase.FrameworkInitialize()
             Me.RequiresAuthentication = False
             Me.MasterPageFile = "~/App_Themes_Code/Default/Login.master"
+            ' As the compiled pages do: the session's language becomes the request's culture.
+            Me.InitializeCulture()
             Me.AddContentTemplate("ContentPlaceHolderMain", New CompiledTemplateBuilder(AddressOf BuildContent))
         End Sub
 

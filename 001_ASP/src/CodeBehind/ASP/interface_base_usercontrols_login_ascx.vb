@@ -20,6 +20,13 @@ Namespace ASP
             parser.AddParsedSubObject(Me.__BuildControlPanelLogin())
         End Sub
 
+        ''' <summary>The markup's AutoEventWireup="false": Page_Load runs through its Handles clause only.</summary>
+        Protected Overrides ReadOnly Property SupportAutoEvents() As Boolean
+            Get
+                Return False
+            End Get
+        End Property
+
         <System.Diagnostics.DebuggerNonUserCode()>
         Protected Overrides Sub FrameworkInitialize()
             MyBase.FrameworkInitialize()
