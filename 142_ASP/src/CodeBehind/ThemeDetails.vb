@@ -213,8 +213,8 @@ Namespace Web.Base
             TextBoxHtmlFooter.Text = CStr(config.GetValue("ThemeHtmlFooter", String.Empty))
             CheckBoxEnabled.Checked = CBool(config.GetValue("Enabled", True))
             CheckBoxDefaultResellerTheme.Checked = CBool(config.GetValue("DefaultResellerTheme", False))
-            TextBoxConsoleBackgroundColor.Text = CStr(config.GetValue("ConsoleBackgroundColor", String.Empty))
-            TextBoxConsoleTextColor.Text = CStr(config.GetValue("ConsoleTextColor", String.Empty))
+            TextBoxConsoleBackgroundColor.Text = CStr(config.GetValue("BackgroundColor", String.Empty))
+            TextBoxConsoleTextColor.Text = CStr(config.GetValue("TextColor", String.Empty))
             TextBoxTextEditorTheme.Text = CStr(config.GetValue("TextEditorTheme", String.Empty))
             CheckBoxEnableCDN.Checked = CBool(config.GetValue("EnableCDN", False))
             For Each hostNameFile As String In IO.Directory.GetFiles(ThemeFolder, "*.HostName")
@@ -255,8 +255,10 @@ Namespace Web.Base
             config("ThemeHtmlFooter") = TextBoxHtmlFooter.Text
             config("Enabled") = CheckBoxEnabled.Checked
             config("DefaultResellerTheme") = CheckBoxDefaultResellerTheme.Checked
-            config("ConsoleBackgroundColor") = TextBoxConsoleBackgroundColor.Text
-            config("ConsoleTextColor") = TextBoxConsoleTextColor.Text
+            ' The console colours under the names the custom script handler (216) reads; an empty box
+            ' leaves its default colour.
+            If TextBoxConsoleBackgroundColor.Text = String.Empty Then config.RemoveValue("BackgroundColor") Else config("BackgroundColor") = TextBoxConsoleBackgroundColor.Text
+            If TextBoxConsoleTextColor.Text = String.Empty Then config.RemoveValue("TextColor") Else config("TextColor") = TextBoxConsoleTextColor.Text
             config("TextEditorTheme") = TextBoxTextEditorTheme.Text
             config("EnableCDN") = CheckBoxEnableCDN.Checked
             config.SaveToFile(configFile)
