@@ -1,7 +1,8 @@
 ''' <summary>
 ''' Code-behind of ~/Interface/Base/UserControls/Grid/Grid.ascx (markup in 052): a RadGrid under a
-''' tab tool bar, bound to the objects of the class that DataSourceClass names. With grid settings
-''' on, the columns checked in the grid settings dialog come back in the field the dialog fills
+''' tab tool bar, bound to the objects of the class that DataSourceClass names and showing its data
+''' source fields (table DataSourceFields) as columns, with the page's settings applied. With grid
+''' settings on, the columns checked in the grid settings dialog come back in the field the dialog fills
 ''' (window.DialogReturnValueField) with the page's AJAX request or postback naming this grid
 ''' (window.DialogUniqueId).
 ''' </summary>
@@ -30,13 +31,13 @@ Public Class Grid
     Public Property DataSourceAssembly As String
     Public Property EnableCache As Boolean
     Public Property EnableExport As Boolean
-    Public Property EnableFiltering As Boolean
+    Public Property EnableFiltering As Boolean = True
     Public Property EnableGrouping As Boolean
-    Public Property EnablePaging As Boolean
+    Public Property EnablePaging As Boolean = True
     Public Property EnableRefresh As Boolean
-    Public Property EnableSorting As Boolean
+    Public Property EnableSorting As Boolean = True
     Public Property ShowFooter As Boolean
-    Public Property ShowHeader As Boolean
+    Public Property ShowHeader As Boolean = True
     Public Property AlwaysShowMessage As Boolean
     Public Property EnableAutoResize As Boolean
     Public Property EnableDragAndDrop As Boolean
@@ -63,11 +64,50 @@ Public Class Grid
         End Get
     End Property
 
+    Private _bound As Boolean
+
+    ''' <summary>
+    ''' Hands the page's settings on to the RadGrid and gives it a column for each data source field
+    ''' of DataSourceClass (shown: the default ones), after a check box column where more than one
+    ''' row may be picked.
+    ''' </summary>
+    Protected Overrides Sub OnInit(e As EventArgs)
+        MyBase.OnInit(e)
+        WebGrid.AllowPaging = EnablePaging
+        WebGrid.AllowSorting = EnableSorting
+        WebGrid.AllowFilteringByColumn = EnableFiltering
+        WebGrid.ShowHeader = ShowHeader
+        WebGrid.ShowFooter = ShowFooter
+        WebGrid.ClientSettings.Selecting.AllowRowSelect = EnableRowSelection
+        WebGrid.AllowMultiRowSelection = EnableMultiRowSelection
+        If EnableRowSelection AndAlso EnableMultiRowSelection Then WebGrid.Columns.Add(New Telerik.Web.UI.GridClientSelectColumn())
+        If String.IsNullOrEmpty(DataSourceClass) Then Return
+        For Each field As SolneZa.SDK.Objects.DataSourceField In SolneZa.SDK.Objects.DataSourceField.GetDataSourceFields(DataSourceClass)
+            If field.RequiredPermissions.Length > 0 AndAlso Not SolneZa.SDK.Security.SecurityManager.UserHasGroupPermissions(SolneZa.SDK.Session.GetCurrentUser(), field.RequiredPermissions) Then Continue For
+            WebGrid.Columns.Add(New Telerik.Web.UI.GridBoundColumn() With {.UniqueName = field.FieldName, .DataField = field.FieldName, .HeaderText = HttpUtility.HtmlEncode(field.HeaderText), .Visible = field.IsDefault})
+        Next
+    End Sub
+
     Protected Overrides Sub OnLoad(e As EventArgs)
         MyBase.OnLoad(e)
         If Not EnableGridSettings Then Return
+        If HiddenFieldSelectedColumns.Value <> String.Empty Then ShowColumns(HiddenFieldSelectedColumns.Value)
         ScriptManager.RegisterHiddenField(Page, ReturnValueField, String.Empty)
         If SolneZaPage IsNot Nothing AndAlso SolneZaPage.DefaultAjaxManager IsNot Nothing Then AddHandler SolneZaPage.DefaultAjaxManager.AjaxRequest, AddressOf DialogAjaxRequest
+    End Sub
+
+    ''' <summary>
+    ''' The add link (AddNewUrl, its $[…] filled in by the page's Load) goes on the tool bar; rows
+    ''' the page gave and did not bind are bound.
+    ''' </summary>
+    Protected Overrides Sub OnPreRender(e As EventArgs)
+        If CanAddNew AndAlso Not String.IsNullOrEmpty(AddNewUrl) Then TabToolBar1.ToolBar.Items.Add(New Telerik.Web.UI.RadToolBarButton() With {.Text = "New", .Value = "new", .NavigateUrl = ResolveUrl(AddNewUrl)})
+        If Not _bound AndAlso WebGrid.DataSource IsNot Nothing Then WebGrid.DataBind()
+        MyBase.OnPreRender(e)
+    End Sub
+
+    Private Sub WebGrid_DataBound(sender As Object, e As EventArgs) Handles WebGrid.DataBound
+        _bound = True
     End Sub
 
     Private Sub DialogAjaxRequest(sender As Object, e As Telerik.Web.UI.AjaxRequestEventArgs)

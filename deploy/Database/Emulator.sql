@@ -2000,3 +2000,31 @@ INSERT INTO `GameGeneralConfig` (`GameId`, `ServiceId`, `StartOnCPU0`, `Interact
  `BrandedText`, `AddSpaceToBrandedText`, `BrandedTextAtEnd`, `BrandedTextRegularExpression`, `BrandedTextRegExCaseInsensitive`, `StopDelay`,
  `UserScheduledTasksLimit`, `UserScheduledMinTimeInterval`, `ForceConfigEditor`, `CollapseModGroups`, `ReuseKeysOnIP`) VALUES
  (1, 0, 0, 0, 0, 1, 'log,txt', '', 0, 0, '', 0, 5, 0, 0, 0, 0, 0);
+
+INSERT INTO `DataSourceFields` (`ClassName`, `FieldName`, `HeaderText`, `ColumnType`, `IsDefault`, `ViewOrder`) VALUES
+ ('SolneZa.SDK.Objects.CustomMailTemplate', 'Name', 'Name', 0, 1, 1),
+ ('SolneZa.SDK.Objects.CustomMailTemplate', 'Enabled', 'Enabled', 0, 1, 2),
+ ('SolneZa.SDK.Objects.CustomMailTemplate', 'IsCustom', 'Custom', 0, 0, 3),
+ ('SolneZa.SDK.Objects.Language', 'LanguageId', 'Language', 0, 1, 1),
+ ('SolneZa.SDK.Objects.Language', 'Name', 'Name', 0, 1, 2),
+ ('SolneZa.SDK.Objects.Language', 'IsDefault', 'Default', 0, 1, 3),
+ ('SolneZa.GameHosting.SDK.Objects.Game', 'Name', 'Name', 0, 1, 1),
+ ('SolneZa.GameHosting.SDK.Objects.Game', 'ShortName', 'Short Name', 0, 1, 2),
+ ('SolneZa.GameHosting.SDK.Objects.Game', 'QueryProtocol', 'Query Protocol', 0, 0, 3),
+ ('SolneZa.GameHosting.SDK.Objects.GameKey', 'Key', 'Key', 0, 1, 1),
+ ('SolneZa.GameHosting.SDK.Objects.GameKey', 'ServiceId', 'Service', 0, 1, 2),
+ ('SolneZa.GameHosting.SDK.Objects.GameKey', 'Reusable', 'Reusable', 0, 0, 3),
+ ('SolneZa.SDK.Objects.VirtualServer', 'Name', 'Name', 0, 1, 1),
+ ('SolneZa.SDK.Objects.VirtualServer', 'PrimaryIp', 'IP Address', 0, 1, 2),
+ ('SolneZa.SDK.Objects.VirtualServer', 'Enabled', 'Enabled', 0, 1, 3),
+ ('SolneZa.SDK.Objects.ModuleComponent', 'Name', 'Name', 0, 1, 1),
+ ('SolneZa.SDK.Objects.ModuleComponent', 'ModuleName', 'Module', 0, 1, 2),
+ ('SolneZa.SDK.Objects.ModuleComponent', 'Description', 'Description', 0, 0, 3),
+ ('SolneZa.Support.SDK.Objects.SupportCategory', 'Name', 'Name', 0, 1, 1),
+ ('SolneZa.SDK.Objects.CustomVariable', 'Name', 'Name', 0, 1, 1),
+ ('SolneZa.SDK.Objects.CustomVariable', 'DefaultValue', 'Default Value', 0, 1, 2),
+ ('SolneZa.SDK.Objects.DefaultVariable', 'Name', 'Name', 0, 1, 1),
+ ('SolneZa.SDK.Objects.DefaultVariable', 'Description', 'Description', 0, 1, 2),
+ ('SolneZa.TaskScheduler.SDK.Objects.RecurringTask', 'Name', 'Name', 0, 1, 1),
+ ('SolneZa.TaskScheduler.SDK.Objects.RecurringTask', 'Enabled', 'Enabled', 0, 1, 2),
+ ('SolneZa.TaskScheduler.SDK.Objects.RecurringTask', 'NextRunTime', 'Next Run', 0, 1, 3);

@@ -454,7 +454,7 @@ namespace Telerik.Web.UI
             _table.Attributes["class"] = "rgMasterTable";
             Controls.Add(_table);
 
-            _table.Rows.Add(CreateHeader());
+            if (OwnerGrid == null || OwnerGrid.ShowHeader) _table.Rows.Add(CreateHeader());
             if (AllowFilteringByColumn)
             {
                 _filterItem = new GridFilteringItem(this);
@@ -590,6 +590,7 @@ namespace Telerik.Web.UI
         public GridLines GridLines { get; set; } = GridLines.None;
         public bool AllowMultiRowSelection { get; set; }
         public bool EnableLinqExpressions { get; set; } = true;
+        public bool ShowHeader { get; set; } = true;
         public bool ShowFooter { get; set; }
         public bool ShowStatusBar { get; set; }
         public GridClientSettings ClientSettings { get; } = new GridClientSettings();

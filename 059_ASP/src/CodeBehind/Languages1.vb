@@ -15,6 +15,9 @@ Namespace Web.Base
         Protected WithEvents HyperLinkCancel As SolneZa.SDK.Web.UI.HyperLink
         Protected WithEvents PanelImport As SolneZa.SDK.Web.UI.Panel
 
+        Protected Sub Page_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
+            Grid1.Grid.DataSource = SolneZa.SDK.Objects.Language.GetLanguages()
+        End Sub
 
         Protected Sub LinkButtonImport_Click(ByVal sender As Object, ByVal e As EventArgs) Handles LinkButtonImport.Click
             If Not FileUploadLanguage.HasFile Then Return

@@ -15,6 +15,17 @@ Public Class GameKeys1
     Protected WithEvents HyperLinkCancel As SolneZa.SDK.Web.UI.HyperLink
     Protected WithEvents PanelImport As SolneZa.SDK.Web.UI.Panel
 
+    ''' <summary>
+    ''' The grid lists the keys of the game that cgid names (else the selected game); its add link
+    ''' takes the game's id for $[gameid].
+    ''' </summary>
+    Protected Sub Page_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
+        Dim grid As Global.Web.Base.Grid = TryCast(GridGameKeys, Global.Web.Base.Grid)
+        If grid Is Nothing Then Return
+        Dim gameId As Integer = CInt(If(Request.QueryString("cgid"), CStr(SolneZa.GameHosting.SDK.Objects.Game.GetSelectedGame().GameId)))
+        If grid.AddNewUrl IsNot Nothing Then grid.AddNewUrl = grid.AddNewUrl.Replace("$[gameid]", CStr(gameId))
+        grid.Grid.DataSource = SolneZa.GameHosting.SDK.Objects.GameKey.GetKeys(gameId)
+    End Sub
 
     ''' <summary>
     ''' Adds one key of the game that cgid names for every line of the import box, hidden and

@@ -13,6 +13,7 @@ Public Class Games1
     ''' </summary>
     Private Sub Page_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
         Dim grid As Global.Web.Base.Grid = TryCast(GridGames, Global.Web.Base.Grid)
+        If grid IsNot Nothing AndAlso grid.Grid IsNot Nothing Then grid.Grid.DataSource = SolneZa.GameHosting.SDK.Objects.Game.GetGames()
         If grid Is Nothing OrElse grid.ToolBar Is Nothing OrElse grid.ToolBar.ToolBar Is Nothing Then Return
         Dim button As New Telerik.Web.UI.RadToolBarButton()
         button.Text = "Import"

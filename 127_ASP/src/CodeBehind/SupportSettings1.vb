@@ -48,6 +48,7 @@ Namespace Web.Support
         End Sub
 
         Private Sub SupportSettings_Load(sender As Object, e As EventArgs) Handles Me.Load
+            GridSupportCategories.Grid.DataSource = SupportCategory.GetCategories()
             If IsPostBack Then Return
             Dim config As New SupportConfig()
             For Each name As String In [Enum].GetNames(GetType(UserDisplayName))

@@ -16,6 +16,9 @@ Namespace Web.Base
         Protected WithEvents HyperLinkCancel As SolneZa.SDK.Web.UI.HyperLink
         Protected WithEvents PanelNewVirtualServer As SolneZa.SDK.Web.UI.Panel
 
+        Private Sub Page_Load(sender As Object, e As EventArgs) Handles Me.Load
+            GridVirtualServers.Grid.DataSource = SolneZa.SDK.Objects.Server.GetVirtualServers()
+        End Sub
 
         Private Sub LinkButtonNew_Click(sender As Object, e As EventArgs) Handles LinkButtonNew.Click
             Dim selected As String = Servers.DropDownList.SelectedValue

@@ -2,7 +2,8 @@ Namespace Web.Base
 
     ''' <summary>
     ''' Code-behind of ~/Interface/Base/UserControls/MailTemplates.ascx (ASP.interface_base_usercontrols_mailtemplates_ascx): the controls its compiled class assigns, and the
-    ''' page logic: a new custom mail template made from the base template chosen.
+    ''' page logic: the owner's mail templates listed; a new custom mail template made from the base
+    ''' template chosen.
     ''' </summary>
     Public Class MailTemplates1
         Inherits SolneZa.SDK.Web.UI.UserControl
@@ -16,6 +17,7 @@ Namespace Web.Base
 
 
         Protected Sub Page_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
+            GridMailTemplates.Grid.DataSource = SolneZa.SDK.Objects.CustomMailTemplate.GetCustomMailTemplates(If(SolneZa.SDK.Session.IsAuthenticated(), SolneZa.SDK.Security.SecurityManager.GetUserObjectOwner(SolneZa.SDK.Session.GetCurrentUser().UserId), 1))
             If IsPostBack Then Return
             DropDownListBaseTemplates.DataSource = SolneZa.SDK.Objects.CustomMailTemplate.GetDefaultMailTemplates()
             DropDownListBaseTemplates.DataBind()
