@@ -58,6 +58,22 @@ Public NotInheritable Class ShippedSite
         If _server.Errored Then Throw _server.StartException
     End Sub
 
+    ''' <summary>A GET (no form) or a form POST to the site, with the cookies given; returns the page.</summary>
+    Public Shared Function Send(url As String, cookies As CookieContainer, form As System.Collections.Specialized.NameValueCollection) As String
+        Dim request = CType(WebRequest.Create(url), HttpWebRequest)
+        request.CookieContainer = cookies
+        If form IsNot Nothing Then
+            request.Method = "POST"
+            request.ContentType = "application/x-www-form-urlencoded"
+            Using writer As New StreamWriter(request.GetRequestStream())
+                writer.Write(String.Join("&", form.AllKeys.Select(Function(k) WebUtility.UrlEncode(k) & "=" & WebUtility.UrlEncode(form(k)))))
+            End Using
+        End If
+        Using response = request.GetResponse(), reader As New StreamReader(response.GetResponseStream())
+            Return reader.ReadToEnd()
+        End Using
+    End Function
+
     Public Sub Dispose() Implements IDisposable.Dispose
         _server.Stop()
         _thread.Join(30000)

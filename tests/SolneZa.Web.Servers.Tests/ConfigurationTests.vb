@@ -23,7 +23,7 @@ Public Class ConfigurationTests
 
             ' Intro (master server), licence, database, server details, overrides, finish.
             Dim url = "http://127.0.0.1:" & site.Port & "/Interface/Configuration/Default.aspx"
-            Dim html As String = Send(url, Nothing)
+            Dim html As String = ShippedSite.Send(url, _cookies, Nothing)
             html = PostBack(url, html, "Configuration1$ServerType", "RadioButtonMasterServer", "Configuration1$ButtonNext", "Next")
             html = PostBack(url, html, "Configuration1$ButtonNext", "Next")
             ' The database the monitor's settings file names.
@@ -55,7 +55,7 @@ Public Class ConfigurationTests
             Assert.True(CBool(popup.GetValue("RestrictServiceExe")))
 
             ' Opened anew, the utility shows what Finish wrote.
-            html = PostBack(url, Send(url, Nothing), "Configuration1$ServerType", "RadioButtonMasterServer", "Configuration1$ButtonNext", "Next")
+            html = PostBack(url, ShippedSite.Send(url, _cookies, Nothing), "Configuration1$ServerType", "RadioButtonMasterServer", "Configuration1$ButtonNext", "Next")
             html = PostBack(url, html, "Configuration1$ButtonNext", "Next")
             Assert.Contains("value=""panel_user""", html)
             html = PostBack(url, html, "Configuration1$ButtonNext", "Next")
@@ -75,24 +75,9 @@ Public Class ConfigurationTests
         For i = 0 To fields.Length - 1 Step 2
             form(fields(i)) = fields(i + 1)
         Next
-        Return Send(url, form)
+        Return ShippedSite.Send(url, _cookies, form)
     End Function
 
     Private ReadOnly _cookies As New CookieContainer()
-
-    Private Function Send(url As String, form As NameValueCollection) As String
-        Dim request = CType(WebRequest.Create(url), HttpWebRequest)
-        request.CookieContainer = _cookies
-        If form IsNot Nothing Then
-            request.Method = "POST"
-            request.ContentType = "application/x-www-form-urlencoded"
-            Using writer As New StreamWriter(request.GetRequestStream())
-                writer.Write(String.Join("&", form.AllKeys.Select(Function(k) WebUtility.UrlEncode(k) & "=" & WebUtility.UrlEncode(form(k)))))
-            End Using
-        End If
-        Using response = request.GetResponse(), reader As New StreamReader(response.GetResponseStream())
-            Return reader.ReadToEnd()
-        End Using
-    End Function
 
 End Class

@@ -46,7 +46,7 @@ Public Class PageTests
         Using site As New ShippedSite("web", CStr(SolneZa.SDK.Utility.AppSettings("ConnectionString")))
             Dim url = "http://127.0.0.1:" & site.Port & "/Default.aspx"
             Dim cookies As New CookieContainer()
-            Dim html As String = Send(url, cookies, Nothing)
+            Dim html As String = ShippedSite.Send(url, cookies, Nothing)
             Assert.Contains(">Deutsch</option>", html)
             Assert.DoesNotContain("<option selected=""selected"" value=""de-DE"">", html)
 
@@ -58,25 +58,10 @@ Public Class PageTests
             Next
             form("ctl00$ContentPlaceHolderMain$Login1$DropDownListLanguages") = "de-DE"
             form("__EVENTTARGET") = "ctl00$ContentPlaceHolderMain$Login1$DropDownListLanguages"
-            Send(url, cookies, form)
-            html = Send(url, cookies, Nothing)
+            ShippedSite.Send(url, cookies, form)
+            html = ShippedSite.Send(url, cookies, Nothing)
             Assert.Contains("<option selected=""selected"" value=""de-DE"">", html)
         End Using
     End Sub
-
-    Private Shared Function Send(url As String, cookies As CookieContainer, form As Specialized.NameValueCollection) As String
-        Dim request = CType(WebRequest.Create(url), HttpWebRequest)
-        request.CookieContainer = cookies
-        If form IsNot Nothing Then
-            request.Method = "POST"
-            request.ContentType = "application/x-www-form-urlencoded"
-            Using writer As New StreamWriter(request.GetRequestStream())
-                writer.Write(String.Join("&", form.AllKeys.Select(Function(k) WebUtility.UrlEncode(k) & "=" & WebUtility.UrlEncode(form(k)))))
-            End Using
-        End If
-        Using response = request.GetResponse(), reader As New StreamReader(response.GetResponseStream())
-            Return reader.ReadToEnd()
-        End Using
-    End Function
 
 End Class
