@@ -1844,8 +1844,9 @@ INSERT INTO `gsp_Modules` (`ModuleId`, `ServiceName`, `ModuleVersion`, `ModuleEn
 
 -- Game-hosting task steps (process ids as the callers build them: 231 ModsController/UpdatesController,
 -- 214's deletion and workshop steps; the service pages and restart task details find 30-33 by their
--- Command); Command names the job AutomationProcesses.Start runs.
+-- Command; the create page 1, the repair 34); Command names the job AutomationProcesses.Start runs.
 INSERT INTO `tblModuleProcess` (`ModuleId`, `ProcessId`, `TaskCategory`, `ProcessClass`, `Command`, `Name`, `Enabled`) VALUES
+ ('d3b2aa93-7e2b-4e0d-8080-67d14b2fa8a9', 1, 0, 'SolneZa.GameHosting.Automation.AutomationProcesses, SolneZa.GameHosting.Automation', 'CreateGameServer', 'Create service', 1),
  ('d3b2aa93-7e2b-4e0d-8080-67d14b2fa8a9', 2, 0, 'SolneZa.GameHosting.Automation.AutomationProcesses, SolneZa.GameHosting.Automation', 'DeleteProcess', 'Delete service', 1),
  ('d3b2aa93-7e2b-4e0d-8080-67d14b2fa8a9', 8, 0, 'SolneZa.GameHosting.Automation.AutomationProcesses, SolneZa.GameHosting.Automation', 'InstallGameMod', 'Install mod', 1),
  ('d3b2aa93-7e2b-4e0d-8080-67d14b2fa8a9', 9, 0, 'SolneZa.GameHosting.Automation.AutomationProcesses, SolneZa.GameHosting.Automation', 'UnInstallGameMod', 'Uninstall mod', 1),
@@ -1854,7 +1855,8 @@ INSERT INTO `tblModuleProcess` (`ModuleId`, `ProcessId`, `TaskCategory`, `Proces
  ('d3b2aa93-7e2b-4e0d-8080-67d14b2fa8a9', 30, 0, 'SolneZa.GameHosting.Automation.AutomationProcesses, SolneZa.GameHosting.Automation', 'MoveService', 'Move service', 1),
  ('d3b2aa93-7e2b-4e0d-8080-67d14b2fa8a9', 31, 0, 'SolneZa.GameHosting.Automation.AutomationProcesses, SolneZa.GameHosting.Automation', 'ReinstallGameService', 'Reinstall service', 1),
  ('d3b2aa93-7e2b-4e0d-8080-67d14b2fa8a9', 32, 0, 'SolneZa.GameHosting.Automation.AutomationProcesses, SolneZa.GameHosting.Automation', 'InstallMapPack', 'Install map pack', 1),
- ('d3b2aa93-7e2b-4e0d-8080-67d14b2fa8a9', 33, 0, 'SolneZa.GameHosting.Automation.AutomationProcesses, SolneZa.GameHosting.Automation', 'RestartServer', 'Restart service', 1);
+ ('d3b2aa93-7e2b-4e0d-8080-67d14b2fa8a9', 33, 0, 'SolneZa.GameHosting.Automation.AutomationProcesses, SolneZa.GameHosting.Automation', 'RestartServer', 'Restart service', 1),
+ ('d3b2aa93-7e2b-4e0d-8080-67d14b2fa8a9', 34, 0, 'SolneZa.GameHosting.Automation.AutomationProcesses, SolneZa.GameHosting.Automation', 'ReinstallServer', 'Repair services', 1);
 
 -- The script engine the SDK runs by default (ScriptEngineManager.DefaultScriptEngine "ipy").
 INSERT INTO `ScriptEngines` (`ScriptEngineId`, `Name`, `EmbeddedDotNet`, `ShortName`, `TypeName`) VALUES

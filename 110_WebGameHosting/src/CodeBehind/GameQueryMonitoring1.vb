@@ -97,7 +97,37 @@ Public Class GameQueryMonitoring1
 
     ''' <summary>Fills the form from the selected game's monitoring settings (its template's where it has one).</summary>
     Private Sub ShowQueryMonitoring()
-        Dim monitoring As SolneZa.GameHosting.SDK.Objects.GameQueryMonitoring = SolneZa.GameHosting.SDK.Objects.Game.GetSelectedGame().QueryMonitoring
+        Dim game As SolneZa.GameHosting.SDK.Objects.Game = SolneZa.GameHosting.SDK.Objects.Game.GetSelectedGame()
+        Dim monitoring As SolneZa.GameHosting.SDK.Objects.GameQueryMonitoring = game.QueryMonitoring
+        ' The game's own scripts (as its script pages list them) and the custom mail templates.
+        Dim scripts As SolneZa.SDK.Objects.ObjectList = SolneZa.GameHosting.SDK.Objects.GameScript.GetStandardScripts(If(game.ScriptsTemplate > 0, game.ScriptsTemplate, game.GameId), True)
+        Dim templates As SolneZa.SDK.Objects.ObjectList = SolneZa.SDK.Objects.CustomMailTemplate.GetCustomMailTemplates(1)
+        For Each list As System.Web.UI.WebControls.ListControl In {ListBoxQueryFailureScript, ListBoxMaxQueryFailuresScript, ListBoxSlotDetectionScript, ListBoxPrivateDetectionScript, ListBoxBrandDetectionScript}
+            For Each script As SolneZa.GameHosting.SDK.Objects.GameScript In scripts
+                list.Items.Add(New System.Web.UI.WebControls.ListItem(script.Description, CStr(script.ScriptId)))
+            Next
+        Next
+        For Each list As System.Web.UI.WebControls.ListControl In {DropDownListQueryFailureUserTemplate, DropDownListQueryFailureAdminTemplate, DropDownListMaxQueryFailuresUserTemplate, DropDownListMaxQueryFailuresAdminTemplate, DropDownListSlotDetectionUserTemplate, DropDownListSlotDetectionAdminTemplate, DropDownListPrivateDetectionUserTemplate, DropDownListPrivateDetectionAdminTemplate, DropDownListBrandDetectionUserTemplate, DropDownListBrandDetectionAdminTemplate}
+            list.Items.Add(New System.Web.UI.WebControls.ListItem(String.Empty, String.Empty))
+            For Each template As SolneZa.SDK.Objects.CustomMailTemplate In templates
+                list.Items.Add(New System.Web.UI.WebControls.ListItem(template.Name, template.UniqueKeyValue))
+            Next
+        Next
+        ShowScripts(ListBoxQueryFailureScript, monitoring.QueryFailureScripts)
+        ShowScripts(ListBoxMaxQueryFailuresScript, monitoring.QueryFailureMaxAllowedScripts)
+        ShowScripts(ListBoxSlotDetectionScript, monitoring.SlotDetectionScripts)
+        ShowScripts(ListBoxPrivateDetectionScript, monitoring.PrivateDetectionScripts)
+        ShowScripts(ListBoxBrandDetectionScript, monitoring.BrandDetectionScripts)
+        DropDownListQueryFailureUserTemplate.SelectedValue = monitoring.QueryFailureUserTemplateId
+        DropDownListQueryFailureAdminTemplate.SelectedValue = monitoring.QueryFailureAdminTemplateId
+        DropDownListMaxQueryFailuresUserTemplate.SelectedValue = monitoring.QueryFailureMaxAllowedUserTemplateId
+        DropDownListMaxQueryFailuresAdminTemplate.SelectedValue = monitoring.QueryFailureMaxAllowedAdminTemplateId
+        DropDownListSlotDetectionUserTemplate.SelectedValue = monitoring.SlotDetectionUserTemplateId
+        DropDownListSlotDetectionAdminTemplate.SelectedValue = monitoring.SlotDetectionAdminTemplateId
+        DropDownListPrivateDetectionUserTemplate.SelectedValue = monitoring.PrivateDetectionUserTemplateId
+        DropDownListPrivateDetectionAdminTemplate.SelectedValue = monitoring.PrivateDetectionAdminTemplateId
+        DropDownListBrandDetectionUserTemplate.SelectedValue = monitoring.BrandDetectionUserTemplateId
+        DropDownListBrandDetectionAdminTemplate.SelectedValue = monitoring.BrandDetectionAdminTemplateId
         NumericTextBoxQueryInterval.Value = monitoring.QueryInterval
         NumericTextBoxQueryIntervalRetry.Value = monitoring.QueryIntervalRetry
         CheckBoxEnableQueryFailureDetection.Checked = monitoring.EnableQueryFailureDetection
@@ -113,6 +143,16 @@ Public Class GameQueryMonitoring1
         NumericTextBoxDetailedStatsMaxDays.Value = monitoring.StatsDetailedMaxDays
         NumericTextBoxHistoricalStatsMaxDays.Value = monitoring.StatsHistoricalMaxDays
     End Sub
+
+    Private Shared Sub ShowScripts(list As System.Web.UI.WebControls.ListControl, scriptIds As Integer())
+        For Each item As System.Web.UI.WebControls.ListItem In list.Items
+            item.Selected = scriptIds IsNot Nothing AndAlso scriptIds.Contains(CInt(item.Value))
+        Next
+    End Sub
+
+    Private Shared Function SelectedScripts(list As System.Web.UI.WebControls.ListControl) As Integer()
+        Return list.Items.Cast(Of System.Web.UI.WebControls.ListItem)().Where(Function(item) item.Selected).Select(Function(item) CInt(item.Value)).ToArray()
+    End Function
 
     Protected Sub SaveQueryMonitoring()
         Dim message As SolneZa.SDK.Web.UI.Message = ToolBarCommand.GetMessage(TabToolBar1)
@@ -134,6 +174,21 @@ Public Class GameQueryMonitoring1
             monitoring.StatsInterval = NumericTextBoxStatsCollectionInterval.IntegerValue
             monitoring.StatsDetailedMaxDays = NumericTextBoxDetailedStatsMaxDays.IntegerValue
             monitoring.StatsHistoricalMaxDays = NumericTextBoxHistoricalStatsMaxDays.IntegerValue
+            monitoring.QueryFailureScripts = SelectedScripts(ListBoxQueryFailureScript)
+            monitoring.QueryFailureMaxAllowedScripts = SelectedScripts(ListBoxMaxQueryFailuresScript)
+            monitoring.SlotDetectionScripts = SelectedScripts(ListBoxSlotDetectionScript)
+            monitoring.PrivateDetectionScripts = SelectedScripts(ListBoxPrivateDetectionScript)
+            monitoring.BrandDetectionScripts = SelectedScripts(ListBoxBrandDetectionScript)
+            monitoring.QueryFailureUserTemplateId = DropDownListQueryFailureUserTemplate.SelectedValue
+            monitoring.QueryFailureAdminTemplateId = DropDownListQueryFailureAdminTemplate.SelectedValue
+            monitoring.QueryFailureMaxAllowedUserTemplateId = DropDownListMaxQueryFailuresUserTemplate.SelectedValue
+            monitoring.QueryFailureMaxAllowedAdminTemplateId = DropDownListMaxQueryFailuresAdminTemplate.SelectedValue
+            monitoring.SlotDetectionUserTemplateId = DropDownListSlotDetectionUserTemplate.SelectedValue
+            monitoring.SlotDetectionAdminTemplateId = DropDownListSlotDetectionAdminTemplate.SelectedValue
+            monitoring.PrivateDetectionUserTemplateId = DropDownListPrivateDetectionUserTemplate.SelectedValue
+            monitoring.PrivateDetectionAdminTemplateId = DropDownListPrivateDetectionAdminTemplate.SelectedValue
+            monitoring.BrandDetectionUserTemplateId = DropDownListBrandDetectionUserTemplate.SelectedValue
+            monitoring.BrandDetectionAdminTemplateId = DropDownListBrandDetectionAdminTemplate.SelectedValue
             monitoring.Save()
             ToolBarCommand.ShowSdkMessage(message, Function() SolneZa.GameHosting.SDK.Resources.Objects.GameQueryMonitoring.Message_Saved)
         Catch ex As Exception

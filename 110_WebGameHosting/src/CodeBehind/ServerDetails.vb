@@ -1,8 +1,13 @@
+Imports SolneZa.GameHosting.SDK.Objects.Extensions
+
 ''' <summary>
-''' Code-behind of ~/Interface/GameHosting/UserControls/ServerDetails.ascx (ASP.interface_gamehosting_usercontrols_serverdetails_ascx): the controls its compiled class assigns.
+''' Code-behind of ~/Interface/GameHosting/UserControls/ServerDetails.ascx (ASP.interface_gamehosting_usercontrols_serverdetails_ascx): the controls its compiled class assigns, and the
+''' page logic: the server's game hosting tab (paths, folder templates, sharing, fast downloads,
+''' voice limits, no new services), a dynamic part of the server's details saved with the server
+''' into the game hosting settings the SDK's server reads.
 ''' </summary>
 Public Class ServerDetails
-    Inherits SolneZa.SDK.Web.UI.UserControl
+    Inherits SolneZa.SDK.Web.UI.DynamicUserControl
 
     Protected WithEvents CheckBoxGameHostingEnabled As SolneZa.SDK.Web.UI.CheckBox
     Protected WithEvents CheckBoxGameMonitorEnabled As SolneZa.SDK.Web.UI.CheckBox
@@ -46,5 +51,46 @@ Public Class ServerDetails
     Protected WithEvents LabelFastDownloadSavePath As SolneZa.SDK.Web.UI.Label
     Protected WithEvents PanelGameHosting As SolneZa.SDK.Web.UI.Panel
     Protected WithEvents RadScriptBlock1 As Telerik.Web.UI.RadScriptBlock
+
+    Public Overrides Sub ParentCallback(sender As Object, e As SolneZa.SDK.Web.UI.DynamicControlCallbackArgs)
+        If e.Action <> "Save" OrElse Not TypeOf e.Object Is SolneZa.SDK.Objects.Server Then Return
+        Try
+            Dim server As SolneZa.SDK.Objects.Server = CType(e.Object, SolneZa.SDK.Objects.Server)
+            Dim settings As SolneZa.SDK.Database.XmlField = server.GetGameHostingModuleSettings()
+            settings.SetValue("DisableNewServices", CheckBoxDisableNewServices.Checked)
+            settings.SetValue("GameFilesPath", TextBoxGameFilesPath.Text.Trim())
+            settings.SetValue("UserFilesPath", TextBoxUserFilesPath.Text.Trim())
+            settings.SetValue("FolderTemplate", TextBoxFolderTemplate.Text.Trim())
+            settings.SetValue("EnableFileSharing", CheckBoxEnableSharing.Checked)
+            settings.SetValue("EnableFastDownload", CheckBoxEnableFastDownload.Checked)
+            settings.SetValue("FastDownloadSavePath", TextBoxFastDownloadSavePath.Text.Trim())
+            settings.SetValue("FastDownloadFolderTemplate", TextBoxFastDownloadFolderTemplate.Text.Trim())
+            settings.SetValue("FastDownloadUrl", TextBoxFastDownloadUrl.Text.Trim())
+            settings.SetValue("SeparateVoiceServices", CheckBoxSeparateVoiceServices.Checked)
+            settings.SetValue("SeparateVoiceSlots", CheckBoxSeparateVoiceSlots.Checked)
+            server.SaveGameHostingModuleSettings(settings)
+        Catch ex As Exception
+            e.ErrorMessage = ex.Message
+            e.ReturnStatus = SolneZa.SDK.Integration.ReturnStatus.AbortError
+        End Try
+    End Sub
+
+    Protected Sub Page_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
+        If IsPostBack Then Return
+        Dim selected As SolneZa.SDK.Objects.Server = SolneZa.SDK.Objects.Server.GetSelectedServer()
+        If selected Is Nothing OrElse selected.ServerId < 1 Then Return
+        Dim server As New SolneZa.GameHosting.SDK.Objects.Server(selected.ServerId)
+        CheckBoxDisableNewServices.Checked = server.DisableNewServices
+        TextBoxGameFilesPath.Text = server.GameFilesPath
+        TextBoxUserFilesPath.Text = server.UserFilesPath
+        TextBoxFolderTemplate.Text = server.FolderTemplate
+        CheckBoxEnableSharing.Checked = server.EnableFileSharing
+        CheckBoxEnableFastDownload.Checked = server.EnableFastDownload
+        TextBoxFastDownloadSavePath.Text = server.FastDownloadSavePath
+        TextBoxFastDownloadFolderTemplate.Text = server.FastDownloadFolderTemplate
+        TextBoxFastDownloadUrl.Text = server.FastDownloadUrl
+        CheckBoxSeparateVoiceServices.Checked = server.SeparateVoiceServices
+        CheckBoxSeparateVoiceSlots.Checked = server.SeparateVoiceSots
+    End Sub
 
 End Class

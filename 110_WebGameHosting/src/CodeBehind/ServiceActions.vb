@@ -132,6 +132,18 @@ Public Class ServiceActions
             RadioButtonPrivate.Checked = _service.Private
             RadioButtonPublic.Checked = Not _service.Private
             RadioButtonDeleteNow.Checked = True
+            ' The game's custom actions (its scripts of the custom action event) that the user may
+            ' run on this service's server.
+            RunAction(Sub()
+                          Dim server As SolneZa.SDK.Objects.Server = SolneZa.GameHosting.SDK.Objects.Server.GetServerFromCache(_service.ServerId)
+                          Dim actions As List(Of SolneZa.GameHosting.SDK.Objects.GameScript) = _service.Game.AllScripts.Cast(Of SolneZa.GameHosting.SDK.Objects.GameScript)().Where(
+                              Function(script) script.ServiceEvent = SolneZa.GameHosting.SDK.Objects.ServiceEvent.CustomAction AndAlso
+                                  (script.OperatingSystem = SolneZa.SDK.Objects.OperatingSystem.Any OrElse script.OperatingSystem = server.OperatingSystem) AndAlso
+                                  script.CurrentUserHasExecutePermission(server, _service)).ToList()
+                          PlaceHolderCustomActions.Visible = actions.Count > 0
+                          RepeaterCustomActions.DataSource = actions
+                          RepeaterCustomActions.DataBind()
+                      End Sub)
         End If
         ShowSuspendState()
     End Sub
@@ -163,8 +175,8 @@ Public Class ServiceActions
         ShowSuspendState()
     End Sub
 
-    Protected Sub TogglePanel(ByVal sender As Object, ByVal e As EventArgs) Handles LinkButtonAdvancedSettings.Click, LinkButtonChangeSlots.Click, LinkButtonDeleteService.Click, LinkButtonSetBillingInfo.Click
-        Dim panel As System.Web.UI.WebControls.Panel = If(sender Is LinkButtonAdvancedSettings, PanelAdvancedSettings, If(sender Is LinkButtonChangeSlots, PanelChangeSlots, If(sender Is LinkButtonDeleteService, PanelDeleteSchedule, CType(PanelSetBillingInfo, System.Web.UI.WebControls.Panel))))
+    Protected Sub TogglePanel(ByVal sender As Object, ByVal e As EventArgs) Handles LinkButtonAdvancedSettings.Click, LinkButtonChangeSlots.Click, LinkButtonDeleteService.Click, LinkButtonSetBillingInfo.Click, LinkButtonRepairPermissions.Click
+        Dim panel As System.Web.UI.WebControls.Panel = If(sender Is LinkButtonAdvancedSettings, PanelAdvancedSettings, If(sender Is LinkButtonChangeSlots, PanelChangeSlots, If(sender Is LinkButtonDeleteService, PanelDeleteSchedule, If(sender Is LinkButtonRepairPermissions, PanelRepairOptions, CType(PanelSetBillingInfo, System.Web.UI.WebControls.Panel)))))
         panel.Visible = Not panel.Visible
     End Sub
 
@@ -217,10 +229,36 @@ Public Class ServiceActions
                   End Sub)
     End Sub
 
-    Protected Sub CustomActionLoad(ByVal sender As Object, ByVal e As EventArgs)
+    ''' <summary>
+    ''' Repair is the automation's server repair job for this service alone: its firewall rules
+    ''' and, when ticked, its run-as account set up again.
+    ''' </summary>
+    Protected Sub ButtonRepair_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ButtonRepair.Click
+        RunAction(Sub()
+                      Dim repair As New SolneZa.SDK.Database.XmlField()
+                      repair.SetValue("ServerId", _service.ServerId)
+                      repair.SetValue("ServiceId", _service.ServiceId)
+                      repair.SetValue("ConfigureFirewall", CheckBoxUpdateWindowsFirewall.Checked)
+                      repair.SetValue("SwitchAccount", CheckBoxUpdateRunAs.Checked)
+                      Dim task As SolneZa.TaskScheduler.SDK.Objects.Task = ServiceTasks.ScheduleServiceTask(_service, "ReinstallServer", repair.ToString(), Date.Now)
+                      Response.Redirect(String.Format("~/Interface/TaskScheduler/TaskStatusPopup.aspx?taskid={0}", task.TaskId), False)
+                  End Sub)
     End Sub
 
+    ''' <summary>A custom action is not offered while the service's installation has failed (its scripts are not there).</summary>
+    Protected Sub CustomActionLoad(ByVal sender As Object, ByVal e As EventArgs)
+        If _service IsNot Nothing AndAlso _service.StatusFromDb.ServiceStatus = SolneZa.Interfaces.Server.ServiceStatus.Unknown Then CType(sender, System.Web.UI.WebControls.WebControl).Enabled = False
+    End Sub
+
+    ''' <summary>
+    ''' Runs the clicked custom action on the service through the SDK's custom script handler, as
+    ''' the service page's script icons run it: its argument names the script (script|mod|game).
+    ''' </summary>
     Protected Sub ExecuteCustomAction(ByVal sender As Object, ByVal e As EventArgs)
+        Dim link As System.Web.UI.WebControls.LinkButton = CType(sender, System.Web.UI.WebControls.LinkButton)
+        Dim item As New Telerik.Web.UI.RadMenuItem() With {.Text = link.Text}
+        item.Attributes("ScriptId") = link.CommandArgument
+        Call New SolneZa.GameHosting.SDK.Web.PostBackIconEventHandlers.CustomScriptHandler().ClickHandler(item, e)
     End Sub
 
 End Class

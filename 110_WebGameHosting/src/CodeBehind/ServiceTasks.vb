@@ -1,8 +1,8 @@
 Imports SolneZa.TaskScheduler.SDK.Objects
 
 ''' <summary>
-''' Runs a game-hosting automation job of a service (move, reinstall, map pack, delete) the way the
-''' task scheduler runs every job: as a task of one step whose module process has the job's command,
+''' Runs a game-hosting automation job of a service (create, move, reinstall, repair, map pack, delete) the
+''' way the task scheduler runs every job: as a task of steps whose module process has the job's command,
 ''' with the job's information as the step's arguments.
 ''' </summary>
 Friend Module ServiceTasks
@@ -12,30 +12,42 @@ Friend Module ServiceTasks
     ''' a later one leaves it scheduled for the scheduler to pick up.
     ''' </summary>
     Friend Function ScheduleServiceTask(service As SolneZa.GameHosting.SDK.Objects.Service, command As String, arguments As Object, scheduledTime As Date) As Task
-        Dim process As ModuleProcess = ModuleProcess.GetModuleProcesses().Cast(Of ModuleProcess)().First(Function(p) p.Command = command)
+        Return ScheduleTask(service.UserId, service.Name, service.GetType().ToString(), CStr(service.ServiceId), scheduledTime, Tuple.Create(command, arguments, service.ServerId))
+    End Function
+
+    ''' <summary>
+    ''' Saves a task of the user with one step per (command, arguments, server), in their order,
+    ''' named after the first step's process and the subject. Arguments given as text are the
+    ''' step's XML as they stand.
+    ''' </summary>
+    Friend Function ScheduleTask(userId As Integer, subject As String, source As String, sourceId As String, scheduledTime As Date, ParamArray steps() As Tuple(Of String, Object, Integer)) As Task
+        Dim processes As List(Of ModuleProcess) = ModuleProcess.GetModuleProcesses().Cast(Of ModuleProcess)().ToList()
         Dim startNow As Boolean = scheduledTime <= Date.Now
 
         Dim task As New Task()
         task.GenerateKey()
-        task.Name = String.Format("{0}: {1}", process.Name, service.Name)
-        task.UserId = service.UserId
-        task.ServerId = service.ServerId
+        task.Name = String.Format("{0}: {1}", processes.First(Function(p) p.Command = steps(0).Item1).Name, subject)
+        task.UserId = userId
+        task.ServerId = steps(0).Item3
         task.ScheduledTimeUtc = If(startNow, Date.UtcNow, scheduledTime.ToUniversalTime())
         task.Status = If(startNow, SolneZa.TaskScheduler.ModuleApi.TaskStatus.NotExecuted, SolneZa.TaskScheduler.ModuleApi.TaskStatus.Scheduled)
         task.Enabled = True
-        task.Source = service.GetType().ToString()
-        task.SourceId = CStr(service.ServiceId)
+        task.Source = source
+        task.SourceId = sourceId
         task.Save()
 
-        Dim taskStep As New TaskStep()
-        taskStep.TaskId = task.TaskId
-        taskStep.StepId = 1
-        taskStep.ModuleId = process.ModuleId
-        taskStep.ProcessId = process.ProcessId
-        taskStep.ServerId = service.ServerId
-        taskStep.Name = process.Name
-        taskStep.Arguments = SolneZa.SDK.Misc.ObjectXml.ObjectToXml(arguments)
-        taskStep.Save()
+        For i As Integer = 0 To steps.Length - 1
+            Dim process As ModuleProcess = processes.First(Function(p) p.Command = steps(i).Item1)
+            Dim taskStep As New TaskStep()
+            taskStep.TaskId = task.TaskId
+            taskStep.StepId = i + 1
+            taskStep.ModuleId = process.ModuleId
+            taskStep.ProcessId = process.ProcessId
+            taskStep.ServerId = steps(i).Item3
+            taskStep.Name = process.Name
+            taskStep.Arguments = If(TypeOf steps(i).Item2 Is String, CStr(steps(i).Item2), SolneZa.SDK.Misc.ObjectXml.ObjectToXml(steps(i).Item2))
+            taskStep.Save()
+        Next
 
         If startNow Then task.Start()
         Return task
