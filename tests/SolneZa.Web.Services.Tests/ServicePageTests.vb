@@ -8,11 +8,11 @@ Imports SolneZa.SDK.Objects
 ''' </summary>
 Public Class ServicePageTests
 
-    Private Shared Sub Invoke(target As Object, method As String, ParamArray arguments As Object())
+    Friend Shared Sub Invoke(target As Object, method As String, ParamArray arguments As Object())
         target.GetType().BaseType.GetMethod(method, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(target, arguments)
     End Sub
 
-    Private Shared Function Field(Of T)(target As Object, name As String) As T
+    Friend Shared Function Field(Of T)(target As Object, name As String) As T
         ' WithEvents controls are properties.
         Return CType(target.GetType().BaseType.GetProperty(name, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(target), T)
     End Function

@@ -3,7 +3,7 @@ Imports SolneZa.GameHosting.SDK.Automation
 
 ''' <summary>
 ''' Page logic of ~/Interface/GameHosting/UserControls/CreateGameVoiceServer.ascx: the owner, the
-''' game server and (as another voice server) its voice server; Save on the tool bar schedules the
+''' game server and, when one is chosen, its voice server (another voice server: a voice game); Save on the tool bar schedules the
 ''' automation's create job (CreateGameServer) once per server, now or at the chosen time, with the
 ''' create information 214 reads. A field the job needs left empty is refused.
 ''' </summary>
@@ -64,6 +64,8 @@ Partial Public Class CreateGameVoiceServer1
             Dim server As New Server(serverId)
             games.DataSource = If(voice, server.GetAvailableVoiceServers(showHidden.Checked), server.GetAvailableGameServers(showHidden.Checked))
             games.DataBind()
+            ' A game server is created without a voice server unless one is chosen.
+            If voice Then games.Items.Insert(0, New System.Web.UI.WebControls.ListItem(String.Empty, String.Empty))
         Catch ex As Exception
             ToolBarCommand.GetMessage(TabToolBar1)?.ShowErrorMessage(ex)
         End Try
@@ -129,7 +131,7 @@ Partial Public Class CreateGameVoiceServer1
         info.StartAfterCreated = startAfter.Checked
         info.BillingId = billingId.Text.Trim()
         info.UserPackageId = SelectedId(package.SelectedValue)
-        info.CreatedBy = SolneZa.SDK.Session.GetCurrentUser().UserId
+        info.CreatedBy = If(SolneZa.SDK.Session.IsAuthenticated(), SolneZa.SDK.Session.GetCurrentUser().UserId, 0)
         info.ScheduleDelete = RadioButtonDeleteTime.Checked
         If info.ScheduleDelete Then info.DeleteTimeUtc = ServiceTasks.SelectedTime(CType(DateTimeDeletionTime, System.Web.UI.Control)).ToUniversalTime()
         info.DeleteOwner = CheckBoxDeleteOwner.Checked
@@ -148,7 +150,7 @@ Partial Public Class CreateGameVoiceServer1
                 CheckBoxGameServerPrivate, DropDownListGameServerStartup, DropDownListGameServerPriority, CheckBoxGameServerBranded, CheckBoxStartGameServerAfterCreation, TextBoxGameServerBillingId,
                 DropDownListGameServerPackage, TRGameLicenseAgreement, CheckBoxGameLicenseAgreement)
             steps.Add(Tuple.Create("CreateGameServer", CObj(gameInfo), gameInfo.ServerId))
-            If RadioButtonCreateOtherVoiceServer.Checked Then
+            If RadioButtonCreateOtherVoiceServer.Checked AndAlso DropDownListVoiceServers.SelectedValue <> String.Empty Then
                 Dim voiceInfo As GameHostingCreateInfo = CreateInfo(ownerId, DropDownListVoiceServers, LabelVoiceServer, ServersVoiceServerDedicatedServer, DropDownListVoiceServerIps, LabelVoiceServerIp,
                     NumericTextBoxVoiceServerPort, CheckBoxVoiceServerAutomaticPort, NumericTextBoxVoiceServerSlots, LabelVoiceServerSlots, LabelVoiceServerMinSlotsReminder, LabelVoiceServerMaxSlotsReminder,
                     CheckBoxVoiceServerPrivate, DropDownListVoiceServerStartup, DropDownListVoiceServerPriority, CheckBoxVoiceServerBranded, CheckBoxStartVoiceServerAfterCreation, TextBoxVoiceServerBillingId,
