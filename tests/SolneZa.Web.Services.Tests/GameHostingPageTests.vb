@@ -128,4 +128,33 @@ Public Class GameHostingPageTests
         End Try
     End Sub
 
+    <MariaDbFact>
+    Public Sub QueryMonitoring_SavesTheFailureScriptsAndShowsThemAgain()
+        ' The script lists are kept as XML: the serializer reads its settings before a request is set (see ServicePageTests).
+        SolneZa.SDK.Misc.ObjectXml.ObjectToXml(New Integer() {})
+        Dim page = Request("EditGame.aspx", "GameId=1")
+        SolneZa.SDK.Database.DatabaseManager.CreateDatabaseManager().ExecuteNonQuery("INSERT INTO avail_game_script (game_id, script_id, description, mod_id, update_id) VALUES (1, 71, 'Restart on failure', 0, 0), (1, 72, 'Notify', 0, 0)")
+        Try
+            Dim monitoring As New ASP.interface_gamehosting_usercontrols_gamequerymonitoring_ascx()
+            monitoring.InitializeAsUserControl(page)
+            ServicePageTests.Invoke(monitoring, "Page_Load", monitoring, EventArgs.Empty)
+            ServicePageTests.Field(Of ListBox)(monitoring, "ListBoxQueryFailureScript").Items.FindByValue("72").Selected = True
+            ServicePageTests.Invoke(monitoring, "SaveQueryMonitoring")
+        Finally
+            HttpContext.Current = Nothing
+        End Try
+
+        Dim again = Request("EditGame.aspx", "GameId=1")
+        Try
+            Dim monitoring As New ASP.interface_gamehosting_usercontrols_gamequerymonitoring_ascx()
+            monitoring.InitializeAsUserControl(again)
+            ServicePageTests.Invoke(monitoring, "Page_Load", monitoring, EventArgs.Empty)
+            Dim scripts = ServicePageTests.Field(Of ListBox)(monitoring, "ListBoxQueryFailureScript").Items.Cast(Of ListItem)()
+            Assert.Equal({"72"}, scripts.Where(Function(item) item.Selected).Select(Function(item) item.Value))
+            Assert.Equal(String.Empty, ServicePageTests.Field(Of DropDownList)(monitoring, "DropDownListQueryFailureUserTemplate").SelectedValue)
+        Finally
+            HttpContext.Current = Nothing
+        End Try
+    End Sub
+
 End Class
