@@ -76,8 +76,8 @@ Public Class GameHostingPageTests
 
     <MariaDbFact>
     Public Sub Repair_SchedulesTheServerRepairJobOfTheServiceWithItsOptions()
-        Dim page = Request("ServiceActions.aspx", "srvid=503")
-        SolneZa.SDK.Database.DatabaseManager.CreateDatabaseManager().ExecuteNonQuery("INSERT INTO gsp_Services (ServiceId, ServerId, UserId, GameId, ServiceName, RootDirectory, Startup, GamePort, Slots, IpAddress) VALUES (503, 1, 1, 1, 'Repair', '/tmp/solneza-503', 1, 27017, 16, '127.0.0.1')")
+        Dim page = Request("ServiceActions.aspx", "srvid=504")
+        SolneZa.SDK.Database.DatabaseManager.CreateDatabaseManager().ExecuteNonQuery("INSERT INTO gsp_Services (ServiceId, ServerId, UserId, GameId, ServiceName, RootDirectory, Startup, GamePort, Slots, IpAddress) VALUES (504, 1, 1, 1, 'Repair', '/tmp/solneza-504', 1, 27018, 16, '127.0.0.1')")
         Try
             Dim actions As New ASP.interface_gamehosting_usercontrols_serviceactions_ascx()
             actions.InitializeAsUserControl(page)
@@ -89,9 +89,9 @@ Public Class GameHostingPageTests
             HttpContext.Current = Nothing
         End Try
 
-        Dim task As Task = Task.GetTasksForSource(GetType(SolneZa.GameHosting.SDK.Objects.Service).ToString(), "503").Cast(Of Task)().Single()
+        Dim task As Task = Task.GetTasksForSource(GetType(SolneZa.GameHosting.SDK.Objects.Service).ToString(), "504").Cast(Of Task)().Single()
         Dim repair As New SolneZa.SDK.Database.XmlField(TaskStep.GetTaskSteps(task.TaskId).Cast(Of TaskStep)().Single(Function(s) s.ProcessId = 34).Arguments)
-        Assert.Equal(503, CInt(repair("ServiceId")))
+        Assert.Equal(504, CInt(repair("ServiceId")))
         Assert.False(CBool(repair("ConfigureFirewall")))
         Assert.True(CBool(repair("SwitchAccount")))
     End Sub
