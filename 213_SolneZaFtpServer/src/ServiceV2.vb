@@ -258,16 +258,19 @@ Public Class ServiceV2
             Try
                 ' The keys are copied first because removing entries while enumerating
                 ' Dictionary.Keys throws. A session that fails to close is skipped, and the
-                ' loop goes on to the next one.
-                For Each hash As Integer In New List(Of Integer)(SessionInfos.Keys)
-                    Try
-                        SessionInfos(hash).Close()
-                        SessionInfos(hash) = Nothing
-                        SessionInfos.Remove(hash)
-                    Catch
+                ' loop goes on to the next one. The lock is the one ConnectionClosed takes, so a
+                ' closing session's handler sees either its live entry or none.
+                SyncLock SessionInfos
+                    For Each hash As Integer In New List(Of Integer)(SessionInfos.Keys)
+                        Try
+                            SessionInfos(hash).Close()
+                            SessionInfos(hash) = Nothing
+                            SessionInfos.Remove(hash)
+                        Catch
 
-                    End Try
-                Next
+                        End Try
+                    Next
+                End SyncLock
 
                 ' Runs after the sessions are cleared. An exception from any part of this
                 ' block is swallowed, so the status and log steps below still run.
@@ -660,7 +663,7 @@ Public Class ServiceV2
     Private Sub ftpServer_ConnectionClosed(ByVal sender As Object, ByVal e As ConnectionEventArgs) Handles _ftpServer.ConnectionClosed
         SyncLock SessionInfos
             Dim hash As Integer = e.Connection.GetHashCode()
-            'Service stopping already clears out the only event that may call this
+            'Service stopping removes the sessions under this same lock
             If SessionInfos.ContainsKey(hash) Then
                 SessionInfos(hash).Close()
                 SessionInfos(hash) = Nothing
