@@ -79,7 +79,7 @@ Public Class SupportPageTests
         HttpContext.Current = New HttpContext(New HttpRequest("", "http://localhost/x.aspx", ""), New HttpResponse(IO.TextWriter.Null))
         Try
             Dim page As New ASP.interface_support_usercontrols_supportsettings_ascx()
-            page.InitializeAsUserControl(CType(Runtime.Serialization.FormatterServices.GetUninitializedObject(GetType(System.Web.UI.Page)), System.Web.UI.Page))
+            page.InitializeAsUserControl(New System.Web.UI.Page())
             ObjectBase.GlobalSkipSecurityCheck = True
             page.GetType().GetMethod("OnInit", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(page, {EventArgs.Empty})
             CType(page.FindControl("CheckBoxEnableSupport"), CheckBox).Checked = True

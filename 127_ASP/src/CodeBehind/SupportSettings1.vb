@@ -79,12 +79,7 @@ Namespace Web.Support
                 config.AttachmentExtensions = TextBoxAllowedExtensions.Text
                 config.MaxUploadSize = CLng(CInt(NumericTextBoxMaxUploadSize.Value.GetValueOrDefault())) * 1024
             End If
-            If config.Save() Then ShowSdkMessage(Resources.Objects.SupportConfig.Message_Saved)
-        End Sub
-
-        ''' <summary>Shows the SDK's message on the tool bar; its text is absent from the source (an empty resource set) unless a translation holds it.</summary>
-        Private Sub ShowSdkMessage(text As String)
-            If text IsNot Nothing Then Message.ShowMessage(text)
+            If config.Save() Then Message.ShowMessage(Resources.Objects.SupportConfig.Message_Saved)
         End Sub
 
     End Class

@@ -253,12 +253,12 @@ Namespace Web.Support
             If isNew Then
                 ticket.SendNewTicketAdminNotificationEmail()
                 ticket.SendNewTicketUserNotificationEmail()
-                ShowSdkMessage(Resources.Objects.SupportTicket.Message_Created)
+                Message.ShowMessage(Resources.Objects.SupportTicket.Message_Created)
                 Response.Redirect(Request.Path & "?Ticket=" & ticket.TicketId, False)
             Else
                 If IsAdministrator Then ticket.SendNewTicketReplyByAdminUserNotificationEmail() Else ticket.SendNewTicketReplyAdminNotificationEmail()
                 TextBoxMessage.Text = String.Empty
-                ShowSdkMessage(Resources.Objects.SupportTicket.Message_Updated)
+                Message.ShowMessage(Resources.Objects.SupportTicket.Message_Updated)
                 ShowTicket()
             End If
         End Sub
@@ -268,7 +268,7 @@ Namespace Web.Support
             If Not Page.IsValid Then Return
             If AddReply(SelectedTicket, TextBoxPrivateNote.Text, True) IsNot Nothing Then
                 TextBoxPrivateNote.Text = String.Empty
-                ShowSdkMessage(Resources.Objects.SupportTicket.Message_Updated)
+                Message.ShowMessage(Resources.Objects.SupportTicket.Message_Updated)
                 ShowTicket()
             End If
         End Sub
@@ -284,7 +284,7 @@ Namespace Web.Support
             ticket.Subject = TextBoxOptionsSubject.Text
             SetRelatedService(ticket, DropDownListOptionsRelatedService.SelectedValue)
             If ticket.Save() Then
-                ShowSdkMessage(Resources.Objects.SupportTicket.Message_OptionsSaved)
+                Message.ShowMessage(Resources.Objects.SupportTicket.Message_OptionsSaved)
                 ShowTicket()
             End If
         End Sub
@@ -317,11 +317,6 @@ Namespace Web.Support
             Dim folder As String = Server.MapPath(SupportTicketAttachment.AttachmentsWebFolder)
             IO.Directory.CreateDirectory(folder)
             FileUploadAttachment.SaveAs(IO.Path.Combine(folder, String.Format(SupportTicketAttachment.AttachmentFileNameFormat, attachment.UserId, attachment.TicketId, attachment.ReplyId, attachment.AttachId)))
-        End Sub
-
-        ''' <summary>Shows the SDK's message on the tool bar; its text is absent from the source (an empty resource set) unless a translation holds it.</summary>
-        Private Sub ShowSdkMessage(text As String)
-            If text IsNot Nothing Then Message.ShowMessage(text)
         End Sub
 
     End Class
