@@ -15,10 +15,12 @@ Public Class VoiceHostPageTests
     <MariaDbFact>
     Public Sub VoiceHost_SavedFromTheToolBar()
         TestDatabase.UseApplicationDatabase("solneza_web_tasks_tests")
+        ' The host page shows the tool bar's message; it is made before the request, as a Page reads its configuration through one.
+        Dim host As New System.Web.UI.Page()
         HttpContext.Current = New HttpContext(New HttpRequest("", "http://localhost/x.aspx", ""), New HttpResponse(IO.TextWriter.Null))
         Try
             Dim page As New ASP.interface_gamehosting_usercontrols_teamspeakserverdetails_ascx()
-            page.InitializeAsUserControl(CType(Runtime.Serialization.FormatterServices.GetUninitializedObject(GetType(System.Web.UI.Page)), System.Web.UI.Page))
+            page.InitializeAsUserControl(host)
             ObjectBase.GlobalSkipSecurityCheck = True
             page.GetType().GetMethod("OnInit", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(page, {EventArgs.Empty})
             Dim datacenters = CType(page.FindControl("DropDownListDatacenter"), DropDownList)

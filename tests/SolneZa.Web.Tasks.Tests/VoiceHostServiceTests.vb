@@ -11,9 +11,10 @@ Imports SolneZa.SDK.Objects
 Public Class VoiceHostServiceTests
 
     Private Shared Function OpenHost() As ASP.interface_gamehosting_usercontrols_teamspeakserverdetails_ascx
+        Dim host As New System.Web.UI.Page()
         HttpContext.Current = New HttpContext(New HttpRequest("", "http://localhost/x.aspx", "teamspeakid=901"), New HttpResponse(IO.TextWriter.Null))
         Dim page As New ASP.interface_gamehosting_usercontrols_teamspeakserverdetails_ascx()
-        page.InitializeAsUserControl(CType(Runtime.Serialization.FormatterServices.GetUninitializedObject(GetType(System.Web.UI.Page)), System.Web.UI.Page))
+        page.InitializeAsUserControl(host)
         ObjectBase.GlobalSkipSecurityCheck = True
         page.GetType().GetMethod("OnInit", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(page, {EventArgs.Empty})
         page.GetType().BaseType.GetMethod("TeamSpeakServerDetails_Load", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(page, {page, EventArgs.Empty})

@@ -196,7 +196,7 @@ Public Class TeamSpeakServerDetails
         Return service.ServiceId
     End Function
 
-    ''' <summary>Shows the SDK's message on the tool bar; its text is absent from the source (an empty resource set) unless a translation holds it.</summary>
+    ''' <summary>Shows the SDK's message on the tool bar.</summary>
     Private Sub ShowSdkMessage(text As String)
         If text IsNot Nothing Then Message.ShowMessage(text)
     End Sub

@@ -19,8 +19,8 @@ Friend Module ToolBarCommand
     End Function
 
     ''' <summary>
-    ''' Shows one of the SDK's resource texts (Resources.Objects.*.Message_*) in the message. Those
-    ''' resource sets are hidden (not in the source), so a text that cannot be had is not shown.
+    ''' Shows one of the SDK's resource texts (Resources.Objects.*.Message_*) in the message. A text
+    ''' that cannot be had (a resource set opened under a hidden name) is not shown.
     ''' </summary>
     Friend Sub ShowSdkMessage(ByVal message As SolneZa.SDK.Web.UI.Message, ByVal getText As Func(Of String))
         If message Is Nothing Then Return

@@ -43,7 +43,7 @@ Namespace Objects
             Me.ValidateKeys()
 
             If Not Me.Find() Then
-                Throw New Exception(Resources.Objects.GameLink.Message_NotFoundFormat(gameId, gameKeyId))
+                Throw New Exception(Resources.Objects.GameKey.Message_NotFoundFormat(gameId, gameKeyId))
             End If
         End Sub
 

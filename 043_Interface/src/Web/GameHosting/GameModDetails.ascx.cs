@@ -245,9 +245,7 @@ namespace Web.GameHosting
                 mod.Save();
                 if (message != null)
                 {
-                    try { message.ShowMessage(SolneZa.GameHosting.SDK.Resources.Objects.GameMod.Message_Saved); }
-                    // The SDK's message texts are hidden resources (not in the source).
-                    catch (System.Resources.MissingManifestResourceException) { }
+                    message.ShowMessage(SolneZa.GameHosting.SDK.Resources.Objects.GameMod.Message_Saved);
                 }
                 return mod;
             }
