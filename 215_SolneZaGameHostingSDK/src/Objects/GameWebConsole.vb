@@ -36,7 +36,7 @@ Namespace Objects
             ' When a game has no console row, this throws with the game not-found message, not a
             ' console-specific one.
             If Not Find() Then
-                Throw New Exception(Resources.Objects.Game.Message_NotFound(gameId))
+                Throw New Exception(Resources.Objects.Game.Message_NotFoundFormat(gameId))
             End If
         End Sub
 
