@@ -52,6 +52,7 @@ fi
 PROJECTS=(236_part/src/App.vbproj 236_part/src/WebHost/WebHost.vbproj 236_part/src/ServiceMan/ServiceMan.vbproj
           201_SolneZaDatabaseProvidersMySql/src/SolneZaDatabaseProvidersMySql.vbproj
           213_SolneZaFtpServer/src/SolneZaFtpServer.vbproj 228_SolneZaTaskScheduler/src/SolneZaTaskScheduler.vbproj
+          229_SolneZaTaskSchedulerAutomation/src/SolneZaTaskSchedulerAutomation.vbproj
           214_SolneZaGameHostingAutomation/src/SolneZaGameHostingAutomation.vbproj
           220_SolneZaMonitorStandardWebService/src/SolneZaMonitorStandardWebService.vbproj
           219_SolneZaMonitorGameHostingWebServ/src/SolneZaMonitorGameHostingWebServ.vbproj
@@ -71,6 +72,7 @@ deploy/db.sh import
 # Run folder: the monitor and the service manager with everything they load by name.
 mkdir -p "$PIDS" "$RUN/logs" "$BIN/Processes"
 for p in 201_SolneZaDatabaseProvidersMySql/src 213_SolneZaFtpServer/src 228_SolneZaTaskScheduler/src 214_SolneZaGameHostingAutomation/src \
+         229_SolneZaTaskSchedulerAutomation/src \
          236_part/src/WebHost 236_part/src/ServiceMan 236_part/src 237_My/src; do
     [ -d "$p/bin/Debug" ] || continue
     cp -u "$p"/bin/Debug/*.dll "$p"/bin/Debug/*.exe "$BIN"/ 2>/dev/null || true

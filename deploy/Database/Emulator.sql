@@ -1858,6 +1858,27 @@ INSERT INTO `tblModuleProcess` (`ModuleId`, `ProcessId`, `TaskCategory`, `Proces
  ('d3b2aa93-7e2b-4e0d-8080-67d14b2fa8a9', 33, 0, 'SolneZa.GameHosting.Automation.AutomationProcesses, SolneZa.GameHosting.Automation', 'RestartServer', 'Restart service', 1),
  ('d3b2aa93-7e2b-4e0d-8080-67d14b2fa8a9', 34, 0, 'SolneZa.GameHosting.Automation.AutomationProcesses, SolneZa.GameHosting.Automation', 'ReinstallServer', 'Repair services', 1);
 
+-- The task scheduler's own steps (229 AutomationProcesses.Start, one process per command; ids chosen
+-- here); ConfigUserControl is the UserControls row of the step's settings editor.
+INSERT INTO `tblModuleProcess` (`ModuleId`, `ProcessId`, `TaskCategory`, `ProcessClass`, `Command`, `Name`, `Enabled`, `ConfigUserControl`) VALUES
+ ('TaskScheduler', 1, 2, 'SolneZa.TaskScheduler.Automation.AutomationProcesses, SolneZa.TaskScheduler.Automation', 'CreateUser', 'Create user', 1, NULL),
+ ('TaskScheduler', 2, 2, 'SolneZa.TaskScheduler.Automation.AutomationProcesses, SolneZa.TaskScheduler.Automation', 'DeleteUser', 'Delete user', 1, NULL),
+ ('TaskScheduler', 3, 2, 'SolneZa.TaskScheduler.Automation.AutomationProcesses, SolneZa.TaskScheduler.Automation', 'AddPackage', 'Add package', 1, NULL),
+ ('TaskScheduler', 4, 2, 'SolneZa.TaskScheduler.Automation.AutomationProcesses, SolneZa.TaskScheduler.Automation', 'RemovePackage', 'Remove package', 1, NULL),
+ ('TaskScheduler', 5, 2, 'SolneZa.TaskScheduler.Automation.AutomationProcesses, SolneZa.TaskScheduler.Automation', 'PurgeLogs', 'Purge logs', 1, NULL),
+ ('TaskScheduler', 6, 2, 'SolneZa.TaskScheduler.Automation.AutomationProcesses, SolneZa.TaskScheduler.Automation', 'PerformDatabaseBackup', 'Back up database', 1, 1),
+ ('TaskScheduler', 7, 2, 'SolneZa.TaskScheduler.Automation.AutomationProcesses, SolneZa.TaskScheduler.Automation', 'PerformDatabaseRestore', 'Restore database', 1, NULL),
+ ('TaskScheduler', 8, 2, 'SolneZa.TaskScheduler.Automation.AutomationProcesses, SolneZa.TaskScheduler.Automation', 'CompressFiles', 'Compress files', 1, 2),
+ ('TaskScheduler', 9, 2, 'SolneZa.TaskScheduler.Automation.AutomationProcesses, SolneZa.TaskScheduler.Automation', 'BackupFilesToFTP', 'Back up files to FTP', 1, NULL),
+ ('TaskScheduler', 10, 2, 'SolneZa.TaskScheduler.Automation.AutomationProcesses, SolneZa.TaskScheduler.Automation', 'PerformDatabaseMaintenance', 'Database maintenance', 1, NULL),
+ ('TaskScheduler', 11, 2, 'SolneZa.TaskScheduler.Automation.AutomationProcesses, SolneZa.TaskScheduler.Automation', 'RunScript', 'Run script', 1, 3),
+ ('TaskScheduler', 12, 2, 'SolneZa.TaskScheduler.Automation.AutomationProcesses, SolneZa.TaskScheduler.Automation', 'UpdateSolneZa', 'Update', 1, NULL);
+
+INSERT INTO `UserControls` (`ModuleId`, `UserControlId`, `Name`, `UserControlPath`, `Enabled`) VALUES
+ ('TaskScheduler', 1, 'Database backup settings', '~/Interface/Base/UserControls/ProcessBackupConfig.ascx', 1),
+ ('TaskScheduler', 2, 'Compress settings', '~/Interface/Base/UserControls/ProcessCompressConfig.ascx', 1),
+ ('TaskScheduler', 3, 'Script settings', '~/Interface/Base/UserControls/ProcessScript.ascx', 1);
+
 -- The script engine the SDK runs by default (ScriptEngineManager.DefaultScriptEngine "ipy").
 INSERT INTO `ScriptEngines` (`ScriptEngineId`, `Name`, `EmbeddedDotNet`, `ShortName`, `TypeName`) VALUES
  (1, 'IronPython', 1, 'ipy', 'SolneZa.SDK.Scripting.Engines.IronPythonEngine, SolneZa.SDK');

@@ -1,6 +1,9 @@
+Imports System.Collections.Specialized
+Imports ICSharpCode.SharpZipLib.Tar
 Imports SolneZa.SDK
 Imports SolneZa.SDK.Database
 Imports SolneZa.TaskScheduler.ModuleApi
+Imports ModuleProcess = SolneZa.TaskScheduler.SDK.Objects.ModuleProcess
 Imports Task = SolneZa.TaskScheduler.SDK.Objects.Task
 Imports TaskStep = SolneZa.TaskScheduler.SDK.Objects.TaskStep
 
@@ -16,6 +19,18 @@ Public Class EchoStep
             Case Else
                 Throw New InvalidOperationException("step failed on purpose")
         End Select
+    End Sub
+End Class
+
+''' <summary>
+''' Made in a module's own domain (AppDomainManager.CreateInstanceAndUnwrap), where the monitor's
+''' settings file would be read: hands that domain the test's SDK settings.
+''' </summary>
+Public Class ModuleDomainSettings
+    Inherits MarshalByRefObject
+
+    Public Sub Use(settings As NameValueCollection)
+        Utility.AppSettings = settings
     End Sub
 End Class
 
@@ -103,6 +118,72 @@ Public Class SchedulerTests
             Assert.Contains("step failed on purpose", failedStep.LogText)
         Finally
             scheduler.Stop()
+        End Try
+    End Sub
+
+    ''' <summary>A due task of one CompressFiles step, its arguments as the step's editor (ProcessCompressConfig) writes them.</summary>
+    Private Shared Function CreateCompressTask(sourcePath As String, destinationFolder As String) As Integer
+        Dim process = ModuleProcess.GetModuleProcesses().Cast(Of ModuleProcess)().Single(Function(p) p.Command = "CompressFiles")
+        Dim arguments As New XmlField()
+        arguments.SetValue("CompressType", 1)
+        arguments.SetValue("SourcePath", sourcePath)
+        arguments.SetValue("DestinationFolder", destinationFolder)
+        arguments.SetValue("ArchiveName", "files")
+        arguments.SetValue("ArchivePassword", String.Empty)
+        arguments.SetValue("ArchiveExtension", ".tar")
+        arguments.SetValue("DeleteSourceFiles", False)
+        Dim compressTask As New Task()
+        compressTask.GenerateKey()
+        compressTask.Name = "Compress " & sourcePath
+        compressTask.UserId = 1
+        compressTask.ServerId = 1
+        compressTask.ScheduledTimeUtc = Date.UtcNow.AddMinutes(-1)
+        compressTask.Status = TaskStatus.NotExecuted
+        compressTask.Enabled = True
+        compressTask.Save()
+        Dim compressStep As New TaskStep() With {.TaskId = compressTask.TaskId, .StepId = 1, .ModuleId = process.ModuleId,
+            .ProcessId = process.ProcessId, .ServerId = 1, .Name = process.Name, .Arguments = arguments.ToString()}
+        compressStep.Save()
+        Return compressTask.TaskId
+    End Function
+
+    ''' <summary>
+    ''' The scheduler's own compress step (229, the seeded process of module TaskScheduler) runs in
+    ''' the module's domain: the folder's files go into the archive; a missing folder ends its task
+    ''' in error with the reason in the step's log.
+    ''' </summary>
+    <MariaDbFact>
+    Public Sub CompressFilesStep_ArchivesTheFolderOrEndsInErrorWithoutIt()
+        PrepareDatabase()
+        Dim moduleDomain = CType(AppDomainManager.CreateInstanceAndUnwrap("TaskScheduler", GetType(ModuleDomainSettings).Assembly.GetName().Name, GetType(ModuleDomainSettings).FullName), ModuleDomainSettings)
+        moduleDomain.Use(Utility.AppSettings)
+        Dim folder = Path.Combine(Path.GetTempPath(), $"solneza-scheduler-{Guid.NewGuid():N}")
+        Dim source = Path.Combine(folder, "files")
+        Directory.CreateDirectory(source)
+        Dim scheduler As New SolneZa.TaskScheduler.Service()
+        Try
+            File.WriteAllText(Path.Combine(source, "a.txt"), "a")
+            File.WriteAllText(Path.Combine(source, "b.txt"), "b")
+            Dim taskId = CreateCompressTask(source, folder)
+            Dim missingTaskId = CreateCompressTask(Path.Combine(folder, "missing"), folder)
+            scheduler.Start()
+
+            Assert.Equal(TaskStatus.Completed, WaitForEnd(taskId).Status)
+            Dim entries As New List(Of String)
+            Using tar As New TarInputStream(File.OpenRead(Path.Combine(folder, "files.tar")), Text.Encoding.UTF8)
+                Dim entry = tar.GetNextEntry()
+                Do While entry IsNot Nothing
+                    entries.Add(entry.Name)
+                    entry = tar.GetNextEntry()
+                Loop
+            End Using
+            Assert.Equal({"files/a.txt", "files/b.txt"}, entries.OrderBy(Function(e) e))
+
+            Assert.Equal(TaskStatus.TaskError, WaitForEnd(missingTaskId).Status)
+            Assert.Contains("No files found to compress", New TaskStep(missingTaskId, 1).LogText)
+        Finally
+            scheduler.Stop()
+            Directory.Delete(folder, True)
         End Try
     End Sub
 
