@@ -4,11 +4,12 @@
 # settings files), then starts the service manager (Monitor.exe) and every component that the
 # database enables for this server through the monitor's own component start,
 #   SolneZa-MonitorService.exe -504761877=<ModuleId> -504761858=<ComponentId>
-# (the two switches are read under hidden names; these are their stand-in texts). Logs and pid
-# files go to .run/.
+# (the two switches are read under hidden names; these are their stand-in texts), and the web host
+# (SolneZa-WebHost.exe) for each of the two sites that nothing answers on. Logs and pid files go
+# to .run/.
 #
 #   ./run.sh          start
-#   ./run.sh stop     stop the components, the service manager and MariaDB
+#   ./run.sh stop     stop the components, the sites, the service manager and MariaDB
 #
 # Settings (environment): SOLNEZA_PORT (control panel port, 8080), SOLNEZA_DB_PORT (3306: the port
 # the settings files name).
@@ -110,6 +111,16 @@ while read -r module component; do
     start "component-${module//[^A-Za-z0-9]/}-$component" SolneZa-MonitorService.exe "-504761877=$module" "-504761858=$component"
     sleep 2
 done
+# The sites: the monitor's own start of them ends in hidden code, so each one that nothing answers
+# on is started as WebHostServiceBase.StartWebServerLinux starts it on Mono, the control panel
+# (../web) on SOLNEZA_PORT and the monitor's site (../monitor) on the port of this server's row.
+site() { # folder under deploy, port
+    (exec 3<>"/dev/tcp/127.0.0.1/$2") 2>/dev/null ||
+        start "site-$1" SolneZa-WebHost.exe "$2" "../$1" "-app-dir=$BIN" "-lockfile=$BIN/site-$1.lock"
+}
+MONITOR_PORT=$($DB -e "SELECT StandardPort FROM TCAServer WHERE ServerId = 1")
+site web "$SOLNEZA_PORT"
+site monitor "$MONITOR_PORT"
 
 sleep 15
 echo
@@ -121,7 +132,8 @@ done
 echo
 echo "Control panel: http://localhost:$SOLNEZA_PORT/"
 if ! (exec 3<>"/dev/tcp/127.0.0.1/$SOLNEZA_PORT") 2>/dev/null; then
-    echo "  (not answering: the monitor's own start of its web sites is hidden code; see .run/logs)"
+    echo "  (not answering; see .run/logs)"
 fi
 echo "Login: admin / Admin123!"
+echo "The monitor's web services: http://localhost:$MONITOR_PORT/Monitor/{Standard,GameHosting}/*.asmx"
 echo "Logs: .run/logs. Stop with: ./run.sh stop"

@@ -12,10 +12,23 @@ Public NotInheritable Class MonitorConfiguration
     Private Shared _status As ServiceStatus = ServiceStatus.Unknown
     Private Shared _masterServerId As Integer = 0
     Private Shared _thisServer As Objects.Server
+    Private Shared _thisServerId As Integer?
 
     Public Shared Event MonitorStatusChanged(sender As Object, e As MonitorStatusChangedEventArgs)
 
+    ''' <summary>
+    ''' This server's id: as the monitor sets it; where nothing has set it (the monitor's web site),
+    ''' the site setting that 221 MonitorWebService writes under a hidden name (its stand-in text).
+    ''' </summary>
     Public Shared Property ThisServerId As Integer
+        Get
+            If _thisServerId.HasValue Then Return _thisServerId.Value
+            Return CInt(Val(Utility.AppSettings("159423045")))
+        End Get
+        Set(value As Integer)
+            _thisServerId = value
+        End Set
+    End Property
 
     Public Shared Property MonitorMode As MonitorMode
 

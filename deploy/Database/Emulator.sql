@@ -1686,6 +1686,15 @@ CREATE TABLE `GameHosting_LocalServers` (
   `app_data` MEDIUMTEXT NULL
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
+CREATE TABLE `GameHosting_Services` (
+  `GameId` INT NULL,
+  `ConnectionInfo` TEXT NULL,
+  `LocalServerId` INT NULL,
+  `RemoteServerId` INT NULL,
+  `ServerId` INT NULL,
+  `app_data` MEDIUMTEXT NULL
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
 CREATE TABLE `gameserver` (
   `serviceId` INT NOT NULL,
   `overrideStartupCmdLine` INT NULL,

@@ -161,6 +161,41 @@ Public Class GameServiceTests
         Assert.ThrowsAny(Of Exception)(Function() proxy.GetStatus(911))
     End Sub
 
+    ''' <summary>
+    ''' The monitor's site (a copy of deploy/monitor) for server 1, reached as the control panel
+    ''' reaches it: the game-hosting port check (219) and the service manager's start and stop (220).
+    ''' </summary>
+    <MariaDbFact>
+    Public Sub MonitorSite_ChecksPortsAndStartsAndStopsAService()
+        Dim port As Integer = GameServerFixture.FreePort()
+        Dim gameFolder As String = _fixture.CreateService(914, port)
+        SolneZa.SDK.Remote.ServiceManager.GetInstance().Install(914)
+        UseApplicationDatabase("solneza_web_services_tests")
+        Using site As New ShippedSite("monitor", CStr(Utility.AppSettings("ConnectionString")))
+            ' The service manager's port file and running mark in the monitor's folder, the site's working folder.
+            File.Copy(Path.Combine(_fixture.Root, "Monitor.exe.service"), "Monitor.exe.service")
+            File.WriteAllText("TcaMonitor.active", String.Empty)
+            MonitorConfiguration.ThisServerId = 1
+            Dim db = DatabaseManager.CreateDatabaseManager()
+            Try
+                db.ExecuteNonQuery($"UPDATE TCAServer SET StandardPort = {site.Port} WHERE ServerId = 1")
+                db.ExecuteNonQuery("DELETE FROM gsp_Services WHERE ServiceId = 914")
+                db.ExecuteNonQuery("INSERT INTO gsp_Services (ServiceId, ServerId, UserId, GameId) VALUES (914, 1, 1, 1)")
+            Finally
+                db.Disconnect()
+            End Try
+            Dim utilities = New SolneZa.GameHosting.SDK.Objects.Server(1).GameHostingUtilitiesService
+            Dim service As New SolneZa.SDK.Objects.Service(914)
+
+            Assert.True(utilities.IsPortAvailable(SolneZa.GameHosting.SDK.Objects.UniquePorts.Server, "127.0.0.1", port))
+            Assert.Equal(ServiceStatus.Running, service.Start("test", "tester", String.Empty).ServiceStatus)
+            Assert.True(GameServerFixture.WaitFor(Function() ReadLog(gameFolder).Contains("started on 127.0.0.1:" & port)))
+            Assert.False(utilities.IsPortAvailable(SolneZa.GameHosting.SDK.Objects.UniquePorts.Server, "127.0.0.1", port))
+            Assert.Equal(ServiceStatus.Stopped, service.Stop("test", "tester", String.Empty).ServiceStatus)
+            Assert.Contains("Server stopped", ReadLog(gameFolder))
+        End Using
+    End Sub
+
     ''' <summary>A SOAP request to the monitor's web services, from a worker request of this (unsigned) assembly as the monitor's own web host makes it.</summary>
     Private Class SoapRequest
         Inherits SimpleWorkerRequest
