@@ -57,7 +57,7 @@ PROJECTS=(236_part/src/App.vbproj 236_part/src/WebHost/WebHost.vbproj 236_part/s
           214_SolneZaGameHostingAutomation/src/SolneZaGameHostingAutomation.vbproj
           220_SolneZaMonitorStandardWebService/src/SolneZaMonitorStandardWebService.vbproj
           219_SolneZaMonitorGameHostingWebServ/src/SolneZaMonitorGameHostingWebServ.vbproj
-          210_MonitorWebBase/src/MonitorWebBase.vbproj 148_ASP/src/App.vbproj 001_ASP/src/App.vbproj 237_My/src/App.vbproj
+          210_MonitorWebBase/src/MonitorWebBase.vbproj 148_ASP/src/App.vbproj 001_ASP/src/App.vbproj 021_ASP/src/App.csproj 237_My/src/App.vbproj
           238_part/src/ProxyHost.csproj)
 for p in "${PROJECTS[@]}"; do
     [ -f "$p" ] || continue
