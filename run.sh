@@ -116,8 +116,9 @@ done
 # The sites: the monitor's own start of them ends in hidden code, so each one that nothing answers
 # on is started as WebHostServiceBase.StartWebServerLinux starts it on Mono, the control panel
 # (../web) on SOLNEZA_PORT and the monitor's site (../monitor) on the port of this server's row.
+answers() { (exec 3<>"/dev/tcp/127.0.0.1/$1") 2>/dev/null; }
 site() { # folder under deploy, port
-    (exec 3<>"/dev/tcp/127.0.0.1/$2") 2>/dev/null ||
+    answers "$2" ||
         start "site-$1" SolneZa-WebHost.exe "$2" "../$1" "-app-dir=$BIN" "-lockfile=$BIN/site-$1.lock"
 }
 MONITOR_PORT=$($DB -e "SELECT StandardPort FROM TCAServer WHERE ServerId = 1")
@@ -133,7 +134,7 @@ for f in "$PIDS"/*.pid; do
 done
 echo
 echo "Control panel: http://localhost:$SOLNEZA_PORT/"
-if ! (exec 3<>"/dev/tcp/127.0.0.1/$SOLNEZA_PORT") 2>/dev/null; then
+if ! answers "$SOLNEZA_PORT"; then
     echo "  (not answering; see .run/logs)"
 fi
 echo "Login: admin / Admin123!"

@@ -175,7 +175,7 @@ Public Class TeamSpeakServerDetails
         End If
         server.ServiceId = If(CheckBoxTeamSpeakService.Checked, SaveService(server), 0)
         If server.Save() Then
-            ShowSdkMessage(SolneZa.GameHosting.SDK.Resources.Objects.TeamSpeakServer.Message_Saved)
+            Message.ShowMessage(SolneZa.GameHosting.SDK.Resources.Objects.TeamSpeakServer.Message_Saved)
         End If
     End Sub
 
@@ -195,10 +195,5 @@ Public Class TeamSpeakServerDetails
         service.Save()
         Return service.ServiceId
     End Function
-
-    ''' <summary>Shows the SDK's message on the tool bar.</summary>
-    Private Sub ShowSdkMessage(text As String)
-        If text IsNot Nothing Then Message.ShowMessage(text)
-    End Sub
 
 End Class
