@@ -149,9 +149,11 @@ namespace SolneZa.SDK.Scripting.Engines
 
                     // Script Shared
                     powerShell.AddScript($". $ScriptShared").Invoke();
+                    powerShell.Commands.Clear();
 
                     // Script Cleanup
                     powerShell.AddScript($"\"\" > $ScriptShared").Invoke();
+                    powerShell.Commands.Clear();
 
                     // Set Script
                     powerShell.AddScript(powerShellScript);
