@@ -269,6 +269,13 @@ namespace Weldatia.Net
     				// still disposed.
     				if (disposing)
     				{
+    					if (m_listensocket != null)
+    					{
+    						m_state = States.Stopping;
+    						m_listensocket.Close();
+    						m_state = States.Stopped;
+    					}
+
     					foreach (FtpSession fs in m_sessions)
     					{
     						try
