@@ -327,6 +327,29 @@ namespace Weldatia.Net
             }
             catch 
             {
+                try { Reply(451); }
+                catch { }
+
+                try { OnClientLogout(); }
+                catch { }
+
+                try { SetState(States.Disconnected); }
+                catch { }
+
+                if (_cmdSock != null)
+                {
+                    try { _cmdSock.Close(); }
+                    catch { }
+                }
+
+                if (_passiveSock != null)
+                {
+                    try { _passiveSock.Close(); }
+                    catch { }
+                }
+
+                _passiveSock = null;
+                _cmdSock = null;
             }
         }
 
@@ -466,6 +489,7 @@ namespace Weldatia.Net
                 // Your only choices are RNTO and QUIT - pick again
                 Reply(500);
                 _renameFilename = string.Empty;
+                return;
             }
 
             string test = command.ToUpper();
@@ -1009,9 +1033,11 @@ namespace Weldatia.Net
                 return;
             }
 
+            Socket listenSock = _passiveSock;
             try
             {
-                _passiveSock = _passiveSock.Accept();
+                _passiveSock = listenSock.Accept();
+                listenSock.Close();
             }
             catch
             {
@@ -1473,7 +1499,7 @@ namespace Weldatia.Net
                             if (remaining <= (ulong)bytes)
                             {
                                 Reply(451);
-                                break;
+                                return;
                             }
 
                             remaining -= (ulong)bytes;
@@ -1745,8 +1771,15 @@ namespace Weldatia.Net
                 return;
             }
 
-            File.Delete(filePath);
-            Reply(250);
+            try
+            {
+                File.Delete(filePath);
+                Reply(250);
+            }
+            catch (Exception ex)
+            {
+                Reply(550, ex.Message);
+            }
         }
 
         private void OnXmkd(string parms)
