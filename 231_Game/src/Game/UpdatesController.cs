@@ -59,6 +59,7 @@ namespace Game
         }
 
         
+        [HttpPost]
         public ActionResult InstallUpdate(int id, int updateId)
         {
             EnforceFeaturePermission("Updates");
