@@ -28,7 +28,7 @@ namespace SolneZa.Web.MVC.Settings.Controllers
         }
 
         [Route("_CompanyInfo")]
-        [HttpPost, ValidateInput(false)]
+        [HttpPost, ValidateAntiForgeryToken, ValidateInput(false)]
         public ActionResult _CompanyInfo(CompanyInfoModel model)
         {
             if (ModelState.IsValid)
