@@ -92,13 +92,13 @@ internal sealed class ProxyHost
         {
             var certPath = Environment.GetEnvironmentVariable("SOLNEZAPROXY_CERTIFICATE");
 
-            if (!string.IsNullOrEmpty(certPath) && File.Exists($"{Path.GetFileNameWithoutExtension(certPath)}.pfx"))
+            if (!string.IsNullOrEmpty(certPath) && File.Exists(Path.ChangeExtension(certPath, ".pfx")))
             {
-                explicitEndPoint.GenericCertificate = new X509Certificate2(Path.GetFullPath($"{Path.GetFileNameWithoutExtension(certPath)}.pfx"));
+                explicitEndPoint.GenericCertificate = new X509Certificate2(Path.GetFullPath(Path.ChangeExtension(certPath, ".pfx")));
             }
             else
             {
-                var certPath2 = string.Format("var/www/.kestrel/https/{0}.pfx", explicitPort);
+                var certPath2 = string.Format("/var/www/.kestrel/https/{0}.pfx", explicitPort);
 
                 if (!File.Exists(certPath2))
                 {

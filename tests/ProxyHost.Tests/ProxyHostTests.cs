@@ -30,18 +30,16 @@ namespace SolneZa.Tests
             }
         }
 
-        // The proxy, started as its own program, makes its certificate from the .pem with openssl,
-        // takes TLS on SOLNEZAPROXY_PORT and sends the request on to the HTTP site at
+        // The proxy, started as its own program, reads its certificate from the .pfx that
+        // SOLNEZAPROXY_CERTIFICATE names in another folder than the one it starts in, takes TLS on SOLNEZAPROXY_PORT and sends the request on to the HTTP site at
         // SOLNEZAPROXY_HOSTNAME:SOLNEZAPROXY_FORWARD_PORT with the forwarded-IP and protocol headers.
         [Fact]
         public async Task ForwardsTlsRequestToSiteWithForwardedHeaders()
         {
             string directory = Path.Combine(Path.GetTempPath(), "proxyhost-" + Guid.NewGuid().ToString("N"));
-            Directory.CreateDirectory(Path.Combine(directory, ".kestrel/https"));
-            Directory.CreateDirectory(Path.Combine(directory, "var/www/.kestrel/https"));
+            Directory.CreateDirectory(Path.Combine(directory, "certs"));
             Run("/usr/bin/openssl", "req -x509 -newkey rsa:2048 -nodes -subj /CN=localhost -days 2 -keyout key.pem -out cert.pem", directory);
-            File.WriteAllText(Path.Combine(directory, ".kestrel/https/SolneZaXsp.ReverseProxy.dll.pem"),
-                File.ReadAllText(Path.Combine(directory, "cert.pem")) + File.ReadAllText(Path.Combine(directory, "key.pem")));
+            Run("/usr/bin/openssl", "pkcs12 -export -in cert.pem -inkey key.pem -out certs/site.pfx -certpbe PBE-SHA1-3DES -keypbe PBE-SHA1-3DES -macalg sha1 -passout pass:", directory);
 
             int proxyPort = FreePort();
             int sitePort = FreePort();
@@ -55,7 +53,7 @@ namespace SolneZa.Tests
             info.EnvironmentVariables["SOLNEZAPROXY_PORT"] = proxyPort.ToString();
             info.EnvironmentVariables["SOLNEZAPROXY_HOSTNAME"] = "localhost";
             info.EnvironmentVariables["SOLNEZAPROXY_FORWARD_PORT"] = sitePort.ToString();
-            info.EnvironmentVariables.Remove("SOLNEZAPROXY_CERTIFICATE");
+            info.EnvironmentVariables["SOLNEZAPROXY_CERTIFICATE"] = Path.Combine(directory, "certs", "site.pfx");
             Process proxy = Process.Start(info);
             try
             {
