@@ -42,6 +42,7 @@ namespace Task
             return View(Model);
         }
 
+        [HttpPost]
         public ActionResult CancelTask(int taskid)
         {
             SolneZa.TaskScheduler.SDK.Objects.Task Task = new SolneZa.TaskScheduler.SDK.Objects.Task(taskid);
@@ -78,6 +79,7 @@ namespace Task
             });
         }
 
+        [HttpPost]
         public ActionResult StartTask(int taskid)
         {
             SolneZa.TaskScheduler.SDK.Objects.Task Task = new SolneZa.TaskScheduler.SDK.Objects.Task(taskid);
