@@ -5,7 +5,7 @@ Imports System.Text
 Imports System.Xml
 
 Friend NotInheritable Class RarArchive
-    Implements IDisposable, k
+    Implements IDisposable, IArchiveReader
 
 
 #Region "Native Methods"
@@ -84,8 +84,8 @@ Friend NotInheritable Class RarArchive
     ''' The events are private and are reached only through the Add and Remove handler methods
     ''' below.
     ''' </summary>
-    Private Event Progress As k.b
-    Private Event FileProcessed As k.a
+    Private Event Progress As IArchiveReader.ExtractFileWithStreamEventHandler
+    Private Event FileProcessed As IArchiveReader.ExtractFileEventHandler
 
     Private disposedValue As Boolean = False
 
@@ -673,28 +673,28 @@ Friend NotInheritable Class RarArchive
         Return _ThrowOnError
     End Function
 
-    Public Sub SetThrowOnError(ByVal value As Boolean) Implements k.jqWa
+    Public Sub SetThrowOnError(ByVal value As Boolean) Implements IArchiveReader.SetThrowOnError
         _ThrowOnError = value
     End Sub
 
-    Public Sub AddProgressHandler(ByVal handler As k.b) Implements k.kqWa
+    Public Sub AddProgressHandler(ByVal handler As IArchiveReader.ExtractFileWithStreamEventHandler) Implements IArchiveReader.AddProgressHandler
         AddHandler Progress, handler
     End Sub
 
-    Public Sub RemoveProgressHandler(ByVal handler As k.b) Implements k.kqWb
+    Public Sub RemoveProgressHandler(ByVal handler As IArchiveReader.ExtractFileWithStreamEventHandler) Implements IArchiveReader.RemoveProgressHandler
         RemoveHandler Progress, handler
     End Sub
 
-    Public Sub AddFileProcessedHandler(ByVal handler As k.a) Implements k.kqWa
+    Public Sub AddFileProcessedHandler(ByVal handler As IArchiveReader.ExtractFileEventHandler) Implements IArchiveReader.AddFileProcessedHandler
         AddHandler FileProcessed, handler
     End Sub
 
-    Public Sub RemoveFileProcessedHandler(ByVal handler As k.a) Implements k.kqWb
+    Public Sub RemoveFileProcessedHandler(ByVal handler As IArchiveReader.ExtractFileEventHandler) Implements IArchiveReader.RemoveFileProcessedHandler
         RemoveHandler FileProcessed, handler
     End Sub
 
     Private Sub OnProgress(ByVal total As Long, ByVal current As Long, ByRef result As ProgressResult)
-        Dim args As New q(total, current)
+        Dim args As New ExtractProgressEventArgs(total, current)
         RaiseEvent Progress(Me, args)
         ' Only a cancel request changes result. Otherwise the caller's initial Proceed is kept.
         If args.jd() Then
@@ -703,7 +703,7 @@ Friend NotInheritable Class RarArchive
     End Sub
 
     Private Sub OnFileProcessed(ByVal file As FileEntry)
-        RaiseEvent FileProcessed(Me, New p(file.Name))
+        RaiseEvent FileProcessed(Me, New ExtractFileEventArgs(file.Name))
     End Sub
 
     ''' <summary>
@@ -767,7 +767,7 @@ Friend NotInheritable Class RarArchive
     ''' <summary>
     ''' vdir is assigned only here, and listFiles uses it for every permission check.
     ''' </summary>
-    Public Function ExtractArchive(ByVal targetPath As String, ByVal vdir As SolneZa.SDK.VirtualFileSystem.VirtualDirectory) As Boolean Implements k.kqWa
+    Public Function ExtractArchive(ByVal targetPath As String, ByVal vdir As SolneZa.SDK.VirtualFileSystem.VirtualDirectory) As Boolean Implements IArchiveReader.ExtractArchive
         Me.vdir = vdir
         Return ExtractAll(targetPath)
     End Function
@@ -1281,14 +1281,14 @@ Friend NotInheritable Class RarArchive
         GC.SuppressFinalize(Me)
     End Sub
 
-    Public Function GetLimit() As Long Implements k.kqWb
+    Public Function GetLimit() As Long Implements IArchiveReader.GetLimit
         Return 0
     End Function
 
-    Public Sub SetLimit(ByVal value As Long) Implements k.kqWa
+    Public Sub SetLimit(ByVal value As Long) Implements IArchiveReader.SetLimit
     End Sub
 
-    Public Function GetFileListXml() As String Implements k.kqWa
+    Public Function GetFileListXml() As String Implements IArchiveReader.GetFileListXml
         Dim fileName As String
         Dim crc As String
         Try

@@ -13,7 +13,7 @@ Imports SolneZa.SDK.Misc.Compression
 ''' CreateArchiveFile events, and AbortOnException chooses between rethrowing and logging.
 ''' </summary>
 Partial Friend NotInheritable Class TarManager
-    Implements k, j, IDisposable
+    Implements IArchiveReader, IArchiveWriter, IDisposable
 
     Private _abortOnException As Boolean
     Private _hasTotalUncompressedSize As Boolean
@@ -22,15 +22,15 @@ Partial Friend NotInheritable Class TarManager
     Private _maximumBytesPerSecond As Long = 0
     Private _compressionLevel As Integer = 5
     Private _disposed As Boolean = False
-    Public Event ExtractFile As k.a Implements k.ExtractFile
-    Public Event ExtractFileWithStream As k.b Implements k.ExtractFileWithStream
-    Public Event CreateArchiveFile As j.a Implements j.CreateArchiveFile
-    Public Event CreateArchiveFileWithStream As j.b Implements j.CreateArchiveFileWithStream
+    Public Event ExtractFile As IArchiveReader.ExtractFileEventHandler Implements IArchiveReader.ExtractFile
+    Public Event ExtractFileWithStream As IArchiveReader.ExtractFileWithStreamEventHandler Implements IArchiveReader.ExtractFileWithStream
+    Public Event CreateArchiveFile As IArchiveWriter.CreateArchiveFileEventHandler Implements IArchiveWriter.CreateArchiveFile
+    Public Event CreateArchiveFileWithStream As IArchiveWriter.CreateArchiveFileWithStreamEventHandler Implements IArchiveWriter.CreateArchiveFileWithStream
 
     ''' <summary>
     ''' Retrieve the current Gzip compression level
     ''' </summary>
-    Public Property CompressionLevel() As Integer Implements j.CompressionLevel
+    Public Property CompressionLevel() As Integer Implements IArchiveWriter.CompressionLevel
         Get
             ' A ".tar" name reports level 0 and a range of 0 to 0, so the setter accepts only 0.
             ' Other names accept 1 to 9. A Nothing filename throws here.
@@ -54,7 +54,7 @@ Partial Friend NotInheritable Class TarManager
     ''' <summary>
     ''' Maximum Gzip compression level
     ''' </summary>
-    Public ReadOnly Property CompressionLevelMaxValue() As Integer Implements j.CompressionLevelMaxValue
+    Public ReadOnly Property CompressionLevelMaxValue() As Integer Implements IArchiveWriter.CompressionLevelMaxValue
         Get
             If _filename.EndsWith(".tar", StringComparison.InvariantCultureIgnoreCase) Then
                 Return 0
@@ -67,7 +67,7 @@ Partial Friend NotInheritable Class TarManager
     ''' <summary>
     ''' Minimum Gzip compression level
     ''' </summary>
-    Public ReadOnly Property CompressionLevelMinValue() As Integer Implements j.CompressionLevelMinValue
+    Public ReadOnly Property CompressionLevelMinValue() As Integer Implements IArchiveWriter.CompressionLevelMinValue
         Get
             If _filename.EndsWith(".tar", StringComparison.InvariantCultureIgnoreCase) Then
                 Return 0
@@ -127,7 +127,7 @@ Partial Friend NotInheritable Class TarManager
 
             ' Reports the path relative to the root. Example: "/r/a/b" with root "/r" is reported
             ' as "a/b".
-            RaiseEvent ExtractFile(Me, New p(iFolderList(I).Replace(rootfolder, String.Empty).TrimStart(Misc.FileSystem.GetOperatingSystemDirectorySeparator(Server.GetCurrentOperatingSystem()))))
+            RaiseEvent ExtractFile(Me, New ExtractFileEventArgs(iFolderList(I).Replace(rootfolder, String.Empty).TrimStart(Misc.FileSystem.GetOperatingSystemDirectorySeparator(Server.GetCurrentOperatingSystem()))))
         Next
     End Sub
 
@@ -136,7 +136,7 @@ Partial Friend NotInheritable Class TarManager
     ''' </summary>
     ''' <param name="rootPath">Path on the filesystem to extract archive</param>
     ''' <returns>Boolean - Based on archive extraction</returns>
-    Public Function DECOMPRESSARCHIVE(ByVal rootPath As String, ByVal virtualDirectory As VirtualFileSystem.VirtualDirectory) As Boolean Implements k.kqWa
+    Public Function DECOMPRESSARCHIVE(ByVal rootPath As String, ByVal virtualDirectory As VirtualFileSystem.VirtualDirectory) As Boolean Implements IArchiveReader.ExtractArchive
         ' Extracts every non-symlink entry under rootPath. Each entry must resolve inside rootPath
         ' and pass the virtualDirectory permission checks. Returns True only after all entries are
         ' processed.
@@ -234,7 +234,7 @@ Partial Friend NotInheritable Class TarManager
                                         Linux.SetPermission(vsDir, entry.TarHeader.Mode)
                                     End If
 
-                                    RaiseEvent ExtractFile(Me, New p(entry.Name))
+                                    RaiseEvent ExtractFile(Me, New ExtractFileEventArgs(entry.Name))
                                 Else
                                     '' Find relative directory and filename
                                     Dim directoryName As String = entry.Name.Replace(ForwardSlash, System.IO.Path.DirectorySeparatorChar).Replace(ReverseSlash, System.IO.Path.DirectorySeparatorChar)
@@ -269,7 +269,7 @@ Partial Friend NotInheritable Class TarManager
                                     End If
 
 
-                                    RaiseEvent ExtractFileWithStream(Me, New q(entry.Size, entry.Size))
+                                    RaiseEvent ExtractFileWithStream(Me, New ExtractProgressEventArgs(entry.Size, entry.Size))
                                     ' Write directly to disk
                                     Using newFile As FileStream = New FileStream(vsEntry, FileMode.Create)
                                         ' FileMode.Create overwrites any file already at this
@@ -278,7 +278,7 @@ Partial Friend NotInheritable Class TarManager
                                         newFile.Close()
                                     End Using
 
-                                    RaiseEvent ExtractFile(Me, New p(entry.Name))
+                                    RaiseEvent ExtractFile(Me, New ExtractFileEventArgs(entry.Name))
                                     '' Apply permissions
                                     If isLinux AndAlso (entry.TarHeader.Mode > 0) Then
                                         ' The mode is applied after the contents are written and
@@ -324,7 +324,7 @@ Partial Friend NotInheritable Class TarManager
     ''' <param name="rootPath">The path to the root files and folders to archive</param>
     ''' <param name="files">An optional array of files/folders to be included in the archive.  Pass Nothing to insert all files/folder from the root path.</param>  
     ''' <returns>Boolean: True = Success, False = Errors</returns>  
-    Public Function CREATEARCHIVE(ByVal rootPath As String, ByVal files() As String, ByVal virtualDirectory As VirtualFileSystem.VirtualDirectory) As Boolean Implements j.jqWa
+    Public Function CREATEARCHIVE(ByVal rootPath As String, ByVal files() As String, ByVal virtualDirectory As VirtualFileSystem.VirtualDirectory) As Boolean Implements IArchiveWriter.CreateArchive
         ' Builds a sorted list of relative file paths and totals their sizes, then writes them
         ' into a tar that may be gzip- or bzip2-compressed. Returns False after a logged error.
         Try
@@ -433,7 +433,7 @@ Partial Friend NotInheritable Class TarManager
                             If virtualDirectory.CanReadFile(fiAppFile.FullName) = False Then Throw New SolneZa.SDK.Security.SecurityException(String.Format("Access denied to {0}. {1}", fiAppFile.Name, SolneZa.SDK.Resources.GlobalMessages.Message_AccessDenied))
 
                             '' Start file event
-                            RaiseEvent CreateArchiveFileWithStream(Me, New m(fiAppFile.Length, fiAppFile.Length))
+                            RaiseEvent CreateArchiveFileWithStream(Me, New CreateArchiveProgressEventArgs(fiAppFile.Length, fiAppFile.Length))
                             LogManager.WriteDebug("Reading File: {0} ({1})", fiAppFile.FullName, Misc.FileSystem.GetFileSizeFromBytes(fiAppFile.Length))
 
                             '' Start reading the file
@@ -454,7 +454,7 @@ Partial Friend NotInheritable Class TarManager
                                 dataStream.Dispose()
                             End Using
 
-                            RaiseEvent CreateArchiveFile(Me, New l(fiAppFile.Name))
+                            RaiseEvent CreateArchiveFile(Me, New CreateArchiveFileEventArgs(fiAppFile.Name))
                         End If
                     Next
                     bzip2Output.Close()
@@ -470,7 +470,7 @@ Partial Friend NotInheritable Class TarManager
                             If virtualDirectory.CanReadFile(fiAppFile.FullName) = False Then Throw New SolneZa.SDK.Security.SecurityException(String.Format("Access denied to {0}. {1}", fiAppFile.Name, SolneZa.SDK.Resources.GlobalMessages.Message_AccessDenied))
 
                             '' Start file event
-                            RaiseEvent CreateArchiveFileWithStream(Me, New m(fiAppFile.Length, fiAppFile.Length))
+                            RaiseEvent CreateArchiveFileWithStream(Me, New CreateArchiveProgressEventArgs(fiAppFile.Length, fiAppFile.Length))
                             LogManager.WriteDebug("Reading File: {0} ({1})", fiAppFile.FullName, Misc.FileSystem.GetFileSizeFromBytes(fiAppFile.Length))
 
                             '' Start reading the file
@@ -491,7 +491,7 @@ Partial Friend NotInheritable Class TarManager
                                 dataStream.Dispose()
                             End Using
 
-                            RaiseEvent CreateArchiveFile(Me, New l(fiAppFile.Name))
+                            RaiseEvent CreateArchiveFile(Me, New CreateArchiveFileEventArgs(fiAppFile.Name))
                         End If
                     Next
 
@@ -513,7 +513,7 @@ Partial Friend NotInheritable Class TarManager
                         If fiAppFile.Exists Then
                             If virtualDirectory.CanReadFile(fiAppFile.FullName) = False Then Throw New SolneZa.SDK.Security.SecurityException(String.Format("Access denied to {0}. {1}", fiAppFile.Name, SolneZa.SDK.Resources.GlobalMessages.Message_AccessDenied))
 
-                            RaiseEvent CreateArchiveFileWithStream(Me, New m(fiAppFile.Length, fiAppFile.Length))
+                            RaiseEvent CreateArchiveFileWithStream(Me, New CreateArchiveProgressEventArgs(fiAppFile.Length, fiAppFile.Length))
                             LogManager.WriteDebug("Reading File: {0} ({1})", fiAppFile.FullName, Misc.FileSystem.GetFileSizeFromBytes(fiAppFile.Length))
                             ' Create new tar entry
                             Dim entry As TarEntry
@@ -562,7 +562,7 @@ Partial Friend NotInheritable Class TarManager
                             tarOutput.WriteEntry(entry, True)
 
                             ' The event carries the final entry name after renaming.
-                            RaiseEvent CreateArchiveFile(Me, New l(entry.Name))
+                            RaiseEvent CreateArchiveFile(Me, New CreateArchiveFileEventArgs(entry.Name))
                         End If
                     Next
 
@@ -584,7 +584,7 @@ Partial Friend NotInheritable Class TarManager
     ''' Create an XML file from archive in memory.  
     ''' </summary>
     ''' <returns>String containing XML content</returns>
-    Public Function CreateXML() As String Implements k.kqWa
+    Public Function CreateXML() As String Implements IArchiveReader.GetFileListXml
         ' Lists file entries, skipping directory entries, with name, size and CRC-32. Returns the
         ' XML text, or an empty string after a logged error.
         Dim decompressedStream As Stream = Nothing
@@ -730,7 +730,7 @@ Partial Friend NotInheritable Class TarManager
     ''' <summary>
     ''' Maximum number of bytes to read/update per second.  Set to zero to disable throttling.
     ''' </summary>
-    Public Property MaximumBytesPerSecond As Long Implements k.MaximumBytesPerSecond
+    Public Property MaximumBytesPerSecond As Long Implements IArchiveReader.MaximumBytesPerSecond
         Get
             Return _maximumBytesPerSecond
         End Get
@@ -743,7 +743,7 @@ Partial Friend NotInheritable Class TarManager
     ''' When True, errors are rethrown. When False, they are logged and the method returns False or
     ''' an empty string.
     ''' </summary>
-    Public Property AbortOnException As Boolean Implements k.AbortOnException, j.AbortOnException
+    Public Property AbortOnException As Boolean Implements IArchiveReader.AbortOnException, IArchiveWriter.AbortOnException
         Get
             Return _abortOnException
         End Get
@@ -756,13 +756,13 @@ Partial Friend NotInheritable Class TarManager
     ''' Only meaningful when HasTotalUncompressedSize is True. It is set by the most recent extract,
     ''' list or create call, and gzip or bzip2 reads leave the previous value.
     ''' </summary>
-    Public ReadOnly Property TotalUncompressedSize As Long Implements k.TotalUncompressedSize, j.TotalUncompressedSize
+    Public ReadOnly Property TotalUncompressedSize As Long Implements IArchiveReader.TotalUncompressedSize, IArchiveWriter.TotalUncompressedSize
         Get
             Return _totalUncompressedSize
         End Get
     End Property
 
-    Public ReadOnly Property HasTotalUncompressedSize As Boolean Implements k.HasTotalUncompressedSize, j.HasTotalUncompressedSize
+    Public ReadOnly Property HasTotalUncompressedSize As Boolean Implements IArchiveReader.HasTotalUncompressedSize, IArchiveWriter.HasTotalUncompressedSize
         Get
             Return _hasTotalUncompressedSize
         End Get
@@ -781,10 +781,10 @@ Partial Friend NotInheritable Class TarManager
         GC.SuppressFinalize(Me)
     End Sub
 
-    Public Sub SetPassword(ByVal password As String) Implements j.jqWa
+    Public Sub SetPassword(ByVal password As String) Implements IArchiveWriter.SetPassword
     End Sub
 
-    Public ReadOnly Property SupportsPassword As Boolean Implements j.SupportsPassword
+    Public ReadOnly Property SupportsPassword As Boolean Implements IArchiveWriter.SupportsPassword
         Get
             Return False
         End Get

@@ -158,8 +158,8 @@ Namespace Misc
             Using tar As New TarManager(_file)
                 tar.AbortOnException = ThrowException
                 tar.MaximumBytesPerSecond = ExtractSpeed
-                AddHandler tar.ExtractFileWithStream, Sub(sender As Object, e As q) OnExtractProgress(e.Current)
-                AddHandler tar.ExtractFile, Sub(sender As Object, e As p) OnExtractComplete(e.FileName)
+                AddHandler tar.ExtractFileWithStream, Sub(sender As Object, e As ExtractProgressEventArgs) OnExtractProgress(e.Current)
+                AddHandler tar.ExtractFile, Sub(sender As Object, e As ExtractFileEventArgs) OnExtractComplete(e.FileName)
                 Dim result As Boolean = tar.DECOMPRESSARCHIVE(destinationDirectory, virtualDirectory)
                 If tar.HasTotalUncompressedSize Then _totalSize = tar.TotalUncompressedSize
                 Return result
@@ -170,8 +170,8 @@ Namespace Misc
             Using tar As New TarManager(_file)
                 tar.AbortOnException = ThrowException
                 If Not String.IsNullOrEmpty(Password) Then tar.SetPassword(Password)
-                AddHandler tar.CreateArchiveFileWithStream, Sub(sender As Object, e As m) OnCompressProgress(e.Current)
-                AddHandler tar.CreateArchiveFile, Sub(sender As Object, e As l) OnCompressComplete(e.FileName)
+                AddHandler tar.CreateArchiveFileWithStream, Sub(sender As Object, e As CreateArchiveProgressEventArgs) OnCompressProgress(e.Current)
+                AddHandler tar.CreateArchiveFile, Sub(sender As Object, e As CreateArchiveFileEventArgs) OnCompressComplete(e.FileName)
                 Dim result As Boolean = tar.CREATEARCHIVE(rootDirectory, files, virtualDirectory)
                 If tar.HasTotalUncompressedSize Then _totalSize = tar.TotalUncompressedSize
                 Return result

@@ -1,31 +1,28 @@
 ''' <summary>
-''' Archive writer (TarManager): creates an archive from files.
+''' Archive reader (TarManager): extracts an archive and lists its entries as XML.
 ''' </summary>
-Friend Interface j
+Friend Interface IArchiveReader
 
-	Delegate Sub a(sender As Object, e As l)
-	Delegate Sub b(sender As Object, e As m)
+	Delegate Sub ExtractFileEventHandler(sender As Object, e As ExtractFileEventArgs)
+	Delegate Sub ExtractFileWithStreamEventHandler(sender As Object, e As ExtractProgressEventArgs)
 
-	Event CreateArchiveFile As a
-	Event CreateArchiveFileWithStream As b
+	Event ExtractFile As ExtractFileEventHandler
+	Event ExtractFileWithStream As ExtractFileWithStreamEventHandler
 
-	Property CompressionLevel As Integer
-	ReadOnly Property CompressionLevelMaxValue As Integer
-	ReadOnly Property CompressionLevelMinValue As Integer
+	Property MaximumBytesPerSecond As Long
 	Property AbortOnException As Boolean
 	ReadOnly Property TotalUncompressedSize As Long
 	ReadOnly Property HasTotalUncompressedSize As Boolean
-	ReadOnly Property SupportsPassword As Boolean
 
-	Function jqWa(rootPath As String, files As String(), virtualDirectory As VirtualFileSystem.VirtualDirectory) As Boolean
-	Sub jqWa(password As String)
+	Function ExtractArchive(rootPath As String, virtualDirectory As VirtualFileSystem.VirtualDirectory) As Boolean
+	Function GetFileListXml() As String
 
 End Interface
 
 ''' <summary>
-''' A file was added to the archive.
+''' An archive entry was extracted.
 ''' </summary>
-Friend NotInheritable Class l
+Friend NotInheritable Class ExtractFileEventArgs
 	Inherits EventArgs
 
 	Private ReadOnly _fileName As String
@@ -42,9 +39,9 @@ Friend NotInheritable Class l
 End Class
 
 ''' <summary>
-''' Progress of an archive creation in bytes.
+''' Progress of an extraction in bytes.
 ''' </summary>
-Friend NotInheritable Class m
+Friend NotInheritable Class ExtractProgressEventArgs
 	Inherits EventArgs
 
 	Private ReadOnly _total As Long
