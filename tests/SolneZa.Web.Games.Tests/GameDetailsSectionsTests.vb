@@ -3,7 +3,7 @@ Imports SolneZa.GameHosting.SDK.Objects
 
 Imports Web.GameHosting
 
-''' <summary>The game editor's sections (issue 23), each saved through its own object on the game.</summary>
+''' <summary>The game editor's sections, each saved through its own object on the game.</summary>
 Partial Public Class GamePagesTests
 
     ''' <summary>Opens the game in the editor (EditGame.aspx?gameid=) and returns its tool bar.</summary>

@@ -5,7 +5,7 @@ Imports SolneZa.SDK.Objects
 
 Imports Web.GameHosting
 
-''' <summary>The games pages (issue 15) saving to the panel's database (Emulator.sql on deploy/db.sh's MariaDB).</summary>
+''' <summary>The games pages saving to the panel's database (Emulator.sql on deploy/db.sh's MariaDB).</summary>
 Public Class GamePagesTests
     Implements IDisposable
 
