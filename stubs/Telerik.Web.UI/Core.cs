@@ -118,12 +118,14 @@ namespace Telerik.Web.UI
             return null;
         }
 
-        internal IEnumerable<T> Deep(Func<T, IEnumerable<T>> children)
+        internal IEnumerable<T> Deep(Func<T, IEnumerable<T>> children) => Deep(this, children);
+
+        private static IEnumerable<T> Deep(IEnumerable<T> items, Func<T, IEnumerable<T>> children)
         {
-            foreach (T item in this)
+            foreach (T item in items)
             {
                 yield return item;
-                foreach (T child in children(item)) yield return child;
+                foreach (T child in Deep(children(item), children)) yield return child;
             }
         }
     }
