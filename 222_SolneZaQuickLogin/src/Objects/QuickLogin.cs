@@ -68,7 +68,7 @@ namespace SolneZa.QuickLogin.Objects
                 GlobalSkipSecurityCheck = true;
                 var whereList = new WhereList("token", Encryption.EncryptString128Bit(token));
 
-                var obj = (QuickLogin)new QuickLogin().GetObjectList(whereList).Cast<QuickLogin>().FirstOrDefault();
+                var obj = new QuickLogin().GetObjectList(whereList).Cast<QuickLogin>().FirstOrDefault();
                 if (obj != null)
                 {
                     if (obj.IsValid)
