@@ -131,8 +131,8 @@ namespace Game
             }
 
             // The service is refused while a task is running on it (the processing flag) or while
-            // its stored status is -1.
-            if (((bool)service.CustomFields["__TCA:PROCESSING"]) || ((int)service.StatusFromDb.ServiceStatus == -1))
+            // its stored status is Unknown.
+            if (((bool)service.CustomFields["__TCA:PROCESSING"]) || (service.StatusFromDb.ServiceStatus == SolneZa.Interfaces.Server.ServiceStatus.Unknown))
             {
                 throw new ClientException(Resources.Game.ServiceMods.ModCantBeInstalled);
             }
@@ -306,7 +306,7 @@ namespace Game
                 throw new ClientException(SolneZa.SDK.Resources.GlobalMessages.Message_AccessDenied);
             }
 
-            if (((bool)service.CustomFields["__TCA:PROCESSING"]) || ((int)service.StatusFromDb.ServiceStatus == -1))
+            if (((bool)service.CustomFields["__TCA:PROCESSING"]) || (service.StatusFromDb.ServiceStatus == SolneZa.Interfaces.Server.ServiceStatus.Unknown))
             {
                 throw new ClientException(Resources.Game.ServiceMods.ModCantBeUninstalled);
             }
@@ -379,7 +379,7 @@ namespace Game
 
             var hasUninstallScripts = !mod.Scripts.Cast<GameScript>().Any(x => x.ServiceEvent == ServiceEvent.AfterModUninstall || x.ServiceEvent == ServiceEvent.BeforeModUninstall);
 
-            if (((bool)service.CustomFields["__TCA:PROCESSING"]) || ((int)service.StatusFromDb.ServiceStatus == -1))
+            if (((bool)service.CustomFields["__TCA:PROCESSING"]) || (service.StatusFromDb.ServiceStatus == SolneZa.Interfaces.Server.ServiceStatus.Unknown))
             {
                 throw new ClientException(Resources.Game.ServiceMods.ModCantBeUpdated);
             }
