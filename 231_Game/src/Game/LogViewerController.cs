@@ -82,7 +82,7 @@ namespace Game
             RemoteDownload remoteDownload;
 
             directorySecurity = Service.GetSelectedService().GetDirectorySecurityForCurrentUser();
-            var god = new VirtualDirectory(server.OperatingSystem, directorySecurity);
+            var virtualDirectory = new VirtualDirectory(server.OperatingSystem, directorySecurity);
 
             // "StreamConsole" is the placeholder FullName that GetGameLogs adds for the managed
             // console output. It is never encrypted, so it must be matched here before any attempt
@@ -131,7 +131,7 @@ namespace Game
                 {
                     // Ordinary log names were stored relative to the service root, so they are
                     // turned back into a real physical path under the user's directory security.
-                    fullName = god.CombineWithRealPhysicalPath(fullName);
+                    fullName = virtualDirectory.CombineWithRealPhysicalPath(fullName);
                 }
 
                 remoteDownload = new RemoteDownload(server)
@@ -160,13 +160,13 @@ namespace Game
         {
             EnforceFeaturePermission("LogViewer");
 
-            RemoteTail _;
+            RemoteTail remoteTail;
             Service service = Service.GetSelectedService();
             SolneZa.GameHosting.SDK.Objects.Game game = Game.GetSelectedGame();
             var server = SolneZa.SDK.Objects.Server.GetSelectedServer();
 
             var directorySecurity = Service.GetSelectedService().GetDirectorySecurityForCurrentUser();
-            var god = new VirtualDirectory(server.OperatingSystem, directorySecurity);
+            var virtualDirectory = new VirtualDirectory(server.OperatingSystem, directorySecurity);
 
             // This mirrors DownloadLog. The path rules and permission checks in the two actions
             // must be kept in step.
@@ -176,7 +176,7 @@ namespace Game
 
                 string logFile = server.ServiceManagerService.GetConsoleLogFile(id);
                 directorySecurity = new VirtualDirectorySecurity();
-                _ = new RemoteTail(server, directorySecurity, logFile, Path.GetFileName(logFile), "", Path.GetFullPath(logFile), service.ServiceId);
+                remoteTail = new RemoteTail(server, directorySecurity, logFile, Path.GetFileName(logFile), "", Path.GetFullPath(logFile), service.ServiceId);
             }
             else
             {
@@ -196,18 +196,18 @@ namespace Game
                 }
                 else
                 {
-                    fullName = god.CombineWithRealPhysicalPath(fullName);
+                    fullName = virtualDirectory.CombineWithRealPhysicalPath(fullName);
                 }
-                _ = new RemoteTail(server, directorySecurity, fullName, FileSystem.GetFileName(fullName, server.OperatingSystem), "", fullName, service.ServiceId);
+                remoteTail = new RemoteTail(server, directorySecurity, fullName, FileSystem.GetFileName(fullName, server.OperatingSystem), "", fullName, service.ServiceId);
             }
             // The game's web console output filters are applied to every tail, including the tail
             // of a plain log file.
-            _.OutputFilters = game.WebConsole.OutputFilters;
+            remoteTail.OutputFilters = game.WebConsole.OutputFilters;
         
 
             return Json(new
             {
-                Url = _.GetUrl()
+                Url = remoteTail.GetUrl()
             }, JsonRequestBehavior.AllowGet);
 
         }
