@@ -10,8 +10,7 @@ namespace SolneZa.Web.MVC.Settings.Controllers
     {
         public BaseSettingsController()
         {
-            MyRazorViewEngine razor;
-            this.ViewEngineCollection.Add(razor = new MyRazorViewEngine() { ViewLocationFormats = new string[] { "~/Views/[Template]/Base/Interface/Settings/{1}/{0}.cshtml" }, PartialViewLocationFormats = new string[] { "~/Views/[Template]/Base/Interface/Settings/{1}/{0}.cshtml" } });
+            this.ViewEngineCollection.Add(new MyRazorViewEngine() { ViewLocationFormats = new string[] { "~/Views/[Template]/Base/Interface/Settings/{1}/{0}.cshtml" }, PartialViewLocationFormats = new string[] { "~/Views/[Template]/Base/Interface/Settings/{1}/{0}.cshtml" } });
         }
     }
 }
