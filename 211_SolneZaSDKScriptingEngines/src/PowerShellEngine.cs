@@ -46,7 +46,7 @@ namespace SolneZa.SDK.Scripting.Engines
             variables = new Dictionary<string, object>();
 
             // Add Some Defaults
-            AddVariable("Console", (IScriptingEngine)this);
+            AddVariable("Console", this);
             // The path names a file, not a directory. Every Execute dot-sources this file and then
             // overwrites it with an empty string. Its content therefore runs in the first Execute
             // after it is written, and later runs dot-source an empty file.
@@ -161,8 +161,6 @@ namespace SolneZa.SDK.Scripting.Engines
                     // Add Output
                     powerShell.Streams.Error.DataAdded += (sender, e) =>
                     {
-                        // Get Data
-                        PSDataCollection<ErrorRecord> record = (PSDataCollection<ErrorRecord>)sender;
                         // ReadAll returns and clears the buffered records. Each record is written
                         // once even if several arrive before this handler runs. Stream records are
                         // written while the script runs, ahead of the pipeline results.
@@ -174,8 +172,6 @@ namespace SolneZa.SDK.Scripting.Engines
 
                     powerShell.Streams.Warning.DataAdded += (sender, e) =>
                     {
-                        // Get Data
-                        PSDataCollection<WarningRecord> record = (PSDataCollection<WarningRecord>)sender;
                         foreach (WarningRecord warning in powerShell.Streams.Warning.ReadAll())
                         {
                             WriteToConsole(warning.ToString());
@@ -184,8 +180,6 @@ namespace SolneZa.SDK.Scripting.Engines
 
                     powerShell.Streams.Debug.DataAdded += (sender, e) =>
                     {
-                        // Get Data
-                        PSDataCollection<DebugRecord> record = (PSDataCollection<DebugRecord>)sender;
                         foreach (DebugRecord debug in powerShell.Streams.Debug.ReadAll())
                         {
                             WriteToConsole(debug.ToString());
@@ -196,8 +190,6 @@ namespace SolneZa.SDK.Scripting.Engines
                     // on this stream.
                     powerShell.Streams.Information.DataAdded += (sender, e) =>
                     {
-                        // Get Data
-                        PSDataCollection<InformationRecord> record = (PSDataCollection<InformationRecord>)sender;
                         foreach (InformationRecord information in powerShell.Streams.Information.ReadAll())
                         {
                             WriteToConsole(information.ToString());
@@ -206,8 +198,6 @@ namespace SolneZa.SDK.Scripting.Engines
 
                     powerShell.Streams.Verbose.DataAdded += (sender, e) =>
                     {
-                        // Get Data
-                        PSDataCollection<VerboseRecord> record = (PSDataCollection<VerboseRecord>)sender;
                         foreach (VerboseRecord verbose in powerShell.Streams.Verbose.ReadAll())
                         {
                             WriteToConsole(verbose.ToString());

@@ -78,10 +78,7 @@ namespace SolneZa.SDK.Scripting.Engines
             // Calling the class object runs its constructor with no arguments. A class whose
             // __init__ needs arguments fails here. A className not defined by the code fails at
             // GetVariable above.
-            dynamic obj = engine.Operations.Invoke(cls);
-
-            // Set Objects
-            pythonClass = obj;
+            pythonClass = engine.Operations.Invoke(cls);
         }
 
         /// <summary>
