@@ -3,111 +3,111 @@ Imports System.IO
 Partial Public Class AutomationProcesses
     Inherits SolneZa.TaskScheduler.ModuleApi.StepBase
 
-	Partial Friend NotInheritable Class ac
-		Public a As String
-		Public b As String
-		Public c As ab
+	Partial Friend NotInheritable Class ScriptFileRun
+		Public ScriptDirectory As String
+		Public ProgramPath As String
+		Public Context As ScriptRunContext
 
-		Friend Sub bm()
+		Friend Sub Run()
 			' A random eight-character name keeps this file apart from other files in the server
 			' folder.
 			Dim scriptFileName As String = String.Format("{0}.bat", SolneZa.SDK.Misc.Random.RandomString(8))
 
-			File.WriteAllText(IO.Path.Combine(Me.a, scriptFileName), Me.c.a)
+			File.WriteAllText(IO.Path.Combine(Me.ScriptDirectory, scriptFileName), Me.Context.ScriptText)
 
-			Select Case DirectCast(Me.c.d._server, SolneZa.SDK.Objects.Server).OperatingSystem
+			Select Case Me.Context.Automation._server.OperatingSystem
 				Case SolneZa.SDK.Objects.OperatingSystem.Windows
 					' The script path is quoted inside the command, and the whole command is
 					' quoted again in Arguments, so a path with spaces stays one argument.
-					Me.c.b.ScriptEngineManager.SetScript("RunCommand", String.Format("<UseShellExecute>true</UseShellExecute>" & vbCrLf & "       							<Path>{0}</Path>" & vbCrLf & "       							<Arguments>""{1}""</Arguments>" & vbCrLf & "       							<WorkingDirectory>{2}</WorkingDirectory>", Me.b, String.Format("cmd /c ""{0}""", IO.Path.Combine(Me.a, scriptFileName)), IO.Path.Combine(Me.a, scriptFileName)), Me.c.c)
+					Me.Context.ScriptUtility.ScriptEngineManager.SetScript("RunCommand", String.Format("<UseShellExecute>true</UseShellExecute>" & vbCrLf & "       							<Path>{0}</Path>" & vbCrLf & "       							<Arguments>""{1}""</Arguments>" & vbCrLf & "       							<WorkingDirectory>{2}</WorkingDirectory>", Me.ProgramPath, String.Format("cmd /c ""{0}""", IO.Path.Combine(Me.ScriptDirectory, scriptFileName)), IO.Path.Combine(Me.ScriptDirectory, scriptFileName)), Me.Context.Credentials)
 				Case SolneZa.SDK.Objects.OperatingSystem.Linux
-					Me.c.b.ScriptEngineManager.SetScript("RunCommand", String.Format("<UseShellExecute>true</UseShellExecute>" & vbCrLf & "       							<Path>{0}</Path>" & vbCrLf & "       							<Arguments>""{1}""</Arguments>" & vbCrLf & "       							<WorkingDirectory>{2}</WorkingDirectory>", Me.b, String.Format("/bin/bash ""{0}""", IO.Path.Combine(Me.a, scriptFileName)), IO.Path.Combine(Me.a, scriptFileName)), Me.c.c)
+					Me.Context.ScriptUtility.ScriptEngineManager.SetScript("RunCommand", String.Format("<UseShellExecute>true</UseShellExecute>" & vbCrLf & "       							<Path>{0}</Path>" & vbCrLf & "       							<Arguments>""{1}""</Arguments>" & vbCrLf & "       							<WorkingDirectory>{2}</WorkingDirectory>", Me.ProgramPath, String.Format("/bin/bash ""{0}""", IO.Path.Combine(Me.ScriptDirectory, scriptFileName)), IO.Path.Combine(Me.ScriptDirectory, scriptFileName)), Me.Context.Credentials)
 				Case Else
-					Throw New NotImplementedException(DirectCast(Me.c.d._server, SolneZa.SDK.Objects.Server).OperatingSystem.ToString)
+					Throw New NotImplementedException(Me.Context.Automation._server.OperatingSystem.ToString)
 			End Select
 
 
 			Try
 
-				Me.c.b.ScriptEngineManager.Execute()
+				Me.Context.ScriptUtility.ScriptEngineManager.Execute()
 			Catch ex As Exception
 				Console.WriteLine(ex.ToString)
 			End Try
 
 			' Runs whether or not Execute failed, since that exception is caught above; an
 			' unsupported OS throws before this point and leaves the file in place.
-			If File.Exists(IO.Path.Combine(Me.a, scriptFileName)) Then
-				File.Delete(IO.Path.Combine(Me.a, scriptFileName))
+			If File.Exists(IO.Path.Combine(Me.ScriptDirectory, scriptFileName)) Then
+				File.Delete(IO.Path.Combine(Me.ScriptDirectory, scriptFileName))
 			End If
 		End Sub
 	End Class
 
-	Friend NotInheritable Class ad
-		Public a As String
-		Public b As Boolean
-		Public c As ae
+	Friend NotInheritable Class ServiceBatchTask
+		Public AccountName As String
+		Public StartService As Boolean
+		Public Item As ServiceBatchItem
 
 		''' <summary>
-		''' Only a and b are copied; c must be set before bn runs.
+		''' Only AccountName and StartService are copied; Item must be set before Run is called.
 		''' </summary>
-		Public Sub New(other As ad)
+		Public Sub New(other As ServiceBatchTask)
 			If other IsNot Nothing Then
-				Me.a = other.a
-				Me.b = other.b
+				Me.AccountName = other.AccountName
+				Me.StartService = other.StartService
 			End If
 		End Sub
 
-		Friend Sub bn()
+		Friend Sub Run()
 			Try
-				If Not String.IsNullOrEmpty(Me.a) AndAlso Me.a <> "" Then
-					Me.c.b.e._server.GameHostingUtilitiesService.ConfigureGameAccountPermissions(Me.a, Me.c.a.RootDirectory)
+				If Not String.IsNullOrEmpty(Me.AccountName) AndAlso Me.AccountName <> "" Then
+					Me.Item.Batch.Automation._server.GameHostingUtilitiesService.ConfigureGameAccountPermissions(Me.AccountName, Me.Item.Service.RootDirectory)
 				End If
-				If Me.b Then
-					Me.c.a.Start("")
+				If Me.StartService Then
+					Me.Item.Service.Start("")
 				End If
-				' Counts finished services; failures are counted separately in d.
-				Me.c.b.a += 1
-				SyncLock Me.c.b.b
-					Me.c.b.e.WriteLog(String.Format("", Me.c.a.ConnectionInfo))
+				' Counts finished services; failures are counted separately in FailedCount.
+				Me.Item.Batch.CompletedCount += 1
+				SyncLock Me.Item.Batch.LogLock
+					Me.Item.Batch.Automation.WriteLog(String.Format("", Me.Item.Service.ConnectionInfo))
 					' Percentage of services done, e.g. 3 of 12 gives 25.
-					Me.c.b.e.UpdateProgress(CShort(Math.Round(Me.c.b.a / Me.c.b.c.Count * 100, 0)))
+					Me.Item.Batch.Automation.UpdateProgress(CShort(Math.Round(Me.Item.Batch.CompletedCount / Me.Item.Batch.Services.Count * 100, 0)))
 				End SyncLock
 			Catch ex As Exception
-				Me.c.b.d += 1
-				SyncLock Me.c.b.b
-					Me.c.b.e.WriteLog(String.Format("", Me.c.a.ConnectionInfo, ex.ToString))
+				Me.Item.Batch.FailedCount += 1
+				SyncLock Me.Item.Batch.LogLock
+					Me.Item.Batch.Automation.WriteLog(String.Format("", Me.Item.Service.ConnectionInfo, ex.ToString))
 				End SyncLock
 			End Try
 		End Sub
 	End Class
 
-	Friend NotInheritable Class ae
-		Public a As SolneZa.GameHosting.SDK.Objects.Service
-		Public b As af
+	Friend NotInheritable Class ServiceBatchItem
+		Public Service As SolneZa.GameHosting.SDK.Objects.Service
+		Public Batch As ServiceBatch
 
-		Public Sub New(other As ae)
+		Public Sub New(other As ServiceBatchItem)
 			If other IsNot Nothing Then
-				Me.a = other.a
+				Me.Service = other.Service
 			End If
 		End Sub
 	End Class
 
-	Friend NotInheritable Class af
-		Public a As Integer
-		Public b As Object
-		Public c As SolneZa.SDK.Objects.ObjectList
-		Public d As Integer
-		Public e As AutomationProcesses
+	Friend NotInheritable Class ServiceBatch
+		Public CompletedCount As Integer
+		Public LogLock As Object
+		Public Services As SolneZa.SDK.Objects.ObjectList
+		Public FailedCount As Integer
+		Public Automation As AutomationProcesses
 
 		''' <summary>
-		''' e is not copied and must be set separately.
+		''' Automation is not copied and must be set separately.
 		''' </summary>
-		Public Sub New(other As af)
+		Public Sub New(other As ServiceBatch)
 			If other IsNot Nothing Then
-				Me.a = other.a
-				Me.b = other.b
-				Me.c = other.c
-				Me.d = other.d
+				Me.CompletedCount = other.CompletedCount
+				Me.LogLock = other.LogLock
+				Me.Services = other.Services
+				Me.FailedCount = other.FailedCount
 			End If
 		End Sub
 	End Class

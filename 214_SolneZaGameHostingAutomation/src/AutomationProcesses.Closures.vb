@@ -1,14 +1,14 @@
 Partial Public Class AutomationProcesses
 
     ''' <summary>
-    ''' The state that the script run of class ac reads: the script text (a), the script utility
-    ''' that runs it (b), the account it runs as (c) and the step it belongs to (d).
+    ''' The state that ScriptFileRun reads: the script text, the script utility that runs it,
+    ''' the account it runs as and the automation step it belongs to.
     ''' </summary>
-    Friend NotInheritable Class ab
-        Public a As String
-        Public b As SolneZa.SDK.Scripting.ScriptUtility
-        Public c As SolneZa.SDK.Security.Credentials
-        Public d As AutomationProcesses
+    Friend NotInheritable Class ScriptRunContext
+        Public ScriptText As String
+        Public ScriptUtility As SolneZa.SDK.Scripting.ScriptUtility
+        Public Credentials As SolneZa.SDK.Security.Credentials
+        Public Automation As AutomationProcesses
     End Class
 
 End Class
