@@ -261,18 +261,18 @@ Public Class OperatingSystem
 					fam = System.Net.Sockets.AddressFamily.InterNetworkV6
 				End If
 
-				Dim xE As New System.Net.IPEndPoint(System.Net.IPAddress.Parse(ipAddress), p)
-				Using xCop As New System.Net.Sockets.Socket(fam, System.Net.Sockets.SocketType.Stream, System.Net.Sockets.ProtocolType.Tcp)
-					xCop.Bind(xE)
-					xCop.Close()
+				Dim endPoint As New System.Net.IPEndPoint(System.Net.IPAddress.Parse(ipAddress), p)
+				Using probeSocket As New System.Net.Sockets.Socket(fam, System.Net.Sockets.SocketType.Stream, System.Net.Sockets.ProtocolType.Tcp)
+					probeSocket.Bind(endPoint)
+					probeSocket.Close()
 				End Using
 
-				Using xCop As New System.Net.Sockets.Socket(fam, System.Net.Sockets.SocketType.Dgram, System.Net.Sockets.ProtocolType.Udp)
-					xCop.Bind(xE)
-					xCop.Close()
+				Using probeSocket As New System.Net.Sockets.Socket(fam, System.Net.Sockets.SocketType.Dgram, System.Net.Sockets.ProtocolType.Udp)
+					probeSocket.Bind(endPoint)
+					probeSocket.Close()
 				End Using
 
-				Return xE
+				Return endPoint
 			Catch ex As System.Net.Sockets.SocketException
 				If (ex.SocketErrorCode = System.Net.Sockets.SocketError.AddressNotAvailable) Then
 					Dim rex = New RemoteException(Resources.OperatingSystem.InvalidIpErrorFormat(ipAddress), ex)
