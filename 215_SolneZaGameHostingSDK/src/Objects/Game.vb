@@ -140,7 +140,7 @@ Namespace Objects
 
         Public Property ExcludeFromLoadBalancing() As Boolean
             Get
-                Return CBool(Me.GetIntegerValue("ExcludeFromLoadBalancing", 0) = 1)
+                Return Me.GetIntegerValue("ExcludeFromLoadBalancing", 0) = 1
             End Get
             Set(ByVal value As Boolean)
                 Me.SetValue("ExcludeFromLoadBalancing", IIf(value, 1, 0))

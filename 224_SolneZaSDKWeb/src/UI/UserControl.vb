@@ -581,7 +581,7 @@ Namespace UI
                                 If Not dt Is Nothing AndAlso dt.Rows.Count > 0 Then
 
                                     ' Load if 1 or more Server Enabled Component has been installed
-                                    success = CBool(CInt(dt.Rows(0)(0)) > 0)
+                                    success = CInt(dt.Rows(0)(0)) > 0
                                 Else
 
                                     ' Do not load the new SolneZa tab

@@ -105,10 +105,10 @@ Namespace Objects
             Get
                 ' A missing Status reads as 0. The stored integer is parsed into TaskStatus
                 ' through its string form.
-                Return CType([Enum].Parse(GetType(TaskStatus), CType(Me.GetIntegerValue("Status", 0), Integer).ToString()), TaskStatus)
+                Return CType([Enum].Parse(GetType(TaskStatus), Me.GetIntegerValue("Status", 0).ToString()), TaskStatus)
             End Get
             Set(ByVal value As TaskStatus)
-                Me.SetValue("Status", CInt(CType(value, Integer)))
+                Me.SetValue("Status", CInt(value))
             End Set
         End Property
 
