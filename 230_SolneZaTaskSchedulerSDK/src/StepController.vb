@@ -10,7 +10,7 @@ Public Class StepController
     Private _currentStepProcess As StepBase
     Private _cancelCalled As Boolean = False
     Private _onStepCompleteCalled As Boolean = False
-    Private _stepStatus As ModuleApi.StepStatus = 0
+    Private _stepStatus As ModuleApi.StepStatus = ModuleApi.StepStatus.NotExecuted
 
 #Region "Logging Step Messages"
 

@@ -617,10 +617,10 @@ Namespace Objects
             ElseIf (Not server Is Nothing AndAlso user.UserId = server.OwnerId) And Me.ServerOwnerAccess Then
                 Return Me.ServerOwnerAccess
 
-            ElseIf user.UserType = 2 And user.OwnerId = 2 Then
+            ElseIf user.UserType = SolneZa.SDK.Objects.UserType.SubAdmin And user.OwnerId = 2 Then
                 Return Me.SubAdminAccess
 
-            ElseIf user.UserType = 1 And SolneZa.SDK.Security.SecurityManager.UserHasPermission(user, "Dialogs_ServiceSettings_General", 13) And (service Is Nothing OrElse service.UserPackageId <> 0) Then
+            ElseIf user.UserType = SolneZa.SDK.Objects.UserType.User And SolneZa.SDK.Security.SecurityManager.UserHasPermission(user, "Dialogs_ServiceSettings_General", 13) And (service Is Nothing OrElse service.UserPackageId <> 0) Then
                 Return Me.ResellerAccess
             Else
                 If user.IsSubUser AndAlso Not server Is Nothing Then

@@ -646,7 +646,7 @@ Namespace Objects
         Dim _addlinetype As AddLineType
         Dim _erroronfail As Boolean
         Dim _skipifexists As Boolean
-        Dim _os As OperatingSystem = 0
+        Dim _os As OperatingSystem = OperatingSystem.Any
         ''' <summary>
         ''' New lines default to the install event unless set otherwise.
         ''' </summary>
@@ -761,7 +761,7 @@ Namespace Objects
         Dim _isregex As Boolean
         Dim _file As String = String.Empty
         Dim _erroronfail As Boolean
-        Dim _os As OperatingSystem = 0
+        Dim _os As OperatingSystem = OperatingSystem.Any
         Dim _event As AddLineEvent = AddLineEvent.Install
 
         Public Property Id() As String
