@@ -357,14 +357,14 @@ Public Class ServiceV2
             If e.UserName = MonitorConfiguration.ThisServer.MonitorLogin Then
                 If e.Password = MonitorConfiguration.ThisServer.MonitorPassword Then
                     If SolneZa.SDK.Misc.Server.IsTrustedIp(e.Connection.PeerIP) Then
-                        ' IsSystemAccount has to be set before HandlevaluePermissions below,
+                        ' IsSystemAccount has to be set before ApplyVirtualDirectories below,
                         ' so the override blacklist is skipped for the monitor account.
                         SessionInfos(e.Connection.GetHashCode()).IsSystemAccount = True
                         e.IsAuthorized = True
                         Dim cultem As FtpUserAccountItem = New FtpUserAccountItem(e.UserName, password, e.UserName, _virtualFileHandler.VirtualRoot, FtpServerPermissions.All)
                         e.Account = cultem
                         Dim response As CommandResponseList = New User().ExecuteModuleCommand("GetVirtualDirectories", e.Connection.IP.ToString())
-                        HandlevaluePermissions(response, e)
+                        ApplyVirtualDirectories(response, e)
                         If ApplySpeedLimitsInternal = True Then
                             SessionInfos(e.Connection.GetHashCode()).DownloadLimit = MaxDownload
                             SessionInfos(e.Connection.GetHashCode()).UploadLimit = MaxUpload
@@ -477,12 +477,12 @@ Public Class ServiceV2
                     End Try
 
                     Dim virtualDirectories As CommandResponseList = lu.ExecuteModuleCommand("GetVirtualDirectories", e.Connection.PeerIP)
-                    ' Must be set before HandlevaluePermissions, which reads
+                    ' Must be set before ApplyVirtualDirectories, which reads
                     ' IsFileServerAccount to decide whether the override file applies to this
                     ' session.
                     SessionInfos(e.Connection.GetHashCode()).IsFileServerAccount = SecurityManager.RoleHasPermission(lu.RoleId, "folder_manager", 28)
 
-                    HandlevaluePermissions(virtualDirectories, e)
+                    ApplyVirtualDirectories(virtualDirectories, e)
 
                     ' Non-root users always get the speed limits. Root users get them only
                     ' when ApplySpeedLimitsAdmins is set.
@@ -541,12 +541,12 @@ Public Class ServiceV2
     ''' Builds the session's virtual directories from module responses. The login is refused if
     ''' the responses are Nothing or if no directory could be mapped.
     ''' </summary>
-    Private Sub HandlevaluePermissions(value As CommandResponseList, e As FtpAuthenticateEventArgs)
-        Dim x As Integer = e.Connection.GetHashCode()
+    Private Sub ApplyVirtualDirectories(value As CommandResponseList, e As FtpAuthenticateEventArgs)
+        Dim sessionKey As Integer = e.Connection.GetHashCode()
 
         If value Is Nothing Then
             e.IsAuthorized = False
-            HandleinvalidLogin(e.UserName, e.Connection)
+            HandleInvalidLogin(e.UserName, e.Connection)
             Return
         End If
         Dim vdirCol As New VirtualDirectories()
@@ -559,7 +559,7 @@ Public Class ServiceV2
 
         ' The override file path is relative to the current directory. It applies only to
         ' sessions that are neither the system account nor a file-server account.
-        If File.Exists("SecurityConfig/OverridePopup") And Not SessionInfos(x).IsSystemAccount And Not SessionInfos(x).IsFileServerAccount Then
+        If File.Exists("SecurityConfig/OverridePopup") And Not SessionInfos(sessionKey).IsSystemAccount And Not SessionInfos(sessionKey).IsFileServerAccount Then
             Dim VDX2 As New XmlField()
             VDX2.LoadFromFile("SecurityConfig/OverridePopup")
             LinuxRestrictExe = CBool(VDX2.GetValue("RestrictLinuxExe", False)) And SolneZa.SDK.Misc.Server.GetCurrentOperatingSystem() = SolneZa.SDK.Objects.OperatingSystem.Linux
@@ -645,12 +645,12 @@ Public Class ServiceV2
         If vdirCol.Count = 0 Then
             'no virtual directories mapped
             e.IsAuthorized = False
-            HandleinvalidLogin(e.UserName, e.Connection)
+            HandleInvalidLogin(e.UserName, e.Connection)
             Return
         End If
 
         ' Only reached with at least one mapped directory.
-        SessionInfos(x).VirtualDirs = vdirCol
+        SessionInfos(sessionKey).VirtualDirs = vdirCol
     End Sub
 
     Private Sub ftpServer_ConnectionAccepted(ByVal sender As Object, ByVal e As ConnectionEventArgs) Handles _ftpServer.ConnectionAccepted
@@ -812,7 +812,7 @@ Public Class ServiceV2
         End If
     End Sub
 
-    Private Sub HandleinvalidLogin(ByVal userName As String, ByVal connection As FtpCommandConnection)
+    Private Sub HandleInvalidLogin(ByVal userName As String, ByVal connection As FtpCommandConnection)
         SendMessage(String.Format("Invalid login attempt for {0}.", userName), connection)
     End Sub
 
