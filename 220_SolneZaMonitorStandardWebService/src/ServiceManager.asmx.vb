@@ -31,8 +31,7 @@ Public Class ServiceManager
                 Next
             End If
 
-            Dim result = SolneZa.SDK.Remote.ServiceManager.GetInstance().Execute(New Credentials(user, password), workingDir, exe, args, vars)
-            Return result
+            Return SolneZa.SDK.Remote.ServiceManager.GetInstance().Execute(New Credentials(user, password), workingDir, exe, args, vars)
         Catch ex As Exception
             Dim rex As New RemoteException(ex.Message, ex)
             LogManager.WriteError(rex)

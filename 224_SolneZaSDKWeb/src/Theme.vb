@@ -241,8 +241,7 @@ Public Class Theme
 
   Private Shared Function GetThemeFilePhysicalPath(ByVal fileName As String) As String
     Dim customTheme As CustomThemeInfo = GetSelectedCustomThemeInfo()
-    Dim fPath = HttpContext.Current.Server.MapPath(String.Format("~/themes/{0}/{1}/{2}", customTheme.OwnerId, customTheme.Id, fileName, customTheme.LastWriteTime.ToBinary))
-    Return fPath
+    Return HttpContext.Current.Server.MapPath(String.Format("~/themes/{0}/{1}/{2}", customTheme.OwnerId, customTheme.Id, fileName, customTheme.LastWriteTime.ToBinary))
   End Function
 
   Public Shared Function HasCustomHtmlHeader() As Boolean

@@ -646,8 +646,7 @@ Public Class WindowsProcessController
                     EnsureJobApplication()
 
                     Dim jobObjectManager As JobManager = CType(Activator.GetObject(GetType(MarshalByRefObject), _jobObjectRemotingUri), JobManager)
-                    Dim ids As Integer() = jobObjectManager.GetJobServiceIds(jobId)
-                    Return ids
+                    Return jobObjectManager.GetJobServiceIds(jobId)
                 End If
             End If
         Catch ex As Exception

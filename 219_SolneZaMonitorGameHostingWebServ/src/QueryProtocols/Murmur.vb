@@ -75,8 +75,7 @@ Namespace QueryProtocols
                 configDoc.WriteTo(xw)
                 xw.Close()
 
-                Dim ct = sb.ToString
-                Return ct
+                Return sb.ToString
             End If
             Dim playersContent = String.Empty
             Dim defaultContent = String.Empty

@@ -545,8 +545,7 @@ Namespace Objects
                 ' API requests can never save a step.
                 Return False
             Else
-                Dim result = MyBase.CanSave
-                Return result
+                Return MyBase.CanSave
             End If
         End Function
         Public Overrides Function CanDelete() As Boolean
@@ -554,8 +553,7 @@ Namespace Objects
             If SolneZa.SDK.Utility.IsApiRequest Then
                 Return False
             Else
-                Dim result = MyBase.CanSave
-                Return result
+                Return MyBase.CanSave
             End If
         End Function
 
