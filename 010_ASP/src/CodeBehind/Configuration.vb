@@ -303,7 +303,7 @@ Namespace Web.Configuration
             connection.ConnectionString = settings("ConnectionString") & String.Empty
             If (settings("DatabaseClass") & String.Empty).StartsWith("SolneZa.DatabaseProviders.SqLite.", StringComparison.OrdinalIgnoreCase) Then
                 DropDownListDBMS.SelectedValue = "SqLite"
-                TextBoxDatabaseFile.Text = CStr(TakeValue(connection, "Data Source"))
+                TextBoxDatabaseFile.Text = TakeValue(connection, "Data Source")
                 TextBoxDatabaseFileAdditionalParameters.Text = connection.ConnectionString
             Else
                 DropDownListDBMS.SelectedValue = "MySql"
