@@ -67,15 +67,15 @@ Partial Public Class Utility
             If appSettingsCache Is Nothing Then
                 If System.Web.HttpContext.Current Is Nothing Then
                     appSettingsCache = New NameValueCollection
-                    Dim hj As System.Configuration.Configuration = ConfigurationManager.OpenExeConfiguration(ConfigurationUserLevel.None)
+                    Dim config As System.Configuration.Configuration = ConfigurationManager.OpenExeConfiguration(ConfigurationUserLevel.None)
 
                     'If we are in an IIS content the line above will return the IIS web.config and not our configuration
-                    If Path.GetFileName(hj.FilePath).Equals("web.config") Then
-                        hj = ConfigurationManager.OpenExeConfiguration("SolneZaXMLConfigs\appSettings.xml")
+                    If Path.GetFileName(config.FilePath).Equals("web.config") Then
+                        config = ConfigurationManager.OpenExeConfiguration("SolneZaXMLConfigs\appSettings.xml")
                     End If
 
-                    For Each hg As KeyValueConfigurationElement In hj.AppSettings.Settings
-                        appSettingsCache.Set(hg.Key, hg.Value)
+                    For Each setting As KeyValueConfigurationElement In config.AppSettings.Settings
+                        appSettingsCache.Set(setting.Key, setting.Value)
                     Next
                 Else
                     ConfigurationManager.RefreshSection("appSettings")
@@ -86,16 +86,16 @@ Partial Public Class Utility
             If appSettingsCache Is Nothing OrElse appSettingsCache.Count = 0 Then
                 'Attempt to correct a faulty Mono / .Net Core build issue where appSettings.xml does not initialize properly with the correct values.
                 If File.Exists("appSettings.json") Then
-                    Dim ij As New NameValueCollection
-                    For Each hg As KeyValueConfigurationElement In ConfigurationManager.OpenExeConfiguration("SolneZaXMLConfigs\appSettings.xml").AppSettings.Settings
-                        ij.Remove(hg.Key)
-                        ij.Add(hg.Key, hg.Value)
+                    Dim settings As New NameValueCollection
+                    For Each setting As KeyValueConfigurationElement In ConfigurationManager.OpenExeConfiguration("SolneZaXMLConfigs\appSettings.xml").AppSettings.Settings
+                        settings.Remove(setting.Key)
+                        settings.Add(setting.Key, setting.Value)
                     Next
-                    For Each hg As KeyValueConfigurationElement In ConfigurationManager.OpenExeConfiguration("TcaServer.exe").AppSettings.Settings
-                        ij.Remove(hg.Key)
-                        ij.Add(hg.Key, hg.Value)
+                    For Each setting As KeyValueConfigurationElement In ConfigurationManager.OpenExeConfiguration("TcaServer.exe").AppSettings.Settings
+                        settings.Remove(setting.Key)
+                        settings.Add(setting.Key, setting.Value)
                     Next
-                    appSettingsCache = ij
+                    appSettingsCache = settings
                 End If
             End If
 
