@@ -162,7 +162,7 @@ Namespace Objects
                         GlobalSkipSecurityCheck = True
                         Try
                             Dim newRole As Role = New Role(value)
-                            If newRole.RoleType <> 0 Or newRole.OwnerId <> currentUser.OwnerId Then _
+                            If newRole.RoleType <> Objects.RoleType.User Or newRole.OwnerId <> currentUser.OwnerId Then _
                                 Throw New Security.SecurityException(Resources.GlobalMessages.Message_AccessDenied)
                         Finally
                             GlobalSkipSecurityCheck = bCheck

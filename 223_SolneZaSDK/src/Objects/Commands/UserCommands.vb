@@ -54,7 +54,7 @@ Namespace Objects.Commands
 
                 ' Delete owned: ApiConfig
                 Dim userApiConfig As New ApiConfig(currentUser.UserId)
-                If userApiConfig.RowStatus = 0 Then userApiConfig.Delete()
+                If userApiConfig.RowStatus = RowStatus.NotModified Then userApiConfig.Delete()
             End If
 
             ' Remove widgets
