@@ -147,8 +147,7 @@ Namespace Misc
 					End If
 				End If
 				' Empty segments are dropped here, so "a//b" collapses to "a/b".
-				value = FixAbsoluteInternal(value, operatingSystem)
-				Return value
+				Return FixAbsoluteInternal(value, operatingSystem)
 			End If
 		End Function
 

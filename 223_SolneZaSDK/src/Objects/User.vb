@@ -1091,15 +1091,13 @@ Namespace Objects
             If Not Utility.IsWebEnvironment() Then Throw New NotSupportedException(__(392269621))
             If recursive = True Then
                 If SecurityManager.GetCurrentUserObjectOwner = 2 Then
-                    Dim objReturn As ObjectList
                     Dim user As New User()
 
                     Dim whereList As New WhereList
 
                     whereList.Add("tc_roles.is_admin_role", ColumnOperator.Equal, 0)
 
-                    objReturn = user.GetObjectList(whereList)
-                    Return objReturn
+                    Return user.GetObjectList(whereList)
                 End If
 
                 Dim users As ObjectList = User.GetMyUsers()
