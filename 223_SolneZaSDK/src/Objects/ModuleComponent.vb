@@ -78,7 +78,7 @@ Public Class ModuleComponent
     Public ReadOnly Property ComponentType() As ServerComponentType
         Get
             ' A missing value gives 0, cast to ServerComponentType.
-            Return CType(Me.GetIntegerValue("ComponentType", 0), ServerComponentType)
+            Return CType(Me.GetIntegerValue("ComponentType", ServerComponentType.Standard), ServerComponentType)
         End Get
     End Property
 

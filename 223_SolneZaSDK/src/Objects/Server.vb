@@ -1259,7 +1259,7 @@ Namespace Objects
 
         Public Property BillingStatus() As BillingStatus
             Get
-                Return CType(GetIntegerValue("BillingStatus", 1), BillingStatus)
+                Return CType(GetIntegerValue("BillingStatus", Objects.BillingStatus.Active), BillingStatus)
             End Get
             Set(value As BillingStatus)
                 Dim intVal As Integer = value

@@ -208,7 +208,7 @@ Public Class Service
 
     Public Property Startup() As ServiceStartup
         Get
-            Return CType(GetIntegerValue("Startup", 4), ServiceStartup)
+            Return CType(GetIntegerValue("Startup", ServiceStartup.Disabled), ServiceStartup)
         End Get
         Set(value As ServiceStartup)
             Dim enumValue As Integer = value
@@ -316,7 +316,7 @@ Public Class Service
 
     Public Property BillingStatus() As BillingStatus
         Get
-            Return CType(GetIntegerValue("BillingStatus", 1), BillingStatus)
+            Return CType(GetIntegerValue("BillingStatus", Objects.BillingStatus.Active), BillingStatus)
         End Get
         Set(value As BillingStatus)
             Dim enumValue As Integer = value

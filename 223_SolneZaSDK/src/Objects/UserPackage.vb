@@ -104,7 +104,7 @@ Public Class UserPackage
 	''' <value>The billing status.</value>
 	Public Property BillingStatus() As BillingStatus
 		Get
-			Return CType(GetIntegerValue(ColumnName(UserPackageOption.BILLINGSTATUS), 1), BillingStatus)
+			Return CType(GetIntegerValue(ColumnName(UserPackageOption.BILLINGSTATUS), Objects.BillingStatus.Active), BillingStatus)
 		End Get
 		Set
 			Dim v As Integer = Value
