@@ -162,7 +162,7 @@ Namespace Objects
                         GlobalSkipSecurityCheck = True
                         Try
                             Dim newRole As Role = New Role(value)
-                            If newRole.RoleType <> 0 Or newRole.OwnerId <> currentUser.OwnerId Then _
+                            If newRole.RoleType <> Objects.RoleType.User Or newRole.OwnerId <> currentUser.OwnerId Then _
                                 Throw New Security.SecurityException(Resources.GlobalMessages.Message_AccessDenied)
                         Finally
                             GlobalSkipSecurityCheck = bCheck
@@ -1091,15 +1091,13 @@ Namespace Objects
             If Not Utility.IsWebEnvironment() Then Throw New NotSupportedException(__(392269621))
             If recursive = True Then
                 If SecurityManager.GetCurrentUserObjectOwner = 2 Then
-                    Dim objReturn As ObjectList
                     Dim user As New User()
 
                     Dim whereList As New WhereList
 
                     whereList.Add("tc_roles.is_admin_role", ColumnOperator.Equal, 0)
 
-                    objReturn = user.GetObjectList(whereList)
-                    Return objReturn
+                    Return user.GetObjectList(whereList)
                 End If
 
                 Dim users As ObjectList = User.GetMyUsers()
