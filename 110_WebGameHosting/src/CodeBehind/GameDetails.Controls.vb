@@ -884,12 +884,7 @@ Partial Public Class GameDetails
             End If
         Next
         For Each list As System.Web.UI.WebControls.DropDownList In {DropDownListInstallUserTemplate, DropDownListInstallAdminTemplate, DropDownListReinstallUserTemplate, DropDownListReinstallAdminTemplate}
-            If list.Items.Count = 0 Then
-                list.Items.Add(New System.Web.UI.WebControls.ListItem(String.Empty, String.Empty))
-                For Each template As SolneZa.SDK.Objects.CustomMailTemplate In SolneZa.SDK.Objects.CustomMailTemplate.GetCustomMailTemplates(1)
-                    list.Items.Add(New System.Web.UI.WebControls.ListItem(template.Name, template.UniqueKeyValue))
-                Next
-            End If
+            If list.Items.Count = 0 Then AddMailTemplates(list)
         Next
         ' The user roles whose datacenter users may sync the game (DCSyncRoles holds their ids).
         If ListBoxFileServerRoles.Items.Count = 0 Then

@@ -101,18 +101,12 @@ Public Class GameQueryMonitoring1
         Dim monitoring As SolneZa.GameHosting.SDK.Objects.GameQueryMonitoring = game.QueryMonitoring
         ' The game's own scripts (as its script pages list them) and the custom mail templates.
         Dim scripts As SolneZa.SDK.Objects.ObjectList = SolneZa.GameHosting.SDK.Objects.GameScript.GetStandardScripts(If(game.ScriptsTemplate > 0, game.ScriptsTemplate, game.GameId), True)
-        Dim templates As SolneZa.SDK.Objects.ObjectList = SolneZa.SDK.Objects.CustomMailTemplate.GetCustomMailTemplates(1)
         For Each list As System.Web.UI.WebControls.ListControl In {ListBoxQueryFailureScript, ListBoxMaxQueryFailuresScript, ListBoxSlotDetectionScript, ListBoxPrivateDetectionScript, ListBoxBrandDetectionScript}
             For Each script As SolneZa.GameHosting.SDK.Objects.GameScript In scripts
                 list.Items.Add(New System.Web.UI.WebControls.ListItem(script.Description, CStr(script.ScriptId)))
             Next
         Next
-        For Each list As System.Web.UI.WebControls.ListControl In {DropDownListQueryFailureUserTemplate, DropDownListQueryFailureAdminTemplate, DropDownListMaxQueryFailuresUserTemplate, DropDownListMaxQueryFailuresAdminTemplate, DropDownListSlotDetectionUserTemplate, DropDownListSlotDetectionAdminTemplate, DropDownListPrivateDetectionUserTemplate, DropDownListPrivateDetectionAdminTemplate, DropDownListBrandDetectionUserTemplate, DropDownListBrandDetectionAdminTemplate}
-            list.Items.Add(New System.Web.UI.WebControls.ListItem(String.Empty, String.Empty))
-            For Each template As SolneZa.SDK.Objects.CustomMailTemplate In templates
-                list.Items.Add(New System.Web.UI.WebControls.ListItem(template.Name, template.UniqueKeyValue))
-            Next
-        Next
+        AddMailTemplates(DropDownListQueryFailureUserTemplate, DropDownListQueryFailureAdminTemplate, DropDownListMaxQueryFailuresUserTemplate, DropDownListMaxQueryFailuresAdminTemplate, DropDownListSlotDetectionUserTemplate, DropDownListSlotDetectionAdminTemplate, DropDownListPrivateDetectionUserTemplate, DropDownListPrivateDetectionAdminTemplate, DropDownListBrandDetectionUserTemplate, DropDownListBrandDetectionAdminTemplate)
         ShowScripts(ListBoxQueryFailureScript, monitoring.QueryFailureScripts)
         ShowScripts(ListBoxMaxQueryFailuresScript, monitoring.QueryFailureMaxAllowedScripts)
         ShowScripts(ListBoxSlotDetectionScript, monitoring.SlotDetectionScripts)
@@ -145,13 +139,11 @@ Public Class GameQueryMonitoring1
     End Sub
 
     Private Shared Sub ShowScripts(list As System.Web.UI.WebControls.ListControl, scriptIds As Integer())
-        For Each item As System.Web.UI.WebControls.ListItem In list.Items
-            item.Selected = scriptIds IsNot Nothing AndAlso scriptIds.Contains(CInt(item.Value))
-        Next
+        SelectValues(list, scriptIds?.Select(Function(id) CStr(id)))
     End Sub
 
     Private Shared Function SelectedScripts(list As System.Web.UI.WebControls.ListControl) As Integer()
-        Return list.Items.Cast(Of System.Web.UI.WebControls.ListItem)().Where(Function(item) item.Selected).Select(Function(item) CInt(item.Value)).ToArray()
+        Return SelectedValues(list).Select(Function(value) CInt(value)).ToArray()
     End Function
 
     Protected Sub SaveQueryMonitoring()
