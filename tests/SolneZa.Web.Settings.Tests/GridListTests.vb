@@ -1,13 +1,8 @@
-Imports System.Reflection
 Imports System.Web.UI
 Imports SolneZa.SDK.Objects
 
 ''' <summary>A list page's grid: its rows under the columns of its class's data source fields (Emulator.sql).</summary>
 Public Class GridListTests
-
-    Private Shared Sub Phase(ctrl As Control, name As String, ParamArray args As Object())
-        GetType(Control).GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(ctrl, args)
-    End Sub
 
     Private Shared Function Render(ctrl As Control) As String
         Using writer As New StringWriter()
@@ -45,8 +40,8 @@ Public Class GridListTests
             page.Controls.Add(form)
             form.Controls.Add(list)
             RunInit(list)
-            Phase(list, "LoadRecursive")
-            Phase(list, "PreRenderRecursiveInternal")
+            RunPhase(list, "LoadRecursive")
+            RunPhase(list, "PreRenderRecursiveInternal")
             Dim html = Render(form)
             Assert.Contains(">Name</a>", html)
             Assert.Contains(">Enabled</a>", html)

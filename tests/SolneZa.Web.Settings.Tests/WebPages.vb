@@ -79,7 +79,12 @@ Public Module WebPages
 
     ''' <summary>Runs the Init phase of a control tree, as the page does (item templates instantiate then).</summary>
     Public Sub RunInit(ctrl As Control)
-        GetType(Control).GetMethod("InitRecursive", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(ctrl, New Object() {Nothing})
+        RunPhase(ctrl, "InitRecursive", New Object() {Nothing})
+    End Sub
+
+    ''' <summary>Runs one of Control's own phase methods on a control tree (LoadRecursive, PreRenderRecursiveInternal, ...).</summary>
+    Public Sub RunPhase(ctrl As Control, name As String, ParamArray args As Object())
+        GetType(Control).GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(ctrl, args)
     End Sub
 
     ''' <summary>Ends the request and the skipped checks.</summary>
