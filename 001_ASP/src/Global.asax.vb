@@ -137,13 +137,13 @@ Public Class global_asax
     Sub Application_EndRequest(ByVal sender As Object, ByVal e As EventArgs)
         Try
             AspxDDoS.Application_EndRequest()
-            _requestCount += 1
+            Dim count As Long = Interlocked.Increment(_requestCount)
             ' Applies only on Unix when WEB_MAX_REQUESTS is set. A non-numeric value makes CLng
             ' throw, and the Catch then skips the restart.
             If System.Environment.OSVersion.Platform = PlatformID.Unix AndAlso
                     Not String.IsNullOrEmpty(System.Environment.GetEnvironmentVariable("WEB_MAX_REQUESTS")) AndAlso
-                        CLng(System.Environment.GetEnvironmentVariable("WEB_MAX_REQUESTS")) <= _requestCount Then
-                _requestCount = 0
+                        CLng(System.Environment.GetEnvironmentVariable("WEB_MAX_REQUESTS")) <= count AndAlso
+                            Interlocked.CompareExchange(_requestCount, 0, count) = count Then
                 ' The exit runs on its own thread, so EndRequest returns before the process stops.
                 Dim thread As New Threading.Thread(AddressOf KillWeb)
                 thread.Start(Server.MapPath("~/RequestLimitReached"))
@@ -202,13 +202,14 @@ Public Class global_asax
         ' Search for assembly in shared directory
         Dim arguments As New System.IO.DirectoryInfo(_sharedPath)
         If arguments.Exists Then
-            ' All shared DLLs are copied to ~/Temp once per application domain, on the first
-            ' resolve. _copiedShared is set even when single copies fail, so those copies are not
-            ' retried.
+            ' All shared DLLs are copied to ~/Temp on the first resolve in the application domain.
+            ' _copiedShared is set only when every copy succeeds, so failed copies are retried on a
+            ' later resolve.
             SyncLock _fileCopyLock
                 If Not _copiedShared Then
                     ' Copy shared files into temp directory
                     Dim sharedAssemblies() = arguments.GetFiles("*.dll")
+                    Dim allCopied As Boolean = True
                     For Each [shared] In sharedAssemblies
                         Dim destDllPath = System.IO.Path.Combine(System.Web.HttpContext.Current.Server.MapPath("~/Temp"), [shared].Name)
                         Try
@@ -228,9 +229,10 @@ Public Class global_asax
                                 System.IO.File.Copy([shared].FullName & ".so", destDllPath & ".so", True)
                             End If
                         Catch
+                            allCopied = False
                         End Try
                     Next
-                    _copiedShared = True
+                    _copiedShared = allCopied
                 End If
             End SyncLock
             Dim argument As System.IO.FileInfo
