@@ -166,7 +166,7 @@ Namespace ASP
             ctrl.SkinID = "RadTabStrip"
             ctrl.ApplyStyleSheetSkin(Me)
             ctrl.ID = "RadTabStripCheckUpdates"
-            ctrl.MultiPageID = "RadMultiPageAbout"
+            ctrl.MultiPageID = "RadMultiPageUpdate"
             ' Index 0 is the single tab added just below.
             ctrl.SelectedIndex = 0
             __BuildControl__control5(ctrl.Tabs)
