@@ -429,6 +429,7 @@ Public Class interface_solnezaftp_usercontrols_serverdetails_ascx
         __ctrl.Display = System.Web.UI.WebControls.ValidatorDisplay.Dynamic
         __ctrl.ValidationGroup = "Server"
         __ctrl.Operator = System.Web.UI.WebControls.ValidationCompareOperator.GreaterThanEqual
+        __ctrl.Type = System.Web.UI.WebControls.ValidationDataType.Integer
         __ctrl.ErrorMessage = "Passive port end should be greater than passive port start."
         __ctrl.SetFocusOnError = True
         Me.__PageInspector_SetTraceData(New Object() {__ctrl, Nothing, 5236, 376, False})
