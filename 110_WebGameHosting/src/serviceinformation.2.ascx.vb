@@ -44,11 +44,11 @@ Partial Class ServiceInformation
 
         ' A route value named "id" wins over the ServiceId query string when both are present.
         If (Page.RouteData IsNot Nothing AndAlso Page.RouteData.Values.ContainsKey("id")) Then
-            ' Integer.Parse throws if the unsecured value is not a whole number within Int32
+            ' serviceId stays 0 if the unsecured value is not a whole number within Int32
             ' range.
-            serviceId = Integer.Parse(SolneZa.SDK.Misc.SecurityTools.UnsecureQueryString(Page.RouteData.Values("id")))
+            Integer.TryParse(SolneZa.SDK.Misc.SecurityTools.UnsecureQueryString(Page.RouteData.Values("id")), serviceId)
         ElseIf (Page.Request.QueryString("ServiceId") IsNot Nothing) Then
-            serviceId = Integer.Parse(SolneZa.SDK.Misc.SecurityTools.UnsecureQueryString(Page.Request.QueryString("ServiceId")))
+            Integer.TryParse(SolneZa.SDK.Misc.SecurityTools.UnsecureQueryString(Page.Request.QueryString("ServiceId")), serviceId)
         Else
             ' With neither source present, serviceId stays 0 past this branch.
             UserHasPermissions(permissions:="{07405876-e8c2-4b24-a774-4ef57f596384,-1,12}{07405876-e8c2-4b24-a774-4ef57f596384,-1,13}", logTamper:=True)
@@ -88,7 +88,7 @@ Partial Class ServiceInformation
 
 
         ' Set up the meter
-        Dim mppb_style As String = "%"
+        Dim mppb_style As String = ""
         Dim mppb_length As Single = 0
         Dim serverinfo_style As String = ""
 
@@ -98,6 +98,8 @@ Partial Class ServiceInformation
             mppb_length = liveServerState.CurrentPlayers / liveServerState.MaxPlayers
             ' 0.375 gives style="width: 38%;" after rounding to a whole percent.
             serverinfo_style += "style=""width: " & Math.Round(mppb_length * 100, 0).ToString() & "%;"""
+            mppb_style = "width: " & Math.Round(mppb_length * 100, 0).ToString() & "%;"
+            MeterPlayersBar.Attributes("style") = mppb_style
 
             ' For 12 of 32 this shows "12/32 Players".
             LabelCurrentPlayers.Text = String.Format("{0}/{1} {2}", liveServerState.CurrentPlayers, liveServerState.MaxPlayers, "Players")
@@ -171,7 +173,7 @@ Partial Class ServiceInformation
                     Next
 
                     ' Set the cell templates
-                    Dim modThumbnail As String = String.Format("https://images.example/DesktopModules/ModImages/ModImage.ashx?height=40&width=40&imagePath={0}", m.Collections.Properties("BACKGROUND-IMAGE").Value)
+                    Dim modThumbnail As String = String.Format("https://images.example/DesktopModules/ModImages/ModImage.ashx?height=40&width=40&imagePath={0}", If(m.Collections.Properties.Get("BACKGROUND-IMAGE") Is Nothing, String.Empty, m.Collections.Properties.Get("BACKGROUND-IMAGE").Value))
                     ' Each thumbnail is requested from the image handler at 40 by 40, with the
                     ' mod's background image path as imagePath.
                     multiRow.Cells(0).Text = "<img src=""" & modThumbnail & """>"
