@@ -726,7 +726,7 @@ Public Class interface_base_usercontrols_sessioninformation_ascx
             "            }" & vbCrLf &
             "            var values = new Object();" & vbCrLf &
             "            values[""Action""] = ""Apply"";" & vbCrLf &
-            "            values[""Servers""] = $find(_Servers).get_value();" & vbCrLf &
+            "            if (typeof _Servers !== ""undefined"") values[""Servers""] = $find(_Servers).get_value();" & vbCrLf &
             "            values[""TextBoxCurrentPassword""] = $get(_TextBoxCurrentPassword).value;" & vbCrLf &
             "            values[""TextBoxNewPassword""] = $get(_TextBoxNewPassword).value;" & vbCrLf &
             "            values[""TextBoxVerifyNewPassword""] = $get(_TextBoxVerifyNewPassword).value;" & vbCrLf &
