@@ -321,7 +321,7 @@ Public Class interface_base_usercontrols_translatewebforms_ascx
         CType(tab, IAttributeAccessor).SetAttribute("ID", "TabOther")
         tab.Text = "Other"
         tab.PageViewID = "PageViewWebFormOther"
-        tab.Selected = True
+        tab.Selected = False
         Return tab
     End Function
 
