@@ -69,7 +69,7 @@ Partial Public Class interface_base_usercontrols_userdelete_ascx
         tabStrip.ID = "RadTabStripDeleteUser"
         ' Only one tab is built, so index 0 is the only valid selection.
         tabStrip.SelectedIndex = 0
-        tabStrip.MultiPageID = "RadMultiPageUserHome"
+        tabStrip.MultiPageID = "RadMultiPageDeleteUser"
         ' Every tab click posts back to the server.
         tabStrip.AutoPostBack = True
         BuildTabStripTabs(tabStrip.Tabs)
