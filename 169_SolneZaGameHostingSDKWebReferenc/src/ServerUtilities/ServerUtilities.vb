@@ -631,7 +631,7 @@ Namespace ServerUtilities
         <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://www.solneza.com/Monitor/GameHosting/ServerUtilities/ExecuteEventScriptsWithVars"& _ 
             "", RequestElementName:="ExecuteEventScriptsWithVars", RequestNamespace:="http://www.solneza.com/Monitor/GameHosting/ServerUtilities", ResponseElementName:="ExecuteEventScriptsWithVarsResponse", ResponseNamespace:="http://www.solneza.com/Monitor/GameHosting/ServerUtilities", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
         Public Sub ExecuteEventScripts(ByVal serviceId As Integer, ByVal eventId As Integer, ByVal xmlVariables As String)
-            Me.Invoke("ExecuteEventScriptsWithVars", New Object() {serviceId, eventId, xmlVariables})
+            Me.Invoke("ExecuteEventScripts", New Object() {serviceId, eventId, xmlVariables})
         End Sub
         
         ''' <summary>
@@ -646,7 +646,7 @@ Namespace ServerUtilities
             If (Me.ExecuteEventScriptsOperationCompleted Is Nothing) Then
                 Me.ExecuteEventScriptsOperationCompleted = AddressOf Me.OnExecuteEventScriptsOperationCompleted
             End If
-            Me.InvokeAsync("ExecuteEventScriptsWithVars", New Object() {serviceId, eventId, xmlVariables}, Me.ExecuteEventScriptsOperationCompleted, userState)
+            Me.InvokeAsync("ExecuteEventScripts", New Object() {serviceId, eventId, xmlVariables}, Me.ExecuteEventScriptsOperationCompleted, userState)
         End Sub
         
         Private Sub OnExecuteEventScriptsOperationCompleted(ByVal arg As Object)
