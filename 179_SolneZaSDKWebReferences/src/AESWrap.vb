@@ -63,7 +63,7 @@ Friend Module AESWrap
     ''' InvalidOperationException.
     ''' </summary>
     Public Function ToByteArray(items As Object) As Byte()
-        If TypeOf items Is SByte Then Return New Byte(0) {CByte(DirectCast(items, SByte))}
+        If TypeOf items Is SByte Then Return New Byte(0) {CByte(DirectCast(items, SByte) And &HFF)}
         If TypeOf items Is Byte Then Return New Byte(0) {DirectCast(items, Byte)}
         If TypeOf items Is Int32 Then Return ToByteArrayBig(DirectCast(items, Int32))
         If TypeOf items Is UInt32 Then Return ToByteArrayBig(DirectCast(items, UInt32))
@@ -93,19 +93,19 @@ Friend Module AESWrap
     ''' </summary>
     Private Function ToByteArrayBig(number As Integer) As Byte()
         Dim ret As Byte() = New [Byte](3) {}
-        ret(3) = CByte(number)
-        ret(2) = CByte(number >> 8)
-        ret(1) = CByte(number >> 16)
-        ret(0) = CByte(number >> 24)
+        ret(3) = CByte(number And &HFF)
+        ret(2) = CByte((number >> 8) And &HFF)
+        ret(1) = CByte((number >> 16) And &HFF)
+        ret(0) = CByte((number >> 24) And &HFF)
 
         Return ret
     End Function
 
     Private Function ToByteArrayBig(number As UInt32) As Byte()
         Dim ret As Byte() = New [Byte](3) {}
-        ret(3) = CByte(number)
-        ret(2) = CByte(number >> 8)
-        ret(1) = CByte(number >> 16)
+        ret(3) = CByte(number And &HFFUI)
+        ret(2) = CByte((number >> 8) And &HFFUI)
+        ret(1) = CByte((number >> 16) And &HFFUI)
         ret(0) = CByte(number >> 24)
 
         Return ret
@@ -113,27 +113,27 @@ Friend Module AESWrap
 
     Private Function ToByteArrayBig(number As Int64) As Byte()
         Dim ret As Byte() = New [Byte](7) {}
-        ret(7) = CByte(number)
-        ret(6) = CByte(number >> 8)
-        ret(5) = CByte(number >> 16)
-        ret(4) = CByte(number >> 24)
-        ret(3) = CByte(number >> 32)
-        ret(2) = CByte(number >> 40)
-        ret(1) = CByte(number >> 48)
-        ret(0) = CByte(number >> 56)
+        ret(7) = CByte(number And &HFFL)
+        ret(6) = CByte((number >> 8) And &HFFL)
+        ret(5) = CByte((number >> 16) And &HFFL)
+        ret(4) = CByte((number >> 24) And &HFFL)
+        ret(3) = CByte((number >> 32) And &HFFL)
+        ret(2) = CByte((number >> 40) And &HFFL)
+        ret(1) = CByte((number >> 48) And &HFFL)
+        ret(0) = CByte((number >> 56) And &HFFL)
 
         Return ret
     End Function
 
     Private Function ToByteArrayBig(number As UInt64) As Byte()
         Dim ret As Byte() = New [Byte](7) {}
-        ret(7) = CByte(number)
-        ret(6) = CByte(number >> 8)
-        ret(5) = CByte(number >> 16)
-        ret(4) = CByte(number >> 24)
-        ret(3) = CByte(number >> 32)
-        ret(2) = CByte(number >> 40)
-        ret(1) = CByte(number >> 48)
+        ret(7) = CByte(number And &HFFUL)
+        ret(6) = CByte((number >> 8) And &HFFUL)
+        ret(5) = CByte((number >> 16) And &HFFUL)
+        ret(4) = CByte((number >> 24) And &HFFUL)
+        ret(3) = CByte((number >> 32) And &HFFUL)
+        ret(2) = CByte((number >> 40) And &HFFUL)
+        ret(1) = CByte((number >> 48) And &HFFUL)
         ret(0) = CByte(number >> 56)
 
         Return ret
