@@ -141,7 +141,7 @@ Public Class MySqlManager
 
     Public Overrides ReadOnly Property IsSecure As Boolean
         Get
-            Dim result = Execute("show variables")
+            Dim result = Execute("SHOW STATUS LIKE 'Ssl_cipher'")
             If result.Rows.Count = 0 Then
                 Return False
             Else
@@ -201,7 +201,9 @@ Public Class MySqlManager
                         ' The cached answer is Shared. It is worked out once per process and
                         ' then applies to every instance.
                         If _supportsMutipleStatements Is Nothing Then
-                            _supportsMutipleStatements = CBool(Utility.GetDatabaseValue("SHOW VARIABLES LIKE 'character_set_server'", "Value"))
+                            Dim serverValue As Boolean = False
+                            Boolean.TryParse(Convert.ToString(Utility.GetDatabaseValue("SHOW VARIABLES LIKE 'character_set_server'", "Value")), serverValue)
+                            _supportsMutipleStatements = serverValue
 
                             ' When the server check gives False, the presence of the
                             ' replication config file switches the cached value to True.
@@ -346,7 +348,7 @@ Public Class MySqlManager
             ' Both defaults are applied only when the text match finds no explicit setting.
             ' ConnectionLifetime becomes 120, and ValidateConnection is turned on unless
             ' "pooling=false" appears.
-            If connection.ConnectionString.IndexOf("ConnectionLifetime", StringComparison.InvariantCultureIgnoreCase) = -1 Then
+            If connection.ConnectionString.IndexOf("ConnectionLifetime", StringComparison.InvariantCultureIgnoreCase) = -1 AndAlso connection.ConnectionString.IndexOf("Connection Lifetime", StringComparison.InvariantCultureIgnoreCase) = -1 Then
                 Builder.ConnectionLifetime = 120
             End If
             If connection.ConnectionString.IndexOf("pooling=false", StringComparison.InvariantCultureIgnoreCase) = -1 Then
@@ -412,6 +414,9 @@ Public Class MySqlManager
                                 LogManager.WriteError(New Exception($"Connection failed, retrying ({i}/{maxRetries}).....", ex))
                             End If
 
+                            If i = maxRetries Then
+                                Throw
+                            End If
                             System.Threading.Thread.Sleep(2000)
                         End If
                     End Try
@@ -598,16 +603,19 @@ Public Class MySqlManager
     End Function
 
     ''' <summary>
-    ''' Nothing gives "". Dates are quoted and formatted with the invariant culture. Any other
-    ''' value is inserted unquoted, using the current culture's formatting.
+    ''' Nothing gives "". Dates are quoted and formatted with the invariant culture. Strings are
+    ''' escaped and quoted. Any other value is inserted unquoted, using the invariant culture's
+    ''' formatting.
     ''' </summary>
     Protected Overrides Function GetColumnDefaultValue(ByVal dataType As Interfaces.Database.ColumnDataType, ByVal defaultValue As Object) As String
         If defaultValue Is Nothing Then
             Return ""
         ElseIf TypeOf defaultValue Is Date Or TypeOf defaultValue Is DateTime Then
             Return $"{DateTimeStartQuote}{CDate(defaultValue).ToString(DateTimeFormat, System.Globalization.CultureInfo.InvariantCulture.DateTimeFormat)}{DateTimeEndQuote}"
+        ElseIf TypeOf defaultValue Is String Then
+            Return $"'{PrepareSqlValue(CStr(defaultValue))}'"
         Else
-            Return $"{defaultValue}"
+            Return Convert.ToString(defaultValue, System.Globalization.CultureInfo.InvariantCulture)
         End If
     End Function
 
@@ -618,6 +626,7 @@ Public Class MySqlManager
     Public Overrides Sub DumpDatabase(dumpStats As Boolean, stream As System.IO.Stream)
 
         Dim disconnectAfterAction As Boolean = False
+        Dim previousAutoDisconnect As Boolean = AutoDisconnect
         If Not IsConnected() Then
             Connect()
             AutoDisconnect = False
@@ -650,8 +659,13 @@ Public Class MySqlManager
             DbDump.Backup(stream)
 
         Finally
+            If DbDump IsNot Nothing Then
+                DbDump.Dispose()
+                DbDump = Nothing
+            End If
             If disconnectAfterAction Then
                 Disconnect()
+                AutoDisconnect = previousAutoDisconnect
             End If
         End Try
 
@@ -660,6 +674,7 @@ Public Class MySqlManager
     Public Overrides Sub ImportDatabaseIfEmpty()
 
         Dim disconnectAfterAction As Boolean = False
+        Dim previousAutoDisconnect As Boolean = AutoDisconnect
         If Not IsConnected() Then
             Connect()
             AutoDisconnect = False
@@ -687,6 +702,7 @@ Public Class MySqlManager
         Finally
             If disconnectAfterAction Then
                 Disconnect()
+                AutoDisconnect = previousAutoDisconnect
             End If
         End Try
 
@@ -699,6 +715,7 @@ Public Class MySqlManager
     Public Overloads Sub DumpDatabase(ByVal stream As Stream)
         ' Determine if we need to disconnect after this action or not
         Dim disconnectAfterAction As Boolean = False
+        Dim previousAutoDisconnect As Boolean = AutoDisconnect
         If Not IsConnected() Then
             Connect()
             AutoDisconnect = False
@@ -717,6 +734,7 @@ Public Class MySqlManager
             ' See if we need to make sure we are disconnected
             If disconnectAfterAction Then
                 Disconnect()
+                AutoDisconnect = previousAutoDisconnect
             End If
         End Try
 
@@ -726,6 +744,7 @@ Public Class MySqlManager
 
         ' Determine if we need to disconnect after this action or not
         Dim disconnectAfterAction As Boolean = False
+        Dim previousAutoDisconnect As Boolean = AutoDisconnect
         If Not IsConnected() Then
             Connect()
             AutoDisconnect = False
@@ -747,6 +766,7 @@ Public Class MySqlManager
             ' See if we need to make sure we are disconnected
             If disconnectAfterAction Then
                 Disconnect()
+                AutoDisconnect = previousAutoDisconnect
             End If
         End Try
 
@@ -763,6 +783,10 @@ Public Class MySqlManager
         If Not _disposed Then
             If disposing Then
                 ' Dispose of disposable objects
+                If _replicationConnection IsNot Nothing Then
+                    _replicationConnection.Dispose()
+                    _replicationConnection = Nothing
+                End If
                 If Connection IsNot Nothing Then
                     If Connection.State <> ConnectionState.Closed Then
                         Connection.Close()
@@ -783,6 +807,7 @@ Public Class MySqlManager
     Public Overrides Sub ExecuteScriptFile(file As String)
         ' Determine if we need to disconnect after this action or not
         Dim disconnectAfterAction As Boolean = False
+        Dim previousAutoDisconnect As Boolean = AutoDisconnect
         If Not IsConnected() Then
             Connect()
             AutoDisconnect = False
@@ -805,6 +830,7 @@ Public Class MySqlManager
             ' See if we need to make sure we are disconnected
             If disconnectAfterAction Then
                 Disconnect()
+                AutoDisconnect = previousAutoDisconnect
             End If
         End Try
 
