@@ -65,7 +65,7 @@ Public Class SqLiteManager
 
     Public Overrides ReadOnly Property Tables As DataTable
         Get
-            Return Execute("SELECT ""tbl_name"" FROM sqlite_master WHERE ""type"" = 'table' Order by 'name'")
+            Return Execute("SELECT ""tbl_name"" FROM sqlite_master WHERE ""type"" = 'table' Order by ""tbl_name""")
         End Get
     End Property
 
@@ -283,7 +283,7 @@ Public Class SqLiteManager
             ' With two or more primary columns, uniqueness is also enforced by a separate
             ' unique index over all of them.
             If sqlPrimaryIndexes.Length > 1 Then
-                Dim additionalPrimary As String = String.Format("CREATE UNIQUE INDEX 'constraint_name' ON {0} ({1})", sqlTable.TableName, String.Join(CStr(Me.SqlTableColumnsSeparator), sqlPrimaryIndexes))
+                Dim additionalPrimary As String = String.Format("CREATE UNIQUE INDEX '{0}_constraint_name' ON {0} ({1})", sqlTable.TableName, String.Join(CStr(Me.SqlTableColumnsSeparator), sqlPrimaryIndexes))
                 ExecuteNonQuery(additionalPrimary)
             End If
         Finally
@@ -339,7 +339,7 @@ Public Class SqLiteManager
         ElseIf TypeOf defaultValue Is Date Or TypeOf defaultValue Is DateTime Then
             Return String.Format("NOT NULL DEFAULT {0}{1}{2}", DateTimeStartQuote, CDate(defaultValue).ToString(DateTimeFormat, CultureInfo.InvariantCulture.DateTimeFormat), DateTimeEndQuote)
         Else
-            Return String.Format("NOT NULL DEFAULT '{0}'", defaultValue)
+            Return String.Format("NOT NULL DEFAULT '{0}'", PrepareSqlValue(defaultValue.ToString()))
         End If
     End Function
 
@@ -350,22 +350,23 @@ Public Class SqLiteManager
     Public Overrides Sub DumpDatabase(dumpStats As Boolean, stream As Stream)
         Dim isNeedDisconnect As Boolean = False
         Dim prevCulture As CultureInfo = CultureInfo.CurrentCulture
+        Dim prevAutoDisconnect As Boolean = AutoDisconnect
         Dim keywords As DataTable
         Dim k As Integer
 
-        ' The invariant culture makes culture-sensitive formatting in this dump, such as a
-        ' Double written as 1.5, use a dot and not a comma. The previous culture is restored
-        ' in the Finally block, even if the dump fails.
-        Thread.CurrentThread.CurrentCulture = CultureInfo.InvariantCulture
-
-        If Not IsConnected() Then
-            Connect()
-            ' AutoDisconnect stays off for the rest of the dump. The connection opened here is
-            ' closed in the Finally block.
-            AutoDisconnect = False
-            isNeedDisconnect = True
-        End If
         Try
+            ' The invariant culture makes culture-sensitive formatting in this dump, such as a
+            ' Double written as 1.5, use a dot and not a comma. The previous culture is restored
+            ' in the Finally block, even if the dump fails.
+            Thread.CurrentThread.CurrentCulture = CultureInfo.InvariantCulture
+
+            If Not IsConnected() Then
+                Connect()
+                ' AutoDisconnect stays off for the rest of the dump. The connection opened here is
+                ' closed in the Finally block.
+                AutoDisconnect = False
+                isNeedDisconnect = True
+            End If
             Using writer As StreamWriter = New StreamWriter(stream)
                 ' Rows sharing a name are ordered with the table first. Data is read only
                 ' after the last row of a name, when the next name differs.
@@ -378,7 +379,7 @@ Public Class SqLiteManager
                         nextObjName = CStr(keywords.Rows(k + 1)("name"))
                     End If
 
-                    If dumpStats OrElse objName.IndexOf("stats", StringComparison.InvariantCultureIgnoreCase) <> -1 OrElse Not objName.EndsWith("_stats", StringComparison.InvariantCultureIgnoreCase) Then
+                    If dumpStats OrElse objName.IndexOf("stats", StringComparison.InvariantCultureIgnoreCase) = -1 OrElse Not objName.EndsWith("_stats", StringComparison.InvariantCultureIgnoreCase) Then
                         If CStr(keywords.Rows(k)("type")) = "table" Then
                             ' Each table's script clears its rows before the CREATE statement
                             ' taken from sqlite_master.
@@ -388,6 +389,7 @@ Public Class SqLiteManager
                         writer.WriteLine("{0};", keywords.Rows(k)("sql"))
 
                         If objName <> nextObjName Then
+                            If CStr(keywords.Rows(k)("type")) = "table" Then
                             Using dbCommand As IDbCommand = GetDBCommand(String.Format("SELECT * FROM {0}", objName))
                                 Using dr As IDataReader = dbCommand.ExecuteReader()
                                     ' get bodies of all objects
@@ -422,7 +424,7 @@ Public Class SqLiteManager
                                                 If i > 0 Then
                                                     insertBuilder.Append(", ")
                                                 End If
-                                                insertBuilder.AppendFormat("@a{0}", i)
+                                                insertBuilder.AppendFormat("{{{0}}}", i)
                                                 i += 1
                                             End While
 
@@ -455,6 +457,7 @@ Public Class SqLiteManager
                                     End While
                                 End Using
                             End Using
+                            End If
                             If Not String.IsNullOrEmpty(nextObjName) Then
                                 writer.WriteLine()
                             End If
@@ -466,6 +469,7 @@ Public Class SqLiteManager
             Thread.CurrentThread.CurrentCulture = prevCulture
             If isNeedDisconnect Then
                 Disconnect()
+                AutoDisconnect = prevAutoDisconnect
             End If
         End Try
     End Sub
