@@ -282,7 +282,7 @@ Public Class Upload
 
 
             If fileUploaded = True And Not String.IsNullOrEmpty(CType(setting.GetValue("redirect"), String)) Then
-                Me.Page.ClientScript.RegisterStartupScript(Me.Page.GetType(), "UploadSuccess", String.Format("<script language='javascript' type='text/javascript'>document.location.href='{0}';</script>", setting.GetValue("redirect")), True)
+                Me.Page.ClientScript.RegisterStartupScript(Me.Page.GetType(), "UploadSuccess", String.Format("<script language='javascript' type='text/javascript'>document.location.href='{0}';</script>", setting.GetValue("redirect")), False)
             End If
 
         Catch ex As Exception
