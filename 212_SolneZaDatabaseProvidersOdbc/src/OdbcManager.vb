@@ -128,8 +128,8 @@ Public Class OdbcManager
     End Sub
 
     Public Overrides Function PrepareSqlValue(SqlValue As String) As String
-        ' Only backslashes are doubled, for example a\b becomes a\\b.
-        Return SqlValue.Replace("\", "\\")
+        ' Backslashes and single quotes are doubled, for example a\b becomes a\\b and a'b becomes a''b.
+        Return SqlValue.Replace("\", "\\").Replace("'", "''")
     End Function
 
     Public Overrides ReadOnly Property SupportsRemoteConnection As Boolean
