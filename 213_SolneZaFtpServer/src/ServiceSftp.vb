@@ -296,7 +296,7 @@ Public Class ServiceSftp
                     Misc.Network.RegisterValidLogin(e.ClientAddress.ToString)
 
                     If obj.UserType <> UserType.Admin Then
-                        Cache.ClearCache("HasPermission_{obj.UserId}_11_2")
+                        Cache.ClearCache($"HasPermission_{obj.UserId}_11_2")
                         If Not SecurityManager.UserHasPermission(obj.UserId, "Ftp", 2) Then
                             e.Session.SendMessage(My.Resources.Message_ServiceAccessDenied)
                             LogManager.WriteToLog("", $"User {obj.UserName} tried to login to 'Ftp' but doesn't have access to the service. Client IP: {e.ClientAddress}", True, LogType.UserActivity, $"Login to service refused for {LogType.UserActivity.ToString.ToLower}")
@@ -465,8 +465,7 @@ Public Class ServiceSftp
                                                                        AddHandler notifier.GetContentCompleted, AddressOf Client_GetContentSurrogate
                                                                        AddHandler notifier.GetContentSurrogate, AddressOf Client_GetContentCompleted
                                                                    End Sub)
-                                     attachHandlers.Start()
-                                     mountTasks.Add(attachHandlers)
+                                     attachHandlers.RunSynchronously()
                                  End Sub)
             mount.Start()
             mountTasks.Add(mount)
@@ -736,7 +735,7 @@ Public Class ServiceSftp
     Private Sub Client_RenamePreview(ByVal sender As Object, ByVal e As Rebex.IO.FileSystem.Notifications.PreviewRenameEventArgs)
         Dim vdir = ResolveVirtualDirectoryRebex(e.Node)
         Dim oldPhysicalPath = vdir.CombineWithPhysicalPath(e.Node.Path.StringPath)
-        Dim newPhysicalPath = vdir.CombineWithPhysicalPath(e.NewName)
+        Dim newPhysicalPath = Path.Combine(Path.GetDirectoryName(oldPhysicalPath), e.NewName)
 
         If e.Node.IsFile Then
             If Not (vdir.CanRenameFile(oldPhysicalPath, newPhysicalPath)) Then
