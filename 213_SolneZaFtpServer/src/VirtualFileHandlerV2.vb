@@ -77,21 +77,21 @@ Public Class VirtualFileHandlerV2
                     If Directory.Exists(realPath) Then
                         e.Success = False
                     Else
-                        ' Find the nearest ancestor that already exists. This must happen before
+                        ' Find the topmost level that does not exist yet. This must happen before
                         ' CreateDirectory, which can create several levels at once and would make
                         ' realPath itself exist.
                         Dim startTempPath As New DirectoryInfo(realPath)
                         While True
-                            If startTempPath.Exists Then Exit While
+                            If startTempPath.Parent.Exists Then Exit While
                             startTempPath = startTempPath.Parent
                         End While
 
                         Directory.CreateDirectory(realPath)
                         Select Case Misc.Server.GetCurrentOperatingSystem
                             Case Objects.OperatingSystem.Windows
-                                ' Ownership is applied recursively from that ancestor, so every
-                                ' newly created level is covered. The owner is taken from the
-                                ' ancestor's parent directory.
+                                ' Ownership is applied recursively from that level, so every
+                                ' newly created level is covered. The owner is taken from its
+                                ' existing parent directory.
                                 Misc.Windows.SetDirectoryOwner(startTempPath.FullName, Misc.Windows.GetOwner(IO.Path.GetDirectoryName(startTempPath.FullName)).ToString, True)
                             Case Objects.OperatingSystem.Linux
                                 If Not Misc.Linux.IsRoot() Then Exit Select
@@ -366,7 +366,6 @@ Public Class VirtualFileHandlerV2
     End Sub
 
     Private Sub OnGetFile(sender As Object, e As FtpGetFileEventArgs)
-        If (CanWriteToFile(e.Connection)) Then Exit Sub
 
         Dim virtualDirs As VirtualFileSystem.VirtualDirectories = FtpService.SessionInfos(e.Connection.GetHashCode).VirtualDirs
         Dim virtualDir As VirtualFileSystem.VirtualDirectory = Nothing
@@ -430,7 +429,6 @@ Public Class VirtualFileHandlerV2
 
     Private Sub OnGetFileList(sender As Object, e As FtpFileListEventArgs)
 
-        If (CanWriteToFile(e.Connection)) Then Exit Sub
 
         ' For paths outside the virtual root, the mask is answered as a single directory entry
         ' with no lookup.
