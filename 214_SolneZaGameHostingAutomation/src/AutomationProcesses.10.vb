@@ -264,9 +264,9 @@ Partial Public Class AutomationProcesses
                     For Each codec As String In System.Enum.GetNames(GetType(TeamSpeakCodecs))
                         Dim codecVal As TeamSpeakCodecs = CType(SolneZa.SDK.Misc.Strings.StringToEnum(codec, GetType(TeamSpeakCodecs)), TeamSpeakCodecs)
                         If SolneZa.SDK.Misc.Flags.ContainsFlag(newTeamspeakCodec, codecVal) Then
-                            Service.SetSetting(String.Format("codec_{0}_enable ", codec.ToLower()), "0")
-                        Else
                             Service.SetSetting(String.Format("codec_{0}_enable ", codec.ToLower()), "1")
+                        Else
+                            Service.SetSetting(String.Format("codec_{0}_enable ", codec.ToLower()), "0")
                         End If
                     Next
 
