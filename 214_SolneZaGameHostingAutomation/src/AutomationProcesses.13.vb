@@ -66,7 +66,7 @@ Partial Public Class AutomationProcesses
                             Dim queryResults As QueryResults = ServerQuery.GetQueryResults(_server, gameObj, service)
 
                             Me.WriteDebugLog(String.Format("Query result - Running: {0}; NumPlayers: {1}", queryResults.Running, queryResults.NumPlayers))
-                            numPlayersConnected += 1
+                            numPlayersConnected = queryResults.NumPlayers
 
                             ' A server that reports not running ends the step here with
                             ' StopExecute False, and no update is done by this call.
