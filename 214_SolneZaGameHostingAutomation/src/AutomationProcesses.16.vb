@@ -324,6 +324,9 @@ Partial Public Class AutomationProcesses
                                      ElseIf xField.GetValue("BeforeArguments", String.Empty).Contains("CLEANSERVER") Then
                                          svc.Wipe(xField)
                                      End If
+                                     If stopped Then
+                                         svc.Start("Reinstall.")
+                                     End If
                                  End Sub)
             Else
                 aall += 1
