@@ -415,7 +415,7 @@ Partial Public Class AutomationProcesses
 			_progress = 100
 			UpdateProgress(_progress)
 
-			redirectXf.SetValue("Success", String.Format("Add=The service has been successfully transferred to server {0}", service.ServiceId))
+			redirectXf.SetValue("Success", String.Format("Add=The service has been successfully transferred to server {0}", service.ServerId))
 			redirectXf.SetValue("PortAllocationFailure", String.Format("Go=Admin/Services/Services/EditPorts/View.aspx?ServiceId={0}", service.ServiceId))
 
 			SetResponse(redirectXf.ToString())
