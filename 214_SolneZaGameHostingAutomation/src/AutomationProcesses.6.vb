@@ -54,10 +54,11 @@ Partial Public Class AutomationProcesses
             End If
 
             ' load service
-            service = New Service(installData.ServiceId)
+            Dim loadedService As New Service(installData.ServiceId)
 
             ' validate service is not in use by another task
-            ValidateService(service)
+            ValidateService(loadedService)
+            service = loadedService
 
             ' snag mem locking on app data
             service.CustomFields(CustomField.ERROR_CHECKING._CUSTOM_AUTOMATION_TASK) = True
@@ -221,6 +222,9 @@ Partial Public Class AutomationProcesses
             service.CustomFields(CustomField.ERROR_CHECKING._CUSTOM_AUTOMATION_TASK) = False
 
             service.Save()
+            ' The record now lists the mod, so its files are kept even if a later step fails.
+            filesToDelete.Clear()
+            directoriesToDelete.Clear()
 
             Me.WriteDebugLog("Service record updated to reflect that the automation task has completed.")
             service.Configure()
@@ -330,7 +334,7 @@ Partial Public Class AutomationProcesses
 
                         ' restart if the service was running originally
                         If serviceStatus.ServiceStatus = SolneZa.Interfaces.Server.ServiceStatus.Running Then
-                            service.Start(String.Format("Finished uninstalling '{0}' mod"))
+                            service.Start(String.Format("Finished uninstalling '{0}' mod", If(gameMod Is Nothing, String.Empty, gameMod.Name)))
                         End If
                     End If
                 Catch ex As Exception
@@ -359,10 +363,11 @@ Partial Public Class AutomationProcesses
 ObjectXml.XmlToObject(Arguments.Arguments, GetType(GameHostingModInstallInfo))
 
             ' load service
-            service = New Service(installData.ServiceId)
+            Dim loadedService As New Service(installData.ServiceId)
 
             ' validate service is not in use by another task
-            ValidateService(service)
+            ValidateService(loadedService)
+            service = loadedService
 
             ' snag mem locking on app data
             service.CustomFields(CustomField.ERROR_CHECKING._CUSTOM_AUTOMATION_TASK) = True
@@ -537,8 +542,8 @@ ObjectXml.XmlToObject(Arguments.Arguments, GetType(GameHostingModInstallInfo))
                     End If
                 Next
 
-                ' A failure while resetting the record is swallowed so the original exception
-                ' still propagates.
+                ' A failure while resetting the record is logged rather than thrown, so the
+                ' original exception still propagates.
                 Try
                     ' do cleanup in case ERROR CHECK was triggered
                     If Not service Is Nothing Then
@@ -554,7 +559,8 @@ ObjectXml.XmlToObject(Arguments.Arguments, GetType(GameHostingModInstallInfo))
                             service.Start("Finished uninstalling '{0}' mod")
                         End If
                     End If
-                Catch
+                Catch ex As Exception
+                    LogManager.WriteError(ex)
                 End Try
             End If
         End Try
