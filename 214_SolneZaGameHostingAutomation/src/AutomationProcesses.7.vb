@@ -331,7 +331,7 @@ Partial Public Class AutomationProcesses
 
                     gameService.Configure()
 
-                    If statusInfo.ServiceStatus = ServiceStatus.Running Then gameService.Start("Started after error")
+                    If circuitBreaker AndAlso statusInfo.ServiceStatus = ServiceStatus.Running Then gameService.Start("Started after error")
 
                 End If
 
@@ -532,9 +532,10 @@ Partial Public Class AutomationProcesses
             'Make sure we restore the startup type
             Try
 
-                ' Runs on success as well as failure. It restarts the service only if it was
-                ' running before the install.
-                If gameService IsNot Nothing Then
+                ' Runs on success as well as failure, once the startup type has been read (its
+                ' values start at 2). On failure, it restarts the service if it was running
+                ' before the install.
+                If gameService IsNot Nothing AndAlso startup <> Nothing Then
 
                     ' Reset the startup type
                     gameService.Startup = startup
@@ -542,7 +543,7 @@ Partial Public Class AutomationProcesses
                     gameService.Configure()
 
                     ' If our service was previously running, start it again
-                    If statusInfo.ServiceStatus = ServiceStatus.Running Then
+                    If circuitBreaker AndAlso statusInfo.ServiceStatus = ServiceStatus.Running Then
                         gameService.Start("Started after error")
                     End If
 
