@@ -57,7 +57,7 @@ Partial Public Class AutomationProcesses
 
             Dim buff As New StringBuilder(CStr(GetDynamicValueProcessor().ProcessDynamicValues(customVariables, service.Variables, cf.Template, True)))
             ' A literal backslash followed by n in the template becomes the server's line break.
-            buff.Replace("{DOLLAR_SIGN}", String.Empty)
+            buff.Replace("{DOLLAR_SIGN}", "$")
             buff = buff.Replace("\n", SolneZa.SDK.Misc.Server.GetLineBreak())
 
             If Not Directory.Exists(dir) Then
@@ -87,12 +87,12 @@ Partial Public Class AutomationProcesses
                     encoding = Text.Encoding.GetEncoding(cf.Encoding)
 
                     ' The UTF-8 and UTF-32 code pages are swapped for instances that emit a byte
-                    ' order mark. The UTF-32 one is big-endian, so StreamWriter starts the file
-                    ' with a big-endian mark.
+                    ' order mark. The UTF-32 one is little-endian, so StreamWriter starts the file
+                    ' with a little-endian mark.
                     If encoding.CodePage = Text.Encoding.UTF8.CodePage Then
                         encoding = New UTF8Encoding(True)
                     ElseIf encoding.CodePage = Text.Encoding.UTF32.CodePage Then
-                        encoding = New UTF32Encoding(True, True)
+                        encoding = New UTF32Encoding(False, True)
                     End If
 
                     ' No StreamWriter is made when the text encodes to zero bytes, so an empty
