@@ -147,6 +147,7 @@ Partial Public Class AutomationProcesses
             Dim serviceGame As Game = availableGames.FindByKey(gameService.GameId)
             If serviceGame IsNot Nothing Then
                 Dim shouldRestart As Boolean = True
+                numberOfPlayers = 0
 
                 'Here we will loop through the services, need to check if the service has players remaining if empty flag has been marked as true
                 If Not String.IsNullOrEmpty(serviceGame.QueryProtocol) AndAlso (info.OnlyIfEmpty And
@@ -209,6 +210,7 @@ Partial Public Class AutomationProcesses
     ''' </summary>
     Private Sub InstallWorkshopFile()
         Dim shouldCleanup As Boolean = True
+        Dim serviceStopped As Boolean = False
         Dim gameService As Service = Nothing
         Try
 
@@ -323,6 +325,7 @@ Partial Public Class AutomationProcesses
             ' the end only if it was running when the install began.
             If serviceGame.Steam.WorkshopStopService AndAlso status2 = SolneZa.Interfaces.Server.ServiceStatus.Running Then
                 gameService.Stop("ACP")
+                serviceStopped = True
             End If
 
 
@@ -461,6 +464,7 @@ Partial Public Class AutomationProcesses
             If serviceGame.Steam.WorkshopStopService And status2 = SolneZa.Interfaces.Server.ServiceStatus.Running Then
 
                 gameService.Start("ACP")
+                serviceStopped = False
 
             End If
 
@@ -470,6 +474,15 @@ Partial Public Class AutomationProcesses
             WriteLog($"Workshop file ""{fileId}"" for {gameService.ConnectionInfo} installation completed.")
 
         Finally
+            ' A service stopped for the install is started again when a later step failed.
+            If serviceStopped AndAlso gameService IsNot Nothing Then
+                Try
+                    gameService.Start("ACP")
+                Catch ex As Exception
+                    WriteLog($"[{gameService.ConnectionInfo}] An error occurred processing service; message: {ex.ToString()}")
+                End Try
+            End If
+
             ' gameService is Nothing if the arguments or the service constructor failed, so
             ' there is no flag to clear.
             If gameService IsNot Nothing AndAlso CType(gameService.CustomFields("IsBusy"), Boolean) Then
