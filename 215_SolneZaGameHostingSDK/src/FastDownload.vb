@@ -146,7 +146,7 @@ Public Class FastDownload
         If dbQuery.Rows.Count = 0 Then
             Return defaultValue
         End If
-        Return CStr(dbQuery.Rows(0).Item(0))
+        Return CStr(dbQuery.Rows(0).Item("PropertyValue"))
     End Function
 
     ''' <summary>
@@ -178,7 +178,7 @@ Public Class FastDownload
 
         If Not filesExists Then
             ' The index exists because every lookup and delete filters on FileName.
-            db.ExecuteNonQuery("CREATE TABLE Files (FileName Text, FileCompressName Text, FileSize Int64, DateModified Text)")
+            db.ExecuteNonQuery("CREATE TABLE Files (FileName Text, FileCompressName Text, FileSize Int64, DateModified Text, Compressed Integer DEFAULT 0)")
             db.ExecuteNonQuery($"CREATE INDEX Files_FileName on Files (FileName)")
         End If
         If Not propertiesExists Then
@@ -563,7 +563,7 @@ Public Class FastDownload
                             If compression Is Nothing Then
                                 sqlite.ExecuteNonQuery($"INSERT INTO Files (FileName, FileSize, DateModified) VALUES ({sqlite.PrepareSqlValue(dbNewFilePath)}, {localFile.Length}, {sqlite.DateTimeStartQuote}{localFile.LastWriteTimeUtc.ToString(sqlite.DateTimeFormat)}{sqlite.DateTimeEndQuote})")
                             Else
-                                sqlite.ExecuteNonQuery($"INSERT INTO Files (FileName, FileCompressName, FileSize, DateModified) VALUES ({sqlite.PrepareSqlValue(dbNewFilePath)},{sqlite.PrepareSqlValue(dbNewFilePath & compressFileExtension)}, {newFileRow("FileSize")}, {sqlite.DateTimeStartQuote}{localFile.LastWriteTimeUtc.ToString(sqlite.DateTimeFormat)}{sqlite.DateTimeEndQuote})")
+                                sqlite.ExecuteNonQuery($"INSERT INTO Files (FileName, FileCompressName, FileSize, DateModified, Compressed) VALUES ({sqlite.PrepareSqlValue(dbNewFilePath)},{sqlite.PrepareSqlValue(dbNewFilePath & compressFileExtension)}, {newFileRow("FileSize")}, {sqlite.DateTimeStartQuote}{localFile.LastWriteTimeUtc.ToString(sqlite.DateTimeFormat)}{sqlite.DateTimeEndQuote}, {newFileRow("Compressed")})")
                             End If
 
                             ' The in-memory row mirrors the insert so that later lookups and
@@ -649,9 +649,9 @@ Public Class FastDownload
                             fileLocalCompressInfo.Delete()
                         End If
                         If compression Is Nothing Then
-                            sqlite.ExecuteNonQuery($"UPDATE Files SET FileSize={localFile.Length}, DateModified={sqlite.DateTimeStartQuote}{localFile.LastWriteTimeUtc.ToString(sqlite.DateTimeFormat)}{sqlite.DateTimeEndQuote} WHERE FileName={sqlite.PrepareSqlValue(dbNewFilePath)}")
+                            sqlite.ExecuteNonQuery($"UPDATE Files SET FileSize={localFile.Length}, DateModified={sqlite.DateTimeStartQuote}{localFile.LastWriteTimeUtc.ToString(sqlite.DateTimeFormat)}{sqlite.DateTimeEndQuote}, Compressed=0 WHERE FileName={sqlite.PrepareSqlValue(dbNewFilePath)}")
                         Else
-                            sqlite.ExecuteNonQuery($"UPDATE Files SET FileCompressName={sqlite.PrepareSqlValue($"{dbNewFilePath}{compressFileExtension}")}, FileSize={dbFileRow("FileSize")}, DateModified={sqlite.DateTimeStartQuote}{localFile.LastWriteTimeUtc.ToString(sqlite.DateTimeFormat)}{sqlite.DateTimeEndQuote} WHERE FileName={sqlite.PrepareSqlValue(dbNewFilePath)}")
+                            sqlite.ExecuteNonQuery($"UPDATE Files SET FileCompressName={sqlite.PrepareSqlValue($"{dbNewFilePath}{compressFileExtension}")}, FileSize={dbFileRow("FileSize")}, DateModified={sqlite.DateTimeStartQuote}{localFile.LastWriteTimeUtc.ToString(sqlite.DateTimeFormat)}{sqlite.DateTimeEndQuote}, Compressed=1 WHERE FileName={sqlite.PrepareSqlValue(dbNewFilePath)}")
                         End If
                         ' The in-memory date is updated so the table stays consistent with the
                         ' UPDATE above.

@@ -14,8 +14,8 @@ Friend NotInheritable Class HD2Objects
     Friend Const SizeColumnName As String = "FileSize"
     Friend Const ModificationDateColumnName As String = "DateModified"
     ''' <summary>
-    ''' Not stored in Files: the rows read through FdlDownloadTable carry it (0) so the handler can
-    ''' mark how it uploaded a file (1 compressed, 10 plain).
+    ''' Stored in Files (FastDownload creates the column). FdlDownloadTable also gives an index
+    ''' without it a 0 column, and the handler marks how it uploaded a file (1 compressed, 10 plain).
     ''' </summary>
     Friend Const CompressColumnName As String = "Compressed"
     Friend Const FdlDownloadTable As String = "SELECT *, 0 AS Compressed FROM Files"
