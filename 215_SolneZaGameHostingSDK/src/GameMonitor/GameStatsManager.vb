@@ -43,6 +43,7 @@ Namespace GameMonitor
             Dim timer As Stopwatch
             Dim recordCount As Integer
             Dim data As String
+            Dim processingFile As String = Nothing
             Dim currentCulture As System.Globalization.CultureInfo = System.Threading.Thread.CurrentThread.CurrentCulture
             ' The current replication setting is saved so Finally can put it back. Sync stays
             ' disabled while the batch is inserted.
@@ -57,12 +58,15 @@ Namespace GameMonitor
                 ' through their file system service.
                 If serverId = SolneZa.SDK.MonitorConfiguration.ThisServerId Then
                     Dim localFile As String = System.IO.Path.Combine(SolneZa.SDK.Utility.GetTempPath(), "")
-                    If System.IO.File.Exists(localFile) Then
+                    Dim pendingFile As String = localFile & ".pending"
+                    If System.IO.File.Exists(pendingFile) OrElse System.IO.File.Exists(localFile) Then
                         timer.Start()
-                        data = SolneZa.SDK.Misc.FileSystem.ReadAllText(localFile)
-                        ' Deleting right after reading means the next run only sees samples
-                        ' appended after this point.
-                        System.IO.File.Delete(localFile)
+                        ' The file is renamed before reading so that samples appended later go to a
+                        ' fresh file. A file left by an earlier failed run is taken first, and it is
+                        ' only deleted once its samples have been inserted.
+                        If Not System.IO.File.Exists(pendingFile) Then System.IO.File.Move(localFile, pendingFile)
+                        data = SolneZa.SDK.Misc.FileSystem.ReadAllText(pendingFile)
+                        processingFile = pendingFile
                     Else
                         SolneZa.SDK.LogManager.WriteDebug("", server.Name)
                     End If
@@ -111,6 +115,7 @@ Namespace GameMonitor
                         timer.Stop()
                     End If
                     SolneZa.SDK.LogManager.WriteDebug("", recordCount, Math.Round(timer.Elapsed.TotalSeconds, 3), database.DatabaseEngineName, Math.Round(database.SqlTime.TotalSeconds, 3))
+                    If processingFile IsNot Nothing Then System.IO.File.Delete(processingFile)
                 End If
             Catch ex As Exception
                 SolneZa.SDK.LogManager.WriteError(ex)
