@@ -135,7 +135,7 @@ Namespace GameMonitor
             Dim parser As New CleverComponents.InetSuite.HtmlParser()
             ' HtmlName is wrapped in an anchor and its parsed link text is concatenated into the
             ' text form. If that yields nothing, the raw HtmlName is used.
-            parser.Parse(String.Format("<a href=""{0}""></a>", HtmlName))
+            parser.Parse(String.Format("<a href="""">{0}</a>", HtmlName))
             For Each link As CleverComponents.InetSuite.HtmlLink In parser.Links
                 content &= link.LinkText
             Next
