@@ -125,17 +125,19 @@ Namespace Objects.Commands
             End Sub
 
             ''' <summary>
-            ''' This polls every 100 ms with no timeout. It returns only once the id is gone from
-            ''' _pendingServices, so any path that adds an id must reach the Finally block that
-            ''' removes it.
+            ''' This polls every 100 ms with no timeout. Once the id is gone from _pendingServices
+            ''' it is added under the lock before returning, so the caller must reach the Finally
+            ''' block that removes it.
             ''' </summary>
             Private Sub WaitForService(serviceId As Integer)
                 Do
-                    If _pendingServices.Contains(serviceId) Then
-                        Threading.Thread.Sleep(100)
-                    Else
-                        Exit Do
-                    End If
+                    SyncLock _pendingServices
+                        If Not _pendingServices.Contains(serviceId) Then
+                            _pendingServices.Add(serviceId)
+                            Exit Do
+                        End If
+                    End SyncLock
+                    Threading.Thread.Sleep(100)
                 Loop
             End Sub
 
@@ -170,10 +172,6 @@ Namespace Objects.Commands
                         If srv.Find Then
                             '' Wait for an existing FastDownload operation to finish before continuing (i.e. dont process 2 updates for 1 service at the same time)
                             WaitForService(srv.ServiceId)
-
-                            SyncLock _pendingServices
-                                _pendingServices.Add(srv.ServiceId)
-                            End SyncLock
 
                             serviceId = srv.ServiceId
 
@@ -472,7 +470,11 @@ Namespace Objects.Commands
                                             srv.FastDownloadFileCount = files2.Rows.Count
                                             srv.SaveAppDataColumn()
                                         ElseIf oldMatch And Not newMatch Then
-                                            writeProvider.DeleteFile(originalFileName)
+                                            If compress Is Nothing Then
+                                                writeProvider.DeleteFile(originalFileName)
+                                            Else
+                                                writeProvider.DeleteFile(originalFileName & ext)
+                                            End If
 
                                             Try
                                                 writeProvider.DeleteEmptyDirectories(root, originalFileName.Substring(0, originalFileName.LastIndexOfAny(New Char() {"\"c, "/"c})))
@@ -497,6 +499,7 @@ Namespace Objects.Commands
                                     ' Write and delete events can carry several names. Each is
                                     ' checked on its own, and names outside relativeRootDirectory
                                     ' are ignored.
+                                    Try
                                     For Each [single] As String In _eventInfo.Filenames
                                         If [single].StartsWith(relativeRootDirectory, gameServer.FileSystemComparison) Then
                                             Dim absFileName As String = SolneZa.SDK.Misc.FileSystem.FixRelativeFilePath([single].Substring(relativeRootDirectory.Length), gameServer.OperatingSystem)
@@ -528,6 +531,11 @@ Namespace Objects.Commands
                                                 Dim newFileName As String = SolneZa.SDK.Misc.FileSystem.FixRelativeFilePath(root & absFileName, gameServer.OperatingSystem)
 
                                                 Dim appDataXmlPath As String = Path.Combine(srv.RootDirectory, HD2Objects.FdlFileName)
+
+                                                If database IsNot Nothing Then
+                                                    database.Disconnect()
+                                                    database = Nothing
+                                                End If
 
                                                 '' First check the INI cache
                                                 If File.Exists(appDataXmlPath) Then
@@ -699,8 +707,9 @@ Namespace Objects.Commands
                                             End If
                                         End If
                                     Next
-
-                                    If provider IsNot Nothing AndAlso provider.Connected Then provider.Disconnect()
+                                    Finally
+                                        If provider IsNot Nothing AndAlso provider.Connected Then provider.Disconnect()
+                                    End Try
                                 End If
                             End If
                         End If
