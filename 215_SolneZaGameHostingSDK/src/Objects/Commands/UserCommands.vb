@@ -113,7 +113,7 @@ Namespace Objects.Commands
                                          Permission.RenameDirectory Or
                                          Permission.ListDirectory
                 steamFiles.DisableSymlinkCheck = True
-                configsDir.DisableOwnerCheck = True
+                steamFiles.DisableOwnerCheck = True
                 steamFiles.VirtualDirectoryName = "InstallationFiles"
 
                 steamFiles.RootPhysicalPath =
@@ -231,7 +231,7 @@ Namespace Objects.Commands
                     ' FileSystemPermissions slots are read by index: 0 for admin-owned
                     ' subadministrators, 1 for reseller files, 2 for user files. A shorter array
                     ' falls back to the built-in grant of every right except Compress.
-                    If permissions Is Nothing Then Array.Resize(permissions, 3)
+                    If permissions Is Nothing Then Array.Resize(permissions, 0)
 
                     ' Only Administrator, SubAdministrator and Reseller can reach this point,
                     ' because every other type has both control flags False. Administrators get
