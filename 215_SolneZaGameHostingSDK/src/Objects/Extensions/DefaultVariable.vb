@@ -11,6 +11,11 @@ Namespace Objects.Extensions
             ' On API requests the list is limited to this variable's Source. SourceId is the game
             ' id as text, so game 27 is looked up as "27".
             If SolneZa.SDK.Utility.IsApiRequest() Then
+                ' Custom variables for SourceId 0
+                If defaultVariable.IsCustom Then
+                    gameId = 0
+                End If
+
                 Dim allConfigs = GameVariableConfig.GetAllGameVariableConfigs(defaultVariable.Source)
 
                 Dim config As GameVariableConfig = CType(allConfigs.FindByKey(defaultVariable.Source, String.Format("{0}", gameId), defaultVariable.VariableId), GameVariableConfig)
