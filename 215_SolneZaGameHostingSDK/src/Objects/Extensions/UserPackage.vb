@@ -212,6 +212,9 @@ Namespace Objects.Extensions
                 End Try
             End If
 
+            pkg.DestroyDbReference()
+            dbManager.Disconnect()
+
             ' Default
             Return 0
         End Function
