@@ -687,7 +687,7 @@ Namespace Objects
                 If IsNothing(_modConfigFiles) Then
                     ' Mod config files are read from the game that owns the Mods section.
                     _modConfigFiles = GameConfigFile.GetAllModConfigFiles(IIf(ModsTemplate > 0, ModsTemplate, GameId))
-                    If ConfigFilesTemplate > 0 Then
+                    If ModsTemplate > 0 Then
                         For Each gc As GameConfigFile In _modConfigFiles
                             gc.OperatingSystem = OperatingSystem
                         Next
@@ -1993,7 +1993,7 @@ Namespace Objects
                                             ' table needs Selected and Value columns. If several
                                             ' rows are selected, the last one wins. With none
                                             ' selected, DefaultValue is left unset.
-                                            If Not String.IsNullOrEmpty(gameNode.InnerText) Then
+                                            If gameNode IsNot Nothing AndAlso Not String.IsNullOrEmpty(gameNode.InnerText) Then
                                                 Dim ds As New System.Data.DataSet()
                                                 Using s As New StringReader(gameNode.InnerText)
                                                     ds.ReadXml(s)
@@ -2062,9 +2062,11 @@ Namespace Objects
                                 gameNode = varNode.SelectSingleNode("SelectedRadioButtonLabel")
                                 If gameNode IsNot Nothing AndAlso Not String.IsNullOrEmpty(gameNode.InnerText) Then
                                     ' The parent name is built from the radio label by removing
-                                    ' "%", ".value" and single quotes, then appending FileId. For
-                                    ' example, "%%mode.value%%" with FileId 3 gives "mode3".
-                                    Dim cvName As String = gameNode.InnerText.Replace("%", String.Empty).Replace(".value", String.Empty).Replace("'", String.Empty) & gc.FileId
+                                    ' "%", ".value" and single quotes, then appending FileId when
+                                    ' there is more than one config file. For example, with several
+                                    ' files, "%%mode.value%%" with FileId 3 gives "mode3".
+                                    Dim cvName As String = gameNode.InnerText.Replace("%", String.Empty).Replace(".value", String.Empty).Replace("'", String.Empty)
+                                    If serverConfigFilesNode.ChildNodes.Count <> 1 Then cvName &= gc.FileId
                                     For Each v As SolneZa.SDK.Objects.CustomVariable In variables
                                         If v.Name.Equals(cvName) Then
                                             parentCv = v
@@ -2107,7 +2109,7 @@ Namespace Objects
                                         item.ParentVariableValue = String.Empty
                                     End If
 
-                                ElseIf varNode.SelectSingleNode("SelectedRadioButtonLabel").InnerText = "{CONFIG_FILE_SELECTED_VALUE}" Then
+                                ElseIf varNode.SelectSingleNode("SelectedRadioButtonLabel") IsNot Nothing AndAlso varNode.SelectSingleNode("SelectedRadioButtonLabel").InnerText = "{CONFIG_FILE_SELECTED_VALUE}" Then
                                     item.ParentVariableSource = GetType(Service).ToString()
                                     item.ParentVariableSourceId = "382"
                                     item.ParentVariableId = 16
@@ -3452,7 +3454,7 @@ Namespace Objects
                         For Each r As DataRow In ds.Tables(tn).Rows
                             Dim whereUpdate As Boolean = False
                             If Not IsDBNull(r("UseGeneralConfig")) AndAlso CInt(r("UseGeneralConfig")) > 0 Then
-                                whereUpdate = importModCf
+                                whereUpdate = importStdCf
                             ElseIf Not IsDBNull(r("IsModConfig")) AndAlso CInt(r("IsModConfig")) > 0 Then
                                 whereUpdate = importStdCf
                             Else
