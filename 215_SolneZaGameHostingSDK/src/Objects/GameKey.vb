@@ -233,7 +233,7 @@ Namespace Objects
 
                     ' The cgid can be selected by the CGID switcher
                     If cgid Is Nothing AndAlso Not Game.GetSelectedGame() Is Nothing Then
-                        cgid = CType(IIf(Game.GetSelectedGame().UpdatesTemplate = 0, Game.GetSelectedGame().GameId, Game.GetSelectedGame().KeysTemplate), String)
+                        cgid = CType(IIf(Game.GetSelectedGame().KeysTemplate = 0, Game.GetSelectedGame().GameId, Game.GetSelectedGame().KeysTemplate), String)
                     End If
 
                     ' A missing or non-numeric value returns Nothing. A numeric pair with no
