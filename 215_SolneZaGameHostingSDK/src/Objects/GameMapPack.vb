@@ -202,7 +202,7 @@ Namespace Objects
 
                     ' The cgid can be selected by the CGID switcher
                     If cgid Is Nothing AndAlso Not Game.GetSelectedGame() Is Nothing Then
-                        cgid = CType(IIf(Game.GetSelectedGame().ModsTemplate = 0, Game.GetSelectedGame().GameId, Game.GetSelectedGame().MapPacksTemplate), String)
+                        cgid = CType(IIf(Game.GetSelectedGame().MapPacksTemplate = 0, Game.GetSelectedGame().GameId, Game.GetSelectedGame().MapPacksTemplate), String)
                     End If
 
                     ' A missing or non-numeric value returns Nothing. Unlike GetSelectedLink, a
