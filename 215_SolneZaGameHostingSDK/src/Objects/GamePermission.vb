@@ -194,7 +194,7 @@ Namespace Objects
                         Dim cachedGame As Game = Nothing
 
                         If SolneZa.SDK.Utility.IsWebEnvironment() Then
-                            Game.GetSelectedGame()
+                            cachedGame = Game.GetSelectedGame()
                         End If
 
                         If IsNothing(cachedGame) And Me.ServiceId > 0 Then
