@@ -32,6 +32,7 @@ Namespace Objects
         ''' before any lookup. A missing row throws with the game's not-found message.
         ''' </summary>
         Sub New(ByVal gameId As Integer)
+            Me.New()
             SetValue("GameId", gameId)
 
             ' Keys are checked before Find so that an invalid id never reaches the lookup.
@@ -579,7 +580,7 @@ Namespace Objects
         Public Property Rules As GameMonitorRule()
             Get
                 ' The parsed rules are cached in _configs on the first read. Later reads return
-                ' that same array without parsing the column again.
+                ' that same array without parsing the column again, until Rules is set.
                 If _configs Is Nothing Then
                     ' Array.Resize on Nothing creates a zero-length array. An empty Rules column
                     ' therefore yields an empty array rather than Nothing, and the type lookup
@@ -595,6 +596,7 @@ Namespace Objects
                 Return _configs
             End Get
             Set(ByVal value As GameMonitorRule())
+                _configs = Nothing
                 If value Is Nothing Then
                     ' Nothing is stored as an empty string, which the getter reads as no rules.
                     SetValue("Rules", String.Empty)
