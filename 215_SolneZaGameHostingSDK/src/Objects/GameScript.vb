@@ -623,7 +623,7 @@ Namespace Objects
             ElseIf user.UserType = SolneZa.SDK.Objects.UserType.User And SolneZa.SDK.Security.SecurityManager.UserHasPermission(user, "Dialogs_ServiceSettings_General", 13) And (service Is Nothing OrElse service.UserPackageId <> 0) Then
                 Return Me.ResellerAccess
             Else
-                If user.IsSubUser AndAlso Not server Is Nothing Then
+                If user.IsSubUser AndAlso Not service Is Nothing Then
                     ' A sub-user also needs the per-script permission; GameId 4 and ScriptId 12
                     ' check "Dialogs_ServiceSettings_GamescriptEdit_4_12".
                     Return Me.UserAccess AndAlso service.GetPermission($"Dialogs_ServiceSettings_GamescriptEdit_{Me.GameId}_{Me.ScriptId}").UserHasPermission(user)
