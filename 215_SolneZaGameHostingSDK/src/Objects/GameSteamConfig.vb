@@ -310,7 +310,7 @@ Public Class GameSteamConfig
 
     Public Property StoreBackgrounds As String()
         Get
-            Return GetStringValue(NameOf(StoreBackgrounds)).Split("|"c)
+            Return Array.ConvertAll(GetStringValue(NameOf(StoreBackgrounds)).Split("|"c), Function(s) s.Trim())
         End Get
         Set(value As String())
             If (value Is Nothing) Then value = {}
