@@ -507,6 +507,8 @@ Namespace Objects
                     Else
                         Return UserAccess
                     End If
+                Case UserType.User
+                    Return UserAccess
             End Select
             ' User types not listed above are always refused.
             Return False
