@@ -317,7 +317,7 @@ Public Class GlobalGameScript
                     value(x) = value(x).Trim()
                 Next
             End If
-            Me.SetValue("OutputFilters", String.Join(", ", value))
+            Me.SetValue("OutputFilters", If(value Is Nothing, String.Empty, String.Join(", ", value)))
         End Set
     End Property
 
