@@ -893,7 +893,7 @@ Namespace Objects
             End Get
             Set(ByVal Value As String())
                 If Value Is Nothing Then Throw New ArgumentNullException("GameIds")
-                SetValue("GameIds", String.Join("|", Value))
+                SetValue("GameIds", String.Join(",", Value))
             End Set
         End Property
 
@@ -913,7 +913,7 @@ Namespace Objects
             End Get
             Set(ByVal Value As String())
                 If Value Is Nothing Then Throw New ArgumentNullException("VoiceIds")
-                SetValue("VoiceIds", String.Join("|", Value))
+                SetValue("VoiceIds", String.Join(",", Value))
             End Set
         End Property
 
@@ -935,7 +935,7 @@ Namespace Objects
             End Get
             Set(ByVal Value As String())
                 If Value Is Nothing Then Throw New ArgumentNullException("ServerIds")
-                SetValue("ServerIds", String.Join("|", Value))
+                SetValue("ServerIds", String.Join(",", Value))
             End Set
         End Property
 
@@ -955,7 +955,7 @@ Namespace Objects
             End Get
             Set(ByVal Value As String())
                 If Value Is Nothing Then Throw New ArgumentNullException("TeamSpeakIds")
-                SetValue("TeamSpeakIds", String.Join("|", Value))
+                SetValue("TeamSpeakIds", String.Join(",", Value))
             End Set
         End Property
 
