@@ -112,7 +112,10 @@ Public Class SecuredVariables
             Dim cv = CType(cvCache.FirstOrDefault(Function(v) CType(v, SolneZa.SDK.Objects.CustomVariable).Name = key), SolneZa.SDK.Objects.CustomVariable)
             Dim canSee = False
             If cv IsNot Nothing Then
-                canSee = CType(objCache.FindByKey(cv.Source, cv.SourceId, cv.VariableId), GameVariableConfig).CurrentUserHasPermission(Me.ParentService)
+                Dim cvConfig = CType(objCache.FindByKey(cv.Source, cv.SourceId, cv.VariableId), GameVariableConfig)
+                If cvConfig IsNot Nothing Then
+                    canSee = cvConfig.CurrentUserHasPermission(Me.ParentService)
+                End If
             Else
                 Dim defaultVarValue = CType(dvCache.FirstOrDefault(Function(v) CType(v, SolneZa.SDK.Objects.DefaultVariable).Name = key), SolneZa.SDK.Objects.DefaultVariable)
                 If defaultVarValue IsNot Nothing Then
