@@ -28,7 +28,7 @@ Namespace Objects
 
         Public Sub New()
             MyBase.New()
-            ExcludeReplaceProperties = "ServerFileProviderId;ServerFileProviderModuleId;ClientFileProviderId;ClientFileProviderModuleId;ClientFileProviderSourceId;FastDownloadFolderTemplate;FastDownloadUrl;FastDownloadSavePath;EnableFastDownload;ClientFastDownloadProviderId;ClientFastDownloadProviderModuleId;ClientFastDownloadProviderSourceId".Split(",".ToCharArray())
+            ExcludeReplaceProperties = "ServerFileProviderId;ServerFileProviderModuleId;ClientFileProviderId;ClientFileProviderModuleId;ClientFileProviderSourceId;FastDownloadFolderTemplate;FastDownloadUrl;FastDownloadSavePath;EnableFastDownload;ClientFastDownloadProviderId;ClientFastDownloadProviderModuleId;ClientFastDownloadProviderSourceId".Split(";".ToCharArray())
         End Sub
 
         Public Sub New(serverId As Integer)
