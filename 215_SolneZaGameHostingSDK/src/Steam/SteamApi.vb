@@ -129,7 +129,7 @@ Namespace Steam
                     If getAppListDic.ContainsKey("applist") Then
                         appDic = CType(getAppListDic("applist"), Dictionary(Of String, Object))
                         If appDic.ContainsKey("appid") AndAlso appDic.ContainsKey("appid") AndAlso appDic.ContainsKey("buildid") Then
-                            mySchema.GameVersion = mySchema.GameVersion & " (" & CStr(appDic("buildid"))
+                            mySchema.GameVersion = mySchema.GameVersion & " (" & CStr(appDic("buildid")) & ")"
                         End If
                     End If
 
