@@ -243,7 +243,7 @@ Public Class TeamSpeakPlayer
                         _daysActive = CInt(infoTable("client_totalconnections"))
                         _hoursActive = CInt(infoTable("client_created"))
                         _minutesActive = CInt(infoTable("client_lastconnected"))
-                        _packetsSend = CInt(infoTable("connection_ping"))
+                        _ping = CInt(infoTable("connection_ping"))
 
                         If infoTable.ContainsKey("client_login_name") Then
                             _name = CStr(infoTable("client_login_name"))
