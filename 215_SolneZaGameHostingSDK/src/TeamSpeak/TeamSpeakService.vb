@@ -66,6 +66,12 @@ Public Class TeamSpeakService
                         _info.Item(n.a(788187792)) = serverId
                         _info.Item(n.a(788187791)) = port
                         _status = SolneZa.Interfaces.Server.ServiceStatus.Stopped
+                    Else
+                        ' The lookup failed; keep the id and port so later calls do not fail.
+                        _info = New Hashtable
+                        _info.Item(n.a(788187792)) = serverId
+                        _info.Item(n.a(788187791)) = port
+                        _status = SolneZa.Interfaces.Server.ServiceStatus.Stopped
                     End If
                 End If
             Case Else
