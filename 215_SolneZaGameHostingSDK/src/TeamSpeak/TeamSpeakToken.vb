@@ -168,7 +168,7 @@ Public Class TeamSpeakToken
 
                         _token = properties.Item("token")
                         _createdon = DateTime.Now.ToUniversalTime
-                        _createdon = SolneZa.SDK.Misc.Dates.UniversalTimeToCurrentTimeZone(_createdon)
+                        _createdon = DateTime.SpecifyKind(_createdon, DateTimeKind.Utc)
 
                     Else
                         VirtualServer.Connection.ThrowTS3Exception()
