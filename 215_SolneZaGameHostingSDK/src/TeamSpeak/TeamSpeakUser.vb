@@ -163,7 +163,8 @@ Public Class TeamSpeakUser
                     ' created.
                     If Me.Id > 0 Then
                         'update user
-                        Call VirtualServer.Connection.ExecuteCommand(String.Format("cldbedit cldbid={0} cldbadmin=1 cldbname={1}", Me.Id, IIf(Me.ServerAdmin = True, "y", "n")))
+                        If HasQuerySeparator(Me.Name) Then Throw New Exception("The username must not contain spaces or control characters")
+                        Call VirtualServer.Connection.ExecuteCommand(String.Format("cldbedit cldbid={0} cldbadmin={1} cldbname={2}", Me.Id, IIf(Me.ServerAdmin = True, "y", "n"), Me.Name))
                         If Not (VirtualServer.Connection.LastCommandSuccess = True) Then
                             Throw New Exception("Unable to update user")
                         ElseIf Me.Password <> String.Empty Then
