@@ -100,6 +100,7 @@ Public Class rconClient
             Dim ascEncoding As Encoding = Encoding.GetEncoding(1252)
             Dim randChallenge As String = ""
             Dim buffer() As Byte
+            rconResponse = String.Empty
             ' The UDP connection is opened for every game type, including those that open their
             ' own connection below. If opening it throws, Send returns -1.
             connection.ReceiveTimeout = rconTimeout
@@ -109,7 +110,7 @@ Public Class rconClient
                 Case RCONGameType.BattleEye
                     ' This uses the service's address and RCon port when a service is given,
                     ' otherwise the Server and Port properties.
-                    Dim as_credentials As New BattleNET.BattlEyeLoginCredentials(Net.IPAddress.Parse(IIf(service Is Nothing, Me.rconServer, service.IpAddress)), IIf(service Is Nothing, Me.rconPort, service.RConPort), rconPass)
+                    Dim as_credentials As New BattleNET.BattlEyeLoginCredentials(Net.IPAddress.Parse(If(service Is Nothing, Me.rconServer, service.IpAddress)), If(service Is Nothing, Me.rconPort, service.RConPort), rconPass)
 
                     Dim BEClient As New BattleNET.BattlEyeClient(as_credentials)
 
@@ -359,8 +360,8 @@ Public Class rconClient
     Public Function ReadResponse() As String
         Try
 
-            ' These types already stored their whole reply in Send. This path returns it without
-            ' touching the UDP connection or ResponseStatus.
+            ' These types already stored their whole reply in Send. This path closes the UDP
+            ' connection and returns the reply without reading from it or touching ResponseStatus.
             If GameType = RCONGameType.CounterStrikeSource Or _
                 GameType = RCONGameType.MOHPacificAssault Or _
                 GameType = RCONGameType.AmericasArmy Or _
@@ -369,6 +370,7 @@ Public Class rconClient
                 GameType = RCONGameType.Custom _
                 Or GameType = RCONGameType.RustWeb Then
 
+                connection.Close()
                 Return Me.rconResponse
             End If
 
@@ -407,8 +409,8 @@ Public Class rconClient
 
                 'append the string to the global response
                 If Not rconString.Equals(String.Empty) Then
-                    ' This appends to whatever rconResponse already holds. Send clears it only on
-                    ' the BattlEye path.
+                    ' This appends to whatever rconResponse already holds. Send clears it at the
+                    ' start of each call.
                     Me.rconResponse &= rconString
                 End If
             Catch
@@ -449,6 +451,7 @@ Public Class rconClient
     Private Function SendBadCompany2(ByVal rconPass As String, ByVal rconCommand As String) As String
         Dim bfbc2rcon As New Helper.RCon.BadCompany2Rcon()
         bfbc2rcon.Connect(Server, Port)
+        Try
         bfbc2rcon.Login(rconPass)
 
         'break up the command with spaces like a shell command
@@ -472,9 +475,11 @@ Public Class rconClient
         Next
 
         Dim cmdResponse As String = String.Join(Environment.NewLine, bfbc2rcon.SendCommand(command))
-        bfbc2rcon.Disconnect()
 
         Return cmdResponse
+        Finally
+            bfbc2rcon.Disconnect()
+        End Try
     End Function
 #End Region
 
@@ -536,14 +541,21 @@ Public Class rconClient
 
     Private Function SendMOHPacificAssault(ByVal rconPass As String, ByVal rconCommand As String) As String
         Dim exportValue As String
+        Dim newMOHPARcon As BaseCamp = Nothing
         Try
             ' Server must be an IP literal. Any exception becomes the reply text.
-            Dim newMOHPARcon As New BaseCamp(IPAddress.Parse(Server), Port, rconPass)
-            newMOHPARcon.connect()
+            newMOHPARcon = New BaseCamp(IPAddress.Parse(Server), Port, rconPass)
+            Dim loginResult As String = newMOHPARcon.connect()
 
-            exportValue = newMOHPARcon.rconSend(rconCommand)
+            If loginResult.IndexOf("S1") = 0 Then
+                exportValue = newMOHPARcon.rconSend(rconCommand)
+            Else
+                exportValue = loginResult
+            End If
         Catch ex As Exception
             exportValue = ex.Message
+        Finally
+            If newMOHPARcon IsNot Nothing Then newMOHPARcon.close()
         End Try
 
         Return exportValue
@@ -610,6 +622,7 @@ Public Class rconClient
         Dim tcpData As String = String.Empty
 
         tcpClient.ReadTimeout = rconTimeout
+        Try
         tcpClient.Connect(rconServer, rconPort)
 
         ' This reads the greeting up to the CRLF "/>" prompt. The prompt's content decides which
@@ -634,6 +647,12 @@ Public Class rconClient
             ' needs rcon password
             tcpClient.WriteLine(String.Format("login ""{0}""", rconPass))
         End If
+        Catch
+            Try
+                tcpClient.Close()
+            Catch : End Try
+            Throw
+        End Try
 
         'start Reading the response
         Dim str As String = String.Empty
@@ -779,6 +798,10 @@ Public Class rconClient
         Sub New()
         End Sub
 
+        Sub close()
+            If _socket IsNot Nothing Then _socket.Close()
+        End Sub
+
         Property ip() As System.Net.IPAddress
             Get
                 Return Me.ipAddress
@@ -825,8 +848,12 @@ Public Class rconClient
 
             Catch exception As System.Net.Sockets.SocketException
                 'Error
+                If _socket IsNot Nothing Then _socket.Close()
+                _socket = Nothing
             Catch ex As Exception
                 'Error
+                If _socket IsNot Nothing Then _socket.Close()
+                _socket = Nothing
             End Try
 
             ' Socket errors are swallowed above, so a failed connect shows up here as a returned
@@ -869,6 +896,7 @@ Public Class rconClient
                 System.Array.Clear(bytes, 0, bytes.Length)
                 Dim recv As Integer = _
                    _socket.Receive(bytes, 256, System.Net.Sockets.SocketFlags.None)
+                If recv = 0 Then Exit Do
 
                 Dim str As String = System.Text.Encoding.ASCII.GetString(bytes, 0, recv)
                 'Check to see if they're done
@@ -892,6 +920,7 @@ Public Class rconClient
                 System.Array.Clear(bytes, 0, bytes.Length)
                 ' The greeting is read in 1024-byte chunks until a NUL appears anywhere in it.
                 Dim recv As Integer = _socket.Receive(bytes, 1024, System.Net.Sockets.SocketFlags.None)
+                If recv = 0 Then Exit Do
                 answer += System.Text.Encoding.ASCII.GetString(bytes, 0, recv)
                 'wait for the end
             Loop Until (answer.IndexOf(vbNullChar)) <> -1
