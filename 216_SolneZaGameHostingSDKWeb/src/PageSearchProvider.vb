@@ -66,12 +66,14 @@ Public Class PageSearchProvider
             ' are set only when the attribute is absent, so a box that already carries Filter gets
             ' neither.
             If e.ComboBox.Attributes("Filter") Is Nothing Then
-                scriptClientSideEventHandler = "OnClientSelectedIndexChanged=""{0}_Voice_OnClientSelectedIndexChanged"" OnClientLoad=""{0}_Voice_OnClientLoad"" "
+                scriptClientSideEventHandler = "OnClientSelectedIndexChanged=""{0}_Voice_OnClientSelectedIndexChanged"" OnClientLoad=""{0}_Voice_OnClientLoaded"" "
+                e.ComboBox.OnClientSelectedIndexChanged = e.ComboBox.ClientID & "_Voice_OnClientSelectedIndexChanged"
+                e.ComboBox.OnClientLoad = e.ComboBox.ClientID & "_Voice_OnClientLoaded"
                 e.ComboBox.Attributes("Filter") = "Contains"
             End If
             ' The template is formatted twice, with 1 and then 2 for {1}, so both function pairs
             ' are written into the same literal.
-            script.Controls.Add(New LiteralControl(String.Format("{0}{1}{2}{3}", script.ClientID, scriptClientSideEventHandler, String.Format(scriptTemplate, e.ComboBox.ClientID, 1), String.Format(scriptTemplate, e.ComboBox.ClientID, 2))))
+            script.Controls.Add(New LiteralControl(String.Format("{2}{3}", script.ClientID, scriptClientSideEventHandler, String.Format(scriptTemplate, e.ComboBox.ClientID, 1), String.Format(scriptTemplate, e.ComboBox.ClientID, 2))))
         End If
     End Sub
 

@@ -200,6 +200,7 @@ namespace Telerik.Web.UI
         public string OnClientDropDownOpened { get; set; }
         public string OnClientItemsRequested { get; set; }
         public string OnClientItemsRequesting { get; set; }
+        public string OnClientLoad { get; set; }
         public string OnClientSelectedIndexChanged { get; set; }
         public string OnClientSelectedIndexChanging { get; set; }
         public ComboBoxWebServiceSettings WebServiceSettings { get; } = new ComboBoxWebServiceSettings();
