@@ -138,7 +138,7 @@ Namespace PostBackIconEventHandlers
             Dim jsScript As String
             If SolneZa.SDK.Web.Theme.SelectedThemeIsMVC() Then
                 If remotescript.ExecuteInPopup Then
-                    jsScript = String.Format("createRadWindow('{0}', '{1}', '{2}', 'reload');", remotescript.GetUrl(True, True), remotescript.PageTitle.Replace("'", "\'"))
+                    jsScript = String.Format("createRadWindow('{0}', '{1}', '{2}', 'reload');", remotescript.GetUrl(True, True), WindowName, remotescript.PageTitle.Replace("'", "\'"))
                 Else
                     ' Reload is enough
                     jsScript = "reloadPage();"
@@ -156,7 +156,7 @@ Namespace PostBackIconEventHandlers
             ' '&' and '\' in the title become __AMP__ and __ES__ before it is placed inside the
             ' quoted JavaScript argument. "ConsoleWindow" is the same text as WindowName, and {3}
             ' gets the service page path.
-            Dim script As String = String.Format(jsScript, url, "ConsoleWindow", remotescript.PageTitle.Replace("&", "__AMP__").Replace("\", "__ES__"), SolneZa.SDK.Web.Utility.Page.ResolveUrl(String.Format("~/gameHosting/Servers.aspx?serviceid={0}", service.ServiceId)))
+            Dim script As String = String.Format(jsScript, url, "ConsoleWindow", remotescript.PageTitle.Replace("&", "__AMP__").Replace("\", "__ES__").Replace("'", "\'"), SolneZa.SDK.Web.Utility.Page.ResolveUrl(String.Format("~/gameHosting/Servers.aspx?serviceid={0}", service.ServiceId)))
 
             ' Execute Script
             If SolneZa.SDK.Web.Utility.IsAjaxPostBack() Then
