@@ -64,7 +64,7 @@ Namespace PostBackIconEventHandlers
                 End If
                 ' '&' and '\' in the title become __AMP__ and __ES__ before it is placed inside
                 ' the quoted JavaScript argument. {3} gets the service page path.
-                Dim script As String = String.Format(jsScript, url, "ConsoleWindow", remoteFastDownloadSync.PageTitle.Replace("&", "__AMP__").Replace("\", "__ES__"), SolneZa.SDK.Web.Utility.Page.ResolveUrl(String.Format("~/gameHosting/Servers.aspx?serviceid={0}", selectedService.ServiceId)))
+                Dim script As String = String.Format(jsScript, url, "ConsoleWindow", remoteFastDownloadSync.PageTitle.Replace("&", "__AMP__").Replace("\", "__ES__").Replace("'", "\'"), SolneZa.SDK.Web.Utility.Page.ResolveUrl(String.Format("~/gameHosting/Servers.aspx?serviceid={0}", selectedService.ServiceId)))
 
                 ' Execute Script
                 If SolneZa.SDK.Web.Utility.IsAjaxPostBack() Then
