@@ -116,7 +116,7 @@ Namespace PostBackIconEventHandlers
                                 ' leaves "srcds_run".
                                 scriptFilePath &= String.Format(" ""{0}"" ""{1}""",
                                                                 FileSystem.FixAbsolutePath(
-                                                                    "steamcmd/linux32/steamcmd.sh",
+                                                                    "steamcmd/linux32/steamcmd",
                                                                     service.OperatingSystem),
                                                                 launchCommand.Replace(service.RootDirectory, String.Empty))
                             End If
@@ -385,14 +385,14 @@ Namespace PostBackIconEventHandlers
                 ' A "parent" query value means this page runs inside a dialog. The console then
                 ' opens in the parent window and the dialog is closed.
                 If (WebUtility.Page.Request.QueryString("parent") Is Nothing) Then
-                    onclickScript = "radopen('{0}', null, {1}, {2}');"
+                    onclickScript = "radopen('{0}', null, '{1}', '{2}');"
                 Else
-                    onclickScript = "parent.radopen('{0}', null, {1}, {2}');parent.closeWindow();"
+                    onclickScript = "parent.radopen('{0}', null, '{1}', '{2}');parent.closeWindow();"
                 End If
 
-                ' PageTitle has "<pre>" removed and CRLF turned into "<br/>" so it can sit inside
-                ' the client script.
-                Dim scriptBlock As String = String.Format(onclickScript, steamDownloadUrl, ajaxUpdate.PageTitle.Replace("<pre>", String.Empty).Replace(ControlChars.CrLf, "<br/>"), WebUtility.Page.ResolveUrl($"~/Services/ViewService.aspx?ServiceId={service.ServiceId}"))
+                ' PageTitle has "<pre>" removed, CRLF turned into "<br/>" and "'" escaped so it can
+                ' sit inside the client script.
+                Dim scriptBlock As String = String.Format(onclickScript, steamDownloadUrl, ajaxUpdate.PageTitle.Replace("<pre>", String.Empty).Replace(ControlChars.CrLf, "<br/>").Replace("'", "\'"), WebUtility.Page.ResolveUrl($"~/Services/ViewService.aspx?ServiceId={service.ServiceId}"))
                 ' On an AJAX postback the script goes out with the AJAX response. On a full
                 ' postback it runs as a startup script after 1000 ms. That startup script is
                 ' registered under the key "CreateFiles", so only one registration per
@@ -417,10 +417,9 @@ Namespace PostBackIconEventHandlers
 
         ''' <summary>
         ''' Builds the same update scripts as ClickHandler, again writing new files on each call.
-        ''' The differences: the Linux path passed is "steamcmd/linux32/steamcmd", and the game's
-        ''' output filters are applied. It returns the console URL, or on failure
-        ''' "dialog-error:Error;" followed by the message with CRLF as "&lt;br/&gt;". Callers must
-        ''' check for that prefix.
+        ''' The difference: the game's output filters are applied. It returns the console URL, or
+        ''' on failure "dialog-error:Error;" followed by the message with CRLF as "&lt;br/&gt;".
+        ''' Callers must check for that prefix.
         ''' </summary>
         Public Function GetUrl(backgroundColor As String, textColor As String) As String
             Dim msg As String
