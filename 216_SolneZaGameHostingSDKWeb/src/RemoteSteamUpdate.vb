@@ -86,9 +86,8 @@ Public Class RemoteSteamUpdate
             isSSLServerHeader = System.Web.HttpContext.Current.Request.IsSecureConnection
         End If
 
-        ' Unlike the sibling classes, this flag does not depend on an HTTPS panel request or a
-        ' secure port.
-        useDirectFileTransfer = _server.SupportsDirectFileTransfer And _server.AllowDirectFileTransfer And (Not String.IsNullOrEmpty(_server.DirectFileTransferHostname))
+        ' Direct transfer needs a secure port, since it switches the link to HTTPS.
+        useDirectFileTransfer = _server.SupportsDirectFileTransfer And _server.AllowDirectFileTransfer And (Not String.IsNullOrEmpty(_server.DirectFileTransferHostname)) And (_server.SecurePort > 0)
         ' The hostname and HTTPS switch only when a secure port exists. Otherwise the link stays
         ' plain HTTP on the primary host.
         If useDirectFileTransfer AndAlso _server.SecurePort > 0 Then
@@ -98,8 +97,7 @@ Public Class RemoteSteamUpdate
 
         URL = String.Format("http{0}://{1}:{2}/{3}/{4}.aspx", IIf(isSSLServer, "s", ""), hostname, IIf(isSSLServer, _server.SecurePort, _server.StandardPort), _server.MonitorVirtualDirectory, pointId)
 
-        ' While direct transfer is configured, no proxy is used, even for an HTTPS panel with an
-        ' HTTP link.
+        ' While direct transfer is used, no proxy is used.
         If (isSSLServerHeader And Not isSSLServer And Not useDirectFileTransfer) OrElse ((SolneZa.SDK.Utility.IsCloudFlareFlexibleSsl) And (Not useDirectFileTransfer)) Then
 
             URL = String.Format("{0}/~PageProxy.axd?Point={1}", SolneZa.SDK.Utility.GetUrlForServerToServerCommunication(_server.ServerId), pointId)
