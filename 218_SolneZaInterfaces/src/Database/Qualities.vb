@@ -237,6 +237,7 @@ Namespace Database
         End Sub
         Public Function Clone() As WhereList
             Dim we As New WhereList
+            we.Operator = Me.Operator
             For Each ip As WhereInfo In Me
                 we.Add(ip)
             Next
