@@ -30,12 +30,15 @@ Public Class GameAdmin
     Private Shared queryProtocolTable As Data.DataTable
 
     Sub New()
-        If queryProtocolTable Is Nothing Then
-            queryProtocolTable = DatabaseManager.CreateDatabaseManager.TableSelect(New SolneZa.Interfaces.Database.TableList("QueryProtocols"), New Interfaces.Database.WhereList)
-            ' The key on Name lets Rows.Find look up a protocol by its name. Without a primary
-            ' key, Find throws.
-            queryProtocolTable.PrimaryKey = {queryProtocolTable.Columns("Name")}
-        End If
+        SyncLock GetType(GameAdmin)
+            If queryProtocolTable Is Nothing Then
+                Dim table As Data.DataTable = DatabaseManager.CreateDatabaseManager.TableSelect(New SolneZa.Interfaces.Database.TableList("QueryProtocols"), New Interfaces.Database.WhereList)
+                ' The key on Name lets Rows.Find look up a protocol by its name. Without a primary
+                ' key, Find throws.
+                table.PrimaryKey = {table.Columns("Name")}
+                queryProtocolTable = table
+            End If
+        End SyncLock
     End Sub
 
     <WebMethod()>
@@ -383,6 +386,7 @@ Public Class GameAdmin
                     ' found, so "1,20,4,0" is returned as "1,20,4,0".
                     For i = 1 To 20
                         Dim text As String = streamReader.ReadLine()
+                        If text Is Nothing Then Exit For
                         Dim match As Match = regEx.Match(text)
                         If match.Success Then
                             Return match.Groups("Version").Value
