@@ -22,7 +22,7 @@ Namespace QueryProtocols
                 ' An offline server returns a DOWN result with zero counts rather than an
                 ' exception.
                 If queryServer.IsOnline = False Then
-                    Return Resources.GameAdmin.QStatResultFormat("DOWN", ipAddress, queryPort, "Arma3", String.Empty, String.Empty, String.Empty, 0, 0, 0, 0, 0, 0, String.Empty, String.Empty)
+                    Return Resources.GameAdmin.QStatResultFormat("DOWN", ipAddress, queryPort, GameServer.GameTypeString(SolneZa.Helper.GameServerInfo.GameType.BadCompany2), String.Empty, String.Empty, String.Empty, 0, 0, 0, 0, 0, 0, String.Empty, String.Empty)
                 End If
                 Dim parametersString As String = String.Empty
                 Dim playersString As String = String.Empty
@@ -34,7 +34,7 @@ Namespace QueryProtocols
                 For Each player As SolneZa.Helper.GameServerInfo.Player In queryServer.Players
                     playersString &= String.Format("<player name=""{0}"" score=""{1}"" ping=""{2}"" />", HttpUtility.HtmlEncode(player.Name), player.Score, player.Ping)
                 Next
-                Return Resources.GameAdmin.QStatResultFormat(HttpUtility.HtmlEncode(queryProtocol), ipAddress, queryPort, GameServer.GameTypeString(SolneZa.Helper.GameServerInfo.GameType.Arma3), HttpUtility.HtmlEncode(queryServer.Name), HttpUtility.HtmlEncode(queryServer.Parameters.Item("gamedir")), HttpUtility.HtmlEncode(queryServer.Map), queryServer.NumPlayers, queryServer.MaxPlayers, 0, 0, 0, 0, parametersString, playersString)
+                Return Resources.GameAdmin.QStatResultFormat(HttpUtility.HtmlEncode(queryProtocol), ipAddress, queryPort, GameServer.GameTypeString(SolneZa.Helper.GameServerInfo.GameType.BadCompany2), HttpUtility.HtmlEncode(queryServer.Name), HttpUtility.HtmlEncode(queryServer.Parameters.Item("gamedir")), HttpUtility.HtmlEncode(queryServer.Map), queryServer.NumPlayers, queryServer.MaxPlayers, 0, 0, 0, 0, parametersString, playersString)
             Catch ex As Exception
                 LogManager.WriteError(ex)
                 Return Resources.GameAdmin.QStatResultFormat(HttpUtility.HtmlEncode(queryProtocol), ipAddress, queryPort, "NO RESPONSE", String.Empty, String.Empty, String.Empty, 0, 0, 0, 0, 0, 0, String.Empty, String.Empty)
