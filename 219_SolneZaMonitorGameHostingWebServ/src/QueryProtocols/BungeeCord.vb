@@ -47,7 +47,8 @@ Namespace QueryProtocols
             End Using
 
             ' Convert the reply from bytes to string
-            Dim content As String = (System.Text.Encoding.Unicode.GetString(response)).Substring(2).Replace(String.Concat(ChrW(0)), "")
+            Dim rawContent As String = (System.Text.Encoding.Unicode.GetString(response)).Substring(2)
+            Dim content As String = rawContent.Replace(String.Concat(ChrW(0)), "")
 
             ' Server replies with server info service seperated by '§' char which can be used to seperate the values
             Dim infoArr() As String = content.Split("§"c)
@@ -57,11 +58,11 @@ Namespace QueryProtocols
                 Try
                     Return ParseNormalStream(infoArr)
                 Catch
-                    Return ParseInitialStream(content, infoArr)
+                    Return ParseInitialStream(rawContent, infoArr)
                 End Try
             Else
                 Try
-                    Return ParseInitialStream(content, infoArr)
+                    Return ParseInitialStream(rawContent, infoArr)
                 Catch
                     Return ParseNormalStream(infoArr)
                 End Try
