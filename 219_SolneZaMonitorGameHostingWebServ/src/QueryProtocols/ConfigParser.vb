@@ -43,7 +43,7 @@ Namespace QueryProtocols
 
                             'grab the config file form, so we can be sure.. its there.
                             Dim cfgForm As SolneZa.SDK.Objects.ObjectList = SolneZa.SDK.Objects.DynamicFormItem.GetDynamicFormItems(game_config.[GetType]().ToString(), [String].Format("GameId = '{0}' and ConfigFileId = '{1}'", game_config.GameId, game_config.FileId), game_config.FileId)
-                            If game_config.EnableConfigEditor And game_config.ReadValues = True AndAlso cfgForm.Count >= 0 Then
+                            If game_config.EnableConfigEditor And game_config.ReadValues = True AndAlso cfgForm.Count > 0 Then
 
                                 'parse the config file settings, the form generates the settings we need to read.
                                 Dim objFormParser As SDK.DynamicForms.FormParser = New SDK.DynamicForms.FormParser(cfgForm, _
