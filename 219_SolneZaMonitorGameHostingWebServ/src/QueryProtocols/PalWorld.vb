@@ -148,7 +148,7 @@ Namespace QueryProtocols
                 Next
 
                 ' The address comes from the Service record, not the ipAddress argument.
-                Dim xml = String.Format(resultHtml, s.IpAddress, queryPort, status, HttpUtility.HtmlEncode(ServerNameValue), "1", "0", NumPlayers, MaxPlayers, rules, players_information, "1")
+                Dim xml = String.Format(resultHtml, s.IpAddress, queryPort, status, HttpUtility.HtmlEncode(ServerNameValue), queryProtocol, "0", NumPlayers, MaxPlayers, rules, players_information, "1")
 
                 Return xml
             Catch exp As Exception
