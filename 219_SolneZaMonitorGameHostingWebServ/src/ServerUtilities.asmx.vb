@@ -118,7 +118,7 @@ Partial Public Class ServerUtilities
                         If thisServer.RealServerId <> 0 Then
                             realServerId = thisServer.RealServerId
                         End If
-                        dt = dbm.Execute(String.Format("SELECT g.GameId FROM GameHosting_Games g LEFT JOIN GameHosting_Services s ON g.GameId = s.GameId WHERE (s.ConnectionInfo REGEXP ':{0}_{1};' OR s.ConnectionInfo LIKE '%:{0}_{1}') AND (s.LocalServerId = {0} OR (s.LocalServerId = 0 AND s.RemoteServerId = {0}) OR s.ServerId = {0})", realServerId, port))
+                        dt = dbm.Execute(String.Format("SELECT g.GameId FROM GameHosting_Games g LEFT JOIN GameHosting_Services s ON g.GameId = s.GameId WHERE (s.ConnectionInfo REGEXP ':[^:]+_{1};' OR s.ConnectionInfo REGEXP ':[^:]+_{1}$') AND (s.LocalServerId = {0} OR (s.LocalServerId = 0 AND s.RemoteServerId = {0}) OR s.ServerId = {0})", realServerId, port))
 
                         If dt.Rows.Count = 0 Then
                             dt = dbm.Execute(String.Format("SELECT l.GameId FROM GameHosting_LocalServers l WHERE l.RemoteServerId = {0} AND l.LocalPort = {1}", realServerId, port))
@@ -129,10 +129,10 @@ Partial Public Class ServerUtilities
                         Return dt.Rows.Count = 0
                     Case UniquePorts.Datacenter
                         clearThread = DatabaseManager.CreateDatabaseManagerForThread
-                        Return DatabaseManager.CreateDatabaseManager.Execute(String.Format("SELECT g.GameId FROM GameHosting_GameServers g WHERE g.DatacenterId = {0} AND (g.ConnectionInfo REGEXP ':[^:]+_{1};' OR g.ConnectionInfo LIKE '%:[^:]+_{1}')", thisServer.DatacenterId, port)).Rows.Count = 0
+                        Return DatabaseManager.CreateDatabaseManager.Execute(String.Format("SELECT g.GameId FROM GameHosting_GameServers g WHERE g.DatacenterId = {0} AND (g.ConnectionInfo REGEXP ':[^:]+_{1};' OR g.ConnectionInfo REGEXP ':[^:]+_{1}$')", thisServer.DatacenterId, port)).Rows.Count = 0
                     Case UniquePorts.Universal
                         clearThread = DatabaseManager.CreateDatabaseManagerForThread
-                        Return DatabaseManager.CreateDatabaseManager.Execute(String.Format("SELECT g.GameId FROM GameHosting_Services g WHERE g.ConnectionInfo REGEXP ':[^:]+_{0};' OR g.ConnectionInfo LIKE '%:[^:]+_{0}'", port)).Rows.Count = 0
+                        Return DatabaseManager.CreateDatabaseManager.Execute(String.Format("SELECT g.GameId FROM GameHosting_Services g WHERE g.ConnectionInfo REGEXP ':[^:]+_{0};' OR g.ConnectionInfo REGEXP ':[^:]+_{0}$'", port)).Rows.Count = 0
                 End Select
             Else
                 Return False
@@ -433,7 +433,8 @@ Partial Public Class ServerUtilities
                 End If
             End If
 
-            Dim gameFilesDirectory As New DirectoryInfo(thisServer.UserFilesPath)
+            Dim gameFilesDirectory As DirectoryInfo = Nothing
+            If Not String.IsNullOrEmpty(thisServer.UserFilesPath) Then gameFilesDirectory = New DirectoryInfo(thisServer.UserFilesPath)
             If Not String.IsNullOrEmpty(thisServer.UserFilesPath) AndAlso
                     Not gameFilesDirectory.Exists Then
                 gameFilesDirectory.Create()
@@ -1106,7 +1107,7 @@ Partial Public Class ServerUtilities
 
             If Not String.IsNullOrEmpty(outputData) Then
                 If outputData.IndexOf("Steam>") <> -1 And outputData.IndexOf("Error:") <> -1 And outputData.IndexOf("invalid Steam Guard") = -1 Then
-                    Throw New Exception(outputData.Substring(outputData.IndexOf("Error:") + 3).Trim)
+                    Throw New Exception(outputData.Substring(outputData.IndexOf("Error:") + "Error:".Length).Trim)
                 ElseIf outputData.IndexOf("Error") <> -1 Then
                     Throw New Exception(outputData.Replace("Error", String.Empty).Trim)
                 ElseIf outputData.IndexOf("FAILED") <> -1 Then
@@ -1183,7 +1184,7 @@ Partial Public Class ServerUtilities
                 Dim mainDirectory As New VirtualDirectorySecurity
                 Dim physicalDirectories() As VirtualDirectorySecurity = game.FileSystemPermissions
                 If physicalDirectories Is Nothing Then
-                    Array.Resize(physicalDirectories, 3)
+                    Array.Resize(physicalDirectories, 0)
                 End If
                 Select Case user.UserType
                     Case SDK.Objects.UserType.Admin
