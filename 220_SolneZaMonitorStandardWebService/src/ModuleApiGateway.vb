@@ -31,9 +31,11 @@ Public Class ModuleApiGateway
             IModuleApiGateway.GetInstance().SendMessage(messageArgs)
             commandResponse.Response = messageArgs.Response
 
-            ' Otherwise SerializedException keeps the value the caller sent.
+            ' Otherwise SerializedException is cleared.
             If messageArgs.Exception IsNot Nothing Then
                 commandResponse.SerializedException = ObjectXml.ObjectToSoap(messageArgs.Exception)
+            Else
+                commandResponse.SerializedException = Nothing
             End If
 
             Return messageArgs.Success
