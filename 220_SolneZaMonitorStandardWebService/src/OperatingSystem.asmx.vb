@@ -233,6 +233,7 @@ Public Class OperatingSystem
 				dbProvider.Disconnect()
 				Return True
 			End If
+			Return True
 		Catch ex As RemoteException
 			Throw
 		Catch ex As Exception
@@ -359,6 +360,7 @@ Public Class OperatingSystem
 				dbProvider.Disconnect()
 				Return True
 			End If
+			Return True
 		Catch ex As RemoteException
 			Throw
 		Catch ex As Exception
@@ -462,7 +464,7 @@ Public Class OperatingSystem
 					Case "linux"
 						Using ps As New Process()
 							ps.StartInfo.FileName = "mpstat"
-							ps.StartInfo.Arguments = "-P ALL"
+							ps.StartInfo.Arguments = "-P ALL 1 1"
 							ps.StartInfo.RedirectStandardOutput = True
 							ps.StartInfo.RedirectStandardError = True
 							ps.StartInfo.RedirectStandardInput = True
@@ -688,6 +690,7 @@ Public Class OperatingSystem
 				Return retVal
 			Catch ex As Exception
 				LogManager.WriteError(ex)
+				Return -1
 			Finally
 				If (Not allProcesses Is Nothing) Then
 					For i As Integer = 0 To allProcesses.Length - 1
@@ -698,7 +701,7 @@ Public Class OperatingSystem
 		End Function
 
 		Public Function GetProcessMemory(pid As Integer, recursive As Boolean) As Long Implements IPlatformProvider.GetProcessMemory
-			Return CLng(Math.Round(GetCommandOutputOfProcessTree(New List(Of Integer)(Linux.GetProcessTree(pid)), "rss"), 0))
+			Return CLng(Math.Round(GetCommandOutputOfProcessTree(If(recursive, New List(Of Integer)(Linux.GetProcessTree(pid)), New List(Of Integer)({pid})), "rss"), 0))
 		End Function
 
 		Private Function GetCommandOutputOfProcessTree(pidWithChildren As List(Of Integer), [type] As String) As Double
@@ -729,7 +732,7 @@ Public Class OperatingSystem
 
 				Using process As New Process()
 					process.StartInfo.FileName = "/bin/ps"
-					process.StartInfo.Arguments = String.Format("h -o pcpu, rss -p {0}", pidList)
+					process.StartInfo.Arguments = String.Format("h -o pcpu,rss -p {0}", pidList)
 					process.StartInfo.UseShellExecute = False
 					process.StartInfo.RedirectStandardOutput = True
 					process.Start()
@@ -756,6 +759,7 @@ Public Class OperatingSystem
 				End Using
 			Catch ex As Exception
 				LogManager.WriteError(ex)
+				Return -1
 			Finally
 				System.Threading.Thread.CurrentThread.CurrentCulture = invcult
 			End Try
@@ -914,28 +918,31 @@ Public Class OperatingSystem
 		Public Function GetProcessCpu(pid As Integer, recursive As Boolean) As Double Implements IPlatformProvider.GetProcessCpu
 			Dim retVal As Double = 0.0
 			Try
-				Dim p As Process = Process.GetProcessById(pid)
-				Dim starttime As DateTime = DateTime.Now
-				Dim startcpu As Double = p.TotalProcessorTime.TotalMilliseconds
-				Threading.Thread.Sleep(5000)
-				p.Refresh()
-				Dim endtime As DateTime = DateTime.Now
-				Dim processPercAmount As Double = p.TotalProcessorTime.TotalMilliseconds - startcpu
-				Dim timeDelta As Double = endtime.Subtract(starttime).TotalMilliseconds
-				retVal = ((processPercAmount / timeDelta) * 100.0) / GetNumberOfProcessors()
+				Using p As Process = Process.GetProcessById(pid)
+					Dim starttime As DateTime = DateTime.Now
+					Dim startcpu As Double = p.TotalProcessorTime.TotalMilliseconds
+					Threading.Thread.Sleep(5000)
+					p.Refresh()
+					Dim endtime As DateTime = DateTime.Now
+					Dim processPercAmount As Double = p.TotalProcessorTime.TotalMilliseconds - startcpu
+					Dim timeDelta As Double = endtime.Subtract(starttime).TotalMilliseconds
+					retVal = ((processPercAmount / timeDelta) * 100.0) / GetNumberOfProcessors()
+				End Using
 
 				If recursive Then
-					Dim searcher As New Management.ManagementObjectSearcher(String.Format("Select ParentProcessID from Win32_Process Where ProcessID={0}", pid))
+					Dim searcher As New Management.ManagementObjectSearcher(String.Format("Select ProcessID from Win32_Process Where ParentProcessID={0}", pid))
 					Dim collection As Management.ManagementObjectCollection = searcher.Get()
 					Dim moo As Management.ManagementObject
 					For Each moo In collection
-						Dim childPid As Integer = Int32.Parse(moo("ParentProcessID").ToString().Trim())
+						Dim childPid As Integer = Int32.Parse(moo("ProcessID").ToString().Trim())
 						Try
 							' If the process happened after the parent, then there is a good chance that there is no ParentProcessID. (Pid are recycled)
 							' If both times are the same, maybe it is a system dependancy, thou it may be an evil child. 
-							If (Process.GetProcessById(childPid).StartTime >= Process.GetProcessById(pid).StartTime) Then
-								retVal += GetProcessCpu(childPid, True)
-							End If
+							Using child As Process = Process.GetProcessById(childPid), parent As Process = Process.GetProcessById(pid)
+								If (child.StartTime >= parent.StartTime) Then
+									retVal += Math.Max(0.0, GetProcessCpu(childPid, True))
+								End If
+							End Using
 						Catch
 						End Try
 						moo.Dispose()
@@ -944,6 +951,7 @@ Public Class OperatingSystem
 					searcher.Dispose()
 				End If
 			Catch
+				Return -1
 			End Try
 			Return retVal
 		End Function
@@ -951,20 +959,23 @@ Public Class OperatingSystem
 		Public Function GetProcessMemory(pid As Integer, recursive As Boolean) As Long Implements IPlatformProvider.GetProcessMemory
 			Dim retVal As Long = 0
 			Try
-				Dim p As Process = Process.GetProcessById(pid)
-				retVal = p.WorkingSet64
+				Using p As Process = Process.GetProcessById(pid)
+					retVal = p.WorkingSet64
+				End Using
 				If recursive Then
-					Dim searcher As New Management.ManagementObjectSearcher(String.Format("Select ParentProcessID from Win32_Process Where ProcessID={0}", pid))
+					Dim searcher As New Management.ManagementObjectSearcher(String.Format("Select ProcessID from Win32_Process Where ParentProcessID={0}", pid))
 					Dim collection As Management.ManagementObjectCollection = searcher.Get()
 					Dim moo As Management.ManagementObject
 					For Each moo In collection
-						Dim childPid As Integer = Int32.Parse(moo("ParentProcessID").ToString().Trim())
+						Dim childPid As Integer = Int32.Parse(moo("ProcessID").ToString().Trim())
 						Try
 							' If the process happened after the parent, then there is a good chance that there is no ParentProcessID. (Pid are recycled)
 							' If both times are the same, maybe it is a system dependancy, thou it may be an evil child. 
-							If (Process.GetProcessById(childPid).StartTime >= Process.GetProcessById(pid).StartTime) Then
-								retVal += GetProcessMemory(childPid, True)
-							End If
+							Using child As Process = Process.GetProcessById(childPid), parent As Process = Process.GetProcessById(pid)
+								If (child.StartTime >= parent.StartTime) Then
+									retVal += Math.Max(0L, GetProcessMemory(childPid, True))
+								End If
+							End Using
 						Catch
 						End Try
 						moo.Dispose()
@@ -973,6 +984,7 @@ Public Class OperatingSystem
 					searcher.Dispose()
 				End If
 			Catch
+				Return -1
 			End Try
 			Return retVal
 		End Function
