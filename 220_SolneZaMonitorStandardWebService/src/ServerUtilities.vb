@@ -524,7 +524,9 @@ Public Class ServerUtilities
             'Restart monitor with upgrade
             RestartMonitor(True)
         Catch ex As Exception
+            If TypeOf ex Is RemoteException Then Throw
             LogManager.WriteError(ex)
+            Throw New RemoteException(ex)
         Finally
             If bDisconnect Then DatabaseManager.DisconnectThreadConnection()
         End Try
@@ -727,7 +729,7 @@ Public Class ServerUtilities
             Else
                 Using svc As New Process
                     svc.StartInfo.FileName = "kill"
-                    svc.StartInfo.Arguments = "-s SIGUSR1 {pid}"
+                    svc.StartInfo.Arguments = "-s SIGUSR1 " & SDK.Misc.FileSystem.ReadAllText(IO.Path.Combine(Utility.AppSettings("ConfigPath"), Utility.MonitorHelperPidFile)).Trim()
                     svc.Start()
                     svc.WaitForExit()
                 End Using
