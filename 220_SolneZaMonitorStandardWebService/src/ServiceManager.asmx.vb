@@ -101,7 +101,7 @@ Public Class ServiceManager
                     Dim sm As IServiceManagerProxy = SolneZa.SDK.Remote.ServiceManager.GetInstance()
                     Return ServiceStatusTranslation(StartServiceMonitoring(sm.Start(serviceId, description, userName, clientIP)))
                 Catch ex As Exception
-                    If ex.Message.IndexOf(DeadlockText) = -1 Then Throw ex
+                    If ex.Message.IndexOf(DeadlockText) = -1 OrElse i >= 10 Then Throw ex
                     Thread.Sleep(1000)
                 End Try
                 i += 1
@@ -149,7 +149,7 @@ Public Class ServiceManager
                     Dim sm As IServiceManagerProxy = SolneZa.SDK.Remote.ServiceManager.GetInstance()
                     Return ServiceStatusTranslation(StartServiceMonitoring(sm.[Stop](serviceId, description, userName, clientIP)))
                 Catch ex As Exception
-                    If ex.Message.IndexOf(DeadlockText) = -1 Then Throw ex
+                    If ex.Message.IndexOf(DeadlockText) = -1 OrElse i >= 10 Then Throw ex
                     Thread.Sleep(1000)
                 End Try
                 i += 1
@@ -197,7 +197,7 @@ Public Class ServiceManager
                     Dim sm As IServiceManagerProxy = SolneZa.SDK.Remote.ServiceManager.GetInstance()
                     Return ServiceStatusTranslation(StartServiceMonitoring(sm.Restart(serviceId, description, userName, clientIP)))
                 Catch ex As Exception
-                    If ex.Message.IndexOf(DeadlockText) = -1 Then Throw ex
+                    If ex.Message.IndexOf(DeadlockText) = -1 OrElse i >= 10 Then Throw ex
                     Thread.Sleep(1000)
                 End Try
                 i += 1
