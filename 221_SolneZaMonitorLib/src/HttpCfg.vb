@@ -70,6 +70,7 @@ Friend NotInheritable Class HttpCfg
             Else
                 LogManager.WriteError(New Exception("An exception occured during creating the SSL certificate for SolneZa.exe, DC SSL may not function! " & output), New Object() {thumbPrint})
             End If
+            installKeyProcess.Dispose()
 
         Else
             thumbPrint = solnezaKey.Thumbprint.ToLower()
@@ -99,7 +100,6 @@ Friend NotInheritable Class HttpCfg
                         isMatch = False
                         Exit For
                     End If
-                    len += 1
                 Next len
 
                 Return isMatch
@@ -130,7 +130,7 @@ Friend NotInheritable Class HttpCfg
         ' Lowercases the list output and turns every double quote into a line break, so the JSON
         ' splits into one token per line.
         sTmp = httpCfgList.StandardOutput.ReadToEnd.ToLower()
-        sTmp = sTmp.Replace("{""certificateThumbprint"":""", String.Empty).Replace("""", vbLf)
+        sTmp = sTmp.Replace("{""certificatethumbprint"":""", String.Empty).Replace("""", vbLf)
 
         Dim li As String() = sTmp.Split(vbLf.ToCharArray(), StringSplitOptions.RemoveEmptyEntries)
 
@@ -186,6 +186,7 @@ Friend NotInheritable Class HttpCfg
             End If
         End If
 
+        httpCfgList.Dispose()
         Return blnBind
     End Function
 #End Region
