@@ -3,6 +3,7 @@ Imports System.IO
 Imports System.Net.Sockets
 Imports System.Security.Cryptography.X509Certificates
 Imports System.Security.Principal
+Imports System.Text.RegularExpressions
 
 
 Imports Microsoft.Win32
@@ -71,7 +72,7 @@ Friend NotInheritable Class LinuxHttpCfg
                 If disableDataPortForward = False Then
                     ' Because this account can differ from the process identity, BindIpInternal
                     ' wraps each tool call in sudo -u.
-                    BindIpInternal(iPServerId2, filePath, certPath, Environment.GetEnvironmentVariable("TCA_DATAPORT_MANAGER_ACCOUNT"))
+                    BindIpInternal(iPServerId2, filePath, certPath, If(String.IsNullOrEmpty(Environment.GetEnvironmentVariable("TCA_DATAPORT_MANAGER_ACCOUNT")), WindowsIdentity.GetCurrent().Name, Environment.GetEnvironmentVariable("TCA_DATAPORT_MANAGER_ACCOUNT")))
                 End If
             End If
         End If
@@ -107,6 +108,7 @@ Friend NotInheritable Class LinuxHttpCfg
             solnezacommand.StartInfo.RedirectStandardOutput = True
             solnezacommand.StartInfo.UseShellExecute = False
             solnezacommand.Start()
+            solnezacommand.StandardOutput.ReadToEnd()
             solnezacommand.WaitForExit()
             solnezacommand.Close()
             solnezacommand.Dispose()
@@ -134,8 +136,8 @@ Friend NotInheritable Class LinuxHttpCfg
         Dim isBindedWithSameThumbprint, isBindedWithDifferentThumbprint As Boolean
 
         ' The thumbprint compared against current bindings comes from the certificate loaded from
-        ' filePath.
-        Dim solnezaKey As New X509Certificate2(File.ReadAllBytes(filePath))
+        ' certPath.
+        Dim solnezaKey As New X509Certificate2(File.ReadAllBytes(certPath))
 
         isBindedWithSameThumbprint = False
         isBindedWithDifferentThumbprint = False
@@ -146,7 +148,7 @@ Friend NotInheritable Class LinuxHttpCfg
 
         Try
             queryHttpCfgInfo.StartInfo.FileName = System.IO.Path.Combine(nginxfaster, "linuxfileproxy")
-            queryHttpCfgInfo.StartInfo.Arguments = "--hostname $(uname -n) --binddefault"
+            queryHttpCfgInfo.StartInfo.Arguments = $"--hostname {System.Net.Dns.GetHostName()} --binddefault"
 
             ' When the target account differs from the process identity, the tool path moves into
             ' the arguments and sudo runs it as that account. For example: "-u svc
@@ -178,7 +180,7 @@ Friend NotInheritable Class LinuxHttpCfg
                     If Not String.IsNullOrEmpty(lineCat) Then
 
                         ' Only the first line that mentions the id decides the outcome.
-                        If lineCat.IndexOf(String.Format("ipserverid {0}", iPServerId)) <> -1 Then
+                        If Regex.IsMatch(lineCat, String.Format("ipserverid {0}(?!\d)", iPServerId)) Then
 
                             If lineCat.IndexOf(solnezaKey.Thumbprint, StringComparison.InvariantCultureIgnoreCase) = -1 Then
                                 isBindedWithDifferentThumbprint = True
@@ -218,7 +220,7 @@ Friend NotInheritable Class LinuxHttpCfg
             ' exit code of the remove is not checked.
             Using remove As Process = New Process
                 remove.StartInfo.FileName = System.IO.Path.Combine(nginxfaster, "linuxfileproxy")
-                remove.StartInfo.Arguments = $"--hostname $(uname -n) --removeipserver {iPServerId}"
+                remove.StartInfo.Arguments = $"--hostname {System.Net.Dns.GetHostName()} --removeipserver {iPServerId}"
 
                 If Not WindowsIdentity.GetCurrent().Name = transferUserAccount Then
                     remove.StartInfo.Arguments = String.Format("-u {0} {1} {2} ", transferUserAccount, remove.StartInfo.FileName, remove.StartInfo.Arguments)
@@ -243,7 +245,7 @@ Friend NotInheritable Class LinuxHttpCfg
             bind.StartInfo.FileName = System.IO.Path.Combine(nginxfaster, "linuxfileproxy")
             ' Bind runs whenever no matching binding was found, including when the id had no
             ' binding at all.
-            bind.StartInfo.Arguments = $"--hostname $(uname -n) --ipserverid {iPServerId} --certpath {filePath} --filepath {certPath}"
+            bind.StartInfo.Arguments = $"--hostname {System.Net.Dns.GetHostName()} --ipserverid {iPServerId} --certpath {certPath} --filepath {filePath}"
 
             If Not WindowsIdentity.GetCurrent().Name = transferUserAccount Then
                 bind.StartInfo.Arguments = String.Format("-u {0} {1} {2} ", transferUserAccount, bind.StartInfo.FileName, bind.StartInfo.Arguments)
@@ -257,8 +259,9 @@ Friend NotInheritable Class LinuxHttpCfg
             bind.StartInfo.UseShellExecute = False
 
             bind.Start()
+            Dim errTask As System.Threading.Tasks.Task(Of String) = bind.StandardError.ReadToEndAsync()
             bind.StandardOutput.ReadToEnd()
-            Dim err As String = bind.StandardError.ReadToEnd()
+            Dim err As String = errTask.Result
             bind.WaitForExit()
 
             ' Only exit code 0 counts as success. Otherwise the full argument string and stderr
