@@ -57,6 +57,11 @@ Namespace SystemMonitor
                 If SolneZa.SDK.MonitorConfiguration.ThisServer.VirtualServerMonitoringOptions.CheckInterval > 0 Then
                     Timer.Interval = SolneZa.SDK.MonitorConfiguration.ThisServer.VirtualServerMonitoringOptions.CheckInterval
                     If SolneZa.SDK.MonitorConfiguration.Status = ServiceStatus.Running Then
+                        Dim componentClass As New SDK.Objects.ServerEnabledComponent()
+                        componentClass.ModuleId = SolneZa.MonitorLib.SystemMonitor.Constants.MODULE_ID
+                        componentClass.ComponentId = 2
+                        componentClass.ServerId = SDK.MonitorConfiguration.ThisServerId
+                        If componentClass.Find Then _DirectFileTransferComponentEnabled = True
                         Timer.Start()
                     Else
                         AddHandler SDK.MonitorConfiguration.MonitorStatusChanged, AddressOf _Instance_MonitorStatusChanged
@@ -174,16 +179,16 @@ Namespace SystemMonitor
                                             LogManager.WriteDebug("Downloading direct file tranfer for this monitor")
                                             Dim webClient As New SDK.Misc.WebClient()
 
-                                            webClient.DownloadFile("https://lanvadex.com/dft/win-x64/dft-lts.zip", osTranferDirZip)
-
-                                            If File.Exists(osTranferDirZip) = False Then
-                                                Throw New Exception("Failed to download direct file transfer files")
-                                            End If
-
                                             Dim compress As New SDK.Misc.CompressionTools
                                             compress.ThrowException = True
                                             Try
                                                 Directory.CreateDirectory(transferDir)
+                                                webClient.DownloadFile("https://lanvadex.com/dft/win-x64/dft-lts.zip", osTranferDirZip)
+
+                                                If File.Exists(osTranferDirZip) = False Then
+                                                    Throw New Exception("Failed to download direct file transfer files")
+                                                End If
+
                                                 compress.Decompress(osTranferDirZip, transferDir)
                                                 File.Delete(osTranferDirZip)
                                             Catch
@@ -453,8 +458,11 @@ Namespace SystemMonitor
 
                             If Utility.IsDebugEnabled Then LogManager.Write(String.Format("Attempting basic SQL write: {0}", Date.Now), Interfaces.Logging.LogType.Debug)
                             Dim w_myData As Interfaces.Database.IDatabaseProvider = DatabaseManager.CreateDatabaseManager()
-                            w_myData.Execute(String.Format("UPDATE [Servers] SET [HostName]= getdate() WHERE [ServerId]= '{0}'", SDK.MonitorConfiguration.MasterServerId))
-                            w_myData.Disconnect()
+                            Try
+                                w_myData.Execute(String.Format("UPDATE [Servers] SET [HostName]= getdate() WHERE [ServerId]= '{0}'", SDK.MonitorConfiguration.MasterServerId))
+                            Finally
+                                w_myData.Disconnect()
+                            End Try
 
                             If Utility.IsDebugEnabled Then LogManager.Write(String.Format("Attempting WebService Access: {0}", Date.Now), Interfaces.Logging.LogType.Debug)
                             Dim gateResponse As SDK.Web.References.ModuleApiGateway.CommandResponse = Nothing
@@ -487,7 +495,7 @@ Namespace SystemMonitor
                             If Utility.IsDebugEnabled Then LogManager.Write(String.Format("All SDK, IO, SQL checks executed successfully: {0}", Date.Now), Interfaces.Logging.LogType.Debug)
 
                         Catch ex As Exception
-                            If ex.ToString().IndexOf("The process cannot access the file 'C:\SolneZa2\Impersonation\current_impersonation.lock' because it is being used by another process.") = -1 And ex.ToString().IndexOf("The operation has timeed out") = -1 And ex.ToString().IndexOf("A connection was successfully established with the server, but then an error occurred during the login process") = -1 And ex.ToString().IndexOf("Failed to associate a UNC name with a device") = -1 Then
+                            If ex.ToString().IndexOf("The process cannot access the file 'C:\SolneZa2\Impersonation\current_impersonation.lock' because it is being used by another process.") = -1 And ex.ToString().IndexOf("The operation has timed out") = -1 And ex.ToString().IndexOf("A connection was successfully established with the server, but then an error occurred during the login process") = -1 And ex.ToString().IndexOf("Failed to associate a UNC name with a device") = -1 Then
                                 'DO reboot
                                 LogManager.Write(String.Format("IO Access Timeout, SQL Connection Failed, SDK Resolution Failed. Rebooting in 1 minute. Error: {0}", ex.ToString()), Interfaces.Logging.LogType.Warning)
                                 If Environment.OSVersion.Platform = PlatformID.Unix Then
@@ -726,7 +734,7 @@ Namespace SystemMonitor
             Finally
                 If disconnectConnection = True Then SDK.Database.DatabaseManager.DisconnectThreadConnection()
             End Try
-            Timer.Enabled = True
+            If _ServiceStatus = ServiceStatus.Running Then Timer.Enabled = True
         End Sub
 
         Private Sub CheckAndKill(processId As Integer, Optional ByVal KillTree As Boolean = True)
