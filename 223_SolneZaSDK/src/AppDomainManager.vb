@@ -100,14 +100,19 @@ Public Class AppDomainManager
             instance = commandProxy.ReturnValue
         Else
             Dim appName As String = "SolneZa - " & moduleid
+            Dim targetDomain As AppDomain
 
-            If Not _appDomains.ContainsKey(appName) Then
-                CreateAppDomain(moduleid)
-            End If
+            SyncLock _appDomains
+                If Not _appDomains.ContainsKey(appName) Then
+                    CreateAppDomain(moduleid)
+                End If
+
+                targetDomain = _appDomains(appName)
+            End SyncLock
 
             ' Locks on the target domain object, so creations inside one domain run one at a time.
-            SyncLock _appDomains(appName)
-                instance = _appDomains(appName).CreateInstanceAndUnwrap(assemblyName, typeName)
+            SyncLock targetDomain
+                instance = targetDomain.CreateInstanceAndUnwrap(assemblyName, typeName)
             End SyncLock
         End If
 
@@ -153,12 +158,16 @@ Public Class AppDomainManager
 
         If appDomains IsNot Nothing Then
             For Each domain As AppDomain In appDomains
-                Dim appName As String = domain.SetupInformation.ApplicationName
-                ' Example: "SolneZa - Foo" becomes "Foo". Each messenger then runs the command
-                ' because the id matches its own.
-                Dim moduleid As String = appName.Replace("SolneZa - ", String.Empty)
+                Try
+                    Dim appName As String = domain.SetupInformation.ApplicationName
+                    ' Example: "SolneZa - Foo" becomes "Foo". Each messenger then runs the command
+                    ' because the id matches its own.
+                    Dim moduleid As String = appName.Replace("SolneZa - ", String.Empty)
 
-                CType(_appDomains(appName).GetData(_appDomainMessengerKey), IAppDomainMessenger).ExecuteCommandInAppDomain(moduleid, command, args)
+                    CType(domain.GetData(_appDomainMessengerKey), IAppDomainMessenger).ExecuteCommandInAppDomain(moduleid, command, args)
+                Catch ex As AppDomainUnloadedException
+                    ' The module was unloaded after the copy was taken; skip it.
+                End Try
             Next
         End If
     End Sub
@@ -388,8 +397,14 @@ Public Class AppDomainManager
 
     Public Shared Sub PingAllRegisteredCommands()
         ' Only the default domain adds entries, so in a module domain this table is empty.
-        For Each key As String In _commands.Keys
-            _commands(key).Ping()
+        Dim commands As List(Of Proxies.CommandProxy)
+
+        SyncLock _commands
+            commands = New List(Of Proxies.CommandProxy)(_commands.Values)
+        End SyncLock
+
+        For Each registeredCommand As Proxies.CommandProxy In commands
+            registeredCommand.Ping()
         Next
     End Sub
 
