@@ -272,7 +272,7 @@ Public Class Cache
             Try
 
                 ' Loop through cache files and flush each cache by filename
-                For Each file In dirInfo.GetFiles(String.Format("{0}:*", cacheSection))
+                For Each file In dirInfo.GetFiles(String.Format("{0}.cch", cacheSection))
 
                     ' Remove cache for section
                     Try
@@ -624,7 +624,7 @@ Public Class Cache
             Try
 
                 ' Loop through cache files and flush each cache by filename
-                For Each file In dirInfo.GetFiles(String.Format("{0}:*", cacheSection))
+                For Each file In dirInfo.GetFiles(String.Format("{0}.cch", cacheSection))
 
                     ' Remove cache for section
                     Try
