@@ -56,17 +56,18 @@ Public Class CpuMonitor
 
         Try
             ' getting actual usage
-            Dim p = Process.GetCurrentProcess()
-            Dim oldTime = DateTime.Now
-            Dim oldCpuTime = p.TotalProcessorTime.TotalMilliseconds
-            ' The sample covers a five-second wall-clock window. For example, 2500 ms of CPU
-            ' time over 5000 ms on 4 processors gives 2500 / 5000 * 100 / 4 = 12.5.
-            Thread.Sleep(5000)
-            p.Refresh()
-            Dim newTime = DateTime.Now
-            ' Dividing by the processor count makes 100 mean every core busy for the whole
-            ' window.
-            cpuUsage = (p.TotalProcessorTime.TotalMilliseconds - oldCpuTime) / newTime.Subtract(oldTime).TotalMilliseconds * 100 / SolneZa.SDK.Misc.Server.GetProcessorCount()
+            Using p = Process.GetCurrentProcess()
+                Dim oldTime = DateTime.Now
+                Dim oldCpuTime = p.TotalProcessorTime.TotalMilliseconds
+                ' The sample covers a five-second wall-clock window. For example, 2500 ms of CPU
+                ' time over 5000 ms on 4 processors gives 2500 / 5000 * 100 / 4 = 12.5.
+                Thread.Sleep(5000)
+                p.Refresh()
+                Dim newTime = DateTime.Now
+                ' Dividing by the processor count makes 100 mean every core busy for the whole
+                ' window.
+                cpuUsage = (p.TotalProcessorTime.TotalMilliseconds - oldCpuTime) / newTime.Subtract(oldTime).TotalMilliseconds * 100 / SolneZa.SDK.Misc.Server.GetProcessorCount()
+            End Using
         Catch
         End Try
 
