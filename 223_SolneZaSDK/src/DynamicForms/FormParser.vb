@@ -156,7 +156,7 @@ Namespace DynamicForms
                 Dim found As Boolean = False
 
                 For Each line As String In variables
-                    StripComments(line, commentFlags)
+                    line = StripComments(line, commentFlags)
 
                     If line.IndexOf(variableStartTemplate, StringComparison.InvariantCultureIgnoreCase) <> -1 Then
                         ' Matches are removed from last to first so that earlier indexes stay
