@@ -311,6 +311,7 @@ Friend NotInheritable Class FilePackage
             ' to it. Only plain files add to ExtractionSize here, and subfolders are counted in
             ' the next loop.
             If files Is Nothing OrElse files.Length = 0 Then
+                If files Is Nothing Then files = New String() {}
                 For Each item In rootDirectory.GetFileSystemInfos()
                     If files Is Nothing Then
                         ReDim files(0)
@@ -356,7 +357,7 @@ Friend NotInheritable Class FilePackage
 
             ' Sorting makes the entry order independent of enumeration order.
             Array.Sort(files)
-            Using packageStream = New FileStream(Me._path, FileMode.OpenOrCreate)
+            Using packageStream = New FileStream(Me._path, FileMode.Create)
                 Using outputStream = New ZipOutputStream(packageStream)
                     ' The password must be set before the first PutNextEntry for entries to be
                     ' encrypted.
@@ -494,7 +495,7 @@ Friend NotInheritable Class FilePackage
                             ' The writer has been flushed, so rewinding lets the whole document be
                             ' read back as a string.
                             ms.Position = 0
-                            Using sr = New StreamReader(ms)
+                            Using sr = New StreamReader(ms, Encoding.[Default])
                                 Return sr.ReadToEnd()
                             End Using
                         End Using
