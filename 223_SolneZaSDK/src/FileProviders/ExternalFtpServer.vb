@@ -14,11 +14,11 @@ Namespace FileProviders
 
                 If TypeOf value Is Integer Then
                     fileServer = New Objects.FileServer(CInt(value))
-                ElseIf GetType(Objects.FileServer).IsAssignableFrom(value.GetType()) Then
+                ElseIf TypeOf value Is Objects.FileServer Then
                     fileServer = CType(value, Objects.FileServer)
                 End If
 
-                If fileServer Is Nothing Then Throw New Exception(String.Format("The value of type {0} is not supported", value.GetType.ToString))
+                If fileServer Is Nothing Then Throw New Exception(String.Format("The value of type {0} is not supported", If(value Is Nothing, "Nothing", value.GetType.ToString)))
 
                 ' Starts from the current address, so any path is kept while scheme, host, port
                 ' and credentials are replaced.
