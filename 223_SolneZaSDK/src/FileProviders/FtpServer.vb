@@ -196,6 +196,7 @@ Namespace FileProviders
                 ' percentages span every file, and each directory is listed twice as a result.
                 isClosedByUs = Me.OpenConnection()
                 Me._totalBytes = Me.GetDirectorySize(sourceDirectory)
+                Me._transferredBytes = 0
                 Me.DownloadDirectory(sourceDirectory, destinationDirectory)
             Finally
                 If isClosedByUs Then
@@ -384,8 +385,8 @@ Namespace FileProviders
             ' file info on ftp server
             Dim fif As RemoteFileInfo = Nothing
             Try
-                ' With no cached listing, the file's own folder is loaded first.
-                If Me._files Is Nothing Then
+                ' For the lookup, or with no cached listing, the file's own folder is loaded first.
+                If Me._files Is Nothing OrElse calculateSpeed Then
                     Me.LoadDirectory _
                         (ftpFilePath.Substring _
                                  (0,
@@ -419,12 +420,13 @@ Namespace FileProviders
                 ' failure. The same local stream is kept across attempts.
                 Do
                     Try
+                        fs.SetLength(0)
                         Me._ftp.GetFile(ftpFilePath, fs)
                         Exit Do
                     Catch ex As SocketError
                         'connection closed, resume?
                         If fs IsNot Nothing _
-                            AndAlso fs.Length >= fif.Length _
+                            AndAlso fif IsNot Nothing AndAlso fs.Length >= fif.Length _
                             Then
                             ' Reached only when the local file already holds at least as many
                             ' bytes as the remote listing reports. The transfer then counts as
@@ -460,14 +462,14 @@ Namespace FileProviders
                                 ' We could not find the file, or our download did not finish
                                 LogManager.WriteDebug _
                                     (Crypto.Decrypt("4lBSukHzvTMRQiwP81b44AEIWZmjBz2YkYYgk7QNDX2XXEe8vEIx4P9SWA4PW2n3"),
-                                     New Object() {ftpFilePath, ex.ToString, fs.Length, fif.Length})
+                                     New Object() {ftpFilePath, ex.ToString, fs.Length, If(fif IsNot Nothing, CObj(fif.Length), Nothing)})
 
                                 Throw ex
                             Else
                                 ' We tried to download the file again
                                 LogManager.WriteDebug _
                                     (Crypto.Decrypt("4lBSukHzvTMRQiwP81b44AEIWZmjBz2YkYYgk7QNDX0="),
-                                     New Object() {ftpFilePath, ex.ToString, fs.Length, fif.Length})
+                                     New Object() {ftpFilePath, ex.ToString, fs.Length, If(fif IsNot Nothing, CObj(fif.Length), Nothing)})
                                 Try
                                     Me._ftp.Close()
                                 Catch
@@ -750,7 +752,7 @@ Namespace FileProviders
 
             ' The cache key is the combined path, compared case-sensitively. Asking again for the
             ' same directory returns the cached arrays without contacting the server, so remote
-            ' changes show only after another directory is loaded or after Disconnect.
+            ' changes show only after another directory is loaded, after DeleteFile or after Disconnect.
             If Not Me._currentPath.Equals(parentDirectory) Then
                 Dim isClosedByUs As Boolean = False
 
@@ -848,6 +850,8 @@ Namespace FileProviders
         Private Sub CloseConnection()
             ' Close errors are swallowed, and the client is always replaced by a new instance. The
             ' next OpenConnection therefore starts from an unopened client.
+            Dim forcedPassiveIp As String = Nothing
+            If _ftp IsNot Nothing Then forcedPassiveIp = _ftp.ForcePassiveIp
             Try
                 If _ftp IsNot Nothing AndAlso _ftp.Active Then
                     _ftp.Close()
@@ -856,6 +860,7 @@ Namespace FileProviders
             Catch
             Finally
                 Me._ftp = New Ftp()
+                If forcedPassiveIp IsNot Nothing Then Me._ftp.ForcePassiveIp = forcedPassiveIp
             End Try
         End Sub
         Private Function OpenConnection() As Boolean
@@ -1034,6 +1039,7 @@ Namespace FileProviders
 
                 ' The local file size is the progress total for this upload.
                 Me._totalBytes = fiLocal.Length
+                Me._transferredBytes = 0
                 Using fs As FileStream = fiLocal.OpenRead
 
                     Me._uploading = True
@@ -1166,8 +1172,9 @@ createpath:
                 End If
                 isCloseByUs =
                         Me.OpenConnection()
-                ' The cached listing is not updated by this delete.
+                ' The cached listing is marked stale by this delete.
                 Me._ftp.Delete(destinationFullPath)
+                Me._currentPath = String.Empty
 
             Finally
                 If (isCloseByUs) Then
