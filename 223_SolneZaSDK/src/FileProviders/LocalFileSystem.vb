@@ -521,12 +521,12 @@ FileNotFound:
                     Misc.Linux.MakeExecutable(newFile.FullName)
                 End If
             Else
-                ' CopyTo without overwrite throws IOException if the destination exists, whereas
-                ' the throttled path truncates it.
+                ' CopyTo with overwrite replaces an existing destination, as the throttled path
+                ' truncates it.
                 LogManager.WriteDebug("Copying file {0} to {1}...", srcFile.FullName, destination)
 
                 'copies the file
-                srcFile.CopyTo(destination)
+                srcFile.CopyTo(destination, True)
 
                 newFile = New FileInfo(destination)
 
@@ -725,7 +725,7 @@ FileNotFound:
             End Get
             Set(value As String)
                 If Not String.IsNullOrEmpty(value) Then
-                    Me._remoteDirectory = Misc.FileSystem.FixAbsolutePath(Me._remoteDirectory, _source.OperatingSystem)
+                    value = Misc.FileSystem.FixAbsolutePath(value, _source.OperatingSystem)
                 End If
 
                 Me._remoteDirectory = value
