@@ -30,9 +30,16 @@ Namespace Integration
         ''' </summary>
         ''' <param name="arg">Command arguments. It is expected that the first argument is the database connection.</param>
         Public Sub New(ParamArray arg() As Object)
-            ' The arguments are stored as given. No connection is taken from them, so Connection
-            ' creates one on first read.
-            _arguments = arg
+            ' When the first argument is a database connection it is used as the connection and
+            ' the remaining arguments are stored. Otherwise the arguments are stored as given.
+            If arg IsNot Nothing AndAlso arg.Length > 0 AndAlso TypeOf arg(0) Is IDatabaseProvider Then
+                _dbConnection = DirectCast(arg(0), IDatabaseProvider)
+                Dim rest(arg.Length - 2) As Object
+                Array.Copy(arg, 1, rest, 0, rest.Length)
+                _arguments = rest
+            Else
+                _arguments = arg
+            End If
         End Sub
 
         ''' <summary>
