@@ -22,12 +22,13 @@ Namespace Misc
 			Dim returnValue As Object = Nothing
 
 			If Not callBack Is Nothing Then
+				Dim failure As System.Exception = Nothing
 				Try
 					returnValue = invoker.EndInvoke(result)
-					callBack.Invoke(returnValue, Nothing)
 				Catch ex As System.Exception
-					callBack.Invoke(returnValue, ex)
+					failure = ex
 				End Try
+				callBack.Invoke(returnValue, failure)
 			End If
 		End Sub
 
@@ -112,7 +113,12 @@ Namespace Misc
 			End If
 
 			Dim types() As System.Type = Nothing
-			Dim targetMethod As MethodInfo = obj.GetType().GetMethod(method)
+			Dim targetMethod As MethodInfo = Nothing
+			Try
+				targetMethod = obj.GetType().GetMethod(method)
+			Catch ex As AmbiguousMatchException
+				targetMethod = Nothing
+			End Try
 
 			If targetMethod Is Nothing Then
 
@@ -131,7 +137,7 @@ Namespace Misc
 						End If
 					Next
 				End If
-				targetMethod = obj.GetType().GetMethod(method, types)
+				targetMethod = obj.GetType().GetMethod(method, If(types, System.Type.EmptyTypes))
 
 			End If
 
