@@ -155,7 +155,14 @@ Namespace Misc
                         End If
 
                         If Server.GetCurrentOperatingSystem() = SolneZa.SDK.Objects.OperatingSystem.Windows And _fileOwner IsNot Nothing Then
-                            For Each d In createdFiles
+                            If _watcher IsNot Nothing Then
+                                _watcher.EnableRaisingEvents = False
+                            End If
+                            Dim createdDirs As String()
+                            SyncLock createdFiles
+                                createdDirs = createdFiles.ToArray()
+                            End SyncLock
+                            For Each d In createdDirs
                                 Windows.SetDirectoryOwner(d, _fileOwner, False)
                             Next
                         End If
@@ -281,7 +288,12 @@ Namespace Misc
         Public Shared ReadOnly SupportedCompressionExtended As String() = {"gz", "tar", "7z", "xz", "bz2", "tgz", "txz", "zipx"}
 
         Private Sub _watcher_Created(sender As Object, e As FileSystemEventArgs) Handles _watcher.Created
-            createdFiles.Add(e.FullPath)
+            Dim files = createdFiles
+            If files IsNot Nothing Then
+                SyncLock files
+                    files.Add(e.FullPath)
+                End SyncLock
+            End If
         End Sub
 
         Public Function GetFileIntegrityInfo([file] As String) As String
@@ -321,6 +333,7 @@ Namespace Misc
                 Next
                 zipStream.Close()
             End Using
+            memoryStream.Position = 0
             Return memoryStream
         End Function
 
@@ -406,7 +419,7 @@ Namespace Misc
             If bdo.CompressSpeed > 0 Then
                 Me.totalProgressSize = Me.totalProgressSize - Me.currentProgressSize + e.ProgressSize
                 Me.currentProgressSize = e.ProgressSize
-                RaiseEvent Extracting(Me, New ProgressArgs(Math.Round(Me.totalProgressSize / bdo.TotalSize * 100, 2), bdo.TotalSize, Me.totalProgressSize))
+                RaiseEvent Compressing(Me, New ProgressArgs(Math.Round(Me.totalProgressSize / bdo.TotalSize * 100, 2), bdo.TotalSize, Me.totalProgressSize))
             End If
         End Sub
 
