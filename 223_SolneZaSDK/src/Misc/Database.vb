@@ -11,8 +11,8 @@ Namespace Misc
                     If column.IndexOf(" as ") = -1 Then
                         columnInfo.ColumnName = column.Trim()
                     Else
-                        columnInfo.ColumnName = column.Split(" as ".ToCharArray())(0).Trim
-                        columnInfo.Alias = column.Split(" as ".ToCharArray())(1).Trim
+                        columnInfo.ColumnName = column.Split(New String() {" as "}, StringSplitOptions.None)(0).Trim
+                        columnInfo.Alias = column.Split(New String() {" as "}, StringSplitOptions.None)(1).Trim
                     End If
                     columnList.Add(columnInfo)
                 Next
