@@ -195,7 +195,11 @@ Namespace Misc
 					' A ".." in the first segment has no parent to drop and throws.
 					If i > 0 Then
 						parts(i) = Nothing
-						parts(i - 1) = Nothing
+						Dim j As Integer = i - 1
+						While j > 0 AndAlso String.IsNullOrEmpty(parts(j))
+							j -= 1
+						End While
+						parts(j) = Nothing
 					Else
 						Throw New Exception("The path passed was invalid.")
 					End If
@@ -369,7 +373,6 @@ Namespace Misc
 					End If
 
 					expression = expression.Replace(windowsSeperator, posixSeperator). _
-						Replace("\", "\\"). _
 						Replace("$", "\$"). _
 						Replace(".", "\."). _
 						Replace("[", "\["). _
@@ -503,9 +506,9 @@ Namespace Misc
 		''' <param name="fileName">The file name.</param>
 		''' <returns>The full file path or nothing.</returns>
 		Public Shared Function FindFileInPath(fileName As String) As String
-			' PATH is split on ':', and the first directory in PATH order that holds the file
-			' wins.
-			Dim paths As String() = Environment.GetEnvironmentVariable("PATH").Split(":"c)
+			' PATH is split on the host's path list separator, and the first directory in PATH
+			' order that holds the file wins.
+			Dim paths As String() = Environment.GetEnvironmentVariable("PATH").Split(Path.PathSeparator)
 			For Each p As String In paths
 				Dim fullPath As String = Path.Combine(p, fileName)
 				If File.Exists(fullPath) Then
