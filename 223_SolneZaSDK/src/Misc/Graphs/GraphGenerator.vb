@@ -227,12 +227,14 @@ Public Class GraphGenerator
             Dim image = New ImageWatermark(stream)
             image.AddWaterMarkImage(graphProps.WaterMarkImage, graphProps.WaterMarkImageVerticalPosition, graphProps.WaterMarkImageHorizontalPosition, graphProps.WaterMarkImageTransparency)
             stream = image.ImageStream
+            image.Image.Dispose()
         End If
 
         If (graphProps.WaterMarkText IsNot Nothing AndAlso Not graphProps.WaterMarkText.Equals(String.Empty)) Then
             Dim waterMark = New ImageWatermark(stream)
             waterMark.AddWaterMark(graphProps.WaterMarkText, graphProps.WaterMarkFont, graphProps.WaterMarkColor, graphProps.WaterMarkTextVerticalPosition, graphProps.WaterMarkTextHorizontalPosition)
             stream = waterMark.ImageStream
+            waterMark.Image.Dispose()
         End If
 
         Return stream
@@ -263,10 +265,10 @@ Public Class GraphGenerator
     ''' </summary>
     Public Shared Function SaveGraphToFile(ByVal file As String, ByVal chart As MemoryStream) As Boolean
         Try
-            Dim fileStream As New FileStream(file, FileMode.Create)
-            chart.WriteTo(fileStream)
+            Using fileStream As New FileStream(file, FileMode.Create)
+                chart.WriteTo(fileStream)
+            End Using
             chart.Close()
-            fileStream.Close()
         Catch
             Return False
         End Try
@@ -275,7 +277,7 @@ Public Class GraphGenerator
     Public Shared Function SaveGraphToTempWebFolder(ByVal chart As MemoryStream) As System.Web.UI.WebControls.Image
         ' This needs a current HttpContext, so it only works within a request. The path is
         ' resolved from the site root and matches the URL set below.
-        Dim chartDir As String = System.Web.HttpContext.Current.Server.MapPath("/App_Data/Temp/Graphs/")
+        Dim chartDir As String = System.Web.HttpContext.Current.Server.MapPath("/Temp/Graphs/")
         If (Not Directory.Exists(chartDir)) Then
             Directory.CreateDirectory(chartDir)
         End If
@@ -291,10 +293,12 @@ Public Class GraphGenerator
 
         ' A GUID name keeps concurrent requests from overwriting each other's charts.
         Dim Id As Guid = Guid.NewGuid()
-        SaveGraphToFile((Path.Combine(chartDir, String.Format("{0}.png", Id.ToString()))), chart)
+        If Not SaveGraphToFile((Path.Combine(chartDir, String.Format("{0}.png", Id.ToString()))), chart) Then
+            Return Nothing
+        End If
 
         Dim img As New System.Web.UI.WebControls.Image()
-        img.ImageUrl = String.Format("/App_Data/Temp/Graphs/{0}.png", Id.ToString)
+        img.ImageUrl = String.Format("/Temp/Graphs/{0}.png", Id.ToString)
         Return img
     End Function
 
@@ -366,7 +370,10 @@ Public Class ImageWatermark
                 Exit Select
         End Select
         ' Write out the string 
-        _graphics.DrawString(watermark, font, New Drawing.SolidBrush(color), x, y)
+        Using brush As New Drawing.SolidBrush(color)
+            _graphics.DrawString(watermark, font, brush, x, y)
+        End Using
+        _graphics.Dispose()
     End Sub
     Public Sub AddWaterMarkImage(ByVal watermark As String, ByVal vpos As VerticalPosition, ByVal hpos As HorizontalPosition, ByVal transparency As Single)
         SetGraphicsObject()
@@ -408,6 +415,8 @@ Public Class ImageWatermark
         imageAttributes.SetColorMatrix(colorMatrix)
 
         _graphics.DrawImage(Image, rect, 0, 0, Image.Width, Image.Height, Drawing.GraphicsUnit.Pixel, imageAttributes)
+        Image.Dispose()
+        _graphics.Dispose()
 
     End Sub
     Private Sub SetGraphicsObject()
