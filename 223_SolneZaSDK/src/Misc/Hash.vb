@@ -7,11 +7,12 @@ Public Class Hash
     End Function
 
     Public Shared Function GetHashBytes(ByVal algorithm As Algorithm, ByVal value As String) As Byte()
-        Dim algo As System.Security.Cryptography.HashAlgorithm = GetHashAlgorithm(algorithm)
+        Using algo As System.Security.Cryptography.HashAlgorithm = GetHashAlgorithm(algorithm)
         ' On .NET Framework, Encoding.Default is the machine's ANSI code page, so non-ASCII text
         ' can hash differently on servers with different settings.
         Dim bytes As Byte() = System.Text.Encoding.Default.GetBytes(value)
         Return algo.ComputeHash(bytes)
+        End Using
     End Function
 
     Private Shared Function GetHashAlgorithm(ByVal algo As Algorithm) As System.Security.Cryptography.HashAlgorithm
