@@ -104,7 +104,7 @@ Namespace Misc
 
             Using process As New Process
                 process.StartInfo.FileName = "/bin/bash"
-                process.StartInfo.Arguments = String.Format(commandLine, account, password)
+                process.StartInfo.Arguments = "-c """ & String.Format(commandLine, account, password).Replace("""", "\""") & """"
 
                 process.Start()
                 process.WaitForExit()
@@ -241,8 +241,8 @@ Namespace Misc
                             userInfo = GetUserByUserId(ownerid)
                         Catch exx As Exception
                             LogManager.WriteError(New Exception($"Unable to find the linux account ""{exx.Message}"" on {ownerid}. Seems the account got removed from the system or something else went wrong.", ex))
+                            Return
                         End Try
-                        Return
                     End Try
 
                 End If
@@ -352,7 +352,7 @@ Namespace Misc
             Else
 
                 ' Find the owner of the home folder.
-                Dim d As UnixDirectoryInfo = dir.Parent
+                Dim d As UnixDirectoryInfo = dir
                 While d.Parent.Name <> "home"
                     d = d.Parent
                 End While
@@ -604,14 +604,14 @@ Namespace Misc
                         Do Until line Is Nothing
                             ' LISTEN        0             128                             127.0.0.1:25            *:*           users:(("exim4",pid=2465,fd=7))
                             If ip = "0.0.0.0" Then
-                                If line.IndexOf($"{ip}:{port}") = -1 Then
+                                If line.IndexOf($"{ip}:{port} ") = -1 Then
                                     line = reader.ReadLine()
                                     Continue Do
                                 End If
                                 Dim regex As New Regex("pid=(?<Pid>[0-9]+)")
                                 If regex.IsMatch(line) = True Then Return regex.Match(line).Groups("Pid").Value
                             Else
-                                If line.IndexOf($"{ip}:{port}") <> -1 Then
+                                If line.IndexOf($"{ip}:{port} ") <> -1 Then
                                     Dim regex As New Regex("pid=(?<Pid>[0-9]+)")
                                     If regex.IsMatch(line) = True Then
                                         Return regex.Match(line).Groups("Pid").Value
@@ -658,9 +658,9 @@ Namespace Misc
                 Using process As New Process
                     process.StartInfo.FileName = fuserLocation
                     If String.IsNullOrEmpty(user) Then
-                        process.StartInfo.Arguments = $"-k {folder}"
+                        process.StartInfo.Arguments = $"-k ""{folder}"""
                     Else
-                        process.StartInfo.Arguments = String.Format("-k -u {1} {0}", folder, user)
+                        process.StartInfo.Arguments = String.Format("-k -u {1} ""{0}""", folder, user)
                     End If
                     process.Start()
                     process.WaitForExit(1500)
@@ -750,7 +750,7 @@ Namespace Misc
 
             ' Check each directory in cgroup.
             Dim cgroup As New IO.DirectoryInfo("/sys/fs/cgroup/cpu,cpuacct/system/")
-            If cgroup IsNot Nothing Then
+            If cgroup.Exists Then
                 For Each cgroupdirectory As IO.DirectoryInfo In cgroup.GetDirectories
                     Try
                         If IsNumeric(cgroupdirectory.Name) Then
@@ -788,7 +788,7 @@ Namespace Misc
                                                 Try
                                                     KillProcessTree(CInt(cgroupdirectory.Name))
                                                     ' Terminate the process.
-                                                    Dim killpprocess As New Process
+                                                    Using killpprocess As New Process
                                                     killpprocess.StartInfo.FileName = "/bin/kill"
                                                     killpprocess.StartInfo.Arguments = cgroupdirectory.Name
                                                     killpprocess.Start()
@@ -803,6 +803,7 @@ Namespace Misc
                                                         Threading.Thread.Sleep(500)
                                                         cgroupdirectory.Refresh()
                                                     End If
+                                                    End Using
 
                                                 Catch
                                                     ' We didn't manage to kill it.
@@ -823,7 +824,7 @@ Namespace Misc
                                         If IsNumeric(value) AndAlso value = pid.ToString Then
                                             Try
                                                 KillProcessTree(CInt(cgroupdirectory.Name))
-                                                Dim processtoinfo As New Process()
+                                                Using processtoinfo As New Process()
                                                 processtoinfo.StartInfo.FileName = "/bin/kill"
                                                 processtoinfo.StartInfo.Arguments = cgroupdirectory.Name
                                                 processtoinfo.Start()
@@ -836,6 +837,7 @@ Namespace Misc
                                                     processtoinfo.Start()
                                                     processtoinfo.WaitForExit()
                                                 End If
+                                                End Using
                                             Catch
                                                 ' We didn't manage to kill it.
                                             End Try
@@ -903,7 +905,7 @@ Namespace Misc
                 '   aware of the guest time field do not lose that time from their calculations. 
                 'stime 
                 '   Amount of time that this process has been scheduled in kernel mode, measured in clock ticks (divide by sysconf(_SC_CLK_TCK)).
-                Dim statregex As Regex = New Regex("(?'utime'(\d+))\D(?'stime'(\d+))", RegexOptions.IgnoreCase Or RegexOptions.Compiled Or RegexOptions.Singleline)
+                Dim statregex As Regex = New Regex("\)\s+\S+\s+(?:-?\d+\s+){10}(?'utime'\d+)\s+(?'stime'\d+)", RegexOptions.IgnoreCase Or RegexOptions.Compiled Or RegexOptions.Singleline)
 
                 For Each match As Match In statregex.Matches(data)
                     Return CLng(match.Groups("utime").Value) + CLng(match.Groups("stime").Value)
@@ -925,7 +927,7 @@ Namespace Misc
 
                     ' 7/13/2016: set the last param to pid before the -p flag (backward compatibility)
                     Dim arguments As String = String.Format("{0}  -p {1}", affinity.ToString("x"), pid)
-                    If TaskSetSupportsAllTasks() Then arguments = "-c " & arguments
+                    If TaskSetSupportsAllTasks() Then arguments = "-a " & arguments
 
                     Process.Start(tasksetLocation, arguments).WaitForExit()
 
