@@ -151,10 +151,12 @@ Public Class Network
                     m_regularLoginBannedIps.Remove(current)
                 End If
 
-                current = m_anonymousRequestBannedIps.SingleOrDefault(Function(i) i.GetIp() = ip)
-                If current IsNot Nothing Then
-                    m_anonymousRequestBannedIps.Remove(current)
-                End If
+                SyncLock m_lock_anonymousRequestBannedIps
+                    current = m_anonymousRequestBannedIps.SingleOrDefault(Function(i) i.GetIp() = ip)
+                    If current IsNot Nothing Then
+                        m_anonymousRequestBannedIps.Remove(current)
+                    End If
+                End SyncLock
 
                 current = Nothing
             End SyncLock
@@ -308,11 +310,13 @@ Public Class Network
         Dim resultList As New List(Of String)
         Dim entries As List(Of IpLoginAttemp)
 
-        If m_isWebUnderAttack = True Then
-            entries = m_anonymousRequestBannedIps.FindAll(Function(i) i.GetLoginAttempts() >= m_attackModeMaxAnonymousRequestsPerIp)
-        Else
-            entries = m_anonymousRequestBannedIps.FindAll(Function(i) i.GetLoginAttempts() >= m_maxAnonymousRequestsPerIp)
-        End If
+        SyncLock m_lock_anonymousRequestBannedIps
+            If m_isWebUnderAttack = True Then
+                entries = m_anonymousRequestBannedIps.FindAll(Function(i) i.GetLoginAttempts() >= m_attackModeMaxAnonymousRequestsPerIp)
+            Else
+                entries = m_anonymousRequestBannedIps.FindAll(Function(i) i.GetLoginAttempts() >= m_maxAnonymousRequestsPerIp)
+            End If
+        End SyncLock
 
         For Each i As IpLoginAttemp In entries
             resultList.Add(i.GetIp())
@@ -395,14 +399,15 @@ Public Class Network
     Public Shared Function DetectExternalIP() As String
         Dim client As New System.Net.WebClient()
 
-        ' Uses a fixed file in the current directory, deleted before and after the download.
-        If File.Exists("DetectIP.txt") Then File.Delete("DetectIP.txt")
-        client.DownloadFile("http://www.whatsmyip.net/", "DetectIP.txt")
+        ' Uses a unique temporary file, deleted before and after the download.
+        Dim tempFile As String = Path.GetTempFileName()
+        If File.Exists(tempFile) Then File.Delete(tempFile)
+        client.DownloadFile("http://www.whatsmyip.net/", tempFile)
 
-        Dim streamReader As New StreamReader("DetectIP.txt")
+        Dim streamReader As New StreamReader(tempFile)
         Dim results As String = streamReader.ReadToEnd
         streamReader.Close()
-        File.Delete("DetectIP.txt")
+        File.Delete(tempFile)
 
         Return results.Trim.Replace("+/-", String.Empty).Replace("?", String.Empty).Replace(vbTab, String.Empty)
     End Function
@@ -479,25 +484,24 @@ Public Class Network
         If String.IsNullOrEmpty(ip) Then Return False
 
         Return ip.Equals("127.0.0.1") OrElse
-            IsIPMatch(ip, "10.0.0.0") _
-            OrElse IsIPMatch(ip, "10.0.0.255") _
-            OrElse IsIPMatch(ip, "172.16.0.0") _
-            OrElse IsIPMatch(ip, "172.16.0.255") _
-            OrElse IsIPMatch(ip, "172.17.0.0") _
-            OrElse IsIPMatch(ip, "172.17.0.255") _
-            OrElse IsIPMatch(ip, "172.18.0.0") _
-            OrElse IsIPMatch(ip, "172.18.0.255") _
-            OrElse IsIPMatch(ip, "172.19.0.0") _
-            OrElse IsIPMatch(ip, "172.19.0.255") _
-            OrElse IsIPMatch(ip, "172.20.0.0") _
-            OrElse IsIPMatch(ip, "172.20.0.255") _
-            OrElse IsIPMatch(ip, "172.21.0.0") _
-            OrElse IsIPMatch(ip, "172.21.0.255") _
-            OrElse IsIPMatch(ip, "172.22.0.0") _
-            OrElse IsIPMatch(ip, "172.22.0.255") _
-            OrElse IsIPMatch(ip, "172.23.0.0") _
-            OrElse IsIPMatch(ip, "172.23.0.255") _
-            OrElse IsIPMatch(ip, "172.24.0.0")
+            IsIPMatch(ip, "10.*.*.*") _
+            OrElse IsIPMatch(ip, "172.16.*.*") _
+            OrElse IsIPMatch(ip, "172.17.*.*") _
+            OrElse IsIPMatch(ip, "172.18.*.*") _
+            OrElse IsIPMatch(ip, "172.19.*.*") _
+            OrElse IsIPMatch(ip, "172.20.*.*") _
+            OrElse IsIPMatch(ip, "172.21.*.*") _
+            OrElse IsIPMatch(ip, "172.22.*.*") _
+            OrElse IsIPMatch(ip, "172.23.*.*") _
+            OrElse IsIPMatch(ip, "172.24.*.*") _
+            OrElse IsIPMatch(ip, "172.25.*.*") _
+            OrElse IsIPMatch(ip, "172.26.*.*") _
+            OrElse IsIPMatch(ip, "172.27.*.*") _
+            OrElse IsIPMatch(ip, "172.28.*.*") _
+            OrElse IsIPMatch(ip, "172.29.*.*") _
+            OrElse IsIPMatch(ip, "172.30.*.*") _
+            OrElse IsIPMatch(ip, "172.31.*.*") _
+            OrElse IsIPMatch(ip, "192.168.*.*")
     End Function
 #End Region
 
@@ -628,7 +632,12 @@ Public Class Network
         ' The timer is disabled while the push runs, so a slow firewall call is never entered
         ' again by the next tick. Re-enabling at the end leaves one second between the end of one
         ' push and the start of the next.
-        m_attackModeReporter.Enabled = False
+        Dim timer As System.Timers.Timer
+        SyncLock m_isWebUnderAttack_lock
+            timer = m_attackModeReporter
+            If timer Is Nothing Then Exit Sub
+            timer.Enabled = False
+        End SyncLock
         Try
             If (String.IsNullOrEmpty(Utility.AppSettings(Constants.Items.SecurityAttackModeBanCategoryAppSettingName)) = False) AndAlso (IsNumeric(Utility.AppSettings(Constants.Items.SecurityAttackModeBanCategoryAppSettingName))) AndAlso (CInt(Utility.AppSettings(Constants.Items.SecurityAttackModeBanCategoryAppSettingName)) > 0) Then
                 Dim tempServer As Objects.Server = Objects.Server.GetServerFromCache(CInt(Utility.AppSettings(Constants.Items.SecurityAttackModeBanCategoryAppSettingName)))
@@ -646,7 +655,9 @@ Public Class Network
         Catch ex As Exception
             LogManager.WriteError(ex)
         End Try
-        m_attackModeReporter.Enabled = True
+        SyncLock m_isWebUnderAttack_lock
+            If timer Is m_attackModeReporter Then timer.Enabled = True
+        End SyncLock
     End Sub
 End Class
 End Namespace
