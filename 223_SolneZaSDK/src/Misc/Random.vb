@@ -37,7 +37,7 @@ Public Class Random
     ''' <returns>Randomized string</returns>
     Public Shared Function RandomizeString(original As String) As String
         ' Shuffle the characters by ordering them on random keys
-        Return New String(original.ToCharArray().OrderBy(Function(s) NextInt(0, 2) = 0).ToArray())
+        Return New String(original.ToCharArray().OrderBy(Function(s) NextInt(0, Integer.MaxValue)).ToArray())
     End Function
 
     ''' <summary>
