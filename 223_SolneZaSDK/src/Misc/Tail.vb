@@ -61,6 +61,7 @@ Public Class Tail
     End Sub
 
     Public Sub StopTail()
+        SyncLock Me.Lock
         If watcher IsNot Nothing Then
             watcher.EnableRaisingEvents = False
 
@@ -74,6 +75,7 @@ Public Class Tail
 
         pollTimer.Enabled = False
         pollTimer.Stop()
+        End SyncLock
     End Sub
 
     Private Sub Watcher_Changed(ByVal sender As Object, ByVal e As System.IO.FileSystemEventArgs) Handles watcher.Changed
@@ -140,6 +142,10 @@ Public Class Tail
                 End Using
             Catch abortException As System.Threading.ThreadAbortException
             Catch memoryException As OutOfMemoryException
+                LogManager.WriteError(memoryException)
+                ' Continues from the tail of the file so the same read is not retried.
+                tailOffset = 15360
+                lastReadLength = 0
             Catch ex As Exception
                 LogManager.WriteError(ex)
             Finally
@@ -167,7 +173,11 @@ Public Class Tail
     Private Sub Timer_Elapsed(sender As Object, e As System.Timers.ElapsedEventArgs) Handles pollTimer.Elapsed
         pollTimer.Stop()
         Watcher_Changed(watcher, New IO.FileSystemEventArgs(IO.WatcherChangeTypes.Changed, exclusiveDirectoryName, exclusiveFileName))
-        pollTimer.Start()
+        SyncLock Me.Lock
+            If watcher IsNot Nothing Then
+                pollTimer.Start()
+            End If
+        End SyncLock
     End Sub
 End Class
 End Namespace
