@@ -19,7 +19,7 @@ Public Class TailEventArgs
 
     Public Sub New(ByVal newContent As String, ByVal encode As Boolean, ByVal appendNewLineHtml As Boolean, ByVal flush As Boolean, ByVal pre As Boolean)
         Me.Flush = flush
-        If encode Then
+        If encode AndAlso Not appendNewLineHtml Then
             Me.NewContent = HttpUtility.HtmlEncode(newContent)
         Else
             Me.NewContent = newContent
@@ -30,7 +30,7 @@ Public Class TailEventArgs
             If flush Then
                 If pre Then
                     If String.IsNullOrEmpty(Me.NewContent) = True Then
-                        Me.NewContent = "\n"
+                        Me.NewContent = vbLf
                     End If
                     Me.NewContent = String.Format("{0}{1}", HttpUtility.HtmlEncode(Me.NewContent), NewLineScript)
                 Else
@@ -39,7 +39,7 @@ Public Class TailEventArgs
             Else
                 If pre Then
                     If String.IsNullOrEmpty(Me.NewContent) = True Then
-                        Me.NewContent = "\n"
+                        Me.NewContent = vbLf
                     End If
                     Me.NewContent = String.Format("{0}", HttpUtility.HtmlEncode(Me.NewContent))
                 Else
