@@ -56,8 +56,8 @@ Public Class UDPClient
         ' The upper bound is inclusive, so the buffer holds 65001 bytes.
         Dim data(65000) As Byte
         udpSocket.ReceiveTimeout = Me.ReceiveTimeout
-        udpSocket.Receive(data)
-        Return System.Text.ASCIIEncoding.ASCII.GetString(data)
+        Dim count As Integer = udpSocket.Receive(data)
+        Return System.Text.ASCIIEncoding.ASCII.GetString(data, 0, count)
     End Function
 End Class
 End Namespace
