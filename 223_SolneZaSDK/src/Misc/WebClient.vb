@@ -214,7 +214,7 @@ Public Class WebClient
                 If Not String.IsNullOrEmpty(val) Then
                     ' Group 2 is the value after "=" without surrounding quotes. For example,
                     ' attachment; filename="a.zip" gives a.zip.
-                    Dim reg As New Regex("(.*?[filename|name]=[""]??([^""]*[^""])[""]??)(\s.*)??",
+                    Dim reg As New Regex("((?:.*?\bfilename|.*?\bname)=[""]??([^"";]*[^"";])[""]??)(\s.*)??",
                     RegexOptions.Singleline Or RegexOptions.IgnoreCase)
                     Dim headerMatch As Match = reg.Match(val)
                     If headerMatch.Success Then
