@@ -75,7 +75,7 @@ Public Class Windows
             ' A web environment never gets the prefix, even on a listed OS.
             If CBool(_supportsLongPathsEvaluated) AndAlso Not Utility.IsWebEnvironment() Then
                 ' Example: "C:\sites\a" becomes "\\?\C:\sites\a".
-                Return String.Format("\\?\{0}", path)
+                Return String.Format("\\?\{0}", System.IO.Path.GetFullPath(path))
             End If
         Catch ex As ManagementException
             ' Does not support long paths.
@@ -199,6 +199,7 @@ Public Class Windows
                                 ' added again.
                                 If Not CBool(groupDirectory.Invoke("IsMember", New Object() {userDirectory.Path})) Then
                                     groupDirectory.Invoke("Add", New Object() {userDirectory.Path})
+                                    Return True
                                 End If
                             End If
                         End Using
@@ -282,34 +283,38 @@ Public Class Windows
                 End If
             End If
 
-            Dim userDirectory As DirectoryEntry
+            Dim userDirectory As DirectoryEntry = Nothing
+            Dim groupDirectory As DirectoryEntry = Nothing
             Dim type As String = "user"
 
             Dim masterEntry As New DirectoryEntry(GetDirectoryConnectionString)
             Try
-                Dim existing = masterEntry.Children.Find(account, type)
-                If existing IsNot Nothing Then
-                    masterEntry.Children.Remove(existing)
-                    existing.Close()
+                Try
+                    Dim existing = masterEntry.Children.Find(account, type)
+                    If existing IsNot Nothing Then
+                        masterEntry.Children.Remove(existing)
+                        existing.Close()
+                    End If
+                Catch
+                End Try
+
+                userDirectory = masterEntry.Children.Add(account, type)
+                userDirectory.Properties("description").Add(description)
+                userDirectory.Properties("userFlags").Add(&H10000 Or &H40)
+                userDirectory.Invoke("SetPassword", New Object() {password})
+                userDirectory.CommitChanges()
+
+                ' The account is already committed here. If the group lookup throws, the method logs,
+                ' returns False and leaves the new account outside the group.
+                groupDirectory = masterEntry.Children.Find(group, "group")
+                If groupDirectory.Name IsNot Nothing Then
+                    groupDirectory.Invoke("Add", New Object() {userDirectory.Path.ToString()})
                 End If
-            Catch
+            Finally
+                If userDirectory IsNot Nothing Then userDirectory.Close()
+                masterEntry.Close()
+                If groupDirectory IsNot Nothing Then groupDirectory.Close()
             End Try
-
-            userDirectory = masterEntry.Children.Add(account, type)
-            userDirectory.Properties("description").Add(description)
-            userDirectory.Properties("userFlags").Add(&H10000 Or &H40)
-            userDirectory.Invoke("SetPassword", New Object() {password})
-            userDirectory.CommitChanges()
-
-            ' The account is already committed here. If the group lookup throws, the method logs,
-            ' returns False and leaves the new account outside the group.
-            Dim groupDirectory = masterEntry.Children.Find(group, "group")
-            If groupDirectory.Name IsNot Nothing Then
-                groupDirectory.Invoke("Add", New Object() {userDirectory.Path.ToString()})
-            End If
-            userDirectory.Close()
-            masterEntry.Close()
-            groupDirectory.Close()
 
             Return True
         Catch ex As Exception
@@ -514,14 +519,17 @@ Public Class Windows
                         ' itself.
                         KillProcessTree(processID)
 
-                        Using childProcess As Process = System.Diagnostics.Process.GetProcessById(processID)
-                            ' wmic.exe processes are spared so the query processes started by this
-                            ' walk are not killed.
-                            If Not childProcess Is Nothing AndAlso childProcess.MainModule.FileName.IndexOf("wmic.exe") = -1 Then
-                                LogManager.Write(String.Format("Found child process: {0}", childProcess.MainModule.FileName), LogType.Debug)
-                                childProcess.Kill()
-                            End If
-                        End Using
+                        Try
+                            Using childProcess As Process = System.Diagnostics.Process.GetProcessById(processID)
+                                ' wmic.exe processes are spared so the query processes started by this
+                                ' walk are not killed.
+                                If Not childProcess Is Nothing AndAlso childProcess.MainModule.FileName.IndexOf("wmic.exe") = -1 Then
+                                    LogManager.Write(String.Format("Found child process: {0}", childProcess.MainModule.FileName), LogType.Debug)
+                                    childProcess.Kill()
+                                End If
+                            End Using
+                        Catch
+                        End Try
                     End If
                 Next
             End Using
@@ -544,7 +552,7 @@ Public Class Windows
         ' already holds it keeps it through nested calls.
         Dim gaveRestoreRights As Boolean = GiveRestorePrivilege()
         Try
-            SetDirectoryOwner(directory, New NTAccount(owner), recursive)
+            SetDirectoryOwner(directory, New NTAccount(owner), recursive, DateTime.MinValue)
         Finally
             If gaveRestoreRights Then
                 RemoveRestorePrivilege()
