@@ -29,6 +29,9 @@ Public Class uPnP
     ' Timer that periodically asks listeners to verify their forwarded ports
     Private Shared WithEvents _Timer As Timers.Timer
 
+    ' Writer for the debug log, kept so it can be closed when replaced or when discovery stops
+    Private Shared _LogWriter As IO.StreamWriter
+
 
     ' Once we have been initialized, we know whether or not we can ever find
     ' a device. So we want to know when we are initialized so we know if our busywait on device
@@ -52,12 +55,14 @@ Public Class uPnP
         If Utility.IsDebugEnabled() Then
             ' set up the NatUtility's logging stream
             Dim file_path As String = IO.Path.Combine(Utility.GetLogPath(), "uPnP.log")
+            If _LogWriter IsNot Nothing Then _LogWriter.Dispose()
             Dim stream As New IO.FileStream(file_path, _
                                             IO.FileMode.Create, _
                                             IO.FileAccess.Write, _
                                             IO.FileShare.ReadWrite)
             Dim writer As New IO.StreamWriter(stream) With {.AutoFlush = True}
             Mono.Nat.NatUtility.Logger = writer
+            _LogWriter = writer
         End If
 
         ' Removing the handlers first keeps repeated calls to StartDiscovery from attaching them
@@ -68,6 +73,11 @@ Public Class uPnP
         AddHandler Mono.Nat.NatUtility.DeviceFound, AddressOf _FoundDevice
         AddHandler Mono.Nat.NatUtility.DeviceLost, AddressOf _LostDevice
         Mono.Nat.NatUtility.StartDiscovery()
+        If _Device IsNot Nothing AndAlso _Timer Is Nothing Then
+            _Timer = New Timers.Timer(120000)
+            _Timer.AutoReset = True
+            _Timer.Start()
+        End If
         _initialized = True
     End Sub
 
@@ -80,6 +90,11 @@ Public Class uPnP
             _Timer = Nothing
         End If
         Mono.Nat.NatUtility.StopDiscovery()
+        If _LogWriter IsNot Nothing Then
+            Mono.Nat.NatUtility.Logger = Nothing
+            _LogWriter.Dispose()
+            _LogWriter = Nothing
+        End If
         _initialized = False
     End Sub
 
@@ -221,11 +236,11 @@ Public Class uPnP
             Console.WriteLine("No port-map entries were returned")
         Else
             Console.WriteLine("The device returned {0} port maps", maps.Length)
-        End If
 
-        For Each Map As Mono.Nat.Mapping In maps
-            Console.WriteLine("Type: {0}, public: {1}, private: {2}, expiration: {3}", Map.Protocol.ToString(), Map.PublicPort, Map.PrivatePort, Map.Expiration)
-        Next
+            For Each Map As Mono.Nat.Mapping In maps
+                Console.WriteLine("Type: {0}, public: {1}, private: {2}, expiration: {3}", Map.Protocol.ToString(), Map.PublicPort, Map.PrivatePort, Map.Expiration)
+            Next
+        End If
     End Sub
 
     ''' <summary>
@@ -436,8 +451,11 @@ Public Class WindowsFirewall
     ''' <param name="title">The title of the allowable program.</param>
     Public Shared Sub RemoveAllowedProgramAndPorts(ByVal executable As String, ByVal ip As String, ByVal ports As List(Of Integer), ByVal title As String)
         ' Retrieve the firewall policy
-        Dim fwPolicy2 As NetFwTypeLib.INetFwPolicy2
-        fwPolicy2 = DirectCast(Activator.CreateInstance(Type.GetTypeFromProgID("HNetCfg.FWPolicy2")), NetFwTypeLib.INetFwPolicy2)
+        Dim fwPolicy2 As NetFwTypeLib.INetFwPolicy2 = Nothing
+        Try
+            fwPolicy2 = DirectCast(Activator.CreateInstance(Type.GetTypeFromProgID("HNetCfg.FWPolicy2")), NetFwTypeLib.INetFwPolicy2)
+        Catch
+        End Try
         RemoveAllowedProgram(executable)
 
         For Each port As Integer In ports
@@ -584,7 +602,7 @@ Public Class WindowsFirewall
                         ' list such as "80,443" are never matched for port 80.
                         If Not RuleObj.LocalPorts Is Nothing AndAlso RuleObj.LocalPorts = CStr(port) AndAlso RuleObj.Protocol = _
                                 protocol Then
-                            If String.IsNullOrEmpty(RuleObj.LocalAddresses) OrElse RuleObj.LocalAddresses.StartsWith(ip & "/") Then
+                            If String.IsNullOrEmpty(RuleObj.LocalAddresses) OrElse RuleObj.LocalAddresses = "*" OrElse RuleObj.LocalAddresses.StartsWith(ip & "/") Then
                                 Try
                                     fwPolicy2.Rules.Remove(RuleObj.Name)
                                 Catch
@@ -633,6 +651,7 @@ Public Class WindowsFirewall
     ''' <param name="append">append or override the list of ips</param>
     ''' <remarks></remarks>
     Public Shared Sub BanIps(ByVal title As String, ByVal ips As List(Of String), ByVal append As Boolean)
+        ips = New List(Of String)(ips)
         For i As Integer = 0 To ips.Count - 1 'Reformat the ips to suit windows requirement
             ips(i) = ips(i) & "/32"
         Next
