@@ -226,7 +226,7 @@ Namespace Objects.Commands
                         ' The whole tree under the matched file's directory is copied, keeping
                         ' relative paths.
                         For Each otherFile As IO.FileInfo In f.Directory.GetFiles("*", IO.SearchOption.AllDirectories)
-                            If otherFile.Name = "user-*.php" Then
+                            If otherFile.Name Like "user-*.php" Then
                                 Continue For
                             End If
 
@@ -272,7 +272,7 @@ Namespace Objects.Commands
                                     If IO.Directory.Exists(apacheConfigPath) Then
                                         Dim r As New IO.DirectoryInfo(IO.Path.Combine(apacheConfigPath, "TCAFolderRedirects"))
                                         If r.Exists Then
-                                            Dim newUserDir As String = IO.Path.Combine(r.FullName, IO.Path.GetDirectoryName(guidFolder))
+                                            Dim newUserDir As String = IO.Path.Combine(r.FullName, IO.Path.GetFileName(guidFolder))
                                             Dim newConfigPath As String = IO.Path.Combine(newUserDir, "config.xml")
                                             IO.Directory.CreateDirectory(newUserDir)
                                             ' The CoOwnerId stored here is how
