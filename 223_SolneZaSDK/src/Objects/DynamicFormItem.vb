@@ -298,7 +298,7 @@ Namespace Objects
             If ItemId <= 0 Then
                 Throw New ArgumentOutOfRangeException("itemId can not be less than 1")
             End If
-            If VariableId < 0 Then
+            If GetIntegerValue("variableId", 0) < 0 Then
                 Throw New ArgumentOutOfRangeException("variableId can not be less than 0")
             End If
         End Sub
