@@ -92,8 +92,8 @@ Namespace Objects
 
         ''' <summary>
         ''' Kept in PageLoadVariables under "CurrentPackage" and taken from the "packageID" query
-        ''' parameter. IsNumeric and CInt apply here as in GetSelectedPrivateNetwork. A missing or
-        ''' non-numeric value returns Nothing and stores nothing.
+        ''' parameter. IsNumeric and CInt apply here as in GetSelectedPrivateNetwork. A missing,
+        ''' non-numeric, out-of-range or unknown value returns Nothing and stores nothing.
         ''' </summary>
         Public Shared Function GetSelectedPackage() As Package
             Dim values As System.Collections.Hashtable = Utility.PageLoadVariables
@@ -102,7 +102,18 @@ Namespace Objects
                 Dim packageIdString As String = System.Web.HttpContext.Current.Request.QueryString.Item("packageID")
 
                 If packageIdString IsNot Nothing AndAlso IsNumeric(packageIdString) Then
-                    values.Item("CurrentPackage") = New Package(CInt(packageIdString))
+                    Dim selectedPackage As New Package
+                    Try
+                        selectedPackage.PackageId = CInt(packageIdString)
+                    Catch ex As OverflowException
+                        Return Nothing
+                    End Try
+
+                    If selectedPackage.PackageId < 1 OrElse Not selectedPackage.Find Then
+                        Return Nothing
+                    End If
+
+                    values.Item("CurrentPackage") = selectedPackage
 
                     Return CType(values.Item("CurrentPackage"), Package)
                 Else
