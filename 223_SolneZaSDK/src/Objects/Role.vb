@@ -408,7 +408,7 @@ Namespace Objects
                 'Check non-Admin accounts being edited.
                 If Session.GetCurrentUser().UserType = Objects.UserType.SubAdmin Then
                     If Me.RoleType = Objects.RoleType.SubAdmin Then
-                        If (OwnerId.Equals(Session.GetCurrentUser().OwnerId)) Then
+                        If (Not OwnerId.Equals(Session.GetCurrentUser().OwnerId)) Then
                             Throw New SecurityException(Resources.GlobalMessages.Message_AccessDenied)
                         End If
                     End If
