@@ -2138,6 +2138,11 @@ Namespace Objects
                 _firewallService.Dispose()
                 _firewallService = Nothing
             End If
+
+            If _serviceManagerService IsNot Nothing Then
+                _serviceManagerService.Dispose()
+                _serviceManagerService = Nothing
+            End If
         End Sub
 
         ''' <summary>
