@@ -647,10 +647,12 @@ Public Class Service
                             server.ServiceManagerService.Stop(ServiceId, description, userName, clientIP))
         End If
 
-        ' Same caching rule as in Start.
+        ' Same caching rule as in Status.
         If _serviceStatus.ServiceStatus = SolneZa.Interfaces.Server.ServiceStatus.Running Or
             _serviceStatus.ServiceStatus = SolneZa.Interfaces.Server.ServiceStatus.Uninstalled Then
             Cache.StoreToCache(cacheKey, _serviceStatus)
+        Else
+            Cache.DeleteValueFromCache(cacheKey)
         End If
         Return _serviceStatus
     End Function
