@@ -306,6 +306,7 @@ Public Class UserWidget
 		SelectColumns.Add(GetTableName(CommonObjectTable.UserWidgets) & ".*")
 		SelectColumns.Add(ColumnName(UserWidgetOption.MODULECOMPID))
 		SelectColumns.Add(ColumnName(UserWidgetOption.NAME))
+		SelectColumns.Add(ColumnName(UserControloption.TABHEADER))
 
 		SelectColumns.Add(ColumnName(UserControloption.TYPE))
 		SelectColumns.Add(ColumnName(UserControloption.USERCONTROLPATH))
