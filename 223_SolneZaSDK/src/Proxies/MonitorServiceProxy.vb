@@ -120,10 +120,10 @@ Namespace Proxies
             If t Is Nothing Then Throw New Exception(String _
                 .Format("Assembly class {0} is not defined.",
                         ComponentClass))
-            _monitorService = DirectCast(Activator.CreateInstance(t), Interfaces.Server.IMonitorService)
+            _monitorService = TryCast(Activator.CreateInstance(t), Interfaces.Server.IMonitorService)
             If _monitorService Is Nothing Then Throw New Exception(String _
                 .Format("Monitor service {0} could not be initialized.",
-                        t.GetType().ToString()))
+                        t.ToString()))
 
             _t = New Threading.Thread(AddressOf _monitorService.Start)
             _t.IsBackground = True
