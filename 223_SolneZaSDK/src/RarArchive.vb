@@ -936,7 +936,7 @@ Friend NotInheritable Class RarArchive
             Dim isOKtoExtract As Boolean = False
             Dim file As FileEntry
             For i As Integer = 0 To Files.Length - 1
-                Dim winFilename As String = New [String](_HeaderData.GetFileName()).Trim()
+                Dim winFilename As String = New [String](_HeaderData.GetFileName()).Split(ControlChars.NullChar)(0).Trim()
                 If winFilename = Files(i) Then
                     file = RarExtractionDetail()
                     ' packedTrans receives the unpacked size and serves as the progress total. The
@@ -1115,7 +1115,7 @@ Friend NotInheritable Class RarArchive
                 ' Only the base folder is passed, and unrar places the entry under it using the
                 ' stored name. The checks above must therefore apply to the same path that unrar
                 ' will write.
-                proccesing = RARProcessFile(archive, OperationType.OP_UNPACK, folderName, String.Empty)
+                proccesing = RARProcessFile(archive, OpMode, folderName, String.Empty)
 
                 If (proccesing <> 0) Then
                     ReadError(CType(proccesing, RarError))
@@ -1132,15 +1132,15 @@ Friend NotInheritable Class RarArchive
             GC.KeepAlive(rarCallback)
 
         Catch ex As System.Exception
-            ' When ThrowOnError is off, the failure is only logged and the function still returns
-            ' True.
+            ' When ThrowOnError is off, the failure is logged and the function returns False.
             If _ThrowOnError Then Throw
             SolneZa.SDK.LogManager.WriteError(ex)
+            Return False
         Finally
             RARCloseArchive(archive)
             archive = IntPtr.Zero
         End Try
-        ' Always returns True; failures show up only as exceptions or in the log.
+        ' Returns True only when the whole archive was processed without an error.
         Return True
     End Function
 
@@ -1253,6 +1253,7 @@ Friend NotInheritable Class RarArchive
             ' Under Mono the handle is left open at this point.
             If archive <> IntPtr.Zero And Not SolneZa.SDK.Utility.IsMonoEnvironment() Then
                 RARCloseArchive(archive)
+                archive = IntPtr.Zero
             End If
         Catch ex As Exception
         End Try
@@ -1320,7 +1321,7 @@ Friend NotInheritable Class RarArchive
                     writer.Flush()
                     ' The stream must be rewound because writing left its position at the end.
                     stream.Position = 0
-                    Using reader As New StreamReader(stream)
+                    Using reader As New StreamReader(stream, Encoding.Default)
                         Return reader.ReadToEnd()
                     End Using
                 End Using
