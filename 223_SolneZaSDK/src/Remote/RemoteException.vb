@@ -36,7 +36,7 @@ Namespace Remote
                     Reflector.SetField(Me, "remoteStackTraceString", info.GetString("RemoteStackTraceString"))
                     Reflector.SetField(Me, "remoteStackIndex", info.GetString("RemoteStackIndex"))
                     Reflector.SetField(Me, "exceptionMethod", info.GetString("ExceptionMethod"))
-                    Reflector.SetField(Me, "source", info.GetInt32("HResult"))
+                    Reflector.SetField(Me, "source", info.GetString("Source"))
                     Me.HResult = info.GetInt32("HResult")
                     Me.Source = info.GetString("Source")
                 Catch
