@@ -32,11 +32,15 @@ Namespace Remote
             Get
                 If _virtualServerId = -1 Then
 
-                    If HttpContext.Current.Request.UserAgent.IndexOf("PSA") <> -1 Then
+                    Dim userAgent As String = HttpContext.Current.Request.UserAgent
+                    If userAgent IsNot Nothing AndAlso userAgent.IndexOf("PSA") <> -1 Then
                         'PSA/6.X TCA/5.X PSA/Server-ID:{identifier}/
                         For Each s As String In HttpContext.Current.Request.UserAgent.Split("/"c)
                             If s.StartsWith("Server-ID:") Then
-                                _virtualServerId = CType(s.Split(":"c)(1), Integer)
+                                Dim parsedId As Integer
+                                If Integer.TryParse(s.Split(":"c)(1), parsedId) Then
+                                    _virtualServerId = parsedId
+                                End If
                             End If
                         Next
                     Else
