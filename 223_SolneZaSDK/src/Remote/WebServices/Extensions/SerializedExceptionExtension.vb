@@ -64,8 +64,8 @@ Namespace Remote.WebServices.Extensions
             Dim xmlDoc As XmlDocument = New XmlDocument
             xmlDoc.Load(_unchangedStream)
             ' Fix 2684: Cannot see Soap errors with Google Chrome
-            If (HttpContext.Current.Request.UserAgent.IndexOf("Chrome", StringComparison.OrdinalIgnoreCase) = -1) Then ' Chrome will toss an invalid xml error, just don't show a pretty soap error for now.
-                Dim detail As XmlNode = xmlDoc.SelectSingleNode("//soap:Detail")
+            If (HttpContext.Current.Request.UserAgent Is Nothing OrElse HttpContext.Current.Request.UserAgent.IndexOf("Chrome", StringComparison.OrdinalIgnoreCase) = -1) Then ' Chrome will toss an invalid xml error, just don't show a pretty soap error for now.
+                Dim detail As XmlNode = xmlDoc.SelectSingleNode("//detail")
                 If (detail Is Nothing) Then
                     ' this error did not occur during a soap server handler
                     ' add the Detail node ourselves
