@@ -64,7 +64,7 @@ Namespace Resources.Mail
         Public Shared ReadOnly Property Message_Saved() As String
             Get
                 Dim key As String = A.a(392255139)
-                Dim text As String = LanguageManager.GetTranslatedText(Assembly.GetExecutingAssembly().FullName, _fullClassName, key, CultureInfo.CurrentCulture)
+                Dim text As String = LanguageManager.GetTranslatedText(Assembly.GetExecutingAssembly().FullName, _fullClassName, key, If(_resourceCulture Is Nothing OrElse _resourceCulture.Equals(CultureInfo.InvariantCulture), CultureInfo.CurrentCulture, _resourceCulture))
 
                 If text Is Nothing Then
                     Return ResourceManager.GetString(key, _resourceCulture)
@@ -77,7 +77,7 @@ Namespace Resources.Mail
         Public Shared ReadOnly Property Message_TestSent() As String
             Get
                 Dim key As String = A.a(392255055)
-                Dim text As String = LanguageManager.GetTranslatedText(Assembly.GetExecutingAssembly().FullName, _fullClassName, key, CultureInfo.CurrentCulture)
+                Dim text As String = LanguageManager.GetTranslatedText(Assembly.GetExecutingAssembly().FullName, _fullClassName, key, If(_resourceCulture Is Nothing OrElse _resourceCulture.Equals(CultureInfo.InvariantCulture), CultureInfo.CurrentCulture, _resourceCulture))
 
                 If text Is Nothing Then
                     Return ResourceManager.GetString(key, _resourceCulture)
@@ -88,7 +88,7 @@ Namespace Resources.Mail
         End Property
 
         Public Shared Function Message_TestSentFormat(ByVal arg0 As Object) As String
-            Dim val As String = LanguageManager.GetTranslatedText(Assembly.GetExecutingAssembly().FullName, _fullClassName, A.a(392255055), CultureInfo.CurrentCulture)
+            Dim val As String = LanguageManager.GetTranslatedText(Assembly.GetExecutingAssembly().FullName, _fullClassName, A.a(392255055), If(_resourceCulture Is Nothing OrElse _resourceCulture.Equals(CultureInfo.InvariantCulture), CultureInfo.CurrentCulture, _resourceCulture))
 
             If val Is Nothing Then
                 Dim temp As String = Message_TestSent
