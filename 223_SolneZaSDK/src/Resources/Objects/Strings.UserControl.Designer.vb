@@ -15,7 +15,7 @@ Namespace Resources.Objects
 
 		Private Shared _internalSyncObject As Object
 
-		Private Shared _fullClassName As String = "SolneZa.SDK.Resources.Objects.User.Control"
+		Private Shared _fullClassName As String = "SolneZa.SDK.Resources.Objects.UserControl"
 
 		Private Shared _resourceCulture As Globalization.CultureInfo = Globalization.CultureInfo.InvariantCulture
 
