@@ -246,25 +246,25 @@ Namespace Scripting.Engines
             End If
             'Execute through the service manager if a credentials object was passed.
             If credentials IsNot Nothing AndAlso Not String.IsNullOrEmpty(credentials.User) Then
-                Dim file2 As New IO.FileInfo(IO.Path.Combine(Utility.GetTempPath, String.Format("{0}.{1}", scriptGuid, IIf(Server.GetCurrentOperatingSystem() = Objects.OperatingSystem.Windows, "bat", "sh"))))
+                Dim file2 As New IO.FileInfo(IO.Path.Combine(Utility.GetTempPath, String.Format("{0}_run.{1}", scriptGuid, IIf(Server.GetCurrentOperatingSystem() = Objects.OperatingSystem.Windows, "bat", "sh"))))
                 Dim file3 As New IO.FileInfo(IO.Path.Combine(Utility.GetTempPath, String.Format("{0}.out", scriptGuid)))
                 Dim objStreamWriter2 As IO.StreamWriter = file2.AppendText()
                 Try
                     If Server.GetCurrentOperatingSystem() = Objects.OperatingSystem.Windows Then
+                        Dim windowsCommand As String = If(isWindowsPS, String.Format("powershell -file ""{0}""", file.Name), String.Format("""{0}""", file.Name))
                         If returnValues Then
                             ' When output is returned, stdin is empty or closed so a prompt cannot
                             ' block. Otherwise stderr is merged into the same file.
-                            objStreamWriter2.WriteLine("cmd /c ""{0}"" <nul > ""{1}""", file.Name, scriptGuid)
+                            objStreamWriter2.WriteLine("cmd /c {0} <nul > ""{1}.out""", windowsCommand, scriptGuid)
                         Else
-                            objStreamWriter2.WriteLine("cmd /c ""{0}"" >""{1}"" 2>&1", file.Name, scriptGuid)
+                            objStreamWriter2.WriteLine("cmd /c {0} >""{1}.out"" 2>&1", windowsCommand, scriptGuid)
                         End If
                     Else
+                        Dim linuxCommand As String = If(legacyscript Or String.IsNullOrEmpty(powershellPath), "./" & file.Name, String.Format("{0} {1}", powershellPath, file.Name))
                         If returnValues Then
-                            objStreamWriter2.WriteLine(String.Format("{0} \", powershellPath))
-                            objStreamWriter2.WriteLine("{0} <&- > ""{1}""", file.Name, scriptGuid)
+                            objStreamWriter2.WriteLine("{0} <&- > ""{1}.out""", linuxCommand, scriptGuid)
                         Else
-                            objStreamWriter2.WriteLine(String.Format("{0} \", powershellPath))
-                            objStreamWriter2.WriteLine("{0} >""{1}"" 2>&1", file.Name, scriptGuid)
+                            objStreamWriter2.WriteLine("{0} >""{1}.out"" 2>&1", linuxCommand, scriptGuid)
                         End If
                         Misc.Linux.MakeExecutable(file2.FullName)
                     End If
@@ -368,18 +368,19 @@ Namespace Scripting.Engines
                         Else
                             ' GetProcessById throws if the process is already gone, and the Catch
                             ' below only logs that.
-                            Dim _rProcess = Process.GetProcessById(processID)
-                            If Not _rProcess.HasExited Then
-                                If taskTimeout > 0 Then
-                                    _rProcess.WaitForExit(taskTimeout)
-                                    If Not _rProcess.HasExited Then
-                                        Misc.Windows.KillProcessTree(_rProcess.Id)
-                                        If Utility.IsDebugEnabled() Then LogManager.Write("Timeout reached.", LogType.Debug)
+                            Using _rProcess As Process = Process.GetProcessById(processID)
+                                If Not _rProcess.HasExited Then
+                                    If taskTimeout > 0 Then
+                                        _rProcess.WaitForExit(taskTimeout)
+                                        If Not _rProcess.HasExited Then
+                                            Misc.Windows.KillProcessTree(_rProcess.Id)
+                                            If Utility.IsDebugEnabled() Then LogManager.Write("Timeout reached.", LogType.Debug)
+                                        End If
+                                    Else
+                                        _rProcess.WaitForExit()
                                     End If
-                                Else
-                                    _rProcess.WaitForExit()
                                 End If
-                            End If
+                            End Using
                         End If
                     Catch ex As Exception
                         If Utility.IsDebugEnabled Then LogManager.WriteError(ex)
@@ -425,6 +426,7 @@ Namespace Scripting.Engines
                         ' Async reads can only begin after Start.
                         _process.BeginErrorReadLine()
                         _process.BeginOutputReadLine()
+                        _process.StandardInput.Close()
                     End If
                     If taskTimeout = 0 Then
                         ' The wait without a timeout also waits for the redirected output to be
