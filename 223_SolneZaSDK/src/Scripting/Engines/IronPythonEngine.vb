@@ -78,11 +78,12 @@ Public Class IronPythonEngine
 
         ' A new engine and scope are created on every run, so names defined by an earlier script
         ' are not visible to the next one.
+        Dim engine As ScriptEngine = Nothing
         Try
             Dim options As New Dictionary(Of String, Object) From {
                 {"Frames", True}
             }
-            Dim engine As ScriptEngine = Python.CreateEngine(options)
+            engine = Python.CreateEngine(options)
             _scope = engine.CreateScope()
 
             ' Add current assembly to engine
@@ -110,13 +111,15 @@ Public Class IronPythonEngine
                 _variables("OutputVariable") = OutputVariable
             End If
 
-            ' Shutdown engine
-            engine.Runtime.Shutdown()
-
             Return 0
         Catch ex As PythonScriptEngineExitException
             Return -1
         Finally
+            ' Shutdown engine
+            If engine IsNot Nothing Then
+                engine.Runtime.Shutdown()
+            End If
+
             ' Remove the script scope of the IronPython Engine
             _scope = Nothing
 
