@@ -48,9 +48,12 @@ Namespace Scripting
 
         Private WithEvents m_fsw As FileSystemWatcher
         Private m_fsw_changed As List(Of String)
+        Private ReadOnly m_fsw_lock As New Object
 
         Private Sub m_fsw_Create(ByVal sender As Object, ByVal e As System.IO.FileSystemEventArgs) Handles m_fsw.Created
-            If m_fsw_changed.Contains(e.FullPath) = False Then m_fsw_changed.Add(e.FullPath)
+            SyncLock m_fsw_lock
+                If m_fsw_changed IsNot Nothing AndAlso m_fsw_changed.Contains(e.FullPath) = False Then m_fsw_changed.Add(e.FullPath)
+            End SyncLock
         End Sub
 
         Public Sub Execute()
@@ -90,37 +93,39 @@ Namespace Scripting
                     m_fsw = Nothing
                     Dim os_current As Objects.OperatingSystem = Misc.Server.GetCurrentOperatingSystem()
                     Dim str_owner As String = Nothing
-                    Select Case os_current
-                        Case Objects.OperatingSystem.Windows
-                            str_owner = Misc.Windows.GetOwner(di_watch).ToString
-                        Case Objects.OperatingSystem.Linux
-                            str_owner = Misc.Linux.GetOwner(di_watch)
-                        Case Else
-                            Throw New NotImplementedException(os_current.ToString)
-                    End Select
-                    For Each path_current As String In m_fsw_changed
-                        Try
-                            Select Case os_current
-                                Case Objects.OperatingSystem.Windows
-                                    If File.Exists(path_current) = True Then
-                                        If str_owner = Misc.Windows.GetOwner(path_current).ToString = False Then Misc.Windows.SetFileOwner(path_current, str_owner)
-                                    ElseIf Directory.Exists(path_current) = True Then
-                                        Misc.Windows.SetDirectoryOwner(path_current, str_owner, True)
-                                    End If
-                                Case Objects.OperatingSystem.Linux
-                                    If File.Exists(path_current) = True Then
-                                        If str_owner = Misc.Linux.GetOwner(path_current) = False Then Misc.Linux.SetFileOwner(path_current, str_owner)
-                                    ElseIf Directory.Exists(path_current) = True Then
-                                        Misc.Linux.SetDirectoryOwner(path_current, str_owner, True)
-                                    End If
-                                Case Else
-                                    Throw New NotImplementedException(os_current.ToString)
-                            End Select
-                        Catch
-                        End Try
-                    Next
-                    m_fsw_changed.Clear()
-                    m_fsw_changed = Nothing
+                    SyncLock m_fsw_lock
+                        Select Case os_current
+                            Case Objects.OperatingSystem.Windows
+                                str_owner = Misc.Windows.GetOwner(di_watch).ToString
+                            Case Objects.OperatingSystem.Linux
+                                str_owner = Misc.Linux.GetOwner(di_watch)
+                            Case Else
+                                m_fsw_changed.Clear()
+                        End Select
+                        For Each path_current As String In m_fsw_changed
+                            Try
+                                Select Case os_current
+                                    Case Objects.OperatingSystem.Windows
+                                        If File.Exists(path_current) = True Then
+                                            If str_owner = Misc.Windows.GetOwner(path_current).ToString = False Then Misc.Windows.SetFileOwner(path_current, str_owner)
+                                        ElseIf Directory.Exists(path_current) = True Then
+                                            Misc.Windows.SetDirectoryOwner(path_current, str_owner, True)
+                                        End If
+                                    Case Objects.OperatingSystem.Linux
+                                        If File.Exists(path_current) = True Then
+                                            If str_owner = Misc.Linux.GetOwner(path_current) = False Then Misc.Linux.SetFileOwner(path_current, str_owner)
+                                        ElseIf Directory.Exists(path_current) = True Then
+                                            Misc.Linux.SetDirectoryOwner(path_current, str_owner, True)
+                                        End If
+                                    Case Else
+                                        Throw New NotImplementedException(os_current.ToString)
+                                End Select
+                            Catch
+                            End Try
+                        Next
+                        m_fsw_changed.Clear()
+                        m_fsw_changed = Nothing
+                    End SyncLock
                 End If
             End Try
         End Sub
