@@ -171,11 +171,11 @@ Namespace Scripting
 
             If customVariables Is Nothing Then customVariables = New ObjectList
 
-            AddObject(companyInfo)
+            If Not companyInfo Is Nothing Then AddObject(companyInfo)
 
-            Dim subject As String = CStr(ProcessDynamicValues(customVariables, customvalues, mailTemplate.Subject, executeEmbeddedScripts))
-            Dim htmlBody As String = CStr(ProcessDynamicValues(customVariables, customvalues, mailTemplate.HtmlBody, executeEmbeddedScripts))
-            Dim textBody As String = CStr(ProcessDynamicValues(customVariables, customvalues, mailTemplate.TextBody, executeEmbeddedScripts))
+            Dim subject As String = CStr(ProcessDynamicValues(customVariables, customvalues, mailTemplate.Subject, executeFinalResult, executeEmbeddedScripts, ignoreScriptErrors))
+            Dim htmlBody As String = CStr(ProcessDynamicValues(customVariables, customvalues, mailTemplate.HtmlBody, executeFinalResult, executeEmbeddedScripts, ignoreScriptErrors))
+            Dim textBody As String = CStr(ProcessDynamicValues(customVariables, customvalues, mailTemplate.TextBody, executeFinalResult, executeEmbeddedScripts, ignoreScriptErrors))
 
             mail_message.Subject = subject
             mail_message.TextBody = textBody
