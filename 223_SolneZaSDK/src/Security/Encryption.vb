@@ -65,6 +65,7 @@ Public Class Encryption
 				objMemoryStream.Close()
 				objCryptoStream.Close()
 			Catch
+				Throw
 			End Try
 			bytDecryptedData = bytTemp
 			If Environment.OSVersion.Platform.ToString.ToLower.IndexOf("win") <> -1 Then
@@ -147,6 +148,7 @@ Public Class Encryption
 			objMemoryStream.Close()
 			objCryptoStream.Close()
 		Catch
+			Throw
 		End Try
 		bytDecryptedData = bytTemp
 
