@@ -4,8 +4,9 @@ Imports SolneZa.SDK.Web.UI
 
 ''' <summary>
 ''' The settings controls of the servers area (remote database connection, security settings, the
-''' run-script step, the SFTP tab built from its markup) through their code-behind classes against
-''' the seeded database; their pages' request path stops at the login (README).
+''' run-script step, the SFTP tab built from its markup, the FTP tab's passive port check) through
+''' their code-behind classes against the seeded database; their pages' request path stops at the
+''' login (README).
 ''' </summary>
 Public Class SettingsControlTests
 
@@ -98,6 +99,22 @@ Public Class SettingsControlTests
         Assert.Equal(8823, CInt(settings.GetValue("TcpPort", 0)))
         Assert.False(CBool(settings.GetValue("UseIPv6", True)))
         Assert.False(CBool(settings.GetValue("Disable", True)))
+    End Sub
+
+    <Fact>
+    Public Sub ServerDetails_ComparesThePassivePortsAsNumbers()
+        Dim tab As New ASP.interface_solnezaftp_usercontrols_serverdetails_ascx()
+        tab.InitializeAsUserControl(New System.Web.UI.Page())
+        Dim validator = CType(tab.FindControl("CompareValidatorPassivePorts"), CompareValidator)
+        CType(tab.FindControl("NumericTextBoxPassivePortStart"), NumericTextBox).Value = 9000
+        CType(tab.FindControl("NumericTextBoxPassivePortEnd"), NumericTextBox).Value = 10000
+        validator.Validate()
+        Assert.True(validator.IsValid)
+
+        CType(tab.FindControl("NumericTextBoxPassivePortStart"), NumericTextBox).Value = 10000
+        CType(tab.FindControl("NumericTextBoxPassivePortEnd"), NumericTextBox).Value = 9000
+        validator.Validate()
+        Assert.False(validator.IsValid)
     End Sub
 
 End Class
