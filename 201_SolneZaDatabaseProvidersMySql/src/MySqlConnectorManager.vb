@@ -284,6 +284,8 @@ Public Class MySqlConnectorManager
             ' Defaults are added only when the key is absent, so explicit settings in the
             ' configuration win. ConnectionLifeTime is in seconds.
             If mysqlConn.ConnectionString.IndexOf("Connection Lifetime",
+                                                  StringComparison.InvariantCultureIgnoreCase) = -1 AndAlso
+               mysqlConn.ConnectionString.IndexOf("ConnectionLifetime",
                                                   StringComparison.InvariantCultureIgnoreCase) = -1 Then
                 connStrBuild.ConnectionLifeTime = 120
             End If
