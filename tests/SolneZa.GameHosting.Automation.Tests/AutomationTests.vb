@@ -45,4 +45,37 @@ Public Class AutomationTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' The create, reinstall and mod jobs write the game's config files into the service's folder:
+    ''' {DOLLAR_SIGN} in a template becomes "$", and a file chosen as UTF-32 (code page 12000,
+    ''' little-endian) is written little-endian, behind its byte order mark.
+    ''' </summary>
+    <MariaDbFact>
+    Public Sub WriteConfigFiles_WritesDollarSignsInTheChosenEncoding()
+        UseApplicationDatabase("solneza_automation_tests")
+        Dim serviceRoot = Path.Combine(Path.GetTempPath(), "solneza-tests", "svc4712")
+        Directory.CreateDirectory(serviceRoot)
+        Dim db = DatabaseManager.CreateDatabaseManager()
+        Try
+            db.ExecuteNonQuery("UPDATE TCAServer SET OperatingSystem = 4 WHERE ServerId = 1")
+            db.ExecuteNonQuery("DELETE FROM gsp_Services WHERE ServiceId = 4712")
+            db.ExecuteNonQuery("INSERT INTO gsp_Services (ServiceId, ServerId, UserId, GameId, IpAddress, GamePort, Slots, Startup, Priority, RootDirectory, WorkingDirectory, Executable) " &
+                               $"VALUES (4712, 1, 1, {GameId}, '127.0.0.1', 27016, 8, 3, 32, '{serviceRoot}', '{serviceRoot}', '{Path.Combine(serviceRoot, "run.sh")}')")
+        Finally
+            db.Disconnect()
+        End Try
+
+        ' The step loads its server (1) as it starts; no job is named, so none runs.
+        Dim process As New SolneZa.GameHosting.Automation.AutomationProcesses() With {.ServerId = 1}
+        process.Start(New SolneZa.TaskScheduler.ModuleApi.StepArguments())
+        Dim configFile As New SolneZa.GameHosting.SDK.Objects.GameConfigFile() With {
+            .RelativePath = "server.cfg", .Template = "rcon_password {DOLLAR_SIGN}ecret", .Encoding = 12000}
+        process.WriteConfigFiles(New SolneZa.SDK.Objects.ObjectList(configFile), New SolneZa.SDK.Objects.ObjectList(),
+                                 New SolneZa.GameHosting.SDK.Objects.Service(4712), 100)
+
+        Dim bytes = File.ReadAllBytes(Path.Combine(serviceRoot, "server.cfg"))
+        Assert.Equal(New Byte() {&HFF, &HFE, 0, 0}, bytes.Take(4).ToArray())
+        Assert.Equal("rcon_password $ecret", Text.Encoding.UTF32.GetString(bytes, 4, bytes.Length - 4))
+    End Sub
+
 End Class
