@@ -78,4 +78,35 @@ Public Class AutomationTests
         Assert.Equal("rcon_password $ecret", Text.Encoding.UTF32.GetString(bytes, 4, bytes.Length - 4))
     End Sub
 
+    ''' <summary>
+    ''' The mod install and uninstall refuse a service that another task is working on, and leave
+    ''' that task's mark (custom fields __TCA:PROCESSING and __TCA:TASKID) in place.
+    ''' </summary>
+    <MariaDbFact>
+    Public Sub ModJobs_LeaveTheMarkOfTheTaskWorkingOnTheService()
+        UseApplicationDatabase("solneza_automation_tests")
+        Dim serviceRoot = Path.Combine(Path.GetTempPath(), "solneza-tests", "svc4713")
+        Dim db = DatabaseManager.CreateDatabaseManager()
+        Try
+            db.ExecuteNonQuery("DELETE FROM gsp_Services WHERE ServiceId = 4713")
+            db.ExecuteNonQuery("INSERT INTO gsp_Services (ServiceId, ServerId, UserId, GameId, IpAddress, GamePort, Slots, Startup, Priority, RootDirectory, WorkingDirectory, Executable) " &
+                               $"VALUES (4713, 1, 1, {GameId}, '127.0.0.1', 27017, 8, 3, 32, '{serviceRoot}', '{serviceRoot}', '{Path.Combine(serviceRoot, "run.sh")}')")
+        Finally
+            db.Disconnect()
+        End Try
+        Dim service As New SolneZa.GameHosting.SDK.Objects.Service(4713)
+        service.CustomFields("__TCA:PROCESSING") = True
+        service.CustomFields("__TCA:TASKID") = 77
+        service.SaveAppDataColumn()
+
+        For Each job As String In {"InstallGameMod", "UnInstallGameMod"}
+            Dim process As New SolneZa.GameHosting.Automation.AutomationProcesses() With {.ServerId = 1}
+            process.Start(New SolneZa.TaskScheduler.ModuleApi.StepArguments With {.Command = job, .TaskId = 78,
+                .Arguments = SolneZa.SDK.Misc.ObjectXml.ObjectToXml(New SolneZa.GameHosting.SDK.Automation.GameHostingModInstallInfo With {.ServiceId = 4713, .ModId = 1})})
+
+            Assert.Contains("is being processed by task 77", process.Exception.Message)
+            Assert.True(CBool(New SolneZa.GameHosting.SDK.Objects.Service(4713).CustomFields("__TCA:PROCESSING")), job)
+        Next
+    End Sub
+
 End Class
