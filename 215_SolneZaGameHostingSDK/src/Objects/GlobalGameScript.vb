@@ -306,9 +306,9 @@ Public Class GlobalGameScript
 
     Public Property OutputFilters As String()
         Get
-            ' The setter joins with ", " and this splits on "," without trimming, so "a, b" reads
-            ' back as {"a", " b"). A stored empty string reads back as one empty element.
-            Return Me.GetStringValue("OutputFilters").Split(","c)
+            ' The setter joins with ", "; each entry read back is trimmed, so "a, b" reads back as
+            ' {"a", "b"}. A stored empty string reads back as one empty element.
+            Return Array.ConvertAll(Me.GetStringValue("OutputFilters").Split(","c), Function(s) s.Trim())
         End Get
         Set(value As String())
             If value IsNot Nothing Then
