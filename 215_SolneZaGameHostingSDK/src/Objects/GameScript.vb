@@ -320,7 +320,7 @@ Namespace Objects
                         value(i) = value(i).Trim()
                     Next
                 End If
-                MyBase.SetValue("output_filters", String.Join(",", value))
+                MyBase.SetValue("output_filters", If(value Is Nothing, String.Empty, String.Join(",", value)))
             End Set
         End Property
 
