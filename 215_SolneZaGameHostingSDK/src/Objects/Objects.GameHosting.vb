@@ -546,7 +546,7 @@ Namespace Objects
         End Function
 
         ''' <summary>
-        ''' SysAdmin always passes. Any user type not listed in this Select returns False.
+        ''' SysAdmin always passes. A plain user is held to the UserAccess flag.
         ''' </summary>
         Public Function UserHasPermission(ByVal user As SolneZa.SDK.Objects.User, ByVal service As Service) As Boolean
             Select Case user.UserType
@@ -575,6 +575,8 @@ Namespace Objects
                     Else
                         Return UserAccess
                     End If
+                Case UserType.User
+                    Return UserAccess
             End Select
             Return False
         End Function
