@@ -316,8 +316,7 @@ Namespace Objects
         ''' <returns></returns>
         Public Function UserHasPermission(user As User, service As Service) As Boolean
             ' Admins always have access. A sub-admin whose OwnerId is 2 is checked against
-            ' SubAdminAccess. Other sub-admins are checked against UserAccess. Any other user type
-            ' gets False.
+            ' SubAdminAccess. Other sub-admins and plain users are checked against UserAccess.
             Select Case user.UserType
                 Case UserType.Admin
                     Return True
@@ -343,6 +342,8 @@ Namespace Objects
                         Return ResellerAccess
                     End If
                     ' A reseller without full control of UserPackages is treated as a plain user.
+                    Return UserAccess
+                Case UserType.User
                     Return UserAccess
             End Select
             Return False
