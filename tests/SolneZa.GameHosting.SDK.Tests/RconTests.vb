@@ -157,6 +157,60 @@ Public Class RconTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub BaseCampRcon_RefusedLoginSendsNoCommand()
+        Dim listener As New TcpListener(IPAddress.Loopback, 0)
+        listener.Start()
+        Dim port As Integer = CType(listener.LocalEndpoint, IPEndPoint).Port
+        Dim afterLogin As String = Nothing
+        ' Responder: greeting with challenge "abc", refuses the login, then notes any further line.
+        Dim responder As New Thread(
+            Sub()
+                Using client As TcpClient = listener.AcceptTcpClient()
+                    Dim stream As NetworkStream = client.GetStream()
+                    Dim reader As New StreamReader(stream, Encoding.ASCII)
+                    Dim greeting As Byte() = Encoding.ASCII.GetBytes("S2 V1 abc" & vbNullChar)
+                    stream.Write(greeting, 0, greeting.Length)
+                    reader.ReadLine()
+                    Dim refusal As Byte() = Encoding.ASCII.GetBytes("E1" & vbNullChar)
+                    stream.Write(refusal, 0, refusal.Length)
+                    stream.ReadTimeout = 2000
+                    Try
+                        afterLogin = reader.ReadLine()
+                    Catch ex As IOException
+                    End Try
+                End Using
+            End Sub) With {.IsBackground = True}
+        responder.Start()
+
+        Dim rcon As New rconClient() With {.Server = "127.0.0.1", .Port = port, .GameType = RCONGameType.MOHPacificAssault}
+        Dim sending As Task(Of String) = Task.Run(Function() If(rcon.Send(Nothing, Nothing, "wrong", "status") = 0, rcon.ReadResponse(), Nothing))
+        Assert.True(sending.Wait(10000))
+        Assert.StartsWith("Authentication Failed", sending.Result)
+        responder.Join(5000)
+        Assert.Null(afterLogin)
+        listener.Stop()
+    End Sub
+
+    <Fact>
+    Public Sub BaseCampRcon_ClosedConnectionEndsTheCall()
+        Dim listener As New TcpListener(IPAddress.Loopback, 0)
+        listener.Start()
+        Dim port As Integer = CType(listener.LocalEndpoint, IPEndPoint).Port
+        ' Responder: accepts and hangs up without a greeting.
+        Dim responder As New Thread(
+            Sub()
+                listener.AcceptTcpClient().Close()
+            End Sub) With {.IsBackground = True}
+        responder.Start()
+
+        Dim rcon As New rconClient() With {.Server = "127.0.0.1", .Port = port, .GameType = RCONGameType.MOHPacificAssault}
+        Dim sending As Task(Of String) = Task.Run(Function() If(rcon.Send(Nothing, Nothing, "secret", "status") = 0, rcon.ReadResponse(), Nothing))
+        Assert.True(sending.Wait(10000))
+        Assert.False(String.IsNullOrEmpty(sending.Result))
+        listener.Stop()
+    End Sub
+
     ''' <summary>Source RCON packet: size, id, type, body, two NULs (little-endian).</summary>
     Private Shared Function ReadPacket(stream As Stream) As Tuple(Of Integer, Integer, String)
         Dim size As Integer = BitConverter.ToInt32(ReadExactly(stream, 4), 0)
