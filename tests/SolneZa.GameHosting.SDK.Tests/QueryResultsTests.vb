@@ -22,6 +22,13 @@ Public Class QueryResultsTests
     End Sub
 
     <Fact>
+    Public Sub Reply_NameIsPlainTextOfTheMarkupName()
+        Dim xml As String = "<result protocol=""source"" running=""1""><name>&lt;font color=red&gt;Test&lt;/font&gt; server</name></result>"
+        Dim results As QueryResults = ServerQuery.GetQueryResults(Encoding.UTF8.GetBytes(xml))
+        Assert.Equal("Test server", results.Name)
+    End Sub
+
+    <Fact>
     Public Sub OfflineOrBrokenReplies()
         Dim offline As QueryResults = ServerQuery.GetOfflineQueryResults()
         Assert.False(offline.Running)
