@@ -101,4 +101,35 @@ Public Class QueryProtocolTests
         Assert.Equal("6", doc.SelectSingleNode("//result").Attributes("status").Value)
     End Sub
 
+
+    <Fact>
+    Public Sub BungeeCordQueryReadsTheServerListPingReply()
+        Dim listener As New TcpListener(IPAddress.Loopback, 0)
+        listener.Start()
+        Dim port As Integer = CType(listener.LocalEndpoint, IPEndPoint).Port
+        Dim responder As New Thread(
+            Sub()
+                Using client As TcpClient = listener.AcceptTcpClient()
+                    Dim stream As NetworkStream = client.GetStream()
+                    stream.Read(New Byte(2) {}, 0, 3)
+                    Dim status As String = ChrW(&HA7) & "1" & ChrW(0) & "127" & ChrW(0) & "1.20.4" & ChrW(0) & "A Server" & ChrW(0) & "3" & ChrW(0) & "20"
+                    Dim reply As New List(Of Byte) From {&HFF, 0, CByte(status.Length)}
+                    reply.AddRange(Text.Encoding.BigEndianUnicode.GetBytes(status))
+                    stream.Write(reply.ToArray(), 0, reply.Count)
+                End Using
+            End Sub) With {.IsBackground = True}
+        responder.Start()
+        Try
+            Dim doc As New XmlDocument
+            doc.LoadXml(New BungeeCord().Query("bungeecord", "127.0.0.1", port, String.Empty, 0))
+            Dim node As XmlNode = doc.SelectSingleNode("//result")
+            Assert.Equal("online", node.Attributes("status").Value)
+            Assert.Equal("A Server", node("name").InnerText)
+            Assert.Equal("3", node("numplayers").InnerText)
+            Assert.Equal("20", node("maxplayers").InnerText)
+        Finally
+            listener.Stop()
+        End Try
+    End Sub
+
 End Class
