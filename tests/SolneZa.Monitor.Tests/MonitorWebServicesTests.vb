@@ -25,6 +25,26 @@ Public Class MonitorWebServicesTests
         Assert.True(service.IsPortAvailable("127.0.0.1", port))
     End Sub
 
+    <Fact>
+    Public Sub IsPortAvailable_WithoutModuleCheckAcceptsAFreePort()
+        ScriptedDatabase.Install()
+        HttpContext.Current = New HttpContext(New SoapRequest())
+        Dim listener As New TcpListener(IPAddress.Loopback, 0)
+        listener.Start()
+        Dim port As Integer = CType(listener.LocalEndpoint, IPEndPoint).Port
+        listener.Stop()
+
+        Assert.True(New SolneZa.Monitor.Standard.WebServices.OperatingSystem().IsPortAvailable("127.0.0.1", port, False))
+    End Sub
+
+    <Fact>
+    Public Sub GetProcessMemoryUsage_ReportsTheMemoryOfARunningProcess()
+        HttpContext.Current = New HttpContext(New SoapRequest())
+        Dim service As New SolneZa.Monitor.Standard.WebServices.OperatingSystem()
+
+        Assert.True(service.GetProcessMemoryUsage(Diagnostics.Process.GetCurrentProcess().Id, False) > 0)
+    End Sub
+
     ''' <summary>A SOAP request as a client's HTTP call brings it: a page and a user agent.</summary>
     Private Class SoapRequest
         Inherits SimpleWorkerRequest
