@@ -90,12 +90,12 @@ Namespace FileProviders
                     If s Is Nothing Then
                         Throw New Exception(String.Format(Crypto.Decrypt("oEB4z8loAuB21O7pr8xqQYs8IIoFv4dw54w2Gq8K4a8="), value))
                     End If
-                ElseIf GetType(Objects.Server).IsAssignableFrom(value.GetType) Then
+                ElseIf TypeOf value Is Objects.Server Then
                     s = CType(value, Objects.Server)
                 End If
 
                 If s Is Nothing Then
-                    Throw New Exception(String.Format(Crypto.Decrypt("P/f7CaTZc4b7dio3zvmx/A8tb8R7lAmAVgQreZDME2JN7H8iS58yTe8Lr01y/IXh66yE"), value.GetType.ToString))
+                    Throw New Exception(String.Format(Crypto.Decrypt("P/f7CaTZc4b7dio3zvmx/A8tb8R7lAmAVgQreZDME2JN7H8iS58yTe8Lr01y/IXh66yE"), If(value Is Nothing, "Nothing", value.GetType.ToString)))
                 End If
 
                 Dim ftpSettings As Database.XmlField
