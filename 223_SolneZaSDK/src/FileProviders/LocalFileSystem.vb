@@ -706,10 +706,10 @@ FileNotFound:
                 ' Any other type throws.
                 If TypeOf value Is Integer Then
                     _source = Server.GetServerFromCache(CInt(value))
-                ElseIf GetType(Server).IsAssignableFrom(value.GetType) Then
+                ElseIf TypeOf value Is Server Then
                     _source = CType(value, Server)
                 Else
-                    Throw New Exception(String.Format("Unable to cast {0} to Server or Integer (ServerId).", value.GetType.ToString))
+                    Throw New Exception(String.Format("Unable to cast {0} to Server or Integer (ServerId).", If(value Is Nothing, "Nothing", value.GetType.ToString)))
                 End If
             End Set
         End Property
