@@ -14,7 +14,7 @@ Public Class SecurityTests
         Dim secret As String = Encryption.EncryptString128Bit("p@ss word/1", "key-one")
         Assert.NotEqual("p@ss word/1", secret)
         Assert.Equal("p@ss word/1", Encryption.DecryptString128Bit(secret, "key-one"))
-        Assert.NotEqual("p@ss word/1", Encryption.DecryptString128Bit(secret, "key-two"))
+        Assert.ThrowsAny(Of Global.System.Security.Cryptography.CryptographicException)(Function() Encryption.DecryptString128Bit(secret, "key-two"))
     End Sub
 
     <Fact>
