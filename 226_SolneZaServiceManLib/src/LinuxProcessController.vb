@@ -572,7 +572,7 @@ Public Class LinuxProcessController
 				' A mask of zero means all processors. taskset takes the mask in hex, so 10 is
 				' passed as "A".
 				If affinity = 0 Then affinity = ProcessController.GetAffinityOfAllProcessors()
-				Dim arg As String = String.Format("-cp {0} {1}", affinity.ToString("X"), pid)
+				Dim arg As String = String.Format("-p {0} {1}", affinity.ToString("X"), pid)
 				' "-a" applies the mask to every thread of the process, not just the main one.
 				If Linux.TaskSetSupportsAllTasks Then
 					arg = "-a " & arg
