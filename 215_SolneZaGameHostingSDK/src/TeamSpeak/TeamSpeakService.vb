@@ -61,18 +61,12 @@ Public Class TeamSpeakService
                     Connection.SetQueryUniqueId(Id)
                 Else
                     Dim serverId As Integer = Connection.GetServerIdByPort(port)
-                    If Connection.LastCommandSuccess Then
-                        _info = New Hashtable
-                        _info.Item(n.a(788187792)) = serverId
-                        _info.Item(n.a(788187791)) = port
-                        _status = SolneZa.Interfaces.Server.ServiceStatus.Stopped
-                    Else
-                        ' The lookup failed; keep the id and port so later calls do not fail.
-                        _info = New Hashtable
-                        _info.Item(n.a(788187792)) = serverId
-                        _info.Item(n.a(788187791)) = port
-                        _status = SolneZa.Interfaces.Server.ServiceStatus.Stopped
-                    End If
+                    ' The id and port are kept even when the lookup failed, so later calls do not
+                    ' fail.
+                    _info = New Hashtable
+                    _info.Item(n.a(788187792)) = serverId
+                    _info.Item(n.a(788187791)) = port
+                    _status = SolneZa.Interfaces.Server.ServiceStatus.Stopped
                 End If
             Case Else
                 Throw New NotImplementedException(n.a(788187808))
