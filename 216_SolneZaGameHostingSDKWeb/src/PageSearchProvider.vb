@@ -61,19 +61,17 @@ Public Class PageSearchProvider
             ' client ID, so function names are unique per box.
             Dim scriptTemplate As String = "<script type=""text/javascript"">function {0}_Voice_OnClientSelectedIndexChanged(sender, args) {{var request_VoiceServerTypes = $telerik.findButton(""{1}_btnGetGameVoiceTypes"");var args = new Telerik.Web.UI.ButtonCommandEventArgs(request_VoiceServerTypes, args.get_item().get_attributes().getAttribute(""GameId""), request_VoiceServerTypes);request_VoiceServerTypes.click();}}" + _
                                             "function {0}_Voice_OnClientLoaded(sender, args) {{$('#{1}').val('');}};</script>"
-            Dim scriptClientSideEventHandler As String = String.Empty
-            ' The Filter attribute doubles as a marker. The handler text and the "Contains" filter
-            ' are set only when the attribute is absent, so a box that already carries Filter gets
-            ' neither.
+            ' The Filter attribute doubles as a marker. The client event handlers and the "Contains"
+            ' filter are set only when the attribute is absent, so a box that already carries Filter
+            ' gets neither.
             If e.ComboBox.Attributes("Filter") Is Nothing Then
-                scriptClientSideEventHandler = "OnClientSelectedIndexChanged=""{0}_Voice_OnClientSelectedIndexChanged"" OnClientLoad=""{0}_Voice_OnClientLoaded"" "
                 e.ComboBox.OnClientSelectedIndexChanged = e.ComboBox.ClientID & "_Voice_OnClientSelectedIndexChanged"
                 e.ComboBox.OnClientLoad = e.ComboBox.ClientID & "_Voice_OnClientLoaded"
                 e.ComboBox.Attributes("Filter") = "Contains"
             End If
             ' The template is formatted twice, with 1 and then 2 for {1}, so both function pairs
             ' are written into the same literal.
-            script.Controls.Add(New LiteralControl(String.Format("{2}{3}", script.ClientID, scriptClientSideEventHandler, String.Format(scriptTemplate, e.ComboBox.ClientID, 1), String.Format(scriptTemplate, e.ComboBox.ClientID, 2))))
+            script.Controls.Add(New LiteralControl(String.Format(scriptTemplate, e.ComboBox.ClientID, 1) & String.Format(scriptTemplate, e.ComboBox.ClientID, 2)))
         End If
     End Sub
 
