@@ -35,7 +35,7 @@ Namespace Remote
                     Dim userAgent As String = HttpContext.Current.Request.UserAgent
                     If userAgent IsNot Nothing AndAlso userAgent.IndexOf("PSA") <> -1 Then
                         'PSA/6.X TCA/5.X PSA/Server-ID:{identifier}/
-                        For Each s As String In HttpContext.Current.Request.UserAgent.Split("/"c)
+                        For Each s As String In userAgent.Split("/"c)
                             If s.StartsWith("Server-ID:") Then
                                 Dim parsedId As Integer
                                 If Integer.TryParse(s.Split(":"c)(1), parsedId) Then
