@@ -402,10 +402,10 @@ Partial Friend NotInheritable Class TarManager
 
             If _filename.EndsWith(".tar", StringComparison.InvariantCultureIgnoreCase) Then
                 ' A plain ".tar" name writes the archive uncompressed.
-                outStream = New FileStream(_filename, FileMode.OpenOrCreate)
+                outStream = New FileStream(_filename, FileMode.Create)
             ElseIf _filename.EndsWith(".gz", StringComparison.InvariantCultureIgnoreCase) _
                 Or _filename.EndsWith(".tgz", StringComparison.InvariantCultureIgnoreCase) Then
-                outStream = New GZipOutputStream(New FileStream(_filename, FileMode.OpenOrCreate))
+                outStream = New GZipOutputStream(New FileStream(_filename, FileMode.Create))
                 ' IsStreamOwner makes closing the compressor also close the FileStream beneath it.
                 DirectCast(outStream, GZipOutputStream).IsStreamOwner = True
                 ' The name here does not end in ".tar", so the stored level (1–9, default 5)
@@ -414,7 +414,7 @@ Partial Friend NotInheritable Class TarManager
             ElseIf _filename.EndsWith(".bz2", StringComparison.InvariantCultureIgnoreCase) _
                 Or _filename.EndsWith(".tbz", StringComparison.InvariantCultureIgnoreCase) Then
                 ' The level is passed as the BZip2 block size, which uses the same 1–9 range.
-                outStream = New BZip2OutputStream(New FileStream(_filename, FileMode.OpenOrCreate), CompressionLevel)
+                outStream = New BZip2OutputStream(New FileStream(_filename, FileMode.Create), CompressionLevel)
                 DirectCast(outStream, BZip2OutputStream).IsStreamOwner = True
             ElseIf _filename.EndsWith(".gz", StringComparison.InvariantCultureIgnoreCase) AndAlso files.Length = 1 Then
                 gzipFile = True
@@ -666,13 +666,17 @@ Partial Friend NotInheritable Class TarManager
                                             ' GetTempFileName creates an empty file, so opening it
                                             ' with FileMode.Open succeeds.
                                             Dim tempName As String = System.IO.Path.GetTempFileName
-                                            Using newFile As Stream = IO.File.Open(tempName, FileMode.Open, FileAccess.ReadWrite)
-                                                tarStream.CopyEntryContents(newFile)
-                                                newFile.Position = 0
-                                                crc32 = Misc.FileSystem.GetStreamCrc32(newFile)
-                                                newFile.Close()
-                                                IO.File.Delete(tempName)
-                                            End Using
+                                            Try
+                                                Using newFile As Stream = IO.File.Open(tempName, FileMode.Open, FileAccess.ReadWrite)
+                                                    tarStream.CopyEntryContents(newFile)
+                                                    newFile.Position = 0
+                                                    crc32 = Misc.FileSystem.GetStreamCrc32(newFile)
+                                                    newFile.Close()
+                                                    IO.File.Delete(tempName)
+                                                End Using
+                                            Finally
+                                                If IO.File.Exists(tempName) Then IO.File.Delete(tempName)
+                                            End Try
                                         End If
 
                                         '' Write to XML
