@@ -60,7 +60,7 @@ Partial Public Class Utility
             If appSettingsCache IsNot Nothing AndAlso AppDomain.CurrentDomain.GetData("IsService") IsNot Nothing AndAlso AppDomain.CurrentDomain.GetData("IsService") Then
                 If DateTime.Now.Subtract(appSettingsRefreshTime).TotalSeconds >= 30 Then
                     appSettingsRefreshTime = Now
-                    appSettingsCache.Clear()
+                    appSettingsCache = Nothing
                 End If
             End If
 
