@@ -646,7 +646,7 @@ Namespace VirtualFileSystem
                         directoryName = FileSystem.GetDirectoryName(filePhysicalPath, Me.OperatingSystem).Trim()
 
                         Dim rStr As String
-                        rStr = "^" + permissionFileName.Replace("\", "\\").Replace("^", "\^").Replace("$", "\$").Replace("*", ".*").Replace("?", ".").Replace("+", "\+").Replace(".", "\.").Replace("{", "\{").Replace("[", "\[") + "$"
+                        rStr = "^" + permissionFileName.Replace("\", "\\").Replace("^", "\^").Replace("$", "\$").Replace(".", "\.").Replace("*", ".*").Replace("?", ".").Replace("+", "\+").Replace("{", "\{").Replace("[", "\[") + "$"
 
                         Dim r As New Regex(rStr, RegexOptions.IgnoreCase)
                         If permissionDirectory.Equals(directoryName, Me._stringComparison) OrElse (specialPermissionIsWildCard And directoryName.StartsWith(permissionDirectory, Me._stringComparison)) Then
@@ -667,13 +667,13 @@ Namespace VirtualFileSystem
                     Dim fileName As String = FileSystem.GetFilename(filePhysicalPath, Me.OperatingSystem).Trim()
                     Dim directoryName As String = FileSystem.GetDirectoryName(filePhysicalPath, Me.OperatingSystem).Trim()
 
-                    Dim rStr As String = "^" + permissionFileName.Replace("\", "\\").Replace("^", "\^").Replace("$", "\$").Replace("*", ".*").Replace("?", ".").Replace("+", "\+").Replace(".", "\.").Replace("{", "\{").Replace("[", "\[") + "$"
+                    Dim rStr As String = "^" + permissionFileName.Replace("\", "\\").Replace("^", "\^").Replace("$", "\$").Replace(".", "\.").Replace("*", ".*").Replace("?", ".").Replace("+", "\+").Replace("{", "\{").Replace("[", "\[") + "$"
 
 
                     Dim r As New Regex(rStr, RegexOptions.IgnoreCase)
 
                     If permissionFileName.Equals(specialPermission._physicalPath, Me._stringComparison) Then
-                        If filePhysicalPath.EndsWith(specialPermission._physicalPath) OrElse r.IsMatch(fileName) Then
+                        If fileName.Equals(specialPermission._physicalPath, Me._stringComparison) OrElse r.IsMatch(fileName) Then
                             Return specialPermission._permissions
                         End If
                     ElseIf permissionDirectory.Equals(directoryName, Me._stringComparison) Then
