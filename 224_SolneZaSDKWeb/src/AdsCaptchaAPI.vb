@@ -9,7 +9,7 @@ Public Class AdsCaptchaAPI
     ''' <param name="captchaId">The ID of the Captcha you want to display.</param>
     ''' <param name="publicKey">The public key to pass in when displaying the box.</param>
     Public Shared Function GetCaptcha(captchaId As Integer, publicKey As String) As String
-        Dim utcDateTime = DateTime.UtcNow.ToString()
+        Dim utcDateTime = WebUtility.UrlEncode(DateTime.UtcNow.ToString())
         Dim divClass As String = "adsense-captcha"
         Dim iframeId As String = "adsense-captchaFrame"
         Dim utcQueryString As String = "?cid=" & captchaId.ToString() & "&k=" & publicKey & "&ts=" & utcDateTime
@@ -27,7 +27,7 @@ Public Class AdsCaptchaAPI
     ''' <param name="remoteAddress">The IP address of the remote client.</param>
     Public Shared Function ValidateCaptcha(captchaId As Integer, privateKey As String, challengeValue As String, responseValue As String, remoteAddress As String) As String
         Dim apiUrl As String = "http://api.solneza.com/v1/captcha/validate"
-        Dim vsDataString As String = "cid=" & captchaId & "&k=" & privateKey & "&challenge=" & challengeValue & "&response=" & responseValue & "&remoteaddr=" & remoteAddress
+        Dim vsDataString As String = "cid=" & captchaId & "&k=" & WebUtility.UrlEncode(privateKey) & "&challenge=" & WebUtility.UrlEncode(challengeValue) & "&response=" & WebUtility.UrlEncode(responseValue) & "&remoteaddr=" & WebUtility.UrlEncode(remoteAddress)
 
         Return GetResponse(apiUrl, vsDataString)
     End Function
@@ -44,12 +44,13 @@ Public Class AdsCaptchaAPI
         dataStream.Write(byteArray, 0, byteArray.Length)
         dataStream.Close()
 
-        Dim response As WebResponse = wrMessage.GetResponse()
-
-        If response IsNot Nothing Then
-            Dim reader As New StreamReader(response.GetResponseStream())
-            Return reader.ReadToEnd().Trim().ToLower()
-        End If
+        Using response As WebResponse = wrMessage.GetResponse()
+            If response IsNot Nothing Then
+                Using reader As New StreamReader(response.GetResponseStream())
+                    Return reader.ReadToEnd().Trim().ToLower()
+                End Using
+            End If
+        End Using
 
         Return Nothing
     End Function
