@@ -8,6 +8,7 @@ Public Class AspxDDoS
     Private Shared cps As Long = 0
     Private Shared lastPulseStamp As Integer = DateTime.Now.Second
     Private Shared attackActivationAnonRequests As Integer = -1
+    Private Shared ReadOnly cpsLock As New Object()
 
     Private Shared Sub CheckCps()
         If Cache.GetFromCache("ddosControlInvoked") Is Nothing Then
@@ -20,6 +21,7 @@ Public Class AspxDDoS
             Cache.StoreToCache("ddosControlInvoked", True, New TimeSpan(0, 5, 0))
         End If
 
+        SyncLock cpsLock
         If lastPulseStamp = DateTime.Now.Second Then
             cps += 1
         Else
@@ -42,6 +44,7 @@ Public Class AspxDDoS
             lastPulseStamp = DateTime.Now.Second
             cps = 1
         End If
+        End SyncLock
     End Sub
 
     Public Shared Sub Application_BeginRequest()
