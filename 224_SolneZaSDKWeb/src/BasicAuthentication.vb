@@ -116,8 +116,12 @@ Public Class BasicAuthentication
             If Not String.IsNullOrEmpty(authHeaderValue) Then
                 ' Handle only basic authentication. Ignore any other kind of authentication and let other modules handle it 
                 If authHeaderValue.StartsWith("basic ", StringComparison.InvariantCultureIgnoreCase) Then
-                    credentials = Encoding.Default.GetString(Convert.FromBase64String(authHeaderValue.Substring(6)))
-                    username = credentials.Substring(0, credentials.IndexOf(":"))
+                    Try
+                        credentials = Encoding.Default.GetString(Convert.FromBase64String(authHeaderValue.Substring(6)))
+                    Catch ex As FormatException
+                        Return False
+                    End Try
+                    username = credentials.Substring(0, Math.Max(credentials.IndexOf(":"), 0))
 
                     If Not String.IsNullOrEmpty(username) Then
                         Dim password As String = credentials.Substring(credentials.IndexOf(":") + 1)
