@@ -202,6 +202,10 @@ namespace Telerik.Web.UI
         }
     }
 
+    public class GridButtonColumn : GridColumn
+    {
+    }
+
     public class GridExpandColumn : GridColumn
     {
         public GridExpandColumn() { Visible = false; }
