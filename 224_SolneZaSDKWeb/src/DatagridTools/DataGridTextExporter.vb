@@ -72,7 +72,7 @@ Namespace DatagridTools
 			ElseIf target.[GetType]() Is GetType(Button) Then
 				target.Parent.Controls.Remove(target)
 
-			ElseIf target.[GetType]() Is GetType(ListControl) Then
+			ElseIf TypeOf target Is ListControl Then
 				Dim l As New LiteralControl()
 				target.Parent.Controls.Add(l)
 				Try
@@ -88,7 +88,7 @@ Namespace DatagridTools
 			For i As Integer = dg.Columns.Count - 1 To 0 Step -1
 				Dim c As Telerik.Web.UI.GridColumn = dg.Columns(i)
 				Dim toCheck As Object = c
-				If toCheck.GetType() Is GetType(ButtonColumn) Then
+				If TypeOf toCheck Is Telerik.Web.UI.GridButtonColumn Then
 					dg.Columns.Remove(c)
 				End If
 			Next
