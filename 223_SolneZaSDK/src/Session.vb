@@ -132,16 +132,14 @@ Public Class Session
             End If
 
             If currentUser.RequiresTwoStepVerification Then
-                ' No code is checked when the request path ends with the two-step page name. When
-                ' no code is given, TwoStep is returned before any session value, cookie or log
-                ' entry is written, so the caller must call again with the code.
-                If HttpContext.Current.Request.Path.EndsWith(My.Resources.TwoStepFile) = False Then
-                    If String.IsNullOrEmpty(twoStepCode) Then
-                        Return LoginResponse.TwoStep
-                    Else
-                        If Not SolneZa.Helper.TwoFactor.TimeBasedOneTimePassword.IsValid(currentUser.TwoStepVerificationSecret, twoStepCode, 1) Then
-                            Return LoginResponse.WrongTwoStepCode
-                        End If
+                ' When no code is given, TwoStep is returned before any session value, cookie or
+                ' log entry is written, so the caller must call again with the code.
+                If String.IsNullOrEmpty(twoStepCode) Then
+                    Return LoginResponse.TwoStep
+                Else
+                    If Not SolneZa.Helper.TwoFactor.TimeBasedOneTimePassword.IsValid(currentUser.TwoStepVerificationSecret, twoStepCode, 1) Then
+                        Network.RegisterInvalidLogin(SolneZa.SDK.Utility.GetWebClientIp)
+                        Return LoginResponse.WrongTwoStepCode
                     End If
                 End If
             End If
