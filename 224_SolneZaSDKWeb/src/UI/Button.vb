@@ -144,7 +144,7 @@ Namespace UI
 					OnClientClick = ClientScript & "return true;"
 					UseSubmitBehavior = False
 				Else
-					OnClientClick = "return confirmMe(this, '" & ConfirmMessage.Replace("\", "\\").Replace("'", "\'").Replace(vbCr, "\\").Replace(vbLf, "\n") & "', " & CStr(DoPrompt).ToLower & ", " & ClientScript & ");"
+					OnClientClick = "return confirmMe(this, '" & ConfirmMessage.Replace("\", "\\").Replace("'", "\'").Replace(vbCr, "\r").Replace(vbLf, "\n") & "', " & CStr(DoPrompt).ToLower & ", function(){" & ClientScript & "});"
 					UseSubmitBehavior = False
 				End If
 
@@ -152,7 +152,7 @@ Namespace UI
 					ScriptManager.RegisterHiddenField(Page, ClientID & "_prompt", DefaultPromptValue)
 				End If
 			ElseIf ConfirmMessage.Equals(String.Empty) = False Then
-				OnClientClick = "return confirmMe(this, '" & ConfirmMessage.Replace("\", "\\").Replace("'", "\'").Replace(vbCr, "\\").Replace(vbLf, "\n") & "', true, " & ClientScript & ");"
+				OnClientClick = "return confirmMe(this, '" & ConfirmMessage.Replace("\", "\\").Replace("'", "\'").Replace(vbCr, "\r").Replace(vbLf, "\n") & "', true, function(){" & ClientScript & "});"
 				UseSubmitBehavior = False
 			End If
 			If Page.IsPostBack AndAlso Page.Request("__EVENTTARGET") = UniqueID AndAlso DisableOnSubmit Then
