@@ -172,9 +172,6 @@ Namespace UI
                 writer.Write(String.Format("<div class=""form-control-used"" style=""display: none"" for=""{0}""></div>", Me.ClientID))
             End If
             MyBase.Render(writer)
-            If mvc Then
-                writer.Write("</div>")
-            End If
         End Sub
 
     End Class
