@@ -103,7 +103,8 @@ Namespace UI
                 Dim cbTemplate As HtmlInputCheckBox = CType(sender, HtmlInputCheckBox)
                 ' With an empty or missing DataField the box stays unchecked and no field is read.
                 If Me.Column.DataField IsNot Nothing AndAlso Not Me.Column.DataField.Equals(String.Empty) Then
-                    cbTemplate.Checked = CType(DataBinder.Eval(item.DataItem, Me.Column.DataField), Boolean)
+                    Dim value As Object = DataBinder.Eval(item.DataItem, Me.Column.DataField)
+                    cbTemplate.Checked = value IsNot Nothing AndAlso Not Convert.IsDBNull(value) AndAlso CType(value, Boolean)
                 End If
             End Sub
 
