@@ -15,6 +15,11 @@ Namespace UI
             If cell.FindControl("FilterControlDropDownList" & Me.UniqueName) IsNot Nothing Then
                 Return
             End If
+            For Each existing As Control In cell.Controls
+                If TypeOf existing Is DropDownList AndAlso CType(existing, DropDownList).CssClass = "FilterControlDropDownList" Then
+                    Return
+                End If
+            Next existing
 
             Dim dropDownListEnum As New DropDownList()
             dropDownListEnum.ID = "FilterControlDropDownList" & Me.UniqueName
