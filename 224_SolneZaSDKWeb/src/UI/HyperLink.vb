@@ -86,7 +86,7 @@ Namespace UI
                 link.ImageUrl = _imageUrl
 
                 If Not _imageText Is Nothing AndAlso Not _imageText.Trim().Equals(String.Empty) Then
-                    link.Text = HttpUtility.HtmlEncode(_imageText)
+                    link.Text = _imageText
                 End If
             End If
 
@@ -99,7 +99,7 @@ Namespace UI
 
                 If Not _imageUrl Is Nothing AndAlso Not _imageUrl.Trim().Equals(String.Empty) AndAlso _
                     Not _imageText Is Nothing AndAlso Not _imageText.Trim().Equals(String.Empty) Then
-                    link.Text = HttpUtility.HtmlEncode(link.Text.Replace(String.Format("{{{0}}}", i), item.GetDataKeyValue(owner.MasterTableView.DataKeyNames(i)).ToString()))
+                    link.Text = link.Text.Replace(String.Format("{{{0}}}", i), item.GetDataKeyValue(owner.MasterTableView.DataKeyNames(i)).ToString())
                 End If
 
                 ' A URL that still ends in an empty placeholder, as /{} or as the encoded
