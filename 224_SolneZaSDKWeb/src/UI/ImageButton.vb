@@ -41,16 +41,16 @@ Namespace UI
 
             Try
                 If ImageUrl <> String.Empty Then
+                    If ImageUrl.StartsWith("{selected_skin}") Then
+                        ImageUrl = Theme.GetThemeFileUrl(ImageUrl.Substring(21))
+                    End If
+
                     Dim physicalImagePath As String = Page.MapPath(ImageUrl)
                     If File.Exists(physicalImagePath) Then
                         Using bmp As New Bitmap(physicalImagePath)
                             Height = bmp.Height
                             Width = bmp.Width
                         End Using
-                    End If
-
-                    If ImageUrl.StartsWith("{selected_skin}") Then
-                        ImageUrl = Theme.GetThemeFileUrl(ImageUrl.Substring(21))
                     End If
                 End If
             Catch
