@@ -135,12 +135,12 @@ Namespace UI
         Protected Overrides Sub Render(writer As HtmlTextWriter)
             Try
                 If (HtmlEncode) Then
-                    Text = HttpUtility.HtmlEncode(Text)
+                    MyBase.Text = HttpUtility.HtmlEncode(Text)
                 End If
                 MyBase.Render(writer)
             Finally
                 If (HtmlEncode) Then
-                    Text = HttpUtility.HtmlDecode(Text)
+                    MyBase.Text = HttpUtility.HtmlDecode(Text)
                 End If
             End Try
         End Sub
