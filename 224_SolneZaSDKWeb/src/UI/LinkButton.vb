@@ -97,14 +97,14 @@ Namespace UI
 
             If DisableOnSubmit Then
                 If ConfirmMessage.Equals(String.Empty) Then
-                    OnClientClick = baseOnClientClick & "Disable(this);"
+                    OnClientClick = "Disable(this);" & baseOnClientClick & ";"
                 Else
                     ' On cancel it returns false, so the button is not disabled and the postback
                     ' does not happen.
                     OnClientClick = "if(Confirm('" & ConfirmMessage.Replace("'", "\'").Replace(vbCrLf, "\r\n").Replace(ControlChars.Quote, "\'").Replace(vbLf, "\n") & "')){Disable(this);}else{return false;};" & baseOnClientClick & ";"
                 End If
             ElseIf Not ConfirmMessage.Equals(String.Empty) Then
-                OnClientClick = "return Confirm('" & ConfirmMessage.Replace("'", "\'").Replace(vbCrLf, "\r\n").Replace(ControlChars.Quote, "\'").Replace(vbLf, "\n") & "')" & baseOnClientClick & ";"
+                OnClientClick = "if(!Confirm('" & ConfirmMessage.Replace("'", "\'").Replace(vbCrLf, "\r\n").Replace(ControlChars.Quote, "\'").Replace(vbLf, "\n") & "')){return false;};" & baseOnClientClick & ";"
             End If
 
             ' Re-enables the button on postback, because disable-on-submit may have turned it off.
@@ -163,7 +163,7 @@ Namespace UI
             Dim item As GridEditableItem = DirectCast(DirectCast(sender, Control).NamingContainer, GridEditableItem)
 
             Dim button As LinkButton = DirectCast(sender, LinkButton)
-            button.Text = HttpUtility.HtmlEncode(CStr(DataBinder.Eval(item.DataItem, Column.DataField)))
+            button.Text = HttpUtility.HtmlEncode(Convert.ToString(DataBinder.Eval(item.DataItem, Column.DataField)))
             button.CommandName = _command
             button.CommandArgument = _argument
 
