@@ -42,6 +42,7 @@ Public Class MasterPage
                     If Not isFound Then
                         'expire the cookie
                         HttpContext.Current.Request.Cookies("mediaDetect").Value = String.Empty
+                        HttpContext.Current.Response.Cookies.Add(New HttpCookie("mediaDetect", String.Empty) With {.Expires = DateTime.Now.AddDays(-1)})
                     End If
                 End If
             End If
@@ -238,7 +239,7 @@ Public Class MasterPage
                     Dim selectQueryUserMessage = "select m.messageid, m.subject from usersmailbox us, mailbox m WHERE m.messageid = us.messageid AND us.userid={0}"
 
                     If Not IsPostBack AndAlso Not UserMessage.GetSelectedMessage() Is Nothing Then
-                        selectQueryUserMessage = String.Format("select m.messageid, m.subject, m.recipientids, m.subject from usersmailbox us, mailbox m WHERE m.messageid = us.messageid AND us.userid={{0}} AND us.id = {0} AND m.messageid <> {0}", UserMessage.GetSelectedMessage().MessageId)
+                        selectQueryUserMessage = String.Format("select m.messageid, m.subject, m.recipientids, m.subject from usersmailbox us, mailbox m WHERE m.messageid = us.messageid AND us.userid={{0}} AND m.messageid <> {0}", UserMessage.GetSelectedMessage().MessageId)
                         selectUnreadSql = String.Format("select count(*) from usersmailbox WHERE userid={{0}} and messageid <> {0} ANd readdate is null", UserMessage.GetSelectedMessage().MessageId)
                     End If
 
@@ -457,7 +458,7 @@ Public Class MasterPage
                         Try
                             pageSettingsDataRow = siteMap.Rows.Find(New Object() {row.Item(TCASDKCOLUMN_ModuleDataTable_ModuleId), row.Item(TCASDKCOLUMN_ModuleDataTable_ModuleName)})
                         Catch ex As IndexOutOfRangeException
-                            SDK.Cache.ClearCache(TCASDKKEY_MP_SiteMapLanguageDataTable)
+                            SDK.Cache.ClearCache(TCASDKKEY_MP_SiteMapDataTable)
                             siteMap = Utility.GetSiteMap()
                             pageSettingsDataRow = siteMap.Rows.Find(New Object() {row.Item(TCASDKCOLUMN_ModuleDataTable_ModuleId), row.Item(TCASDKCOLUMN_ModuleDataTable_ModuleName)})
                         End Try
