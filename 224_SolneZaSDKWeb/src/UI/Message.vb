@@ -138,7 +138,7 @@ Namespace UI
                 Else
                     ' The key is fixed per control. A second pop-up in the same full-page request
                     ' is ignored by RegisterStartupScript.
-                    Page.ClientScript.RegisterStartupScript(Page.GetType(), "messageBox" & UniqueID, $"<script type='text/javascript'>{radAlertScript}</script>", True)
+                    Page.ClientScript.RegisterStartupScript(Page.GetType(), "messageBox" & UniqueID, radAlertScript, True)
                 End If
             Else
                 Dim msg = New Label() With {
@@ -300,7 +300,7 @@ Namespace UI
             If Utility.IsAjaxPostBack Then
                 CType(RadAjaxManager.GetCurrent(Page), RadAjaxControl).ResponseScripts.Add(longToolTipScript)
             Else
-                Page.ClientScript.RegisterStartupScript(Page.GetType(), "longToolTip" & UniqueID, $"<script type='text/javascript'>{longToolTipScript}</script>", True)
+                Page.ClientScript.RegisterStartupScript(Page.GetType(), "longToolTip" & UniqueID, longToolTipScript, True)
             End If
         End Sub
 
