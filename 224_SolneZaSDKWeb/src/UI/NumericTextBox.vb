@@ -12,7 +12,7 @@ Namespace UI
             Get
                 ' Reading this trims Text as a side effect. Non-numeric or empty text gives 0.
                 Text = Text.Trim()
-                Return If(IsNumeric(Text), Integer.Parse(Text), 0)
+                Return If(IsNumeric(Text), CInt(CDbl(Text)), 0)
             End Get
         End Property
 
