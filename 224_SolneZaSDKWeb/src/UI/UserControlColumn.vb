@@ -16,7 +16,8 @@ Namespace UI
 					Dim control = CType(Me.Controls(0), UserControl)
 
 					If SolneZa.SDK.Misc.Reflection.CanGetPropertyValue(control, "Text") Then
-						Return SolneZa.SDK.Misc.Reflection.GetPropertyValue(control, "Text").ToString
+						Dim value As Object = SolneZa.SDK.Misc.Reflection.GetPropertyValue(control, "Text")
+						Return If(value Is Nothing, Nothing, value.ToString)
 					End If
 				End If
 
