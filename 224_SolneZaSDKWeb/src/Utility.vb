@@ -43,7 +43,7 @@ Public Class Utility
         ' remove the querystring if needed
         If removeQueryString Then
             If pageName.IndexOf(COMMON_QUESTION_MARK) <> -1 Then
-                pageName = pageName.Substring(0, pageName.IndexOf(COMMON_QUESTION_MARK) - 1)
+                pageName = pageName.Substring(0, pageName.IndexOf(COMMON_QUESTION_MARK))
             End If
         End If
 
@@ -568,7 +568,11 @@ Public Class Utility
             Throw New ArgumentNullException(SetCookieValue_CookieName)
         End If
 
-        Dim cook As System.Web.HttpCookie = System.Web.HttpContext.Current.Response.Cookies(cookieName)
+        Dim cook As System.Web.HttpCookie = Nothing
+        If Array.Exists(System.Web.HttpContext.Current.Response.Cookies.AllKeys,
+                        Function(k) String.Equals(k, cookieName, StringComparison.OrdinalIgnoreCase)) Then
+            cook = System.Web.HttpContext.Current.Response.Cookies(cookieName)
+        End If
 
         'if the cookie already exists
         If cook IsNot Nothing Then
