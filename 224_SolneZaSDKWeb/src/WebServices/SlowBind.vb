@@ -17,7 +17,7 @@ Public Class SlowBind
         Try
             If Not SolneZa.SDK.Session.IsAuthenticated() Then Return String.Empty
             Dim ctx As Dictionary(Of String, Object) = CType(context, Dictionary(Of String, Object))
-            Dim key As String = IO.Path.Combine(SolneZa.SDK.Utility.GetTempPath(), CStr(ctx("key")))
+            Dim key As String = IO.Path.Combine(SolneZa.SDK.Utility.GetTempPath(), IO.Path.GetFileName(CStr(ctx("key"))))
             Dim timer As Stopwatch = New Stopwatch()
             Dim output As String = Nothing
             timer.Start()
