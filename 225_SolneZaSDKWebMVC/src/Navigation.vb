@@ -442,6 +442,7 @@ Public Class Navigation
                                 parentCategory.Items.Insert(0, pageCategory)
                                 pageCategory.Visible = String.IsNullOrEmpty(parentCategory.NavigateUrl)
                             Else
+                                SyncLock categoriesTable
                                 'Find parent category
                                 categoriesTable.DefaultView.RowFilter = "ParentCategoryId = " & CStr(rolePage("ParentCategoryId")) &
                                                                         " AND ParentModuleId = '" & EscapeFilterValue(CStr(rolePage("ParentModuleId"))) & "'"
@@ -452,7 +453,7 @@ Public Class Navigation
                                 If categoriesTable.DefaultView.Count > 0 Then
                                     parentCategory = New NavigationItem(String.Format("{0}_{1}", categoriesTable.DefaultView(0)("ParentModuleId"), categoriesTable.DefaultView(0)("ParentCategoryId")), categoriesTable.DefaultView(0)("DisplayName").ToString)
 
-                                    parentCategory.Value = String.Concat(categoriesTable.DefaultView(0)("CategoryId").ToString, "_", categoriesTable.DefaultView(0)("ModuleId").ToString)
+                                    parentCategory.Value = String.Concat(categoriesTable.DefaultView(0)("ParentCategoryId").ToString, "_", categoriesTable.DefaultView(0)("ParentModuleId").ToString)
 
                                     navigation.Add(parentCategory)
                                     parentCategory.Items.Insert(0, pageCategory)
@@ -462,6 +463,7 @@ Public Class Navigation
                                 ' Clear the filter again, because this default view belongs to the
                                 ' cached categories table that later readers share.
                                 categoriesTable.DefaultView.RowFilter = String.Empty
+                                End SyncLock
                             End If
                         Else
                             ' A category without a parent becomes a top-level entry.
@@ -567,12 +569,20 @@ Public Class Navigation
         ' A category without a URL is removed when none of its direct children is visible.
         If String.IsNullOrEmpty(item.NavigateUrl) Then
             If GetVisibleItemsCount(item) = 0 Then
-                navigation.Remove(item)
+                RemoveFromParent(navigation, item, parent)
             End If
         ElseIf Not String.IsNullOrEmpty(item.NavigateUrl) And item.IsCategory Then
             If GetVisibleLeafsCount(item) = 0 Then
-                navigation.Remove(item)
+                RemoveFromParent(navigation, item, parent)
             End If
+        End If
+    End Sub
+
+    Private Sub RemoveFromParent(navigation As List(Of NavigationItem), item As NavigationItem, parent As NavigationItem)
+        If String.IsNullOrEmpty(parent.Id) Then
+            navigation.Remove(item)
+        Else
+            parent.Items.Remove(item)
         End If
     End Sub
 
