@@ -203,6 +203,7 @@ Public Class PacketManager
     Private queue As PacketQueue
     Private WithEvents DropTimer As New Timers.Timer()
     Private droppedPackets As UInteger = 0
+    Private lastDropTotals As New Dictionary(Of String, UInteger)()
 
     Private WithEvents TcpDumpProcess As Process
     Private useTcpDump As Boolean = False
@@ -217,7 +218,11 @@ Public Class PacketManager
             Dim device As ICaptureDevice
             For Each device In allDevices
                 If (device.Started AndAlso (device.Statistics.DroppedPackets > 0)) Then
-                    Me.droppedPackets = CUInt((device.Statistics.DroppedPackets - Me.droppedPackets))
+                    Dim total As UInteger = CUInt(device.Statistics.DroppedPackets)
+                    Dim last As UInteger = 0
+                    Me.lastDropTotals.TryGetValue(device.Name, last)
+                    Me.droppedPackets = If(total >= last, total - last, total)
+                    Me.lastDropTotals(device.Name) = total
                     If (Me.droppedPackets > 0) Then
                         LogManager.WriteDebug(String.Format("laWojKalo+mlpa6+5KeMlbqlpqSMpo/exZo=", Me.droppedPackets, device.Description), New Object() {})
                     End If
