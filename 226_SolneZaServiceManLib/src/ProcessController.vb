@@ -833,18 +833,17 @@ Public MustInherit Class ProcessController
                 ServiceManager.GetServiceLauncherProxy(Me, ProcessStarter, ServiceId, False).WriteCommand(ServiceId, cmd)
             Else
                 Dim readLauncher As ServiceLauncher = ServiceManager.GetServiceLauncherProxy(Me, ProcessStarter, ServiceId, False)
-                cmd = cmd.Replace("#SolneZa_ReadConsoleOutput#", String.Empty)
                 ' Lines are split on LF only, so with CRLF text each command keeps its
                 ' trailing CR.
                 Dim cmds As String() = cmd.Split(ControlChars.Lf)
                 For Each c As String In cmds
                     If (c.Trim.StartsWith("#SolneZa_ReadConsoleOutput#", StringComparison.InvariantCultureIgnoreCase)) Then
-                        Dim sleepValue = c.Trim.Split(":")(1)
-                        If (IsNumeric(sleepValue)) Then
-                            Thread.Sleep(CInt(sleepValue))
+                        Dim sleepParts As String() = c.Trim.Split(":"c)
+                        If (sleepParts.Length > 1 AndAlso IsNumeric(sleepParts(1))) Then
+                            Thread.Sleep(CInt(sleepParts(1)))
                         End If
                     Else
-                        readLauncher.WriteCommand(ServiceId, c)
+                        readLauncher.WriteCommand(ServiceId, c.Replace("#SolneZa_ReadConsoleOutput#", String.Empty))
                     End If
                 Next
             End If
