@@ -61,9 +61,10 @@ Partial Public MustInherit Class ProcessController
     ''' </summary>
     Private Sub RaiseStatusUpdate(status As ServiceStatusInfo)
         Dim Current As Globalization.CultureInfo = Thread.CurrentThread.CurrentCulture
+        Dim db As Interfaces.Database.IDatabaseProvider = Nothing
         Try
             Thread.CurrentThread.CurrentCulture = Globalization.CultureInfo.InvariantCulture
-            Dim db As Interfaces.Database.IDatabaseProvider = SolneZa.SDK.Database.DatabaseManager.CreateDatabaseManager()
+            db = SolneZa.SDK.Database.DatabaseManager.CreateDatabaseManager()
             ' LastUpdate is set to the status StartTime in UTC, using the provider's own date
             ' quoting and format.
             Dim q As String = String.Format("LastUpdate={0}{1}{2}", db.DateTimeStartQuote, status.StartTime.ToUniversalTime().ToString(db.DateTimeFormat, System.Globalization.CultureInfo.InvariantCulture.DateTimeFormat), db.DateTimeEndQuote)
@@ -90,10 +91,15 @@ Partial Public MustInherit Class ProcessController
             End If
             ' Any failure above is swallowed, so a missed update leaves the row at its
             ' previous values.
-            db.Disconnect()
         Catch
         Finally
             Thread.CurrentThread.CurrentCulture = Current
+            If db IsNot Nothing Then
+                Try
+                    db.Disconnect()
+                Catch
+                End Try
+            End If
         End Try
     End Sub
 
