@@ -367,7 +367,7 @@ Public Class ServiceManager
         End If
 
         ' Controllers are shut down only on request; otherwise their processes are left running.
-        If shutdown = True Then
+        If shutdown = True AndAlso _processControllerManager IsNot Nothing Then
             _processControllerManager.ShutdownControllers()
         End If
 
@@ -427,7 +427,7 @@ Public Class ServiceManager
         ' An empty user means the shared solneza launcher.
         If String.IsNullOrEmpty(user) Then user = "solneza"
 
-        If user.ToUpper = "solneza" AndAlso File.Exists("Monitor.dev") Then
+        If user.ToLower = "solneza" AndAlso File.Exists("Monitor.dev") Then
             Dim developmentConfig = New XmlField
             developmentConfig.LoadFromFile("Monitor.dev")
 
@@ -767,6 +767,7 @@ Public Class ServiceManager
                                     Catch
                                     End Try
 
+                                    Try
                                     Using serviceLauncherInstallProcess As New Process()
                                         serviceLauncherInstallProcess.StartInfo.FileName = Path.Combine(launcherFolderPath, "SolneZaServiceLauncher.exe")
                                         serviceLauncherInstallProcess.StartInfo.Arguments = "/INSTALL"
@@ -776,13 +777,14 @@ Public Class ServiceManager
 
                                         serviceLauncherInstallProcess.WaitForExit()
                                     End Using
-
+                                    Finally
                                     customConfiguration.AppSettings.Settings.Remove("ServiceDomainUser")
                                     customConfiguration.AppSettings.Settings.Remove("ServiceDomainPassword")
 
                                     Try
                                         customConfiguration.Save()
                                     Catch
+                                    End Try
                                     End Try
 
                                     ' The service is looked up by a ServiceName equal to the user;
@@ -901,7 +903,7 @@ Public Class ServiceManager
 
                     Using serviceLauncherProcess = New Process()
                         serviceLauncherProcess.StartInfo.FileName = String.Format("{0}sudo", Environment.GetEnvironmentVariable("SudoPath").TrimEnd("/"c))
-                        serviceLauncherProcess.StartInfo.Arguments = String.Format("{0} -H -u {1}", Environment.GetEnvironmentVariable("MonoPath"), Path.Combine(launcherFolderPath, "SolneZaServiceLauncher.exe"))
+                        serviceLauncherProcess.StartInfo.Arguments = String.Format("-H -u {0} {1} {2}", user, Environment.GetEnvironmentVariable("MonoPath"), Path.Combine(launcherFolderPath, "SolneZaServiceLauncher.exe"))
                         serviceLauncherProcess.StartInfo.WorkingDirectory = launcherFolderPath
 
                         serviceLauncherProcess.StartInfo.CreateNoWindow = True
@@ -917,7 +919,7 @@ Public Class ServiceManager
 
                     Using serviceLauncherProcess As Process = New Process()
                         serviceLauncherProcess.StartInfo.FileName = String.Format("{0}sudo", Environment.GetEnvironmentVariable("SudoPath").TrimEnd("/"c))
-                        serviceLauncherProcess.StartInfo.Arguments = String.Format("{0} -H -u {1}", Environment.GetEnvironmentVariable("MonoPath"), Path.Combine(launcherFolderPath, "SolneZaServiceLauncher.exe"))
+                        serviceLauncherProcess.StartInfo.Arguments = String.Format("-H -u {0} {1} {2}", user, Environment.GetEnvironmentVariable("MonoPath"), Path.Combine(launcherFolderPath, "SolneZaServiceLauncher.exe"))
                         serviceLauncherProcess.StartInfo.WorkingDirectory = launcherFolderPath
 
                         serviceLauncherProcess.StartInfo.UseShellExecute = True
