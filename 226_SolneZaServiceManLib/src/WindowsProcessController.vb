@@ -1547,7 +1547,11 @@ Public Class WindowsProcessController
             Dim foundProcess As Process = Nothing
 
             If pid > 0 Then
-                foundProcess = Process.GetProcessById(pid)
+                Try
+                    foundProcess = Process.GetProcessById(pid)
+                Catch
+                    foundProcess = Nothing
+                End Try
 
                 If foundProcess Is Nothing Then
                     pid = 0
@@ -1667,7 +1671,7 @@ Public Class WindowsProcessController
         Try
             Dim currentProcessStarter As String = System.Security.Principal.WindowsIdentity.GetCurrent().Name.Split(New Char() {"\"c})(1)
 
-            Using q2 As New ManagementObject(String.Format("select * from win32_process where ProcessID = {0}", pid))
+            Using q2 As New ManagementObject(String.Format("Win32_Process.Handle='{0}'", pid))
                 q2.Get()
 
                 Dim rMethods As Object() = New Object(1) {}
@@ -1869,7 +1873,7 @@ Public Class WindowsProcessController
                     _processChildrenCache = New Dictionary(Of Integer, Integer)
 
                     ' Matches two numbers separated by spaces, so the header line and blank
-                    ' lines are skipped. A repeated first number overwrites the earlier entry.
+                    ' lines are skipped. A repeated second number overwrites the earlier entry.
                     Dim r As New System.Text.RegularExpressions.Regex("(?<1>[0-9]+)[ ]*(?<2>[0-9]+)")
 
                     For Each v As String In res.Split(New Char() {ControlChars.Lf})
@@ -1877,7 +1881,7 @@ Public Class WindowsProcessController
 
                         If i.Success Then
                             ' Add to cache
-                            _processChildrenCache.Item(CInt(i.Groups("1").Value)) = CInt(i.Groups("2").Value)
+                            _processChildrenCache.Item(CInt(i.Groups("2").Value)) = CInt(i.Groups("1").Value)
                         End If
                     Next
                 End Using
@@ -1996,9 +2000,9 @@ Public Class WindowsProcessController
 
                             ' Line found
                             If Not String.IsNullOrEmpty(line) AndAlso line.IndexOf(match) <> -1 Then
-                                arr = line.Trim().Split(New Char() {" "c})
+                                arr = line.Trim().Split(New Char() {","c})
 
-                                ' The PID is the last space-separated token, and lines where
+                                ' The PID is the last comma-separated field, and lines where
                                 ' it is not numeric are skipped.
                                 If arr.Length > 0 AndAlso IsNumeric(arr(arr.Length - 1)) Then
                                     pid = CInt(arr(arr.Length - 1))
