@@ -181,7 +181,7 @@ Namespace Objects
                 If UserId <> 1 Then Return _uploadSize
                 ' Stored in KB, returned in bytes: a stored 500 gives 512000. Setting 1000 bytes
                 ' stores 1, because the setter rounds to whole KB.
-                Return GetIntegerValue("MaxUploadSize") * 1024
+                Return CLng(GetIntegerValue("MaxUploadSize")) * 1024
             End Get
             Set(value As Long)
                 ' Convert to KB
