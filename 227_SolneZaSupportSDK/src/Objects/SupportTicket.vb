@@ -412,7 +412,7 @@ Public Class SupportTicket
         End If
 
         Dim where As New WhereList()
-        where.Add("UserId", userId)
+        where.Add("OwnerId", userId)
         If status IsNot Nothing Then where.Add("Status", ColumnOperator.In, status)
 
         Return New SupportTicket().GetObjectList(where)
