@@ -142,10 +142,12 @@ Partial Friend NotInheritable Class TaskExecutor
             ' If any module answers ReturnFalse, the task is skipped and its thread entry
             ' dropped, so it can be picked up again later.
             If processStepsResponses.FindAll(Function(resp) resp.ReturnStatus = ReturnStatus.ReturnFalse).Count > 0 Then ' no one knows about it
-                If SolneZa.TaskScheduler.Service.Instance.TaskThreads.ContainsKey(currentTask.TaskId) Then
-                    SolneZa.TaskScheduler.Service.Instance.TaskThreads.Remove(currentTask.TaskId)
-                    LogManager.WriteDebug(My.Resources.LOG_TASK_SKIP_PRELIM, taskID)
-                End If
+                SyncLock SolneZa.TaskScheduler.Service.Instance.TaskThreads
+                    If SolneZa.TaskScheduler.Service.Instance.TaskThreads.ContainsKey(currentTask.TaskId) Then
+                        SolneZa.TaskScheduler.Service.Instance.TaskThreads.Remove(currentTask.TaskId)
+                        LogManager.WriteDebug(My.Resources.LOG_TASK_SKIP_PRELIM, taskID)
+                    End If
+                End SyncLock
                 Return
             End If
 
