@@ -193,7 +193,7 @@ Public Class AutomationProcesses
         End If
 
         If Fields("AutoInstallPackage") IsNot Nothing Then
-            Settings("AutoApprovePackage") = Fields("AutoApprovePackage")
+            Settings("AutoInstallPackage") = Fields("AutoInstallPackage")
         End If
 
         NewUserPackage.SaveModuleSettings("AutoApprovePackage", Settings)
@@ -338,7 +338,7 @@ Public Class AutomationProcesses
         Dim ScriptWithOwner As Boolean = Fields("ScriptWithOwner")
 
         If String.IsNullOrEmpty(BackupFolder) Then BackupFolder = Utility.GetTempPath()
-        If String.IsNullOrEmpty(BackupFileName) Then BackupFileName = String.Format("{0}.sql", Now.ToString("yyyyMMddhhmmss", CultureInfo.InvariantCulture))
+        If String.IsNullOrEmpty(BackupFileName) Then BackupFileName = String.Format("{0}.sql", Now.ToString("yyyyMMddHHmmss", CultureInfo.InvariantCulture))
 
         Dim db As IDatabaseProvider = DatabaseManager.CreateDatabaseManager
 
@@ -409,6 +409,7 @@ Public Class AutomationProcesses
         DbTemp.Connect(connectionString)
 
         If DbTemp.Tables.Rows.Count > 0 Then
+            DbTemp.Disconnect()
             Throw New Exception("Cannot restore to an existing SolneZa database. Please select an empty database to restore to.")
         End If
 
@@ -432,10 +433,6 @@ Public Class AutomationProcesses
                         Continue For
                     End If
                     WriteLog(String.Format("Restoring table {0}", tableName))
-
-                    If tableName = "tblConfig" Then
-                        db.ExecuteNonQuery("DELETE FROM [tblConfig] WHERE [Key] = 'SolneZaVersion' OR [Key] LIKE '%_version' OR [Key] LIKE '%_status' OR [Key] LIKE '%_failCount'")
-                    End If
 
                     ' Delete all rows of the table before restoring to prevent primary key violation
                     DbTemp.ExecuteNonQuery(String.Format("DELETE FROM {0}", tableName))
@@ -504,6 +501,9 @@ Public Class AutomationProcesses
                             End While
                         End Using
                     End Using
+                    If tableName = "tblConfig" Then
+                        DbTemp.ExecuteNonQuery("DELETE FROM [tblConfig] WHERE [Key] = 'SolneZaVersion' OR [Key] LIKE '%_version' OR [Key] LIKE '%_status' OR [Key] LIKE '%_failCount'")
+                    End If
                 End If
             Next
 
@@ -546,7 +546,7 @@ Public Class AutomationProcesses
 
         Select Case CompressType
             Case 0
-                If generatedFilePaths IsNot Nothing Then
+                If generatedFilePaths IsNot Nothing AndAlso generatedFilePaths.Length > 0 Then
                     Dim archiveFileName As String = Nothing
                     Dim rootFolder As String
                     If File.Exists(generatedFilePaths(0)) Then
@@ -569,7 +569,7 @@ Public Class AutomationProcesses
                         If generatedFilePaths.Length = 1 Then
                             archiveFileName = String.Format("{0}{1}", Path.GetFileNameWithoutExtension(generatedFilePaths(0)), ArchiveExtension)
                         Else
-                            archiveFileName = String.Format("Backup-{0}{1}", Now.ToString("yyyyMMddhhmmss", CultureInfo.InvariantCulture), ArchiveExtension)
+                            archiveFileName = String.Format("Backup-{0}{1}", Now.ToString("yyyyMMddHHmmss", CultureInfo.InvariantCulture), ArchiveExtension)
                         End If
                     ElseIf ArchiveName.EndsWith(ArchiveExtension, StringComparison.OrdinalIgnoreCase) Then
                         archiveFileName = ArchiveName
@@ -626,7 +626,7 @@ Public Class AutomationProcesses
                     Dim sourceFile As New FileInfo(SourcePath)
                     rootFolder = sourceFile.Directory.FullName
                     If String.IsNullOrEmpty(ArchiveName) Then
-                        archiveFileName = String.Format("{0}-{2}{1}", Path.GetFileNameWithoutExtension(sourceFile.Name), ArchiveExtension, Now.ToString("yyyyMMddhhmmss", CultureInfo.InvariantCulture))
+                        archiveFileName = String.Format("{0}-{2}{1}", Path.GetFileNameWithoutExtension(sourceFile.Name), ArchiveExtension, Now.ToString("yyyyMMddHHmmss", CultureInfo.InvariantCulture))
                     ElseIf ArchiveName.EndsWith(ArchiveExtension, StringComparison.OrdinalIgnoreCase) Then
                         archiveFileName = ArchiveName
                     Else
@@ -642,7 +642,7 @@ Public Class AutomationProcesses
                     Dim sourceFolder As New DirectoryInfo(SourcePath)
                     rootFolder = sourceFolder.Parent.FullName
                     If String.IsNullOrEmpty(ArchiveName) Then
-                        archiveFileName = String.Format("{0}-{2}{1}", sourceFolder.Name, ArchiveExtension, Now.ToString("yyyyMMddhhmmss", CultureInfo.InvariantCulture))
+                        archiveFileName = String.Format("{0}-{2}{1}", sourceFolder.Name, ArchiveExtension, Now.ToString("yyyyMMddHHmmss", CultureInfo.InvariantCulture))
                     ElseIf ArchiveName.EndsWith(ArchiveExtension, StringComparison.OrdinalIgnoreCase) Then
                         archiveFileName = ArchiveName
                     Else
@@ -660,7 +660,7 @@ Public Class AutomationProcesses
                     Dim searchPattern As String = SourcePath.Substring(SourcePath.LastIndexOfAny("\/".ToCharArray()) + 1)
                     rootFolder = searchFolder.FullName
                     If String.IsNullOrEmpty(ArchiveName) Then
-                        archiveFileName = String.Format("Backup-{0}{1}", Now.ToString("yyyyMMddhhmmss", CultureInfo.InvariantCulture), ArchiveExtension)
+                        archiveFileName = String.Format("Backup-{0}{1}", Now.ToString("yyyyMMddHHmmss", CultureInfo.InvariantCulture), ArchiveExtension)
                     ElseIf ArchiveName.EndsWith(ArchiveExtension, StringComparison.OrdinalIgnoreCase) Then
                         archiveFileName = ArchiveName
                     Else
@@ -983,8 +983,9 @@ Public Class AutomationProcesses
         If sprocList.Count > 0 And DaysToPurgeProcessed > 0 Then
             Dim format As String = "Purging data older than {0} days"
             Dim date1 As String = String.Format("{0}{1}{2}", db.DateTimeStartQuote, Date.Now.AddDays(DaysToPurgeProcessed * -1).ToString(db.DateTimeFormat, CultureInfo.InvariantCulture.DateTimeFormat), db.DateTimeEndQuote)
-            Dim sprocs As String = String.Join(",", sprocList.ToArray)
-            db.ExecuteNonQuery(String.Format("EXEC {0} '{1}'", sprocs, date1))
+            For Each sproc As String In sprocList
+                db.ExecuteNonQuery(String.Format("EXEC {0} {1}", sproc, date1))
+            Next
             db.ExecuteNonQuery("spsPurgeLicenses")
             WriteLog(String.Format(format, DaysToPurgeProcessed))
         End If
@@ -1067,7 +1068,7 @@ Public Class AutomationProcesses
 
                 Try
                     For index1 = 0 To options.Rows.Count - 1
-                        WriteLog($"Running code commands ({index1 + 1} of {options.Rows.Count})", CShort(Math.Round(((index1 + 1) / options.Rows.Count) * 0.1, 0)))
+                        WriteLog($"Running code commands ({index1 + 1} of {options.Rows.Count})", CShort(Math.Round(((index1 + 1) / options.Rows.Count) * 10, 0)))
                         codeScript = options.Rows(index1)("Code")
                         scriptEngine.SetScript(codeScript)
                         scriptEngine.Execute(Nothing)
@@ -1125,6 +1126,7 @@ Public Class AutomationProcesses
                 End If
             Catch ex As Exception
                 LogManager.WriteError(ex)
+                Throw
             End Try
 
 
