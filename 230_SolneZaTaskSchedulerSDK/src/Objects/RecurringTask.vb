@@ -488,8 +488,8 @@ Namespace Objects
                         Dim thisTime As Date = currentTrigger.Daily.StartTimeUtc
                         Dim startingDST As Boolean = thisTime.ToLocalTime.IsDaylightSavingTime
                         Do
-                            If thisTime > lastRunTime And thisTime < nextTriggerTime Then
-                                nextTriggerTime = thisTime
+                            If thisTime > lastRunTime Then
+                                If thisTime < nextTriggerTime Then nextTriggerTime = thisTime
                                 Exit Do
                             End If
 
@@ -634,8 +634,8 @@ Namespace Objects
                                                 ' seconds 0. The first match after lastRunTime and
                                                 ' before the current best ends the search.
                                                 Dim lastDayOfMonth As Date = Date.SpecifyKind(New Date(thisMonth.Year, thisMonth.Month, j, thisMonth.Hour, thisMonth.Minute, 0), DateTimeKind.Utc)
-                                                If lastDayOfMonth > lastRunTime And lastDayOfMonth < nextTriggerTime Then
-                                                    nextTriggerTime = lastDayOfMonth
+                                                If lastDayOfMonth > lastRunTime Then
+                                                    If lastDayOfMonth < nextTriggerTime Then nextTriggerTime = lastDayOfMonth
                                                     Exit Do
                                                 End If
                                             End If
@@ -648,7 +648,7 @@ Namespace Objects
                                 Next
                                 ' After December, AddMonths has already moved into the next year,
                                 ' so the scan restarts at that year's January.
-                                thisMonth = Date.SpecifyKind(New Date(thisMonth.Year, 1, 1), DateTimeKind.Utc)
+                                thisMonth = Date.SpecifyKind(New Date(thisMonth.Year, 1, 1, thisMonth.Hour, thisMonth.Minute, thisMonth.Second), DateTimeKind.Utc)
                             Loop
                         End If
                         nextTriggerTime = RecurringTask.GetRepeatedTimeOrDefault(currentTrigger.Monthly.StartTimeUtc, lastRunTime, nextTriggerTime, currentTrigger)
