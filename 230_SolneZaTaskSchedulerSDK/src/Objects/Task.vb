@@ -600,7 +600,7 @@ Namespace Objects
                 End If
             End If
 
-            Return MyBase.CanSave()
+            Return MyBase.CanDelete()
         End Function
 
     End Class
