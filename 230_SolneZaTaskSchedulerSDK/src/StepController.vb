@@ -117,12 +117,12 @@ Public Class StepController
             SyncLock completedAction
                 completedAction.Execute(parameters)
             End SyncLock
-        Catch ice As InvalidCastException
+        Catch ice As InvalidCastException When e.Exception IsNot Nothing
             ' The exception could not cross the command boundary. The call is retried with a
             ' plain Exception built from the step exception's message and its full text.
-            OnStepComplete(New StepCompletedEventArgs(e.Status, e.Response, New Exception(_currentStepProcess.Exception.Message, New Exception(_currentStepProcess.Exception.ToString))))
-        Catch se As Runtime.Serialization.SerializationException
-            OnStepComplete(New StepCompletedEventArgs(e.Status, e.Response, New Exception(_currentStepProcess.Exception.Message, New Exception(_currentStepProcess.Exception.ToString))))
+            OnStepComplete(New StepCompletedEventArgs(e.Status, e.Response, New Exception(e.Exception.Message, New Exception(e.Exception.ToString))))
+        Catch se As Runtime.Serialization.SerializationException When e.Exception IsNot Nothing
+            OnStepComplete(New StepCompletedEventArgs(e.Status, e.Response, New Exception(e.Exception.Message, New Exception(e.Exception.ToString))))
         Catch ex As Exception
             SolneZa.SDK.LogManager.WriteError(ex)
         Finally
