@@ -291,11 +291,12 @@ Friend NotInheritable Class ListenerWorkerRequest
 		End If
 
 		' Some asshat has a directory named "..\". 
-		Dim physicalRoot As String = Path.GetFullPath(Me.NormalizePath(Path.Combine(Me._appPhysicalPath, virtualRoot.TrimStart(directoryChars))))
+		Dim physicalRoot As String = Path.GetFullPath(Path.Combine(Me._appPhysicalPath, Me.NormalizePath(virtualRoot.TrimStart(directoryChars))))
+		Dim physicalBase As String = Path.GetFullPath(Me._appPhysicalPath).TrimEnd(directoryChars)
 
 		' Ensure that the physicalRoot starts with the physicalPath. This is important to prevent access
 		' to directories outside the root directory via a relative path like "..\..\somedir1"
-		If physicalRoot.IndexOf(Me.NormalizePath(Me._appPhysicalPath), StringComparison.OrdinalIgnoreCase) = -1 Then
+		If Not physicalRoot.Equals(physicalBase, StringComparison.OrdinalIgnoreCase) AndAlso Not physicalRoot.StartsWith(physicalBase & Path.DirectorySeparatorChar, StringComparison.OrdinalIgnoreCase) Then
 			Throw New HttpException("Invalid Path")
 		End If
 
@@ -713,7 +714,7 @@ Friend NotInheritable Class ListenerWorkerRequest
 
 		Dim iLastByte As Long = Length - 1
 
-		SendKnownResponseHeader(HttpWorkerRequest.HeaderAcceptRanges, "application/octet-stream")
+		SendKnownResponseHeader(HttpWorkerRequest.HeaderAcceptRanges, "bytes")
 		Dim stringHeader As String = Me.GetKnownRequestHeader(HttpWorkerRequest.HeaderRange)
 
 		If stringHeader Is Nothing Then
@@ -738,11 +739,11 @@ Friend NotInheritable Class ListenerWorkerRequest
 
 			' Try and parse the last byte position
 			If Long.TryParse(strLastPosition, iNewLastBytePosition) Then
-				Length = iNewLastBytePosition - iRangeStart
+				Length = iNewLastBytePosition - iRangeStart + 1
 			Else
 				iNewLastBytePosition = stream.Length - 1
 				strLastPosition = iNewLastBytePosition.ToString()
-				Length = iNewLastBytePosition - iRangeStart
+				Length = iNewLastBytePosition - iRangeStart + 1
 			End If
 
 			Me.SendKnownResponseHeader(HttpWorkerRequest.HeaderContentRange, "bytes " & strStart.ToString() & "-" & strLastPosition.ToString() & "/" & stream.Length.ToString())
@@ -758,7 +759,10 @@ Friend NotInheritable Class ListenerWorkerRequest
 
 				' We need to read the data into our buffer
 				' Update the amount of bytes read
-				bytesRead = stream.Read(aBuffer, 0, BufferSize)
+				bytesRead = stream.Read(aBuffer, 0, CInt(Math.Min(BufferSize, Length)))
+				If bytesRead = 0 Then
+					Exit Do
+				End If
 
 				' Write it to the reponse output stream
 				Me._context.Response.OutputStream.Write(aBuffer, 0, bytesRead)
@@ -964,7 +968,7 @@ Friend NotInheritable Class ListenerWorkerRequest
 		Select Case name
 			Case "AUTH_USER", "REMOTE_USER"
 
-				If Me._context.User IsNot Nothing AndAlso Me._context.User.Identity.AuthenticationType.Equals("Windows") Then
+				If Me._context.User IsNot Nothing AndAlso TypeOf Me._context.User.Identity Is WindowsIdentity Then
 					Return Me._context.User.Identity.Name
 				Else
 					Return String.Empty
@@ -987,7 +991,7 @@ Friend NotInheritable Class ListenerWorkerRequest
 				End If
 
 			Case "HTTP_X_FORWARDED"
-				Return Me.GetKnownRequestHeader(HttpWorkerRequest.HeaderUserAgent)
+				Return If(Me._context.Request.Headers("X-Forwarded"), String.Empty)
 
 			Case Else
 
