@@ -25,8 +25,9 @@ Public Class MainForm
         start.Stop()
         ' The time is rounded to three decimals. For example, 12 services in 0.4567 s shows
         ' "Services found: 12 (0.457 sec)".
-        StatusLabel.Text = String.Format("Services found: {0} ({1} sec)", n,
+        Dim statusText As String = String.Format("Services found: {0} ({1} sec)", n,
             Math.Round(start.Elapsed.TotalSeconds, 3))
+        Me.Invoke(New MethodInvoker(Sub() StatusLabel.Text = statusText))
     End Sub
 
 
