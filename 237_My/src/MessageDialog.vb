@@ -12,11 +12,11 @@ Public NotInheritable Class MessageDialog
     End Sub
 
     ''' <summary>
-    ''' Closing is cancelled unless CloseButton set _completed, so only that button can close the
-    ''' form.
+    ''' A user close is cancelled unless CloseButton set _completed, so only that button can close the
+    ''' form; closes for shutdown, logoff or application exit go ahead.
     ''' </summary>
     Private Sub MessageDialog_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
-        If Not _completed Then
+        If Not _completed AndAlso e.CloseReason = CloseReason.UserClosing Then
             e.Cancel = True
         End If
     End Sub
