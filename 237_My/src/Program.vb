@@ -14,7 +14,7 @@ Friend Module ServiceCommandLine
     End Function
 
     <DllImport("kernel32", EntryPoint:="FreeConsole", CharSet:=CharSet.Auto, SetLastError:=True)>
-    Private Function FreeConsole(processId As Integer) As Boolean
+    Private Function FreeConsole() As Boolean
     End Function
 
     <DllImport("kernel32", EntryPoint:="AttachConsole", CharSet:=CharSet.Auto, SetLastError:=True)>
@@ -98,18 +98,11 @@ Friend Module ServiceCommandLine
             Dim argsConsole As SplitArgs
 
             ' The arguments are cut from the raw command line, not taken from args. For
-            ' "C:\x\Tool.exe" action=stop, the cut starts just after the quote that follows
-            ' ".exe". If no quote is found, IndexOf gives -1, so the whole command line is parsed.
-            If SolneZa.SDK.Misc.Server.GetCurrentOperatingSystem() = SolneZa.SDK.Objects.OperatingSystem.Windows Then
-                argsConsole =
-                    New SplitArgs(
-                        Environment.CommandLine.Substring(
-                            Environment.CommandLine.IndexOf("""", Environment.CommandLine.IndexOf(".exe", StringComparison.InvariantCultureIgnoreCase)) + 1))
-            Else
-                argsConsole =
-                    New SplitArgs(
-                        Environment.CommandLine.Substring(Environment.CommandLine.IndexOf("""") + 1))
-            End If
+            ' "C:\x\Tool.exe" action=stop, the cut starts just after the quote that closes the
+            ' program path. An unquoted path is parsed with the arguments, as a bare value.
+            argsConsole =
+                New SplitArgs(
+                    Environment.CommandLine.Substring(If(Environment.CommandLine.StartsWith(""""), Environment.CommandLine.IndexOf("""", 1) + 1, 0)))
 
             ' This check runs before any argument check, so a stopped service manager fails the
             ' run even when the arguments are also wrong.
@@ -155,9 +148,9 @@ Friend Module ServiceCommandLine
 
             Dim sm As IServiceManagerProxy = ServiceManager.GetInstance()
 
-            ' This compare is case-sensitive, while the Select below lowercases the action. Any
-            ' casing other than "attach" reaches the loop, where Case "attach" does nothing.
-            If action = "attach" Then
+            ' This compare ignores case, like the Select below, which lowercases the action. Every
+            ' casing of "attach" is handled here, so Case "attach" in the loop does nothing.
+            If String.Equals(action, "attach", StringComparison.OrdinalIgnoreCase) Then
                 CheckServiceInstanceGUID(instanceGUID)
 
                 ' The instanceguid value is used as a process id. A missing process makes
@@ -167,16 +160,16 @@ Friend Module ServiceCommandLine
                 ' The tool detaches from its own console, joins the target's console, and sends
                 ' event 1 (CTRL_BREAK_EVENT) to process group 0, which is every process on that
                 ' console. Each failure branch releases the console again.
-                If FreeConsole(Process.GetCurrentProcess().Id) Then
+                If FreeConsole() Then
                     If AttachConsole(prInstance.Id) Then
                         If Not GenerateConsoleCtrlEvent(1, 0) Then
-                            FreeConsole(prInstance.Id)
+                            FreeConsole()
                         End If
                     Else
-                        FreeConsole(prInstance.Id)
+                        FreeConsole()
                     End If
                 Else
-                    FreeConsole(prInstance.Id)
+                    FreeConsole()
                 End If
             Else
                 ' Each service has its own Try, so one failing service does not stop the others.
