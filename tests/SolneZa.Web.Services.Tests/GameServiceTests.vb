@@ -162,6 +162,32 @@ Public Class GameServiceTests
     End Sub
 
     ''' <summary>
+    ''' Stop commands with a read-console line between them: that line waits, and only the
+    ''' commands reach the server's console.
+    ''' </summary>
+    <Fact>
+    Public Sub StopCommandsWithAReadConsoleLine_SendOnlyTheCommands()
+        Dim port As Integer = GameServerFixture.FreePort()
+        Dim gameFolder As String = _fixture.CreateService(915, port)
+        Dim configFile As String = Path.Combine(_fixture.Root, "Services", "915", "ServiceConfig.xml")
+        Dim config As New XmlField()
+        config.LoadFromFile(configFile)
+        config("StopCommand") = "say bye" & vbLf & "#SolneZa_ReadConsoleOutput#:200" & vbLf & "quit"
+        config.SaveToFile(configFile)
+        Dim proxy As IServiceManagerProxy = SolneZa.SDK.Remote.ServiceManager.GetInstance()
+        proxy.Install(915)
+
+        proxy.Start(915, "test", "tester", String.Empty)
+        Assert.True(GameServerFixture.WaitFor(Function() ReadLog(gameFolder).Contains("started on")))
+        Assert.Equal(ServiceStatus.Stopped, proxy.Stop(915, "test", "tester", String.Empty).ServiceStatus)
+        Dim log As String = ReadLog(gameFolder)
+        Assert.Contains("Server: bye", log)
+        Assert.DoesNotContain("Unknown command", log)
+        Assert.Contains("Server stopped", log)
+        proxy.Uninstall(915)
+    End Sub
+
+    ''' <summary>
     ''' The monitor's site (a copy of deploy/monitor) for server 1, reached as the control panel
     ''' reaches it: the game-hosting port check (219) and the service manager's start and stop (220).
     ''' </summary>
