@@ -64,4 +64,44 @@ Public Class PageTests
         End Using
     End Sub
 
+    <MariaDbFact>
+    Public Sub LoginPage_ThemeChoiceOutlastsTheBrowserSession()
+        TestDatabase.UseApplicationDatabase("solneza_web_tests")
+        Using site As New ShippedSite("web", CStr(SolneZa.SDK.Utility.AppSettings("ConnectionString")))
+            Dim url = "http://127.0.0.1:" & site.Port & "/Default.aspx"
+            Dim cookies As New CookieContainer()
+            Dim html As String = ShippedSite.Send(url, cookies, Nothing)
+
+            ' The theme list posts back on its choice; the choice is a cookie that lasts beyond the
+            ' browser's session (15 days).
+            Dim form As New Specialized.NameValueCollection()
+            For Each field As Text.RegularExpressions.Match In Text.RegularExpressions.Regex.Matches(html, "<input type=""hidden"" name=""([^""]*)"" id=""[^""]*"" value=""([^""]*)""")
+                form(field.Groups(1).Value) = Net.WebUtility.HtmlDecode(field.Groups(2).Value)
+            Next
+            form("ctl00$ContentPlaceHolderMain$Login1$DropDownListTheme") = "Default"
+            form("__EVENTTARGET") = "ctl00$ContentPlaceHolderMain$Login1$DropDownListTheme"
+            ShippedSite.Send(url, cookies, form)
+            Dim theme = cookies.GetCookies(New Uri(url))(".tcsi")
+            Assert.NotNull(theme)
+            Assert.Equal("Default", theme.Value)
+            Assert.True(theme.Expires > DateTime.Now.AddDays(14), theme.Expires.ToString())
+        End Using
+    End Sub
+
+    <MariaDbFact>
+    Public Sub WebService_BasicCredentialsWithoutAPasswordAreSentToTheLogin()
+        TestDatabase.UseApplicationDatabase("solneza_web_tests")
+        Using site As New ShippedSite("web", CStr(SolneZa.SDK.Utility.AppSettings("ConnectionString")))
+            ' A client that sends a user name alone is answered as an unknown login: the 401 of the
+            ' basic authentication, which the site's forms login turns into its login page.
+            Dim request = CType(WebRequest.Create("http://127.0.0.1:" & site.Port & "/Interface/Base/WebServices/SlowBind.asmx"), HttpWebRequest)
+            request.AllowAutoRedirect = False
+            request.Headers(HttpRequestHeader.Authorization) = "Basic " & Convert.ToBase64String(Text.Encoding.ASCII.GetBytes("admin"))
+            Using response = CType(request.GetResponse(), HttpWebResponse)
+                Assert.Equal(HttpStatusCode.Found, response.StatusCode)
+                Assert.Contains("/Default.aspx?ReturnUrl=", response.Headers(HttpResponseHeader.Location))
+            End Using
+        End Using
+    End Sub
+
 End Class
