@@ -78,7 +78,7 @@ Namespace UI
             Dim item As GridEditableItem = DirectCast(DirectCast(sender, Control).NamingContainer, GridEditableItem)
             Dim link As HyperLink = DirectCast(sender, HyperLink)
             ' The cell text is the HTML-encoded value of Column.DataField in the bound row.
-            link.Text = HttpUtility.HtmlEncode(CStr(DataBinder.Eval(item.DataItem, Column.DataField)))
+            link.Text = HttpUtility.HtmlEncode(Convert.ToString(DataBinder.Eval(item.DataItem, Column.DataField)))
             link.NavigateUrl = _url
             link.Target = _targetSelf
 
