@@ -68,7 +68,7 @@ Public Class PunkbusterHandler
             If SolneZa.SDK.Web.Utility.IsAjaxPostBack() Then
                 currentPage.DefaultAjaxManager.ResponseScripts.Add(scriptCode)
             Else
-                currentPage.ClientScript.RegisterStartupScript(currentPage.GetType(), "PunkBuster", $"<script type=""text/javascript"">{ scriptCode }</script>", True)
+                currentPage.ClientScript.RegisterStartupScript(currentPage.GetType(), "PunkBuster", scriptCode, True)
             End If
 
         Catch ex As Exception
