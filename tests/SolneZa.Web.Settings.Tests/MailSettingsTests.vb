@@ -199,4 +199,33 @@ Public Class MailSettingsTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' On a full-page request the tool bar's error goes to the page as one startup script that
+    ''' opens its tooltip.
+    ''' </summary>
+    <MariaDbFact>
+    Public Sub MailServer_ErrorIsShownByTheToolTipScript()
+        UseApplicationDatabase("solneza_web_settings_tests")
+        ObjectBase.GlobalSkipSecurityCheck = True
+        Try
+            Dim closed As New TcpListener(IPAddress.Loopback, 0)
+            closed.Start()
+            Dim closedPort = CType(closed.LocalEndpoint, IPEndPoint).Port
+            closed.Stop()
+            Dim page As New MailServerSettingsPage()
+            page.Open()
+            page.SetServer(closedPort)
+            page.SendTest("admin@company.example")
+            RunPhase(page.Messages, "PreRenderRecursiveInternal")
+
+            Dim scripts As New StringWriter()
+            GetType(ClientScriptManager).GetMethod("WriteStartupScriptBlocks", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(page.ClientScript, {New HtmlTextWriter(scripts)})
+            Assert.Contains("CreateDfaultLongerToolTip(", scripts.ToString())
+            Assert.Single(Text.RegularExpressions.Regex.Matches(scripts.ToString(), "<script"))
+        Finally
+            System.Web.HttpContext.Current = Nothing
+            ObjectBase.GlobalSkipSecurityCheck = False
+        End Try
+    End Sub
+
 End Class
