@@ -23,7 +23,7 @@ Friend NotInheritable Class CountdownDialog
     End Sub
 
     Private Sub CountdownDialog_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
-        If Not AllowClose Then
+        If Not AllowClose AndAlso e.CloseReason = CloseReason.UserClosing Then
             e.Cancel = True
         End If
     End Sub
