@@ -553,7 +553,7 @@ Namespace Objects
             If SolneZa.SDK.Utility.IsApiRequest Then
                 Return False
             Else
-                Return MyBase.CanSave
+                Return MyBase.CanDelete
             End If
         End Function
 
