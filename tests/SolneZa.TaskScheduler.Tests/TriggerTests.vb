@@ -24,4 +24,20 @@ Public Class TriggerTests
         Assert.Equal(1900, RecurringTask.GetNextRunTimeUtc(Utc(6, 0, 0), {once}).Year)
     End Sub
 
+    <Fact>
+    Public Sub NextRunTime_TakesTheEarliestTriggerAndKeepsTheMonthlyTimeIntoTheNextYear()
+        Dim everyEvening As New Trigger With {.TriggerType = TriggerType.Daily,
+            .Daily = New TriggerDaily With {.StartTimeUtc = Utc(5, 18, 0), .RecurDays = 1}}
+        Dim everyOtherDay As New Trigger With {.TriggerType = TriggerType.Daily,
+            .Daily = New TriggerDaily With {.StartTimeUtc = Utc(5, 9, 0), .RecurDays = 2}}
+        Dim january20 As New Trigger With {.TriggerType = TriggerType.Monthly,
+            .Monthly = New TriggerMonthly With {.StartTimeUtc = Utc(5, 9, 0), .Months = Months.January, .Days = NumericDays.Day20}}
+        ' After a run on the 6th at 10:00 the evening trigger comes first (the 6th at 18:00); the
+        ' later ones (the 7th, the 20th at 09:00) leave it.
+        Assert.Equal(Utc(6, 18, 0), RecurringTask.GetNextRunTimeUtc(Utc(6, 10, 0), {everyEvening, everyOtherDay, january20}))
+
+        ' After the run on 20 January comes 20 January of the next year, at 09:00 again.
+        Assert.Equal(New Date(2027, 1, 20, 9, 0, 0, DateTimeKind.Utc), RecurringTask.GetNextRunTimeUtc(Utc(20, 10, 0), {january20}))
+    End Sub
+
 End Class
