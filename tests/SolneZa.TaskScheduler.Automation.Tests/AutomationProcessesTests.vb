@@ -50,4 +50,23 @@ Public Class AutomationProcessesTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' CompressFiles of the previous step's files (compress type 0), with no previous step that
+    ''' handed any on, has nothing to pack: it completes and hands on none.
+    ''' </summary>
+    <MariaDbFact>
+    Public Sub CompressFiles_OfThePreviousStepWithNoFilesHandedOnCompletes()
+        UseApplicationDatabase()
+        Dim fields As New XmlField()
+        fields("CompressType") = 0
+
+        Dim process As New AutomationProcesses()
+        process.Start(New StepArguments With {.Command = "CompressFiles", .Arguments = fields.ToString()})
+
+        Assert.Null(process.Exception)
+        Assert.Equal(StepStatus.Completed, process.Status)
+        Dim response As New XmlField(process.Response.ReturnValue)
+        Assert.Empty(CType(response("GeneratedFilePaths"), String()))
+    End Sub
+
 End Class
