@@ -55,6 +55,9 @@ Public Class ServiceBrowserTests
 
         Assert.Equal(0, RunBrowser("action=written servicegiven=902 written=status", output))
         Assert.Contains("Successfully wrote a command ""status""", output)
+        ' A quoted command with a space reaches the service whole, and the arguments before it count.
+        Assert.Equal(0, RunBrowser("action=written servicegiven=902 written=""say hi""", output))
+        Assert.Contains("Successfully wrote a command ""say hi""", output)
 
         Assert.Equal(0, RunBrowser("action=stop servicegiven=902", output))
         Assert.Equal(ServiceStatus.Stopped, SolneZa.ServiceManLib.ServiceManager.ProcessControllerManager.GetController(902).GetStatus().ServiceStatus)
