@@ -126,6 +126,20 @@ Public Class CompressionTests
     End Sub
 
     <Fact>
+    Public Sub ArchivingAgainUnderTheSameNameReplacesTheOldArchive()
+        RecordingDatabase.Install()
+        Dim source As String = MakeSource()
+        Dim archive As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".tar.gz")
+        Dim tools As New CompressionTools() With {.ThrowException = True}
+        tools.Compress(source, {"server.txt", "cfg"}, archive)
+        ' The second, smaller archive is written over the first one and keeps none of its bytes.
+        tools.Compress(source, {"server.txt"}, archive)
+        Dim fresh As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".tar.gz")
+        tools.Compress(source, {"server.txt"}, fresh)
+        Assert.Equal(New FileInfo(fresh).Length, New FileInfo(archive).Length)
+    End Sub
+
+    <Fact>
     Public Sub ZipArchivesRoundTripAndUnsafeEntriesAreRefused()
         RecordingDatabase.Install()
         Dim source As String = MakeSource()
