@@ -54,6 +54,20 @@ Public Class SecurityTests
         Assert.Empty(New PermissionsParser(String.Empty).Groups)
     End Sub
 
+    <Fact>
+    Public Sub FilePermissionFiltersApplyToTheFilesTheyName()
+        Dim root As String = Path.Combine(Path.GetTempPath(), "solneza-sdk-vfs-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(root)
+        Dim files As New VirtualDirectory(SolneZa.SDK.Misc.Server.GetCurrentOperatingSystem(), root, Permission.All, "files")
+        ' Config files may be read but not written; the file "srcds" may not be read.
+        files.SetFilePermissions("*.cfg", Permission.Read)
+        files.SetFilePermissions("srcds", Permission.ListDirectory)
+        Assert.False(files.CanCreateFile(Path.Combine(root, "server.cfg")))
+        Assert.True(files.CanCreateFile(Path.Combine(root, "motd.txt")))
+        Assert.False(files.CanReadFile(Path.Combine(root, "srcds")))
+        Assert.True(files.CanReadFile(Path.Combine(root, "my_srcds")))
+    End Sub
+
 End Class
 
 Public Class DatabaseManagerTests
