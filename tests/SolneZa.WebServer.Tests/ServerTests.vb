@@ -100,6 +100,13 @@ Public Class ServerTests
             Dim staticFile = Send(root & "hello.txt")
             Assert.Equal(200, staticFile.Item1)
             Assert.Equal("static hello", staticFile.Item2)
+            ' A range request gets the bytes it names, from the first to the last one.
+            Dim range As HttpWebRequest = CType(WebRequest.Create(root & "hello.txt"), HttpWebRequest)
+            range.AddRange(0, 5)
+            Using response As HttpWebResponse = CType(range.GetResponse(), HttpWebResponse), reader As New StreamReader(response.GetResponseStream())
+                Assert.Equal("bytes", response.Headers("Accept-Ranges"))
+                Assert.Equal("static", reader.ReadToEnd())
+            End Using
 
             Dim post = Send(root & "echo.aspx", "x=42")
             Assert.Equal(200, post.Item1)
