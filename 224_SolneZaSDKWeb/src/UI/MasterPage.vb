@@ -403,6 +403,7 @@ Public Class MasterPage
                                     elemx.Items.Insert(0, r1)
                                     r1.Visible = String.IsNullOrEmpty(elemx.NavigateUrl)
                                 Else
+                                    SyncLock menuItemDataTable
                                     ' Category does not exist in the side bar. Search the category table for it
                                     menuItemDataTable.DefaultView.RowFilter = TCASDKCOLUMN_ModuleDataTable_InternalName & " = '" & CStr(row(TCASDKCOLUMN_ModuleDataTable_ParentInternalName)) & "' AND " & TCASDKCOLUMN_ModuleDataTable_ModuleId & " = '" & CStr(row(TCASDKCOLUMN_ModuleDataTable_ParentModuleId)) & "'"
                                     If menuItemDataTable.DefaultView.Count > 0 Then
@@ -414,6 +415,7 @@ Public Class MasterPage
                                         r1.Visible = String.IsNullOrEmpty(elemx.NavigateUrl)
                                     End If
                                     menuItemDataTable.DefaultView.RowFilter = String.Empty
+                                    End SyncLock
                                 End If
                             Else
                                 sideBar.Items.Add(r1)
