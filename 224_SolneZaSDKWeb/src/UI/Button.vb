@@ -132,7 +132,7 @@ Namespace UI
 				End If
 			End If
 
-			' The client functions the button calls (TCAButtonOnClientClick, DisableButton).
+			' The client functions the button calls (TCAButtonOnClientClick, DisableButton, confirmMe).
 			ScriptManager.RegisterClientScriptInclude(Me, GetType(Button), "SolneZaButton", ResolveClientUrl("~/JavaScript/SolneZa/Button.js"))
 
 			If DisableOnSubmit = True Then
