@@ -52,13 +52,7 @@ Public Class PageTests
 
             ' The list posts back on its choice; the session's language is the culture of the pages
             ' that follow (the list shows it chosen).
-            Dim form As New Specialized.NameValueCollection()
-            For Each field As Text.RegularExpressions.Match In Text.RegularExpressions.Regex.Matches(html, "<input type=""hidden"" name=""([^""]*)"" id=""[^""]*"" value=""([^""]*)""")
-                form(field.Groups(1).Value) = Net.WebUtility.HtmlDecode(field.Groups(2).Value)
-            Next
-            form("ctl00$ContentPlaceHolderMain$Login1$DropDownListLanguages") = "de-DE"
-            form("__EVENTTARGET") = "ctl00$ContentPlaceHolderMain$Login1$DropDownListLanguages"
-            ShippedSite.Send(url, cookies, form)
+            PostChoice(url, cookies, html, "ctl00$ContentPlaceHolderMain$Login1$DropDownListLanguages", "de-DE")
             html = ShippedSite.Send(url, cookies, Nothing)
             Assert.Contains("<option selected=""selected"" value=""de-DE"">", html)
         End Using
@@ -74,13 +68,7 @@ Public Class PageTests
 
             ' The theme list posts back on its choice; the choice is a cookie that lasts beyond the
             ' browser's session (15 days).
-            Dim form As New Specialized.NameValueCollection()
-            For Each field As Text.RegularExpressions.Match In Text.RegularExpressions.Regex.Matches(html, "<input type=""hidden"" name=""([^""]*)"" id=""[^""]*"" value=""([^""]*)""")
-                form(field.Groups(1).Value) = Net.WebUtility.HtmlDecode(field.Groups(2).Value)
-            Next
-            form("ctl00$ContentPlaceHolderMain$Login1$DropDownListTheme") = "Default"
-            form("__EVENTTARGET") = "ctl00$ContentPlaceHolderMain$Login1$DropDownListTheme"
-            ShippedSite.Send(url, cookies, form)
+            PostChoice(url, cookies, html, "ctl00$ContentPlaceHolderMain$Login1$DropDownListTheme", "Default")
             Dim theme = cookies.GetCookies(New Uri(url))(".tcsi")
             Assert.NotNull(theme)
             Assert.Equal("Default", theme.Value)
@@ -102,6 +90,17 @@ Public Class PageTests
                 Assert.Contains("/Default.aspx?ReturnUrl=", response.Headers(HttpResponseHeader.Location))
             End Using
         End Using
+    End Sub
+
+    ' Posts the page back on a list's choice, with the page's hidden fields, as the list does.
+    Private Shared Sub PostChoice(url As String, cookies As CookieContainer, html As String, list As String, value As String)
+        Dim form As New Specialized.NameValueCollection()
+        For Each field As Text.RegularExpressions.Match In Text.RegularExpressions.Regex.Matches(html, "<input type=""hidden"" name=""([^""]*)"" id=""[^""]*"" value=""([^""]*)""")
+            form(field.Groups(1).Value) = Net.WebUtility.HtmlDecode(field.Groups(2).Value)
+        Next
+        form(list) = value
+        form("__EVENTTARGET") = list
+        ShippedSite.Send(url, cookies, form)
     End Sub
 
 End Class
