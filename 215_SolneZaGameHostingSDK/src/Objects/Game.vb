@@ -2109,7 +2109,7 @@ Namespace Objects
                                         item.ParentVariableValue = String.Empty
                                     End If
 
-                                ElseIf varNode.SelectSingleNode("SelectedRadioButtonLabel") IsNot Nothing AndAlso varNode.SelectSingleNode("SelectedRadioButtonLabel").InnerText = "{CONFIG_FILE_SELECTED_VALUE}" Then
+                                ElseIf gameNode IsNot Nothing AndAlso gameNode.InnerText = "{CONFIG_FILE_SELECTED_VALUE}" Then
                                     item.ParentVariableSource = GetType(Service).ToString()
                                     item.ParentVariableSourceId = "382"
                                     item.ParentVariableId = 16
