@@ -51,9 +51,10 @@ Public NotInheritable Class GameServerFixture
 
     ''' <summary>
     ''' Lays out the game's files (server.sh, GameServer.exe) in root/game&lt;id&gt; and writes the
-    ''' service manager's Services/&lt;id&gt;/ServiceConfig.xml that runs server.sh on the port.
+    ''' service manager's Services/&lt;id&gt;/ServiceConfig.xml that runs server.sh on the port and
+    ''' stops it with the stop command.
     ''' </summary>
-    Public Function CreateService(serviceId As Integer, port As Integer) As String
+    Public Function CreateService(serviceId As Integer, port As Integer, Optional stopCommand As String = "quit") As String
         Dim gameFolder As String = Path.Combine(Root, "game" & serviceId)
         Directory.CreateDirectory(gameFolder)
         For Each name As String In {"server.sh", "GameServer.exe"}
@@ -69,7 +70,7 @@ Public NotInheritable Class GameServerFixture
         config("ExeCMD") = "-ip 127.0.0.1 -port " & port
         config("ServicePath") = gameFolder
         config("EnableConsoleLog") = True
-        config("StopCommand") = "quit"
+        config("StopCommand") = stopCommand
         config("StopTimeOut") = 5
         config("ServiceStartupMode") = CInt(SolneZa.SDK.Objects.ServiceStartup.Manual)
         config.SaveToFile(Path.Combine(configFolder, "ServiceConfig.xml"))
@@ -168,12 +169,7 @@ Public Class GameServiceTests
     <Fact>
     Public Sub StopCommandsWithAReadConsoleLine_SendOnlyTheCommands()
         Dim port As Integer = GameServerFixture.FreePort()
-        Dim gameFolder As String = _fixture.CreateService(915, port)
-        Dim configFile As String = Path.Combine(_fixture.Root, "Services", "915", "ServiceConfig.xml")
-        Dim config As New XmlField()
-        config.LoadFromFile(configFile)
-        config("StopCommand") = "say bye" & vbLf & "#SolneZa_ReadConsoleOutput#:200" & vbLf & "quit"
-        config.SaveToFile(configFile)
+        Dim gameFolder As String = _fixture.CreateService(915, port, "say bye" & vbLf & "#SolneZa_ReadConsoleOutput#:200" & vbLf & "quit")
         Dim proxy As IServiceManagerProxy = SolneZa.SDK.Remote.ServiceManager.GetInstance()
         proxy.Install(915)
 

@@ -185,12 +185,8 @@ Public Class MailSettingsTests
             Assert.Contains("<admin@company.example>", sink.Received)
             Assert.Contains("From: ", sink.Received)
 
-            Dim closed As New TcpListener(IPAddress.Loopback, 0)
-            closed.Start()
-            Dim closedPort = CType(closed.LocalEndpoint, IPEndPoint).Port
-            closed.Stop()
             Dim errors = page.Messages.MessageCount
-            page.SetServer(closedPort)
+            page.SetServer(ClosedPort())
             page.SendTest("admin@company.example")
             Assert.Equal(errors + 1, page.Messages.MessageCount)
         Finally
@@ -208,13 +204,9 @@ Public Class MailSettingsTests
         UseApplicationDatabase("solneza_web_settings_tests")
         ObjectBase.GlobalSkipSecurityCheck = True
         Try
-            Dim closed As New TcpListener(IPAddress.Loopback, 0)
-            closed.Start()
-            Dim closedPort = CType(closed.LocalEndpoint, IPEndPoint).Port
-            closed.Stop()
             Dim page As New MailServerSettingsPage()
             page.Open()
-            page.SetServer(closedPort)
+            page.SetServer(ClosedPort())
             page.SendTest("admin@company.example")
             RunPhase(page.Messages, "PreRenderRecursiveInternal")
 
@@ -227,5 +219,14 @@ Public Class MailSettingsTests
             ObjectBase.GlobalSkipSecurityCheck = False
         End Try
     End Sub
+
+    ''' <summary>A loopback port that nothing listens on (it was free a moment ago).</summary>
+    Private Shared Function ClosedPort() As Integer
+        Dim closed As New TcpListener(IPAddress.Loopback, 0)
+        closed.Start()
+        Dim port = CType(closed.LocalEndpoint, IPEndPoint).Port
+        closed.Stop()
+        Return port
+    End Function
 
 End Class
