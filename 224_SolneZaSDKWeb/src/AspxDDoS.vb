@@ -22,28 +22,28 @@ Public Class AspxDDoS
         End If
 
         SyncLock cpsLock
-        If lastPulseStamp = DateTime.Now.Second Then
-            cps += 1
-        Else
-            If attackActivationAnonRequests > 0 Then
-                Dim theReqUnderAttack = cps >= attackActivationAnonRequests
+            If lastPulseStamp = DateTime.Now.Second Then
+                cps += 1
+            Else
+                If attackActivationAnonRequests > 0 Then
+                    Dim theReqUnderAttack = cps >= attackActivationAnonRequests
 
-                If theReqUnderAttack And Not Network.GetIsWebUnderAttack() Then
-                    Network.SetIsWebUnderAttack(theReqUnderAttack)
-                    cpsLastPulse = Date.Now.ToUniversalTime()
-                    LogManager.Write(String.Format("The webserver is now under a DoS attack. " & "{0} Cps were reached.", cps), Interfaces.Logging.LogType.Information)
-                ElseIf Not theReqUnderAttack And Network.GetIsWebUnderAttack() AndAlso _
-                        cpsLastPulse.AddMinutes(5) < Date.Now.ToUniversalTime() Then
-                    Dim bannedIps = Network.GetBannedAnonymousIps()
-                    Network.SetIsWebUnderAttack(theReqUnderAttack)
-                    LogManager.Write(String.Format("The webserver is no longer under a DoS attack. " & "{0} Cps were reached with {1} unique anonymous IPs banned.", cps, _
-                                                   String.Join(",", bannedIps.ToArray())), Interfaces.Logging.LogType.Information)
+                    If theReqUnderAttack And Not Network.GetIsWebUnderAttack() Then
+                        Network.SetIsWebUnderAttack(theReqUnderAttack)
+                        cpsLastPulse = Date.Now.ToUniversalTime()
+                        LogManager.Write(String.Format("The webserver is now under a DoS attack. " & "{0} Cps were reached.", cps), Interfaces.Logging.LogType.Information)
+                    ElseIf Not theReqUnderAttack And Network.GetIsWebUnderAttack() AndAlso _
+                            cpsLastPulse.AddMinutes(5) < Date.Now.ToUniversalTime() Then
+                        Dim bannedIps = Network.GetBannedAnonymousIps()
+                        Network.SetIsWebUnderAttack(theReqUnderAttack)
+                        LogManager.Write(String.Format("The webserver is no longer under a DoS attack. " & "{0} Cps were reached with {1} unique anonymous IPs banned.", cps, _
+                                                       String.Join(",", bannedIps.ToArray())), Interfaces.Logging.LogType.Information)
+                    End If
                 End If
-            End If
 
-            lastPulseStamp = DateTime.Now.Second
-            cps = 1
-        End If
+                lastPulseStamp = DateTime.Now.Second
+                cps = 1
+            End If
         End SyncLock
     End Sub
 

@@ -443,26 +443,26 @@ Public Class Navigation
                                 pageCategory.Visible = String.IsNullOrEmpty(parentCategory.NavigateUrl)
                             Else
                                 SyncLock categoriesTable
-                                'Find parent category
-                                categoriesTable.DefaultView.RowFilter = "ParentCategoryId = " & CStr(rolePage("ParentCategoryId")) &
-                                                                        " AND ParentModuleId = '" & EscapeFilterValue(CStr(rolePage("ParentModuleId"))) & "'"
+                                    'Find parent category
+                                    categoriesTable.DefaultView.RowFilter = "ParentCategoryId = " & CStr(rolePage("ParentCategoryId")) &
+                                                                            " AND ParentModuleId = '" & EscapeFilterValue(CStr(rolePage("ParentModuleId"))) & "'"
 
-                                ' When the parent is not in the tree either, a new top-level entry
-                                ' is made from the first categories row naming that parent; with
-                                ' no such row the category and its page stay out of the tree.
-                                If categoriesTable.DefaultView.Count > 0 Then
-                                    parentCategory = New NavigationItem(String.Format("{0}_{1}", categoriesTable.DefaultView(0)("ParentModuleId"), categoriesTable.DefaultView(0)("ParentCategoryId")), categoriesTable.DefaultView(0)("DisplayName").ToString)
+                                    ' When the parent is not in the tree either, a new top-level entry
+                                    ' is made from the first categories row naming that parent; with
+                                    ' no such row the category and its page stay out of the tree.
+                                    If categoriesTable.DefaultView.Count > 0 Then
+                                        parentCategory = New NavigationItem(String.Format("{0}_{1}", categoriesTable.DefaultView(0)("ParentModuleId"), categoriesTable.DefaultView(0)("ParentCategoryId")), categoriesTable.DefaultView(0)("DisplayName").ToString)
 
-                                    parentCategory.Value = String.Concat(categoriesTable.DefaultView(0)("ParentCategoryId").ToString, "_", categoriesTable.DefaultView(0)("ParentModuleId").ToString)
+                                        parentCategory.Value = String.Concat(categoriesTable.DefaultView(0)("ParentCategoryId").ToString, "_", categoriesTable.DefaultView(0)("ParentModuleId").ToString)
 
-                                    navigation.Add(parentCategory)
-                                    parentCategory.Items.Insert(0, pageCategory)
-                                    pageCategory.Visible = String.IsNullOrEmpty(parentCategory.NavigateUrl)
-                                End If
+                                        navigation.Add(parentCategory)
+                                        parentCategory.Items.Insert(0, pageCategory)
+                                        pageCategory.Visible = String.IsNullOrEmpty(parentCategory.NavigateUrl)
+                                    End If
 
-                                ' Clear the filter again, because this default view belongs to the
-                                ' cached categories table that later readers share.
-                                categoriesTable.DefaultView.RowFilter = String.Empty
+                                    ' Clear the filter again, because this default view belongs to the
+                                    ' cached categories table that later readers share.
+                                    categoriesTable.DefaultView.RowFilter = String.Empty
                                 End SyncLock
                             End If
                         Else

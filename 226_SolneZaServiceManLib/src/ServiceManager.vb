@@ -768,23 +768,23 @@ Public Class ServiceManager
                                     End Try
 
                                     Try
-                                    Using serviceLauncherInstallProcess As New Process()
-                                        serviceLauncherInstallProcess.StartInfo.FileName = Path.Combine(launcherFolderPath, "SolneZaServiceLauncher.exe")
-                                        serviceLauncherInstallProcess.StartInfo.Arguments = "/INSTALL"
-                                        serviceLauncherInstallProcess.StartInfo.WorkingDirectory = launcherFolderPath
-                                        serviceLauncherInstallProcess.StartInfo.UseShellExecute = False
-                                        serviceLauncherInstallProcess.Start()
+                                        Using serviceLauncherInstallProcess As New Process()
+                                            serviceLauncherInstallProcess.StartInfo.FileName = Path.Combine(launcherFolderPath, "SolneZaServiceLauncher.exe")
+                                            serviceLauncherInstallProcess.StartInfo.Arguments = "/INSTALL"
+                                            serviceLauncherInstallProcess.StartInfo.WorkingDirectory = launcherFolderPath
+                                            serviceLauncherInstallProcess.StartInfo.UseShellExecute = False
+                                            serviceLauncherInstallProcess.Start()
 
-                                        serviceLauncherInstallProcess.WaitForExit()
-                                    End Using
+                                            serviceLauncherInstallProcess.WaitForExit()
+                                        End Using
                                     Finally
-                                    customConfiguration.AppSettings.Settings.Remove("ServiceDomainUser")
-                                    customConfiguration.AppSettings.Settings.Remove("ServiceDomainPassword")
+                                        customConfiguration.AppSettings.Settings.Remove("ServiceDomainUser")
+                                        customConfiguration.AppSettings.Settings.Remove("ServiceDomainPassword")
 
-                                    Try
-                                        customConfiguration.Save()
-                                    Catch
-                                    End Try
+                                        Try
+                                            customConfiguration.Save()
+                                        Catch
+                                        End Try
                                     End Try
 
                                     ' The service is looked up by a ServiceName equal to the user;

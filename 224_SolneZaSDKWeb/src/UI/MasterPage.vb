@@ -404,17 +404,17 @@ Public Class MasterPage
                                     r1.Visible = String.IsNullOrEmpty(elemx.NavigateUrl)
                                 Else
                                     SyncLock menuItemDataTable
-                                    ' Category does not exist in the side bar. Search the category table for it
-                                    menuItemDataTable.DefaultView.RowFilter = TCASDKCOLUMN_ModuleDataTable_InternalName & " = '" & CStr(row(TCASDKCOLUMN_ModuleDataTable_ParentInternalName)) & "' AND " & TCASDKCOLUMN_ModuleDataTable_ModuleId & " = '" & CStr(row(TCASDKCOLUMN_ModuleDataTable_ParentModuleId)) & "'"
-                                    If menuItemDataTable.DefaultView.Count > 0 Then
-                                        ' Add the parent item then add the 1st level item
-                                        elemx = New RadPanelItem(menuItemDataTable.DefaultView(0)(TCASDKCOLUMN_Pages_Heading).ToString())
-                                        elemx.Value = menuItemDataTable.DefaultView(0)(TCASDKCOLUMN_ModuleDataTable_InternalName).ToString() & "," & menuItemDataTable.DefaultView(0)(TCASDKCOLUMN_ModuleDataTable_ModuleName).ToString()
-                                        sideBar.Items.Add(elemx)
-                                        elemx.Items.Insert(0, r1)
-                                        r1.Visible = String.IsNullOrEmpty(elemx.NavigateUrl)
-                                    End If
-                                    menuItemDataTable.DefaultView.RowFilter = String.Empty
+                                        ' Category does not exist in the side bar. Search the category table for it
+                                        menuItemDataTable.DefaultView.RowFilter = TCASDKCOLUMN_ModuleDataTable_InternalName & " = '" & CStr(row(TCASDKCOLUMN_ModuleDataTable_ParentInternalName)) & "' AND " & TCASDKCOLUMN_ModuleDataTable_ModuleId & " = '" & CStr(row(TCASDKCOLUMN_ModuleDataTable_ParentModuleId)) & "'"
+                                        If menuItemDataTable.DefaultView.Count > 0 Then
+                                            ' Add the parent item then add the 1st level item
+                                            elemx = New RadPanelItem(menuItemDataTable.DefaultView(0)(TCASDKCOLUMN_Pages_Heading).ToString())
+                                            elemx.Value = menuItemDataTable.DefaultView(0)(TCASDKCOLUMN_ModuleDataTable_InternalName).ToString() & "," & menuItemDataTable.DefaultView(0)(TCASDKCOLUMN_ModuleDataTable_ModuleName).ToString()
+                                            sideBar.Items.Add(elemx)
+                                            elemx.Items.Insert(0, r1)
+                                            r1.Visible = String.IsNullOrEmpty(elemx.NavigateUrl)
+                                        End If
+                                        menuItemDataTable.DefaultView.RowFilter = String.Empty
                                     End SyncLock
                                 End If
                             Else
