@@ -82,8 +82,7 @@ Partial Public Class AutomationProcesses
                                 nLinesT = New String(lines.Length) {}
                                 nLinesT(0) = line
                                 Dim index2 As Integer = 1
-                                Dim num As Integer = lines.Length - 1
-                                For index1 As Integer = 0 To num
+                                For index1 As Integer = 0 To lines.Length - 1
                                     nLinesT(index2) = lines(index1)
                                     index2 += 1
                                 Next
@@ -92,8 +91,7 @@ Partial Public Class AutomationProcesses
                             Case SolneZa.GameHosting.SDK.Objects.AddLineType.EndOfFile
                                 nLinesT = New String(lines.Length) {}
                                 Dim index2 As Integer = 0
-                                Dim num As Integer = lines.Length - 1
-                                For index1 As Integer = 0 To num
+                                For index1 As Integer = 0 To lines.Length - 1
                                     nLinesT(index2) = lines(index1)
                                     index2 += 1
                                 Next
@@ -106,9 +104,8 @@ Partial Public Class AutomationProcesses
                                 Dim findLine As String = CStr(GetDynamicValueProcessor().ProcessDynamicValues(dynamicFields, gameService.Variables, addLine.FindLine, True))
                                 If addLine.IsRegEx Then
                                     Dim rx As New Regex(findLine, RegexOptions.IgnoreCase)
-                                    Dim num As Integer = lines.Length - 1
                                     loc = 0
-                                    Do While loc <= num
+                                    Do While loc <= lines.Length - 1
                                         ' Only the first line the pattern matches is used. The
                                         ' pattern is case-insensitive and may match part of a
                                         ' line.
@@ -119,9 +116,8 @@ Partial Public Class AutomationProcesses
                                         loc += 1
                                     Loop
                                 Else
-                                    Dim num As Integer = lines.Length - 1
                                     loc = 0
-                                    Do While loc <= num
+                                    Do While loc <= lines.Length - 1
                                         ' Lines and FindLine are both trimmed and compared without
                                         ' case. Only the first matching line is used.
                                         If lines(loc).Trim.Equals(findLine.Trim, StringComparison.InvariantCultureIgnoreCase) Then
@@ -237,9 +233,8 @@ Partial Public Class AutomationProcesses
                         Dim found As Boolean = False
                         If removeLine.IsRegEx Then
                             Dim rx As New Regex(findLine, RegexOptions.IgnoreCase)
-                            Dim num As Integer = lines.Length - 1
                             loc = 0
-                            Do While loc <= num
+                            Do While loc <= lines.Length - 1
                                 If rx.IsMatch(lines(loc)) Then
                                     found = True
                                     Exit Do
@@ -247,9 +242,8 @@ Partial Public Class AutomationProcesses
                                 loc += 1
                             Loop
                         Else
-                            Dim num As Integer = lines.Length - 1
                             loc = 0
-                            Do While loc <= num
+                            Do While loc <= lines.Length - 1
                                 If lines(loc).Trim.Equals(findLine.Trim, StringComparison.InvariantCultureIgnoreCase) Then
                                     found = True
                                     Exit Do
@@ -262,8 +256,7 @@ Partial Public Class AutomationProcesses
                             ' one-line file becomes an empty array and is written back empty.
                             linesT = New String(lines.Length - 2) {}
                             Dim index1 As Integer = 0
-                            Dim num As Integer = lines.Length - 1
-                            For index2 As Integer = 0 To num
+                            For index2 As Integer = 0 To lines.Length - 1
                                 ' Only the first matching line is removed. Any later duplicates
                                 ' stay.
                                 If loc <> index2 Then
