@@ -68,7 +68,7 @@ Partial Public Class AutomationProcesses
                         Else
                             lines = New String() {}
                         End If
-                        Dim nLinesT() As String = Nothing
+                        Dim newLines() As String = Nothing
                         Dim line As String = CStr(GetDynamicValueProcessor().ProcessDynamicValues(dynamicFields, gameService.Variables, addLine.AddLine, True))
                         ' This is an exact, case-sensitive whole-line check. It differs from
                         ' FindLine matching, which trims and ignores case.
@@ -79,24 +79,24 @@ Partial Public Class AutomationProcesses
                             Case SolneZa.GameHosting.SDK.Objects.AddLineType.StartOfFile
                                 ' A VB upper bound of lines.Length gives one extra slot for the
                                 ' new line. For example, 3 lines become 4 slots.
-                                nLinesT = New String(lines.Length) {}
-                                nLinesT(0) = line
+                                newLines = New String(lines.Length) {}
+                                newLines(0) = line
                                 Dim index2 As Integer = 1
                                 For index1 As Integer = 0 To lines.Length - 1
-                                    nLinesT(index2) = lines(index1)
+                                    newLines(index2) = lines(index1)
                                     index2 += 1
                                 Next
-                                File.WriteAllLines(fp, nLinesT)
+                                File.WriteAllLines(fp, newLines)
                                 Continue For
                             Case SolneZa.GameHosting.SDK.Objects.AddLineType.EndOfFile
-                                nLinesT = New String(lines.Length) {}
+                                newLines = New String(lines.Length) {}
                                 Dim index2 As Integer = 0
                                 For index1 As Integer = 0 To lines.Length - 1
-                                    nLinesT(index2) = lines(index1)
+                                    newLines(index2) = lines(index1)
                                     index2 += 1
                                 Next
-                                nLinesT(index2) = line
-                                File.WriteAllLines(fp, nLinesT)
+                                newLines(index2) = line
+                                File.WriteAllLines(fp, newLines)
                                 Continue For
                             Case Else
                                 Dim loc As Integer = 0
@@ -130,61 +130,61 @@ Partial Public Class AutomationProcesses
                                 If found Then
                                     Select Case addLine.AddLineType
                                         Case SolneZa.GameHosting.SDK.Objects.AddLineType.BeforeFindLine
-                                            nLinesT = New String(lines.Length) {}
+                                            newLines = New String(lines.Length) {}
                                             If loc = 0 Then
-                                                nLinesT(0) = line
+                                                newLines(0) = line
                                                 Dim index2 As Integer = 1
-                                                For Each str4 As String In lines
-                                                    nLinesT(index2) = str4
+                                                For Each fileLine As String In lines
+                                                    newLines(index2) = fileLine
                                                     index2 += 1
                                                 Next
-                                                File.WriteAllLines(fp, nLinesT)
+                                                File.WriteAllLines(fp, newLines)
                                                 Continue For
                                             Else
-                                                nLinesT(loc) = line
+                                                newLines(loc) = line
                                                 Dim index2 As Integer = 0
-                                                For Each str4 As String In lines
+                                                For Each fileLine As String In lines
                                                     ' The new line is already in slot loc, so the copy
                                                     ' loop steps over that one filled slot. For example,
                                                     ' lines a,b,c with loc 1 start as [_,X,_,_] and end
                                                     ' as a,X,b,c.
-                                                    If nLinesT(index2) IsNot Nothing Then
+                                                    If newLines(index2) IsNot Nothing Then
                                                         index2 += 1
                                                     End If
-                                                    nLinesT(index2) = str4
+                                                    newLines(index2) = fileLine
                                                     index2 += 1
                                                 Next
-                                                File.WriteAllLines(fp, nLinesT)
+                                                File.WriteAllLines(fp, newLines)
                                                 Continue For
                                             End If
                                         Case SolneZa.GameHosting.SDK.Objects.AddLineType.AfterFindLine
-                                            nLinesT = New String(lines.Length) {}
+                                            newLines = New String(lines.Length) {}
                                             If loc = lines.Length Then
                                                 Dim index2 As Integer = 0
-                                                For Each str4 As String In lines
-                                                    nLinesT(index2) = str4
+                                                For Each fileLine As String In lines
+                                                    newLines(index2) = fileLine
                                                     index2 += 1
                                                 Next
-                                                nLinesT(index2) = line
-                                                File.WriteAllLines(fp, nLinesT)
+                                                newLines(index2) = line
+                                                File.WriteAllLines(fp, newLines)
                                                 Continue For
                                             Else
                                                 ' This index always fits. A match means loc is at
                                                 ' most lines.Length - 1, and the array has
                                                 ' lines.Length + 1 slots, so the new line lands
                                                 ' directly below the match.
-                                                nLinesT(loc + 1) = line
+                                                newLines(loc + 1) = line
                                                 Dim index2 As Integer = 0
-                                                For Each str4 As String In lines
+                                                For Each fileLine As String In lines
                                                     ' Step over the slot already holding the new line,
                                                     ' so the original lines keep their order around it.
-                                                    If nLinesT(index2) IsNot Nothing Then
+                                                    If newLines(index2) IsNot Nothing Then
                                                         index2 += 1
                                                     End If
-                                                    nLinesT(index2) = str4
+                                                    newLines(index2) = fileLine
                                                     index2 += 1
                                                 Next
-                                                File.WriteAllLines(fp, nLinesT)
+                                                File.WriteAllLines(fp, newLines)
                                                 Continue For
                                             End If
                                         Case SolneZa.GameHosting.SDK.Objects.AddLineType.ReplaceLine
@@ -228,7 +228,7 @@ Partial Public Class AutomationProcesses
                 If IsPathInsideFolder(gameService.RootDirectory, fp) AndAlso File.Exists(fp) Then
                     Try
                         Dim lines As String() = File.ReadAllLines(fp)
-                        Dim linesT As String() = Nothing
+                        Dim keptLines As String() = Nothing
                         Dim loc As Integer = 0
                         Dim found As Boolean = False
                         If removeLine.IsRegEx Then
@@ -254,17 +254,17 @@ Partial Public Class AutomationProcesses
                         If found Then
                             ' An upper bound of Length - 2 gives one slot fewer than the file. A
                             ' one-line file becomes an empty array and is written back empty.
-                            linesT = New String(lines.Length - 2) {}
+                            keptLines = New String(lines.Length - 2) {}
                             Dim index1 As Integer = 0
                             For index2 As Integer = 0 To lines.Length - 1
                                 ' Only the first matching line is removed. Any later duplicates
                                 ' stay.
                                 If loc <> index2 Then
-                                    linesT(index1) = lines(index2)
+                                    keptLines(index1) = lines(index2)
                                     index1 += 1
                                 End If
                             Next
-                            File.WriteAllLines(fp, linesT)
+                            File.WriteAllLines(fp, keptLines)
                         Else
                             If removeLine.ErrorOnFailure Then Throw New Exception(Resources.AutomationProcesses.Message_LineNotFoundFormat(findLine, removeLine.File))
                         End If
