@@ -470,12 +470,12 @@ Partial Public Class AutomationProcesses
                 ' The package owner's templates come first, then the defaults stored under
                 ' user id 1, so FindByUniqueKey can hit either set.
                 mailTemplates = CustomMailTemplate.GetCustomMailTemplatesBasedOnId(adminUserId, Resources.AutomationProcesses.MailModuleId, eventType)
-                Dim defaults As ObjectList = CustomMailTemplate.GetCustomMailTemplatesBasedOnId(1, Resources.AutomationProcesses.MailModuleId, eventType)
+                Dim defaults As ObjectList = CustomMailTemplate.GetCustomMailTemplatesBasedOnId(SolneZa.SDK.Security.SecurityManager.SystemUserId, Resources.AutomationProcesses.MailModuleId, eventType)
                 For Each tmpl As CustomMailTemplate In defaults
                     mailTemplates.Add(tmpl)
                 Next
             Else
-                mailTemplates = CustomMailTemplate.GetCustomMailTemplatesBasedOnId(1, Resources.AutomationProcesses.MailModuleId, eventType)
+                mailTemplates = CustomMailTemplate.GetCustomMailTemplatesBasedOnId(SolneZa.SDK.Security.SecurityManager.SystemUserId, Resources.AutomationProcesses.MailModuleId, eventType)
             End If
         End If
 
