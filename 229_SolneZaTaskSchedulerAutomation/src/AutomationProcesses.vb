@@ -94,7 +94,7 @@ Public Class AutomationProcesses
         If CustomMailMessage.Enabled And mt.IsValid Then
             Dim CI As New CompanyInfo(CustomMailMessage.UserId)
             Dim mm As MailMessage
-            mm = ue.ProcessDynamicMailTemplate(CI, Nothing, Nothing, mt, IIf(NewUser.OwnerId = 1 Or NewUser.OwnerId = 2, True, False))
+            mm = ue.ProcessDynamicMailTemplate(CI, Nothing, Nothing, mt, IIf(NewUser.OwnerId = SecurityManager.SystemUserId Or NewUser.OwnerId = SecurityManager.SystemAdminUserId, True, False))
             mm.AddTo(NewUser)
             messages.Add(mm)
         End If
@@ -119,7 +119,7 @@ Public Class AutomationProcesses
         Dim UserNamespace As String = Fields("UserNamespace")
 
         Dim RequestedBy As String = "System"
-        If Arguments.TaskOwnerId > 2 Then
+        If Arguments.TaskOwnerId > SecurityManager.SystemAdminUserId Then
             Dim TaskOwner As New User
             TaskOwner.UserId = Arguments.TaskOwnerId
             If TaskOwner.Find() Then
@@ -205,10 +205,10 @@ Public Class AutomationProcesses
         Dim messages As New List(Of MailMessage)
         Dim CustomMailMessage As New CustomMailTemplate
         CustomMailMessage.ModuleId = "Users"
-        CustomMailMessage.UserId = 1
+        CustomMailMessage.UserId = SecurityManager.SystemUserId
         CustomMailMessage.TemplateId = CurrentPackage.MailTemplateId
         If CustomMailMessage.Find = False Then
-            CustomMailMessage = New CustomMailTemplate("Users", 3, 1)
+            CustomMailMessage = New CustomMailTemplate("Users", 3, SecurityManager.SystemUserId)
         End If
         If CustomMailMessage.Enabled Then
             Dim mt As MailTemplate = CustomMailMessage.Template
@@ -216,7 +216,7 @@ Public Class AutomationProcesses
                 Dim ue As New ScriptUtility(New ObjectList(New ObjectBase() {CurrentUser, CurrentPackage, NewUserPackage}))
                 Dim CI As New CompanyInfo(CustomMailMessage.UserId)
                 Dim mm As MailMessage
-                mm = ue.ProcessDynamicMailTemplate(CI, Nothing, Nothing, mt, IIf(CurrentUser.OwnerId = 1 Or CurrentUser.OwnerId = 2, True, False))
+                mm = ue.ProcessDynamicMailTemplate(CI, Nothing, Nothing, mt, IIf(CurrentUser.OwnerId = SecurityManager.SystemUserId Or CurrentUser.OwnerId = SecurityManager.SystemAdminUserId, True, False))
                 mm.AddTo(CurrentUser)
                 messages.Add(mm)
             End If
