@@ -94,7 +94,7 @@ Public Class AutomationProcesses
         If CustomMailMessage.Enabled And mt.IsValid Then
             Dim CI As New CompanyInfo(CustomMailMessage.UserId)
             Dim mm As MailMessage
-            mm = ue.ProcessDynamicMailTemplate(CI, Nothing, Nothing, mt, IIf(NewUser.OwnerId = SecurityManager.SystemUserId Or NewUser.OwnerId = SecurityManager.SystemAdminUserId, True, False))
+            mm = ue.ProcessDynamicMailTemplate(CI, Nothing, Nothing, mt, NewUser.OwnerId = SecurityManager.SystemUserId Or NewUser.OwnerId = SecurityManager.SystemAdminUserId)
             mm.AddTo(NewUser)
             messages.Add(mm)
         End If
@@ -216,7 +216,7 @@ Public Class AutomationProcesses
                 Dim ue As New ScriptUtility(New ObjectList(New ObjectBase() {CurrentUser, CurrentPackage, NewUserPackage}))
                 Dim CI As New CompanyInfo(CustomMailMessage.UserId)
                 Dim mm As MailMessage
-                mm = ue.ProcessDynamicMailTemplate(CI, Nothing, Nothing, mt, IIf(CurrentUser.OwnerId = SecurityManager.SystemUserId Or CurrentUser.OwnerId = SecurityManager.SystemAdminUserId, True, False))
+                mm = ue.ProcessDynamicMailTemplate(CI, Nothing, Nothing, mt, CurrentUser.OwnerId = SecurityManager.SystemUserId Or CurrentUser.OwnerId = SecurityManager.SystemAdminUserId)
                 mm.AddTo(CurrentUser)
                 messages.Add(mm)
             End If
@@ -415,7 +415,7 @@ Public Class AutomationProcesses
 
         Try
             Thread.CurrentThread.CurrentCulture = CultureInfo.InvariantCulture
-            Dim clearOwner As Boolean = CType(Fields("ClearOwner"), Boolean)
+            Dim clearOwner As Boolean = Fields("ClearOwner")
 
             WriteLog("Creating new database. This may take some time.")
             DbTemp.ImportDatabaseIfEmpty()
@@ -450,7 +450,6 @@ Public Class AutomationProcesses
                             tableCount = schemaTable.Rows.Count
 
                             For kk = 0 To schemaTable.Rows.Count - 1
-                                Dim row As DataRow = schemaTable.Rows(kk)
                                 If kk > 0 Then insertSQL.Append(",")
                                 insertSQL.Append(schemaTable.Rows(kk)("ColumnName"))
                             Next
@@ -981,13 +980,12 @@ Public Class AutomationProcesses
         Dim db As IDatabaseProvider = DatabaseManager.CreateDatabaseManager()
 
         If sprocList.Count > 0 And DaysToPurgeProcessed > 0 Then
-            Dim format As String = "Purging data older than {0} days"
             Dim date1 As String = String.Format("{0}{1}{2}", db.DateTimeStartQuote, Date.Now.AddDays(DaysToPurgeProcessed * -1).ToString(db.DateTimeFormat, CultureInfo.InvariantCulture.DateTimeFormat), db.DateTimeEndQuote)
             For Each sproc As String In sprocList
                 db.ExecuteNonQuery(String.Format("EXEC {0} {1}", sproc, date1))
             Next
             db.ExecuteNonQuery("spsPurgeLicenses")
-            WriteLog(String.Format(format, DaysToPurgeProcessed))
+            WriteLog(String.Format("Purging data older than {0} days", DaysToPurgeProcessed))
         End If
 
         If CBool(Fields("FailedIPNPurge")) And db.DatabaseEngineId = "SqlServer" Then
