@@ -393,7 +393,7 @@ Public Class AutomationProcesses
         Dim DbTemp As IDatabaseProvider = Nothing
         Dim Fields As New XmlField(Arguments.Arguments)
         Dim tableName As String
-        Dim kk As Integer
+        Dim columnIndex As Integer
         Dim FieldValue As Object
 
         If Not Utility.IsDebugEnabled() AndAlso db.DatabaseEngineId <> "SqlServer" Then
@@ -445,21 +445,21 @@ Public Class AutomationProcesses
                             ' Create insert template
                             Dim tableCount As Integer = 0
                             Dim insertSQL As StringBuilder = Nothing
-                            Dim messages As String = Nothing
+                            Dim insertTemplate As String = Nothing
                             insertSQL = New StringBuilder(String.Format("INSERT INTO {0} (", tableName))
                             tableCount = schemaTable.Rows.Count
 
-                            For kk = 0 To schemaTable.Rows.Count - 1
-                                If kk > 0 Then insertSQL.Append(",")
-                                insertSQL.Append(schemaTable.Rows(kk)("ColumnName"))
+                            For columnIndex = 0 To schemaTable.Rows.Count - 1
+                                If columnIndex > 0 Then insertSQL.Append(",")
+                                insertSQL.Append(schemaTable.Rows(columnIndex)("ColumnName"))
                             Next
                             insertSQL.Append(") VALUES (")
-                            For kk = 0 To schemaTable.Rows.Count - 1
-                                If kk > 0 Then insertSQL.Append(",")
-                                insertSQL.AppendFormat("{{{0}}}", kk)
+                            For columnIndex = 0 To schemaTable.Rows.Count - 1
+                                If columnIndex > 0 Then insertSQL.Append(",")
+                                insertSQL.AppendFormat("{{{0}}}", columnIndex)
                             Next
                             insertSQL.Append(")")
-                            messages = insertSQL.ToString
+                            insertTemplate = insertSQL.ToString
                             While reader.Read
                                 Dim tempVars() As Object
                                 ReDim tempVars(tableCount - 1)
@@ -487,7 +487,7 @@ Public Class AutomationProcesses
                                     End If
                                 Next
 
-                                Dim query As String = String.Format(messages, tempVars)
+                                Dim query As String = String.Format(insertTemplate, tempVars)
 
                                 Try
                                     DbTemp.ExecuteNonQuery(query)
@@ -1200,9 +1200,9 @@ Public Class AutomationProcesses
 
     Private Sub OnFilePutProgress(sender As Object, e As ProgressArgs) Handles Compress.Compressing
         Dim progressPercent As Short = CShort(Math.Round(e.Progress, 0))
-        Dim currentProgress As Int32
-        Math.DivRem(progressPercent, 2, currentProgress)
-        If currentProgress = 0 Then
+        Dim remainder As Int32
+        Math.DivRem(progressPercent, 2, remainder)
+        If remainder = 0 Then
             UpdateProgress(progressPercent)
         End If
     End Sub
