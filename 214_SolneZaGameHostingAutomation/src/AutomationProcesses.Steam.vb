@@ -96,12 +96,12 @@ Partial Public Class AutomationProcesses
         If steps.Count > 0 Then
 
             ' Now update the restart value for the last workshop file item
-            Dim step22Info As StepInfo = steps(steps.Count - 1)
-            Dim data2 As New XmlField(step22Info.Arguments)
-            data2.SetValue("shouldRestart", True)
-            step22Info.Arguments = data2.ToString()
+            Dim lastStep As StepInfo = steps(steps.Count - 1)
+            Dim lastStepArguments As New XmlField(lastStep.Arguments)
+            lastStepArguments.SetValue("shouldRestart", True)
+            lastStep.Arguments = lastStepArguments.ToString()
             ' Writing the step back keeps the change even if StepInfo is a value type.
-            steps(steps.Count - 1) = step22Info
+            steps(steps.Count - 1) = lastStep
 
         End If
 
