@@ -602,7 +602,7 @@ Partial Public Class AutomationProcesses
 
                         ' At least one attempt is made even when retries is 0 or negative.
                         ' Attempts stop as soon as the executable exists.
-                        For retry As Integer = 1 To CInt(If(gameInfo.Steam.SteamDownloadRetries <= 0, 1, gameInfo.Steam.SteamDownloadRetries))
+                        For retry As Integer = 1 To If(gameInfo.Steam.SteamDownloadRetries <= 0, 1, gameInfo.Steam.SteamDownloadRetries)
                             If gameInfo.Steam.RunAsServiceUser Then
                                 gameService.Configure()
                                 DownloadSteamGameCmd(gameInfo, tempDirectories, ChildProcesses, 94, True, steamUsername, steamPassword, String.Empty, gameService.RootDirectory, gameService, True)

@@ -304,7 +304,7 @@ Partial Public Class AutomationProcesses
             If gameService.UserPackageId = 0 Then
 
                 'CUSTOM BILLING
-                Dim NewTeamSpeakCustomMailTemplate As New SolneZa.SDK.Objects.CustomMailTemplate(TeamSpeakCreationMailTemplate, CInt(If(TeamSpeakServer.Version = TeamSpeakVersions.TeamSpeak2, 3, 4)), User.OwnerId)
+                Dim NewTeamSpeakCustomMailTemplate As New SolneZa.SDK.Objects.CustomMailTemplate(TeamSpeakCreationMailTemplate, If(TeamSpeakServer.Version = TeamSpeakVersions.TeamSpeak2, 3, 4), User.OwnerId)
                 Dim NewTeamSpeakCustomMailTemplateInner As SolneZa.SDK.Mail.MailTemplate = NewTeamSpeakCustomMailTemplate.Template
 
                 'SEND CREATION EMAIL
@@ -318,7 +318,7 @@ Partial Public Class AutomationProcesses
             Else
 
                 'NON CUSTOM BILLING
-                Dim TeamSpeakCustomMailTemplate As New SolneZa.SDK.Objects.CustomMailTemplate(TeamSpeakCreationMailTemplate, CInt(If(TeamSpeakServer.Version = TeamSpeakVersions.TeamSpeak2, 3, 4)), User.OwnerId)
+                Dim TeamSpeakCustomMailTemplate As New SolneZa.SDK.Objects.CustomMailTemplate(TeamSpeakCreationMailTemplate, If(TeamSpeakServer.Version = TeamSpeakVersions.TeamSpeak2, 3, 4), User.OwnerId)
                 Dim NewTeamSpeakMailTemplateInner As SolneZa.SDK.Mail.MailTemplate = TeamSpeakCustomMailTemplate.Template
 
                 'SEND CREATION EMAIL
