@@ -658,14 +658,14 @@ Public Class TeamSpeakServer : Inherits ObjectBase
 
 		Dim t As New TeamSpeakServer
 		Dim dt As DataTable = Nothing
-		Dim e As WhereList = New WhereList
+		Dim filter As WhereList = New WhereList
 		' userId 0 or less adds no owner condition and returns servers for all users.
-		If userId > 0 Then e.Add("UserId", userId)
+		If userId > 0 Then filter.Add("UserId", userId)
 		If nameSearch <> String.Empty Then
-			e.Add("BaseHostname", ColumnOperator.Like, nameSearch)
-			dt = t.GetAllRecords(e)
+			filter.Add("BaseHostname", ColumnOperator.Like, nameSearch)
+			dt = t.GetAllRecords(filter)
 		Else
-			dt = t.GetAllRecords(e)
+			dt = t.GetAllRecords(filter)
 		End If
 
 		Return t.GetObjectList(dt)
