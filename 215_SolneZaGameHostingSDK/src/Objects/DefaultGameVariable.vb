@@ -51,11 +51,11 @@ Namespace Objects
             Dim objList = defVar.GetObjectList(filter)
 
             ' Remove the invalid sources/VariableTypes
-            For i As Integer = CType(objList, ArrayList).Count - 1 To 0 Step -1
-                Dim item As DefaultGameVariable = CType(objList, ArrayList)(i)
+            For i As Integer = objList.Count - 1 To 0 Step -1
+                Dim item As DefaultGameVariable = objList(i)
                 If validSources.ContainsKey(item.Source) AndAlso validSources(item.Source).Length > 0 _
                     AndAlso Array.IndexOf(validSources(item.Source), item.VariableType) = -1 Then
-                    CType(objList, ArrayList).RemoveAt(i)
+                    objList.RemoveAt(i)
                 End If
             Next
 

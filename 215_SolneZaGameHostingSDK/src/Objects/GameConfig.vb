@@ -131,7 +131,7 @@ Namespace Objects
             ValidateKeys()
 
             If Not Find() Then
-                Throw New Exception(CStr(Resources.Objects.Game.Message_NotFoundFormat(gameId)))
+                Throw New Exception(Resources.Objects.Game.Message_NotFoundFormat(gameId))
             End If
         End Sub
 

@@ -46,7 +46,7 @@ Namespace Objects
             ValidateKeys()
 
             If Not Find() Then
-                Throw New Exception(CStr(Resources.Objects.Game.Message_NotFoundFormat(ServiceId)))
+                Throw New Exception(Resources.Objects.Game.Message_NotFoundFormat(ServiceId))
             End If
         End Sub
 

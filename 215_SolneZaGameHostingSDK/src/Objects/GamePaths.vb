@@ -51,7 +51,7 @@ Namespace Objects
             If Not Me.Find() Then
                 ' Unlike GamePermission, a missing row throws here instead of leaving a blank new
                 ' record.
-                Throw New Exception(CStr(Resources.Objects.Game.Message_NotFoundFormat(gameId)))
+                Throw New Exception(Resources.Objects.Game.Message_NotFoundFormat(gameId))
             End If
         End Sub
 
@@ -69,7 +69,7 @@ Namespace Objects
 
             ' Find by pk
             If Not Me.Find() Then
-                Throw New Exception(CStr(Resources.Objects.Game.Message_NotFoundFormat(Me.ServiceId)))
+                Throw New Exception(Resources.Objects.Game.Message_NotFoundFormat(Me.ServiceId))
             End If
         End Sub
 

@@ -34,7 +34,7 @@ Public Class GameTextConsole
 
         ' A game without a stored text console configuration is an error here.
         If Not Find() Then
-            Throw New Exception(CStr(Resources.Objects.Game.Message_NotFoundFormat(gameId)))
+            Throw New Exception(Resources.Objects.Game.Message_NotFoundFormat(gameId))
         End If
     End Sub
 

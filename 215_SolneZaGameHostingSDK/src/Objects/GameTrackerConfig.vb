@@ -39,7 +39,7 @@ Public Class GameTrackerConfig
         ValidateKeys()
 
         If Not Find() Then
-            Throw New Exception(CStr(Resources.Objects.Game.Message_NotFoundFormat(gameId)))
+            Throw New Exception(Resources.Objects.Game.Message_NotFoundFormat(gameId))
         End If
     End Sub
 

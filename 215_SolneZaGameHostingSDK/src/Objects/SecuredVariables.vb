@@ -98,9 +98,9 @@ Public Class SecuredVariables
         Dim allKeys As List(Of String) = MyBase.Keys
         Dim game As New Game(Me.GameId)
 
-        Dim cvCache As Object() = CType(game.CustomVariables, ArrayList).ToArray()
+        Dim cvCache As Object() = game.CustomVariables.ToArray()
 
-        Dim dvCache As Object() = CType(SolneZa.SDK.Objects.DefaultVariable.GetDefaultVariables(New String() {GetType(Service).ToString()}), ArrayList).ToArray()
+        Dim dvCache As Object() = SolneZa.SDK.Objects.DefaultVariable.GetDefaultVariables(New String() {GetType(Service).ToString()}).ToArray()
 
         Dim objCache As ObjectList = GameVariableConfig.GetAllGameVariableConfigs()
         Dim gameObjCache As ObjectList = GameVariableConfig.GetAllGameVariableConfigs("tblGames")
@@ -152,14 +152,14 @@ Public Class SecuredVariables
                 Dim exists = False
                 GetCurrentUser()
                 Dim game As New Game(Me.GameId)
-                Dim cv As SolneZa.SDK.Objects.CustomVariable = CType(CType(game.CustomVariables, ArrayList).ToArray().FirstOrDefault(Function(v) CType(v, SolneZa.SDK.Objects.CustomVariable).Name = key), SolneZa.SDK.Objects.CustomVariable)
+                Dim cv As SolneZa.SDK.Objects.CustomVariable = CType(game.CustomVariables.ToArray().FirstOrDefault(Function(v) CType(v, SolneZa.SDK.Objects.CustomVariable).Name = key), SolneZa.SDK.Objects.CustomVariable)
                 If cv IsNot Nothing Then
                     exists = True
                     If Not cv.GetVariableConfig().CurrentUserHasPermission(Me.ParentService) Then
                         Throw New SolneZa.SDK.Security.SecurityException(key & " " & SolneZa.SDK.Resources.GlobalMessages.Message_AccessDenied)
                     End If
                 Else
-                    Dim dv As SolneZa.SDK.Objects.DefaultVariable = CType(CType(SolneZa.SDK.Objects.DefaultVariable.GetDefaultVariables(New String() {GetType(Service).ToString()}), ArrayList).ToArray().FirstOrDefault(Function(v) CType(v, SolneZa.SDK.Objects.DefaultVariable).Name = key), SolneZa.SDK.Objects.DefaultVariable)
+                    Dim dv As SolneZa.SDK.Objects.DefaultVariable = CType(SolneZa.SDK.Objects.DefaultVariable.GetDefaultVariables(New String() {GetType(Service).ToString()}).ToArray().FirstOrDefault(Function(v) CType(v, SolneZa.SDK.Objects.DefaultVariable).Name = key), SolneZa.SDK.Objects.DefaultVariable)
                     If dv IsNot Nothing Then
                         exists = True
                         If Not dv.GetVariableConfig(Me.GameId).CurrentUserHasPermission(Me.ParentService) Then

@@ -433,7 +433,7 @@ Namespace Objects
                     ' Otherwise every service goes into _numberOfServices and
                     ' _numberOfVoiceServices stays 0.
                     If SeparateVoiceServices Then
-                        For Each s As Service In CType(services, IEnumerable)
+                        For Each s As Service In services
                             ' The comparisons group as (Startup <> Suspended) = True. A service
                             ' therefore counts when it is not suspended, or when it is suspended
                             ' and SkipSuspendedServices is off.
@@ -448,7 +448,7 @@ Namespace Objects
                         Next
                     ElseIf SkipSuspendedServices Then
                         _numberOfServices = 0
-                        For Each s As Service In CType(services, IEnumerable)
+                        For Each s As Service In services
                             If s.Startup <> ServiceStartup.Disabled Then _numberOfServices += 1
                         Next
                     Else
@@ -457,7 +457,7 @@ Namespace Objects
 
                     ' count players
                     playerCount = 0 : voicePlayerCount = 0
-                    For Each svc In CType(services, IEnumerable)
+                    For Each svc In services
                         ' The voice slot total is only filled when voice slots are separate.
                         ' Otherwise all slots go into _numberOfSlots. For example, services of 10,
                         ' 20 and 5 slots, with the 5-slot one suspended and SkipSuspendedServices
@@ -542,7 +542,7 @@ Namespace Objects
                             Dim allGames As ObjectList = Game.GetGames()
                             Dim trimmedGames As New ObjectList()
 
-                            For Each g As Game In CType(allGames, IEnumerable)
+                            For Each g As Game In allGames
                                 If Array.IndexOf(gameIds, g.GameId) <> -1 Then
                                     trimmedGames.Add(g)
                                 End If
@@ -559,7 +559,7 @@ Namespace Objects
                         GameHostingUtilitiesService.GetAvailableGameAndVoiceServers(includeDownloadable, includeHidden)
                     Dim allGames As ObjectList = Game.GetGames()
                     Dim trimmedGames As New ObjectList()
-                    For Each g As Game In CType(allGames, IEnumerable)
+                    For Each g As Game In allGames
                         If Array.IndexOf(gameIds, g.GameId) <> -1 Then
                             trimmedGames.Add(g)
                         End If
@@ -780,7 +780,7 @@ Namespace Objects
                         Return availableGames
                     Else
                         Dim g As New ObjectList
-                        For Each item As Game In CType(availableGames, IEnumerable)
+                        For Each item As Game In availableGames
                             If Array.IndexOf(permittedGames, CStr(item.GameId)) <> -1 Then
                                 g.Add(item)
                             End If

@@ -23,7 +23,7 @@ Namespace Objects.Extensions
 
                 ' A SlotsType outside these three cases falls out of the Select, and the function
                 ' returns 0, the Integer default.
-                Select Case CType(pkg.SlotsType, PackageSlotsType)
+                Select Case pkg.SlotsType
                     Case PackageSlotsType.Shared
                         ' The shared pool counts game slots, voice MaxClients and TeamSpeak
                         ' MaxClients together. For example, 100 shared minus 40 game, 20 voice and
@@ -66,7 +66,7 @@ Namespace Objects.Extensions
                     Return 0
                 End If
 
-                Select Case CType(pkg.SlotsType, PackageSlotsType)
+                Select Case pkg.SlotsType
                     Case PackageSlotsType.Shared
                         Return pkg.SharedSlots - GetTotalGameSlots(dbManager, userPackage.UserPackageId) - GetTotalVoiceSlots(dbManager, userPackage.UserPackageId) - GetTotalTeamspeakSlots(dbManager, userPackage.UserPackageId)
                     Case PackageSlotsType.SeparateGameVoice
@@ -107,7 +107,7 @@ Namespace Objects.Extensions
                     Return 0
                 End If
 
-                Select Case CType(pkg.SlotsType, PackageSlotsType)
+                Select Case pkg.SlotsType
                     Case PackageSlotsType.Shared
                         Return pkg.SharedSlots - GetTotalGameSlots(dbManager, userPackage.UserPackageId) - GetTotalVoiceSlots(dbManager, userPackage.UserPackageId) - GetTotalTeamspeakSlots(dbManager, userPackage.UserPackageId)
                     Case PackageSlotsType.SeparateGameVoice
@@ -152,7 +152,7 @@ Namespace Objects.Extensions
                         Return 0
                     End If
 
-                    Select Case CType(pkg.SlotsType, PackageSlotsType)
+                    Select Case pkg.SlotsType
                         Case PackageSlotsType.Shared
                             Return pkg.SharedSlots - GetTotalGameSlots(dbManager, userPackage.UserPackageId) - GetTotalVoiceSlots(dbManager, userPackage.UserPackageId) - GetTotalTeamspeakSlots(dbManager, userPackage.UserPackageId)
                         Case PackageSlotsType.SeparateGameVoice
