@@ -30,7 +30,7 @@ Namespace Objects
         Private _webPort As Integer = -1
         Private cacheSlots As Integer = -1
         Private packageBillingType As Integer = -1
-        Private cacheStatus As Interfaces.Server.ServiceStatus = -1
+        Private cacheStatus As Interfaces.Server.ServiceStatus = Interfaces.Server.ServiceStatus.Unknown
         Private serverConnection As TeamSpeakServerConnection
         Private tsService As SolneZa.GameHosting.SDK.TeamSpeak.TeamSpeakService = Nothing
 
@@ -942,13 +942,13 @@ Namespace Objects
                         ' *FromCache properties only query when slots is -1, so after one failed
                         ' attempt this object reports the failure values and does not retry.
                         cacheSlots = 0
-                        cacheStatus = -1
+                        cacheStatus = Interfaces.Server.ServiceStatus.Unknown
                         uniqueId = String.Empty
                         Cache.DeleteValueFromCache(teamSpeakServiceCacheKey)
                     End If
                 Else
                     cacheSlots = 0
-                    cacheStatus = -1
+                    cacheStatus = Interfaces.Server.ServiceStatus.Unknown
                     uniqueId = String.Empty
                     ' After a failed login the connection is dropped so the next call attempts a
                     ' fresh login.
@@ -958,7 +958,7 @@ Namespace Objects
             Catch ex As Exception
                 LogManager.WriteError(ex)
                 cacheSlots = 0
-                cacheStatus = -1
+                cacheStatus = Interfaces.Server.ServiceStatus.Unknown
                 uniqueId = String.Empty
                 Cache.DeleteValueFromCache(teamSpeakServiceCacheKey)
             Finally
@@ -1218,7 +1218,7 @@ Namespace Objects
             Catch ex As Exception
                 LogManager.WriteError(ex)
                 cacheSlots = 0
-                cacheStatus = -1
+                cacheStatus = Interfaces.Server.ServiceStatus.Unknown
             Finally
                 service = Nothing
                 If isNewServerConnection And Not Me.serverConnection Is Nothing Then
