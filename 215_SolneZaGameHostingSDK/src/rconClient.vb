@@ -474,9 +474,7 @@ Public Class rconClient
             End If
         Next
 
-        Dim cmdResponse As String = String.Join(Environment.NewLine, bfbc2rcon.SendCommand(command))
-
-        Return cmdResponse
+        Return String.Join(Environment.NewLine, bfbc2rcon.SendCommand(command))
         Finally
             bfbc2rcon.Disconnect()
         End Try
