@@ -148,9 +148,7 @@ Namespace QueryProtocols
                 Next
 
                 ' The address comes from the Service record, not the ipAddress argument.
-                Dim xml = String.Format(resultHtml, s.IpAddress, queryPort, status, HttpUtility.HtmlEncode(ServerNameValue), queryProtocol, "0", NumPlayers, MaxPlayers, rules, players_information, "1")
-
-                Return xml
+                Return String.Format(resultHtml, s.IpAddress, queryPort, status, HttpUtility.HtmlEncode(ServerNameValue), queryProtocol, "0", NumPlayers, MaxPlayers, rules, players_information, "1")
             Catch exp As Exception
                 LogManager.WriteError(New Exception(String.Format("query_failed_paleworld_{0}", serviceId, exp.ToString()), exp))
                 Throw exp
