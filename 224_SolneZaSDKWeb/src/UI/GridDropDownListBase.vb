@@ -82,15 +82,15 @@ Namespace UI
         Public Overrides Sub SetDataSource(DropDownListFilter As DropDownList)
             ' Three entries: index 0 is empty and means no filter. "True" and "False" match
             ' Boolean.ToString, so they compare with the field values.
-            Dim blah(2) As ListValues
-            blah(0).DataText = String.Empty
-            blah(0).DataValue = String.Empty
-            blah(1).DataText = SDK.Resources.GlobalMessages.Message_Yes
-            blah(1).DataValue = "True"
-            blah(2).DataText = SDK.Resources.GlobalMessages.Message_No
-            blah(2).DataValue = "False"
+            Dim filterItems(2) As ListValues
+            filterItems(0).DataText = String.Empty
+            filterItems(0).DataValue = String.Empty
+            filterItems(1).DataText = SDK.Resources.GlobalMessages.Message_Yes
+            filterItems(1).DataValue = "True"
+            filterItems(2).DataText = SDK.Resources.GlobalMessages.Message_No
+            filterItems(2).DataValue = "False"
 
-            DropDownListFilter.DataSource = blah
+            DropDownListFilter.DataSource = filterItems
             DropDownListFilter.DataValueField = "DataValue"
             DropDownListFilter.DataTextField = "DataText"
         End Sub
@@ -103,8 +103,8 @@ Namespace UI
 
     Public Class GridDropDownListEnum : Inherits GridDropDownListBase
         Private _enumType As [Enum]
-        Private _enumSystemAssemblyName As String
-        Private _SystemAssemblyName As String
+        Private _enumTypeName As String
+        Private _enumAssemblyName As String
 
         Public Sub New()
         End Sub
@@ -134,8 +134,8 @@ Namespace UI
                     template.EnumAssembly = Me._enumType.[GetType]().Module.Assembly.FullName.Split(CType(",", Char))(0)
                 End If
 
-                Me._enumSystemAssemblyName = template.EnumType
-                Me._SystemAssemblyName = template.EnumAssembly
+                Me._enumTypeName = template.EnumType
+                Me._enumAssemblyName = template.EnumAssembly
             End If
         End Sub
 
@@ -153,8 +153,8 @@ Namespace UI
         Public Overrides Sub SetDataSource(DropDownListFilter As DropDownList)
             ' Filter items are translated only when args(1) was True.
             If Me.ViewState("IsDropDownList") IsNot Nothing AndAlso DirectCast(Me.ViewState("IsDropDownList"), Boolean) Then
-                DropDownListFilter.EnumType = Me._enumSystemAssemblyName
-                DropDownListFilter.EnumAssembly = Me._SystemAssemblyName
+                DropDownListFilter.EnumType = Me._enumTypeName
+                DropDownListFilter.EnumAssembly = Me._enumAssemblyName
             End If
 
             DropDownListFilter.ID = "FilterControlDropDownListEnum" & Me._enumType.[GetType]().ToString()
