@@ -128,10 +128,10 @@ Namespace UI
                 Dim template As LabelTemplate = CType(Me.ItemTemplate, LabelTemplate)
                 If args.Length = 4 Then
                     template.EnumType = args(2).ToString()
-                    template.EnumAssembly = args(3).ToString().Split(CType(",", Char))(0)
+                    template.EnumAssembly = args(3).ToString().Split(","c)(0)
                 Else
                     template.EnumType = Me._enumType.[GetType]().ToString()
-                    template.EnumAssembly = Me._enumType.[GetType]().Module.Assembly.FullName.Split(CType(",", Char))(0)
+                    template.EnumAssembly = Me._enumType.[GetType]().Module.Assembly.FullName.Split(","c)(0)
                 End If
 
                 Me._enumTypeName = template.EnumType
