@@ -126,9 +126,8 @@ Namespace Database
         ''' to keep the type.
         ''' </summary>
         Public Overrides Function Clone() As Object
-            Dim a As Object = MyBase.Clone()
             Dim res As New OrderList
-            For Each oi As OrderInfo In CType(a, ArrayList)
+            For Each oi As OrderInfo In CType(MyBase.Clone(), ArrayList)
                 res.Add(oi)
             Next
             Return res
