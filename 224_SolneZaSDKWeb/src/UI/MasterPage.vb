@@ -185,10 +185,10 @@ Public Class MasterPage
 
         If Not sideBar Is Nothing Then
             ' pull out the extra links
-            Dim gheto = sideBar.FindItemByValue(TCASDKID_MP_ExtraLinks)
-            If Not gheto Is Nothing Then
-                For i = gheto.Items.Count - 1 To 0 Step -1
-                    gheto.Items.RemoveAt(i)
+            Dim extraLinksItem = sideBar.FindItemByValue(TCASDKID_MP_ExtraLinks)
+            If Not extraLinksItem Is Nothing Then
+                For i = extraLinksItem.Items.Count - 1 To 0 Step -1
+                    extraLinksItem.Items.RemoveAt(i)
                 Next
             End If
         End If
@@ -398,21 +398,21 @@ Public Class MasterPage
                             End If
 
                             If Not IsDBNull(row(TCASDKCOLUMN_ModuleDataTable_ParentInternalName)) And Not IsDBNull(row(TCASDKCOLUMN_ModuleDataTable_ParentModuleId)) Then
-                                Dim elemx = sideBar.FindItemByValue(CStr(row(TCASDKCOLUMN_ModuleDataTable_ParentInternalName)) & "," & CStr(row(TCASDKCOLUMN_ModuleDataTable_ParentModuleId)))
-                                If Not elemx Is Nothing Then
-                                    elemx.Items.Insert(0, r1)
-                                    r1.Visible = String.IsNullOrEmpty(elemx.NavigateUrl)
+                                Dim parentCategoryItem = sideBar.FindItemByValue(CStr(row(TCASDKCOLUMN_ModuleDataTable_ParentInternalName)) & "," & CStr(row(TCASDKCOLUMN_ModuleDataTable_ParentModuleId)))
+                                If Not parentCategoryItem Is Nothing Then
+                                    parentCategoryItem.Items.Insert(0, r1)
+                                    r1.Visible = String.IsNullOrEmpty(parentCategoryItem.NavigateUrl)
                                 Else
                                     SyncLock menuItemDataTable
                                         ' Category does not exist in the side bar. Search the category table for it
                                         menuItemDataTable.DefaultView.RowFilter = TCASDKCOLUMN_ModuleDataTable_InternalName & " = '" & CStr(row(TCASDKCOLUMN_ModuleDataTable_ParentInternalName)) & "' AND " & TCASDKCOLUMN_ModuleDataTable_ModuleId & " = '" & CStr(row(TCASDKCOLUMN_ModuleDataTable_ParentModuleId)) & "'"
                                         If menuItemDataTable.DefaultView.Count > 0 Then
                                             ' Add the parent item then add the 1st level item
-                                            elemx = New RadPanelItem(menuItemDataTable.DefaultView(0)(TCASDKCOLUMN_Pages_Heading).ToString())
-                                            elemx.Value = menuItemDataTable.DefaultView(0)(TCASDKCOLUMN_ModuleDataTable_InternalName).ToString() & "," & menuItemDataTable.DefaultView(0)(TCASDKCOLUMN_ModuleDataTable_ModuleName).ToString()
-                                            sideBar.Items.Add(elemx)
-                                            elemx.Items.Insert(0, r1)
-                                            r1.Visible = String.IsNullOrEmpty(elemx.NavigateUrl)
+                                            parentCategoryItem = New RadPanelItem(menuItemDataTable.DefaultView(0)(TCASDKCOLUMN_Pages_Heading).ToString())
+                                            parentCategoryItem.Value = menuItemDataTable.DefaultView(0)(TCASDKCOLUMN_ModuleDataTable_InternalName).ToString() & "," & menuItemDataTable.DefaultView(0)(TCASDKCOLUMN_ModuleDataTable_ModuleName).ToString()
+                                            sideBar.Items.Add(parentCategoryItem)
+                                            parentCategoryItem.Items.Insert(0, r1)
+                                            r1.Visible = String.IsNullOrEmpty(parentCategoryItem.NavigateUrl)
                                         End If
                                         menuItemDataTable.DefaultView.RowFilter = String.Empty
                                     End SyncLock
