@@ -324,16 +324,16 @@ Namespace Controllers
           ViewData("feature-canmanage-SubUsers.ManageServiceAccess") = True
         End If
 
-        Dim glp As New PermissionsParser("Games.Settings.LimitToGroups")
+        Dim limitGroups As New PermissionsParser("Games.Settings.LimitToGroups")
         ' An empty group list counts as not being a member.
-        If glp.Groups.Length > 0 Then
-          ViewData("CurrentUserMemberOfLimitGroups") = SecurityManager.UserHasGroupPermissions(Global.SolneZa.SDK.Session.GetCurrentUser(), glp.Groups)
+        If limitGroups.Groups.Length > 0 Then
+          ViewData("CurrentUserMemberOfLimitGroups") = SecurityManager.UserHasGroupPermissions(Global.SolneZa.SDK.Session.GetCurrentUser(), limitGroups.Groups)
         Else
           ViewData("CurrentUserMemberOfLimitGroups") = False
         End If
-        Dim glp2 As New PermissionsParser("Games.Settings.PreventFromGroups")
-        If glp2.Groups.Length > 0 Then
-          ViewData("CurrentUserMemberOfPreventGroups") = SecurityManager.UserHasGroupPermissions(Global.SolneZa.SDK.Session.GetCurrentUser(), glp2.Groups)
+        Dim preventGroups As New PermissionsParser("Games.Settings.PreventFromGroups")
+        If preventGroups.Groups.Length > 0 Then
+          ViewData("CurrentUserMemberOfPreventGroups") = SecurityManager.UserHasGroupPermissions(Global.SolneZa.SDK.Session.GetCurrentUser(), preventGroups.Groups)
         Else
           ViewData("CurrentUserMemberOfPreventGroups") = False
         End If
