@@ -927,12 +927,12 @@ Friend NotInheritable Class ListenerWorkerRequest
 			End If
 		Next
 
-		Dim list2 As String()() = list.ToArray()
+		Dim unknownHeaders As String()() = list.ToArray()
 
 		If Me._debug Then
-			Console.WriteLine("Console Output: GetUnknownRequestHeaders(): Returning {0} entries", list2.Length)
+			Console.WriteLine("Console Output: GetUnknownRequestHeaders(): Returning {0} entries", unknownHeaders.Length)
 		End If
-		Return list2
+		Return unknownHeaders
 	End Function
 
 	Public Overloads Overrides Function GetKnownRequestHeader(ByVal index As Integer) As String
