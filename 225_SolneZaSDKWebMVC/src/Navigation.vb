@@ -211,11 +211,9 @@ Public Class Navigation
             Dim navigationI = navigation(i)
             For j = 0 To navigationI.Items.Count - 1
 
-                navigationI = navigation(i)
                 item = navigationI.Items(j)
                 item.Index = j
 
-                navigationI = navigation(i)
                 navigationI.Items(j) = item
 
             Next
