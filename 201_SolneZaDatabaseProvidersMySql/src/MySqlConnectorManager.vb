@@ -228,16 +228,12 @@ Public Class MySqlConnectorManager
                 End If
 
 
-                Dim RTRSITRVAL = _replicationConnection.ExecuteNonQuery(sql)
-
-                Return RTRSITRVAL
+                Return _replicationConnection.ExecuteNonQuery(sql)
 
             End If
         End If
 
-        Dim RTRSITRVAL2 = MyBase.ExecuteNonQuery(sql)
-
-        Return RTRSITRVAL2
+        Return MyBase.ExecuteNonQuery(sql)
 
     End Function
 
