@@ -10,8 +10,8 @@ Imports System.IO
 Public Class MySqlManager
     Inherits DatabaseManager
 
-    Private VirtualLastConnection As String = Nothing
-    Private _dummySqlVirtualRowsFound As ULong
+    Private _lastConnectionString As String = Nothing
+    Private _virtualRowsFound As ULong
     Private WithEvents DbDump As MySqlDump
     Private _replicationConnection As MySqlManager
     Private _parentConnection As MySqlManager
@@ -99,7 +99,7 @@ Public Class MySqlManager
 
     Public Overrides ReadOnly Property VirtualRowsFound As ULong
         Get
-            Return _dummySqlVirtualRowsFound
+            Return _virtualRowsFound
         End Get
     End Property
 
@@ -180,7 +180,7 @@ Public Class MySqlManager
             ' put back afterwards, so it shows the caller's query rather than this count
             ' probe.
             Dim oldSql = LastSQLCommand
-            _dummySqlVirtualRowsFound = CULng(MyBase.Execute("SELECT FOUND_ROWS()").Rows(0)(0))
+            _virtualRowsFound = CULng(MyBase.Execute("SELECT FOUND_ROWS()").Rows(0)(0))
             MyBase.SetLastSql(oldSql)
             Return result
         Else
@@ -474,8 +474,8 @@ Public Class MySqlManager
             Try
                 ' After Connect(connectionString) has succeeded once, reconnects reuse that
                 ' string instead of the application settings.
-                If Not String.IsNullOrEmpty(VirtualLastConnection) Then
-                    Connect(VirtualLastConnection)
+                If Not String.IsNullOrEmpty(_lastConnectionString) Then
+                    Connect(_lastConnectionString)
                 Else
                     Dim dbConnection As MySqlConnection = __CreatePooledConnection()
                     ' A pooled connection that fails Ping has its pool cleared and is replaced
@@ -511,7 +511,7 @@ Public Class MySqlManager
     Public Overrides Sub Connect(connectionString As String)
         Dim dbConnection As MySqlConnection = __CreateConnection(connectionString)
         ' If Ping fails, the fallback is the pooled connection from the application settings.
-        ' VirtualLastConnection still records the string that was passed in.
+        ' _lastConnectionString still records the string that was passed in.
         If Not UseMasterWebService AndAlso Not dbConnection.Ping() Then
             MySqlConnection.ClearPool(dbConnection)
             If dbConnection.State <> ConnectionState.Closed Then
@@ -525,7 +525,7 @@ Public Class MySqlManager
             WriteSqlDebugMessage("Connection already active.....")
         End If
         Connection = dbConnection
-        VirtualLastConnection = connectionString
+        _lastConnectionString = connectionString
     End Sub
 
     Public Overrides Function PrepareSqlValue(ByVal SqlValue As String) As String
