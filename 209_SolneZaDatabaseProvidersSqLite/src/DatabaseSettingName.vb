@@ -4,5 +4,5 @@
 ''' </summary>
 Friend NotInheritable Class DatabaseSettingName
     Public Const ConnectionString As String = "ConnectionString"
-    Public Const SolneZaEncryptionKey As String = "IsEncrypted"
+    Public Const IsEncrypted As String = "IsEncrypted"
 End Class

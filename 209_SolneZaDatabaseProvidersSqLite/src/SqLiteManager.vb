@@ -131,7 +131,7 @@ Public Class SqLiteManager
         End If
 
         ' Determine the connection string.
-        If String.IsNullOrEmpty(AppSettings.Get(DatabaseSettingName.SolneZaEncryptionKey)) OrElse Not CBool(AppSettings.Get(DatabaseSettingName.SolneZaEncryptionKey)) Then
+        If String.IsNullOrEmpty(AppSettings.Get(DatabaseSettingName.IsEncrypted)) OrElse Not CBool(AppSettings.Get(DatabaseSettingName.IsEncrypted)) Then
             Connect(AppSettings.Get(DatabaseSettingName.ConnectionString))
         Else
             Connect(Global.SolneZa.SDK.Security.Encryption.DecryptString128Bit(AppSettings.Get(DatabaseSettingName.ConnectionString)))
