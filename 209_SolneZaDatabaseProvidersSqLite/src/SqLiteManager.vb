@@ -179,8 +179,7 @@ Public Class SqLiteManager
     ''' quotes.
     ''' </summary>
     Public Overrides Function PrepareSqlValue(SqlValue As String) As String
-        SqlValue = SqlValue.Replace("'", "''")
-        Return SqlValue
+        Return SqlValue.Replace("'", "''")
     End Function
 
     ''' <summary>
@@ -409,8 +408,6 @@ Public Class SqLiteManager
                                             cols = schema.Rows.Count
                                             Dim i As Integer = 0
                                             While i < schema.Rows.Count
-                                                Dim row As DataRow
-                                                row = schema.Rows(i)
                                                 If i > 0 Then
                                                     insertBuilder.Append(", ")
                                                 End If
