@@ -67,16 +67,12 @@ Public Class OdbcManager
         If String.IsNullOrEmpty(mConnectionString) = False Then
             Me.Connect(mConnectionString)
         Else
-            Dim conn As OdbcConnection = ConnectToDatabase()
-
-            Connection = conn
+            Connection = ConnectToDatabase()
         End If
     End Sub
 
     Public Overrides Sub Connect(connectionString As String)
-        Dim conn As OdbcConnection = ConnectToDatabase(connectionString)
-
-        Connection = conn
+        Connection = ConnectToDatabase(connectionString)
 
         ' The string is stored only after a successful connect, so a failed attempt keeps the
         ' previous string for the parameterless Connect.
