@@ -57,7 +57,7 @@ Public Class Cache
                 ' The setting is read once per application domain and then kept, so a change takes
                 ' effect only after a restart. Any value other than "true" (case-insensitive)
                 ' disables caching.
-                configuredFlag = CBool(Utility.AppSettings("Cache.Enabled").Equals("true", StringComparison.OrdinalIgnoreCase))
+                configuredFlag = Utility.AppSettings("Cache.Enabled").Equals("true", StringComparison.OrdinalIgnoreCase)
             End If
 
             Return CBool(configuredFlag)
@@ -463,7 +463,7 @@ Public Class Cache
 
             ' Only read config when necessary
             If configuredFlag Is Nothing Then
-                configuredFlag = CBool(Utility.AppSettings("Cache.Enabled").Equals("true", StringComparison.OrdinalIgnoreCase))
+                configuredFlag = Utility.AppSettings("Cache.Enabled").Equals("true", StringComparison.OrdinalIgnoreCase)
             End If
 
             Return CBool(configuredFlag)

@@ -575,7 +575,7 @@ Public Class Service
                 clientIpAddress = clientIP
             End If
 
-            If currentUser.UserType = UserType.Admin OrElse currentUser.UserType = UserType.SubAdmin OrElse SolneZa.SDK.Security.SecurityManager.UserHasPermission(currentUser, "SolneZa.SDK.Services", CType(SolneZa.Interfaces.Admin.ServerPermission.StopServices, SolneZa.Interfaces.Admin.ServerPermission)) Then
+            If currentUser.UserType = UserType.Admin OrElse currentUser.UserType = UserType.SubAdmin OrElse SolneZa.SDK.Security.SecurityManager.UserHasPermission(currentUser, "SolneZa.SDK.Services", SolneZa.Interfaces.Admin.ServerPermission.StopServices) Then
                 clientIpAddress = "SYSTEM"
             End If
 
@@ -627,7 +627,7 @@ Public Class Service
                 clientIpAddress = clientIP
             End If
 
-            If currentUser.UserType = UserType.Admin OrElse currentUser.UserType = UserType.SubAdmin OrElse SolneZa.SDK.Security.SecurityManager.UserHasPermission(currentUser, "SolneZa.SDK.Services", CType(SolneZa.Interfaces.Admin.ServerPermission.StopServices, SolneZa.Interfaces.Admin.ServerPermission)) Then
+            If currentUser.UserType = UserType.Admin OrElse currentUser.UserType = UserType.SubAdmin OrElse SolneZa.SDK.Security.SecurityManager.UserHasPermission(currentUser, "SolneZa.SDK.Services", SolneZa.Interfaces.Admin.ServerPermission.StopServices) Then
                 clientIpAddress = "SYSTEM"
             End If
 
@@ -678,7 +678,7 @@ Public Class Service
                 clientIpAddress = clientIP
             End If
 
-            If currentUser.UserType = UserType.Admin OrElse currentUser.UserType = UserType.SubAdmin OrElse SolneZa.SDK.Security.SecurityManager.UserHasPermission(currentUser, "SolneZa.SDK.Services", CType(SolneZa.Interfaces.Admin.ServerPermission.StopServices, SolneZa.Interfaces.Admin.ServerPermission)) Then
+            If currentUser.UserType = UserType.Admin OrElse currentUser.UserType = UserType.SubAdmin OrElse SolneZa.SDK.Security.SecurityManager.UserHasPermission(currentUser, "SolneZa.SDK.Services", SolneZa.Interfaces.Admin.ServerPermission.StopServices) Then
                 clientIpAddress = "SYSTEM"
             End If
 

@@ -133,7 +133,7 @@ Namespace Scripting
         Public Function GetVariable(ByVal name As String) As Object
             If String.IsNullOrEmpty(name) Then Throw New ArgumentNullException(A.a(392245750))
             If m_vars.ContainsKey(name) Then
-                Return CObj(m_vars(name))
+                Return m_vars(name)
             ElseIf String.IsNullOrEmpty(Me.mSelectedScriptEngine) = False Then
                 If Me.m_engines(Me.mSelectedScriptEngine).GetVariable(name) Is Nothing = False Then
                     Return Me.m_engines(Me.mSelectedScriptEngine).GetVariable(name)
@@ -157,7 +157,7 @@ Namespace Scripting
             If Not m_engines.ContainsKey(engineShortName) Then
                 For Each se As Objects.ScriptEngine In m_availableEngines
                     If se.ShortName.Equals(engineShortName) Then
-                        m_engines(engineShortName) = CType(se.CreateInstance, Scripting.Engines.IScriptingEngine)
+                        m_engines(engineShortName) = se.CreateInstance
                         Exit For
                     End If
                 Next
@@ -166,7 +166,7 @@ Namespace Scripting
             mSelectedScriptEngine = engineShortName
             mSelectedScript = script
             For Each set_current As KeyValuePair(Of String, Object) In m_vars
-                m_engines(engineShortName).AddVariable(set_current.Key, CObj(set_current.Value))
+                m_engines(engineShortName).AddVariable(set_current.Key, set_current.Value)
             Next
             m_engines(engineShortName).SetScript(mSelectedScript)
         End Sub
