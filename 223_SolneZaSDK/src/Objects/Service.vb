@@ -334,7 +334,7 @@ Public Class Service
     ''' spot it.
     ''' </summary>
     Public Shared Function GetUnknownServiceStatusInfo(ByVal serviceId As Integer) As ServiceStatusInfo
-        Return New ServiceStatusInfo(serviceId, New DateTime(1900, 1, 1), CType(-1, SolneZa.Interfaces.Server.ServiceStatus), 0, String.Empty, String.Empty, String.Empty, False, 0, 0, 0)
+        Return New ServiceStatusInfo(serviceId, New DateTime(1900, 1, 1), SolneZa.Interfaces.Server.ServiceStatus.Unknown, 0, String.Empty, String.Empty, String.Empty, False, 0, 0, 0)
     End Function
 
     Protected Overrides Function PreSave() As Boolean
