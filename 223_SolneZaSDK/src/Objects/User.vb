@@ -927,11 +927,8 @@ Namespace Objects
             Dim user As New User()
 
             Dim whereList As New WhereList
-            Dim users As New ObjectList
             whereList.Add("tc_users.role_id", ColumnOperator.In, roleIds)
-            users = user.GetObjectList(whereList)
-
-            Return users
+            Return user.GetObjectList(whereList)
         End Function
 
         ''' <summary>
@@ -1932,9 +1929,7 @@ Namespace Objects
             whereGroup.Add(whereList)
             whereGroups.Add(whereGroup)
 
-            Dim users As ObjectList = user.GetObjectList(whereGroups)
-
-            Return users
+            Return user.GetObjectList(whereGroups)
 
         End Function
 
