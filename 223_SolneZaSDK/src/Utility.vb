@@ -727,16 +727,16 @@ Partial Public Class Utility
 
 #Region "--Fix Path--"
     Public Shared Sub SetSolneZaWorkingDirectory()
-        Dim str As String = Environment.GetEnvironmentVariable("SOLNEZA_WORKING_DIRECTORY")
-        If String.IsNullOrEmpty(str) Then
-            Dim str2 As String = Environment.GetEnvironmentVariable("SOLNEZA_DIRECTORY")
-            If File.Exists(str2) Then
-                str = New FileInfo(str2).DirectoryName
+        Dim workingDirectory As String = Environment.GetEnvironmentVariable("SOLNEZA_WORKING_DIRECTORY")
+        If String.IsNullOrEmpty(workingDirectory) Then
+            Dim solnezaPath As String = Environment.GetEnvironmentVariable("SOLNEZA_DIRECTORY")
+            If File.Exists(solnezaPath) Then
+                workingDirectory = New FileInfo(solnezaPath).DirectoryName
             End If
         End If
 
-        If Not String.IsNullOrEmpty(str) Then
-            Directory.SetCurrentDirectory(str)
+        If Not String.IsNullOrEmpty(workingDirectory) Then
+            Directory.SetCurrentDirectory(workingDirectory)
         End If
     End Sub
 #End Region

@@ -413,7 +413,7 @@ Namespace FileProviders
                 End If
                 Me._downloading = True
 
-                Dim i1 As Integer = 1
+                Dim attempt As Integer = 1
                 ' Up to 10 attempts, and only errors of the caught socket type are retried; any
                 ' other exception propagates at once. Each retry closes the connection, waits 10
                 ' seconds and reopens it, so at most 9 waits (90 seconds) pass before the final
@@ -458,7 +458,7 @@ Namespace FileProviders
                         Else
                             ' On the tenth failed attempt the socket error is rethrown. The local
                             ' file created above stays on disk, possibly partial.
-                            If i1 = 10 Then
+                            If attempt = 10 Then
                                 ' We could not find the file, or our download did not finish
                                 LogManager.WriteDebug _
                                     (Crypto.Decrypt("4lBSukHzvTMRQiwP81b44AEIWZmjBz2YkYYgk7QNDX2XXEe8vEIx4P9SWA4PW2n3"),
@@ -491,8 +491,8 @@ Namespace FileProviders
                         End If
 
                     End Try
-                    i1 += 1
-                Loop While i1 <= 10
+                    attempt += 1
+                Loop While attempt <= 10
                 fs.Close()
 
                 ' The remote timestamp is copied only when the listing entry was looked up.

@@ -165,8 +165,8 @@ Namespace Scripting
             End If
             mSelectedScriptEngine = engineShortName
             mSelectedScript = script
-            For Each set_current As KeyValuePair(Of String, Object) In m_vars
-                m_engines(engineShortName).AddVariable(set_current.Key, set_current.Value)
+            For Each variable As KeyValuePair(Of String, Object) In m_vars
+                m_engines(engineShortName).AddVariable(variable.Key, variable.Value)
             Next
             m_engines(engineShortName).SetScript(mSelectedScript)
         End Sub

@@ -407,16 +407,16 @@ Namespace Objects.Commands
 
             ' Add virtual servers
             For Each s As Server In Server.GetServers(currentUser.UserId, False, String.Empty)
-                Dim s2 As String
+                Dim settingsUrl As String
                 If s.IsVirtual Then
-                    s2 = String.Format("vservers.aspx?p=editSettings&sid={0}", s.ServerId)
+                    settingsUrl = String.Format("vservers.aspx?p=editSettings&sid={0}", s.ServerId)
                 Else
-                    s2 = String.Format("settings.aspx?p=editSettings&sid={0}", s.ServerId)
+                    settingsUrl = String.Format("settings.aspx?p=editSettings&sid={0}", s.ServerId)
                 End If
 
                 ' The id has the form "<type name>_<id>", e.g. "...Server_17". A disabled server
                 ' is reported as Suspended and flagged.
-                services.Add(New UserServiceInfo(String.Format("{0}_{1}", s.GetType().ToString(), s.ServerId), s.Name, s2, CType(IIf(s.Enabled, BillingStatus.Active, BillingStatus.Suspended), BillingStatus), Not s.Enabled))
+                services.Add(New UserServiceInfo(String.Format("{0}_{1}", s.GetType().ToString(), s.ServerId), s.Name, settingsUrl, CType(IIf(s.Enabled, BillingStatus.Active, BillingStatus.Suspended), BillingStatus), Not s.Enabled))
             Next
 
             ' Add packages
