@@ -334,7 +334,7 @@ Public Class MySqlManager
     ''' Finally. Finally also disposes any connection that is not open, unless the master web
     ''' service is in use.
     ''' </summary>
-    Private Function __CreatePooledConnection() As MySqlConnection
+    Private Function CreatePooledConnection() As MySqlConnection
         Dim originalCulture As System.Globalization.CultureInfo = System.Globalization.CultureInfo.CurrentCulture
         Dim connection As New MySqlConnection()
         Try
@@ -436,7 +436,7 @@ Public Class MySqlManager
     ''' Unlike the pooled path, no ConnectionLifetime default is set and Open is tried only
     ''' once, without retries.
     ''' </summary>
-    Private Function __CreateConnection(connectionString As String) As MySqlConnection
+    Private Function CreateConnection(connectionString As String) As MySqlConnection
         Dim originalCulture As System.Globalization.CultureInfo = System.Globalization.CultureInfo.CurrentCulture
         Dim connection As New MySqlConnection()
         Try
@@ -477,7 +477,7 @@ Public Class MySqlManager
                 If Not String.IsNullOrEmpty(_lastConnectionString) Then
                     Connect(_lastConnectionString)
                 Else
-                    Dim dbConnection As MySqlConnection = __CreatePooledConnection()
+                    Dim dbConnection As MySqlConnection = CreatePooledConnection()
                     ' A pooled connection that fails Ping has its pool cleared and is replaced
                     ' once. The replacement is not pinged again.
                     If Not UseMasterWebService AndAlso Not dbConnection.Ping() Then
@@ -487,7 +487,7 @@ Public Class MySqlManager
                         End If
                         dbConnection.Dispose()
                         dbConnection = Nothing
-                        dbConnection = __CreatePooledConnection()
+                        dbConnection = CreatePooledConnection()
                         WriteSqlDebugMessage("Connection not active retrying.....")
                     Else
                         WriteSqlDebugMessage("Connection already active.....")
@@ -509,7 +509,7 @@ Public Class MySqlManager
     End Sub
 
     Public Overrides Sub Connect(connectionString As String)
-        Dim dbConnection As MySqlConnection = __CreateConnection(connectionString)
+        Dim dbConnection As MySqlConnection = CreateConnection(connectionString)
         ' If Ping fails, the fallback is the pooled connection from the application settings.
         ' _lastConnectionString still records the string that was passed in.
         If Not UseMasterWebService AndAlso Not dbConnection.Ping() Then
@@ -519,7 +519,7 @@ Public Class MySqlManager
             End If
             dbConnection.Dispose()
             dbConnection = Nothing
-            dbConnection = __CreatePooledConnection()
+            dbConnection = CreatePooledConnection()
             WriteSqlDebugMessage("Connection not active retrying.....")
         Else
             WriteSqlDebugMessage("Connection already active.....")
