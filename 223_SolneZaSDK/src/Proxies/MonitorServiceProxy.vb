@@ -13,7 +13,7 @@ Namespace Proxies
         Inherits MarshalByRefObject
         Implements Interfaces.Server.IMonitorService
 
-        Private _t As Threading.Thread
+        Private _monitorThread As Threading.Thread
         Private _monitorService As Interfaces.Server.IMonitorService
         Private _configurationKey As String = String.Empty
         Private _compoentClass As String = String.Empty
@@ -125,8 +125,8 @@ Namespace Proxies
                 .Format("Monitor service {0} could not be initialized.",
                         t.ToString()))
 
-            _t = New Threading.Thread(AddressOf _monitorService.Start)
-            _t.IsBackground = True
+            _monitorThread = New Threading.Thread(AddressOf _monitorService.Start)
+            _monitorThread.IsBackground = True
         End Sub
 
         ''' -----------------------------------------------------------------------------
@@ -212,7 +212,7 @@ Namespace Proxies
         Public Sub [Stop]() Implements Interfaces.Server.IMonitorService.Stop
             If Not _monitorService Is Nothing Then _monitorService.Stop()
             _monitorService = Nothing
-            _t = Nothing
+            _monitorThread = Nothing
         End Sub
 
         ''' -----------------------------------------------------------------------------

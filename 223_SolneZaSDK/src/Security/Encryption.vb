@@ -12,7 +12,7 @@ Imports System.Security
 Namespace Security
 Public Class Encryption
 	Private Shared _SecureKey As SecureString
-	Private Shared SyncLock0 As New Object
+	Private Shared _secureKeyLock As New Object
 	Public Shared Function EncryptString128Bit(ByVal vstrTextToBeEncrypted As String) As String
 		Dim ptrEncryptionKey As IntPtr
 		Try
@@ -187,7 +187,7 @@ Public Class Encryption
 		Return bin
 	End Function
     Private Shared Function GetSecureKey() As SecureString
-        SyncLock SyncLock0
+        SyncLock _secureKeyLock
             If _SecureKey Is Nothing Then
                 Dim ss As New SecureString
                 For Each _char As Char In "REPLACE_WITH_32_CHAR_SECRET_KEY!"
