@@ -28,8 +28,7 @@ Namespace ASP
         End Function
 
         Private Shared Function NewList(id As String) As Global.SolneZa.SDK.Web.UI.DropDownList
-            Dim list As New Global.SolneZa.SDK.Web.UI.DropDownList() With {.ID = id, .DataTextField = "Name", .DataValueField = "Id"}
-            Return list
+            Return New Global.SolneZa.SDK.Web.UI.DropDownList() With {.ID = id, .DataTextField = "Name", .DataValueField = "Id"}
         End Function
 
         Private Function NewButton(id As String, skin As String, text As String, command As String) As Global.SolneZa.SDK.Web.UI.Button
