@@ -221,134 +221,112 @@ Namespace ASP
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControl__control2() As System.Web.UI.LiteralControl
-            Dim literal As New System.Web.UI.LiteralControl(vbCrLf)
-            Return literal
+            Return New System.Web.UI.LiteralControl(vbCrLf)
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControl__control3() As System.Web.UI.LiteralControl
-            Dim literal As New System.Web.UI.LiteralControl(vbCrLf)
-            Return literal
+            Return New System.Web.UI.LiteralControl(vbCrLf)
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControl__control5() As System.Web.UI.LiteralControl
-            Dim literal As New System.Web.UI.LiteralControl(vbCrLf)
-            Return literal
+            Return New System.Web.UI.LiteralControl(vbCrLf)
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControl__control6() As System.Web.UI.LiteralControl
-            Dim literal As New System.Web.UI.LiteralControl(vbCrLf)
-            Return literal
+            Return New System.Web.UI.LiteralControl(vbCrLf)
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControl__control7() As System.Web.UI.LiteralControl
-            Dim literal As New System.Web.UI.LiteralControl(vbCrLf)
-            Return literal
+            Return New System.Web.UI.LiteralControl(vbCrLf)
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControl__control745() As System.Web.UI.LiteralControl
-            Dim literal As New System.Web.UI.LiteralControl(vbCrLf)
-            Return literal
+            Return New System.Web.UI.LiteralControl(vbCrLf)
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControl__control746() As System.Web.UI.LiteralControl
-            Dim literal As New System.Web.UI.LiteralControl(vbCrLf)
-            Return literal
+            Return New System.Web.UI.LiteralControl(vbCrLf)
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControl__control747() As System.Web.UI.LiteralControl
-            Dim literal As New System.Web.UI.LiteralControl(vbCrLf)
-            Return literal
+            Return New System.Web.UI.LiteralControl(vbCrLf)
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControl__control748() As System.Web.UI.LiteralControl
-            Dim literal As New System.Web.UI.LiteralControl(vbCrLf)
-            Return literal
+            Return New System.Web.UI.LiteralControl(vbCrLf)
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControl__control749() As System.Web.UI.LiteralControl
-            Dim literal As New System.Web.UI.LiteralControl(vbCrLf)
-            Return literal
+            Return New System.Web.UI.LiteralControl(vbCrLf)
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControl__control750() As System.Web.UI.LiteralControl
-            Dim literal As New System.Web.UI.LiteralControl(vbCrLf)
-            Return literal
+            Return New System.Web.UI.LiteralControl(vbCrLf)
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControl__control751() As System.Web.UI.LiteralControl
-            Dim literal As New System.Web.UI.LiteralControl(vbCrLf)
-            Return literal
+            Return New System.Web.UI.LiteralControl(vbCrLf)
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControl__control752() As System.Web.UI.LiteralControl
-            Dim literal As New System.Web.UI.LiteralControl(vbCrLf)
-            Return literal
+            Return New System.Web.UI.LiteralControl(vbCrLf)
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControl__control753() As System.Web.UI.LiteralControl
-            Dim literal As New System.Web.UI.LiteralControl(vbCrLf)
-            Return literal
+            Return New System.Web.UI.LiteralControl(vbCrLf)
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControl__control754() As System.Web.UI.LiteralControl
-            Dim literal As New System.Web.UI.LiteralControl(vbCrLf)
-            Return literal
+            Return New System.Web.UI.LiteralControl(vbCrLf)
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControl__control755() As System.Web.UI.LiteralControl
-            Dim literal As New System.Web.UI.LiteralControl(vbCrLf)
-            Return literal
+            Return New System.Web.UI.LiteralControl(vbCrLf)
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControl__control756() As System.Web.UI.LiteralControl
-            Dim literal As New System.Web.UI.LiteralControl(vbCrLf)
-            Return literal
+            Return New System.Web.UI.LiteralControl(vbCrLf)
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControl__control757() As System.Web.UI.LiteralControl
-            Dim literal As New System.Web.UI.LiteralControl(vbCrLf)
-            Return literal
+            Return New System.Web.UI.LiteralControl(vbCrLf)
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControl__control758() As System.Web.UI.LiteralControl
-            Dim literal As New System.Web.UI.LiteralControl(vbCrLf)
-            Return literal
+            Return New System.Web.UI.LiteralControl(vbCrLf)
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControl__control759() As System.Web.UI.LiteralControl
-            Dim literal As New System.Web.UI.LiteralControl(vbCrLf)
-            Return literal
+            Return New System.Web.UI.LiteralControl(vbCrLf)
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControl__control760() As System.Web.UI.LiteralControl
-            Dim literal As New System.Web.UI.LiteralControl(vbCrLf)
-            Return literal
+            Return New System.Web.UI.LiteralControl(vbCrLf)
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControl__control761() As System.Web.UI.LiteralControl
-            Dim literal As New System.Web.UI.LiteralControl(vbCrLf)
-            Return literal
+            Return New System.Web.UI.LiteralControl(vbCrLf)
         End Function
     End Class
 End Namespace
