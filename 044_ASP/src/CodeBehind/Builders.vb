@@ -10,26 +10,22 @@ Namespace ASP
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControl__control364() As System.Web.UI.HtmlControls.HtmlTableRow
-            Dim ctrl As System.Web.UI.HtmlControls.HtmlTableRow = New System.Web.UI.HtmlControls.HtmlTableRow()
-            Return ctrl
+            Return New System.Web.UI.HtmlControls.HtmlTableRow()
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControl__control381() As System.Web.UI.HtmlControls.HtmlTableRow
-            Dim ctrl As System.Web.UI.HtmlControls.HtmlTableRow = New System.Web.UI.HtmlControls.HtmlTableRow()
-            Return ctrl
+            Return New System.Web.UI.HtmlControls.HtmlTableRow()
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControl__control400() As System.Web.UI.HtmlControls.HtmlTableCell
-            Dim ctrl As System.Web.UI.HtmlControls.HtmlTableCell = New System.Web.UI.HtmlControls.HtmlTableCell("td")
-            Return ctrl
+            Return New System.Web.UI.HtmlControls.HtmlTableCell("td")
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControl__control404() As System.Web.UI.LiteralControl
-            Dim literal As New System.Web.UI.LiteralControl(vbCrLf)
-            Return literal
+            Return New System.Web.UI.LiteralControl(vbCrLf)
         End Function
     End Class
 End Namespace
