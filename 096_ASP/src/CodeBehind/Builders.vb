@@ -111,20 +111,17 @@ Namespace ASP
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControl__control134() As System.Web.UI.LiteralControl
-            Dim literal As New System.Web.UI.LiteralControl(vbCrLf)
-            Return literal
+            Return New System.Web.UI.LiteralControl(vbCrLf)
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControl__control49() As System.Web.UI.LiteralControl
-            Dim literal As New System.Web.UI.LiteralControl(vbCrLf)
-            Return literal
+            Return New System.Web.UI.LiteralControl(vbCrLf)
         End Function
 
         <System.Diagnostics.DebuggerNonUserCode()>
         Private Function __BuildControl__control50() As System.Web.UI.LiteralControl
-            Dim literal As New System.Web.UI.LiteralControl(vbCrLf)
-            Return literal
+            Return New System.Web.UI.LiteralControl(vbCrLf)
         End Function
     End Class
 End Namespace
