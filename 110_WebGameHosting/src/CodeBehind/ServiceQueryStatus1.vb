@@ -76,7 +76,7 @@ Public Class ServiceQueryStatus1
     Protected Sub Page_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
         Dim service As SolneZa.GameHosting.SDK.Objects.Service = SolneZa.GameHosting.SDK.Objects.Service.GetSelectedService()
         PanelQueryTool.Visible = service Is Nothing
-        PanelRConContainer.Visible = service IsNot Nothing AndAlso service.Game.RConProtocol <> 0
+        PanelRConContainer.Visible = service IsNot Nothing AndAlso service.Game.RConProtocol <> SolneZa.GameHosting.SDK.RCONGameType.Disabled
 
         If service Is Nothing Then
             If Not IsPostBack Then
