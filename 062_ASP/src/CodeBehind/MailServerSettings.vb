@@ -61,7 +61,7 @@ Namespace Web.Base
 
             Dim config As New SolneZa.SDK.Mail.MailConfig()
             ' The administrator's settings are the defaults the others take, so only others see the box.
-            TRUseDefaults.Visible = config.UserId <> 1
+            TRUseDefaults.Visible = config.UserId <> SolneZa.SDK.Security.SecurityManager.SystemUserId
             CheckBoxUseDefault.Checked = config.UseDefault
             CheckBoxSendFromMaster.Checked = config.SendFromMaster
             RadioButtonSmtp.Checked = config.SendMethod = SolneZa.SDK.Mail.SendMailMethod.Smtp
