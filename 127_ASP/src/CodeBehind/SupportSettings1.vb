@@ -63,7 +63,7 @@ Namespace Web.Support
             TextBoxAllowedExtensions.Text = config.AttachmentExtensions
             NumericTextBoxMaxUploadSize.Value = config.MaxUploadSize \ 1024
             ' The attachment settings are the system account's, shared by all accounts.
-            TabGlobalSettings.Visible = config.UserId = 1
+            TabGlobalSettings.Visible = config.UserId = SolneZa.SDK.Security.SecurityManager.SystemUserId
         End Sub
 
         Private Sub ToolBar_ButtonClick(sender As Object, e As Telerik.Web.UI.RadToolBarEventArgs)
@@ -74,7 +74,7 @@ Namespace Web.Support
             config.DeleteTicketsWithUser = CheckBoxDeleteUserTickets.Checked
             config.DisplayName = CType([Enum].Parse(GetType(UserDisplayName), DropDownlistDisplayName.SelectedValue), UserDisplayName)
             config.AutoCloseDays = CInt(NumericTextBoxAutoCloseTickets.Value.GetValueOrDefault())
-            If config.UserId = 1 Then
+            If config.UserId = SolneZa.SDK.Security.SecurityManager.SystemUserId Then
                 config.EnableAttachments = CheckBoxEnableAttachments.Checked
                 config.AttachmentExtensions = TextBoxAllowedExtensions.Text
                 config.MaxUploadSize = CLng(CInt(NumericTextBoxMaxUploadSize.Value.GetValueOrDefault())) * 1024
