@@ -49,7 +49,7 @@ Public Class ServiceV2
     ''' <summary>
     ''' -1 is the status until Start assigns a real state.
     ''' </summary>
-    Private _status As ServiceStatus = -1
+    Private _status As ServiceStatus = ServiceStatus.Unknown
 
     Public Property SessionInfos As Dictionary(Of Integer, SessionInfo) = New Dictionary(Of Integer, SessionInfo)()
 
