@@ -33,7 +33,7 @@ Public Class WebHostServiceBase
     ''' <summary>
     ''' This holds -1 until Start or Stop assigns a status.
     ''' </summary>
-    Protected _status As Interfaces.Server.ServiceStatus = -1
+    Protected _status As Interfaces.Server.ServiceStatus = Interfaces.Server.ServiceStatus.Unknown
 
     Protected _webRoot As String
     Protected _requireAuthentication As Boolean = False
