@@ -20,7 +20,7 @@ Public Class LinuxProcessController
 	''' -1 is the initial state before any start. -2 is set when Stop fails outside its script step,
 	''' and GetStatus reports it as Error while no process is held.
 	''' </summary>
-	Private _status As ServiceStatus = -1
+	Private _status As ServiceStatus = ServiceStatus.Unknown
 	Private _userConfig As TCaXmlDoc
 	Private _userConfigPath As String
 	Private _visible As Boolean
