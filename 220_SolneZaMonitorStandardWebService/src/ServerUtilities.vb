@@ -198,8 +198,8 @@ Public Class ServerUtilities
                         Dim packageId As Integer = CType(dr("BaseInstallId"), Integer)
                         Dim serverIds As String = CType(dr("Servers"), String)
                         If Not String.IsNullOrEmpty(serverIds.Trim) AndAlso serverIds.Trim <> "-1" Then
-                            Dim baseServers As List(Of String) = New List(Of String)(CType(serverIds, String).Split(","c))
-                            Dim baseVirtualServers As List(Of String) = New List(Of String)(CType(serverIds, String).Split(","c))
+                            Dim baseServers As List(Of String) = New List(Of String)(serverIds.Split(","c))
+                            Dim baseVirtualServers As List(Of String) = New List(Of String)(serverIds.Split(","c))
                             Dim hasWindows As Boolean = False, hasLinux As Boolean = False
                             Dim overrideServers As String = CType(dr("OverrideServers"), String)
                             If Not String.IsNullOrEmpty(overrideServers.Trim) Then
@@ -286,8 +286,8 @@ Public Class ServerUtilities
                                             dedicated.Add(realServerId)
                                             'cascade
                                             For Each checkServer As SDK.Objects.Server In allServers
-                                                If checkServer.IsVirtual AndAlso checkServer.RealServerId = realServerId AndAlso Not dedicated.Contains(CInt(checkServer.ServerId)) Then
-                                                    dedicated.Add(CInt(checkServer.ServerId))
+                                                If checkServer.IsVirtual AndAlso checkServer.RealServerId = realServerId AndAlso Not dedicated.Contains(checkServer.ServerId) Then
+                                                    dedicated.Add(checkServer.ServerId)
                                                 End If
                                             Next
                                         End If
