@@ -227,8 +227,8 @@ Public Class Monitor
                 End Try
             End If
 
-            For i As Integer = CType(MonitorConfiguration.ServerComponents, ArrayList).Count - 1 To 0 Step -1
-                Dim c As ServerEnabledComponent = DirectCast(CType(MonitorConfiguration.ServerComponents, ArrayList)(i), ServerEnabledComponent)
+            For i As Integer = MonitorConfiguration.ServerComponents.Count - 1 To 0 Step -1
+                Dim c As ServerEnabledComponent = DirectCast(MonitorConfiguration.ServerComponents(i), ServerEnabledComponent)
                 If (c.Status = ServiceStatus.Running Or c.SeparateProcess) AndAlso (Not (c.ComponentType = ServerComponentType.MonitorService) Or Misc.Server.GetCurrentOperatingSystem() = Objects.OperatingSystem.Linux) Then
                     Try
                         c.Stop()
