@@ -1528,7 +1528,7 @@ Public Class LinuxProcessController
 							If IsNumeric(pp(0)) Then usedCpu = usedCpu + (Double.Parse(pp(0)) / ProcessCount)
 
 							' rss is reported in KiB. For example, 2048 becomes 2,097,152 bytes.
-							If IsNumeric(pp(1)) Then usedMemory = CLng(usedMemory + (Long.Parse(pp(1)) * 1024))
+							If IsNumeric(pp(1)) Then usedMemory = usedMemory + (Long.Parse(pp(1)) * 1024)
 						End If
 
 					End If
