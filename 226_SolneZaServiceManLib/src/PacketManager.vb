@@ -165,8 +165,7 @@ Public Class PacketManager
     Public Sub ResetDevices(ByVal args As Object)
         Dim device As ICaptureDevice
 
-        Dim obj2 As Object = Me.lockObject
-        SyncLock obj2
+        SyncLock Me.lockObject
             Try
                 Dim allDevices As CaptureDeviceList = CaptureDeviceList.Instance
                 Me.queue.GetPortFilter()
