@@ -447,8 +447,7 @@ Namespace Objects
         ''' Removes only CR+LF pairs, so a lone CR or LF stays in the message.
         ''' </summary>
         Private Function RemoveControlChars(ByVal value As String) As String
-            Dim emptyString As String = String.Empty
-            Return value.Replace(ControlChars.NewLine, emptyString)
+            Return value.Replace(ControlChars.NewLine, String.Empty)
         End Function
 
         ''' <summary>
