@@ -1671,12 +1671,12 @@ Public Class WindowsProcessController
         Try
             Dim currentProcessStarter As String = System.Security.Principal.WindowsIdentity.GetCurrent().Name.Split(New Char() {"\"c})(1)
 
-            Using q2 As New ManagementObject(String.Format("Win32_Process.Handle='{0}'", pid))
-                q2.Get()
+            Using wmiProcess As New ManagementObject(String.Format("Win32_Process.Handle='{0}'", pid))
+                wmiProcess.Get()
 
                 Dim rMethods As Object() = New Object(1) {}
                 ' GetOwner fills index 0 with the user name and index 1 with the domain.
-                q2.InvokeMethod("GetOwner", rMethods)
+                wmiProcess.InvokeMethod("GetOwner", rMethods)
                 ' Get the owner name.
                 _processStarter = CStr(rMethods(0))
 
