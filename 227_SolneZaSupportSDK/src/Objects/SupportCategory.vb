@@ -19,7 +19,7 @@ Namespace Objects
             UseApplicationDataField = True
 
             ' Generate a default ownerid for inserting
-            Dim ownerId As Integer = 1
+            Dim ownerId As Integer = SolneZa.SDK.Security.SecurityManager.SystemUserId
             ' Outside the web, or without a session, new categories belong to user 1. A selected
             ' user takes precedence over the logged-in user. Owner 1 stays 1; otherwise the
             ' selected user's owner or the current user's object owner is used.
@@ -34,8 +34,8 @@ Namespace Objects
                 End If
 
                 Select Case userViewing.OwnerId
-                    Case 1
-                        ownerId = 1
+                    Case SolneZa.SDK.Security.SecurityManager.SystemUserId
+                        ownerId = SolneZa.SDK.Security.SecurityManager.SystemUserId
                     Case Else
                         If isAdministrating Then
                             ownerId = userViewing.OwnerId
@@ -59,7 +59,7 @@ Namespace Objects
         Public Sub New(userId As Integer, supportCategoryId As Integer)
             Me.New()
             ' User 2 shares user 1's categories, so its id is folded to 1 before the lookup.
-            If userId = 2 Then userId = 1
+            If userId = SolneZa.SDK.Security.SecurityManager.SystemAdminUserId Then userId = SolneZa.SDK.Security.SecurityManager.SystemUserId
             SetValue("SupportCategoryId", supportCategoryId)
             SetValue("UserId", userId)
             LoadCategory()
@@ -151,7 +151,7 @@ Namespace Objects
             ' 0 means the owner is resolved from the session the same way the constructor does it;
             ' an explicit 2 is folded to 1.
             If userId = 0 Then
-                userId = 1
+                userId = SolneZa.SDK.Security.SecurityManager.SystemUserId
                 If Utility.IsWebEnvironment AndAlso Session.IsAuthenticated Then
                     Dim userViewing As SolneZa.SDK.Objects.User
                     Dim isAdministrating As Boolean = False
@@ -163,8 +163,8 @@ Namespace Objects
                     End If
 
                     Select Case userViewing.OwnerId
-                        Case 1
-                            userId = 1
+                        Case SolneZa.SDK.Security.SecurityManager.SystemUserId
+                            userId = SolneZa.SDK.Security.SecurityManager.SystemUserId
                         Case Else
                             If isAdministrating Then
                                 userId = userViewing.OwnerId
@@ -174,7 +174,7 @@ Namespace Objects
                     End Select
                 End If
             Else
-                If userId = 2 Then userId = 1
+                If userId = SolneZa.SDK.Security.SecurityManager.SystemAdminUserId Then userId = SolneZa.SDK.Security.SecurityManager.SystemUserId
             End If
 
             Dim list As New WhereList

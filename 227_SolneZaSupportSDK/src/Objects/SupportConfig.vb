@@ -21,7 +21,7 @@ Namespace Objects
 #End Region
 
         Public Sub New()
-            Dim ownerId As Integer = 1
+            Dim ownerId As Integer = SolneZa.SDK.Security.SecurityManager.SystemUserId
             If SolneZa.SDK.Utility.IsWebEnvironment AndAlso SolneZa.SDK.Session.IsAuthenticated Then
                 Dim userViewing As SolneZa.SDK.Objects.User
                 Dim isAdministrating As Boolean = False
@@ -33,8 +33,8 @@ Namespace Objects
                 End If
 
                 Select Case userViewing.OwnerId
-                    Case 1
-                        ownerId = 1
+                    Case SolneZa.SDK.Security.SecurityManager.SystemUserId
+                        ownerId = SolneZa.SDK.Security.SecurityManager.SystemUserId
                     Case Else
                         If isAdministrating Then
                             ownerId = userViewing.OwnerId
@@ -59,8 +59,8 @@ Namespace Objects
 
             ' User 2 reads and writes the system config of user 1.
             Select Case ownerId
-                Case 2
-                    ownerId = 1
+                Case SolneZa.SDK.Security.SecurityManager.SystemAdminUserId
+                    ownerId = SolneZa.SDK.Security.SecurityManager.SystemUserId
             End Select
 
             SetValue("UserId", ownerId)
@@ -69,10 +69,10 @@ Namespace Objects
             Find()
 
             ' 1 Is the system config
-            If Not UserId = 1 Then
+            If Not UserId = SolneZa.SDK.Security.SecurityManager.SystemUserId Then
                 ' Loads a second config for user 1; that instance skips this branch, so there is
                 ' no recursion.
-                Dim sysConf As New SupportConfig(1)
+                Dim sysConf As New SupportConfig(SolneZa.SDK.Security.SecurityManager.SystemUserId)
                 _emailEnable = sysConf.EnableAttachments
                 _attachmentExtensions = sysConf.AttachmentExtensions
                 _uploadSize = sysConf.MaxUploadSize
@@ -156,7 +156,7 @@ Namespace Objects
             Get
                 ' Other owners always see the system setting; the setter writes their own column,
                 ' but this getter never reads it.
-                If UserId <> 1 Then Return _emailEnable
+                If UserId <> SolneZa.SDK.Security.SecurityManager.SystemUserId Then Return _emailEnable
                 Return GetIntegerValue("EnableAttachments", 0).Equals(1)
             End Get
             Set(value As Boolean)
@@ -166,7 +166,7 @@ Namespace Objects
 
         Public Property AttachmentExtensions As String
             Get
-                If UserId <> 1 Then Return _attachmentExtensions
+                If UserId <> SolneZa.SDK.Security.SecurityManager.SystemUserId Then Return _attachmentExtensions
                 Return GetStringValue("AttachmentExtensions")
             End Get
             Set(value As String)
@@ -178,7 +178,7 @@ Namespace Objects
         Public Property MaxUploadSize As Long
             Get
                 ' Convert to bytes
-                If UserId <> 1 Then Return _uploadSize
+                If UserId <> SolneZa.SDK.Security.SecurityManager.SystemUserId Then Return _uploadSize
                 ' Stored in KB, returned in bytes: a stored 500 gives 512000. Setting 1000 bytes
                 ' stores 1, because the setter rounds to whole KB.
                 Return CLng(GetIntegerValue("MaxUploadSize")) * 1024
@@ -207,12 +207,12 @@ Namespace Objects
         End Function
 
         Public Shared Function GetParentSupportConfig(ByVal user As SolneZa.SDK.Objects.User) As SupportConfig
-            Dim p As Integer = 1
+            Dim p As Integer = SolneZa.SDK.Security.SecurityManager.SystemUserId
             ' Owners 1 and 2 use the system config; otherwise the config belongs to the object
             ' owner of the user's owner.
             Select Case user.OwnerId
-                Case 1, 2
-                    p = 1
+                Case SolneZa.SDK.Security.SecurityManager.SystemUserId, SolneZa.SDK.Security.SecurityManager.SystemAdminUserId
+                    p = SolneZa.SDK.Security.SecurityManager.SystemUserId
                 Case Else
                     p = SolneZa.SDK.Security.SecurityManager.GetUserObjectOwner(user.OwnerId)
             End Select

@@ -52,7 +52,7 @@ Public Class SupportTicket
     End Sub
     Private Sub SetTicketUserId()
 
-        Dim ticketUserId As Integer = 1
+        Dim ticketUserId As Integer = SecurityManager.SystemUserId
         If Utility.IsWebEnvironment() Then
             If Session.IsAuthenticated Then
                 Dim currentUser As User
@@ -66,8 +66,8 @@ Public Class SupportTicket
 
                 Dim currentOwnerId As Integer = currentUser.OwnerId
 
-                If currentOwnerId = 1 Then
-                    ticketUserId = 1
+                If currentOwnerId = SecurityManager.SystemUserId Then
+                    ticketUserId = SecurityManager.SystemUserId
                 ElseIf selectedUserIsOwner Then
                     ticketUserId = currentUser.OwnerId
                 Else
@@ -387,7 +387,7 @@ Public Class SupportTicket
             If Utility.IsWebEnvironment() Then
                 CreatedBy = Session.GetCurrentUser.UserId
             Else
-                CreatedBy = 1
+                CreatedBy = SecurityManager.SystemUserId
             End If
             SetValue("OwnerName", String.Empty)
         End If
@@ -431,7 +431,7 @@ Public Class SupportTicket
         Dim categoryList As Integer() = Nothing
 
         If userId = 0 Then
-            userId = 1
+            userId = SecurityManager.SystemUserId
             If Utility.IsWebEnvironment() AndAlso Session.IsAuthenticated() Then
                 Dim selectedUserIsOwner As Boolean = False
                 Dim currentUser As User
@@ -443,8 +443,8 @@ Public Class SupportTicket
                 End If
 
                 Dim currentOwnerId As Integer = currentUser.OwnerId
-                If currentOwnerId = 1 Then
-                    userId = 1
+                If currentOwnerId = SecurityManager.SystemUserId Then
+                    userId = SecurityManager.SystemUserId
                 ElseIf selectedUserIsOwner Then
                     userId = currentUser.OwnerId
                 Else
@@ -478,7 +478,7 @@ Public Class SupportTicket
             End If
         End If
 
-        If userId = 2 Then userId = 1
+        If userId = SecurityManager.SystemAdminUserId Then userId = SecurityManager.SystemUserId
 
         Dim where As WhereList = New WhereList()
         where.Add("ModuleSupportCategories.UserId", userId)
@@ -607,8 +607,8 @@ Public Class SupportTicket
         Else
             ticketOwnerId = Session.GetCurrentUser.UserId
         End If
-        If ticketOwnerId = 2 Then ticketOwnerId = 1
-        If ticketOwnerId > 2 AndAlso SolneZa.SDK.Security.SecurityManager.GetUserRole(ticketOwnerId) = 1 Then ticketOwnerId = 1
+        If ticketOwnerId = SecurityManager.SystemAdminUserId Then ticketOwnerId = SecurityManager.SystemUserId
+        If ticketOwnerId > SecurityManager.SystemAdminUserId AndAlso SolneZa.SDK.Security.SecurityManager.GetUserRole(ticketOwnerId) = 1 Then ticketOwnerId = SecurityManager.SystemUserId
         Return ticketOwnerId
     End Function
 
@@ -626,7 +626,7 @@ Public Class SupportTicket
         Else
             ticketUserId = SecurityManager.GetUserObjectOwner(Session.GetCurrentUser.OwnerId)
         End If
-        If ticketUserId = 2 Then ticketUserId = 1
+        If ticketUserId = SecurityManager.SystemAdminUserId Then ticketUserId = SecurityManager.SystemUserId
         Return ticketUserId
     End Function
 
@@ -655,7 +655,7 @@ Public Class SupportTicket
             Dim notificationTemplate As MailTemplate = template.Template
 
             'Exclude iron admins from all admin emails, but not including admin emails to the user that created the ticket
-            If Me.UserId <> 1 Then
+            If Me.UserId <> SecurityManager.SystemUserId Then
                 If notificationTemplate.ToRoles.Contains(1) Then
                     notificationTemplate.ToRoles.Remove(1)
                 End If
@@ -669,7 +669,7 @@ Public Class SupportTicket
 
             If Not notificationTemplate.IsValid() Then Return
             Dim company As New CompanyInfo(template.UserId)
-            Dim message As MailMessage = su.ProcessDynamicMailTemplate(company, notificationTemplate, If(owner.OwnerId = 1 Or owner.OwnerId = 2, True, False))
+            Dim message As MailMessage = su.ProcessDynamicMailTemplate(company, notificationTemplate, If(owner.OwnerId = SecurityManager.SystemUserId Or owner.OwnerId = SecurityManager.SystemAdminUserId, True, False))
 
 
             Dim config As New MailConfig(OwnerId)
@@ -701,7 +701,7 @@ Public Class SupportTicket
                         Next
                     End If
 
-                    If Not sent AndAlso UserId <> 1 Then
+                    If Not sent AndAlso UserId <> SecurityManager.SystemUserId Then
                         'no subadmins could be contacted, send message to original ticket owner
                         message.AddTo(New User(UserId))
                     End If

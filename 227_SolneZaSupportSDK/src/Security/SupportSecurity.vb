@@ -54,7 +54,7 @@ Public Class SupportSecurity
             If Flags.ContainsFlag(CInt(requiredPermission.Flags), 1) Then
                 containingUser = currentUser
             ElseIf Flags.ContainsFlag(CInt(requiredPermission.Flags), 4) Then
-                If user.OwnerId = 2 Or user.OwnerId = 1 Then
+                If user.OwnerId = SecurityManager.SystemAdminUserId Or user.OwnerId = SecurityManager.SystemUserId Then
                     containingUser = Nothing
                 Else
                     containingUser = New User(user.OwnerId)
@@ -94,7 +94,7 @@ Public Class SupportSecurity
                     Case UserType.SubAdmin
 
 
-                        If containingUser.OwnerId = 2 Then
+                        If containingUser.OwnerId = SecurityManager.SystemAdminUserId Then
 
                             returnValue = False
                             Exit Function
