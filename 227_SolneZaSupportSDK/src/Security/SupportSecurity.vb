@@ -51,9 +51,9 @@ Public Class SupportSecurity
             ' The permission's Flags choose whose account is checked: the selected user, the
             ' user's owner, or the user passed in. Owner ids 1 and 2 give no account, and every
             ' custom check that needs one then denies.
-            If Flags.ContainsFlag(CInt(requiredPermission.Flags), 1) Then
+            If Flags.ContainsFlag(CInt(requiredPermission.Flags), PermissionFlags.SelectedUser) Then
                 containingUser = currentUser
-            ElseIf Flags.ContainsFlag(CInt(requiredPermission.Flags), 4) Then
+            ElseIf Flags.ContainsFlag(CInt(requiredPermission.Flags), PermissionFlags.ParentUser) Then
                 If user.OwnerId = SecurityManager.SystemAdminUserId Or user.OwnerId = SecurityManager.SystemUserId Then
                     containingUser = Nothing
                 Else
@@ -65,14 +65,14 @@ Public Class SupportSecurity
 
             ' Custom bit 1 checks only the module-wide config, and it runs before any per-account
             ' check.
-            If Flags.ContainsFlag(CInt(requiredPermission.CustomFlags), 1) Then
+            If Flags.ContainsFlag(CInt(requiredPermission.CustomFlags), SupportPermissionFlags.SupportEnabled) Then
                 If Not (New SupportConfig).Enabled Then
                     returnValue = False
                     Exit Function
                 End If
             End If
 
-            If Flags.ContainsFlag(CInt(requiredPermission.CustomFlags), 2) Then
+            If Flags.ContainsFlag(CInt(requiredPermission.CustomFlags), SupportPermissionFlags.CanCreateTickets) Then
 
                 If containingUser Is Nothing Then
                     returnValue = False
@@ -166,7 +166,7 @@ Public Class SupportSecurity
 
             ' Custom bit 4 denies anyone who is not a sub-user. For a sub-user, a missing view
             ' setting counts as False.
-            If Flags.ContainsFlag(CInt(requiredPermission.CustomFlags), 4) Then
+            If Flags.ContainsFlag(CInt(requiredPermission.CustomFlags), SupportPermissionFlags.SubUserCanViewTickets) Then
                 If containingUser Is Nothing Then
                     returnValue = False
                     Exit Function
