@@ -431,28 +431,28 @@ Namespace Objects
             ' Not executed covers the tasks waiting for their time (Scheduled, 2) as well.
             If notExecuted Then
                 ReDim Preserve statusFilter(statusFilter.Length + 1)
-                statusFilter(statusFilter.Length - 2) = 0
-                statusFilter(statusFilter.Length - 1) = 2
+                statusFilter(statusFilter.Length - 2) = TaskStatus.NotExecuted
+                statusFilter(statusFilter.Length - 1) = TaskStatus.Scheduled
             End If
 
             If executing Then
                 ReDim Preserve statusFilter(statusFilter.Length)
-                statusFilter(statusFilter.Length - 1) = 1
+                statusFilter(statusFilter.Length - 1) = TaskStatus.Executing
             End If
 
             If completed Then
                 ReDim Preserve statusFilter(statusFilter.Length)
-                statusFilter(statusFilter.Length - 1) = 3
+                statusFilter(statusFilter.Length - 1) = TaskStatus.Completed
             End If
 
             If canceled Then
                 ReDim Preserve statusFilter(statusFilter.Length)
-                statusFilter(statusFilter.Length - 1) = 4
+                statusFilter(statusFilter.Length - 1) = TaskStatus.Canceled
             End If
 
             If [error] Then
                 ReDim Preserve statusFilter(statusFilter.Length)
-                statusFilter(statusFilter.Length - 1) = 5
+                statusFilter(statusFilter.Length - 1) = TaskStatus.TaskError
             End If
 
             ' When no status flag is set, the list would be empty, so a single -1 is added and the
