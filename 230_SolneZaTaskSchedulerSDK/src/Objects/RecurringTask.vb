@@ -259,7 +259,7 @@ Namespace Objects
         Public Shared Function GetRecurringTasksForSource(source As String, sourceId As String) As ObjectList
             If Utility.IsWebEnvironment() AndAlso
                 Session.GetCurrentUser.UserType <> UserType.SubAdmin Then
-                If Session.GetCurrentUser.UserType = UserType.Admin AndAlso Session.GetCurrentUser.OwnerId = 2 Then
+                If Session.GetCurrentUser.UserType = UserType.Admin AndAlso Session.GetCurrentUser.OwnerId = SecurityManager.SystemAdminUserId Then
                     Return GetRecurringTasksForSource(source, sourceId, 0)
                 ElseIf Session.GetCurrentUser.IsSubUser Then
                     Return GetRecurringTasksForSource(source, sourceId, SecurityManager.GetUserObjectOwner(Session.GetCurrentUser.SubUserOwnerId))
