@@ -180,7 +180,7 @@ namespace Task
                 }
             }
 
-            if (Task.UserId > 2)
+            if (Task.UserId > SolneZa.SDK.Security.SecurityManager.SystemAdminUserId)
             {
                 // Get the full name of the user that this task applies to
                 User TaskUser = new User();
