@@ -25,9 +25,9 @@ namespace SolneZa.Web.MVC.Settings.Controllers
             // Settings are loaded for the owner of the current user rather than the user, and
             // owner 2 is read as owner 1, so both share one mail configuration.
             var userId = SecurityManager.GetUserObjectOwner(SDK.Session.GetCurrentUser().UserId);
-                if (userId == 2)
+                if (userId == SecurityManager.SystemAdminUserId)
                 {
-                    userId = 1;
+                    userId = SecurityManager.SystemUserId;
                 }
             MailConfigModel model = new MailConfigModel();
             // The config fills an empty model, so the form shows the stored values of that owner.
@@ -43,9 +43,9 @@ namespace SolneZa.Web.MVC.Settings.Controllers
             // Uses the same owner mapping as the GET action, so the settings saved are the ones
             // the form showed.
             var userId = SecurityManager.GetUserObjectOwner(SDK.Session.GetCurrentUser().UserId);
-            if (userId == 2)
+            if (userId == SecurityManager.SystemAdminUserId)
             {
-                userId = 1;
+                userId = SecurityManager.SystemUserId;
             }
             MailConfig config = new MailConfig(userId);
             if (ModelState.IsValid)
@@ -69,9 +69,9 @@ namespace SolneZa.Web.MVC.Settings.Controllers
             // The test goes out through the config of the same owner the form edits, so it tests
             // the saved settings, not the ones still in the form.
             var userId = SecurityManager.GetUserObjectOwner(SDK.Session.GetCurrentUser().UserId);
-                if (userId == 2)
+                if (userId == SecurityManager.SystemAdminUserId)
                 {
-                    userId = 1;
+                    userId = SecurityManager.SystemUserId;
                 }
             var config = new MailConfig(userId);
 
