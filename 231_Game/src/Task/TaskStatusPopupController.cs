@@ -161,7 +161,7 @@ namespace Task
 
             // Security checks are skipped so the creator's name can be shown even when the viewer
             // has no rights on that user.
-            if (Task.CreatedBy > 2)
+            if (Task.CreatedBy > SolneZa.SDK.Security.SecurityManager.SystemAdminUserId)
             {
                 // Get the full name of the user who created this Task
                 User CreatedByUser = new User();
