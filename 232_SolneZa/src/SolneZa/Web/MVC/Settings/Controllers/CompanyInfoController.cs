@@ -18,8 +18,8 @@ namespace SolneZa.Web.MVC.Settings.Controllers
         public ActionResult _CompanyInfo()
         {
             var OwnerID = SolneZa.SDK.Security.SecurityManager.GetUserObjectOwner(SolneZa.SDK.Session.GetCurrentUser().UserId);
-            if (OwnerID == 2)
-                OwnerID = 1;
+            if (OwnerID == SolneZa.SDK.Security.SecurityManager.SystemAdminUserId)
+                OwnerID = SolneZa.SDK.Security.SecurityManager.SystemUserId;
             var ci = new SolneZa.SDK.Mail.CompanyInfo(OwnerID);
             var ciModel = new CompanyInfoModel();
             ci.PopulateModel(ciModel);
@@ -34,8 +34,8 @@ namespace SolneZa.Web.MVC.Settings.Controllers
             if (ModelState.IsValid)
             {
                 var OwnerID = SolneZa.SDK.Security.SecurityManager.GetUserObjectOwner(SolneZa.SDK.Session.GetCurrentUser().UserId);
-                if (OwnerID == 2)
-                    OwnerID = 1;
+                if (OwnerID == SolneZa.SDK.Security.SecurityManager.SystemAdminUserId)
+                    OwnerID = SolneZa.SDK.Security.SecurityManager.SystemUserId;
                 var ci = new SolneZa.SDK.Mail.CompanyInfo(OwnerID);
                 ci.PopulateFromModel(model);
                 ci.Save();
@@ -49,8 +49,8 @@ namespace SolneZa.Web.MVC.Settings.Controllers
         public ActionResult _EmailSettings()
         {
             var OwnerID = SolneZa.SDK.Security.SecurityManager.GetUserObjectOwner(SolneZa.SDK.Session.GetCurrentUser().UserId);
-            if (OwnerID == 2)
-                OwnerID = 1;
+            if (OwnerID == SolneZa.SDK.Security.SecurityManager.SystemAdminUserId)
+                OwnerID = SolneZa.SDK.Security.SecurityManager.SystemUserId;
             var ci = new SolneZa.SDK.Mail.CompanyInfo(OwnerID);
             var ciModel = new CompanyInfoModel();
             ci.PopulateModel(ciModel);

@@ -170,9 +170,9 @@ namespace SolneZa.Web.MVC.Settings.Extensions
         {
             StringBuilder stringBuilder = new StringBuilder();
             stringBuilder.AppendLine($"<strong>Created On: </strong> {objectBase.CreatedOn.ToString("G")}</br>");
-            stringBuilder.AppendLine($"<strong>Created By: </strong> {(objectBase.ModifiedBy > 2 ? new SolneZa.SDK.Objects.User(objectBase.CreatedBy).UserName : string.Empty)}</br>");
+            stringBuilder.AppendLine($"<strong>Created By: </strong> {(objectBase.ModifiedBy > SolneZa.SDK.Security.SecurityManager.SystemAdminUserId ? new SolneZa.SDK.Objects.User(objectBase.CreatedBy).UserName : string.Empty)}</br>");
             stringBuilder.AppendLine($"<strong>Modified On: </strong> {objectBase.ModifiedOn.ToString("G")}</br>");
-            stringBuilder.AppendLine($"<strong>Modified By: </strong> {(objectBase.ModifiedBy > 2 ? new SolneZa.SDK.Objects.User(objectBase.ModifiedBy).UserName : string.Empty)}</br>");
+            stringBuilder.AppendLine($"<strong>Modified By: </strong> {(objectBase.ModifiedBy > SolneZa.SDK.Security.SecurityManager.SystemAdminUserId ? new SolneZa.SDK.Objects.User(objectBase.ModifiedBy).UserName : string.Empty)}</br>");
 
             var tooltip = helper.Kendo().Tooltip();
             tooltip.For($"{forId}");
