@@ -807,17 +807,17 @@ Namespace SystemMonitor
             End Try
         End Function
 
-        Private Sub SendMailTemplates(scriptUtility As SDK.Scripting.ScriptUtility, owner As SDK.Objects.User, precog As Integer, userTemplate As String, adminTemplate As String, sendToOwner As Boolean)
+        Private Sub SendMailTemplates(scriptUtility As SDK.Scripting.ScriptUtility, owner As SDK.Objects.User, templateId As Integer, userTemplate As String, adminTemplate As String, sendToOwner As Boolean)
             Dim userMailTemplate As SDK.Objects.CustomMailTemplate = Nothing
             Dim adminMailTemplate As SDK.Objects.CustomMailTemplate = Nothing
 
             If Not String.IsNullOrEmpty(userTemplate) Or Not String.IsNullOrEmpty(adminTemplate) Then
-                Dim templates As SDK.Objects.ObjectList = SDK.Objects.CustomMailTemplate.GetCustomMailTemplatesBasedOnId(1, Constants.MODULE_ID, precog)
+                Dim templates As SDK.Objects.ObjectList = SDK.Objects.CustomMailTemplate.GetCustomMailTemplatesBasedOnId(1, Constants.MODULE_ID, templateId)
                 If Not String.IsNullOrEmpty(userTemplate) Then userMailTemplate = CType(templates.FindByUniqueKey(userTemplate), SDK.Objects.CustomMailTemplate)
                 If Not String.IsNullOrEmpty(adminTemplate) Then adminMailTemplate = CType(templates.FindByUniqueKey(adminTemplate), SDK.Objects.CustomMailTemplate)
             End If
 
-            If userMailTemplate Is Nothing Then userMailTemplate = New SDK.Objects.CustomMailTemplate(Constants.MODULE_ID, precog)
+            If userMailTemplate Is Nothing Then userMailTemplate = New SDK.Objects.CustomMailTemplate(Constants.MODULE_ID, templateId)
             Dim companyInfo As SDK.Mail.CompanyInfo = Nothing
 
             Dim template As SDK.Mail.MailTemplate = userMailTemplate.Template
