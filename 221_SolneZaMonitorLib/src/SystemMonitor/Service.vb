@@ -812,7 +812,7 @@ Namespace SystemMonitor
             Dim adminMailTemplate As SDK.Objects.CustomMailTemplate = Nothing
 
             If Not String.IsNullOrEmpty(userTemplate) Or Not String.IsNullOrEmpty(adminTemplate) Then
-                Dim templates As SDK.Objects.ObjectList = SDK.Objects.CustomMailTemplate.GetCustomMailTemplatesBasedOnId(1, Constants.MODULE_ID, templateId)
+                Dim templates As SDK.Objects.ObjectList = SDK.Objects.CustomMailTemplate.GetCustomMailTemplatesBasedOnId(SDK.Security.SecurityManager.SystemUserId, Constants.MODULE_ID, templateId)
                 If Not String.IsNullOrEmpty(userTemplate) Then userMailTemplate = CType(templates.FindByUniqueKey(userTemplate), SDK.Objects.CustomMailTemplate)
                 If Not String.IsNullOrEmpty(adminTemplate) Then adminMailTemplate = CType(templates.FindByUniqueKey(adminTemplate), SDK.Objects.CustomMailTemplate)
             End If
