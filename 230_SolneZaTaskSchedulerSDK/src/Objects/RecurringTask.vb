@@ -278,9 +278,9 @@ Namespace Objects
         Public Shared Function GetSelectedRecurringTask() As RecurringTask
             Dim PageLoadVariables As Hashtable = SolneZa.SDK.Utility.PageLoadVariables
             If PageLoadVariables("selectedECategory") Is Nothing Then
-                Dim eCategoryId As String = System.Web.HttpContext.Current.Request.QueryString("rtaskid")
-                If eCategoryId IsNot Nothing AndAlso IsNumeric(eCategoryId) Then
-                    PageLoadVariables("selectedECategory") = New RecurringTask(CInt(eCategoryId))
+                Dim recurringTaskId As String = System.Web.HttpContext.Current.Request.QueryString("rtaskid")
+                If recurringTaskId IsNot Nothing AndAlso IsNumeric(recurringTaskId) Then
+                    PageLoadVariables("selectedECategory") = New RecurringTask(CInt(recurringTaskId))
                     Return (CType(PageLoadVariables("selectedECategory"), RecurringTask))
                 End If
 
