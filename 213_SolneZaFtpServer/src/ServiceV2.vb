@@ -147,7 +147,7 @@ Public Class ServiceV2
             _ftpServer.RootDir = Nothing
             _ftpServer.AllowAnonymousAccess = False
 
-            _ftpServer.CaseInsensitive = IIf(SolneZa.SDK.Misc.Server.GetCurrentOperatingSystem() = SolneZa.SDK.Objects.OperatingSystem.Windows, True, False)
+            _ftpServer.CaseInsensitive = SolneZa.SDK.Misc.Server.GetCurrentOperatingSystem() = SolneZa.SDK.Objects.OperatingSystem.Windows
 
             ' On Windows, a configured "None" is replaced with Tls in _databaseArgs before it
             ' is read. Other systems always run without TLS, whatever the setting.

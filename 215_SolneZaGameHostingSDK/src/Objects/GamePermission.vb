@@ -16,7 +16,7 @@ Namespace Objects
         Sub New()
             ' Object lists are cached only in the web environment. PostSave and PostDelete clear
             ' that cache.
-            MyBase.EnableCacheForObjectList = CBool(IIf(SolneZa.SDK.Utility.IsWebEnvironment(), True, False))
+            MyBase.EnableCacheForObjectList = SolneZa.SDK.Utility.IsWebEnvironment()
             MyBase.UseApplicationDataField = False
             Me.TableName = "xpermissions"
             KeyColumns = "gameid,serviceid,userid,key".Split(","c)

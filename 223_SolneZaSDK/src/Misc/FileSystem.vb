@@ -233,9 +233,9 @@ Namespace Misc
 		''' </summary>
 		Public Shared Function IsValidPath(value As String, relativePath As Boolean, operatingSystem As OperatingSystem) As Boolean
 			If value Is Nothing Then
-				Return CBool(IIf(relativePath, True, False))
+				Return relativePath
 			ElseIf value.Equals(String.Empty) Then
-				Return CBool(IIf(relativePath, True, False))
+				Return relativePath
 			Else
 				' An absolute Windows path needs at least 3 characters, with ':' at index 1 and
 				' nowhere else. "C:\x" passes, while "C:" and "C:\a:b" fail.

@@ -669,7 +669,7 @@ Public Class SupportTicket
 
             If Not notificationTemplate.IsValid() Then Return
             Dim company As New CompanyInfo(template.UserId)
-            Dim message As MailMessage = su.ProcessDynamicMailTemplate(company, notificationTemplate, If(owner.OwnerId = SecurityManager.SystemUserId Or owner.OwnerId = SecurityManager.SystemAdminUserId, True, False))
+            Dim message As MailMessage = su.ProcessDynamicMailTemplate(company, notificationTemplate, owner.OwnerId = SecurityManager.SystemUserId Or owner.OwnerId = SecurityManager.SystemAdminUserId)
 
 
             Dim config As New MailConfig(OwnerId)

@@ -23,7 +23,7 @@ Namespace Remote.WebServices
                 If (serverId > 0) Then
                     Dim cachedServer As SolneZa.SDK.Objects.Server = SolneZa.SDK.Objects.Server.GetServerFromCache(serverId)
                     If (cachedServer IsNot Nothing AndAlso cachedServer.KeepAlive <> KeepAlive.UseGlobal) Then
-                        keepAliveStr = CBool(IIf(cachedServer.KeepAlive = KeepAlive.Enabled, True, False)).ToString()
+                        keepAliveStr = (cachedServer.KeepAlive = KeepAlive.Enabled).ToString()
                     End If
                 End If
             End If
