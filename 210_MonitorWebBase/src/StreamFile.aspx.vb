@@ -107,16 +107,18 @@ Partial Class StreamFile
                 _tail.NewHtmlLine = False
                 _tail.Pre = False
 
-                streamTimeSpan = PoolStopwatch.Elapsed
-                If streamTimeSpan.Hours > 3 Then
-                    PoolStopwatch.Restart()
-                    Writer.Clear()
-                End If
+                SyncLock Writer
+                    streamTimeSpan = PoolStopwatch.Elapsed
+                    If streamTimeSpan.Hours > 3 Then
+                        PoolStopwatch.Restart()
+                        Writer.Clear()
+                    End If
 
-                If Writer.Count > 0 Then
-                    _pythonInstance = Writer(0)
-                    Writer.RemoveAt(0)
-                End If
+                    If Writer.Count > 0 Then
+                        _pythonInstance = Writer(0)
+                        Writer.RemoveAt(0)
+                    End If
+                End SyncLock
 
                 If _pythonInstance Is Nothing And _pythonSupported Then
                     _pythonInstance = New PythonInstance(k.a(-1804160628), k.a(-1804160881))
@@ -191,9 +193,11 @@ Partial Class StreamFile
                 Response.Close()
             End If
         Finally
-            If _pythonInstance IsNot Nothing AndAlso Not Writer.Contains(_pythonInstance) Then
-                Writer.Add(_pythonInstance)
-            End If
+            SyncLock Writer
+                If _pythonInstance IsNot Nothing AndAlso Not Writer.Contains(_pythonInstance) Then
+                    Writer.Add(_pythonInstance)
+                End If
+            End SyncLock
         End Try
     End Sub
 
