@@ -3807,8 +3807,9 @@ Namespace Objects
         End Function
 
         ''' <summary>
-        ''' Throws when services reference this game; otherwise returns the base result. Delete
-        ''' calls this first, so these exceptions stop it before any child record is removed.
+        ''' Throws when services reference this game or another game uses it as a template;
+        ''' otherwise returns the base result. Delete calls this first, so these exceptions stop
+        ''' it before any child record is removed.
         ''' </summary>
         Protected Overrides Function PreDelete() As Boolean
             ' Make sure this isn't associated with any services
@@ -3820,9 +3821,9 @@ Namespace Objects
                 Dim dbman As SolneZa.Interfaces.Database.IDatabaseProvider = Me.GetDatabaseManager()
                 If dbman Is Nothing Then dbman = SolneZa.SDK.Database.DatabaseManager.CreateDatabaseManager()
                 Dim tables As New SolneZa.Interfaces.Database.TableList()
-                tables.Add("gsp_Services")
+                tables.Add("GameTemplates")
                 Dim where As New SolneZa.Interfaces.Database.WhereList()
-                where.Add("GameId", GameId)
+                where.Add("TemplateGameId", GameId)
                 If dbman.TableSelect(tables, where).Rows.Count > 0 Then
                     Throw New System.Exception(Resources.Objects.Game.Message_DeleteErrorTemplateInUse)
                 Else
