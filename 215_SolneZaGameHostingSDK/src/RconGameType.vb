@@ -10,8 +10,8 @@ Public Enum RCONGameType
     ''' </summary>
     Disabled = 0
     ''' <summary>
-    ''' Each value is set explicitly, so the order of these lines does not decide the number. 10 and
-    ''' 11 are unassigned, and a new member needs a number not already listed here.
+    ''' Each value is set explicitly, so the order of these lines does not decide the number. 11 is
+    ''' unassigned, and a new member needs a number not already listed here.
     ''' </summary>
     EnemyTerritory = 1
     CallOfDuty = 2
@@ -22,7 +22,7 @@ Public Enum RCONGameType
     ConditionZero = 7
     NaturalSelection = 8
     DayOfDefeat = 9
-    MOHPacificAssault = 14
+    MOHPacificAssault = 10
     SoldierOfFortuneII = 12
     CounterStrikeSource = 13
     Battlefield2 = 14

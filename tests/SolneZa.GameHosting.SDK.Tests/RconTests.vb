@@ -211,6 +211,16 @@ Public Class RconTests
         listener.Stop()
     End Sub
 
+    ''' <summary>
+    ''' The games page lists each game type by its name and number; each name is listed, so a game
+    ''' saved as Pacific Assault is not read back as Battlefield 2.
+    ''' </summary>
+    <Fact>
+    Public Sub GameTypes_EachNameIsListed()
+        Dim listed = [Enum].GetValues(GetType(RCONGameType)).Cast(Of RCONGameType)().Select(Function(type) type.ToString())
+        Assert.Equal([Enum].GetNames(GetType(RCONGameType)).OrderBy(Function(name) name), listed.OrderBy(Function(name) name))
+    End Sub
+
     ''' <summary>Source RCON packet: size, id, type, body, two NULs (little-endian).</summary>
     Private Shared Function ReadPacket(stream As Stream) As Tuple(Of Integer, Integer, String)
         Dim size As Integer = BitConverter.ToInt32(ReadExactly(stream, 4), 0)
