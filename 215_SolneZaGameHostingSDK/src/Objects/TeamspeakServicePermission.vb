@@ -104,8 +104,8 @@ Namespace Objects
                 Case UserType.User
                     If SolneZa.SDK.Security.SecurityManager.UserHasPermission(user, "ts_service", SolneZa.Interfaces.Security.AccessRight.Read) Then
                         If SolneZa.SDK.Utility.IsWebEnvironment() Then
-                            Dim selectedService = Service.GetSelectedService()
-                            Return True
+                            Dim selectedService = TeamSpeakService.GetSelectedTeamSpeakService()
+                            Return selectedService IsNot Nothing AndAlso selectedService.TeamSpeakId = TeamspeakId AndAlso selectedService.Port = Port AndAlso selectedService.UserId = user.UserId
                         Else
                             Return True
                         End If
