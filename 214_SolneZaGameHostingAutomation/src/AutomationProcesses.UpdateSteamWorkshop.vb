@@ -114,7 +114,7 @@ Partial Public Class AutomationProcesses
 
             ' A missing value gives 0. That turns off the per-attempt completion check and the
             ' size comparison after a direct download.
-            Dim fileSize As Long = CLng(GetDictionaryValue(fileDetails, "consumer_appid", 0))
+            Dim fileSize As Long = CLng(GetDictionaryValue(fileDetails, "file_size", 0))
 
             Dim serverFiles As New List(Of String)()
 
