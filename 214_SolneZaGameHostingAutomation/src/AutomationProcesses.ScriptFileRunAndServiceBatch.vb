@@ -19,9 +19,9 @@ Partial Public Class AutomationProcesses
 				Case SolneZa.SDK.Objects.OperatingSystem.Windows
 					' The script path is quoted inside the command, and the whole command is
 					' quoted again in Arguments, so a path with spaces stays one argument.
-					Me.Context.ScriptUtility.ScriptEngineManager.SetScript("RunCommand", String.Format("<UseShellExecute>true</UseShellExecute>" & vbCrLf & "       							<Path>{0}</Path>" & vbCrLf & "       							<Arguments>""{1}""</Arguments>" & vbCrLf & "       							<WorkingDirectory>{2}</WorkingDirectory>", Me.ProgramPath, String.Format("cmd /c ""{0}""", IO.Path.Combine(Me.ScriptDirectory, scriptFileName)), IO.Path.Combine(Me.ScriptDirectory, scriptFileName)), Me.Context.Credentials)
+					Me.Context.ScriptUtility.ScriptEngineManager.SetScript("RunCommand", String.Format("<UseShellExecute>true</UseShellExecute>" & vbCrLf & "       							<Path>{0}</Path>" & vbCrLf & "       							<Arguments>""{1}""</Arguments>" & vbCrLf & "       							<WorkingDirectory>{2}</WorkingDirectory>", Me.ProgramPath, String.Format("cmd /c ""{0}""", IO.Path.Combine(Me.ScriptDirectory, scriptFileName)), Me.ScriptDirectory), Me.Context.Credentials)
 				Case SolneZa.SDK.Objects.OperatingSystem.Linux
-					Me.Context.ScriptUtility.ScriptEngineManager.SetScript("RunCommand", String.Format("<UseShellExecute>true</UseShellExecute>" & vbCrLf & "       							<Path>{0}</Path>" & vbCrLf & "       							<Arguments>""{1}""</Arguments>" & vbCrLf & "       							<WorkingDirectory>{2}</WorkingDirectory>", Me.ProgramPath, String.Format("/bin/bash ""{0}""", IO.Path.Combine(Me.ScriptDirectory, scriptFileName)), IO.Path.Combine(Me.ScriptDirectory, scriptFileName)), Me.Context.Credentials)
+					Me.Context.ScriptUtility.ScriptEngineManager.SetScript("RunCommand", String.Format("<UseShellExecute>true</UseShellExecute>" & vbCrLf & "       							<Path>{0}</Path>" & vbCrLf & "       							<Arguments>""{1}""</Arguments>" & vbCrLf & "       							<WorkingDirectory>{2}</WorkingDirectory>", Me.ProgramPath, String.Format("/bin/bash ""{0}""", IO.Path.Combine(Me.ScriptDirectory, scriptFileName)), Me.ScriptDirectory), Me.Context.Credentials)
 				Case Else
 					Throw New NotImplementedException(Me.Context.Automation._server.OperatingSystem.ToString)
 			End Select
