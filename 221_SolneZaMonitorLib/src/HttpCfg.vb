@@ -150,9 +150,9 @@ Friend NotInheritable Class HttpCfg
                     End If
                 End If
 
-                ' Tokens failing the port check are removed whatever their id. The same Process
+                ' A token of this id that failed the check above is removed. The same Process
                 ' object is reused with new arguments.
-                If Not VerifyUncIPPort(thumbPrint, ln) Then
+                If Regex.IsMatch(ln, String.Format("^.*ipserverid ({0})[^0-9]*$", iPServerId), options) AndAlso Not VerifyUncIPPort(thumbPrint, ln) Then
                     ' The removal argument is the token with "}" stripped and any "-ipport "
                     ' prefix dropped.
                     httpCfgList.StartInfo.Arguments = "httpcfg remove " & l.Split(CChar(vbLf))(0).Replace("-ipport ", "")

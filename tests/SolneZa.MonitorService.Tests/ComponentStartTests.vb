@@ -11,7 +11,7 @@ Public Class ComponentStartTests
 
     Private Const ModuleId As String = "{E8EE0EB0-429C-4095-BA19-C583A92B35DC}"
     ' One set of settings for the class: the log provider keeps the log folder it first sees.
-    Private Shared ReadOnly Logs As String = ScriptedDatabase.Install()
+    Friend Shared ReadOnly Logs As String = ScriptedDatabase.Install()
 
     Public Sub New()
         MonitorConfiguration.ThisServerId = 1
