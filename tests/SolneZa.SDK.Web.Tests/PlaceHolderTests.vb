@@ -1,3 +1,4 @@
+Imports System.Web
 Imports System.Web.UI
 Imports Xunit
 
@@ -52,6 +53,26 @@ Public Class PlaceHolderTests
         holder.Flags = Access.Write
         Assert.False(CType(holder.FindControl("access_chk_0"), SolneZa.SDK.Web.UI.CheckBox).Checked)
         Assert.Equal(CLng(Access.Write), holder.Flags)
+    End Sub
+
+    ''' <summary>
+    ''' A visitor who is not signed in holds no group permissions, so a placeholder that requires
+    ''' some is hidden on load.
+    ''' </summary>
+    <Fact>
+    Public Sub PlaceHolderThatRequiresPermissionsIsHiddenFromAnAnonymousVisitor()
+        SolneZa.SDK.Utility.AppSettings = New Collections.Specialized.NameValueCollection()
+        HttpContext.Current = New HttpContext(New HttpRequest("default.aspx", "http://localhost/default.aspx", String.Empty), New HttpResponse(New IO.StringWriter()))
+        Try
+            Dim holder As New SolneZa.SDK.Web.UI.PlaceHolder()
+            holder.RequiredPermissions = "({07405876-e8c2-4b24-a774-4ef57f596384,0,8})"
+
+            GetType(Control).GetMethod("OnLoad", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(holder, {EventArgs.Empty})
+
+            Assert.False(holder.Visible)
+        Finally
+            HttpContext.Current = Nothing
+        End Try
     End Sub
 
 End Class

@@ -140,12 +140,12 @@ Namespace UI
                 End If
             End If
 
-            ' Permissions only ever narrow visibility. Anonymous requests, hidden placeholders and
-            ' an empty group list all leave Visible unchanged.
-            If SolneZa.SDK.Session.IsAuthenticated() And Visible Then
+            ' Permissions only ever narrow visibility. Hidden placeholders and an empty group list
+            ' leave Visible unchanged; anonymous requests hold no group permissions.
+            If Visible Then
                 Dim permString As New SolneZa.SDK.Security.PermissionsParser(Me.RequiredPermissions)
                 If permString.Groups.Length > 0 Then
-                    Visible = SolneZa.SDK.Security.SecurityManager.UserHasGroupPermissions(SolneZa.SDK.Session.GetCurrentUser(), permString.Groups)
+                    Visible = SolneZa.SDK.Session.IsAuthenticated() AndAlso SolneZa.SDK.Security.SecurityManager.UserHasGroupPermissions(SolneZa.SDK.Session.GetCurrentUser(), permString.Groups)
                 End If
             End If
         End Sub
