@@ -26,7 +26,7 @@ Public Class AdsCaptchaAPI
     ''' <param name="responseValue">The response that was submitted in ads_captcha_response_{captchaId}.</param>
     ''' <param name="remoteAddress">The IP address of the remote client.</param>
     Public Shared Function ValidateCaptcha(captchaId As Integer, privateKey As String, challengeValue As String, responseValue As String, remoteAddress As String) As String
-        Dim apiUrl As String = "http://api.solneza.com/v1/captcha/validate"
+        Dim apiUrl As String = "https://api.solneza.com/v1/captcha/validate"
         Dim vsDataString As String = "cid=" & captchaId & "&k=" & WebUtility.UrlEncode(privateKey) & "&challenge=" & WebUtility.UrlEncode(challengeValue) & "&response=" & WebUtility.UrlEncode(responseValue) & "&remoteaddr=" & WebUtility.UrlEncode(remoteAddress)
 
         Return GetResponse(apiUrl, vsDataString)
