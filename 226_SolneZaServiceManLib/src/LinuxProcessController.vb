@@ -320,8 +320,10 @@ Public Class LinuxProcessController
 		Dim doCleanup As Boolean = False
 
 		' This marker stays in place until Stop deletes it. While it exists, RecoverProcess does
-		' not look up the pid by IP and port.
-		File.Create(String.Format("/tmp/.{0}.starting", Me.ServiceId)).Close()
+		' not look up the pid by IP and port. Whatever is at the path is removed and the marker
+		' made new, so a link placed there is not followed.
+		File.Delete(String.Format("/tmp/.{0}.starting", Me.ServiceId))
+		File.Open(String.Format("/tmp/.{0}.starting", Me.ServiceId), FileMode.CreateNew).Close()
 
 		Try
 			Me.ReloadConfig()
