@@ -1587,7 +1587,16 @@ namespace Weldatia.Net
             {
                 string[] parts = parms.Split(new char[] {','});
 
-                _passiveAddress = IPAddress.Parse(parts[0]+ global::N.a(-1498508071) + parts[1] + global::N.a(-1498508071) + parts[2] + global::N.a(-1498508071) + parts[3]);
+                IPAddress address = IPAddress.Parse(parts[0]+ global::N.a(-1498508071) + parts[1] + global::N.a(-1498508071) + parts[2] + global::N.a(-1498508071) + parts[3]);
+                IPAddress client = RemoteEndPoint.Address;
+                // Data connections go only to the client of this control connection.
+                if (!address.Equals(client.IsIPv4MappedToIPv6 ? client.MapToIPv4() : client))
+                {
+                    SendText((string)_server.ReplyStrings[501]);
+                    return;
+                }
+
+                _passiveAddress = address;
                 _passivePort = (Convert.ToInt32(parts[4]) << 8 ) + Convert.ToInt32(parts[5]);
                 SendText(global::N.a(-1498508095));
             }
