@@ -174,3 +174,29 @@ Public Class CompressionTests
     End Sub
 
 End Class
+
+Public Class MonitorCredentialTests
+
+    Private Class LinuxServer
+        Inherits Objects.Server
+
+        Public Sub New()
+            SetValue("IP", "127.0.0.1")
+            SetValue("MonitorLogin", "monitor")
+            SetValue("MonitorPassword", Encryption.EncryptString128Bit("s3cret"))
+            OperatingSystem = Objects.OperatingSystem.Linux
+        End Sub
+    End Class
+
+    <Fact>
+    Public Sub MonitorServiceOfALinuxServerGetsTheLoginAsCredentialsNotInTheUrl()
+        RecordingDatabase.Install()
+        Dim service As New SolneZa.SDK.Web.References.ServerUtilities.ServerUtilities()
+        Remote.WebServices.WebServiceManager.Configure(New LinuxServer(), service)
+        Assert.Equal(String.Empty, New Uri(service.Url).Query)
+        Dim credential = DirectCast(service.Credentials, Net.NetworkCredential)
+        Assert.Equal("monitor", credential.UserName)
+        Assert.Equal("s3cret", credential.Password)
+    End Sub
+
+End Class

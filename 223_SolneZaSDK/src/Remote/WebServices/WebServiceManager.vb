@@ -137,7 +137,6 @@ Namespace Remote.WebServices
                 If (String.IsNullOrEmpty(serverUri.Query) = False) Then
                     serverUri.Query = serverUri.Query.TrimStart("?") + "&auth=basic"
                 End If
-                serverUri.Query = serverUri.Query.TrimStart("?") + String.Format("{0}", String.Format("Authorization: Basic {0}", Convert.ToBase64String(System.Text.Encoding.Default.GetBytes(String.Format("{0}:{1}", server.MonitorLogin, server.MonitorPassword)))))
             End If
 
             webService.Url = serverUri.Uri.ToString()
