@@ -188,6 +188,18 @@ Public Class MonitorCredentialTests
         End Sub
     End Class
 
+    Private Class MasterClient
+        Inherits RecordingDatabase
+
+        Public Sub New()
+            MyBase.New(True)
+        End Sub
+
+        Public Sub Run(sql As String)
+            ExecuteSqlWithWebService(sql)
+        End Sub
+    End Class
+
     <Fact>
     Public Sub MonitorServiceOfALinuxServerGetsTheLoginAsCredentialsNotInTheUrl()
         RecordingDatabase.Install()
@@ -197,6 +209,31 @@ Public Class MonitorCredentialTests
         Dim credential = DirectCast(service.Credentials, Net.NetworkCredential)
         Assert.Equal("monitor", credential.UserName)
         Assert.Equal("s3cret", credential.Password)
+    End Sub
+
+    <Fact>
+    Public Sub MasterWebServiceGetsTheLoginInTheAuthorizationHeaderNotInTheUrl()
+        RecordingDatabase.Install()
+        SolneZa.SDK.Utility.AppSettings("IsDebugSqlEnabledFromWebConfig") = "false"
+        Dim free As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        free.Start()
+        Dim port As Integer = DirectCast(free.LocalEndpoint, Net.IPEndPoint).Port
+        free.Stop()
+        ' The monitor's web server (233) takes the basic login from the Authorization header, as this listener does.
+        Using listener As New Net.HttpListener()
+            listener.Prefixes.Add(String.Format("http://127.0.0.1:{0}/", port))
+            listener.AuthenticationSchemes = Net.AuthenticationSchemes.Basic
+            listener.Start()
+            Dim request = listener.GetContextAsync()
+            Dim client As New MasterClient() With {.MasterWebServiceUrl = New Uri(String.Format("http://monitor:s3cret@127.0.0.1:{0}/Monitor/Standard/ServerUtilities.asmx", port))}
+            Dim sqlCall = Threading.Tasks.Task.Run(Sub() client.Run("SELECT 1"))
+            Assert.True(request.Wait(30000))
+            request.Result.Response.StatusCode = 500
+            request.Result.Response.Close()
+            Assert.ThrowsAny(Of Exception)(Sub() sqlCall.Wait())
+            Assert.Equal(String.Empty, request.Result.Request.Url.Query)
+            Assert.Equal("s3cret", DirectCast(request.Result.User.Identity, Net.HttpListenerBasicIdentity).Password)
+        End Using
     End Sub
 
 End Class

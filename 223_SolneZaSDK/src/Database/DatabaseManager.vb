@@ -620,9 +620,6 @@ Namespace Database
             Dim server = New OfflineServerUtilities
             server.Url = String.Format("{0}", MasterWebServiceUrl.ToString()).Replace(
                                             String.Format("{0}@", MasterWebServiceUrl.UserInfo), String.Empty)
-            server.Url = String.Format("{0}?auth={1}", server.Url,
-                                       Convert.ToBase64String(
-                                       System.Text.Encoding.Default.GetBytes(MasterWebServiceUrl.UserInfo)))
 
             server.Credentials = New Net.NetworkCredential(MasterWebServiceUrl.UserInfo.Split(":"c)(0),
                                                            MasterWebServiceUrl.UserInfo.Split(":"c)(1))
