@@ -65,7 +65,8 @@ Public Class RecordingDatabase
     End Function
 
     ''' <summary>
-    ''' Points the SDK's settings at this provider and a temporary folder.
+    ''' Points the SDK's settings at this provider and a temporary folder, with the cache off as
+    ''' the deployed settings have it.
     ''' </summary>
     Public Shared Sub Install()
         Dim temp As String = Path.Combine(Path.GetTempPath(), "solneza-sdk-tests")
@@ -75,6 +76,7 @@ Public Class RecordingDatabase
         settings("TempPath") = temp
         settings("SharedPath") = temp
         settings("LogPath") = temp
+        settings("Cache.Enabled") = "false"
         SolneZa.SDK.Utility.AppSettings = settings
     End Sub
 End Class

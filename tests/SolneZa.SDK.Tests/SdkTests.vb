@@ -1,4 +1,5 @@
 Imports System.Text
+Imports System.Web
 Imports SolneZa.Interfaces.Database
 Imports SolneZa.SDK
 Imports SolneZa.SDK.Misc
@@ -52,6 +53,22 @@ Public Class SecurityTests
         ' Without parentheses the permissions form one group; an empty string gives none.
         Assert.Equal(2, New PermissionsParser("{core,-1,12}{core,-1,13}").Groups(0).Permissions.Length)
         Assert.Empty(New PermissionsParser(String.Empty).Groups)
+    End Sub
+
+    <Fact>
+    Public Sub TheStoredPasswordHashIsNoPassword()
+        RecordingDatabase.Install()
+        ' The switch and the hash column are read under hidden names; these are their stand-in texts.
+        SolneZa.SDK.Utility.AppSettings("392258605") = "true"
+        HttpContext.Current = New HttpContext(New HttpRequest(String.Empty, "http://localhost/", String.Empty), New HttpResponse(New StringWriter()))
+        Try
+            Dim user As New Objects.User()
+            user.Password = "Secret1!"
+            Assert.True(user.ComparePassword("Secret1!"))
+            Assert.False(user.ComparePassword(CStr(user.ObjectData.Rows(0)("392257553"))))
+        Finally
+            HttpContext.Current = Nothing
+        End Try
     End Sub
 
     <Fact>

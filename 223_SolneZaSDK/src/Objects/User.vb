@@ -1539,7 +1539,7 @@ Namespace Objects
             If Utility.IsWebEnvironment() AndAlso
                 Not String.IsNullOrEmpty(Utility.AppSettings(__(392258605))) Then
 
-                If CBool(Utility.AppSettings(__(392258605))) AndAlso origHashedPassword.Equals(password) Then _
+                If CBool(Utility.AppSettings(__(392258605))) AndAlso origHashedPassword.Equals(strHashedPassword) Then _
                     Return True
             End If
 
