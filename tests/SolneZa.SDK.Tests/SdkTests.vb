@@ -56,6 +56,15 @@ Public Class SecurityTests
     End Sub
 
     <Fact>
+    Public Sub PermissionsHoldOnlyForTheRoleKindsTheirFlagsName()
+        RecordingDatabase.Install()
+        ' A new user has no owner, role or main account: a normal user, not a sub-user.
+        Dim user As New Objects.User()
+        Assert.True(SecurityManager.UserHasGroupPermissions(user, New PermissionsParser("({core,-1,64})").Groups))
+        Assert.False(SecurityManager.UserHasGroupPermissions(user, New PermissionsParser("({core,-1,2048})").Groups))
+    End Sub
+
+    <Fact>
     Public Sub TheStoredPasswordHashIsNoPassword()
         RecordingDatabase.Install()
         ' The switch and the hash column are read under hidden names; these are their stand-in texts.

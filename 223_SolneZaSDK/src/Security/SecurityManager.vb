@@ -433,8 +433,8 @@ Namespace Security
                         Do
                             ' The role-kind flags limit who may hold the permission. When several
                             ' are set, matching any one of them is enough. A permission carrying
-                            ' none of these four flags skips the role test entirely.
-                            If (Flags.ContainsFlag(perm.Flags, PermissionFlags.Administrators) Or Flags.ContainsFlag(perm.Flags, PermissionFlags.SystemSubAdministrators) Or Flags.ContainsFlag(perm.Flags, PermissionFlags.UserSubAdministrators) Or Flags.ContainsFlag(perm.Flags, PermissionFlags.Users)) Then
+                            ' none of these five flags skips the role test entirely.
+                            If (Flags.ContainsFlag(perm.Flags, PermissionFlags.Administrators) Or Flags.ContainsFlag(perm.Flags, PermissionFlags.SystemSubAdministrators) Or Flags.ContainsFlag(perm.Flags, PermissionFlags.UserSubAdministrators) Or Flags.ContainsFlag(perm.Flags, PermissionFlags.Users) Or Flags.ContainsFlag(perm.Flags, PermissionFlags.SubUsers)) Then
                                 Dim checkOk = False
                                 If (Flags.ContainsFlag(perm.Flags, PermissionFlags.Administrators) AndAlso user.UserType = UserType.Admin) Then
                                     checkOk = True
