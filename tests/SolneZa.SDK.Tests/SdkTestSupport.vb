@@ -2,20 +2,22 @@ Imports SolneZa.Interfaces.Database
 Imports SolneZa.SDK.Database
 
 ''' <summary>
-''' A database provider for the tests: it records the SQL it is given and answers every query
-''' with an empty table; values are quoted by doubling single quotes.
+''' A database provider for the tests: it records the SQL it is given and answers a query with
+''' the table Answer gives for it, else with an empty table; values are quoted by doubling single
+''' quotes.
 ''' </summary>
 Public Class RecordingDatabase
     Inherits DatabaseManager
 
     Public Shared ReadOnly Statements As New List(Of String)
+    Public Shared Answer As Func(Of String, DataTable)
 
     Public Sub New(autoDisconnect As Boolean)
     End Sub
 
     Public Overrides Function Execute(sql As String) As DataTable
         Statements.Add(sql)
-        Return New DataTable()
+        Return If(Answer?.Invoke(sql), New DataTable())
     End Function
 
     Public Overrides Function ExecuteNonQuery(sql As String) As Integer

@@ -65,6 +65,24 @@ Public Class SecurityTests
     End Sub
 
     <Fact>
+    Public Sub AModuleSecurityClassRefusalEndsItsGroup()
+        RecordingDatabase.Install()
+        Dim modules As New DataTable()
+        modules.Columns.Add("ModuleId")
+        modules.Columns.Add("NameSpace")
+        modules.Rows.Add("support", GetType(Support.SDK.Security.SupportSecurity).AssemblyQualifiedName)
+        RecordingDatabase.Answer = Function(sql) If(sql.Contains("gsp_Modules"), modules.Copy(), Nothing)
+        Try
+            ' The support module refuses its custom flag 4 (ticket view of sub-users) to a normal user.
+            Dim user As New Objects.User()
+            Assert.False(SecurityManager.UserHasGroupPermissions(user, New PermissionsParser("({support,-1,0,4}{core,-1,0})").Groups))
+            Assert.True(SecurityManager.UserHasGroupPermissions(user, New PermissionsParser("({support,-1,512,4}{core,-1,0})").Groups))
+        Finally
+            RecordingDatabase.Answer = Nothing
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub TheStoredPasswordHashIsNoPassword()
         RecordingDatabase.Install()
         ' The switch and the hash column are read under hidden names; these are their stand-in texts.

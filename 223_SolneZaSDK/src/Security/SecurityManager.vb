@@ -556,13 +556,14 @@ Namespace Security
                                     End If
                                 End If
 
-                                ' A permission without PermissionIsNegated that gets here goes
-                                ' straight to the next permission, skipping the negation step and
-                                ' the early stop below. A negated one falls out of the loop and is
+                                ' A permission without PermissionIsNegated that still holds here
+                                ' goes straight to the next permission, skipping the negation step
+                                ' and the early stop below; one the security class refused reaches
+                                ' the early stop. A negated one falls out of the loop and is
                                 ' inverted, so for it every failed check above becomes a pass. For
                                 ' example, a negated ImplicitUser permission with no selected user
                                 ' passes.
-                                If Not Flags.ContainsFlag(perm.Flags, PermissionFlags.Negation) Then Continue For
+                                If Not Flags.ContainsFlag(perm.Flags, PermissionFlags.Negation) AndAlso hasInGroup Then Continue For
                             End If
                         Loop While False
                         'if the permission is negated...
