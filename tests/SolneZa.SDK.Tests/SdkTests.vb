@@ -114,6 +114,30 @@ Public Class SecurityTests
 
 End Class
 
+Public Class MailTemplateTests
+
+    <Fact>
+    Public Sub AnAccountsTemplatesAreReadUnderItsOwner()
+        RecordingDatabase.Install()
+        ' User 7, a sub admin of user 5; its columns are read under hidden names, given here under
+        ' their stand-in texts (user id, owner id, role id, the role's sub admin mark).
+        Dim users As New DataTable()
+        For Each column In {"392290164", "392269636", "392269716", "392269741"}
+            users.Columns.Add(column, GetType(Integer))
+        Next
+        users.Rows.Add(7, 5, 3, 1)
+        RecordingDatabase.Answer = Function(sql) If(sql.Contains("392265558"), users.Copy(), Nothing)
+        RecordingDatabase.Statements.Clear()
+        Try
+            Objects.CustomMailTemplate.GetCustomMailTemplatesBasedOnId(7, Nothing, -1)
+        Finally
+            RecordingDatabase.Answer = Nothing
+        End Try
+        Assert.Contains("UserId=5", RecordingDatabase.Statements.Last())
+    End Sub
+
+End Class
+
 Public Class DatabaseManagerTests
 
     <Fact>

@@ -424,8 +424,7 @@ Public Class CustomMailTemplate
     End Function
 
     Public Shared Function GetCustomMailTemplatesBasedOnId(ownerId As Integer, moduleId As String, baseTemplateId As Integer) As ObjectList
-        If ownerId <> 1 AndAlso ownerId = 2 Then
-            ownerId = 1
+        If ownerId <> 1 AndAlso ownerId <> 2 Then
             ' Security checks are skipped only while the owner user loads. Finally restores the
             ' earlier setting even if the load throws.
             Dim oldSkip = GlobalSkipSecurityCheck
