@@ -142,7 +142,8 @@ Friend NotInheritable Class HttpCfg
                 Dim options As RegexOptions = RegexOptions.IgnoreCase Or RegexOptions.Multiline
                 ' An entry counts for this id only if no further digits follow "ipserverid N", so
                 ' id 1 does not match 12.
-                If Regex.IsMatch(ln, String.Format("^.*ipserverid ({0})[^0-9]*$", iPServerId), options) Then
+                Dim ofThisServer As Boolean = Regex.IsMatch(ln, String.Format("^.*ipserverid ({0})[^0-9]*$", iPServerId), options)
+                If ofThisServer Then
                     ' The first match stops the scan and leaves later tokens untouched.
                     If VerifyUncIPPort(thumbPrint, ln) OrElse Regex.IsMatch(ln, String.Format("{0}", thumbPrint), options) Then
                         blnBind = True
@@ -152,7 +153,7 @@ Friend NotInheritable Class HttpCfg
 
                 ' A token of this id that failed the check above is removed. The same Process
                 ' object is reused with new arguments.
-                If Regex.IsMatch(ln, String.Format("^.*ipserverid ({0})[^0-9]*$", iPServerId), options) AndAlso Not VerifyUncIPPort(thumbPrint, ln) Then
+                If ofThisServer Then
                     ' The removal argument is the token with "}" stripped and any "-ipport "
                     ' prefix dropped.
                     httpCfgList.StartInfo.Arguments = "httpcfg remove " & l.Split(CChar(vbLf))(0).Replace("-ipport ", "")
