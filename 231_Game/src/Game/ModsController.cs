@@ -377,7 +377,7 @@ namespace Game
                 throw new ClientException(SolneZa.SDK.Resources.GlobalMessages.Message_AccessDenied);
             }
 
-            var hasUninstallScripts = !mod.Scripts.Cast<GameScript>().Any(x => x.ServiceEvent == ServiceEvent.AfterModUninstall || x.ServiceEvent == ServiceEvent.BeforeModUninstall);
+            var hasUninstallScripts = mod.Scripts.Cast<GameScript>().Any(x => x.ServiceEvent == ServiceEvent.AfterModUninstall || x.ServiceEvent == ServiceEvent.BeforeModUninstall);
 
             if (((bool)service.CustomFields["__TCA:PROCESSING"]) || (service.StatusFromDb.ServiceStatus == SolneZa.Interfaces.Server.ServiceStatus.Unknown))
             {
