@@ -257,11 +257,11 @@ namespace SolneZa.SDK.Scripting.Engines
 
             // Query Database
             var dataTable = database.Execute(gameId > 0 ?
-                $"SELECT * FROM ScriptInfo WHERE ScriptInfo_ID = {scriptId} AND (ScriptInfo_ID = -1 OR ScriptInfo_GameId = {gameId})" :
+                $"SELECT * FROM ScriptInfo WHERE ScriptInfo_ID = {scriptId} AND (ScriptInfo_GameId = -1 OR ScriptInfo_GameId = {gameId})" :
                 $"SELECT * FROM ScriptInfo WHERE ScriptInfo_ID = {scriptId} AND ScriptInfo_GameId = -1");
             // No row means the id is not found within the scope chosen above. With a positive
-            // gameId, that scope is the given game. Otherwise it is only scripts stored with game
-            // id -1.
+            // gameId, that scope is the given game and the scripts stored with game id -1.
+            // Otherwise it is only scripts stored with game id -1.
             if (dataTable.Rows.Count == 0)
             {
                 throw new Exception("Unable to find script with ID");
