@@ -398,8 +398,9 @@ Public Class ServerUtilities
 
             If ds IsNot Nothing AndAlso ds.Tables.Count > 0 Then
                 Dim dtRes As DataTable = ds.Tables(0)
-                dtRes.Columns.Add(New DataColumn("ShortDescription", GetType(String), "TextUnit(ReleaseDescription,100)"))
+                dtRes.Columns.Add(New DataColumn("ShortDescription", GetType(String)))
                 For counter = 0 To dtRes.Rows.Count - 1
+                    dtRes.Rows(counter)("ShortDescription") = Left(dtRes.Rows(counter)("ReleaseDescription").ToString, 100)
                     dtRes.Rows(counter)("ReleaseDescription") = String.Format("<div style='width:525px;'>{0}</div>", dtRes.Rows(counter)("ReleaseDescription"))
                 Next
                 If dtRes.Rows.Count > 0 Then
