@@ -166,8 +166,8 @@ Namespace Objects
         ''' <param name="key">The key/column name to read.</param>
         ''' <returns>The value for the requested key/column name.</returns>
         Private Function GetCustomValue(key As String) As Object
-            If key.StartsWith("AppData") Then
-                Return key.Split(":"c)(1)
+            If key.StartsWith("AppData:") Then
+                Return GetCustomValue(Nothing, key.Substring("AppData:".Length))
             Else
                 Return GetCustomValue(Nothing, key)
             End If
@@ -179,7 +179,8 @@ Namespace Objects
         ''' <param name="key">The key/column name to save.</param>
         ''' <param name="value">The value to set for the key/column name.</param>
         Private Sub SetCustomValue(key As String, value As Object)
-            ' A single key always targets the top-level app_data set.
+            ' A single key always targets the top-level app_data set; "AppData:name" names the entry name.
+            If key.StartsWith("AppData:") Then key = key.Substring("AppData:".Length)
             SetCustomValue(Nothing, key, value)
         End Sub
 
