@@ -22,7 +22,7 @@ Namespace Security
         SubAdminEditMyUserRoles
         SubAdminCreateMyUserRoles
         SubAdminDeleteMyUserRoles
-        SubAdminViewServerSettings = 1
+        SubAdminViewServerSettings = 26
         SubAdminServerResources = 22
         SubAdminEditServerSettings = 28
         SubAdminViewIps = 29
