@@ -151,6 +151,18 @@ Public Class DatabaseManagerTests
         Assert.Contains("name='O''Brien'", sql)
     End Sub
 
+    <Fact>
+    Public Sub AWhereGroupJoinsItsListsWithItsOperator()
+        RecordingDatabase.Statements.Clear()
+        Dim group As New WhereGroup(New WhereList("name", "ann"))
+        group.Add(New WhereList("UserId", 5))
+        group.Operator = WhereOperator.Or
+        Using db As New RecordingDatabase(True)
+            db.TableSelect(New TableList("users"), New WhereGroups(group))
+        End Using
+        Assert.EndsWith(" WHERE ((name='ann') OR (UserId=5))", RecordingDatabase.Statements.Single())
+    End Sub
+
 End Class
 
 Public Class TextTests

@@ -1708,7 +1708,7 @@ Namespace Database
 
             If whereGroup.Count > 1 Then sbWhere.Append("(")
             For intWhereCount = 0 To whereGroup.Count - 1
-                If intWhereCount > 0 And whereGroup(intWhereCount).Count > 1 Then
+                If intWhereCount > 0 And whereGroup(intWhereCount).Count > 0 Then
                     sbWhere.AppendFormat(" {0} ", whereGroup.Operator.ToString.ToUpper)
                 End If
                 BuildWhere(sbWhere, whereGroup(intWhereCount))
