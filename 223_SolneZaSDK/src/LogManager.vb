@@ -256,9 +256,7 @@ Public Class LogManager
 						If (args(i) Is Nothing) Then
 							currentParam = "NULL"
 						Else
-							' CStr needs a value convertible to String. Other types throw
-							' here, before anything is logged.
-							currentParam = CStr(args(i))
+							currentParam = args(i).ToString()
 						End If
 						If (String.IsNullOrEmpty(paramMessages)) Then
 							paramMessages = currentParam
