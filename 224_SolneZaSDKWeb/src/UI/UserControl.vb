@@ -117,12 +117,13 @@ Namespace UI
         Public Overridable Property ParentUserControl As UserControl
             Get
                 ' Cached after the first lookup. LoadDynamicControls sets this on each dynamic
-                ' control.
+                ' control. The walk starts at the parent, so the nearest enclosing user control is
+                ' found, not this one.
                 If Not _ParentUserControl Is Nothing Then
                     Return _ParentUserControl
                 End If
 
-                Dim ctrl As Control = Me
+                Dim ctrl As Control = Me.Parent
                 Do
                     Try
                         _ParentUserControl = CType(ctrl, UserControl)
