@@ -26,8 +26,8 @@ Namespace Global.SolneZa.GameHosting.SDK.Web.MVC
     End Class
 
     Public NotInheritable Class CacheKeys
-        ''' <summary>Service id, creation time, module id, page id, user id, game id.</summary>
-        Public Const ServicePageIcons As String = "ServicePageIcons_{0}_{1}_{2}_{3}_{4}_{5}"
+        ''' <summary>Service id, creation time, module id, page id, user id, game id, session id.</summary>
+        Public Const ServicePageIcons As String = "ServicePageIcons_{0}_{1}_{2}_{3}_{4}_{5}_{6}"
         ''' <summary>The numbered custom field of a server or datacenter (1 to 15).</summary>
         Public Const ReplaceTableProperty As String = "CustomField{0}"
         Public Const ReplaceTableProperty_Server As String = "Server.CustomField{0}"

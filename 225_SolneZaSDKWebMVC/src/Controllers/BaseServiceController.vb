@@ -67,9 +67,9 @@ Namespace Controllers
       ' A selected service is required here. svc is used without a Nothing check.
       Dim svc As Service = Service.GetSelectedService()
       ' The key includes the user id, so icons filtered by one user's permissions are never
-      ' returned to another user. Colons in CreatedOn are turned into dashes before going into the
-      ' key.
-      Dim cacheKey As String = String.Format(CacheKeys.ServicePageIcons, svc.ServiceId, svc.CreatedOn.ToString().Replace(":"c, "-"c), moduleId, pageId, Global.SolneZa.SDK.Session.GetCurrentUser().UserId, svc.GameId)
+      ' returned to another user, and the session id, as the links carry it. Colons in CreatedOn
+      ' are turned into dashes before going into the key.
+      Dim cacheKey As String = String.Format(CacheKeys.ServicePageIcons, svc.ServiceId, svc.CreatedOn.ToString().Replace(":"c, "-"c), moduleId, pageId, Global.SolneZa.SDK.Session.GetCurrentUser().UserId, svc.GameId, Me.Session.SessionID)
       Dim cached As Object = Global.SolneZa.SDK.Cache.GetFromCache(cacheKey)
       If cached IsNot Nothing Then Return CType(cached, List(Of PageIconInfo))
       ' Rows.Find below needs this table to have a primary key on the category id.
@@ -242,8 +242,7 @@ Namespace Controllers
                 Next
               End If
 
-              ' {SESSIONID} is substituted per session. The result is still cached under a key
-              ' without the session id.
+              ' {SESSIONID} is substituted per session; the cache key holds the session id.
               linkUrl = linkUrl.Replace("{SESSIONID}", Me.Session.SessionID)
               imageUrl = imageUrl.Replace("{SESSIONID}", Me.Session.SessionID)
 
