@@ -889,8 +889,8 @@ Public Class LinuxProcessController
 										Loop While Not textInFile Is Nothing
 
 										If found = False Then
-											Dim ppid As String = content.Substring(content.IndexOf(")", content.IndexOf(")") + 1) + 1)
-											ppid = ppid.Substring(0, ppid.IndexOf(")"))
+											Dim ppid As String = content.Substring(content.LastIndexOf(")") + 3).Trim
+											ppid = ppid.Substring(0, ppid.IndexOf(" "))
 											ppid = ppid.Trim
 
 											If IsNumeric(ppid) Then
@@ -1434,13 +1434,11 @@ Public Class LinuxProcessController
 									Loop While Not textInFile Is Nothing
 
 									If found = False Then
-										' This runs when no "ppid:" line was found. It takes the
-										' text between the second and third ")" of the stat
-										' content, trimmed, as the parent id. A non-numeric result
-										' is skipped, and content with fewer than three ")"
-										' throws, which is caught and logged below.
-										Dim ppid As String = content.Substring(content.IndexOf(")", content.IndexOf(")") + 1) + 1)
-										ppid = ppid.Substring(0, ppid.IndexOf(")"))
+										' This runs when no "ppid:" line was found. The stat line
+										' reads "pid (command) state ppid ...": the parent id is the
+										' field after the one-letter state that follows the last ")".
+										Dim ppid As String = content.Substring(content.LastIndexOf(")") + 3).Trim
+										ppid = ppid.Substring(0, ppid.IndexOf(" "))
 										ppid = ppid.Trim
 
 										If IsNumeric(ppid) Then

@@ -104,6 +104,19 @@ Public Class ServiceManagerTests
     End Sub
 
     <Fact>
+    Public Sub TheProcFallbackFindsAChildFromItsStatLine()
+        Using child As Process = Process.Start(New ProcessStartInfo("/bin/sleep", "30") With {.UseShellExecute = False})
+            Try
+                Dim found As New List(Of Integer)
+                LinuxProcessController.GetSubProcessesRecursive(Process.GetCurrentProcess().Id, found)
+                Assert.Contains(child.Id, found)
+            Finally
+                child.Kill()
+            End Try
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ServiceManagerStartsAndStopsThroughRemoting()
         Dim proxy As IServiceManagerProxy = SolneZa.SDK.Remote.ServiceManager.GetInstance()
         Assert.True(RemotingServices.IsTransparentProxy(proxy))
