@@ -413,9 +413,11 @@ Public Class MySqlConnectorManager
         If e.Exception.GetType Is GetType(MySqlException) Then
             Dim sqlEx As MySqlException = CType(e.Exception, MySqlException)
 
-            ' These two codes are treated as a lost connection. The caller is told through
-            ' LostConnection, and this manager disconnects.
-            If sqlEx.ErrorCode = 1053 Or sqlEx.ErrorCode = 2013 Then
+            ' These two server error numbers, and an error without a number that has closed the
+            ' connection (how MySql.Data reports a connection dropped during a command), are
+            ' treated as a lost connection. The caller is told through LostConnection, and this
+            ' manager disconnects.
+            If sqlEx.Number = 1053 Or sqlEx.Number = 2013 Or (sqlEx.Number = 0 AndAlso connection.State <> ConnectionState.Open) Then
                 WriteSqlDebugMessage("The connection was lost while executing a SQL command, disconnecting...")
                 e.LostConnection = True
                 Me.Disconnect()

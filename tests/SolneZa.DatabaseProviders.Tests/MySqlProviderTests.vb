@@ -34,6 +34,38 @@ Public Class MySqlProviderTests
         End Try
     End Sub
 
+    ''' <summary>A command whose connection the server drops is run again on a new connection.</summary>
+    <MariaDbFact>
+    Public Sub ADroppedConnectionIsNoticedAndTheCommandRunsAgain()
+        Dim cs = StartMariaDb("solneza_tests")
+        UseSettings("DatabaseClass", ConnectorClass, "ConnectionString", cs, "IsEncrypted", "false")
+        Dim db = DatabaseManager.CreateDatabaseManager(False)
+        Try
+            db.ExecuteNonQuery("DROP TABLE IF EXISTS dropped_connection")
+            db.ExecuteNonQuery("CREATE TABLE dropped_connection (slept INT)")
+            Dim killer As New Threading.Thread(
+                Sub()
+                    Using other As New MySql.Data.MySqlClient.MySqlConnection(cs)
+                        other.Open()
+                        For i = 1 To 50
+                            Threading.Thread.Sleep(100)
+                            Dim id = New MySql.Data.MySqlClient.MySqlCommand("SELECT ID FROM information_schema.PROCESSLIST WHERE INFO LIKE 'INSERT INTO dropped_connection%'", other).ExecuteScalar()
+                            If id IsNot Nothing Then
+                                Call New MySql.Data.MySqlClient.MySqlCommand("KILL " & CStr(id), other).ExecuteNonQuery()
+                                Exit For
+                            End If
+                        Next
+                    End Using
+                End Sub)
+            killer.Start()
+            db.ExecuteNonQuery("INSERT INTO dropped_connection SELECT SLEEP(2)")
+            killer.Join()
+            Assert.Equal(1, db.TableSelect(New TableList("dropped_connection"), New WhereList("slept", 0)).Rows.Count)
+        Finally
+            db.Disconnect()
+        End Try
+    End Sub
+
     ''' <summary>The start's import: an empty database gets Emulator.sql, a filled one is left alone.</summary>
     <MariaDbFact>
     Public Sub ImportDatabaseIfEmpty_LoadsEmulatorSqlOnce()
