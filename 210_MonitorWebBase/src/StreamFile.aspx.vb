@@ -152,8 +152,10 @@ Partial Class StreamFile
                                     If String.IsNullOrEmpty(action) Then
                                         action = k.a(-1804163092)
                                     End If
-                                    Response.Write(String.Format(k.a(-1804161294), HttpUtility.HtmlEncode(action), k.a(-1804163115)))
-                                    Response.Flush()
+                                    SyncLock Response
+                                        Response.Write(String.Format(k.a(-1804161294), HttpUtility.HtmlEncode(action), k.a(-1804163115)))
+                                        Response.Flush()
+                                    End SyncLock
                                 Next
                             End If
 
@@ -188,9 +190,11 @@ Partial Class StreamFile
             _writing = False
             _streamEnd = True
             If Response.IsClientConnected() Then
-                Response.Write(k.a(-1804161313))
-                Response.Flush()
-                Response.Close()
+                SyncLock Response
+                    Response.Write(k.a(-1804161313))
+                    Response.Flush()
+                    Response.Close()
+                End SyncLock
             End If
         Finally
             SyncLock Writer
@@ -206,8 +210,10 @@ Partial Class StreamFile
             While _writing And Response.IsClientConnected AndAlso Not _streamEnd
                 Thread.Sleep(10000)
 
-                Response.Write(k.a(-1804163092))
-                Response.Flush()
+                SyncLock Response
+                    Response.Write(k.a(-1804163092))
+                    Response.Flush()
+                End SyncLock
             End While
         Catch ex As Exception
         End Try
@@ -276,10 +282,12 @@ Partial Class StreamFile
             End If
 
             If newContent = k.a(-1804163115) Then
-                Response.Write(newContent)
-                If e.Flush Then
-                    Response.Flush()
-                End If
+                SyncLock Response
+                    Response.Write(newContent)
+                    If e.Flush Then
+                        Response.Flush()
+                    End If
+                End SyncLock
                 Return
             End If
 
@@ -297,21 +305,23 @@ Partial Class StreamFile
                 newContent = Misc.Strings.ReplaceCaseInsensitive(newContent, _pageParameter, String.Empty)
             End If
 
-            If Not _isWindows = True Then
-                If _pythonInstance Is Nothing OrElse Not _pythonSupported Then
-                    Response.Write(String.Format(k.a(-1804163180), HttpUtility.HtmlEncode(newContent)))
+            SyncLock Response
+                If Not _isWindows = True Then
+                    If _pythonInstance Is Nothing OrElse Not _pythonSupported Then
+                        Response.Write(String.Format(k.a(-1804163180), HttpUtility.HtmlEncode(newContent)))
+                    Else
+                        Dim base64Encoded As String = CStr(_pythonInstance.CallFunction(k.a(-1804157074), newContent))
+
+                        Response.Write(String.Format(k.a(-1804163180), base64Encoded))
+                    End If
                 Else
-                    Dim base64Encoded As String = CStr(_pythonInstance.CallFunction(k.a(-1804157074), newContent))
-
-                    Response.Write(String.Format(k.a(-1804163180), base64Encoded))
+                    Response.Write(newContent)
                 End If
-            Else
-                Response.Write(newContent)
-            End If
 
-            If e.Flush Then
-                Response.Flush()
-            End If
+                If e.Flush Then
+                    Response.Flush()
+                End If
+            End SyncLock
         Catch ex As ThreadAbortException
             _tail.StopTail()
             _tail = Nothing
