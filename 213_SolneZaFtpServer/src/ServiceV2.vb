@@ -334,6 +334,7 @@ Public Class ServiceV2
 
             If Status = ServiceStatus.Paused Then
                 SendMessage("Sorry, the system is temporarily not accepting new connections.", e.Connection)
+                Return
             End If
 
             If Network.IsBannedIp(e.Connection.PeerIP) Then

@@ -87,6 +87,14 @@ Public Class FtpServiceTests
             Function() Send("files/", WebRequestMethods.Ftp.ListDirectory, New NetworkCredential(UserName, "wrong" & "<TCA-G-Auth>" & CurrentCode())))
     End Sub
 
+    <Fact>
+    Public Sub APausedServiceRefusesLoginUntilItResumes()
+        _service.Pause()
+        Assert.StartsWith("530", Login())
+        _service.Resume()
+        Assert.StartsWith("230", Login())
+    End Sub
+
     ''' <summary>229's BackupFilesToFTP step, as the scheduler runs it, uploads a file into the user's folder.</summary>
     <Fact>
     Public Sub BackupFilesToFtpStep_UploadsTheFile()
@@ -121,6 +129,22 @@ Public Class FtpServiceTests
         End If
         Using response = request.GetResponse(), reader As New StreamReader(response.GetResponseStream())
             Return reader.ReadToEnd()
+        End Using
+    End Function
+
+    ''' <summary>USER and PASS on a plain control connection; returns the reply line that ends the login.</summary>
+    Private Function Login() As String
+        Using client As New TcpClient("127.0.0.1", _port) With {.ReceiveTimeout = 20000}
+            Dim reader As New StreamReader(client.GetStream())
+            Dim writer As New StreamWriter(client.GetStream()) With {.AutoFlush = True, .NewLine = vbCrLf}
+            Dim reply As String = Nothing
+            For Each request As String In {Nothing, "USER " & UserName, "PASS " & Password & "<TCA-G-Auth>" & CurrentCode()}
+                If request IsNot Nothing Then writer.WriteLine(request)
+                Do
+                    reply = reader.ReadLine()
+                Loop Until reply Is Nothing OrElse Text.RegularExpressions.Regex.IsMatch(reply, "^\d{3} ")
+            Next
+            Return reply
         End Using
     End Function
 
