@@ -118,6 +118,35 @@ Public Class RconTests
         listener.Stop()
     End Sub
 
+    ''' <summary>
+    ''' The TeamSpeak server connection unescapes a reply: an escaped backslash before a letter
+    ''' stays a backslash, so the path in a refused login's message comes back as sent.
+    ''' </summary>
+    <Fact>
+    Public Sub TeamSpeak3Connection_RefusedLoginMessageKeepsItsBackslashes()
+        Dim listener As New TcpListener(IPAddress.Loopback, 0)
+        listener.Start()
+        Dim port As Integer = CType(listener.LocalEndpoint, IPEndPoint).Port
+        Dim responder As New Thread(
+            Sub()
+                Using client As TcpClient = listener.AcceptTcpClient()
+                    Dim reader As New StreamReader(client.GetStream())
+                    Dim writer As New StreamWriter(client.GetStream()) With {.AutoFlush = True, .NewLine = vbLf & vbCr}
+                    writer.WriteLine("TS3")
+                    writer.WriteLine("Welcome to the TeamSpeak 3 ServerQuery interface.")
+                    reader.ReadLine()
+                    writer.WriteLine("error id=520 msg=invalid\sloginname\sC:\\new\\temp")
+                    reader.ReadLine()
+                End Using
+            End Sub) With {.IsBackground = True}
+        responder.Start()
+
+        Dim errorMessage As String = Nothing
+        Assert.False(New TeamSpeak.TeamSpeakServerConnection().SuperAdminLogin("127.0.0.1", port, "serveradmin", "wrong", errorMessage))
+        Assert.Equal("520 [invalid loginname C:\new\temp]", errorMessage)
+        listener.Stop()
+    End Sub
+
     <Fact>
     Public Sub BattlEyeRcon_LogsInAndCollectsTheAnswer()
         Using server As New UdpClient(New IPEndPoint(IPAddress.Loopback, 0))

@@ -197,13 +197,15 @@ Public Class TeamSpeakServerConnection
     End Function
 
     ''' <summary>
-    ''' Turns the escape sequences Escape produces back into characters.
+    ''' Turns the escape sequences Escape produces back into characters. "\\" is held as ChrW(0)
+    ''' until the end, so the backslash it gives back never starts another sequence: "C:\\new"
+    ''' becomes "C:\new".
     ''' </summary>
     Private Function UnEscape(text As String) As String
         Return _
-            text.Replace("\v", ControlChars.VerticalTab).Replace("\t", ControlChars.Tab).Replace("\r", ControlChars.Cr).Replace( _
+            text.Replace("\\", ChrW(0)).Replace("\v", ControlChars.VerticalTab).Replace("\t", ControlChars.Tab).Replace("\r", ControlChars.Cr).Replace( _
                 "\n", ControlChars.Lf).Replace("\f", ControlChars.FormFeed).Replace("\b", ControlChars.Back).Replace("\a", _
-                ChrW(7)).Replace("\p", "|").Replace("\s", " ").Replace("\/", "/").Replace("\\", "\")
+                ChrW(7)).Replace("\p", "|").Replace("\s", " ").Replace("\/", "/").Replace(ChrW(0), "\")
     End Function
 
     ''' <summary>
@@ -221,7 +223,7 @@ Public Class TeamSpeakServerConnection
     ''' <param name="alertCode">Alert code.</param>
     ''' <param name="lastResult">Last result for further parsing.</param>
     ''' <returns>True if an alert is pending.</returns>
-    Private Function CheckForAlert(ByRef alertName As String, ByVal alertCode As Integer, ByRef lastResult As String) As Boolean
+    Private Function CheckForAlert(ByRef alertName As String, ByRef alertCode As Integer, ByRef lastResult As String) As Boolean
         ' Reads one reply line. An empty first line is followed by exactly one more read, and a
         ' missing second line throws.
         lastResult = _client.ReadLine()
