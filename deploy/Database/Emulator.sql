@@ -464,7 +464,7 @@ CREATE TABLE `ServerIp` (
 
 CREATE TABLE `ServiceWorkshopFiles` (
   `ServiceId` INT NOT NULL,
-  `FileId` INT NOT NULL,
+  `FileId` BIGINT UNSIGNED NOT NULL,
   `ParentCollectionId` INT NULL,
   `FileDetails` TEXT NULL,
   `CollectionDetails` TEXT NULL,

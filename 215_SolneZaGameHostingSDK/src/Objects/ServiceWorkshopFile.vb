@@ -36,7 +36,7 @@ Public Class ServiceWorkshopFile : Inherits ObjectBase
 	''' </summary>
 	''' <param name="serviceId">Id of service to load information for.</param>
 	''' <param name="fileId">Id of workshop file the instance should represent.</param>
-	Public Sub New(serviceId As Integer, fileId As UInteger)
+	Public Sub New(serviceId As Integer, fileId As UInt64)
 
 		Me.New() : SetValue("ServiceId", serviceId) : SetValue("FileId", fileId)
 		' Throws instead of leaving an empty object, so any instance built this way holds a row
@@ -69,7 +69,7 @@ Public Class ServiceWorkshopFile : Inherits ObjectBase
 	''' <returns>UInt64 FileId</returns>
 	Public Property FileId As UInt64
 		Get
-			Return GetUIntegerValue("FileId")
+			Return GetLongValue("FileId")
 		End Get
 		Set(value As UInt64)
 			SetValue("FileId", value)
