@@ -16,7 +16,7 @@ Imports UserPackage = SolneZa.SDK.Objects.UserPackage
 Partial Public Class AutomationProcesses
     Inherits StepBase
 
-    Private Shared _syncLock As Object
+    Private Shared _syncLock As New Object
 
     Private Sub AssignFreeTeamSpeak()
         ' Serializes selection across concurrent runs of this step in the process, because the

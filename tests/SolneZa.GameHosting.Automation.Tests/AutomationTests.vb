@@ -109,4 +109,39 @@ Public Class AutomationTests
         Next
     End Sub
 
+    ''' <summary>
+    ''' The free TeamSpeak assignment writes the free server that the API config allows, in the
+    ''' order's datacenter and version, into the task's create step.
+    ''' </summary>
+    <MariaDbFact>
+    Public Sub AssignFreeTeamSpeak_WritesTheFreeServerIntoTheCreateStep()
+        UseApplicationDatabase("solneza_automation_tests")
+        Dim db = DatabaseManager.CreateDatabaseManager()
+        Try
+            db.ExecuteNonQuery("DELETE FROM TCA_GH_TeamSpeakServers WHERE TS_Id = 4714")
+            db.ExecuteNonQuery("INSERT INTO TCA_GH_TeamSpeakServers (TS_Id, UserId, DatacenterId, Version, Enabled, BaseHostname) VALUES (4714, 0, 1, 3, 1, 'ts.local')")
+            db.ExecuteNonQuery("DELETE FROM ApiConfigs WHERE ApiConfigId = 4714")
+            db.ExecuteNonQuery("INSERT INTO ApiConfigs (ApiConfigId) VALUES (4714)")
+            db.ExecuteNonQuery("DELETE FROM TaskSchedulerSteps WHERE TaskId = 4714")
+            db.ExecuteNonQuery($"INSERT INTO TaskSchedulerSteps (ModuleId, ProcessId, TaskId, StepId, ServerId, Arguments) VALUES ('{SolneZa.GameHosting.SDK.ModuleInfo.ModuleId}', 1, 4714, 2, 1, '" &
+                               SolneZa.SDK.Misc.ObjectXml.ObjectToXml(New SolneZa.GameHosting.SDK.Automation.GameHostingCreateInfo() With {.StartUp = SolneZa.SDK.Objects.ServiceStartup.Manual, .Priority = ProcessPriorityClass.Normal}).Replace("'", "''") & "')")
+        Finally
+            db.Disconnect()
+        End Try
+        Dim config As New SolneZa.SDK.Objects.ApiConfig(4714)
+        Dim settings = SolneZa.GameHosting.SDK.Objects.Extensions.GetGameHostingModuleSettings(config)
+        settings.SetValue(SolneZa.GameHosting.SDK.Objects.Extensions.ApiConfigSettings.TeamSpeakServerIds, {"4714"}, GetType(String()))
+        SolneZa.GameHosting.SDK.Objects.Extensions.SaveGameHostingModuleSettings(config, settings)
+
+        Dim args As New XmlField()
+        args.SetValue("ApiConfigId", 4714) : args.SetValue("Datacenter", 1) : args.SetValue("Version", 3) : args.SetValue("CreateMethod", 2)
+        Dim process As New SolneZa.GameHosting.Automation.AutomationProcesses() With {.ServerId = 1}
+        process.Start(New SolneZa.TaskScheduler.ModuleApi.StepArguments With {.Command = "AssignFreeTeamSpeak", .TaskId = 4714, .Arguments = args.ToString()})
+
+        Assert.Null(process.Exception)
+        Dim createInfo = CType(SolneZa.SDK.Misc.ObjectXml.XmlToObject(New SolneZa.TaskScheduler.SDK.Objects.TaskStep(4714, 2).Arguments,
+                                   GetType(SolneZa.GameHosting.SDK.Automation.GameHostingCreateInfo)), SolneZa.GameHosting.SDK.Automation.GameHostingCreateInfo)
+        Assert.Equal(4714, createInfo.ServerId)
+    End Sub
+
 End Class
