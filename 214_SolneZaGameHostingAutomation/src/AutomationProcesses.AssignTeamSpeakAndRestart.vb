@@ -79,7 +79,7 @@ Partial Public Class AutomationProcesses
             ' create step is left unchanged.
             Select Case gamePkg.TeamSpeakSelectionMethod
                 Case ServerSelectionMethod.LessSlots
-                    teamSpeakServers.Sort(Arrays.SortArray("[Date_Created]"))
+                    teamSpeakServers.Sort(Arrays.SortArray("[Date_Created]", Helper.Sorting.SortDirection.Descending))
                 Case ServerSelectionMethod.RoundRobin
                     teamSpeakServers.Sort(Arrays.SortArray("[Date_Created]"))
                 Case ServerSelectionMethod.CPULoadBalancing
