@@ -309,10 +309,9 @@ Partial Public Class AutomationProcesses
                     ' concurrent steps that lock the same object from choosing the same free
                     ' port between the search and the allocation.
                     SyncLock LockReinstallObject
-                        If (game.Ports.UniquePorts = UniquePorts.Universal) Then
-                            ' Ports are freed and reallocated only when the target game uses
-                            ' per-service unique ports. The condition reads the new game's
-                            ' setting, not the old one's.
+                        If (previousGame.Ports.UniquePorts = UniquePorts.Universal) Then
+                            ' Ports are freed when the previous game reserved per-service unique
+                            ' ports, and reserved again below when the target game does.
                             DeallocatePorts()
                         End If
 
