@@ -138,6 +138,31 @@ Public Class MailTemplateTests
 
 End Class
 
+Public Class UserMessageTests
+
+    <Fact>
+    Public Sub MessagesAfterASentDateAreSelectedInUtc()
+        RecordingDatabase.Install()
+        HttpContext.Current = New HttpContext(New HttpRequest(String.Empty, "http://localhost/", String.Empty), New HttpResponse(New StringWriter()))
+        ' The server runs at UTC+5:30 here; sent dates are stored in UTC and read in that zone.
+        Dim zone As String = Environment.GetEnvironmentVariable("TZ")
+        Environment.SetEnvironmentVariable("TZ", "Asia/Kolkata")
+        TimeZoneInfo.ClearCachedData()
+        RecordingDatabase.Statements.Clear()
+        Try
+            Dim message As New Objects.UserMessage()
+            message.SentDate = New Date(2024, 3, 1, 12, 0, 0, DateTimeKind.Utc)
+            Objects.UserMessage.GetMessages(5, message.SentDate)
+        Finally
+            Environment.SetEnvironmentVariable("TZ", zone)
+            TimeZoneInfo.ClearCachedData()
+            HttpContext.Current = Nothing
+        End Try
+        Assert.Contains("'2024-03-01 12:00:00'", RecordingDatabase.Statements.Last())
+    End Sub
+
+End Class
+
 Public Class DatabaseManagerTests
 
     <Fact>

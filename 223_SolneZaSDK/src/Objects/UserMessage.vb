@@ -146,7 +146,7 @@ Public Class UserMessage
 		Dim db As New UserMessage
 		Dim where As New WhereList
 		where.Add(db.ColumnName(UserMessageOption.USERID), Session.GetCurrentUser().UserId)
-		where.Add(db.ColumnName(UserMessageOption.SENTDATE), ColumnOperator.GreaterThan, after)
+		where.Add(db.ColumnName(UserMessageOption.SENTDATE), ColumnOperator.GreaterThan, Dates.CurrentTimeZoneToUniversalTime(after))
 		Return db.GetObjectList(where)
 	End Function
 
@@ -160,7 +160,7 @@ Public Class UserMessage
 		Dim db As New UserMessage
 		Dim where As New WhereList
 		where.Add(db.ColumnName(UserMessageOption.USERID), userId)
-		where.Add(db.ColumnName(UserMessageOption.SENTDATE), ColumnOperator.GreaterThan, after)
+		where.Add(db.ColumnName(UserMessageOption.SENTDATE), ColumnOperator.GreaterThan, Dates.CurrentTimeZoneToUniversalTime(after))
 		Return db.GetObjectList(where)
 	End Function
 
