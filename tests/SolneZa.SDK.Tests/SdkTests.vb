@@ -163,6 +163,27 @@ Public Class UserMessageTests
 
 End Class
 
+Public Class ServerEnabledComponentTests
+
+    <Fact>
+    Public Sub ALoadedComponentIsVisibleAsItsComponentRowSays()
+        RecordingDatabase.Install()
+        Dim row As New DataTable()
+        For Each column In {"ComponentId", "ServerId", "IsVisible"}
+            row.Columns.Add(column, GetType(Integer))
+        Next
+        row.Columns.Add("ModuleId")
+        row.Rows.Add(2, 1, 1, "{E8EE0EB0-429C-4095-BA19-C583A92B35DC}")
+        RecordingDatabase.Answer = Function(sql) If(sql.Contains("MonitorComponent.IsVisible"), row.Copy(), Nothing)
+        Try
+            Assert.True(New Objects.ServerEnabledComponent("{E8EE0EB0-429C-4095-BA19-C583A92B35DC}", 2, 1).Visible)
+        Finally
+            RecordingDatabase.Answer = Nothing
+        End Try
+    End Sub
+
+End Class
+
 Public Class DatabaseManagerTests
 
     <Fact>

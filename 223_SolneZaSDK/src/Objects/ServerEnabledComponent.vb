@@ -97,7 +97,7 @@ Namespace Objects
                 ' Once PreSave has removed the column, this falls back to the value cached in
                 ' mVisible. Name, ShortName, Description and ComponentClass follow the same
                 ' pattern.
-                If Me.ObjectData.Columns.Contains("Visible") Then mVisible = GetIntegerValue("Visible", 0)
+                If Me.ObjectData.Columns.Contains("IsVisible") Then mVisible = GetIntegerValue("IsVisible", 0)
                 Return mVisible.Equals(1)
             End Get
         End Property
@@ -477,9 +477,9 @@ Namespace Objects
                 Me.ObjectData.Columns.Remove("ComponentType")
             End If
 
-            If Me.ObjectData.Columns.Contains("Visible") Then
-                mVisible = GetIntegerValue("Visible", 0)
-                Me.ObjectData.Columns.Remove("Visible")
+            If Me.ObjectData.Columns.Contains("IsVisible") Then
+                mVisible = GetIntegerValue("IsVisible", 0)
+                Me.ObjectData.Columns.Remove("IsVisible")
             End If
 
             If Me.ObjectData.Columns.Contains("ComponentClass") Then
