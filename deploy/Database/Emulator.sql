@@ -1475,6 +1475,7 @@ CREATE TABLE `System_Modules` (
   `ModuleId` VARCHAR(100) NOT NULL,
   `ModuleTypeId` INT NOT NULL,
   `ModuleName` TEXT NULL,
+  `DefaultVariableSources` TEXT NULL,
   `app_data` MEDIUMTEXT NULL,
   PRIMARY KEY (`ModuleId`, `ModuleTypeId`)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;

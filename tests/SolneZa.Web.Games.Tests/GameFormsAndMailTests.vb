@@ -58,14 +58,15 @@ Partial Public Class GamePagesTests
 
     ''' <summary>
     ''' Ticking the custom install template saves the game's own user and admin templates (copies of
-    ''' the default install template) and names them in the game's mail templates; reinstall stays unset.
+    ''' the default install template, with its module's variable sources) and names them in the game's
+    ''' mail templates; reinstall stays unset.
     ''' </summary>
     <MariaDbFact>
     Public Sub MailTemplates_GameGetsItsOwnInstallTemplates()
         Dim game = CreateGame("Mail Test")
         ' The default install template (event 1) that a game's template copies; the seed holds none.
         Dim moduleId = "6b1c2d3e-0000-4000-8000-000000000015"
-        SolneZa.SDK.Database.DatabaseManager.CreateDatabaseManager().ExecuteNonQuery($"INSERT IGNORE INTO System_Modules (ModuleId, ModuleTypeId, ModuleName) VALUES ('{moduleId}', 1, 'Game Hosting')")
+        SolneZa.SDK.Database.DatabaseManager.CreateDatabaseManager().ExecuteNonQuery($"INSERT IGNORE INTO System_Modules (ModuleId, ModuleTypeId, ModuleName, DefaultVariableSources) VALUES ('{moduleId}', 1, 'Game Hosting', 'Game,Service')")
         Dim install As New CustomMailTemplate() With {.ModuleId = moduleId, .TemplateId = 1, .UserId = 1, .TypeId = 1, .Name = "Install", .IsCustom = False, .Enabled = True,
             .Template = New SolneZa.SDK.Mail.MailTemplate("Installed", String.Empty, String.Empty)}
         If Not New CustomMailTemplate() With {.ModuleId = moduleId, .TemplateId = 1, .UserId = 1}.Find() Then install.Save()
@@ -82,6 +83,8 @@ Partial Public Class GamePagesTests
         Dim userTemplate = CType(templates.FindByUniqueKey(keys.InstallUserTemplateId), CustomMailTemplate)
         Assert.Equal({"Your server is ready", "1"}, {userTemplate.Template.Subject, CStr(userTemplate.BaseTemplateId)})
         Assert.NotNull(templates.FindByUniqueKey(keys.InstallAdminTemplateId))
+        ' The default template names no variable sources of its own, so the copies take its module's.
+        Assert.Equal({"Game", "Service"}, userTemplate.DefaultVariableSources)
     End Sub
 
 End Class

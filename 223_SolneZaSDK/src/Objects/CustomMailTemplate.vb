@@ -23,7 +23,7 @@ Public Class CustomMailTemplate
         SelectTables.Add("System_Modules")
         SelectColumns.Add("CustomMailTemplates.*")
         SelectColumns.Add("System_Modules.ModuleName", SqlFunction.None, "TypeName")
-        SelectColumns.Add("CustomMailTemplates.DefaultVariableSources", SqlFunction.None, "AdditionalVariableSources")
+        SelectColumns.Add("System_Modules.DefaultVariableSources", SqlFunction.None, "AdditionalVariableSources")
         ' Tell the object to always user the WHERE param below.  The first param is the column name or a vaule (depending on the operator parameter), second param is the operator, the third param is the value
         SelectWhere.Add("CustomMailTemplates.ModuleId", ColumnOperator.TableEqual, "System_Modules.ModuleId")
         SelectWhere.Add("CustomMailTemplates.TypeId", ColumnOperator.TableEqual, "System_Modules.ModuleTypeId")
