@@ -166,11 +166,8 @@ Namespace Objects
         ''' <param name="key">The key/column name to read.</param>
         ''' <returns>The value for the requested key/column name.</returns>
         Private Function GetCustomValue(key As String) As Object
-            If key.StartsWith("AppData:") Then
-                Return GetCustomValue(Nothing, key.Substring("AppData:".Length))
-            Else
-                Return GetCustomValue(Nothing, key)
-            End If
+            If key.StartsWith("AppData:") Then key = key.Substring("AppData:".Length)
+            Return GetCustomValue(Nothing, key)
         End Function
 
         ''' <summary>
