@@ -66,6 +66,31 @@ Public Class MySqlProviderTests
         End Try
     End Sub
 
+    ''' <summary>A bulk insert that ignores duplicates skips the row whose key is taken and writes the others.</summary>
+    <MariaDbFact>
+    Public Sub BulkInsertIgnoringDuplicatesSkipsTakenKeys()
+        Dim cs = StartMariaDb("solneza_tests")
+        UseSettings("DatabaseClass", ConnectorClass, "ConnectionString", cs, "IsEncrypted", "false")
+        Dim db = DatabaseManager.CreateDatabaseManager(False)
+        Try
+            db.ExecuteNonQuery("DROP TABLE IF EXISTS bulk_ignore")
+            db.ExecuteNonQuery("CREATE TABLE bulk_ignore (Id INT NOT NULL PRIMARY KEY, Name VARCHAR(50) NOT NULL)")
+            db.ExecuteNonQuery("INSERT INTO bulk_ignore VALUES (1, 'Ann')")
+            Dim rows As New DataTable
+            rows.Columns.Add("Id", GetType(Integer))
+            rows.Columns.Add("Name", GetType(String))
+            rows.Rows.Add(1, "Bea")
+            rows.Rows.Add(2, "Cy")
+            db.Insert("bulk_ignore", rows, True)
+            Dim names = db.TableSelect(New TableList("bulk_ignore"), New WhereList()).Rows.Cast(Of DataRow).
+                OrderBy(Function(r) Convert.ToInt32(r("Id"))).Select(Function(r) CStr(r("Name"))).ToArray()
+            Assert.Equal({"Ann", "Cy"}, names)
+            db.ExecuteNonQuery("DROP TABLE bulk_ignore")
+        Finally
+            db.Disconnect()
+        End Try
+    End Sub
+
     ''' <summary>The start's import: an empty database gets Emulator.sql, a filled one is left alone.</summary>
     <MariaDbFact>
     Public Sub ImportDatabaseIfEmpty_LoadsEmulatorSqlOnce()

@@ -815,7 +815,7 @@ Namespace Database
 
             Dim count As Integer
             For count = 0 To rows.Rows.Count - 1
-                sbQuery.Append(ExecuteSqlInsertCommand(tableName, rows.Rows(count)))
+                sbQuery.Append(ExecuteSqlInsertCommand(tableName, rows.Rows(count), ignoreDuplicates))
                 sbQuery.Append(CommandSeparator)
             Next
 
