@@ -209,6 +209,16 @@ Public Class DatabaseManagerTests
         Assert.EndsWith(" WHERE ((name='ann') OR (UserId=5))", RecordingDatabase.Statements.Single())
     End Sub
 
+    <Fact>
+    Public Sub ColumnsAreAddedAndAlteredWithTheirDefinition()
+        RecordingDatabase.Statements.Clear()
+        Using db As New RecordingDatabase(True)
+            db.AddColumn("users", New SqlColumnInfo("Nick", ColumnDataType.String, 0, False, "x"))
+            db.AlterColumn("users", "Nick", New SqlColumnInfo("Nick", ColumnDataType.String, 0, False))
+        End Using
+        Assert.Equal({"ALTER TABLE users ADD Nick TEXT NOT NULL DEFAULT ''", "ALTER TABLE users ALTER COLUMN Nick TEXT NOT NULL"}, RecordingDatabase.Statements)
+    End Sub
+
 End Class
 
 Public Class TextTests

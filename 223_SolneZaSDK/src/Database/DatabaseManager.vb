@@ -1799,6 +1799,7 @@ Namespace Database
                 Dim strSql As String =
                         IIf(column.DefaultValue Is Nothing, SqlAddColumnNoDefaultFormat,
                             SqlAddColumnFormat)
+                strSql = strSql.Replace("{COLUMN_DEFINITION}", IIf(column.DefaultValue Is Nothing, SqlNormalColumnNoDefaultFormat, SqlNormalColumnFormat))
                 strSql = strSql.Replace("{TABLE}", tableName).Replace("{COLUMN}", column.ColumnName) _
                     .Replace("{TYPE}", GetColumnDataType(column.ColumnType, column.ColumnLength)) _
                     .Replace("{DEFAULT}", GetColumnDefaultValue(column.ColumnType, column.DefaultValue))
@@ -1825,6 +1826,7 @@ Namespace Database
 
                 Dim strSql As String = IIf(changes.DefaultValue Is Nothing, SqlModifyColumnNoDefaultFormat,
                                            SqlModifyColumnFormat)
+                strSql = strSql.Replace("{COLUMN_DEFINITION}", IIf(changes.DefaultValue Is Nothing, SqlNormalColumnNoDefaultFormat, SqlNormalColumnFormat))
                 strSql = strSql.Replace("{TABLE}", tableName).Replace("{COLUMN}", changes.ColumnName) _
                     .Replace("{TYPE}", GetColumnDataType(changes.ColumnType, changes.ColumnLength)) _
                     .Replace("{DEFAULT}", GetColumnDefaultValue(changes.ColumnType, changes.DefaultValue))
