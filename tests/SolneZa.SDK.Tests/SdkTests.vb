@@ -221,6 +221,19 @@ Public Class DatabaseManagerTests
 
 End Class
 
+Public Class XmlFieldTests
+
+    <Fact>
+    Public Sub TryGetValueFindsAStoredValue()
+        Dim field As IDictionary(Of String, Object) = New SolneZa.SDK.Database.XmlField()
+        field("Slots") = "12"
+        Dim value As Object = Nothing
+        Assert.True(field.TryGetValue("Slots", value))
+        Assert.Equal("12", value)
+    End Sub
+
+End Class
+
 Public Class TextTests
 
     <Fact>

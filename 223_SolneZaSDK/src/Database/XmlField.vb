@@ -660,7 +660,8 @@ Namespace Database
         Private Function TryGetValue(ByVal key As String, ByRef value As Object) As Boolean _
             Implements IDictionary(Of String, Object).TryGetValue
 
-            If ContainsKey(key) Then _
+            TryGetValue = ContainsKey(key)
+            If TryGetValue Then _
                 value = Item(key)
         End Function
 
