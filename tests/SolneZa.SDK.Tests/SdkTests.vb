@@ -232,6 +232,16 @@ Public Class XmlFieldTests
         Assert.Equal("12", value)
     End Sub
 
+    <Fact>
+    Public Sub RemoveTellsThatAValueWasRemoved()
+        Dim field As IDictionary(Of String, Object) = New SolneZa.SDK.Database.XmlField()
+        field("Slots") = "12"
+        field("Port") = "27015"
+        Assert.True(field.Remove("Slots"))
+        Assert.True(field.Remove(New KeyValuePair(Of String, Object)("Port", "27015")))
+        Assert.Equal(0, field.Count)
+    End Sub
+
 End Class
 
 Public Class TextTests

@@ -654,6 +654,7 @@ Namespace Database
 
         Private Function Remove(ByVal key As String) As Boolean _
             Implements IDictionary(Of String, Object).Remove
+            Remove = ContainsKey(key)
             RemoveValue(key)
         End Function
 
@@ -687,7 +688,8 @@ Namespace Database
 
         Private Function Remove(ByVal pair As KeyValuePair(Of String, Object)) As Boolean _
             Implements ICollection(Of KeyValuePair(Of String, Object)).Remove
-            If Contains(pair) Then _
+            Remove = Contains(pair)
+            If Remove Then _
                 RemoveValue(pair.Key)
         End Function
 
