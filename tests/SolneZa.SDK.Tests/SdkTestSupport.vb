@@ -78,6 +78,7 @@ Public Class RecordingDatabase
         settings("TempPath") = temp
         settings("SharedPath") = temp
         settings("LogPath") = temp
+        settings("CachePath") = temp
         settings("Cache.Enabled") = "false"
         SolneZa.SDK.Utility.AppSettings = settings
     End Sub

@@ -182,6 +182,30 @@ Public Class ServerEnabledComponentTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub SavingOneListedComponentLeavesItsSiblingsTheirNamesAndClasses()
+        RecordingDatabase.Install()
+        Dim rows As New DataTable()
+        For Each column In {"ComponentId", "ServerId", "ComponentType", "IsVisible", "SeparateProcess"}
+            rows.Columns.Add(column, GetType(Integer))
+        Next
+        For Each column In {"ModuleId", "Name", "ComponentClass"}
+            rows.Columns.Add(column)
+        Next
+        rows.Rows.Add(2, 1, 1, 1, 0, "{E8EE0EB0-429C-4095-BA19-C583A92B35DC}", "FTP server", "SolneZa.FtpServer.FtpService")
+        rows.Rows.Add(3, 1, 1, 1, 0, "{E8EE0EB0-429C-4095-BA19-C583A92B35DC}", "Web server", "SolneZa.Monitor.PublicWebService")
+        RecordingDatabase.Answer = Function(sql) If(sql.Contains("MonitorComponent.IsVisible"), rows.Copy(), Nothing)
+        Try
+            Dim components = Objects.ServerEnabledComponent.GetServerComponents(1).Cast(Of Objects.ServerEnabledComponent)().ToList()
+            components(0).SeparateProcess = True
+            components(0).Save()
+            Assert.Equal("Web server", components(1).Name)
+            Assert.Equal("SolneZa.Monitor.PublicWebService", components(1).ComponentClass)
+        Finally
+            RecordingDatabase.Answer = Nothing
+        End Try
+    End Sub
+
 End Class
 
 Public Class DatabaseManagerTests

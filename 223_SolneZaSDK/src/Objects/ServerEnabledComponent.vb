@@ -472,6 +472,9 @@ Namespace Objects
         Protected Overrides Function PreSave() As Boolean
             ' The columns removed here come from the joined component tables. They are cached in
             ' fields so that the read-only getters still return them once the columns are gone.
+            ' They are removed from this object's own copy of the table, which GetServerComponents
+            ' shares between its items.
+            Me.ObjectData = Me.ObjectData.Copy()
             If Me.ObjectData.Columns.Contains("ComponentType") Then
                 mComponentType = GetIntegerValue("ComponentType", 0)
                 Me.ObjectData.Columns.Remove("ComponentType")
@@ -538,9 +541,7 @@ Namespace Objects
             ' A null table yields an empty list.
             If table IsNot Nothing Then
                 For rowId = 0 To table.Rows.Count - 1
-                    ' Every item shares the one DataTable and is addressed by RowId. PreSave's
-                    ' column removal on one item therefore changes the columns seen by all its
-                    ' siblings.
+                    ' Every item shares the one DataTable and is addressed by RowId.
                     servComp = New ServerEnabledComponent With {.RowStatus = RowStatus.NotModified, .RowId = rowId, .ObjectData = table}
                     rValue.Add(servComp)
                 Next
