@@ -9,4 +9,14 @@ Public Class ObjectBaseTests
         Assert.Equal("12", user.CustomFields("AppData:Slots"))
     End Sub
 
+    <Fact>
+    Public Sub VariablesAreAddedBeforeAnyPropertiesWereLoaded()
+        RecordingDatabase.Install()
+        Dim message As New SolneZa.SDK.Objects.UserMessage()
+        message.Subject = "Welcome"
+        Dim variables As New SolneZa.SDK.Database.XmlField()
+        message.AddVariables(variables)
+        Assert.Equal("Welcome", variables("UserMessage_Subject"))
+    End Sub
+
 End Class

@@ -2298,7 +2298,6 @@ Namespace Objects
         ''' <param name="dictionary">The dictionary to load</param>
         ''' <param name="separator">The separator to use</param>
         Public Sub LoadPropertyValues(objectName As String, ByRef dictionary As Specialized.StringDictionary, separator As String)
-            ' Fills the shared property cache that AddVariables later needs.
             If Not ObjectPropertiesCache.ContainsKey(Me.GetType().Name) Then
                 SyncLock ObjectPropertiesCache
                     ObjectPropertiesCache(Me.GetType().Name) = Me.GetType().GetProperties()
@@ -2375,9 +2374,12 @@ Namespace Objects
         ''' </summary>
         ''' <param name="variables">The variables to process.</param>
         Public Sub AddVariables(ByVal variables As XmlField)
-            ' Needs the cache entry for this type already filled by LoadPropertyValues or
-            ' ReplacePropertyValues. Otherwise the dictionary lookup throws KeyNotFoundException
-            ' outside the Try.
+            If Not ObjectPropertiesCache.ContainsKey(Me.GetType().Name) Then
+                SyncLock ObjectPropertiesCache
+                    ObjectPropertiesCache(Me.GetType().Name) = Me.GetType().GetProperties()
+                End SyncLock
+            End If
+
             For Each prop As PropertyInfo In ObjectPropertiesCache(Me.GetType().Name)
                 Try
                     If Array.IndexOf(ExcludeReplaceProperties, prop.Name) = -1 And prop.GetGetMethod().GetParameters().Length = 0 Then
