@@ -65,6 +65,13 @@ Public Class SecurityTests
     End Sub
 
     <Fact>
+    Public Sub EachStandardPermissionHasItsOwnId()
+        ' A role's permission rows hold these ids, so two members with one id grant each other.
+        Dim ids = [Enum].GetValues(GetType(StandardPermission)).Cast(Of Integer)()
+        Assert.Equal(ids.Count(), ids.Distinct().Count())
+    End Sub
+
+    <Fact>
     Public Sub AModuleSecurityClassRefusalEndsItsGroup()
         RecordingDatabase.Install()
         Dim modules As New DataTable()

@@ -24,9 +24,9 @@ Namespace Security
         SubAdminDeleteMyUserRoles
         SubAdminViewServerSettings = 26
         SubAdminServerResources = 22
-        SubAdminEditServerSettings = 28
-        SubAdminViewIps = 29
-        SubAdminEditIps = 30
+        SubAdminEditServerSettings = 27
+        SubAdminViewIps = 37
+        SubAdminEditIps = 38
         EditOwnProfile = 10
         ChangePassword
         CreateSubAdmins
