@@ -376,7 +376,8 @@ Public Class LogManager
 	''' <param name="logType">The type of log to use.</param>
 	Public Shared Sub Write(ByVal message As String, ByVal args() As Object, ByVal logType As LogType)
 
-		WriteToLog(String.Empty, message, True, logType)
+		' The arguments follow the message on the next line, as WriteError writes them.
+		WriteToLog(String.Empty, If(args Is Nothing OrElse args.Length = 0, message, message & vbCrLf & PrepareMessage(args)), True, logType)
 
 	End Sub
 
@@ -441,7 +442,7 @@ Public Class LogManager
 
 				If (count > 0) Then message &= ", "
 
-				message &= args(count).ToString
+				message &= If(args(count) Is Nothing, "NULL", args(count).ToString)
 
 			Next
 
