@@ -145,6 +145,22 @@ Public Class MailTemplateTests
 
 End Class
 
+Public Class UserTests
+
+    <Fact>
+    Public Sub SubAdminsAreTheUsersWithASubAdminRole()
+        RecordingDatabase.Install()
+        ' User 2 is the administrator, whose sub admins are read without a permission check.
+        Dim owner As New Objects.User()
+        owner.UserId = 2
+        RecordingDatabase.Statements.Clear()
+        owner.GetSubAdmins()
+        Assert.Contains("tc_roles.is_sub_admin_role=1", RecordingDatabase.Statements.Last())
+        Assert.DoesNotContain("subuser_owner_id=1", RecordingDatabase.Statements.Last())
+    End Sub
+
+End Class
+
 Public Class UserMessageTests
 
     <Fact>

@@ -1188,7 +1188,7 @@ Namespace Objects
                     Case Objects.UserType.Admin
                         whereList.Add("tc_users.owner_id", ColumnOperator.Equal, 1)
                     Case Objects.UserType.SubAdmin
-                        whereList.Add("tc_users.subuser_owner_id", ColumnOperator.Equal, 1)
+                        whereList.Add("tc_roles.is_sub_admin_role", ColumnOperator.Equal, 1)
                     Case Objects.UserType.User
                         whereList.Add("tc_users.subuser_owner_id", ColumnOperator.Equal, 0)
                         whereList.Add("tc_users.owner_id", ColumnOperator.Different, 1)
@@ -1297,7 +1297,7 @@ Namespace Objects
                     Case Objects.UserType.Admin
                         whereList.Add("tc_users.owner_id", ColumnOperator.Equal, 1)
                     Case Objects.UserType.SubAdmin
-                        whereList.Add("tc_users.subuser_owner_id", ColumnOperator.Equal, 1)
+                        whereList.Add("tc_roles.is_sub_admin_role", ColumnOperator.Equal, 1)
                     Case Objects.UserType.User
                         whereList.Add("tc_users.subuser_owner_id", ColumnOperator.Equal, 0)
                         whereList.Add("tc_users.owner_id", ColumnOperator.Different, 1)
