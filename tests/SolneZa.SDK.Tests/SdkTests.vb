@@ -411,7 +411,8 @@ Public Class MonitorCredentialTests
         RecordingDatabase.Install()
         Dim service As New SolneZa.SDK.Web.References.ServerUtilities.ServerUtilities()
         Remote.WebServices.WebServiceManager.Configure(New LinuxServer(), service)
-        Assert.Equal(String.Empty, New Uri(service.Url).Query)
+        ' A Linux server's URL carries the basic-auth marker, also when no language is asked for.
+        Assert.Equal("?auth=basic", New Uri(service.Url).Query)
         Dim credential = DirectCast(service.Credentials, Net.NetworkCredential)
         Assert.Equal("monitor", credential.UserName)
         Assert.Equal("s3cret", credential.Password)

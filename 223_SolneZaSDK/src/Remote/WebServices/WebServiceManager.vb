@@ -136,6 +136,8 @@ Namespace Remote.WebServices
             If (server.OperatingSystem = SolneZa.SDK.Objects.OperatingSystem.Linux) Then
                 If (String.IsNullOrEmpty(serverUri.Query) = False) Then
                     serverUri.Query = serverUri.Query.TrimStart("?") + "&auth=basic"
+                Else
+                    serverUri.Query = "auth=basic"
                 End If
             End If
 
