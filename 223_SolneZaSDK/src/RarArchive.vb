@@ -62,7 +62,7 @@ Friend NotInheritable Class RarArchive
     Private _ArchiveComment As RarComment
 
     Private _ArchiveName As String
-    Private _ExtractionPath As String = String.Empty
+    Private _Password As String = String.Empty
 
     Private _UncompressedSize As Long
     Private _CompressedSize As Long
@@ -662,10 +662,10 @@ Friend NotInheritable Class RarArchive
         loadInterface()
     End Sub
 
-    Public Sub New(ByVal archiveName As String, ByVal targetPath As String)
+    Public Sub New(ByVal archiveName As String, ByVal password As String)
         MyBase.New()
         _ArchiveName = archiveName
-        _ExtractionPath = targetPath
+        _Password = password
         loadInterface()
     End Sub
 
@@ -829,8 +829,8 @@ Friend NotInheritable Class RarArchive
             ReadError(CType(CInt(_ArchiveData.OpenResult), RarError), _ArchiveName)
         End If
 
-        If _ExtractionPath <> String.Empty Then
-            RARSetPassword(archive, _ExtractionPath)
+        If _Password <> String.Empty Then
+            RARSetPassword(archive, _Password)
         End If
 
         Dim result As Integer
@@ -914,8 +914,8 @@ Friend NotInheritable Class RarArchive
             ReadError(CType(CInt(_ArchiveData.OpenResult), RarError), _ArchiveName)
         End If
 
-        If _ExtractionPath <> String.Empty Then
-            RARSetPassword(archive, _ExtractionPath)
+        If _Password <> String.Empty Then
+            RARSetPassword(archive, _Password)
         End If
 
         Dim proccesing As Integer
@@ -998,8 +998,8 @@ Friend NotInheritable Class RarArchive
                 ReadError(CType(CInt(_ArchiveData.OpenResult), RarError), _ArchiveName)
             End If
 
-            If _ExtractionPath <> String.Empty Then
-                RARSetPassword(archive, _ExtractionPath)
+            If _Password <> String.Empty Then
+                RARSetPassword(archive, _Password)
             End If
 
             Dim file As FileEntry
