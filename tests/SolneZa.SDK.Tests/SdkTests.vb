@@ -304,6 +304,15 @@ Public Class TextTests
     End Sub
 
     <Fact>
+    Public Sub InputParserKeepsEachScriptBlocksNameAndBody()
+        ' Blocks are named by the engine's short name; each body is its own entry.
+        Dim parser As New InputParser("a ${ipy}<%x = 1%> b ${ipy}&lt;%y = 2%&gt;")
+        Assert.Equal({New KeyValuePair(Of String, String)("ipy", "x = 1"), New KeyValuePair(Of String, String)("ipy", "y = 2")}, parser.Scripts)
+        parser.SetScriptValue("y = 2", "done")
+        Assert.Equal("a ${ipy}<%x = 1%> b done", parser.GetOutput())
+    End Sub
+
+    <Fact>
     Public Sub FormParserStripsTheChosenCommentStyle()
         Assert.Equal("a = 1", FormParser.StripComments("a = 1" & vbTab & "REM note", CommentTypes.[Rem]))
         Assert.Equal("a = 1" & vbTab & "REM note", FormParser.StripComments("a = 1" & vbTab & "REM note", CommentTypes.None))
