@@ -150,8 +150,8 @@ Public Class Theme
         Dim configurationFile As New FileInfo(HttpContext.Current.Server.MapPath($"~/themes/{themeInfoValues(0)}/{themeInfoValues(1)}/Theme.config"))
         If configurationFile.Exists Then
           themeInfo = New CustomThemeInfo
-          ' CInt throws unless the owner folder name is numeric.
-          themeInfo.OwnerId = CInt(configurationFile.Directory.Parent.Name)
+          ' A legacy theme's owner folder is "Custom", not a number, and leaves the owner at 0.
+          If IsNumeric(configurationFile.Directory.Parent.Name) Then themeInfo.OwnerId = CInt(configurationFile.Directory.Parent.Name)
           themeInfo.Id = configurationFile.Directory.Name
           ' Takes the first *.HostName file. For example, "shop.HostName" gives "shop".
           For Each hostNameFile As FileInfo In configurationFile.Directory.GetFiles("*.HostName")
@@ -159,7 +159,7 @@ Public Class Theme
             Exit For
           Next
           themeInfo.IsDefault = configurationFile.Directory.GetFiles("Theme.config").Length = 1
-          themeInfo.VirtualPath = $"~/themes/{themeInfo.OwnerId}/{themeInfo.Id}/"
+          themeInfo.VirtualPath = $"~/themes/{configurationFile.Directory.Parent.Name}/{themeInfo.Id}/"
           themeInfo.PhysicalPath = HttpContext.Current.Server.MapPath(themeInfo.VirtualPath)
           themeInfo.LastWriteTime = configurationFile.LastWriteTimeUtc
           themeInfo.Configuration.LoadFromFile(configurationFile.FullName)
@@ -241,7 +241,7 @@ Public Class Theme
 
   Private Shared Function GetThemeFilePhysicalPath(ByVal fileName As String) As String
     Dim customTheme As CustomThemeInfo = GetSelectedCustomThemeInfo()
-    Return HttpContext.Current.Server.MapPath(String.Format("~/themes/{0}/{1}/{2}", customTheme.OwnerId, customTheme.Id, fileName, customTheme.LastWriteTime.ToBinary))
+    Return HttpContext.Current.Server.MapPath(customTheme.VirtualPath & fileName)
   End Function
 
   Public Shared Function HasCustomHtmlHeader() As Boolean

@@ -1,0 +1,58 @@
+Imports System.IO
+Imports System.Web
+Imports System.Web.Hosting
+Imports Xunit
+
+Public Class ThemeTests
+
+    ''' <summary>
+    ''' A request to ~/default.aspx of a site folder, its virtual paths mapped onto that folder.
+    ''' </summary>
+    Private NotInheritable Class SiteRequest
+        Inherits SimpleWorkerRequest
+
+        Private ReadOnly _site As String
+
+        Public Sub New(ByVal site As String)
+            MyBase.New("/", site, "default.aspx", String.Empty, TextWriter.Null)
+            _site = site
+        End Sub
+
+        Public Overrides Function MapPath(ByVal virtualPath As String) As String
+            Return Path.Combine(_site, virtualPath.TrimStart("/"c))
+        End Function
+    End Class
+
+    ''' <summary>
+    ''' With no theme chosen and only a theme in the legacy Custom folder, that theme is selected
+    ''' and read from its own folder.
+    ''' </summary>
+    <Fact>
+    Public Sub LegacyCustomThemeIsReadFromTheCustomFolder()
+        Dim site As String = Path.Combine(Path.GetTempPath(), "sdkweb-theme-" & Guid.NewGuid().ToString("N"))
+        Dim themeId As String = Guid.NewGuid().ToString()
+        Dim legacyFolder As String = Path.Combine(site, "themes", "Custom", themeId)
+        Directory.CreateDirectory(Path.Combine(site, "themes", "system", "Default"))
+        Directory.CreateDirectory(legacyFolder)
+        Try
+            Call New SolneZa.SDK.Database.XmlField().SaveToFile(Path.Combine(site, "themes", "system", "Default", "Theme.config"))
+            Dim legacyTheme As New SolneZa.SDK.Database.XmlField()
+            legacyTheme("ThemeTitle") = "Legacy Panel"
+            legacyTheme.SaveToFile(Path.Combine(legacyFolder, "Theme.config"))
+            File.WriteAllText(Path.Combine(legacyFolder, "Custom.css"), String.Empty)
+            SolneZa.SDK.Utility.AppSettings = New Collections.Specialized.NameValueCollection()
+            AppDomain.CurrentDomain.SetData(".appPath", site & Path.DirectorySeparatorChar)
+            AppDomain.CurrentDomain.SetData(".appVPath", "/")
+            HttpContext.Current = New HttpContext(New SiteRequest(site)) With {.Handler = New System.Web.UI.Page()}
+            ' Mono's CurrentHandler is the top of the handler stack the runtime pushes while it runs a page.
+            GetType(HttpContext).GetMethod("PushHandler", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(HttpContext.Current, {HttpContext.Current.Handler})
+
+            Assert.Equal("Legacy Panel", SolneZa.SDK.Web.Theme.GetCustomTitle())
+            Assert.Equal($"/themes/Custom/{themeId}/Custom.css", SolneZa.SDK.Web.Theme.GetThemeFileUrl("Custom.css"))
+        Finally
+            HttpContext.Current = Nothing
+            Directory.Delete(site, True)
+        End Try
+    End Sub
+
+End Class
