@@ -19,4 +19,22 @@ Public Class UserControlTests
         Assert.Null(outer.ParentUserControl)
     End Sub
 
+    ''' <summary>
+    ''' A stored grid header text for a control that is not on the page is skipped, and the language
+    ''' properties after it are still applied.
+    ''' </summary>
+    <Fact>
+    Public Sub LanguagePropertiesAfterOneForAMissingControlAreApplied()
+        Dim control As New SolneZa.SDK.Web.UI.UserControl()
+        Dim title As New Label() With {.ID = "Title"}
+        control.Controls.Add(title)
+        Dim missingHeader As New SolneZa.SDK.Objects.LanguageProperty() With {.Item = "GridServers.Header", .Property = "Name", .Value = "Server"}
+        Dim titleText As New SolneZa.SDK.Objects.LanguageProperty() With {.Item = "Title", .Property = "Text", .Value = "Servers"}
+        GetType(SolneZa.SDK.Web.UI.UserControl).GetField("_Properties", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(control, New SolneZa.SDK.Objects.ObjectList(missingHeader, titleText))
+
+        GetType(System.Web.UI.Control).GetMethod("OnLoad", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(control, {EventArgs.Empty})
+
+        Assert.Equal("Servers", title.Text)
+    End Sub
+
 End Class

@@ -260,7 +260,7 @@ Namespace UI
 
                     ' Lookup ControlId
                     Dim ctrl As Control = Utility.FindControlById(Me, split(0))
-                    If split.Length > 1 Then
+                    If split.Length > 1 AndAlso Not ctrl Is Nothing Then
 
                         ' SubId exists
                         If TypeOf (ctrl) Is RadTabStrip Then
