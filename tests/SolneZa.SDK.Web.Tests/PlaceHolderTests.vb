@@ -56,6 +56,20 @@ Public Class PlaceHolderTests
     End Sub
 
     ''' <summary>
+    ''' With three columns the boxes are laid out three to a row, each row opened and closed.
+    ''' </summary>
+    <Fact>
+    Public Sub FlagColumnsBreakTheCheckBoxesIntoRows()
+        Dim holder = CreateFlagHolder()
+        holder.FlagColumns = 3
+
+        holder.Flags = 0
+
+        Dim markup As String = String.Concat(holder.Controls.OfType(Of LiteralControl)().Select(Function(literal) literal.Text))
+        Assert.Equal("<tr><td></td><td></td><td></td></tr><tr><td></td></tr>", Text.RegularExpressions.Regex.Replace(markup, "<tr [^>]*>", "<tr>"))
+    End Sub
+
+    ''' <summary>
     ''' A visitor who is not signed in holds no group permissions, so a placeholder that requires
     ''' some is hidden on load.
     ''' </summary>

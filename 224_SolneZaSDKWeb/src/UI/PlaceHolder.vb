@@ -180,23 +180,20 @@ Namespace UI
                     Dim modifier As Long = 0
                     
                     ' modifier is counter mod FlagColumns; with 3 columns, counters 1 to 6 give 1,
-                    ' 2, 0, 1, 2, 0. Row tags are written only around the first and last box.
+                    ' 2, 0, 1, 2, 0. A row opens at modifier 1 (at every box with one column) and
+                    ' closes at modifier 0 or after the last box.
                     Math.DivRem(counter, FlagColumns, modifier)
                     
                     If modifier = 0 Then
-                        If counter = 1 Then
+                        If FlagColumns = 1 Then
                             Me.Controls.Add(New LiteralControl("<tr class='even'>"))
                         End If
                         Me.Controls.Add(New LiteralControl("<td>"))
                         Me.Controls.Add(flagCheckBox)
                         Me.Controls.Add(New LiteralControl("</td>"))
-                        If counter = countFlags Then
-                            Me.Controls.Add(New LiteralControl("</tr>"))
-                        End If
+                        Me.Controls.Add(New LiteralControl("</tr>"))
                     ElseIf modifier = 1 Then
-                        If counter = 1 Then
-                            Me.Controls.Add(New LiteralControl("</tr><tr class='odd'>"))
-                        End If
+                        Me.Controls.Add(New LiteralControl("<tr class='odd'>"))
                         Me.Controls.Add(New LiteralControl("<td>"))
                         Me.Controls.Add(flagCheckBox)
                         Me.Controls.Add(New LiteralControl("</td>"))
