@@ -530,12 +530,11 @@ Namespace UI
                     If SecurityManager.CurrentUserHasRequiredUserControlPermissions(userControlInfo.ModuleId, userControlInfo.UserControlId) Then
                         Dim success As Boolean = False
 
-                        ' The result is cached per page, user, module and component. Any later
-                        ' request with the same four values reuses the stored answer without
-                        ' checking the selected server again. For example, page "Overview", user
-                        ' 12, module "server" and component 3 give
-                        ' "DynamicTabPermissionCheck_Overview_12_server_3".
-                        Dim cacheName As String = "DynamicTabPermissionCheck_" & Utility.GetCurrentPageName() & "_" & SDK.Session.GetCurrentUser().UserId & "_" & userControlInfo.ModuleId & "_" & userControlInfo.ComponentId
+                        ' The result is cached per page, user, module, component and selected
+                        ' server (0 when none), so another server is checked again. For example,
+                        ' page "Overview", user 12, module "server", component 3 and server 5 give
+                        ' "DynamicTabPermissionCheck_Overview_12_server_3_5".
+                        Dim cacheName As String = "DynamicTabPermissionCheck_" & Utility.GetCurrentPageName() & "_" & SDK.Session.GetCurrentUser().UserId & "_" & userControlInfo.ModuleId & "_" & userControlInfo.ComponentId & "_" & If(Objects.Server.GetSelectedServer() Is Nothing, 0, Objects.Server.GetSelectedServer().ServerId)
 
                         ' Only a missing entry comes back as Nothing, so a cached False also skips
                         ' the checks below and keeps the tab hidden.
