@@ -232,7 +232,6 @@ Partial Friend NotInheritable Class TaskExecutor
                     Case StepStatus.Canceled
                     Case StepStatus.Retry
 
-                        step_.RetryCount = step_.RetryCount + 1
                         step_.Save()
 
                         run = True

@@ -7,7 +7,7 @@ Imports ModuleProcess = SolneZa.TaskScheduler.SDK.Objects.ModuleProcess
 Imports Task = SolneZa.TaskScheduler.SDK.Objects.Task
 Imports TaskStep = SolneZa.TaskScheduler.SDK.Objects.TaskStep
 
-''' <summary>A module process for the tests: "Echo" answers its arguments, "Fail" throws.</summary>
+''' <summary>A module process for the tests: "Echo" answers its arguments, "Cancel" cancels itself, "Fail" throws.</summary>
 Public Class EchoStep
     Inherits StepBase
 
@@ -16,6 +16,8 @@ Public Class EchoStep
             Case "Echo"
                 WriteLog("echo " & Arguments.Arguments)
                 SetResponse(Arguments.Arguments)
+            Case "Cancel"
+                Cancel()
             Case Else
                 Throw New InvalidOperationException("step failed on purpose")
         End Select
@@ -56,7 +58,8 @@ Public Class SchedulerTests
             db.ExecuteNonQuery("DELETE FROM tblModuleProcess WHERE ModuleId = 'SolneZa'")
             db.ExecuteNonQuery("INSERT INTO tblModuleProcess (ModuleId, ProcessId, TaskCategory, ProcessClass, Command, Name, Enabled) VALUES " &
                                "('SolneZa', 1, 2, 'SolneZa.Tests.EchoStep, SolneZa.TaskScheduler.Tests', 'Echo', 'Echo', 1), " &
-                               "('SolneZa', 2, 2, 'SolneZa.Tests.EchoStep, SolneZa.TaskScheduler.Tests', 'Fail', 'Fail', 1)")
+                               "('SolneZa', 2, 2, 'SolneZa.Tests.EchoStep, SolneZa.TaskScheduler.Tests', 'Fail', 'Fail', 1), " &
+                               "('SolneZa', 3, 2, 'SolneZa.Tests.EchoStep, SolneZa.TaskScheduler.Tests', 'Cancel', 'Cancel', 1)")
         Finally
             db.Disconnect()
         End Try
@@ -79,7 +82,7 @@ Public Class SchedulerTests
         Do
             Threading.Thread.Sleep(200)
             Dim current As New Task(taskId)
-            If current.Status = TaskStatus.Completed OrElse current.Status = TaskStatus.TaskError OrElse Date.UtcNow > deadline Then Return current
+            If current.Status = TaskStatus.Completed OrElse current.Status = TaskStatus.TaskError OrElse current.Status = TaskStatus.Canceled OrElse Date.UtcNow > deadline Then Return current
         Loop
     End Function
 
@@ -116,6 +119,26 @@ Public Class SchedulerTests
             Dim failedStep As New TaskStep(taskId, 1)
             Assert.Equal(StepStatus.[Error], failedStep.Status)
             Assert.Contains("step failed on purpose", failedStep.LogText)
+        Finally
+            scheduler.Stop()
+        End Try
+    End Sub
+
+    ''' <summary>A step that ends canceled is run again until its retries, counted once per run, reach MaxRetries.</summary>
+    <MariaDbFact>
+    Public Sub CanceledStep_IsRetriedMaxRetriesTimes()
+        PrepareDatabase()
+        Dim taskId = CreateDueTask(3)
+        Dim canceledStep As New TaskStep(taskId, 1)
+        canceledStep.MaxRetries = 3
+        canceledStep.Save()
+        Dim scheduler As New SolneZa.TaskScheduler.Service()
+        scheduler.Start()
+        Try
+            Assert.Equal(TaskStatus.Canceled, WaitForEnd(taskId).Status)
+            canceledStep = New TaskStep(taskId, 1)
+            Assert.Equal(StepStatus.Canceled, canceledStep.Status)
+            Assert.Equal(3, canceledStep.RetryCount)
         Finally
             scheduler.Stop()
         End Try
