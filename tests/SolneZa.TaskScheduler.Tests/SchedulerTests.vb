@@ -4,6 +4,8 @@ Imports SolneZa.SDK
 Imports SolneZa.SDK.Database
 Imports SolneZa.TaskScheduler.ModuleApi
 Imports ModuleProcess = SolneZa.TaskScheduler.SDK.Objects.ModuleProcess
+Imports RecurringStep = SolneZa.TaskScheduler.SDK.Objects.RecurringStep
+Imports RecurringTask = SolneZa.TaskScheduler.SDK.Objects.RecurringTask
 Imports Task = SolneZa.TaskScheduler.SDK.Objects.Task
 Imports TaskStep = SolneZa.TaskScheduler.SDK.Objects.TaskStep
 
@@ -142,6 +144,37 @@ Public Class SchedulerTests
         Finally
             scheduler.Stop()
         End Try
+    End Sub
+
+    Private Shared Function CreateRecurringTask(ParamArray serverIds As Integer()) As Integer
+        Dim recurring As New RecurringTask With {.Name = "recurring test", .UserId = 1,
+            .Steps = {New RecurringStep With {.ModuleId = "SolneZa", .ProcessId = 1, .ServerIds = serverIds}}}
+        recurring.GenerateKey()
+        recurring.Save()
+        Return recurring.RecurringTaskId
+    End Function
+
+    ''' <summary>
+    ''' Deleting a server (230 ServerCommands, PostObjectDelete) takes it out of the server id array
+    ''' of recurring steps; a task whose steps are left with no server is deleted.
+    ''' </summary>
+    <MariaDbFact>
+    Public Sub DeletedServer_LeavesTheServerIdsOfRecurringSteps()
+        PrepareDatabase()
+        Dim db = DatabaseManager.CreateDatabaseManager()
+        Try
+            db.ExecuteNonQuery("DELETE FROM TaskScheduler_RecurringTasks")
+        Finally
+            db.Disconnect()
+        End Try
+        Dim onlyOnDeletedId = CreateRecurringTask(7)
+        Dim alsoOnOtherId = CreateRecurringTask(7, 8)
+
+        Dim args As New SolneZa.SDK.Integration.IntegrationEventArgs() With {.Command = "PostObjectDelete"}
+        Call New SolneZa.TaskScheduler.SDK.Objects.Commands.ServerCommands().ProcessCommand(New SolneZa.SDK.Objects.Server With {.ServerId = 7}, args)
+
+        Assert.False(New RecurringTask With {.RecurringTaskId = onlyOnDeletedId}.Find())
+        Assert.Equal({8}, New RecurringTask(alsoOnOtherId).Steps.Single().ServerIds)
     End Sub
 
     ''' <summary>A due task of one CompressFiles step, its arguments as the step's editor (ProcessCompressConfig) writes them.</summary>

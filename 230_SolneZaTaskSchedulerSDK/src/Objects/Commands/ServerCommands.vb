@@ -6,8 +6,9 @@ Public Class ServerCommands
     Inherits CommandBase
 
     ''' <summary>
-    ''' Rebuilds the step list of every recurring task without the steps for this server. Only tasks
-    ''' that lost a step are written back.
+    ''' Rebuilds the step list of every recurring task without the steps for this server. A step whose
+    ''' server id array holds it loses it there, and is dropped when none is left. Only tasks that
+    ''' lost a step or a server are written back.
     ''' </summary>
     Private Sub RemoveStepsWithServer(targetServer As Server, db As SolneZa.Interfaces.Database.IDatabaseProvider)
         Dim modified As Boolean
@@ -15,8 +16,12 @@ Public Class ServerCommands
             modified = False
             Dim steps As New List(Of RecurringStep)
             For Each rStep In rTask.Steps
-                ' Steps are matched on ServerId alone.
                 If rStep.ServerId <> targetServer.ServerId Then
+                    If rStep.ServerIds IsNot Nothing AndAlso Array.IndexOf(rStep.ServerIds, targetServer.ServerId) <> -1 Then
+                        rStep.ServerIds = Array.FindAll(rStep.ServerIds, Function(id) id <> targetServer.ServerId)
+                        modified = True
+                        If rStep.ServerIds.Length = 0 Then Continue For
+                    End If
                     steps.Add(rStep)
                 Else
                     modified = True
