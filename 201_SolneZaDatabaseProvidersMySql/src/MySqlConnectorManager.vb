@@ -484,7 +484,7 @@ Public Class MySqlConnectorManager
                 End If
             Case ColumnDataType.rtVarBinary
                 If length = 0 Then
-                    Return "VARBINARY(MAX)"
+                    Return "BLOB"
                 Else
                     Return String.Format("VARBINARY({0})", length)
                 End If

@@ -34,6 +34,23 @@ Public Class MySqlProviderTests
         End Try
     End Sub
 
+    ''' <summary>The column type the connector gives an unbounded (length 0) binary column is one MariaDB takes.</summary>
+    <MariaDbFact>
+    Public Sub AnUnboundedBinaryColumnTypeIsTakenByMariaDb()
+        Dim cs = StartMariaDb("solneza_tests")
+        UseSettings("DatabaseClass", ConnectorClass, "ConnectionString", cs, "IsEncrypted", "false")
+        Dim db = DatabaseManager.CreateDatabaseManager(False)
+        Dim columnType = CStr(GetType(MySqlConnectorManager).GetMethod("GetColumnDataType", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).
+            Invoke(db, New Object() {ColumnDataType.rtVarBinary, 0}))
+        Try
+            db.ExecuteNonQuery("DROP TABLE IF EXISTS unbounded_binary")
+            db.ExecuteNonQuery($"CREATE TABLE unbounded_binary (Data {columnType})")
+            db.ExecuteNonQuery("DROP TABLE unbounded_binary")
+        Finally
+            db.Disconnect()
+        End Try
+    End Sub
+
     ''' <summary>A command whose connection the server drops is run again on a new connection.</summary>
     <MariaDbFact>
     Public Sub ADroppedConnectionIsNoticedAndTheCommandRunsAgain()
