@@ -173,7 +173,7 @@ Partial Public Class AutomationProcesses
                                 WriteDebugLog(String.Format("Dest Mount: {0}", destMount))
                             End If
 
-                            If Not String.IsNullOrEmpty(srcMount) And Not String.IsNullOrEmpty(destMount) And srcMount.Equals(destMount, _server.FileSystemComparison) Then
+                            If Not String.IsNullOrEmpty(srcMount) AndAlso Not String.IsNullOrEmpty(destMount) AndAlso srcMount.Equals(destMount, _server.FileSystemComparison) Then
                                 Try
                                     sourceDirectory.MoveTo(destinationDirectory.FullName)
                                     destinationDirectory.Refresh()
