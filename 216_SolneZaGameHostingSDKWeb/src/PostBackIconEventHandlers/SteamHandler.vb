@@ -253,10 +253,9 @@ Namespace PostBackIconEventHandlers
                                 commandFormat = Resources.PostBackIconEventHandlers.SteamHandler.Command_WindowsServiceStoppedSteamCmd
                             End If
 
-                            ' Under the service user, the script is written as app-<guid>.bat into
-                            ' the user's steamcmd directory. Otherwise the value is the xcopy text
-                            ' containing a new GUID, and that same text is passed on as the script
-                            ' path below.
+                            ' The script is written as app-<guid>.bat into the steamcmd directory
+                            ' (the service user's own one under the service user), next to
+                            ' steamcmd.exe, which the script finds through %~dp0.
                             If (runAsServiceUser) Then
                                 copyCommand = FileSystem.CombinePath(autoUpdateDirectory,
                                                                      String.Format("app-{0}.bat",
@@ -264,9 +263,10 @@ Namespace PostBackIconEventHandlers
                                                                      server.OperatingSystem)
 
                             Else
-                                copyCommand = String.Format("xcopy /s /q ""{0}"" ""{1}""",
-                                                             tempDirectory,
-                                                             Guid.NewGuid())
+                                copyCommand = FileSystem.CombinePath(autoUpdateDirectory,
+                                                                     String.Format("app-{0}.bat",
+                                                                                   Guid.NewGuid()),
+                                                                     server.OperatingSystem)
                             End If
                         Else
                             If (DBUtility.IsDebugEnabled()) Then
@@ -620,8 +620,8 @@ Namespace PostBackIconEventHandlers
                                 commandFormat = Resources.PostBackIconEventHandlers.SteamHandler.Command_WindowsServiceStoppedSteamCmd
                             End If
 
-                            ' As in ClickHandler, this value is the script path: either
-                            ' app-<guid>.bat under the service user, or the xcopy text.
+                            ' As in ClickHandler, this value is the script path: app-<guid>.bat
+                            ' in the steamcmd directory.
                             If (runAsServiceUser) Then
                                 copyCommand = FileSystem.CombinePath(autoUpdateDirectory,
                                                                      String.Format("app-{0}.bat",
@@ -629,9 +629,10 @@ Namespace PostBackIconEventHandlers
                                                                      server.OperatingSystem)
 
                             Else
-                                copyCommand = String.Format("xcopy /s /q ""{0}"" ""{1}""",
-                                                            tempDirectory,
-                                                            Guid.NewGuid())
+                                copyCommand = FileSystem.CombinePath(autoUpdateDirectory,
+                                                                     String.Format("app-{0}.bat",
+                                                                                   Guid.NewGuid()),
+                                                                     server.OperatingSystem)
                             End If
                         Else
                             If (DBUtility.IsDebugEnabled()) Then
