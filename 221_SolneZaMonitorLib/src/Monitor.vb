@@ -646,10 +646,10 @@ Public Class Monitor
             End If
 
             If db.SupportsRemoteConnection AndAlso CBool(Utility.GetDatabaseValue("DbRemoteEnabled", CStr(False))) Then
-                connectionField.SetValue(LocalStrings.GetString(159429952), Utility.GetDatabaseValue(LocalStrings.GetString(159429582)))
-                connectionField.SetValue(LocalStrings.GetString(159429908), Utility.GetDatabaseValue(LocalStrings.GetString(159429612)))
-                connectionField.SetValue(LocalStrings.GetString(159429950), Utility.GetDatabaseValue(LocalStrings.GetString(159429504)))
-                connectionField.SetValue(LocalStrings.GetString(159430092), Utility.GetDatabaseValue(LocalStrings.GetString(159429541)))
+                connectionField.SetValue(LocalStrings.GetString(159429952), remoteDatabaseServer)
+                connectionField.SetValue(LocalStrings.GetString(159429908), remoteDatabaseUsername)
+                connectionField.SetValue(LocalStrings.GetString(159429950), remoteDatabasePassword)
+                connectionField.SetValue(LocalStrings.GetString(159430092), remoteDatabaseName)
                 connectionField.SetValue(LocalStrings.GetString(159430034), Utility.GetDatabaseValue(LocalStrings.GetString(159429262)))
             End If
 
