@@ -378,7 +378,7 @@ Public Class WebHostServiceBase
                     ElseIf _fastCgiHaProxy Then
                         If IsMVC Then
                             fastcgiPath = Path.GetFullPath("TC_Fetch.exe")
-                        ElseIf IsMVC Then
+                        ElseIf IsAspx Then
                             fastcgiPath = Path.GetFullPath("lighttpd")
                         Else
                             fastcgiPath = Path.GetFullPath("monoDispatch.exe")
