@@ -735,7 +735,7 @@ Public Class WebHostServiceBase
             End If
 
             ' In run-once mode this handler restarts nothing. The 3-second timer in
-            ' ProcessTimeElapsed watches LockFile and calls Start instead.
+            ' ProcessTimeElapsed watches the lock files and restarts instead.
             If Not bRunOnce Then
                 If _fastCgiHaProxy Then
                     For i = 1 To _fastCgiInstances
@@ -802,12 +802,22 @@ Public Class WebHostServiceBase
     End Sub
 
     ''' <summary>
-    ''' This checks only the single LockFile, even in HA mode. A missing file, a non-numeric pid
-    ''' or a missing /proc entry leads to Stopped status and a new Start. Exceptions are logged
-    ''' so the timer keeps ticking.
+    ''' In HA mode each instance's lock file is checked, and an instance whose file is missing,
+    ''' holds a non-numeric pid or has no /proc entry is started again on its own. Otherwise the
+    ''' single LockFile is checked the same way, and a dead worker leads to Stopped status and a
+    ''' new Start. Exceptions are logged so the timer keeps ticking.
     ''' </summary>
     Private Sub ProcessTimeElapsed(sender As Object, e As ElapsedEventArgs) Handles _timer.Elapsed
         Try
+            If _fastCgiHaProxy Then
+                For i As Integer = 1 To _fastCgiInstances
+                    Dim lockFileName As String = String.Format(FastCgiLockFileFormat, i)
+                    Dim instancePid As String = If(File.Exists(lockFileName), FileSystem.ReadAllText(lockFileName), Nothing)
+                    If Not IsNumeric(instancePid) OrElse Not Directory.Exists("/proc/" & instancePid) Then StartFastCgi(i)
+                Next
+                Exit Sub
+            End If
+
             Dim thepid As String = Nothing
             Dim pidfounded As Boolean = False
             If File.Exists(LockFile) Then
