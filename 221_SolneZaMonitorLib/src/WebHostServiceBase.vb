@@ -656,6 +656,8 @@ Public Class WebHostServiceBase
     Public Overridable Sub [Stop]() Implements Interfaces.Server.IMonitorService.[Stop]
         Try
             _status = Interfaces.Server.ServiceStatus.Stopping
+            ' The run-once watchdog would start the stopped workers again; Start arms a new one.
+            _timer.Stop()
             LogManager.Write("Stopping " & _thisComponent.Name & "." & vbNewLine, Interfaces.Logging.LogType.Information)
             StopWebServer()
             LogManager.Write("Stopped " & _thisComponent.Name & ".", Interfaces.Logging.LogType.Information)
