@@ -256,18 +256,10 @@ Namespace PostBackIconEventHandlers
                             ' The script is written as app-<guid>.bat into the steamcmd directory
                             ' (the service user's own one under the service user), next to
                             ' steamcmd.exe, which the script finds through %~dp0.
-                            If (runAsServiceUser) Then
-                                copyCommand = FileSystem.CombinePath(autoUpdateDirectory,
-                                                                     String.Format("app-{0}.bat",
-                                                                                   Guid.NewGuid()),
-                                                                     server.OperatingSystem)
-
-                            Else
-                                copyCommand = FileSystem.CombinePath(autoUpdateDirectory,
-                                                                     String.Format("app-{0}.bat",
-                                                                                   Guid.NewGuid()),
-                                                                     server.OperatingSystem)
-                            End If
+                            copyCommand = FileSystem.CombinePath(autoUpdateDirectory,
+                                                                 String.Format("app-{0}.bat",
+                                                                               Guid.NewGuid()),
+                                                                 server.OperatingSystem)
                         Else
                             If (DBUtility.IsDebugEnabled()) Then
                                 commandFormat = Resources.PostBackIconEventHandlers.SteamHandler.Command_WindowsServiceStopped_Debug
@@ -622,18 +614,10 @@ Namespace PostBackIconEventHandlers
 
                             ' As in ClickHandler, this value is the script path: app-<guid>.bat
                             ' in the steamcmd directory.
-                            If (runAsServiceUser) Then
-                                copyCommand = FileSystem.CombinePath(autoUpdateDirectory,
-                                                                     String.Format("app-{0}.bat",
-                                                                                   Guid.NewGuid()),
-                                                                     server.OperatingSystem)
-
-                            Else
-                                copyCommand = FileSystem.CombinePath(autoUpdateDirectory,
-                                                                     String.Format("app-{0}.bat",
-                                                                                   Guid.NewGuid()),
-                                                                     server.OperatingSystem)
-                            End If
+                            copyCommand = FileSystem.CombinePath(autoUpdateDirectory,
+                                                                 String.Format("app-{0}.bat",
+                                                                               Guid.NewGuid()),
+                                                                 server.OperatingSystem)
                         Else
                             If (DBUtility.IsDebugEnabled()) Then
                                 commandFormat = Resources.PostBackIconEventHandlers.SteamHandler.Command_WindowsServiceStopped_Debug
