@@ -376,7 +376,7 @@ Public Class LogManager
 	''' <param name="logType">The type of log to use.</param>
 	Public Shared Sub Write(ByVal message As String, ByVal args() As Object, ByVal logType As LogType)
 
-		' The arguments follow the message on the next line, as WriteError writes them.
+		' The arguments follow the message on the next line, joined by PrepareMessage.
 		WriteToLog(String.Empty, If(args Is Nothing OrElse args.Length = 0, message, message & vbCrLf & PrepareMessage(args)), True, logType)
 
 	End Sub
