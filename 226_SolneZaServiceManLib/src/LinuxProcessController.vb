@@ -1215,7 +1215,6 @@ Public Class LinuxProcessController
 						End If
 						MyBase.HandleProcessExit()
 					End If
-					RaiseProcessCrashed(Me, e)
 				End If
 			End If
 			Me.WritePID(0)

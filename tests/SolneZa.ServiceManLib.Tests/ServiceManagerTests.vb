@@ -104,6 +104,33 @@ Public Class ServiceManagerTests
     End Sub
 
     <Fact>
+    Public Sub AnUnexpectedExitRaisesProcessCrashedOnce()
+        ' With no restart left, the crash is handled without the 10 second restart pause; the
+        ' crash scripts clear the temp folder that the monitor's settings name.
+        Utility.AppSettings("MaxRestartCount") = "0"
+        Utility.AppSettings("TempPath") = "temp"
+        Dim controller As ProcessController
+        Try
+            controller = ProcessController.CreateProcessController(ServiceManagerFixture.CreateService(_fixture.Root, 903))
+        Finally
+            Utility.AppSettings.Remove("MaxRestartCount")
+        End Try
+        Dim crashes As Integer = 0
+        AddHandler controller.ProcessCrashed, Sub(sender, e) Threading.Interlocked.Increment(crashes)
+
+        Assert.True(controller.Start())
+        Process.Start("kill", "-9 " & controller.GetStatus().ProcessId).WaitForExit()
+        Dim waited As Integer = 0
+        While crashes = 0 AndAlso waited < 10000
+            Threading.Thread.Sleep(100)
+            waited += 100
+        End While
+        Threading.Thread.Sleep(2000)
+
+        Assert.Equal(1, crashes)
+    End Sub
+
+    <Fact>
     Public Sub TheProcFallbackFindsAChildFromItsStatLine()
         Using child As Process = Process.Start(New ProcessStartInfo("/bin/sleep", "30") With {.UseShellExecute = False})
             Try
