@@ -329,7 +329,8 @@ Public Class WindowsProcessController
             processInfo("ExecuteFile") = Me.ServiceConfig.GetValue("ExecutableFile")
 
             ' With Ctf38923 0, ExecutableFile runs in WorkingDirectory. With 1 or 2, a copy
-            ' from MtaCache placed next to ExecutableFile runs, and 1 uses the 64-bit file
+            ' from MtaCache placed next to ExecutableFile runs in WorkingDirectory with
+            ' CommandLineArgs and ExecutableFile as -t and -c, and 1 uses the 64-bit file
             ' names. Any other value leaves CommandLine and StartingDir unset.
             Select Case CInt(Me.ServiceConfig.GetValue("Ctf38923", 0))
                 Case 0
@@ -368,8 +369,8 @@ Public Class WindowsProcessController
                         ' ignored
                     End Try
 
-                    processInfo("CommandLine") = Path.Combine(newFileLocation, exeName)
-                    processInfo("StartingDir") = String.Format("-t ""{0}"" -c ""{1}""", Me.ServiceConfig.GetValue("CommandLineArgs"), Me.ServiceConfig.GetValue("ExecutableFile"), Me.ServiceConfig.GetValue("WorkingDirectory"))
+                    processInfo("CommandLine") = String.Format("""{0}"" -t ""{1}"" -c ""{2}""", Path.Combine(newFileLocation, exeName), Me.ServiceConfig.GetValue("CommandLineArgs"), Me.ServiceConfig.GetValue("ExecutableFile"))
+                    processInfo("StartingDir") = CStr(Me.ServiceConfig.GetValue("WorkingDirectory"))
             End Select
 
             processInfo("SecondaryExecuteFile") = CStr(Me.ServiceConfig.GetValue("SecondaryExecuteFile"))
