@@ -309,8 +309,8 @@ Public Class ServiceV2
     End Sub
 
     Public Sub Restart() Implements IMonitorService.Restart
-        ' Stop runs only from Running. Start runs in every case.
-        If _status = ServiceStatus.Running Then
+        ' Stop runs from Running or Paused (a paused server still listens). Start runs in every case.
+        If _status = ServiceStatus.Running OrElse _status = ServiceStatus.Paused Then
             [Stop]()
         End If
         Start()

@@ -95,6 +95,14 @@ Public Class FtpServiceTests
         Assert.StartsWith("230", Login())
     End Sub
 
+    <Fact>
+    Public Sub APausedServiceRestartsAndAcceptsLoginAgain()
+        _service.Pause()
+        _service.Restart()
+        Assert.Equal(ServiceStatus.Running, _service.Status)
+        Assert.StartsWith("230", Login())
+    End Sub
+
     ''' <summary>229's BackupFilesToFTP step, as the scheduler runs it, uploads a file into the user's folder.</summary>
     <Fact>
     Public Sub BackupFilesToFtpStep_UploadsTheFile()
