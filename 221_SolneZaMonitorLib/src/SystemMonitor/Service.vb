@@ -459,7 +459,7 @@ Namespace SystemMonitor
                             If Utility.IsDebugEnabled Then LogManager.Write(String.Format("Attempting basic SQL write: {0}", Date.Now), Interfaces.Logging.LogType.Debug)
                             Dim w_myData As Interfaces.Database.IDatabaseProvider = DatabaseManager.CreateDatabaseManager()
                             Try
-                                w_myData.Execute(String.Format("UPDATE [Servers] SET [HostName]= getdate() WHERE [ServerId]= '{0}'", SDK.MonitorConfiguration.MasterServerId))
+                                w_myData.Execute(String.Format("UPDATE [Servers] SET [HostName]= [HostName] WHERE [ServerId]= '{0}'", SDK.MonitorConfiguration.MasterServerId))
                             Finally
                                 w_myData.Disconnect()
                             End Try
