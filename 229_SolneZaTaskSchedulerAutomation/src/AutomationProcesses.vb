@@ -289,15 +289,17 @@ Public Class AutomationProcesses
 
         Dim filesDeleted As Integer = 0
 
-        For Each fi As FileInfo In UserLogFolder.GetFiles("*.*", SearchOption.AllDirectories)
-            If DateDiff(DateInterval.Day, fi.LastWriteTime, Date.Now.ToUniversalTime) > Days Then
-                fi.IsReadOnly = False
-                fi.Delete()
-                filesDeleted += 1
-            End If
-        Next
+        If UserLogFolder.Exists Then
+            For Each fi As FileInfo In UserLogFolder.GetFiles("*.*", SearchOption.AllDirectories)
+                If DateDiff(DateInterval.Day, fi.LastWriteTime, Date.Now.ToUniversalTime) > Days Then
+                    fi.IsReadOnly = False
+                    fi.Delete()
+                    filesDeleted += 1
+                End If
+            Next
+        End If
 
-        Dim solnezaFolder As New DirectoryInfo(Path.GetFullPath("~\"))
+        Dim solnezaFolder As New DirectoryInfo(Path.GetFullPath(Utility.GetLogPath()))
         For Each fi As FileInfo In solnezaFolder.GetFiles("*.*", SearchOption.AllDirectories)
             If DateDiff(DateInterval.Day, fi.LastWriteTime, Date.Now.ToUniversalTime) > Days Then
                 fi.IsReadOnly = False

@@ -69,4 +69,32 @@ Public Class AutomationProcessesTests
         Assert.Empty(CType(response("GeneratedFilePaths"), String()))
     End Sub
 
+    ''' <summary>
+    ''' PurgeLogs deletes the program's log files older than the given days, in its log folder
+    ''' (LogPath), and keeps the newer ones.
+    ''' </summary>
+    <Fact>
+    Public Sub PurgeLogs_DeletesTheOldLogsInTheLogFolder()
+        UseSettings("DatabaseClass", "SolneZa.DatabaseProviders.MySql.MySqlConnectorManager, SolneZa.DatabaseProviders.MySql")
+        Dim folder = Path.Combine(SolneZa.SDK.Utility.GetLogPath(), $"purge-{Guid.NewGuid():N}")
+        Directory.CreateDirectory(folder)
+        Try
+            Dim oldLog = Path.Combine(folder, "old.log"), newLog = Path.Combine(folder, "new.log")
+            File.WriteAllText(oldLog, "old")
+            File.SetLastWriteTime(oldLog, Date.Now.AddDays(-40))
+            File.WriteAllText(newLog, "new")
+            Dim fields As New XmlField()
+            fields("Days") = 30
+
+            Dim process As New AutomationProcesses()
+            process.Start(New StepArguments With {.Command = "PurgeLogs", .Arguments = fields.ToString()})
+
+            Assert.Null(process.Exception)
+            Assert.False(File.Exists(oldLog))
+            Assert.True(File.Exists(newLog))
+        Finally
+            Directory.Delete(folder, True)
+        End Try
+    End Sub
+
 End Class
