@@ -482,7 +482,7 @@ Public Class Theme
       Return url
     Else
       If url.StartsWith("filehandler.ashx?file=") Then
-        Return GetThemeFileUrl(url.Substring(21))
+        Return GetThemeFileUrl(url.Substring(22))
       End If
       If url.StartsWith("downloadhandler.ashx?file=") Then
         Return GetThemeFileUrl(url.Substring(20))

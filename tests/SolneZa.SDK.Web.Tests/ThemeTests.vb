@@ -55,4 +55,26 @@ Public Class ThemeTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' A file handler URL resolves to the named file in the selected system theme.
+    ''' </summary>
+    <Fact>
+    Public Sub HandlerFileUrlResolvesToTheThemeFile()
+        Dim site As String = Path.Combine(Path.GetTempPath(), "sdkweb-theme-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(Path.Combine(site, "themes", "system", "Default"))
+        Try
+            Call New SolneZa.SDK.Database.XmlField().SaveToFile(Path.Combine(site, "themes", "system", "Default", "Theme.config"))
+            SolneZa.SDK.Utility.AppSettings = New Collections.Specialized.NameValueCollection()
+            AppDomain.CurrentDomain.SetData(".appPath", site & Path.DirectorySeparatorChar)
+            AppDomain.CurrentDomain.SetData(".appVPath", "/")
+            HttpContext.Current = New HttpContext(New SiteRequest(site)) With {.Handler = New System.Web.UI.Page()}
+            GetType(HttpContext).GetMethod("PushHandler", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(HttpContext.Current, {HttpContext.Current.Handler})
+
+            Assert.Equal("/themes/system/Default/Images/logo.png", SolneZa.SDK.Web.Theme.GetThemeFileUrl("filehandler.ashx?file=Images/logo.png"))
+        Finally
+            HttpContext.Current = Nothing
+            Directory.Delete(site, True)
+        End Try
+    End Sub
+
 End Class
