@@ -485,7 +485,7 @@ Public Class Theme
         Return GetThemeFileUrl(url.Substring(22))
       End If
       If url.StartsWith("downloadhandler.ashx?file=") Then
-        Return GetThemeFileUrl(url.Substring(20))
+        Return GetThemeFileUrl(url.Substring(26))
       End If
       If url.StartsWith("imagehandler.ashx?type=") Then
         Return url

@@ -56,7 +56,7 @@ Public Class ThemeTests
     End Sub
 
     ''' <summary>
-    ''' A file handler URL resolves to the named file in the selected system theme.
+    ''' A file or download handler URL resolves to the named file in the selected system theme.
     ''' </summary>
     <Fact>
     Public Sub HandlerFileUrlResolvesToTheThemeFile()
@@ -71,6 +71,7 @@ Public Class ThemeTests
             GetType(HttpContext).GetMethod("PushHandler", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(HttpContext.Current, {HttpContext.Current.Handler})
 
             Assert.Equal("/themes/system/Default/Images/logo.png", SolneZa.SDK.Web.Theme.GetThemeFileUrl("filehandler.ashx?file=Images/logo.png"))
+            Assert.Equal("/themes/system/Default/Images/logo.png", SolneZa.SDK.Web.Theme.GetThemeFileUrl("downloadhandler.ashx?file=Images/logo.png"))
         Finally
             HttpContext.Current = Nothing
             Directory.Delete(site, True)
