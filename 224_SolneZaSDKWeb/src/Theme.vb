@@ -281,15 +281,12 @@ Public Class Theme
         htmlFile.Refresh()
         If htmlFile.Exists = False Then
           ' The template comes from the custom theme's config. The output is written to disk and
-          ' reused. The %...% tokens stay in the file and are filled for each request by
-          ' GetCustomHtml.
+          ' reused. The %...% and {ROLEID} tokens stay in the file and are filled for each request
+          ' by GetCustomHtml.
           Dim html As New StringBuilder(CStr(customTheme.Configuration.GetValue(configName, String.Empty)))
           Dim selectedSystemTheme As SystemThemeInfo = GetSelectedSystemThemeInfo()
           html.Replace("{THEMEBASEURL}", VirtualPathUtility.ToAbsolute(customTheme.VirtualPath))
           html.Replace("{SYSTEMBASEURL}", VirtualPathUtility.ToAbsolute(selectedSystemTheme.VirtualPath))
-          If SolneZa.SDK.Session.IsAuthenticated Then
-            html.Replace("{ROLEID}", CStr(SolneZa.SDK.Session.GetCurrentUser.RoleId))
-          End If
           Dim di As New DirectoryInfo(HttpContext.Current.Server.MapPath(selectedSystemTheme.VirtualPath))
           For Each fi As FileInfo In di.GetFiles("*.config")
             Dim xConfig As XmlField
@@ -331,11 +328,15 @@ Public Class Theme
 
   ''' <summary>
   ''' User details are filled in only for owner ids up to 2, or when the signed-in user owns the
-  ''' theme. Otherwise the tokens are left as they are.
+  ''' theme. Otherwise the tokens are left as they are. {ROLEID} is filled in for any signed-in
+  ''' user.
   ''' </summary>
   Private Shared Function GetCustomHtml(ownerId As Integer, strHtml As String) As String
     Dim visibility As Boolean = False
 
+    If Session.IsAuthenticated Then
+      strHtml = strHtml.Replace("{ROLEID}", CStr(Session.GetCurrentUser.RoleId))
+    End If
     If ownerId <= 2 Then
       visibility = True
     Else

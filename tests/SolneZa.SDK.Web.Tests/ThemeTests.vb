@@ -78,4 +78,41 @@ Public Class ThemeTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' The custom header file is written once and shared, yet each signed-in user sees the id of
+    ''' their own role in place of {ROLEID}.
+    ''' </summary>
+    <Fact>
+    Public Sub CustomHeaderShowsEachUsersOwnRole()
+        Dim site As String = Path.Combine(Path.GetTempPath(), "sdkweb-theme-" & Guid.NewGuid().ToString("N"))
+        Dim themeFolder As String = Path.Combine(site, "themes", "7", Guid.NewGuid().ToString())
+        Directory.CreateDirectory(Path.Combine(site, "themes", "system", "Default"))
+        Directory.CreateDirectory(themeFolder)
+        Try
+            Call New SolneZa.SDK.Database.XmlField().SaveToFile(Path.Combine(site, "themes", "system", "Default", "Theme.config"))
+            Dim customTheme As New SolneZa.SDK.Database.XmlField()
+            customTheme("ThemeHtmlHeader") = "role {ROLEID}"
+            customTheme.SaveToFile(Path.Combine(themeFolder, "Theme.config"))
+            SolneZa.SDK.Utility.AppSettings = New Collections.Specialized.NameValueCollection()
+            AppDomain.CurrentDomain.SetData(".appPath", site & Path.DirectorySeparatorChar)
+            AppDomain.CurrentDomain.SetData(".appVPath", "/")
+            Dim headerFor = Function(roleId As Integer) As String
+                                HttpContext.Current = Nothing
+                                Dim user As New SolneZa.SDK.Objects.User() With {.UserId = 5, .RoleId = roleId}
+                                HttpContext.Current = New HttpContext(New SiteRequest(site)) With {.Handler = New System.Web.UI.Page()}
+                                GetType(HttpContext).GetMethod("PushHandler", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(HttpContext.Current, {HttpContext.Current.Handler})
+                                HttpContext.Current.User = New System.Security.Principal.GenericPrincipal(New System.Security.Principal.GenericIdentity("5"), {})
+                                SessionState.SessionStateUtility.AddHttpSessionStateToContext(HttpContext.Current, New SessionState.HttpSessionStateContainer("s", New SessionState.SessionStateItemCollection(), New HttpStaticObjectsCollection(), 20, True, HttpCookieMode.UseCookies, SessionState.SessionStateMode.InProc, False))
+                                SolneZa.SDK.Utility.PageLoadVariables("CurrentUser") = user
+                                Return SolneZa.SDK.Web.Theme.GetCustomHtmlHeader()
+                            End Function
+
+            Assert.Equal("role 3", headerFor(3))
+            Assert.Equal("role 4", headerFor(4))
+        Finally
+            HttpContext.Current = Nothing
+            Directory.Delete(site, True)
+        End Try
+    End Sub
+
 End Class
