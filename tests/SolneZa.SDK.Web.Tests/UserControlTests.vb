@@ -37,4 +37,25 @@ Public Class UserControlTests
         Assert.Equal("Servers", title.Text)
     End Sub
 
+    ''' <summary>
+    ''' DisableControls disables the input controls of a panel and hides those that cannot be
+    ''' disabled.
+    ''' </summary>
+    <Fact>
+    Public Sub DisableControlsDisablesAndHidesInputs()
+        Dim control As New SolneZa.SDK.Web.UI.UserControl()
+        Dim panel As New Panel()
+        Dim name As New TextBox()
+        Dim email As New System.Web.UI.HtmlControls.HtmlInputText()
+        control.Controls.Add(panel)
+        panel.Controls.Add(name)
+        panel.Controls.Add(email)
+
+        control.DisableControls(panel)
+
+        Assert.False(name.Enabled)
+        Assert.False(email.Visible)
+        Assert.True(panel.Visible)
+    End Sub
+
 End Class

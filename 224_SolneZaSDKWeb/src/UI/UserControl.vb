@@ -423,8 +423,8 @@ Namespace UI
 
         ''' <summary>
         ''' For a RadMultiPage only its page views are visited. Any other control's children outside
-        ''' the listed types get Enabled set True when settable; otherwise they lose view state and
-        ''' are made visible. Listed types are left as they are but still walked into.
+        ''' the listed types get Enabled set False when settable; otherwise they lose view state and
+        ''' are hidden. Listed types are left as they are but still walked into.
         ''' </summary>
         Private Sub FindRadMultiPage(ByVal ctrl As Control)
             If TypeOf (ctrl) Is RadMultiPage Then
@@ -439,13 +439,13 @@ Namespace UI
                         AndAlso TypeOf (c) IsNot Message AndAlso TypeOf (c) IsNot RadGrid AndAlso TypeOf (c) IsNot RadPageView _
                         AndAlso TypeOf (c) IsNot HtmlTable AndAlso TypeOf (c) IsNot HtmlTableCell AndAlso TypeOf (c) IsNot HtmlTableRow Then
                         If Reflection.CanSetPropertyValue(c, My.Resources.Property_Enabled) Then
-                            Reflection.SetPropertyValue(c, My.Resources.Property_Enabled, True)
+                            Reflection.SetPropertyValue(c, My.Resources.Property_Enabled, False)
                         Else
                             If Reflection.CanSetPropertyValue(c, My.Resources.Property_EnableViewState) Then _
                                 Reflection.SetPropertyValue(c, My.Resources.Property_EnableViewState, False)
 
                             If Reflection.CanSetPropertyValue(c, My.Resources.Property_Visible) Then _
-                                Reflection.SetPropertyValue(c, My.Resources.Property_Visible, True)
+                                Reflection.SetPropertyValue(c, My.Resources.Property_Visible, False)
                         End If
                     End If
 
