@@ -199,7 +199,8 @@ Public Class ServiceSftp
     End Sub
 
     Sub Restart() Implements IMonitorService.Restart
-        If Me._status = ServiceStatus.Running Then
+        ' A paused server still listens, so it is stopped as a running one is.
+        If Me._status = ServiceStatus.Running OrElse Me._status = ServiceStatus.Paused Then
             [Stop]()
         End If
         Start()
