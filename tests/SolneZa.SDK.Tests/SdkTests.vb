@@ -266,6 +266,23 @@ Public Class DatabaseManagerTests
         Assert.Equal({"ALTER TABLE users ADD Nick TEXT NOT NULL DEFAULT ''", "ALTER TABLE users ALTER COLUMN Nick TEXT NOT NULL"}, RecordingDatabase.Statements)
     End Sub
 
+    <Fact>
+    Public Sub AFractionalDoubleIsInsertedWithAPointInACommaCulture()
+        RecordingDatabase.Statements.Clear()
+        Dim rows As New DataTable
+        rows.Columns.Add("Ratio", GetType(Double))
+        Dim culture = Threading.Thread.CurrentThread.CurrentCulture
+        Try
+            Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("de-DE")
+            Using db As New RecordingDatabase(True)
+                db.Insert("stats", rows.Rows.Add(1.5))
+            End Using
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+        End Try
+        Assert.Equal("INSERT INTO stats(Ratio)VALUES(1.5)", RecordingDatabase.Statements.Single())
+    End Sub
+
 End Class
 
 Public Class XmlFieldTests

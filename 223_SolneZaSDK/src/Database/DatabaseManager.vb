@@ -959,7 +959,7 @@ Namespace Database
                     'Int64
                     sqlBuilder.Append(row.Item(i))
                 ElseIf row.Item(i).GetType().Equals(GetType(Double)) Then 'Double
-                    sqlBuilder.Append(row.Item(i))
+                    sqlBuilder.Append(CDbl(row.Item(i)).ToString(CultureInfo.InvariantCulture))
                 ElseIf row.Item(i).GetType().Equals(GetType(DBNull)) Then
                     sqlBuilder.Append(NullValue)
                 Else
