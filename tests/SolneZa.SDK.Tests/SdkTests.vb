@@ -283,6 +283,20 @@ Public Class DatabaseManagerTests
         Assert.Equal("INSERT INTO stats(Ratio)VALUES(1.5)", RecordingDatabase.Statements.Single())
     End Sub
 
+    <Fact>
+    Public Sub ANullDateStaysNullWhenRetrievedDatesAreConvertedToLocal()
+        RecordingDatabase.Install()
+        SolneZa.SDK.Utility.AppSettings("IsDebugSqlEnabledFromWebConfig") = "false"
+        Dim rows As New DataTable
+        rows.Columns.Add("LastLogin", GetType(DateTime))
+        rows.Rows.Add(DBNull.Value)
+        Using db As New RecordingDatabase(True)
+            db.ConvertRetrievedDatesToLocal = True
+            Dim result = CType(db, IDatabaseProvider).ConvertDataReaderToDataSet(rows.CreateDataReader())
+            Assert.True(IsDBNull(result.Tables(0).Rows(0)("LastLogin")))
+        End Using
+    End Sub
+
 End Class
 
 Public Class XmlFieldTests

@@ -1612,7 +1612,7 @@ Namespace Database
                     Row = resultTable.NewRow
                     For I = 0 To reader.FieldCount - 1
                         If resultTable.Columns(I).DataType Is GetType(DateTime) Then
-                            If ConvertRetrievedDatesToLocal Then
+                            If ConvertRetrievedDatesToLocal AndAlso Not IsDBNull(reader.GetValue(I)) Then
                                 Row.Item(I) =
                                     Dates.UniversalTimeToCurrentTimeZone(
                                         DateTime.SpecifyKind(CDate(reader.GetValue(I)), DateTimeKind.Utc))
