@@ -354,6 +354,7 @@ Namespace Database
 
                             Dim whereOperator = subMatch.Groups("operator").Value
                             Dim whereValue = subMatch.Groups("value").Value
+                            If whereValue.StartsWith("'") AndAlso whereValue.EndsWith("'") Then whereValue = whereValue.Substring(1, whereValue.Length - 2)
 
                             If propertyName = "Status" Then
                                 Dim value = whereValue
