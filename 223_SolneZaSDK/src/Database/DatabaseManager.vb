@@ -360,9 +360,9 @@ Namespace Database
                                 Dim value = whereValue
                                 Select Case value
                                     Case BillingStatus.Active.ToString()
-                                        whereValue = "0"
-                                    Case BillingStatus.Suspended.ToString()
                                         whereValue = "1"
+                                    Case BillingStatus.Suspended.ToString()
+                                        whereValue = "2"
                                 End Select
                             End If
 
