@@ -184,9 +184,10 @@ Public Class MySqlManager
             MyBase.SetLastSql(oldSql)
             Return result
         Else
-            ' Non-paged statements get up to 30 attempts, with 1 s between them, and each
-            ' failure is logged. That is about 29 s of waiting before the last exception is
-            ' rethrown.
+            ' A non-paged statement that fails while the connection is down gets up to 30
+            ' attempts, with 1 s between them, and each failure is logged. That is about 29 s
+            ' of waiting before the last exception is rethrown. One that fails on a live
+            ' connection (a constraint violation, a syntax error) is rethrown at once.
             Dim maxRetries As Integer = 30
             For i As Integer = 1 To maxRetries
                 Try
@@ -243,7 +244,7 @@ Public Class MySqlManager
                     End Try
 
                 Catch ex As Exception
-                    If i = maxRetries Then
+                    If i = maxRetries OrElse IsConnected() Then
                         Throw ex
                     End If
                     LogManager.WriteError(ex)

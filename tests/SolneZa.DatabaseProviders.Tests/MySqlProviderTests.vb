@@ -83,6 +83,22 @@ Public Class MySqlProviderTests
         End Try
     End Sub
 
+    ''' <summary>A query the server refuses on a live connection fails at once, without the attempts that wait for a connection.</summary>
+    <MariaDbFact>
+    Public Sub ARefusedQueryFailsAtOnce()
+        Dim cs = StartMariaDb("solneza_tests")
+        UseSettings()
+        Dim db As New MySqlManager(False)
+        db.Connect(cs)
+        Try
+            Dim watch = Stopwatch.StartNew()
+            Assert.Throws(Of DatabaseException)(Sub() db.Execute("SELECT * FROM missing_table"))
+            Assert.InRange(watch.Elapsed.TotalSeconds, 0, 10)
+        Finally
+            db.Disconnect()
+        End Try
+    End Sub
+
     ''' <summary>A bulk insert that ignores duplicates skips the row whose key is taken and writes the others.</summary>
     <MariaDbFact>
     Public Sub BulkInsertIgnoringDuplicatesSkipsTakenKeys()
