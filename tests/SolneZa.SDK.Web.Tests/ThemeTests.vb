@@ -24,28 +24,43 @@ Public Class ThemeTests
     End Class
 
     ''' <summary>
+    ''' A new site folder with an empty Default system theme, its application path set to it.
+    ''' </summary>
+    Private Shared Function CreateSite() As String
+        Dim site As String = Path.Combine(Path.GetTempPath(), "sdkweb-theme-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(Path.Combine(site, "themes", "system", "Default"))
+        Call New SolneZa.SDK.Database.XmlField().SaveToFile(Path.Combine(site, "themes", "system", "Default", "Theme.config"))
+        SolneZa.SDK.Utility.AppSettings = New Collections.Specialized.NameValueCollection()
+        AppDomain.CurrentDomain.SetData(".appPath", site & Path.DirectorySeparatorChar)
+        AppDomain.CurrentDomain.SetData(".appVPath", "/")
+        Return site
+    End Function
+
+    ''' <summary>
+    ''' Begins a page request to the site.
+    ''' </summary>
+    Private Shared Sub BeginRequest(ByVal site As String)
+        HttpContext.Current = New HttpContext(New SiteRequest(site)) With {.Handler = New System.Web.UI.Page()}
+        ' Mono's CurrentHandler is the top of the handler stack the runtime pushes while it runs a page.
+        GetType(HttpContext).GetMethod("PushHandler", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(HttpContext.Current, {HttpContext.Current.Handler})
+    End Sub
+
+    ''' <summary>
     ''' With no theme chosen and only a theme in the legacy Custom folder, that theme is selected
     ''' and read from its own folder.
     ''' </summary>
     <Fact>
     Public Sub LegacyCustomThemeIsReadFromTheCustomFolder()
-        Dim site As String = Path.Combine(Path.GetTempPath(), "sdkweb-theme-" & Guid.NewGuid().ToString("N"))
+        Dim site As String = CreateSite()
         Dim themeId As String = Guid.NewGuid().ToString()
         Dim legacyFolder As String = Path.Combine(site, "themes", "Custom", themeId)
-        Directory.CreateDirectory(Path.Combine(site, "themes", "system", "Default"))
         Directory.CreateDirectory(legacyFolder)
         Try
-            Call New SolneZa.SDK.Database.XmlField().SaveToFile(Path.Combine(site, "themes", "system", "Default", "Theme.config"))
             Dim legacyTheme As New SolneZa.SDK.Database.XmlField()
             legacyTheme("ThemeTitle") = "Legacy Panel"
             legacyTheme.SaveToFile(Path.Combine(legacyFolder, "Theme.config"))
             File.WriteAllText(Path.Combine(legacyFolder, "Custom.css"), String.Empty)
-            SolneZa.SDK.Utility.AppSettings = New Collections.Specialized.NameValueCollection()
-            AppDomain.CurrentDomain.SetData(".appPath", site & Path.DirectorySeparatorChar)
-            AppDomain.CurrentDomain.SetData(".appVPath", "/")
-            HttpContext.Current = New HttpContext(New SiteRequest(site)) With {.Handler = New System.Web.UI.Page()}
-            ' Mono's CurrentHandler is the top of the handler stack the runtime pushes while it runs a page.
-            GetType(HttpContext).GetMethod("PushHandler", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(HttpContext.Current, {HttpContext.Current.Handler})
+            BeginRequest(site)
 
             Assert.Equal("Legacy Panel", SolneZa.SDK.Web.Theme.GetCustomTitle())
             Assert.Equal($"/themes/Custom/{themeId}/Custom.css", SolneZa.SDK.Web.Theme.GetThemeFileUrl("Custom.css"))
@@ -60,15 +75,9 @@ Public Class ThemeTests
     ''' </summary>
     <Fact>
     Public Sub HandlerFileUrlResolvesToTheThemeFile()
-        Dim site As String = Path.Combine(Path.GetTempPath(), "sdkweb-theme-" & Guid.NewGuid().ToString("N"))
-        Directory.CreateDirectory(Path.Combine(site, "themes", "system", "Default"))
+        Dim site As String = CreateSite()
         Try
-            Call New SolneZa.SDK.Database.XmlField().SaveToFile(Path.Combine(site, "themes", "system", "Default", "Theme.config"))
-            SolneZa.SDK.Utility.AppSettings = New Collections.Specialized.NameValueCollection()
-            AppDomain.CurrentDomain.SetData(".appPath", site & Path.DirectorySeparatorChar)
-            AppDomain.CurrentDomain.SetData(".appVPath", "/")
-            HttpContext.Current = New HttpContext(New SiteRequest(site)) With {.Handler = New System.Web.UI.Page()}
-            GetType(HttpContext).GetMethod("PushHandler", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(HttpContext.Current, {HttpContext.Current.Handler})
+            BeginRequest(site)
 
             Assert.Equal("/themes/system/Default/Images/logo.png", SolneZa.SDK.Web.Theme.GetThemeFileUrl("filehandler.ashx?file=Images/logo.png"))
             Assert.Equal("/themes/system/Default/Images/logo.png", SolneZa.SDK.Web.Theme.GetThemeFileUrl("downloadhandler.ashx?file=Images/logo.png"))
@@ -84,23 +93,17 @@ Public Class ThemeTests
     ''' </summary>
     <Fact>
     Public Sub CustomHeaderShowsEachUsersOwnRole()
-        Dim site As String = Path.Combine(Path.GetTempPath(), "sdkweb-theme-" & Guid.NewGuid().ToString("N"))
+        Dim site As String = CreateSite()
         Dim themeFolder As String = Path.Combine(site, "themes", "7", Guid.NewGuid().ToString())
-        Directory.CreateDirectory(Path.Combine(site, "themes", "system", "Default"))
         Directory.CreateDirectory(themeFolder)
         Try
-            Call New SolneZa.SDK.Database.XmlField().SaveToFile(Path.Combine(site, "themes", "system", "Default", "Theme.config"))
             Dim customTheme As New SolneZa.SDK.Database.XmlField()
             customTheme("ThemeHtmlHeader") = "role {ROLEID}"
             customTheme.SaveToFile(Path.Combine(themeFolder, "Theme.config"))
-            SolneZa.SDK.Utility.AppSettings = New Collections.Specialized.NameValueCollection()
-            AppDomain.CurrentDomain.SetData(".appPath", site & Path.DirectorySeparatorChar)
-            AppDomain.CurrentDomain.SetData(".appVPath", "/")
             Dim headerFor = Function(roleId As Integer) As String
                                 HttpContext.Current = Nothing
                                 Dim user As New SolneZa.SDK.Objects.User() With {.UserId = 5, .RoleId = roleId}
-                                HttpContext.Current = New HttpContext(New SiteRequest(site)) With {.Handler = New System.Web.UI.Page()}
-                                GetType(HttpContext).GetMethod("PushHandler", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(HttpContext.Current, {HttpContext.Current.Handler})
+                                BeginRequest(site)
                                 HttpContext.Current.User = New System.Security.Principal.GenericPrincipal(New System.Security.Principal.GenericIdentity("5"), {})
                                 SessionState.SessionStateUtility.AddHttpSessionStateToContext(HttpContext.Current, New SessionState.HttpSessionStateContainer("s", New SessionState.SessionStateItemCollection(), New HttpStaticObjectsCollection(), 20, True, HttpCookieMode.UseCookies, SessionState.SessionStateMode.InProc, False))
                                 SolneZa.SDK.Utility.PageLoadVariables("CurrentUser") = user
